@@ -1,0 +1,326 @@
+Imports System.Data.SqlClient
+Imports System.ServiceModel
+Imports COMERCIAL.FrmApt01
+Imports Microsoft.VisualBasic.Compatibility
+Imports COMERCIAL.ModCOMERCIAL
+Namespace COMERCIAL
+Partial Public Class FrmApt01
+    Inherits System.Windows.Forms.Form
+
+    Private Sub agregar()
+        Try
+            Dim inum As Integer, glote As Long, letra, cant As String, p As Boolean
+            cant = Nothing
+            p = ((TxtProd.Text <> "") And (TxtAlm.Text <> "") And (MkTCant.Text <> "") And (CmbOrdPro.Text <> ""))
+            If p = False Then
+                iclsLlenaControl.Mensaje(LblInfo, PicMsg, "Se debe llenar todos los campos obligatorios", 2)
+            Else
+
+                cant = CmbOrdPro.Text
+                If cant.Contains("_") Then
+                    cant = "'_'+seriedoc"
+                Else
+                    cant = "''"
+                End If
+
+                Dim seralm As String
+                If OdbConnection.sTipoSistema = "AdminPAQ" Then
+                    seralm = iclsDevuelveDts.DevuelveValor("Ccodigoa01", "Mgw10003", "WHERE Ccodigoa01='" & TxtAlm.Text & "'", "S").Trim
+                ElseIf OdbConnection.sTipoSistema = "CONTPAQ I COMERCIAL" Then
+                    seralm = iclsDevuelveDts.DevuelveValor("CCODIGOALMACEN", "admAlmacenes", "WHERE CCODIGOALMACEN='" & TxtAlm.Text & "'", "S").Trim
+                Else
+                    seralm = iclsDevuelveDts.DevuelveValor("DepotID", "orgDepot", "WHERE DepotID='" & TxtAlm.Text & "'", "S").Trim
+                End If
+
+                If seralm = "NULL" Then
+                    iclsLlenaControl.Mensaje(LblInfo, PicMsg, "El código del almacén no existe", 2)
+                    Return
+                Else
+                    iclsLlenaControl.Mensaje(LblInfo, PicMsg, "", 0)
+                End If
+
+                If txtCant.Text = "0" Then
+                    iclsLlenaControl.Mensaje(LblInfo, PicMsg, "Cantidad no debe de ser 0", 2)
+                    Return
+                Else
+                    iclsLlenaControl.Mensaje(LblInfo, PicMsg, "", 0)
+                End If
+
+                If TxtAlm.Text = "(Ninguno)" Then
+                    MsgBox("Debes de seleccionar un almacén existente")
+                    Return
+                End If
+
+                If txtCant.Text <> "" Then
+                    If iclsDevuelveDts.DevuelveValor("validar", "tblconfiguraciontk", "WHERE ident=44 AND ctipodoc=102", "S").Trim Then
+                        Dim finicio As String
+                        If OdbConnection.sTipoSistema = "AdminPAQ" Then
+                            finicio = iclsDevuelveDts.DevuelveValor("ident", "planea_produccion INNER JOIN mgw10005 ON planea_produccion.idprodu01 = mgw10005.cidprodu01", "WHERE ALLTRIM(STR(orden)) + ALLTRIM(folio) + '->' + ALLTRIM(tipodoc)+ALLTRIM(" & cant & ")='" & CmbOrdPro.Text.Trim & "' AND ccodigop01='" & TxtProd.Text & "' AND finicial<>{/ /}", "S").Trim
+                        ElseIf OdbConnection.sTipoSistema = "CONTPAQ I COMERCIAL" Then
+                            finicio = iclsDevuelveDts.DevuelveValor("ident", "planea_produccion INNER JOIN admProductos ON planea_produccion.idprodu01 = admProductos.CIDPRODUCTO", "WHERE RTRIM(LTRIM(STR(orden))) + RTRIM(LTRIM(folio)) + '->' + RTRIM(LTRIM(tipodoc))+RTRIM(LTRIM(" & cant & "))='" & CmbOrdPro.Text.Trim & "' AND CCODIGOPRODUCTO='" & TxtProd.Text & "' AND finicial<>''", "S").Trim
+                        Else
+                            finicio = iclsDevuelveDts.DevuelveValor("pp.ident", "planea_produccion pp INNER JOIN orgProduct p ON pp.idprodu01 = p.ProductID", "WHERE RTRIM(LTRIM(STR(pp.orden))) + RTRIM(LTRIM(pp.folio)) + '->' + pp.tipodoc+" & cant & "='" & CmbOrdPro.Text.Trim & "' AND p.ProductKey='" & TxtProd.Text & "' AND pp.finicial<>''", "S").Trim
+                        End If
+                        If finicio = "NULL" Then
+                            limpiaCampos()
+                            iclsLlenaControl.Mensaje(LblInfo, PicMsg, "El producto que intenta agregar no tiene fecha de inicio de producción", 2)
+                            PicMsg.Focus()
+                            Return
+                        End If
+                    End If
+
+                    Dim tor As String
+                    tor = CmbOrdPro.Text.Trim
+                    tor = tor.Substring(0, tor.IndexOf("-"))
+                    inum = Len(tor)
+                    letra = Mid(tor, inum - 1)
+                    glote = Mid(tor, 2, inum - 2)
+                    If iclsDevuelveDts.DevuelveBand("RTRIM(LTRIM(STR(orden)))+RTRIM(LTRIM(folio)) as lote", "Planea_Produccion", "WHERE RTRIM(LTRIM(STR(orden)))+RTRIM(LTRIM(folio)) + '->' + RTRIM(LTRIM(tipodoc))+RTRIM(LTRIM(" & cant & "))='" & CmbOrdPro.Text.Trim & "' and Idprodu01=" & idprod) = False Then
+                        LblInfo.Text = "No se encontró ningún registro con esa orden de producción"
+                        PicMsg.Visible = True
+                    Else
+                        If OdbConnection.tipoMovimiento = "Entrada" Then
+                            If iclsDevuelveDts.DevuelveBand("clave", "tblconceptostk", "WHERE clave like '%" & serie & "%' and ctipodoc=1000 AND ident=7") <> 0 Then
+                                Dim dt As DataTable
+                                dt = iclsDevuelveDts.DevuelveDTS("serie,proceso,producir,pxhora,Finicial,Tinicial,maquina,molde,diacomplet,turnodiari,Horaini,Diaadi,Turnoadi,tblturnos.Idturno,Ent_prod,bnolaboral,Durhoras,Ffinal,Tfinal,Horas_ext,producir", "planea_produccion INNER JOIN tblturnos ON planea_produccion.idturno =tblturnos.idturno", "WHERE RTRIM(LTRIM(STR(orden)))+RTRIM(LTRIM(folio)) + '->' + RTRIM(LTRIM(tipodoc))+RTRIM(LTRIM(" & cant & "))='" & CmbOrdPro.Text.Trim & "' and Idprodu01=" & idprod & " AND serie=" & txtSerie.Text, 0).Tables(0)
+                                Dim ind As Integer = 19
+                                Dim shora As String = dt.AsEnumerable.ElementAtOrDefault(0).Item(4)
+                                shora = shora.Replace(".", ":")
+                                Dim fdiah As DateTime = CDate(FormatDateTime(Now, DateFormat.ShortDate) & " " & shora)
+                                Dim tempdia As DateTime = fdiah
+                                Dim ahora As DateTime = Now
+                                Dim hrst As Double
+                                For x = 1 To 19
+                                    hrst = iclsDevuelveDts.DevuelveValor("Horat" & x, "tblturnos", "WHERE idturno=" & dt.AsEnumerable.ElementAtOrDefault(0).Item(2), "S")
+                                    tempdia = tempdia.AddHours(hrst)
+                                    If ahora < tempdia Then
+                                        ind = x
+                                        Exit For
+                                    End If
+                                Next
+                                Dim df As DateTime = dt.AsEnumerable.ElementAtOrDefault(0).Item(8)
+                                Dim actp As Integer = dt.AsEnumerable.ElementAtOrDefault(0).Item(5)
+                                Dim diasact As Integer = dt.AsEnumerable.ElementAtOrDefault(0).Item(20)
+                                Dim incpt As Integer = dt.AsEnumerable.ElementAtOrDefault(0).Item(9)
+                                Dim six As Integer = dt.AsEnumerable.ElementAtOrDefault(0).Item(19)
+                                Dim dae As Double = dt.AsEnumerable.ElementAtOrDefault(0).Item(17)
+                                Dim sefos As Boolean = dt.AsEnumerable.ElementAtOrDefault(0).Item(15)
+                                Dim fp1 As Integer = dt.AsEnumerable.ElementAtOrDefault(0).Item(13)
+                                Dim ft1 As String = dt.AsEnumerable.ElementAtOrDefault(0).Item(15)
+                                Dim dt1 As Double = dt.AsEnumerable.ElementAtOrDefault(0).Item(16)
+                                Dim ffin As String = iClsFuncionesTK.Verifica_Tiempos(df, actp, diasact, incpt, six, dae, sefos, fp1, ft1, dt1, Now, ind)
+                                ffin = 0
+                                Dim capa As Double = iclsDevuelveDts.DevuelveValor("valor", "tblconfiguraciontk", "WHERE ctipodoc=101 AND ident=31", "S")
+                                Dim caplo As Double = dt.AsEnumerable.ElementAtOrDefault(0).Item(2) / dt.AsEnumerable.ElementAtOrDefault(0).Item(13)
+                                Dim cantlib As Double
+                                If dt.AsEnumerable.ElementAtOrDefault(0).Item(15) = 0 Then
+                                    cantlib = (ffin - (capa + dt.AsEnumerable.ElementAtOrDefault(0).Item(13)) * caplo)
+                                Else
+                                    cantlib = (ffin - (capa + dt.AsEnumerable.ElementAtOrDefault(0).Item(19)) * dt.AsEnumerable.ElementAtOrDefault(0).Item(11))
+                                End If
+                                If CDbl(dt.AsEnumerable.ElementAtOrDefault(0).Item(14)) + CDbl(txtCant.Text) < cantlib Then
+                                    Dim drorptar As New datosCorreo
+                                    drorptar.sOrdenProd = CmbOrdPro.Text
+                                    drorptar.sCodigProd = TxtProd.Text
+                                    drorptar.sDescrProd = txtDescrip.Text
+                                    drorptar.sCodigoMaq = dt.AsEnumerable.ElementAtOrDefault(0).Item(3)
+                                    drorptar.sDescriMaq = iclsDevuelveDts.DevuelveValor("Nombre", "maquinas", "WHERE clave='" & dt.AsEnumerable.ElementAtOrDefault(0).Item(14) & "'", "S")
+                                    drorptar.sFechaInic = dt.AsEnumerable.ElementAtOrDefault(0).Item(4)
+                                    drorptar.sTurnoInic = dt.AsEnumerable.ElementAtOrDefault(0).Item(5)
+                                    drorptar.sFechaFin = dt.AsEnumerable.ElementAtOrDefault(0).Item(4)
+                                    drorptar.sTurnoFin = dt.AsEnumerable.ElementAtOrDefault(0).Item(18)
+                                    drorptar.dCantidad = txtCant.Text
+                                    drorptar.dCantIngre = dt.AsEnumerable.ElementAtOrDefault(0).Item(18)
+                                    drorptar.dCantTotal = dt.AsEnumerable.ElementAtOrDefault(0).Item(2)
+                                    drorptar.sFechaMovi = TxtFecha.Text
+                                    drorptar.sSerie = Me.txtSerie.Text
+                                    drorptar.sEstatus = "OR"
+                                    drorptar.bActivo = "1"
+                                    ldatos.Add(drorptar)
+                                End If
+
+                                If CDbl(dt.AsEnumerable.ElementAtOrDefault(0).Item(13)) + CDbl(txtCant.Text) < txtCantProd.Text Then
+                                    Dim drcambtur As New datosCorreo
+                                    drcambtur.sOrdenProd = CmbOrdPro.Text
+                                    drcambtur.sCodigProd = TxtProd.Text
+                                    drcambtur.sDescrProd = txtDescrip.Text
+                                    drcambtur.sCodigoMaq = dt.AsEnumerable.ElementAtOrDefault(0).Item(20)
+                                    drcambtur.sDescriMaq = iclsDevuelveDts.DevuelveValor("Nombre", "maquinas", "WHERE clave='" & dt.AsEnumerable.ElementAtOrDefault(0).Item(5) & "'", "S")
+                                    drcambtur.sFechaInic = dt.AsEnumerable.ElementAtOrDefault(0).Item(4)
+                                    drcambtur.sTurnoInic = dt.AsEnumerable.ElementAtOrDefault(0).Item(16)
+                                    drcambtur.sFechaFin = dt.AsEnumerable.ElementAtOrDefault(0).Item(20)
+                                    drcambtur.sTurnoFin = dt.AsEnumerable.ElementAtOrDefault(0).Item(18)
+                                    drcambtur.dCantidad = txtCant.Text
+                                    drcambtur.dCantIngre = dt.AsEnumerable.ElementAtOrDefault(0).Item(14)
+                                    drcambtur.dCantTotal = dt.AsEnumerable.ElementAtOrDefault(0).Item(4)
+                                    drcambtur.sFechaMovi = TxtFecha.Text
+                                    drcambtur.sSerie = Me.txtSerie.Text
+                                    drcambtur.sEstatus = "CM"
+                                    drcambtur.bActivo = "1"
+                                    ldatos.Add(drcambtur)
+                                End If
+
+                            End If
+                            Dim mov As Boolean = False
+                            Dim movimientos As String = iclsDevuelveDts.DevuelveValor("clave", "tblconceptostk", "WHERE ctipodoc=1000 AND ident=2", "S")
+                            Dim smov() As String = movimientos.Split(",")
+                            For i = 0 To smov.Length - 1
+                                If smov(i) = serie Then
+                                    mov = True
+                                End If
+                            Next
+
+                            If mov Then
+                                Dim r As DataTable
+                                If OdbConnection.sTipoSistema = "AdminPAQ" Then
+                                    r = iclsDevuelveDts.DevuelveDTS("Ccodigop01,Mgw10005.Cnombrep01,cunidades,Ccodigoa01,ident,Mgw10005.Cidprodu01,Mgw10003.Cidalmacen,Cidunida01", "acumuladolotestk INNER JOIN Mgw10005 ON acumuladolotestk.cidprodu01 =mgw10005.cidprodu01 INNER JOIN Mgw10003 ON acumuladolotestk.cidalmacen = mgw10003.cidalmacen INNER JOIN planea_produccion ON acumuladolotestk.cidprodu01=planea_produccion.idprodu01", "WHERE ALLTRIM(STR(planea_produccion.orden))+ALLTRIM(planea_produccion.folio) + '->' + tipodoc+" & cant & "='" & CmbOrdPro.Text & "' AND Serie=1 AND lote='" & CmbOrdPro.Text.Trim & "' AND acumuladolotestk.cidprodu01 IN (SELECT p1.idprodu01 FROM planea_produccion p1 INNER JOIN planea_produccion p2 ON  p1.padre=p2.codigo where ALLTRIM(STR(p2.orden))+ALLTRIM(p2.folio+" & cant & ")='" & CmbOrdPro.Text.Trim & "' AND p2.idprodu01=" & idprod & " AND (p1.seccion=1 OR p1.seccion=2))", 0).Tables(0)
+                                Else
+                                    r = iclsDevuelveDts.DevuelveDTS("CCODIGOPRODUCTO,admProductos.CNOMBREPRODUCTO,cunidades,CCODIGOALMACEN,ident,admProductos.CIDPRODUCTO,admAlmacenes.Cidalmacen,CIDUNIDADBASE", "acumuladolotestk INNER JOIN admProductos ON acumuladolotestk.cidprodu01 =admProductos.CIDPRODUCTO INNER JOIN admAlmacenes ON acumuladolotestk.cidalmacen = admAlmacenes.cidalmacen INNER JOIN planea_produccion ON acumuladolotestk.cidprodu01=planea_produccion.idprodu01", "WHERE RTRIM(LTRIM(STR(planea_produccion.orden)))+RTRIM(LTRIM(planea_produccion.folio)) + '->' + tipodoc+" & cant & "='" & CmbOrdPro.Text & "' AND Serie=1 AND lote='" & CmbOrdPro.Text.Trim & "' AND acumuladolotestk.cidprodu01 IN (SELECT p1.idprodu01 FROM planea_produccion p1 INNER JOIN planea_produccion p2 ON  p1.padre=p2.codigo where RTRIM(LTRIM(STR(p2.orden)))+RTRIM(LTRIM(p2.folio+" & cant & "))='" & CmbOrdPro.Text.Trim & "' AND p2.idprodu01=" & idprod & " AND (p1.seccion=1 OR p1.seccion=2))", 0).Tables(0)
+                                End If
+                                If r.Rows.Count > 0 Then
+                                    For i = 0 To r.Rows.Count - 1
+                                        dgvMovExtra.Rows.Add(r.AsEnumerable.ElementAtOrDefault(i).Item(0).ToString.Trim, r.AsEnumerable.ElementAtOrDefault(i).Item(1).ToString.Trim, r.AsEnumerable.ElementAtOrDefault(i).Item(6).ToString.Trim,
+                                                             FormatNumber(txtCant.Text, 2, TriState.False, TriState.False, TriState.True),
+                                                             CmbOrdPro.Text.Trim, r.AsEnumerable.ElementAtOrDefault(i).Item(4).ToString.Trim, r.AsEnumerable.ElementAtOrDefault(i).Item(5).ToString.Trim, r.AsEnumerable.ElementAtOrDefault(i).Item(7).ToString.Trim, r.AsEnumerable.ElementAtOrDefault(i).Item(2).ToString.Trim, r.AsEnumerable.ElementAtOrDefault(i).Item(3).ToString.Trim, 0)
+                                    Next
+                                    tstMenu.Enabled = True
+                                    grbEncabezado.Enabled = True
+                                    grbDetalle.Enabled = True
+                                    Dim pnlb As New Point()
+                                    pnlb.X = 180
+                                    pnlb.Y = 135
+                                    PnlMovAuto.Location = pnlb
+                                    PnlMovAuto.Visible = True
+                                    Return
+                                End If
+                            End If
+                        End If
+                        If txtExis.Visible = True Then
+                            If CDbl(txtCant.Text) > CDbl(txtExis.Text) Then
+                                iclsLlenaControl.Mensaje(LblInfo, PicMsg, "La cantidad debe ser menor o igual a las existencias", 6)
+                                txtCant.Text = "0.00"
+                                txtCant.Focus()
+                                Return
+                            Else
+                                iclsLlenaControl.Mensaje(LblInfo, PicMsg, "", 15)
+                            End If
+                        End If
+                        inum = DgvEntradas.RowCount
+                        If inum = 10 Then
+                            tsbGuardar.Enabled = True
+                        End If
+                        'operación consume capacidad
+                        Dim idp, dorden As String
+                        If OdbConnection.sTipoSistema = "AdminPAQ" Then
+                            idp = iclsDevuelveDts.DevuelveValor("cidprodu01", "mgw10005", "WHERE ccodigop01='" & TxtProd.Text & "'", "S")
+                        ElseIf OdbConnection.sTipoSistema = "CONTPAQ I COMERCIAL" Then
+                            idp = iclsDevuelveDts.DevuelveValor("cidproducto", "admProductos", "WHERE ccodigoproducto='" & TxtProd.Text & "'", "S")
+                        Else
+                            idp = iclsDevuelveDts.DevuelveValor("ProductID", "orgProduct", "WHERE ProductKey='" & TxtProd.Text & "'", "S")
+                        End If
+                        dorden = CmbOrdPro.Text
+                        sProces = sProces.Substring(sProces.IndexOf(">") + 1)
+
+                        sProces = iclsDevuelveDts.DevuelveValor("clave", "procesos", "WHERE nombre='" & sProces & "'", "S").Trim
+
+                        Dim cantentp As Double
+                        sCostoServ = ""
+                        sCostoMP = ""
+                        If OdbConnection.sTipoSistema = "AdminPAQ" Then
+                            cantentp = iclsDevuelveDts.DevuelveValor("cantidad", "planea_produccion", "where idprodu01=" & idp & "and ALLTRIM(STR(orden))+ALLTRIM(folio)+'->'+ALLTRIM(tipodoc)+ALLTRIM(" & cant & ")='" & dorden.Trim & "'", "S")
+                        Else
+                            cantentp = iclsDevuelveDts.DevuelveValor("cantidad", "planea_produccion", "where idprodu01=" & idp & "and LTRIM(RTRIM(STR(orden)))+LTRIM(RTRIM(folio))+'->'+LTRIM(RTRIM(tipodoc))+LTRIM(RTRIM(" & cant & "))='" & dorden & "'", "S")
+                        End If
+                        Dim incpr As Integer
+                        If iclsDevuelveDts.DevuelveValor("count(codigo)", "planea_produccion", "WHERE LTRIM(RTRIM(STR(orden)))+LTRIM(RTRIM(folio))+'->'+LTRIM(RTRIM(tipodoc))+LTRIM(RTRIM(" & cant & "))='" & dorden & "' AND idprodu01=" & idprod & " AND proceso='" & sProces & "'", "S") >= 1 Then
+                            incpr = identif
+                        Else
+                            incpr = 0
+                        End If
+                        If (OdbConnection.tipoMovimiento = "Salida" And sTipoCapa = "LOTES") Or (OdbConnection.tipoMovimiento = "Salida" And sTipoCapa = "SERIES") Then
+                            txtCosto.Text = "0"
+                        Else
+                            Dim sgb As String
+                            sgb = iclsDevuelveDts.DevuelveValor("SUBGRUPO", "planea_produccion", "where ident=" & identif, "S")
+                            txtCosto.Text = FormatNumber(iClsFuncionesTK.dCostoEst(CInt(idp), dorden, sProces, dCostoGI, dCostoGA, sCostoMP, sCostoServ, cantentp, incpr, sgb), OdbConnection.iDecimalesUnidades, TriState.True, TriState.True, TriState.True)
+                        End If
+                        Dim fsuban As String
+                        fsuban = iclsDevuelveDts.DevuelveValor("activar", "subproducto", "WHERE idprodpadr=" & idprod, "S")
+                        If fsuban <> "NULL" Then
+                            If fsuban = "True" Then
+                                Dim costsuban As Double = 0
+                                For i = 0 To DgvEntradas.RowCount - 1
+                                    If DgvEntradas.Item(8, i).Value = TxtProd.Text Then
+                                        Dim idsuban As String
+                                        If OdbConnection.sTipoSistema = "AdminPAQ" Then
+                                            idsuban = iclsDevuelveDts.DevuelveValor("cidprodu01", "mgw10005", "WHERE ccodigop01='" & DgvEntradas.Item(0, i).Value & "'", "S")
+                                        ElseIf OdbConnection.sTipoSistema = "CONTPAQ I COMERCIAL" Then
+                                            idsuban = iclsDevuelveDts.DevuelveValor("cidproducto", "admproductos", "WHERE ccodigoproducto='" & DgvEntradas.Item(0, i).Value & "'", "S")
+                                        Else
+                                            idsuban = iclsDevuelveDts.DevuelveValor("ProductID", "orgProduct", "WHERE ProductKey='" & DgvEntradas.Item(0, i).Value & "'", "S")
+                                        End If
+                                        Dim fact As Double = iclsDevuelveDts.DevuelveValor("factor", "subproducto", "WHERE idprodpadr=" & idprod & " and idprodhijo=" & idsuban, "S")
+                                        costsuban = costsuban + (CDbl(DgvEntradas.Item(3, i).Value) * fact)
+                                    End If
+                                Next
+                                txtCosto.Text = txtCosto.Text - costsuban
+                            End If
+                        End If
+                        Dim desc As String
+                        For i = 0 To DgvEntradas.RowCount - 1
+                            desc = txtDescrip.Text
+                            desc = desc.Substring(desc.IndexOf(">") + 2)
+                            If TxtProd.Text = DgvEntradas.Item(8, i).Value And CmbOrdPro.Text.Trim = DgvEntradas.Item(10, i).Value And txtSerie.Text = DgvEntradas.Item(5, i).Value And DgvEntradas.Item(6, i).Value = desc Then
+                                DgvEntradas.Item(3, i).Value = FormatNumber(CDbl(DgvEntradas.Item(3, i).Value) + CDbl(txtCant.Text), 2, TriState.UseDefault, TriState.True, TriState.False)
+                                limpiaCampos()
+                                Return
+                            End If
+                        Next
+                        DgvEntradas.Rows.Add()
+                        DgvEntradas.Rows(inum).Cells(0).Value = TxtProd.Text
+                        DgvEntradas.Rows(inum).Cells(1).Value = txtDescrip.Text
+                        DgvEntradas.Rows(inum).Cells(2).Value = TxtAlm.Text
+                        DgvEntradas.Rows(inum).Cells(3).Value = FormatNumber(txtCant.Text, CInt(OdbConnection.iDecimalesUnidades), TriState.False, TriState.False, TriState.True)
+                        DgvEntradas.Rows(inum).Cells(9).Value = CmbOrdPro.Text.Trim
+                        DgvEntradas.Rows(inum).Cells(10).Value = idprod
+                        If OdbConnection.sTipoSistema = "AdminPAQ" Then
+                            DgvEntradas.Rows(inum).Cells(13).Value = iclsDevuelveDts.DevuelveValor("cidalmacen", "mgw10003", "WHERE ccodigoa01='" & TxtAlm.Text.Trim & "'", "S").Trim
+                        ElseIf OdbConnection.sTipoSistema = "CONTPAQ I COMERCIAL" Then
+                            DgvEntradas.Rows(inum).Cells(13).Value = iclsDevuelveDts.DevuelveValor("CIDALMACEN", "admAlmacenes", "WHERE CCODIGOALMACEN='" & TxtAlm.Text.Trim & "'", "S").Trim
+                        Else
+                            DgvEntradas.Rows(inum).Cells(13).Value = iclsDevuelveDts.DevuelveValor("DepotID", "orgDepot", "WHERE DepotID='" & TxtAlm.Text.Trim & "'", "S").Trim
+                        End If
+                        If OdbConnection.sTipoSistema = "AdminPAQ" Then
+                            DgvEntradas.Rows(inum).Cells(17).Value = iclsDevuelveDts.DevuelveValor("Cidunidad", "Mgw10026", "WHERE Cnombreu01 ='" & MaskedTextBox1.Text & "'", "S")
+                        Else
+                            If OdbConnection.sTipoSistema = "CONTPAQ I COMERCIAL" Then
+                                DgvEntradas.Rows(inum).Cells(20).Value = iclsDevuelveDts.DevuelveValor("CIDUNIDAD", "admUnidadesMedidaPeso", "WHERE CNOMBREUNIDAD ='" & MaskedTextBox1.Text & "'", "S")
+                            Else
+                                DgvEntradas.Rows(inum).Cells(15).Value = iclsDevuelveDts.DevuelveValor("top 1 engRefCombo.ComboID", "planea_produccion INNER JOIN orgProduct ON planea_produccion.idprodu01 = orgProduct.ProductID inner join engRefCombo on orgProduct.Unit = engRefCombo.ItemValue", "WHERE orgProduct.Unit ='" & MaskedTextBox1.Text & "'", "S")
+                            End If
+                        End If
+                        DgvEntradas.Rows(inum).Cells(18).Value = identif
+                        DgvEntradas.Rows(inum).Cells(4).Value = movExtra()
+                        DgvEntradas.Rows(inum).Cells(7).Value = txtSerie.Text
+                        Dim v As Double = txtCosto.Text
+                        DgvEntradas.Rows(inum).Cells(11).Value = FormatNumber(v, CInt(OdbConnection.iDecimalesUnidades), TriState.True, TriState.True, TriState.UseDefault)
+                        Dim desc2 As String = txtDescrip.Text
+                        desc2 = desc2.Substring(desc2.IndexOf(">") + 2)
+                        DgvEntradas.Rows(inum).Cells(6).Value = desc2
+                        DgvEntradas.CurrentCell = DgvEntradas.Rows(inum).Cells(0)
+                        DgvEntradas.Rows(inum).Cells(14).Value = sCostoMP
+                        DgvEntradas.Rows(inum).Cells(19).Value = sCostoServ
+                        limpiaCampos()
+                    End If
+                Else
+                    iclsLlenaControl.Mensaje(LblInfo, PicMsg, "El campo cantidad debe de existir o debe ser mayor a 0", 4)
+                    txtCant.Focus()
+                End If
+            End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+    End Sub
+
+End Class
+End Namespace

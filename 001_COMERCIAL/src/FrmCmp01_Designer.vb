@@ -1,0 +1,6 @@
+Namespace COMERCIAL
+Partial Class FrmCmp01
+    Inherits System.Windows.Forms.Form
+
+End Class
+End Namespace

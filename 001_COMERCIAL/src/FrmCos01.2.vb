@@ -1,0 +1,47 @@
+Imports LORLEREL.Librerias
+
+Namespace COMERCIAL
+Partial Public Class FrmCos01
+    Inherits System.Windows.Forms.Form
+
+#Region "Variables y objetis generales"
+    Dim IClsConfiguraControl As New CLSConfiguraControl 'Objeto de la clase con propiedades para configuracion de cajas de texto
+    Dim IClsFuncionesTK As New ClsFuncionesTK 'Objeto de la clase ClsfuncionesTK
+    Dim ICLSdevuelveDts As New CLSdevuelveDts
+    Dim ICLSLlenaControl As New CLSLlenaControl
+    Dim IClsManttoTablas As New ClsManttoTablas
+    ''' <summary>
+    ''' Read once, when the form is built and before InitializeComponent runs; the count stays fixed
+    ''' while the window is open.
+    ''' </summary>
+    Public iTotalNodos As Integer = My.DalApp.DAConexionConfig.ObtieneConfiguracion(Configuracion.TotalNodos)
+    Public listaProc1 As New List(Of ClsConceptosCos)
+    Dim dtcomponet As New DataTable
+    Dim dtMatPrim As New DataTable
+    Dim dtEmpaque As New DataTable
+    Public maquinas As New List(Of String)
+#End Region
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    'Form reemplaza a Dispose para limpiar la lista de componentes.
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            ' Release components only on an explicit Dispose; the field stays Nothing when the
+            ' designer adds none.
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            ' In Finally so the base form is still released if freeing components throws.
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Requerido por el Diseñador de Windows Forms
+
+End Class
+End Namespace

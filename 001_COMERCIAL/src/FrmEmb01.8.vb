@@ -1,0 +1,212 @@
+Imports System.Data.SqlClient
+Imports Comercial.Textiles
+Imports System.ComponentModel
+Imports System.Globalization
+
+Namespace COMERCIAL
+Partial Public Class FrmEmb01
+    Inherits System.Windows.Forms.Form
+
+    Private Sub txtCliente_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCliente.LostFocus
+        Dim dtCliente As DataTable
+
+        If txtCliente.Text <> "" Then
+            Dim codigoCliente As Long
+            If Not Long.TryParse(txtCliente.Text.Trim, NumberStyles.Integer, CultureInfo.InvariantCulture, codigoCliente) OrElse IClsDevuelveDts.DevuelveBand("Ccodigoc01", "mgw10002", "WHERE Ccodigoc01 = " & codigoCliente.ToString(CultureInfo.InvariantCulture)) = 0 Then
+                IClsLlenaControl.Mensaje(LblInfo, picMsg, "El código de cliente no existe", MensajeError)
+                picMsg.Focus()
+            Else
+                dtCliente = IClsDevuelveDts.DevuelveDTS("Cidclien01,Crazonso01", "mgw10002", "WHERE Ccodigoc01 = " & codigoCliente.ToString(CultureInfo.InvariantCulture), 0).Tables(0)
+                idCliente = Trim(dtCliente(0).Item("Cidclien01").ToString)
+                txtDesCli.Text = Trim(dtCliente(0).Item("Crazonso01").ToString)
+            End If
+        End If
+    End Sub
+
+    Private Sub txtProducto_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs) Handles txtProducto.KeyUp
+        If e.KeyCode = Windows.Forms.Keys.Enter Then
+            btnBuscar2.Focus()
+            buscaProducto()
+        End If
+    End Sub
+
+    Private Sub txtProducto_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtProducto.LostFocus
+        Try
+            Dim dtProducto As DataTable
+
+            If txtProducto.Text <> "" Then
+                If IClsDevuelveDts.DevuelveBand("Ccodigop01", "mgw10005", "WHERE Ccodigop01 = '" & txtProducto.Text.Replace("'", "''") & "'") = 0 Then
+                    IClsLlenaControl.Mensaje(LblInfo, picMsg, "El código de cliente no existe", MensajeError)
+                    picMsg.Focus()
+                Else
+                    dtProducto = IClsDevuelveDts.DevuelveDTS("Cidprodu01,Cnombrep01", "mgw10005", "WHERE Ccodigop01 = '" & txtProducto.Text.Replace("'", "''") & "'", 0).Tables(0)
+                    txtDesProd.Text = Trim(dtProducto(0).Item("Cnombrep01").ToString)
+                    idProducto = Trim(dtProducto(0).Item("Cidprodu01").ToString)
+                    detalle(Trim(txtProducto.Text), 0, idProducto)
+                End If
+            End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub TabControl1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TbCEmb.SelectedIndexChanged
+        banderaAgregar = TbCEmb.SelectedIndex
+        limpia()
+    End Sub
+
+    Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
+        LlenarTablas()
+    End Sub
+
+    Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
+
+        Try
+            If operacion <> "actualizar" Then
+                damefolio()
+            End If
+
+            nuevoFolio = txtFolio.Text
+
+            If IClsDevuelveDts.DevuelveValor("Ident", "tblconceptostk", "", "S").Trim <> "NULL" Then
+                CmbMotivo.DataSource = IClsDevuelveDts.DevuelveDTS("Ident,Descrip", "tblconceptostk", "WHERE clave = 'V' AND Ctipodoc = 40", 0).Tables(0)
+            End If
+
+            Dim vcliente = From Embarques In dtEmbarque
+                           Group By Cfolio = Embarques.Item("CFOLIO"),
+                                    CRAZONSO01P = Embarques.Item("CRAZONSO01"),
+                                    Ciddocum01P = Embarques.Item("Ciddocum01"),
+                                    Ctextoex01P = Embarques.Item("Ctextoex01"),
+                                    Cidclien01P = Embarques.Item("Cidclien01"),
+                                    tipodoctoP = Embarques.Item("tipodocto"),
+                                    cseriedo01P = Embarques.Item("cseriedo01")
+                           Into gCfolio = Group
+                           Select Cfolio,
+                                  CRAZONSO01 = CRAZONSO01P,
+                                  CIDDOCUM01 = Ciddocum01P,
+                                  CTEXTOEX01 = Ctextoex01P,
+                                  Cidclien01 = Cidclien01P,
+                                  tipodocto = tipodoctoP,
+                                  cseriedo01 = cseriedo01P
+
+            dgvDocumento.DataSource = vcliente.ToArray
+
+            TrimDataGridView(dgvDocumento)
+
+            bandera = 0
+            IClsLlenaControl.Mensaje(LblInfo, picMsg, "", Principal)
+            IClsLlenaControl.BloqueaControl(Me, 0)
+
+            letra = Trim(IClsDevuelveDts.DevuelveValor("clave", "tblconceptostk", "WHERE ident =3 AND ctipodoc = 1000", "S"))
+
+            If dgvDocumento.RowCount > 0 Then
+                Label23.Text = IClsDevuelveDts.DevuelveValor("E.Clave", "tblconceptostk as E INNER JOIN seguimiento as S ON E.Ident=S.Estado", "WHERE S.Cfolio =" & dgvDocumento(0, dgvDocumento.CurrentRow.Index).Value & " AND E.ctipodoc=10", "S")
+            End If
+
+            dtpEmbarques.Value = IClsLlenaControl.FechaServer()
+
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+
+    End Sub
+
+    Private Sub limpia()
+        Try
+            TxtCodUni.Text = ""
+            txtNomUni.Text = ""
+            TxtElabora.Text = ""
+            txtBusca.Text = ""
+            txtCantidad.Text = ""
+            txtFormaEmp.Text = ""
+            txtPiezaEmp.Text = ""
+            txtObserv.Text = ""
+            txtCantidad.Text = ""
+            txtCantidad2.Text = ""
+            txtCliente.Text = ""
+            txtDesCli.Text = ""
+            txtProducto.Text = ""
+            txtDesProd.Text = ""
+            txtFormEmp2.Text = ""
+            txtPzaEmp2.Text = ""
+            txtObserv2.Text = ""
+            chkMaquila.Checked = False
+
+            dgvEmbarques.Rows.Clear()
+
+            Dim dtLote As DataTable
+
+            If dgvLote.RowCount > 0 Then
+                dtLote = CType(dgvLote.DataSource, DataTable)
+                Dim ClonedDatatable As DataTable = dtLote.Clone
+                dgvLote.DataSource = ClonedDatatable
+            End If
+
+            If dgvLote2.RowCount > 0 Then
+                dtLote = CType(dgvLote2.DataSource, DataTable)
+                Dim ClonedDatatable As DataTable = dtLote.Clone
+                dgvLote2.DataSource = ClonedDatatable
+            End If
+
+            DgvDetalle.Rows.Clear()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub cancelaFolio()
+        Dim foliain As Integer
+        foliain = IClsDevuelveDts.DevuelveValor("valor", "tblconfiguraciontk", "WHERE ident =19 AND ctipodoc =1000", "S")
+        If foliain = txtFolio.Text Then
+            IClsManttoTablas.operacion("UPDATE tblconfiguraciontk SET Valor =" & txtFolio.Text - 1 & " WHERE ident =19 AND ctipodoc =1000")
+        End If
+    End Sub
+
+    Private Sub TstSalir_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TstSalir.Click
+        Me.Close()
+        MyBase.Dispose()
+    End Sub
+
+    Private Sub tstElimina_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tstElimina.Click
+        Dim folioEmbarque As Long
+        If txtEstatus.Text = "1" OrElse Not Long.TryParse(txtFolio.Text.Trim, NumberStyles.Integer, CultureInfo.InvariantCulture, folioEmbarque) Then
+            IClsLlenaControl.Mensaje(LblInfo, picMsg, "No se puede eliminar el movimiento", Principal)
+            picMsg.Focus()
+            Exit Sub
+        End If
+
+        If MsgBox("Realmente deseas borrar el embarque seleccionado", vbYesNo) = MsgBoxResult.Yes Then
+
+            For k = 0 To dgvEmbarques.RowCount - 1
+                Dim valorExistencia As String = IClsDevuelveDts.DevuelveValor("Cunidades", "acumuladolotestk", "WHERE Cidprodu01=" & Trim(dgvEmbarques.Rows(k).Cells(0).Value) & "AND Lote='" & Trim(dgvEmbarques.Rows(k).Cells(2).Value).Replace("'", "''") & "' AND Cidalmacen=" & Trim(dgvEmbarques.Rows(k).Cells(2).Value), "S")
+                Dim existencia As Double
+
+                If valorExistencia <> "NULL" Then
+                    existencia = CDbl(valorExistencia)
+                Else
+                    existencia = 0
+                End If
+
+                Dim cantidadE As Double = dgvEmbarques.Rows(k).Cells(5).Value
+
+                existencia += cantidadE
+
+                IClsManttoTablas.operacion("UPDATE acumuladolotestk SET Cunidades = " & existencia & " WHERE Cidprodu01=" & Trim(dgvEmbarques.Rows(k).Cells(3).Value) & "AND Lote='" & Trim(dgvEmbarques.Rows(k).Cells(4).Value).Replace("'", "''") & "' AND Cidalmacen=" & Trim(dgvEmbarques.Rows(k).Cells(6).Value))
+
+                If dgvEmbarques.Rows(k).Cells(8).Value <> 0 Then
+                    Dim ingresos As Double = IClsDevuelveDts.DevuelveValor("Cantidadr", "log_entregas_parciales", "WHERE ident=" & dgvEmbarques.Rows(k).Cells(7).Value, "S")
+                    Dim sumatoria As Double = ingresos + dgvEmbarques.Rows(k).Cells(8).Value
+
+                    IClsManttoTablas.operacion("UPDATE log_entregas_parciales set Cantidadr =" & sumatoria & "WHERE ident=" & dgvEmbarques.Rows(k).Cells(9).Value)
+                End If
+            Next
+
+            IClsManttoTablas.operacion("DELETE FROM mov_embarque WHERE folio =" & folioEmbarque.ToString(CultureInfo.InvariantCulture))
+            IClsManttoTablas.operacion("DELETE FROM doc_embarque WHERE folio =" & folioEmbarque.ToString(CultureInfo.InvariantCulture))
+            limpia()
+            damefolio()
+        End If
+    End Sub
+
+End Class
+End Namespace

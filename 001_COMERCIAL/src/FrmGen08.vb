@@ -1,0 +1,99 @@
+Imports System.Data.SqlClient
+Imports System.ComponentModel
+Imports VB = Microsoft.VisualBasic
+Imports System.Data.OleDb
+Imports System.Environment
+
+
+Namespace COMERCIAL
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Public Class FrmGen08
+    Inherits System.Windows.Forms.Form
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    ''' <summary>
+    ''' RadioButtons with AutoCheck on are mutually exclusive only inside the same parent container,
+    ''' so moving one into another panel lets both be checked at once.
+    ''' </summary>
+    Friend WithEvents rdbTekno As System.Windows.Forms.RadioButton
+    Friend WithEvents Panel48 As System.Windows.Forms.Panel
+    Friend WithEvents txtDiaExpira As System.Windows.Forms.TextBox
+    Friend WithEvents Label69 As System.Windows.Forms.Label
+    Friend WithEvents Label70 As System.Windows.Forms.Label
+    Friend WithEvents Label71 As System.Windows.Forms.Label
+    Friend WithEvents Panel50 As System.Windows.Forms.Panel
+    Friend WithEvents txtPorcentaje As System.Windows.Forms.TextBox
+    Friend WithEvents Label72 As System.Windows.Forms.Label
+    Friend WithEvents Iclave As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Idescrip As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Iident As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cSelec1 As System.Windows.Forms.DataGridViewImageColumn
+    Friend WithEvents cSelec2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    ''' <summary>
+    ''' The rdbClasif1 through rdbClasif6 buttons below sit next to this grid; grouping them follows
+    ''' the RadioButton container rule noted above.
+    ''' </summary>
+    Friend WithEvents dgvValorClasif As System.Windows.Forms.DataGridView
+    Friend WithEvents rdbClasif6 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdbClasif5 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdbClasif4 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdbClasif3 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdbClasif2 As System.Windows.Forms.RadioButton
+    Friend WithEvents rdbClasif1 As System.Windows.Forms.RadioButton
+    Friend WithEvents Panel51 As System.Windows.Forms.Panel
+    Friend WithEvents Label73 As System.Windows.Forms.Label
+    Friend WithEvents DataGridViewTextBoxColumn46 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn47 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn48 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cIdValorClas As System.Windows.Forms.DataGridViewTextBoxColumn
+
+#Region "Campos"
+
+    'Datatables con el contenido
+    Private dtCatVentas As DataTable
+    ''' <summary>
+    ''' Each DataTable is Nothing until it is loaded. Binding or looping over one before loading
+    ''' throws NullReferenceException.
+    ''' </summary>
+    Private dtCatVCierreP As DataTable
+    Private dtCatPlaneacion As DataTable
+    Private dtCatIngenieria As DataTable
+    Private dtCatIMoldes As DataTable
+    Private dtCatAlmacenes As DataTable
+
+    'VARIABLES GLOBALES
+    Private eliminarVentasGrid As Byte
+
+    'VARIABLES GLOBALES DE CATALOGO DE IDENTIFICADORES
+
+    'Variables para manejar los clientes stock
+
+    'Variables para la funcionalidad de expandir y contraer GroupBox
+    ''' <summary>
+    ''' This field only holds a reference to a control. Setting it to Nothing does not remove the
+    ''' control from the form or dispose it.
+    ''' </summary>
+    Private pic As PictureBox
+    Private expanderPanel As Panel
+    Private iIdAlm As Integer
+
+    'Variables Capacidad Semanal
+    Private expanderGroup As GroupBox
+
+    'Listas para los dga Capacidad devuelta
+
+    'Listas para manejar el bloqueo de secciones
+    ''' <summary>
+    ''' The user id is Nothing, not "", until assigned.
+    ''' </summary>
+    Private sIdUser As String
+
+    'Variable para Ingenieria
+    Private sLetraIdent As String
+
+#End Region
+
+End Class
+End Namespace

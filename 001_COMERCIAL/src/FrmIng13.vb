@@ -1,0 +1,102 @@
+Imports Comercial.Funciones
+Imports Comercial.ClsConsultas
+Imports Excel = Microsoft.Office.Interop.Excel
+
+Namespace COMERCIAL
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Public Class FrmIng13
+    Inherits System.Windows.Forms.Form
+
+    'Requerido por el Diseñador de Windows Forms
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents DataGridViewTextBoxColumn20 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn21 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn22 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents DataGridViewTextBoxColumn23 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents grdProceso As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GrdCodPadre As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents grdCodigo2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents grdNombreP As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents grdUnidad As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents grdCantidad As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GrdReservado As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GrdSaldo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GrdIdprodu01 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GrdPadre As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Grd_Codigo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GrdCantidad_u As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GrdComp_mt As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Grd_unidad As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GrdRH As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GrdSufijo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GrdProducto As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents GrdCimporte02 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents MPRESERVA As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SALIDA_ACT As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ident As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents UNIDADADMIN As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cCostoProd As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cCostoTotal As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Panel7 As System.Windows.Forms.Panel
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents txtCosto As System.Windows.Forms.TextBox
+    Friend WithEvents lblCosto As System.Windows.Forms.Label
+    ''' <summary>
+    ''' Rows in this grid are tree nodes, so a child row is added under its parent node rather than
+    ''' appended flat to the grid.
+    ''' </summary>
+    Friend WithEvents tgvListaMat As AdvancedDataGridView.TreeGridView
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents DataGridViewTextBoxColumn24 As System.Windows.Forms.DataGridViewTextBoxColumn
+    ''' <summary>
+    ''' Only this column is a TreeGridColumn, so it is the one that draws each node's indentation
+    ''' and expand/collapse glyph; the other tree columns are plain text cells.
+    ''' </summary>
+    Friend WithEvents cCodProd As AdvancedDataGridView.TreeGridColumn
+    Friend WithEvents cNomProd As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cProce As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cUnid As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cReque As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cCostoUni As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cCostoTot As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cPadre As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cCodigo As System.Windows.Forms.DataGridViewTextBoxColumn
+
+    ''' <summary>
+    ''' Class-level Dim fields are Private and start as Nothing, so each helper has to be created
+    ''' before its first call.
+    ''' </summary>
+    Dim ICLSDevuelveDts As CLSdevuelveDts
+    Dim ICLSLlenaControl As CLSLlenaControl
+    Dim ICLSConfiguraControl As CLSConfiguraControl
+    Dim IClsFuncionesTK As ClsFuncionesTK
+
+    ''' <summary>
+    ''' Each of these tables is Nothing until assigned, so code that reads them must run after they
+    ''' are filled.
+    ''' </summary>
+    Dim dttEstrucProducto As DataTable 'Es para guarda productos 
+    Dim dttProductos As DataTable 'es para guardar todos los materiales
+    Dim dttMgw26 As DataTable 'Información de MGW26
+    ''' <summary>
+    ''' A Byte only holds 0 to 255; assigning anything outside that range raises an overflow error.
+    ''' </summary>
+    Dim BbanderaF3 As Byte
+    Dim resultado As DataTable
+    Dim sCodPadre As String
+    ''' <summary>
+    ''' Being a Double, a running cost sum carries binary rounding; for example, 0.1 + 0.2 gives
+    ''' 0.30000000000000004, so round before display or an equality test.
+    ''' </summary>
+    Dim dCostoComp As Double
+    ''' <summary>
+    ''' Row indices start at 0, which is also a valid first row, so 0 cannot serve as "not set yet".
+    ''' </summary>
+    Dim iRen As Integer
+    Dim iRenPadre As Integer
+
+End Class
+End Namespace

@@ -1,0 +1,41 @@
+Namespace COMERCIAL
+Partial Public Class frmCos09
+    Inherits System.Windows.Forms.Form
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        ' Closing the panel re-enables the menu and the process group so both can be used again.
+        Me.pnlAbrir.Visible = False : Me.pnlMenu.Enabled = True : Me.grbproceso.Enabled = True
+    End Sub
+
+    Private Sub Panel30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Panel30.Click
+        Call Btnimpcp1_Click()
+    End Sub
+
+    Private Sub rdbFolio_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdbFolio.CheckedChanged
+        Call BUSCAVENTA()
+    End Sub
+
+    Private Sub rdbLibre_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdbLibre.CheckedChanged
+        Call HABILITALIBRE()
+    End Sub
+
+    Private Sub rdbReal_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdbReal.CheckedChanged
+        ' CheckedChanged also fires when this option loses its check, so the form is cleared on
+        ' every switch.
+        Call limpiar()
+        If Me.rdbReal.Checked = True Then
+            Dim nn As Integer
+            ' The warning appears only when this option becomes checked; Chr(13) splits it into
+            ' lines.
+            nn = MsgBox("Si eliges esta opción el proceso de cierre de producción afectará los costos de tus movimientos..." & Chr(13) & "Dicha acción tomará el costo actual de tu materias primas y no el costo reflejado en tus movimientos" & Chr(13) & "Deseas realizar de todos modos la operación", MsgBoxStyle.YesNo)
+            If nn = vbYes Then
+                'SI costo Real
+                Me.rdbReal.Checked = True
+                Me.rdbMov.Checked = False
+            End If
+        End If
+    End Sub
+
+
+End Class
+End Namespace

@@ -1,0 +1,376 @@
+Imports System.Data.SqlClient
+Imports COMERCIAL.CLSCargaDatos
+Imports COMERCIAL.CLSSentencias_SQL
+Imports COMERCIAL.CLSConsultas
+
+Namespace COMERCIAL
+Partial Public Class FRMPLN05
+    Inherits Form
+
+    Public Sub getPedidosAgrupados()
+        ' Both grids are cleared first so an empty selection or an early failure shows no rows
+        ' from a previous call.
+        dgvAgrupado.Rows.Clear()
+        dgvComponentes.Rows.Clear()
+        Dim rows() As DataRow = dttTodosPedidos.Select("Agregar=true")
+
+        Try
+            ' Orders with the same product code and name become one row: units are summed, and
+            ' clients and folios are joined with ", ". documentos keeps each order's MOVIMIENTO,
+            ' which is matched against cidmovim01 below.
+            Dim pedidosJoin = From row In rows
+                              Group row By codigo = row.Field(Of String)("codigo"),
+                              Nombre = row.Field(Of String)("nombre") Into grupo = Group
+                              Select codigo, Nombre, documentos = grupo.Select(Function(xr)
+                                                                                   Dim suma As Decimal
+                                                                                   suma = xr.Field(Of Decimal)("MOVIMIENTO")
+                                                                                   Return suma
+                                                                               End Function).ToArray(),
+                                                                     unidades = grupo.Sum(Function(r) r.Field(Of Double)("unidades")),
+                                                                     cliente = String.Join(", ", grupo.Select(Function(xr)
+                                                                                                                  Dim cliente As String
+                                                                                                                  cliente = (xr.Field(Of String)(
+                                                                                                                             "cliente").Trim)
+                                                                                                                  Return cliente
+                                                                                                              End Function).ToArray()),
+                                                                     MOrdenes = String.Join(", ", grupo.Select(Function(xr)
+                                                                                                                   Dim valorFolio As String
+                                                                                                                   valorFolio = (xr.Field(Of Double)("folio").ToString)
+                                                                                                                   Return valorFolio
+                                                                                                               End Function).ToArray())
+
+
+            ' Reset on every call so terms from earlier selections are not carried into the
+            ' filter.
+            documentosQuery = ""
+            ' pedidosJoin is deferred and runs here. A failure in its lambdas, such as a null
+            ' cliente reaching Trim, throws during this loop after earlier groups were already
+            ' added to dgvAgrupado.
+            For Each documentoCliente In pedidosJoin
+                dgvAgrupado.Rows.Add(documentoCliente.MOrdenes.Trim(), documentoCliente.codigo.Trim, documentoCliente.Nombre.Trim, documentoCliente.unidades, documentoCliente.cliente.Trim)
+
+                For i As Integer = 0 To documentoCliente.documentos.Length - 1
+                    ' The first term has no leading Or. Example: MOVIMIENTO values 10 and 12 give
+                    ' " cidmovim01=10 Or cidmovim01=12".
+                    If documentosQuery = "" Then
+                        documentosQuery = documentosQuery & " cidmovim01=" & CStr(documentoCliente.documentos(i))
+                    Else
+                        documentosQuery = documentosQuery & " Or cidmovim01=" & CStr(documentoCliente.documentos(i))
+                    End If
+                Next
+            Next
+
+            ' An empty selection leaves the filter empty, so the planning query is skipped and
+            ' both grids stay cleared.
+            If (documentosQuery <> "") Then
+
+                ' A new order takes only rows with movdestino=0. An edited order also takes rows
+                ' whose movdestino is folioPedido. If neither flag is set, dttComponentes is not
+                ' reloaded and keeps its previous contents.
+                If isNewPedido = True Then
+                    ' The parentheses keep the Or terms of documentosQuery inside the And
+                    ' conditions.
+                    dttComponentes = ICLSdevuelveDTS.DevuelveDTS(
+                                        "cidmovim01, padre, codigo, sufijo, orden, producto, folio, " _
+                                        & "M5.CCODIGOP01 CodigoComponente, pp.Cnombrep01 DetalleComponente, " _
+                                        & "Totalprod CantidadComponentes, proceso ProcesosComponentes, Idprodu01 ",
+                                    "planea_produccion PP " _
+                                    & "INNER JOIN MGW10005 M5 ON Idprodu01=CIDPRODU01",
+                                    "WHERE (seccion=1 OR seccion=2) " _
+                                    & "AND (" & documentosQuery & ") " _
+                                    & "and movdestino=0 " _
+                                    & "and finicial={ / / } " _
+                                    & "order by orden, folio",
+                                    0).Tables(0)
+
+                ElseIf isEdited = True Then
+                    dttComponentes = ICLSdevuelveDTS.DevuelveDTS(
+                                        "cidmovim01, padre, codigo, sufijo, orden, producto, folio, " _
+                                        & "M5.CCODIGOP01 CodigoComponente, pp.Cnombrep01 DetalleComponente, " _
+                                        & "Totalprod CantidadComponentes, proceso ProcesosComponentes, Idprodu01 ",
+                                    "planea_produccion PP " _
+                                    & "INNER JOIN MGW10005 M5 ON Idprodu01=CIDPRODU01",
+                                    "WHERE (seccion=1 OR seccion=2) " _
+                                    & "AND (" & documentosQuery & ") " _
+                                    & "and (movdestino=0 or movdestino=" & folioPedido & ") " _
+                                    & "and finicial={ / / } " _
+                                    & "order by orden, folio",
+                                    0).Tables(0)
+                End If
+
+                ' The key is code plus process, so one component under two processes becomes two
+                ' entries.
+                Dim codigosJoin = From row In dttComponentes
+                                  Group row By codigo = row.Field(Of String)("CodigoComponente"),
+                                  proceso = row.Field(Of String)("ProcesosComponentes") Into grupo = Group
+                                  Select codigo, proceso, grupo
+
+                ' Rows arrive ordered by orden and folio, and grouping keeps that order inside
+                ' each group. First therefore takes idProdu01, detalle and producto from the
+                ' lowest orden, and the arrays below stay index-aligned. agrupado is the number of
+                ' planning rows in the group.
+                componentesAgrupados = From codigoH In codigosJoin
+                                       Select New componenteAgrupado With {.codigo = codigoH.codigo,
+                                       .idProdu01 = codigoH.grupo.Select(Function(xr)
+                                                                             Dim idProdu As Decimal
+                                                                             idProdu = (xr.Field(Of Decimal)("Idprodu01"))
+                                                                             Return idProdu
+                                                                         End Function).First,
+                                       .detalle = codigoH.grupo.First.Field(Of String)("DetalleComponente"),
+                                       .producto = codigoH.grupo.First.Field(Of String)("producto"),
+                                       .orden = codigoH.grupo.Select(Function(xr)
+                                                                         Dim orden As Decimal
+                                                                         orden = (xr.Field(Of Decimal)("orden"))
+                                                                         Return orden
+                                                                     End Function).ToArray(),
+                                       .folio = codigoH.grupo.Select(Function(xr)
+                                                                         Dim folio As String
+                                                                         folio = (xr.Field(Of String)("folio"))
+                                                                         Return folio
+                                                                     End Function).ToArray(),
+                                       .unidades = codigoH.grupo.Sum(Function(r) r.Field(Of Decimal)("CantidadComponentes")),
+                                       .proceso = codigoH.proceso,
+                                       .agrupado = codigoH.grupo.Count(),
+                                       .sufijo = codigoH.grupo.Select(Function(xr)
+                                                                          Dim sufijo As Decimal
+                                                                          sufijo = (xr.Field(Of Decimal)("sufijo"))
+                                                                          Return sufijo
+                                                                      End Function).ToArray(),
+                                       .padres = codigoH.grupo.Select(Function(xr)
+                                                                          Dim padre As String
+                                                                          padre = (xr.Field(Of String)("padre"))
+                                                                          Return padre
+                                                                      End Function).ToArray(),
+                                       .codigoP = codigoH.grupo.Select(Function(xr)
+                                                                           Dim codigo As String
+                                                                           codigo = (xr.Field(Of String)("codigo"))
+                                                                           Return codigo
+                                                                       End Function).ToArray(),
+                                       .idProducto = 0,
+                                       .codigoPadre = "",
+                                       .codigoEstructura = "",
+                                       .Mfolios = String.Join(", ", codigoH.grupo.Select(Function(xr)
+                                                                                             Dim valorFolio As String
+                                                                                             valorFolio = (xr.Field(Of String)(
+                                                                                           "folio").ToString)
+                                                                                             Return valorFolio
+                                                                                         End Function).ToArray()),
+                                       .MOrdenes = String.Join(", ", codigoH.grupo.Select(Function(xr)
+                                                                                              Dim valorFolio As String
+                                                                                              valorFolio = (xr.Field(Of Decimal)("orden").ToString)
+                                                                                              Return valorFolio
+                                                                                          End Function).ToArray()),
+                                       .Msufijo = String.Join(", ", codigoH.grupo.Select(Function(xr)
+                                                                                             Dim valorFolio As String
+                                                                                             valorFolio = (xr.Field(Of Decimal)(
+                                                                                          "sufijo").ToString)
+                                                                                             Return valorFolio
+                                                                                         End Function).ToArray()),
+                                       .Mpadres = String.Join(", ", codigoH.grupo.Select(Function(xr)
+                                                                                             Dim valorFolio As String
+                                                                                             valorFolio = (xr.Field(Of String)(
+                                                                                           "padre").ToString)
+                                                                                             Return valorFolio
+                                                                                         End Function).ToArray()),
+                                       .Mcodigop = String.Join(", ", codigoH.grupo.Select(Function(xr)
+                                                                                              Dim valorFolio As String
+                                                                                              valorFolio = (xr.Field(Of String)(
+                                                                                           "codigo").ToString)
+                                                                                              Return valorFolio
+                                                                                          End Function).ToArray()),
+                                       .folioProducto = "",
+                                       .ordenProducto = 0D,
+                                       .cidmovim01 = codigoH.grupo.Select(Function(xr)
+                                                                              Dim folio As Decimal
+                                                                              folio = (xr.Field(Of Decimal)("cidmovim01"))
+                                                                              Return folio
+                                                                          End Function).ToArray(),
+                                       .cidmovim01Agrupado = 0D}
+
+                ' The query above is deferred and builds new componenteAgrupado objects each time
+                ' it is enumerated. Materialising it here makes the idProducto, codigoPadre and
+                ' other assignments below stick to one set of objects. Without it they would be
+                ' lost, and the While loop would never see a group number.
+                componentesAgrupados = componentesAgrupados.ToList
+                ' Group numbers start at 1 because idProducto 0 marks a component not yet grouped.
+                Dim idUnico As Integer = 1
+
+                ' Cleared so group numbers and parent codes restart with each call and match the
+                ' colours assigned below.
+                productosAgrupados.Clear()
+                listaPadres.Clear()
+
+                ' Repeats until every component found in more than one row has a group number.
+                ' Each pass sets idProducto on the first candidate to idUnico, which is at least
+                ' 1. The set therefore shrinks by at least one per pass and the loop ends.
+                While (From c In componentesAgrupados
+                       Where c.agrupado > 1 And c.idProducto = 0
+                       Select c.idProducto).Any
+
+                    Dim componentesTop = componentesAgrupados.Where(Function(ca) ca.idProducto = 0 And ca.agrupado > 1)
+                    Dim menorGlobal As Integer
+                    menorGlobal = CInt(componentesTop.First.sufijo.Min)
+
+                    Dim idProduAgrupado As New List(Of Decimal)
+                    ' Collects the idProdu01 of every candidate whose lowest sufijo equals the
+                    ' overall lowest. Example: lowest sufijos 3, 1, 1, 2 give menorGlobal 1 and
+                    ' the second and third candidates, in list order. The first candidate is
+                    ' dropped when 1 is found.
+                    For Each cg In componentesTop
+                        If cg.sufijo.Min < menorGlobal Then
+                            idProduAgrupado.Clear()
+                        End If
+                        If cg.sufijo.Min <= menorGlobal Then
+                            menorGlobal = CInt(cg.sufijo.Min)
+                            idProduAgrupado.Add(cg.idProdu01)
+                        End If
+                    Next
+
+                    Dim pedidosAgrupadosHijos As New List(Of componenteAgrupado)
+                    Dim idProducto As Integer = 0
+                    Dim datocidmovim01 As New List(Of Decimal)
+                    Dim contadorSufijos As Integer = 0
+                    ' Defaults to the first candidate, so it is kept when no VerificarPadre result
+                    ' exceeds 0.
+                    pedidosAgrupadosHijos = componentesAgrupados.Where(Function(c) c.idProdu01 = idProduAgrupado.First).ToList
+                    For Each idProdu In idProduAgrupado
+
+                        ' Single requires that no two groups share an idProdu01. Otherwise it
+                        ' throws and the Catch shows the message.
+                        Dim datoAgrupado = componentesAgrupados.Where(Function(c) c.idProdu01 = idProdu).Single
+                        datocidmovim01.Clear()
+                        contadorSufijos = 0
+                        ' sufijo, codigoP, padres and cidmovim01 are parallel arrays, one entry
+                        ' per planning row, so one index picks values from the same row.
+                        ' Array.IndexOf takes the first lowest sufijo. Example: sufijo {2, 1, 3}
+                        ' and codigoP {"A", "B", "A"} give index 1 and code "B".
+                        Dim codigoAgrupado As String = (datoAgrupado.codigoP(Array.IndexOf(datoAgrupado.sufijo, datoAgrupado.sufijo.Min)))
+                        ' Keeps the cidmovim01 of every row whose codigoP matches that code.
+                        ' contadorSufijos is the shared index into the parallel arrays.
+                        For Each c In datoAgrupado.codigoP
+                            If c = codigoAgrupado Then
+                                datocidmovim01.Add(datoAgrupado.cidmovim01(contadorSufijos))
+                            End If
+                            contadorSufijos += 1
+                        Next
+                        Dim idProductoTest
+                        Dim codigoPadrePadre As String = (datoAgrupado.codigoP(Array.IndexOf(datoAgrupado.sufijo, datoAgrupado.sufijo.Min)))
+
+                        idProductoTest = VerificarPadre(componentesAgrupados, codigoPadrePadre, 0, datocidmovim01)
+
+                        ' Only a strictly larger result replaces the choice, so on a tie the
+                        ' earlier candidate stays.
+                        If idProductoTest > idProducto Then
+                            pedidosAgrupadosHijos = componentesAgrupados.Where(Function(c) c.idProdu01 = idProdu).ToList
+                            idProducto = idProductoTest
+                        End If
+                    Next
+
+                    ' The group number and the links below are always written to the first
+                    ' candidate in idProduAgrupado. The values themselves are read from
+                    ' pedidosAgrupadosHijos, which may be another candidate.
+                    componentesAgrupados.Where(Function(c) c.idProdu01 = idProduAgrupado.First).Single.idProducto = idUnico
+                    ' codigoEstructura, cidmovim01Componente and codigoPadre all use the index of
+                    ' the lowest sufijo, so they come from one planning row.
+                    Dim codigoEstructura = (pedidosAgrupadosHijos.Single.codigoP(Array.IndexOf(pedidosAgrupadosHijos.Single.sufijo,
+                            pedidosAgrupadosHijos.Single.sufijo.Min)))
+
+                    Dim cidmovim01Componente = (pedidosAgrupadosHijos.Single.cidmovim01(Array.IndexOf(pedidosAgrupadosHijos.Single.sufijo,
+                            pedidosAgrupadosHijos.Single.sufijo.Min)))
+
+                    componentesAgrupados.Where(Function(cg) cg.idProdu01 = idProduAgrupado.First).Single.codigoPadre = (pedidosAgrupadosHijos.Single.padres(Array.IndexOf(pedidosAgrupadosHijos.Single.sufijo,
+                            pedidosAgrupadosHijos.Single.sufijo.Min)))
+
+                    componentesAgrupados.Where(Function(cg) cg.idProdu01 = idProduAgrupado.First).Single.codigoEstructura = codigoEstructura
+                    componentesAgrupados.Where(Function(cg) cg.idProdu01 = idProduAgrupado.First).Single.cidmovim01Agrupado = cidmovim01Componente
+                    listaPadres.Add(codigoEstructura.Trim)
+                    datocidmovim01.Clear()
+                    contadorSufijos = 0
+                    Dim codigoAgrupadoP As String = (pedidosAgrupadosHijos.Single.codigoP(Array.IndexOf(pedidosAgrupadosHijos.Single.sufijo,
+                            pedidosAgrupadosHijos.Single.sufijo.Min)))
+
+                    ' Same collection as above, now for the chosen candidate's lowest-sufijo code.
+                    ' The result goes to buscarHijos together with the current group number.
+                    Dim codigoPPadre = pedidosAgrupadosHijos.Single.codigoP
+                    For Each c In codigoPPadre
+                        If c = codigoAgrupadoP Then
+                            datocidmovim01.Add(pedidosAgrupadosHijos.Single.cidmovim01(contadorSufijos))
+                        End If
+                        contadorSufijos += 1
+                    Next
+
+                    buscarHijos(componentesAgrupados, codigoEstructura, idUnico, datocidmovim01)
+                    ' productosAgrupados records each group number used, and idUnico then moves on
+                    ' to the next.
+                    productosAgrupados.Add(idUnico)
+                    idUnico += 1
+
+                End While
+
+                For Each componente In componentesAgrupados
+                    ' Only components found in two or more planning rows are coloured. Single-row
+                    ' components get the grid's default style.
+                    If componente.agrupado >= 2 Then
+
+                        Dim row As New DataGridViewRow
+                        Dim styleCella As New DataGridViewCellStyle
+                        Dim cella As New DataGridViewTextBoxCell
+                        cella.Value = componente.codigo.ToString.Trim
+                        row.Cells.Add(cella)
+                        cella = New DataGridViewTextBoxCell
+                        cella.Value = componente.detalle.ToString.Trim
+                        row.Cells.Add(cella)
+                        cella = New DataGridViewTextBoxCell
+                        cella.Value = componente.unidades.ToString
+                        row.Cells.Add(cella)
+                        cella = New DataGridViewTextBoxCell
+                        cella.Value = componente.proceso.ToString.Trim
+                        row.Cells.Add(cella)
+                        ' Numbers above 12 fall to Case Else and get the same colour as group 1.
+                        ' The loop above leaves no shared component at 0.
+                        Select Case componente.idProducto
+                            Case 1
+                                styleCella.BackColor = Color.GreenYellow
+                            Case 2
+                                styleCella.BackColor = Color.SkyBlue
+                            Case 3
+                                styleCella.BackColor = Color.Yellow
+                            Case 4
+                                styleCella.BackColor = Color.Tomato
+                            Case 5
+                                styleCella.BackColor = Color.Moccasin
+                            Case 6
+                                styleCella.BackColor = Color.Aquamarine
+                            Case 7
+                                styleCella.BackColor = Color.CadetBlue
+                            Case 8
+                                styleCella.BackColor = Color.Coral
+                            Case 9
+                                styleCella.BackColor = Color.DarkSeaGreen
+                            Case 10
+                                styleCella.BackColor = Color.Goldenrod
+                            Case 11
+                                styleCella.BackColor = Color.IndianRed
+                            Case 12
+                                styleCella.BackColor = Color.MediumOrchid
+                            Case Else
+                                styleCella.BackColor = Color.GreenYellow
+                        End Select
+                        row.DefaultCellStyle = styleCella
+                        dgvComponentes.Rows.Add(row)
+                    Else
+                        dgvComponentes.Rows.Add(componente.codigo.ToString.Trim, componente.detalle.ToString.Trim, componente.unidades.ToString,
+                       componente.proceso.ToString.Trim)
+                    End If
+
+                Next
+            End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+        ' Outside the Try, so it runs after both success and a caught error.
+        ICLSLlenaControl.TrimDataGridView(dgvAgrupado)
+    End Sub
+
+End Class
+End Namespace
