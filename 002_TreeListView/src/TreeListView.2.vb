@@ -66,7 +66,7 @@ Public Class Item
     ''' </summary>
     Protected Friend Sub HitTest(e As MouseEventArgs)
         If (Not mParentNode.ParentNode Is Nothing) Then
-            If (mParentNode.ParentNode.State <> Node.ExpandState.Expand) Then
+            If (mParentNode.ParentNode.State <> NodeState.Expanded) Then
                 Return
             End If
         End If
@@ -176,6 +176,21 @@ Public MustInherit Class View
                 Total += VScroll.Width
             End If
             Return Total
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' The area under the header row and inside the border where the rows are drawn, less the
+    ''' scroll bars that are shown.
+    ''' </summary>
+    Protected ReadOnly Property Viewport() As Rectangle
+        Get
+            Dim r As Rectangle = ClientRectangle
+            Dim w As Integer = r.Width - 4
+            Dim h As Integer = r.Height - HeaderHeight - 4
+            If VScroll.Visible Then w -= VScroll.Width
+            If HScroll.Visible Then h -= HScroll.Height
+            Return New Rectangle(r.Left + 2, r.Top + HeaderHeight + 2, Math.Max(w, 0), Math.Max(h, 0))
         End Get
     End Property
 

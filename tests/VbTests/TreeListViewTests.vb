@@ -1,0 +1,103 @@
+''' <summary>
+''' The TreeListView control in a real window under Xvfb: nodes drawn, expanded, and hit by a click.
+''' </summary>
+Public Class TreeListViewTests
+
+    ''' <summary>
+    ''' The mouse press a user gives, sent the way the control receives it.
+    ''' </summary>
+    Private Class ClickableTree
+        Inherits TreeListView.TreeListView
+        Public Sub Press(ByVal x As Integer, ByVal y As Integer)
+            OnMouseDown(New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
+        End Sub
+    End Class
+
+    Private Shared Function Shown(ByVal tree As ClickableTree) As Form
+        Dim f As New Form With {.Width = 400, .Height = 300}
+        tree.Dock = DockStyle.Fill
+        tree.Indent = 16
+        tree.Columns.Add("Nombre", 150)
+        tree.Columns.Add("Cantidad", 80)
+        f.Controls.Add(tree)
+        f.Show()
+        Paint(tree)
+        Return f
+    End Function
+
+    Private Shared Sub Paint(ByVal tree As ClickableTree)
+        tree.Refresh()
+        Application.DoEvents()
+    End Sub
+
+    <Fact>
+    Public Sub DrawsOnlyTheRowsOfExpandedNodes()
+        Dim tree As New ClickableTree
+        Dim padre As TreeListView.Node = tree.Nodes.Add("Producto")
+        padre.Items.Add("10")
+        Dim hijo As TreeListView.Node = padre.Nodes.Add("Componente")
+        Dim otro As TreeListView.Node = tree.Nodes.Add("Otro")
+        Using f As Form = Shown(tree)
+            Assert.Equal(16, padre.Bounds.X)
+            Assert.Equal(padre.Bounds.Y + padre.Bounds.Height + 2, otro.Bounds.Y)
+            Assert.Equal(Rectangle.Empty, hijo.Bounds)
+
+            padre.Expand()
+            Paint(tree)
+            Assert.Equal(32, hijo.Bounds.X)
+            Assert.Equal(hijo.Bounds.Y + hijo.Bounds.Height + 2, otro.Bounds.Y)
+            Assert.Equal(150, padre.Items(0).Bounds.X)
+
+            padre.Collapse()
+            Paint(tree)
+            Assert.Equal(hijo.Bounds.Y, otro.Bounds.Y)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AClickOnARowTogglesItsSelection()
+        Dim tree As New ClickableTree
+        Dim uno As TreeListView.Node = tree.Nodes.Add("Uno")
+        Dim dos As TreeListView.Node = tree.Nodes.Add("Dos")
+        Using f As Form = Shown(tree)
+            tree.Press(dos.Bounds.X + 5, dos.Bounds.Y + 5)
+            Assert.True(dos.Selected)
+            Assert.False(uno.Selected)
+            Assert.Same(dos, tree.SelectedNodes(0))
+
+            tree.Press(dos.Bounds.X + 5, dos.Bounds.Y + 5)
+            Assert.Equal(0, tree.SelectedNodes.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AClickMissesTheChildrenOfACollapsedNode()
+        Dim tree As New ClickableTree
+        Dim padre As TreeListView.Node = tree.Nodes.Add("Padre")
+        Dim hijo As TreeListView.Node = padre.Nodes.Add("Hijo")
+        Using f As Form = Shown(tree)
+            padre.Expand()
+            Paint(tree)
+            Dim dondeHijo As Rectangle = hijo.Bounds
+            padre.Collapse()
+            Paint(tree)
+            tree.Press(dondeHijo.X + 5, dondeHijo.Y + 5)
+            Assert.False(hijo.Selected)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SortTypeOrdersEveryLevel()
+        Dim tree As New ClickableTree
+        Dim b As TreeListView.Node = tree.Nodes.Add("b")
+        b.Nodes.Add("z")
+        b.Nodes.Add("y")
+        tree.Nodes.Add("a")
+        tree.SortType = TreeListView.SortType.TextDescending
+        Assert.Equal("b", tree.Nodes(0).Text)
+        Assert.Equal("z", b.Nodes(0).Text)
+        tree.SortType = TreeListView.SortType.TextAscending
+        Assert.Equal("a", tree.Nodes(0).Text)
+        Assert.Equal("y", b.Nodes(0).Text)
+    End Sub
+End Class
