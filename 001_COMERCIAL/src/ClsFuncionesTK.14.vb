@@ -6,12 +6,6 @@ Imports Core
 Namespace COMERCIAL
 Partial Public Class ClsFuncionesTK
 
-    Public ReadOnly Property _listaProc As List(Of ClsConceptosCos)
-        Get
-            Return Me.listaProc
-        End Get
-    End Property
-
     Public Function dCostoMP(ByVal sIdProd As String, ByVal sCodAlm As String) As Double
         Dim sCosto As String = "0"
         Dim sMetodoCosteo As String
