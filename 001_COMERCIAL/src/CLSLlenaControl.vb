@@ -3,6 +3,18 @@ Imports System.Runtime.InteropServices
 Namespace COMERCIAL
 Public Class CLSLlenaControl
 
+    ' Message kinds for Mensaje under the names some forms use: 0 information, 1 alert, 2 error,
+    ' 3 loading.
+    Public Const cMensajeOK As Short = 0
+    Public Const cMensajeSistema As Short = 0
+    Public Const cMensajeError As Short = 2
+    Public Const cMensajeActivo As Short = 3
+    Public Const OK As Short = 0
+    Public Const Information As Short = 0
+    Public Const Complete As Short = 0
+    Public Const TipoMensaje As Short = 0
+    Public Const TipoError As Short = 2
+
     Private clsMiDataSet As CLSdevuelveDts
     Private IDate As Date
 
@@ -152,7 +164,7 @@ Public Class CLSLlenaControl
     ''' <param name="Control">Es el objeto txt a ser validado</param>
     ''' <param name="Longitud">Es el numero maximo de caracteres</param>
     ''' <remarks>Utilizar en el evento KeyPress del textbox a validar</remarks>
-    Public Sub Letras(ByVal caracter As KeyPressEventArgs, ByVal Control As TextBox, ByVal Longitud As Integer)
+    Public Sub Letras(ByVal caracter As KeyPressEventArgs, ByVal Control As TextBox, Optional ByVal Longitud As Integer = 32767)
         Try
             If caracter.KeyChar = Chr(13) Then
                 SendKeys.Send("{TAB}")
@@ -183,7 +195,7 @@ Public Class CLSLlenaControl
     ''' <param name="Longitud">Es el numero maximo de caracteres</param>
     ''' <param name="nDecimales">Es la presicion de decimales a admitir</param>
     ''' <remarks>Utilizar en el evento KeyPress del textbox a validar</remarks>
-    Public Sub numeros(ByVal numero As KeyPressEventArgs, ByVal Control As TextBox, ByVal Longitud As Integer, ByVal nDecimales As Integer)
+    Public Sub numeros(ByVal numero As KeyPressEventArgs, ByVal Control As TextBox, Optional ByVal Longitud As Integer = 32767, Optional ByVal nDecimales As Integer = 0)
         Try
             If numero.KeyChar = Chr(8) Then
                 SendKeys.Send("{delete}")
@@ -271,7 +283,7 @@ Public Class CLSLlenaControl
             MessageBox.Show(ex.Message)
         End Try
     End Sub
-    Public Sub Enteros(ByVal numero As KeyPressEventArgs, ByVal Control As TextBox, ByVal Longitud As Integer)
+    Public Sub Enteros(ByVal numero As KeyPressEventArgs, ByVal Control As TextBox, Optional ByVal Longitud As Integer = 32767)
         Try
 
             If numero.KeyChar = Chr(13) Then
@@ -307,7 +319,7 @@ Public Class CLSLlenaControl
     ''' </summary>
     ''' <param name="frm">El formulario en contexto</param>
     ''' <param name="valor">True para Habilitar, False para inhabilitar</param>
-    Public Sub limpiarControl(ByVal frm As Form, ByVal valor As Boolean)
+    Public Sub limpiarControl(ByVal frm As Form, Optional ByVal valor As Boolean = True)
         ' Only text boxes placed directly in a top-level GroupBox or Panel are reached. Text boxes
         ' on the form itself, or nested deeper, are left untouched.
         For Each ctl As Control In frm.Controls ' Se evalua todos los controles del formulario
@@ -416,7 +428,7 @@ Public Class CLSLlenaControl
     ''' <param name="picMsn">Imagen del tipo de mensaje</param>
     ''' <param name="sMensaje">Texto del mensaje</param>
     ''' <param name="tipoMsn">0 informacion, 1 alerta, 2 error, 3 cargando</param>
-    Public Sub Mensaje(ByRef lblMsn As Label, ByRef picMsn As PictureBox, ByVal sMensaje As String, ByVal tipoMsn As Short)
+    Public Sub Mensaje(ByRef lblMsn As Label, ByRef picMsn As PictureBox, Optional ByVal sMensaje As String = "", Optional ByVal tipoMsn As Short = 0)
         lblMsn.Font = New Font("Arial", 10.0F, FontStyle.Regular)
         ' An empty message clears the text and hides the icon, whatever tipoMsn is.
         If sMensaje = "" Then

@@ -7,7 +7,7 @@ Imports System.ServiceModel.Channels
 
 Namespace COMERCIAL
 Public Class CLSdevuelveDts
-    Public Function DevuelveDTS(ByVal campos As String, ByVal tabla As String, ByVal condicion As String, Optional ByVal estatus As Byte = 0) As DataSet
+    Public Function DevuelveDTS(ByVal campos As String, ByVal tabla As String, Optional ByVal condicion As String = "", Optional ByVal estatus As Byte = 0) As DataSet
         Dim oledCon As New OleDbConnection
         Dim ds As New DataSet
         Dim ServicioPRINOVIO As String = ""
@@ -122,7 +122,7 @@ Public Class CLSdevuelveDts
             DevuelveBand = 0
         End If
     End Function
-    Public Function DevuelveValor(ByVal campos As String, ByVal tabla As String, ByVal condicion As String, Optional ByVal opcion As String = "S") As String
+    Public Function DevuelveValor(ByVal campos As String, ByVal tabla As String, Optional ByVal condicion As String = "", Optional ByVal opcion As String = "S") As String
 
         Dim dtsTabla As DataTable
         dtsTabla = DevuelveDTS(campos, tabla, condicion, 0).Tables(0)
