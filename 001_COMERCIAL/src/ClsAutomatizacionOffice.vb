@@ -14,6 +14,28 @@ Imports System.Net.Mail
 Namespace COMERCIAL
 Partial Public Class ClsAutomatizacionOffice
 
+    ''' Results of ExportarGridAExcel and EnvioCorreoElectronico, as their callers read them: 0 done,
+    ''' 1 failed, 2 the Office application is missing, 3 the message has no recipient.
+    Public Enum eResultado As Short
+        resExito = 0
+        resError = 1
+        resApliExcel = 2
+        resErrOutlook = 2
+        resSinMailATagnet = 3
+    End Enum
+
+    ''' Separates the names in columnasPrincipales, e.g. "Molde,Máquina".
+    Private Const _SEPARADOR As Char = ","c
+
+    ''' Whether the application of the given ProgId (e.g. "Excel.Application") can be created.
+    Private Function ComprobarApliInstalada(ByVal progId As String) As Boolean
+        Try
+            Return CreateObject(progId) IsNot Nothing
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
+
 
     '' ''Libreria de acceso a datos
     Dim ICLSDevuelveDts As New CLSdevuelveDts

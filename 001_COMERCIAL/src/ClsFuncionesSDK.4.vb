@@ -7,7 +7,7 @@ Partial Public Class ClsFuncionesSDK
     Public Sub AcumuladoExistencias(ByRef dgvMovimientos As DataGridView)
         Try
             Dim fechaserver As Date = iclsLlenaControl.FechaServer
-            For movimiento = 0 To dgvMovimientos.RowCount - 1
+            For movimiento As Integer = 0 To dgvMovimientos.RowCount - 1
                 Dim dato As String = ""
                 Dim cantexistencia As Double = 0
 
@@ -98,7 +98,7 @@ Partial Public Class ClsFuncionesSDK
         Try
             Dim dato As String
             Dim nuevosalida As Double
-            For movimiento = 0 To dgvMovimientos.RowCount - 1
+            For movimiento As Integer = 0 To dgvMovimientos.RowCount - 1
                 Dim partFactor = iclsDevuelveDts.DevuelveValor("factconv", "unidad_conversion", "WHERE Codigop='" & dgvMovimientos.Item("Codigo", movimiento).Value.ToString.Trim & "'", "S")
                 If partFactor <> "NULL" Then
                     dgvMovimientos.Item("Cantidad", movimiento).Value = CDbl(dgvMovimientos.Item("Sumas", movimiento).Value) / CDbl(partFactor)

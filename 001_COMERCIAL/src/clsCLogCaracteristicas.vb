@@ -68,7 +68,7 @@ Public Class clsCLogCaracteristicas
             Dim idCar As String = iclsDevuelveDts.DevuelveValor("Valorcarac", "prinovioCaract_valor", "WHERE valorcarac LIKE '%" & valorcom.Replace("'", "''") & "%'", "S").Trim()
             If idCar = "NULL" Then
                 Dim clsdat_valor As New ClsCDatValorCaracteristicas()
-                clsdat_valor.eliminaValor(grid.Item(0, i).Value, manConstantes.VALOR_CARACT_LARGO)
+                clsdat_valor.eliminaValor(grid.Item(NCOMPACTO, i).Value, manConstantes.VALOR_CARACT_LARGO)
             Else
                 seElimina = OPERACION_FALLIDA
             End If
