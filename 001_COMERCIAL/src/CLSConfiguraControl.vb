@@ -34,6 +34,9 @@ Public Class CLSConfiguraControl
         End If
         FrmGen002_Busquedas.ShowDialog()
     End Sub
+    Public Function IIF(ByVal condicion As Boolean, ByVal siVerdadero As Object, ByVal siFalso As Object) As Object
+        Return If(condicion, siVerdadero, siFalso)
+    End Function
     Public Sub InicializaForm(ByVal formulario As Form, ByVal formNombre As String)
         formulario.Visible = 0
         formulario.BackColor = System.Drawing.SystemColors.ControlLight

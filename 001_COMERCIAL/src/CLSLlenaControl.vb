@@ -348,7 +348,7 @@ Public Class CLSLlenaControl
         Dim fecha As Date = FechaServer()
         ' The parts are joined as decimal text, with no padding or separators, before being passed
         ' to Hex.
-        sIdent = Hex(Day(fecha) & Month(fecha) & Year(fecha) & Hour(fecha) & Minute(fecha) & Second(fecha) & fecha.Millisecond)
+        sIdent = Hex(fecha.Day & Month(fecha) & Year(fecha) & Hour(fecha) & Minute(fecha) & Second(fecha) & fecha.Millisecond)
         Return sIdent
     End Function
 

@@ -404,7 +404,7 @@ Public Class ClsAEM
             form = bot(j, 1).TrimEnd
             forma = bole(j, 1).TrimEnd
             If namefm = "Liberación de Pedidos Ventas" Then
-                My.Forms.FrmVts08.ShowDialog()
+                My.Forms.FrmVts01.ShowDialog()
                 Exit For
             ElseIf namefm = "Lista de Materiales" Then
                 My.Forms.FrmPln01.ShowDialog()

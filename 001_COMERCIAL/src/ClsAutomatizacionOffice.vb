@@ -24,6 +24,10 @@ Partial Public Class ClsAutomatizacionOffice
         resSinMailATagnet = 3
     End Enum
 
+    ' The same results under the names some callers use.
+    Public Const ERR_SUCCESS As Short = eResultado.resExito
+    Public Const ERR_NO_INSTALBLED As Short = eResultado.resApliExcel
+
     ''' Separates the names in columnasPrincipales, e.g. "Molde,Máquina".
     Private Const _SEPARADOR As Char = ","c
 

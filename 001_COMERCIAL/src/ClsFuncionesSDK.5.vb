@@ -14,7 +14,7 @@ Partial Public Class ClsFuncionesSDK
         Dim sCadena As String
 
         sCadena = Trim(pCadena)
-        nPosicion = InStr(sCadena, vbNullChar, -1)
+        nPosicion = InStr(sCadena, vbNullChar)
         If nPosicion > 0 Then
             sCadena = Mid(sCadena, 1, nPosicion - 1)
         End If

@@ -134,7 +134,7 @@ Partial Public Class ClsFuncionesTK
         End If
 
         For i = 0 To dtOrdProd.Rows.Count - 1
-            dPrec = FormatNumber(dtOrdProd.Rows(i).Item("cantidad_u"), iRedondeosStandar, TriState.True, TriState.False, TriState.True)
+            dPrec = FormatNumber(dtOrdProd.Rows(i).Item("cantidad_u"), OdbConnection.iDecimalesCostos, TriState.True, TriState.False, TriState.True)
 
             ' ENTARIM rows are costed as services and logged in sCostoServ. All other rows are
             ' costed as raw material.
@@ -195,7 +195,7 @@ Partial Public Class ClsFuncionesTK
                     sCostoPromedio = "CostoProm"
 
 
-                    dCostoUniProd = FormatNumber(dCostoDir(sCcodigo, sCodigoProducto, sOrdProd, sCostoPromedio), iRedondeosStandar, TriState.False, TriState.UseDefault)
+                    dCostoUniProd = FormatNumber(dCostoDir(sCcodigo, sCodigoProducto, sOrdProd, sCostoPromedio), OdbConnection.iDecimalesCostos, TriState.False, TriState.UseDefault)
                 Else
 
                     'Costear MP
@@ -237,14 +237,14 @@ Partial Public Class ClsFuncionesTK
             ' a single unit.
             Dim bEntS As Byte = 1
             Dim dCant As Double = 1
-            dTotalMO = costoProd(sProces, bEntS, dCant, iRedondeosStandar)
+            dTotalMO = costoProd(sProces, bEntS, dCant, OdbConnection.iDecimalesCostos)
             dCostoGI = dTotalMO
             dCostoTotal += dTotalMO
             'MANO DE OBRA ADMON
             sProces = "procesos.clave='" & dtProcesosOrigen.Rows(1).Item("proceso").ToString.Trim & "'"
             bEntS = 2
             dCant = 1
-            dTotalMO = costoProd(sProces, bEntS, dCant, iRedondeosStandar)
+            dTotalMO = costoProd(sProces, bEntS, dCant, OdbConnection.iDecimalesCostos)
             dCostoGA = dTotalMO
             dCostoTotal += dTotalMO
         End If

@@ -18,8 +18,8 @@ Partial Public Class ClsFuncionesTK
         Dim iFormatoCantidad As Integer
         Dim sTipoCosteo As String
 
-        iFormatoMoneda = goAppModule.GetValueConfiguration("FormatoMConsulta")
-        iFormatoCantidad = goAppModule.GetValueConfiguration("FormatoCConsulta")
+        iFormatoMoneda = OdbConnection.iDecimalesCostos
+        iFormatoCantidad = OdbConnection.iDecimalesUnidades
 
         If Trim(OdbConnection.sTipoSistema) <> "AdminPAQ" Then
             sTipoCosteo = Me.ICLSdevuelveDts.DevuelveValor("CCONTROLEXISTENCIA", "admProductos", "where CIDPRODUCTO=" & sIdProd, "S").Trim

@@ -79,8 +79,8 @@ Partial Public Class ClsFuncionesTK
                         cNumero_Optimo = dtEstruc.Rows(i)("n_optimo")
                         dtEstruc.Rows(i)("SUFIJO") = iUP
                         iContNivel = iUP 'No quitar
-                        ' A zero N_optimo falls back to the default from OpcFrmPH.
-                        If cNumero_Optimo = 0 Then cNumero_Optimo = OpcFrmPH.cNumeroOptimoPred
+                        ' A zero N_optimo falls back to structure 1, the optimal one.
+                        If cNumero_Optimo = 0 Then cNumero_Optimo = 1
                         iUnid = dtEstruc.Rows(i)("UNIDAD")
                         cProceso = Trim(dtEstruc.Rows(i)("PROCESO"))
                         cCod_prod3 = Trim(dtEstruc.Rows(i)("CODIGO"))

@@ -47,7 +47,7 @@ Public Class ClsManttoTablas
             Dim ds As New DataSet
 
             If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                RutaVB = objp.get_information_winpaq(clsSAdmiPaq.DATA_BASE_DIR, "AdminPAQ").Substring(0, 8)
+                RutaVB = objp.get_information_winpaq(RegistroAdminPaq.TipoInformacion.RutaDatos, "AdminPAQ").Substring(0, 8)
                 If RutaVB <> "\\" Then
                     'Pasamos la cadena al WebService
 

@@ -293,5 +293,9 @@ Module OdbConnection
     Public iIdMov As Integer
     Public iIdEmpresa As Integer
     Public sBaseDatos As String
+
+    ' BuscaF3 arguments of the sales search: the default placement, and no table of the caller's.
+    Public Const MODULO_VENTAS As Byte = 0
+    Public Const CAMPORETORNO1 As Byte = 0
 End Module
 End Namespace

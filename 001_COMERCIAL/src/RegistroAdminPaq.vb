@@ -8,6 +8,16 @@ Public Class RegistroAdminPaq
     Private des As New TripleDESCryptoServiceProvider
     Private hashmd5 As New MD5CryptoServiceProvider
 
+    ' The opcion values of get_information_winpaq.
+    Public Enum TipoInformacion As Byte
+        DirectorioBase = 1
+        RutaDatos = 2
+        DirectorioReportes = 3
+    End Enum
+    Public Enum TipoAplicacion As Byte
+        AplicacionAdminPAQ = 4
+    End Enum
+
     Public Function get_information_winpaq(ByVal opcion As Byte, ByVal ProductoS As String) As String 'Informacion en el registro de Windows
         Dim VarBySwitch As String = ""
         ''Buscamos en sistema de 64 bits

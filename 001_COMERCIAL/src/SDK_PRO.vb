@@ -55,6 +55,21 @@ Public Class SDK_PRO
 
     End Sub
 
+    ''' <summary>
+    ''' The product's current cost as the engine holds it.
+    ''' </summary>
+    Public Function GetProductCost(ByVal ProductID As Integer) As Double
+        Return sdk.GetProductCost(ProductID)
+    End Function
+
+    ''' <summary>
+    ''' Has the engine create the documents with their movements. Returns the new document's id,
+    ''' 0 or less when nothing was created.
+    ''' </summary>
+    Public Function CreateDocument(ByVal documentos As List(Of tDocumento), ByVal movimientos As List(Of tMovimiento)) As Long
+        Return sdk.CreateDocument(documentos, movimientos)
+    End Function
+
     Public Structure tDocumento
         Public ModuleID As Short
         Public DocRecipientID As Integer
@@ -102,4 +117,15 @@ Public Class SDK_PRO
     End Structure
 
 End Class
+
+''' <summary>
+''' The VAT of a movement that CrearDoctoPRO passes to the engine: tax type and percentage.
+''' </summary>
+Public Enum TaxTypeIDIva As Short
+    Tasa16 = 1
+End Enum
+
+Public Enum TaxPercIva
+    Tasa16 = 16
+End Enum
 End Namespace
