@@ -539,7 +539,7 @@ Public Class CLSLlenaControl
     ''' True locks the form and False unlocks it, the reverse sense of limpiarControl. Only
     ''' top-level controls are set, and their children follow their container.
     ''' </summary>
-    Public Sub BloqueaControl(ByVal frm As Form, ByVal valor As Boolean)
+    Public Sub BloqueaControl(ByVal frm As Form, Optional ByVal valor As Boolean = True)
         Try
             For Each ctl As Control In frm.Controls ' Se evalua todos los controles del formulario
                 ' pnlMsg stays enabled while the rest of the form is locked.
@@ -582,7 +582,7 @@ Public Class CLSLlenaControl
     ''' Devuelve 3 si la clave esta vacia, 1 si no existe, 2 si su valor no es positivo,
     ''' 0 si el proceso esta autorizado y -1 si no lo esta
     ''' </summary>
-    Public Function AutorizaProceso(ByRef a As String, ByRef NumProc As Integer) As Integer
+    Public Function AutorizaProceso(ByRef a As String, Optional ByRef NumProc As Integer = 1) As Integer
         Dim n As Integer
         If a = "" Then
             Return 3

@@ -8,7 +8,7 @@ Imports Outlook = Microsoft.Office.Interop.Outlook
 Imports VB = Microsoft.VisualBasic
 Namespace COMERCIAL
 Partial Public Class ClsFuncionesSDK
-    Function documentoAltonivel(ByVal fecha As String, ByVal CodConcepto As String, ByVal DgvMovimiento As DataGridView, ByVal referencia As String, ByVal idMod As Integer, ByVal codCteProv As String, ByVal CodAgente As String, ByVal TipoCambio As Double, Optional ByVal MovAlmacen As Byte = 0, Optional ByVal traspaso As Byte = 0, Optional ByRef serie As String = "", Optional ByRef transDocto As Byte = 0, Optional ByVal sSerie As Byte = 0, Optional ByVal iUltimoIdent As Integer = 0, Optional ByRef bBanAuto As Byte = 0, Optional ByRef sObserv As String = "", Optional ByRef ponFolio As Byte = 0) As Object
+    Function documentoAltonivel(ByVal fecha As String, ByVal CodConcepto As String, ByVal DgvMovimiento As DataGridView, ByVal referencia As String, ByVal idMod As Integer, ByVal codCteProv As String, Optional ByVal CodAgente As String = "", Optional ByVal TipoCambio As Double = 1, Optional ByVal MovAlmacen As Byte = 0, Optional ByVal traspaso As Byte = 0, Optional ByRef serie As String = "", Optional ByRef transDocto As Byte = 0, Optional ByVal sSerie As Byte = 0, Optional ByVal iUltimoIdent As Integer = 0, Optional ByRef bBanAuto As Byte = 0, Optional ByRef sObserv As String = "", Optional ByRef ponFolio As Byte = 0) As Object
         Dim lote As String
         Dim idCaracteristica As Integer
         documentoAltonivel = 0

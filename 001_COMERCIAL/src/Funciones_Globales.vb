@@ -42,6 +42,14 @@ Module Funciones_Globales
         End If
 
     End Sub
+    ''' <summary>
+    ''' Closes the program's database connections (OdbConnection). The SDK is ended by the caller.
+    ''' </summary>
+    Sub CerrarBD()
+        ODBConnection.Close()
+        SQLConnection.Close()
+        SQLConnection2.Close()
+    End Sub
     Sub MuestraMensaje(ByRef aMensaje As String, ByRef aEstilo As Short, ByRef aTitulo As String)
         MsgBox(aMensaje, aEstilo, aTitulo)
     End Sub
