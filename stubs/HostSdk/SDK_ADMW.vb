@@ -230,7 +230,7 @@ Public Module SDK_ADMW
         Try
             Dim concepto As DataRow = Concepto_(aCodConcepto)
             If concepto Is Nothing Then Return Falla(ERR_CONCEPTO, "")
-            aFolio = SiguienteFolio(CInt(concepto("CIDCONCEPTODOCUMENTO")), Texto(aSerie))
+            aFolio = SiguienteFolio(CInt(Campo(concepto, "CIDCONCEPTODOCUMENTO")), Texto(aSerie))
             Return NO_HAY_ERROR
         Catch ex As Exception
             Return FallaBase(ex)
@@ -243,7 +243,7 @@ Public Module SDK_ADMW
             If mConexion Is Nothing Then Return Falla(ERR_SIN_EMPRESA, "No hay empresa abierta")
             Dim concepto As DataRow = Concepto_(aDocumento.aCodConcepto)
             If concepto Is Nothing Then Return Falla(ERR_CONCEPTO, "")
-            Dim idConcepto As Integer = CInt(concepto("CIDCONCEPTODOCUMENTO"))
+            Dim idConcepto As Integer = CInt(Campo(concepto, "CIDCONCEPTODOCUMENTO"))
             Dim serie As String = Texto(aDocumento.aSerie)
             Dim folio As Double = aDocumento.aFolio
             If folio <= 0 Then
@@ -253,21 +253,16 @@ Public Module SDK_ADMW
             End If
             Dim d As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
             d("CIDDOCUMENTO") = SiguienteId("admDocumentos", "CIDDOCUMENTO")
-            d("CIDDOCUMENTODE") = concepto("CIDDOCUMENTODE")
+            d("CIDDOCUMENTODE") = Campo(concepto, "CIDDOCUMENTODE")
             d("CIDCONCEPTODOCUMENTO") = idConcepto
             d("CSERIEDOCUMENTO") = serie
             d("CFOLIO") = folio
             d("CFECHA") = Fecha(aDocumento.aFecha)
-            Dim cliente As DataRow = Fila("SELECT CIDCLIENTEPROVEEDOR, CRAZONSOCIAL, CRFC FROM admClientes WHERE CCODIGOCLIENTE = @p0", Texto(aDocumento.aCodigoCteProv))
-            If cliente IsNot Nothing Then
-                d("CIDCLIENTEPROVEEDOR") = cliente("CIDCLIENTEPROVEEDOR")
-                d("CRAZONSOCIAL") = cliente("CRAZONSOCIAL")
-                d("CRFC") = cliente("CRFC")
-            Else
-                d("CIDCLIENTEPROVEEDOR") = 0
-            End If
-            Dim agente As Object = Valor("SELECT CIDAGENTE FROM admAgentes WHERE CCODIGOAGENTE = @p0", Texto(aDocumento.aCodigoAgente))
-            d("CIDAGENTE") = If(agente, 0)
+            Dim cliente As DataRow = Busca("admClientes", "CCODIGOCLIENTE", aDocumento.aCodigoCteProv)
+            d("CIDCLIENTEPROVEEDOR") = If(Campo(cliente, "CIDCLIENTEPROVEEDOR"), 0)
+            d("CRAZONSOCIAL") = Campo(cliente, "CRAZONSOCIAL")
+            d("CRFC") = Campo(cliente, "CRFC")
+            d("CIDAGENTE") = If(Campo(Busca("admAgentes", "CCODIGOAGENTE", aDocumento.aCodigoAgente), "CIDAGENTE"), 0)
             d("CREFERENCIA") = Texto(aDocumento.aReferencia)
             d("CIDMONEDA") = aDocumento.aNumMoneda
             d("CTIPOCAMBIO") = aDocumento.aTipoCambio
@@ -297,7 +292,7 @@ Public Module SDK_ADMW
         Try
             Dim concepto As DataRow = Concepto_(aCodConcepto)
             If concepto Is Nothing Then Return Falla(ERR_CONCEPTO, "")
-            Dim id As Integer = BuscaIdDocumento(CInt(concepto("CIDCONCEPTODOCUMENTO")), Texto(aSerie), Numero(aFolio))
+            Dim id As Integer = BuscaIdDocumento(CInt(Campo(concepto, "CIDCONCEPTODOCUMENTO")), Texto(aSerie), Numero(aFolio))
             If id = 0 Then Return Falla(ERR_DOCUMENTO, "")
             mIdDocumento = id
             mDocumento = Nothing
@@ -339,10 +334,15 @@ Public Module SDK_ADMW
         Return NO_HAY_ERROR
     End Function
 
-    ''' <summary>Deletes the current document with its movements.</summary>
+    ''' <summary>Deletes the current document with its movements and their lot and serial links.</summary>
     Public Function fBorraDocumento() As Integer
         Try
             If mIdDocumento = 0 Then mDocumento = Nothing : Return Falla(ERR_SIN_REGISTRO, "")
+            For Each vinculo As String In New String() {"admMovimientosCapas", "admMovimientosSerie"}
+                If Columnas_(vinculo).ContainsKey("CIDMOVIMIENTO") Then
+                    Ejecuta("DELETE FROM " & vinculo & " WHERE CIDMOVIMIENTO IN (SELECT CIDMOVIMIENTO FROM admMovimientos WHERE CIDDOCUMENTO = @p0)", mIdDocumento)
+                End If
+            Next
             Ejecuta("DELETE FROM admMovimientos WHERE CIDDOCUMENTO = @p0", mIdDocumento)
             Ejecuta("DELETE FROM admDocumentos WHERE CIDDOCUMENTO = @p0", mIdDocumento)
             mIdDocumento = 0 : mDocumento = Nothing
@@ -374,13 +374,13 @@ Public Module SDK_ADMW
     Public Function fAltaMovimiento(ByVal aIdDocumento As Integer, ByRef aIdMovimiento As Integer, ByRef aMovimiento As tMovimiento) As Integer
         Try
             If mConexion Is Nothing Then Return Falla(ERR_SIN_EMPRESA, "No hay empresa abierta")
-            Dim documento As DataRow = Fila("SELECT CIDDOCUMENTODE, CFECHA FROM admDocumentos WHERE CIDDOCUMENTO = @p0", aIdDocumento)
+            Dim documento As DataRow = Busca("admDocumentos", "CIDDOCUMENTO", aIdDocumento)
             If documento Is Nothing Then Return Falla(ERR_DOCUMENTO, "")
-            Dim producto As DataRow = Fila("SELECT CIDPRODUCTO, CIDUNIDADBASE FROM admProductos WHERE CCODIGOPRODUCTO = @p0", Texto(aMovimiento.aCodProdSer))
+            Dim producto As DataRow = Busca("admProductos", "CCODIGOPRODUCTO", aMovimiento.aCodProdSer)
             If producto Is Nothing Then Return Falla(ERR_PRODUCTO, "")
             Dim idAlmacen As Object = 0
             If Texto(aMovimiento.aCodAlmacen) <> "" Then
-                idAlmacen = Valor("SELECT CIDALMACEN FROM admAlmacenes WHERE CCODIGOALMACEN = @p0", Texto(aMovimiento.aCodAlmacen))
+                idAlmacen = Campo(Busca("admAlmacenes", "CCODIGOALMACEN", aMovimiento.aCodAlmacen), "CIDALMACEN")
                 If idAlmacen Is Nothing Then Return Falla(ERR_ALMACEN, "")
             End If
             Dim neto As Double = aMovimiento.aUnidades * aMovimiento.aPrecio
@@ -388,10 +388,10 @@ Public Module SDK_ADMW
             m("CIDMOVIMIENTO") = SiguienteId("admMovimientos", "CIDMOVIMIENTO")
             m("CIDDOCUMENTO") = aIdDocumento
             m("CNUMEROMOVIMIENTO") = aMovimiento.aConsecutivo
-            m("CIDDOCUMENTODE") = documento("CIDDOCUMENTODE")
-            m("CIDPRODUCTO") = producto("CIDPRODUCTO")
+            m("CIDDOCUMENTODE") = Campo(documento, "CIDDOCUMENTODE")
+            m("CIDPRODUCTO") = Campo(producto, "CIDPRODUCTO")
             m("CIDALMACEN") = idAlmacen
-            m("CIDUNIDAD") = producto("CIDUNIDADBASE")
+            m("CIDUNIDAD") = Campo(producto, "CIDUNIDADBASE")
             m("CUNIDADES") = aMovimiento.aUnidades
             m("CUNIDADESCAPTURADAS") = aMovimiento.aUnidades
             m("CUNIDADESPENDIENTES") = aMovimiento.aUnidades
@@ -400,13 +400,15 @@ Public Module SDK_ADMW
             m("CNETO") = neto
             m("CTOTAL") = neto
             m("CREFERENCIA") = Texto(aMovimiento.aReferencia)
-            m("CFECHA") = documento("CFECHA")
-            m("CAFECTAEXISTENCIA") = AfectaExistencia(documento("CIDDOCUMENTODE"))
+            m("CFECHA") = Campo(documento, "CFECHA")
+            m("CAFECTAEXISTENCIA") = AfectaExistencia(Campo(documento, "CIDDOCUMENTODE"))
             m("CIDMOVTOOWNER") = 0
             m("CMOVTOOCULTO") = 0
             Inserta("admMovimientos", m)
-            Ejecuta("UPDATE admDocumentos SET CTOTALUNIDADES = ISNULL(CTOTALUNIDADES, 0) + @p1, CUNIDADESPENDIENTES = ISNULL(CUNIDADESPENDIENTES, 0) + @p1, " &
-                    "CNETO = ISNULL(CNETO, 0) + @p2, CTOTAL = ISNULL(CTOTAL, 0) + @p2 WHERE CIDDOCUMENTO = @p0", aIdDocumento, aMovimiento.aUnidades, neto)
+            Guarda("admDocumentos", "CIDDOCUMENTO", aIdDocumento, New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase) From {
+                   {"CTOTALUNIDADES", Numero(Campo(documento, "CTOTALUNIDADES")) + aMovimiento.aUnidades},
+                   {"CUNIDADESPENDIENTES", Numero(Campo(documento, "CUNIDADESPENDIENTES")) + aMovimiento.aUnidades},
+                   {"CNETO", Numero(Campo(documento, "CNETO")) + neto}, {"CTOTAL", Numero(Campo(documento, "CTOTAL")) + neto}})
             aIdMovimiento = CInt(m("CIDMOVIMIENTO"))
             mIdDocumento = aIdDocumento
             mIdMovimiento = aIdMovimiento
@@ -420,9 +422,9 @@ Public Module SDK_ADMW
     ''' <summary>Adds a child movement of aIdMovimiento for one characteristic value.</summary>
     Public Function fAltaMovimientoCaracteristicas(ByVal aIdMovimiento As Integer, ByRef aIdMovtoCaracteristica As Integer, ByRef aCaracteristicas As tCaracteristicas) As Integer
         Try
-            Dim padre As DataRow = Fila("SELECT * FROM admMovimientos WHERE CIDMOVIMIENTO = @p0", aIdMovimiento)
+            Dim padre As DataRow = Busca("admMovimientos", "CIDMOVIMIENTO", aIdMovimiento)
             If padre Is Nothing Then Return Falla(ERR_MOVIMIENTO, "")
-            Dim idValor As Object = Valor("SELECT CIDVALORCARACTERISTICA FROM admCaracteristicasValores WHERE CVALORCARACTERISTICA = @p0", Texto(aCaracteristicas.aValorCaracteristica1))
+            Dim idValor As Object = Campo(Busca("admCaracteristicasValores", "CVALORCARACTERISTICA", aCaracteristicas.aValorCaracteristica1), "CIDVALORCARACTERISTICA")
             If idValor Is Nothing Then Return Falla(ERR_CARACTERISTICA, "")
             Dim m As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
             For Each c As DataColumn In padre.Table.Columns
@@ -444,25 +446,26 @@ Public Module SDK_ADMW
     ''' <summary>Enters the lot, customs entry or serial number of an incoming movement.</summary>
     Public Function fAltaMovimientoSeriesCapas(ByVal aIdMovimiento As Integer, ByRef aSeriesCapas As tSeriesCapas) As Integer
         Try
-            Dim mov As DataRow = Fila("SELECT CIDPRODUCTO, CIDALMACEN, CFECHA, CCOSTOCAPTURADO FROM admMovimientos WHERE CIDMOVIMIENTO = @p0", aIdMovimiento)
+            Dim mov As DataRow = Busca("admMovimientos", "CIDMOVIMIENTO", aIdMovimiento)
             If mov Is Nothing Then Return Falla(ERR_MOVIMIENTO, "")
+            Dim fechaDocumento As Object = Campo(Busca("admDocumentos", "CIDDOCUMENTO", Campo(mov, "CIDDOCUMENTO")), "CFECHA")
             If Texto(aSeriesCapas.aSeries) <> "" Then
                 Dim s As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
                 s("CIDSERIE") = SiguienteId("admNumerosSerie", "CIDSERIE")
-                s("CIDPRODUCTO") = mov("CIDPRODUCTO")
-                s("CIDALMACEN") = mov("CIDALMACEN")
+                s("CIDPRODUCTO") = Campo(mov, "CIDPRODUCTO")
+                s("CIDALMACEN") = Campo(mov, "CIDALMACEN")
                 s("CNUMEROSERIE") = Texto(aSeriesCapas.aSeries)
                 s("CESTADO") = 1
-                s("CCOSTO") = mov("CCOSTOCAPTURADO")
+                s("CCOSTO") = Campo(mov, "CCOSTOCAPTURADO")
                 Inserta("admNumerosSerie", s)
                 Inserta("admMovimientosSerie", New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase) From {
                         {"CIDMOVIMIENTO", aIdMovimiento}, {"CIDSERIE", s("CIDSERIE")}})
             Else
                 Dim c As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
                 c("CIDCAPA") = SiguienteId("admCapasProducto", "CIDCAPA")
-                c("CIDPRODUCTO") = mov("CIDPRODUCTO")
-                c("CIDALMACEN") = mov("CIDALMACEN")
-                c("CFECHA") = mov("CFECHA")
+                c("CIDPRODUCTO") = Campo(mov, "CIDPRODUCTO")
+                c("CIDALMACEN") = Campo(mov, "CIDALMACEN")
+                c("CFECHA") = fechaDocumento
                 c("CTIPOCAPA") = If(Texto(aSeriesCapas.aNumeroLote) <> "", 1, 2)
                 c("CNUMEROLOTE") = Texto(aSeriesCapas.aNumeroLote)
                 c("CFECHAFABRICACION") = Fecha(aSeriesCapas.aFechaFabricacion)
@@ -471,11 +474,11 @@ Public Module SDK_ADMW
                 c("CADUANA") = Texto(aSeriesCapas.aAgencia)
                 c("CFECHAPEDIMENTO") = Fecha(aSeriesCapas.aFechaPedimento)
                 c("CEXISTENCIA") = aSeriesCapas.aUnidades
-                c("CCOSTO") = mov("CCOSTOCAPTURADO")
+                c("CCOSTO") = Campo(mov, "CCOSTOCAPTURADO")
                 Inserta("admCapasProducto", c)
                 Inserta("admMovimientosCapas", New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase) From {
                         {"CIDMOVIMIENTO", aIdMovimiento}, {"CIDCAPA", c("CIDCAPA")}, {"CUNIDADES", aSeriesCapas.aUnidades},
-                        {"CFECHA", mov("CFECHA")}, {"CTIPOCAPA", c("CTIPOCAPA")}})
+                        {"CFECHA", fechaDocumento}, {"CTIPOCAPA", c("CTIPOCAPA")}})
             End If
             Return NO_HAY_ERROR
         Catch ex As Exception
@@ -486,19 +489,20 @@ Public Module SDK_ADMW
     ''' <summary>Takes an outgoing movement's units from an existing lot (or serial number) aIdCapa.</summary>
     Public Function fAltaMovimientoIdSeriesCapas(ByVal aIdCapa As Integer, ByVal aIdMovimiento As Integer, ByRef aSeriesCapas As tSeriesCapas) As Integer
         Try
-            Dim mov As DataRow = Fila("SELECT CFECHA FROM admMovimientos WHERE CIDMOVIMIENTO = @p0", aIdMovimiento)
+            Dim mov As DataRow = Busca("admMovimientos", "CIDMOVIMIENTO", aIdMovimiento)
             If mov Is Nothing Then Return Falla(ERR_MOVIMIENTO, "")
             If Texto(aSeriesCapas.aSeries) <> "" Then
-                Ejecuta("UPDATE admNumerosSerie SET CESTADO = 3 WHERE CIDSERIE = @p0", aIdCapa)
+                Guarda("admNumerosSerie", "CIDSERIE", aIdCapa, New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase) From {{"CESTADO", 3}})
                 Inserta("admMovimientosSerie", New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase) From {
                         {"CIDMOVIMIENTO", aIdMovimiento}, {"CIDSERIE", aIdCapa}})
             Else
-                Dim tipo As Object = Valor("SELECT CTIPOCAPA FROM admCapasProducto WHERE CIDCAPA = @p0", aIdCapa)
-                If tipo Is Nothing Then Return Falla(ERR_SIN_REGISTRO, "")
-                Ejecuta("UPDATE admCapasProducto SET CEXISTENCIA = ISNULL(CEXISTENCIA, 0) - @p1 WHERE CIDCAPA = @p0", aIdCapa, aSeriesCapas.aUnidades)
+                Dim capa As DataRow = Busca("admCapasProducto", "CIDCAPA", aIdCapa)
+                If capa Is Nothing Then Return Falla(ERR_SIN_REGISTRO, "")
+                Guarda("admCapasProducto", "CIDCAPA", aIdCapa, New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase) From {
+                       {"CEXISTENCIA", Numero(Campo(capa, "CEXISTENCIA")) - aSeriesCapas.aUnidades}})
                 Inserta("admMovimientosCapas", New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase) From {
                         {"CIDMOVIMIENTO", aIdMovimiento}, {"CIDCAPA", aIdCapa}, {"CUNIDADES", aSeriesCapas.aUnidades},
-                        {"CFECHA", mov("CFECHA")}, {"CTIPOCAPA", tipo}})
+                        {"CTIPOCAPA", Campo(capa, "CTIPOCAPA")}})
             End If
             Return NO_HAY_ERROR
         Catch ex As Exception
@@ -508,7 +512,7 @@ Public Module SDK_ADMW
 
     Public Function fBuscarIdMovimiento(ByVal aIdMovimiento As Integer) As Integer
         Try
-            Dim documento As Object = Valor("SELECT CIDDOCUMENTO FROM admMovimientos WHERE CIDMOVIMIENTO = @p0", aIdMovimiento)
+            Dim documento As Object = Campo(Busca("admMovimientos", "CIDMOVIMIENTO", aIdMovimiento), "CIDDOCUMENTO")
             If documento Is Nothing Then Return Falla(ERR_MOVIMIENTO, "")
             mIdMovimiento = aIdMovimiento
             mIdDocumento = CInt(documento)
@@ -541,9 +545,9 @@ Public Module SDK_ADMW
             If mMovimiento Is Nothing Then Return Falla(ERR_SIN_REGISTRO, "")
             If mIdMovimiento = 0 AndAlso Not mMovimiento.ContainsKey("CIDDOCUMENTO") Then mMovimiento("CIDDOCUMENTO") = mIdDocumento
             If mMovimiento.ContainsKey("CUNIDADES") Or mMovimiento.ContainsKey("CPRECIO") Then
-                Dim actual As DataRow = If(mIdMovimiento = 0, Nothing, Fila("SELECT CUNIDADES, CPRECIO FROM admMovimientos WHERE CIDMOVIMIENTO = @p0", mIdMovimiento))
-                Dim unidades As Double = Numero(If(mMovimiento.ContainsKey("CUNIDADES"), mMovimiento("CUNIDADES"), If(actual Is Nothing, 0, actual("CUNIDADES"))))
-                Dim precio As Double = Numero(If(mMovimiento.ContainsKey("CPRECIO"), mMovimiento("CPRECIO"), If(actual Is Nothing, 0, actual("CPRECIO"))))
+                Dim actual As DataRow = Busca("admMovimientos", "CIDMOVIMIENTO", mIdMovimiento)
+                Dim unidades As Double = Numero(If(mMovimiento.ContainsKey("CUNIDADES"), mMovimiento("CUNIDADES"), Campo(actual, "CUNIDADES")))
+                Dim precio As Double = Numero(If(mMovimiento.ContainsKey("CPRECIO"), mMovimiento("CPRECIO"), Campo(actual, "CPRECIO")))
                 mMovimiento("CNETO") = unidades * precio
                 mMovimiento("CTOTAL") = unidades * precio
             End If
@@ -574,7 +578,7 @@ Public Module SDK_ADMW
             Dim suma As Object = Valor("SELECT SUM(CASE WHEN M.CAFECTAEXISTENCIA = 1 THEN M.CUNIDADES WHEN M.CAFECTAEXISTENCIA = 2 THEN -M.CUNIDADES ELSE 0 END) " &
                                        "FROM admMovimientos M INNER JOIN admDocumentos D ON M.CIDDOCUMENTO = D.CIDDOCUMENTO " &
                                        "INNER JOIN admProductos P ON M.CIDPRODUCTO = P.CIDPRODUCTO INNER JOIN admAlmacenes A ON M.CIDALMACEN = A.CIDALMACEN " &
-                                       "WHERE P.CCODIGOPRODUCTO = @p0 AND A.CCODIGOALMACEN = @p1 AND D.CCANCELADO = 0 AND M.CFECHA < @p2",
+                                       "WHERE P.CCODIGOPRODUCTO = @p0 AND A.CCODIGOALMACEN = @p1 AND D.CCANCELADO = 0 AND D.CFECHA < @p2",
                                        Texto(aCodigoProducto), Texto(aCodigoAlmacen), hasta)
             aExistencia = Numero(suma)
             Return NO_HAY_ERROR
@@ -587,7 +591,7 @@ Public Module SDK_ADMW
 #Region "Productos y direcciones"
     Public Function fBuscaProducto(ByVal aCodProducto As String) As Integer
         Try
-            Dim id As Object = Valor("SELECT CIDPRODUCTO FROM admProductos WHERE CCODIGOPRODUCTO = @p0", Texto(aCodProducto))
+            Dim id As Object = Campo(Busca("admProductos", "CCODIGOPRODUCTO", aCodProducto), "CIDPRODUCTO")
             If id Is Nothing Then Return Falla(ERR_PRODUCTO, "")
             mIdProducto = CInt(id)
             mProducto = Nothing
@@ -631,9 +635,9 @@ Public Module SDK_ADMW
 
     Public Function fRegresaCostoEstandar(ByVal aCodigoProducto As String, ByRef aCostoEstandar As String) As Integer
         Try
-            Dim costo As Object = Valor("SELECT CCOSTOESTANDAR FROM admProductos WHERE CCODIGOPRODUCTO = @p0", Texto(aCodigoProducto))
-            If costo Is Nothing Then Return Falla(ERR_PRODUCTO, "")
-            aCostoEstandar = Numero(costo).ToString(CultureInfo.InvariantCulture)
+            Dim producto As DataRow = Busca("admProductos", "CCODIGOPRODUCTO", aCodigoProducto)
+            If producto Is Nothing Then Return Falla(ERR_PRODUCTO, "")
+            aCostoEstandar = Numero(Campo(producto, "CCOSTOESTANDAR")).ToString(CultureInfo.InvariantCulture)
             Return NO_HAY_ERROR
         Catch ex As Exception
             Return FallaBase(ex)
@@ -644,7 +648,7 @@ Public Module SDK_ADMW
     Public Function fAltaDireccion(ByRef aIdDireccion As Integer, ByRef aDireccion As tDireccion) As Integer
         Try
             If mConexion Is Nothing Then Return Falla(ERR_SIN_EMPRESA, "No hay empresa abierta")
-            Dim cliente As Object = Valor("SELECT CIDCLIENTEPROVEEDOR FROM admClientes WHERE CCODIGOCLIENTE = @p0", Texto(aDireccion.cCodCteProv))
+            Dim cliente As Object = Campo(Busca("admClientes", "CCODIGOCLIENTE", aDireccion.cCodCteProv), "CIDCLIENTEPROVEEDOR")
             If cliente Is Nothing Then Return Falla(ERR_SIN_REGISTRO, "")
             Dim d As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
             d("CIDDIRECCION") = SiguienteId("admDomicilios", "CIDDIRECCION")
@@ -726,7 +730,20 @@ Public Module SDK_ADMW
     End Function
 
     Private Function Concepto_(ByVal aCodigo As Object) As DataRow
-        Return Fila("SELECT CIDCONCEPTODOCUMENTO, CIDDOCUMENTODE FROM admConceptos WHERE CCODIGOCONCEPTO = @p0", Texto(aCodigo))
+        Return Busca("admConceptos", "CCODIGOCONCEPTO", aCodigo)
+    End Function
+
+    ' The row of a table whose column holds the value (a text value without its padding); Nothing when
+    ' there is none or the table has no such column.
+    Private Function Busca(ByVal aTabla As String, ByVal aColumna As String, ByVal aValor As Object) As DataRow
+        If Not Columnas_(aTabla).ContainsKey(aColumna) Then Return Nothing
+        If TypeOf aValor Is String Or TypeOf aValor Is Byte() Or TypeOf aValor Is Char() Then aValor = Texto(aValor)
+        Return Fila("SELECT * FROM " & aTabla & " WHERE " & aColumna & " = @p0", aValor)
+    End Function
+
+    Private Function Campo(ByVal aFila As DataRow, ByVal aColumna As String) As Object
+        If aFila Is Nothing OrElse Not aFila.Table.Columns.Contains(aColumna) OrElse IsDBNull(aFila(aColumna)) Then Return Nothing
+        Return aFila(aColumna)
     End Function
 
     Private Function SiguienteFolio(ByVal aIdConcepto As Integer, ByVal aSerie As String) As Double
@@ -802,7 +819,7 @@ Public Module SDK_ADMW
         Dim columnas As Dictionary(Of String, Type) = Columnas_(aTabla)
         Dim nombres As New List(Of String), marcas As New List(Of String), valores As New List(Of Object)
         For Each par In aRegistro
-            If columnas.ContainsKey(par.Key) Then
+            If columnas.ContainsKey(par.Key) AndAlso par.Value IsNot Nothing AndAlso Not IsDBNull(par.Value) Then
                 nombres.Add(par.Key)
                 marcas.Add("@p" & valores.Count)
                 valores.Add(Convierte(par.Value, columnas(par.Key)))
@@ -826,11 +843,15 @@ Public Module SDK_ADMW
         If Not mColumnas.ContainsKey(aTabla) Then
             Dim columnas As New Dictionary(Of String, Type)(StringComparer.OrdinalIgnoreCase)
             Using cn As SqlConnection = Abre(), cmd As New SqlCommand("SELECT TOP 0 * FROM " & aTabla, cn)
-                Using lector As SqlDataReader = cmd.ExecuteReader()
-                    For i As Integer = 0 To lector.FieldCount - 1
-                        columnas(lector.GetName(i)) = lector.GetFieldType(i)
-                    Next
-                End Using
+                Try
+                    Using lector As SqlDataReader = cmd.ExecuteReader()
+                        For i As Integer = 0 To lector.FieldCount - 1
+                            columnas(lector.GetName(i)) = lector.GetFieldType(i)
+                        Next
+                    End Using
+                Catch ex As SqlException
+                    ' A table the company does not have: nothing of it is read or written.
+                End Try
             End Using
             mColumnas(aTabla) = columnas
         End If
