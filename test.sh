@@ -5,12 +5,15 @@ set -u
 cd "$(dirname "$0")"
 export MONO_IOMAP=all
 dotnet build Comercial.sln -nologo -v:q || exit 1
-runner=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')xunit.runner.console/2.9.3/tools/net48/xunit.console.exe
-mkdir -p TestResults
+runner=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')xunit.runner.console/2.9.3/tools/net48
+rm -rf TestResults && mkdir -p TestResults/runner
+# The C# tests host the PRINOVIO service in the runner's process: the runner gets the runtime
+# setting of the service's host (004's App.config), which outlives Mono's missing OLE DB.
+cp "$runner"/* TestResults/runner/
+sed -i 's#<runtime>#<runtime><legacyUnhandledExceptionPolicy enabled="1" />#' TestResults/runner/xunit.console.exe.config
 status=0
-for t in VbTests CsTests; do
-  mono "$runner" tests/$t/bin/Debug/$t.dll -parallel none -noappdomain -xml TestResults/$t.xml || status=1
-done
+mono "$runner/xunit.console.exe" tests/VbTests/bin/Debug/VbTests.dll -parallel none -noappdomain -xml TestResults/VbTests.xml || status=1
+mono TestResults/runner/xunit.console.exe tests/CsTests/bin/Debug/CsTests.dll -parallel none -xml TestResults/CsTests.xml || status=1
 python3 - <<'PY'
 import glob, xml.etree.ElementTree as ET
 p = f = 0

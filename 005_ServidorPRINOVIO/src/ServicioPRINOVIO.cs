@@ -19,7 +19,7 @@ namespace ServidorPRINOVIO
             Console.WriteLine("   -Condicion: " + condicion);
 
 
-            OleDbConnection conexionDB = new OleDbConnection("Provider=VFPOLEDB.1;Data Source=" + cadena + ";mode=share deny Read;BackGroudFetch=Yes");
+            OleDbConnection conexionDB = null;
             DataPRINOVIO miDT = new DataPRINOVIO();
             OleDbCommand DbComd;
             string sqlSelect;
@@ -27,7 +27,7 @@ namespace ServidorPRINOVIO
 
             try
             {
-
+                conexionDB = new OleDbConnection("Provider=VFPOLEDB.1;Data Source=" + cadena + ";mode=share deny Read;BackGroudFetch=Yes");
                 conexionDB.Open();//Abrimos la conexion
                 Console.WriteLine("Conexion abierta.");
                 DbComd = new OleDbCommand("SET ENGINEBEHAVIOR 70", conexionDB);
@@ -57,7 +57,7 @@ namespace ServidorPRINOVIO
             }
             catch (Exception e)
             {
-                conexionDB.Close();
+                conexionDB?.Close();
 
                 ErrorPRINOVIO miEx;
                 miEx = new ErrorPRINOVIO();
@@ -75,10 +75,10 @@ namespace ServidorPRINOVIO
         
         Console.WriteLine("Cadena de conexion: " + cadena + " Operacion: " + operacion);
 
-        OleDbConnection conexionDB = new OleDbConnection("Provider=VFPOLEDB.1;Data Source='" + cadena + "';mode=share deny Read;BackGroudFetch=Yes");
+        OleDbConnection conexionDB = null;
         try
         {
-                    
+                conexionDB = new OleDbConnection("Provider=VFPOLEDB.1;Data Source='" + cadena + "';mode=share deny Read;BackGroudFetch=Yes");
                 conexionDB.Open();//Abrimos la conexion
                 Console.WriteLine("Conexion abierta.");
                 OleDbCommand DbComd = new OleDbCommand("SET ENGINEBEHAVIOR 70", conexionDB);
@@ -116,7 +116,7 @@ namespace ServidorPRINOVIO
             }
             finally
         {
-                conexionDB.Close();
+                conexionDB?.Close();
                 
             }
         return exito;
