@@ -46,9 +46,9 @@ Module Funciones_Globales
     ''' Closes the program's database connections (OdbConnection). The SDK is ended by the caller.
     ''' </summary>
     Sub CerrarBD()
-        ODBConnection.Close()
-        SQLConnection.Close()
-        SQLConnection2.Close()
+        OdbConnection.ODBConnection.Close()
+        OdbConnection.SQLConnection.Close()
+        OdbConnection.SQLConnection2.Close()
     End Sub
     Sub MuestraMensaje(ByRef aMensaje As String, ByRef aEstilo As Short, ByRef aTitulo As String)
         MsgBox(aMensaje, aEstilo, aTitulo)

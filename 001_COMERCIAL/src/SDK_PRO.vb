@@ -56,10 +56,11 @@ Public Class SDK_PRO
     End Sub
 
     ''' <summary>
-    ''' The product's current cost as the engine holds it.
+    ''' The product's current cost as the engine holds it. The engine object is reached late-bound.
     ''' </summary>
     Public Function GetProductCost(ByVal ProductID As Integer) As Double
-        Return sdk.GetProductCost(ProductID)
+        Dim motor As Object = sdk
+        Return motor.GetProductCost(ProductID)
     End Function
 
     ''' <summary>
@@ -67,7 +68,8 @@ Public Class SDK_PRO
     ''' 0 or less when nothing was created.
     ''' </summary>
     Public Function CreateDocument(ByVal documentos As List(Of tDocumento), ByVal movimientos As List(Of tMovimiento)) As Long
-        Return sdk.CreateDocument(documentos, movimientos)
+        Dim motor As Object = sdk
+        Return motor.CreateDocument(documentos, movimientos)
     End Function
 
     Public Structure tDocumento
