@@ -1,5 +1,7 @@
 Namespace COMERCIAL
 Public Class CLSConfiguraControl
+    ' BuscaF3's placement of the search under the text box, under the name some callers use.
+    Public Const cTextoMC As Byte = 0
     Dim ICLSDevuelveDts As New CLSdevuelveDts
     Public Sub BuscaF3(ByVal txtbusca As TextBox, Optional ByVal pos As Byte = 0, Optional ByVal cargaMiDT As Byte = 0, Optional ByVal miDT As DataTable = Nothing)
         Dim ptsOrigen As Point

@@ -463,6 +463,14 @@ Public Class CLSLlenaControl
     End Sub
 
     ''' <summary>
+    ''' The same message line with an icon of the caller's choosing instead of a kind's.
+    ''' </summary>
+    Public Sub Mensaje(ByRef lblMsn As Label, ByRef picMsn As PictureBox, ByVal sMensaje As String, ByVal imagen As Image)
+        Mensaje(lblMsn, picMsn, sMensaje, 0)
+        If sMensaje <> "" Then picMsn.Image = imagen
+    End Sub
+
+    ''' <summary>
     ''' Elabora un filtro con los valores separados por comas del concepto o de la cadena indicada
     ''' </summary>
     ''' <param name="identCon">Identificador del concepto, 0 para usar cadenaCond</param>

@@ -148,6 +148,7 @@ Public Module ConstantesMensaje
     Public Const Alerta As Short = 1
     Public Const Warning As Short = 1
 
+    Public Const Principal As Short = 1
     Public Const sinInfo As Short = 0
     Public Const carga As Short = 3
 

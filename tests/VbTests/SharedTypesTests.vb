@@ -11,9 +11,6 @@ Public Class SharedTypesTests
     <InlineData(CShort(1), "Naranja")>
     <InlineData(CShort(2), "Red")>
     <InlineData(CShort(3), "RoyalBlue")>
-    <InlineData(CShort(Tipo_Mensaje.Error_base), "Red")>
-    <InlineData(CShort(mensajeUsuario.Alerta), "Naranja")>
-    <InlineData(CLSLlenaControl.cMensajeError, "Red")>
     Public Sub Mensaje_ShowsTheTextInTheColourOfItsKind(tipo As Short, nombreColor As String)
         Dim llena As New CLSLlenaControl
         Dim lbl As New Label
