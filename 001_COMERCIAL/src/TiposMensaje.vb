@@ -158,5 +158,7 @@ Public Module ConstantesMensaje
     Public Const icoAtencion As Short = 1
     Public Const icoError As Short = 2
     Public Const ID_MsjAdvertencia As Short = 1
+    Public Const PMU_EstadoNormal As Short = 0
+    Public Const PMU_Proceso As Short = 3
 End Module
 End Namespace
