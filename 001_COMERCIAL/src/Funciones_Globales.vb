@@ -46,7 +46,7 @@ Module Funciones_Globales
     ''' Closes the program's database connections (OdbConnection). The SDK is ended by the caller.
     ''' </summary>
     Sub CerrarBD()
-        OdbConnection.ODBConnection.Close()
+        OdbConnection.ODBConnection?.Close()
         OdbConnection.SQLConnection.Close()
         OdbConnection.SQLConnection2.Close()
     End Sub

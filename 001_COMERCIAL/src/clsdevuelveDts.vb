@@ -7,11 +7,6 @@ Imports System.ServiceModel.Channels
 
 Namespace COMERCIAL
 Public Class CLSdevuelveDts
-    ''' The estatus argument of DevuelveDTS under the name some callers use.
-    Public Enum DataSetDevuelve As Byte
-        DEVUELVEDATTABLE = 0
-    End Enum
-
     Public Function DevuelveDTS(ByVal campos As String, ByVal tabla As String, Optional ByVal condicion As String = "", Optional ByVal estatus As Byte = 0) As DataSet
         Dim oledCon As New OleDbConnection
         Dim ds As New DataSet
@@ -176,5 +171,10 @@ Public Class CLSdevuelveDts
             My.Computer.FileSystem.RenameDirectory(Application.StartupPath + "\ReportesPRINOVIO1", "ReportesPRINOVIO")
         End If
     End Sub
+
+    ''' The estatus argument of DevuelveDTS under the name some callers use.
+    Public Enum DataSetDevuelve As Byte
+        DEVUELVEDATTABLE = 0
+    End Enum
 End Class
 End Namespace
