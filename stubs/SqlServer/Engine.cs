@@ -343,14 +343,16 @@ sealed class Engine : IDisposable
         return cmd;
     }
 
-    public static TsqlException Map(SqliteException ex)
+    public static TsqlException Map(SqliteException ex, string sql)
     {
         var t = TsqlException.Decode(ex.Message);
         if (t != null) return t;
         string m = ex.Message;
+        if (!Regex.IsMatch(m, "no such (table|column)")) Console.Error.WriteLine($"SQLite: {m}\n    {sql}");
         Match g;
         if ((g = Regex.Match(m, @"no such table: (?:[\w#]+\.)?([^'\s]+)")).Success) return new TsqlException(208, $"Invalid object name '{g.Groups[1].Value}'.");
         if ((g = Regex.Match(m, @"no such column: ([^'\s]+)")).Success) return new TsqlException(207, $"Invalid column name '{g.Groups[1].Value.Split('.').Last()}'.");
+        if ((g = Regex.Match(m, @"ambiguous column name: (?:\w+\.)?(\w+)")).Success) return new TsqlException(209, $"Ambiguous column name '{g.Groups[1].Value}'.");
         if ((g = Regex.Match(m, @"table ""?([^""\s]+)""? already exists")).Success) return new TsqlException(2714, $"There is already an object named '{g.Groups[1].Value}' in the database.");
         if ((g = Regex.Match(m, @"UNIQUE constraint failed: (\w+)\.")).Success) return new TsqlException(2627, $"Violation of PRIMARY KEY constraint. Cannot insert duplicate key in object 'dbo.{g.Groups[1].Value}'.", 14);
         if ((g = Regex.Match(m, @"NOT NULL constraint failed: (\w+)\.(\w+)")).Success) return new TsqlException(515, $"Cannot insert the value NULL into column '{g.Groups[2].Value}', table 'dbo.{g.Groups[1].Value}'; column does not allow nulls.");
@@ -368,7 +370,7 @@ sealed class Engine : IDisposable
             using var cmd = Command(sql, tr);
             return cmd.ExecuteNonQuery();
         }
-        catch (SqliteException ex) { throw Map(ex); }
+        catch (SqliteException ex) { throw Map(ex, sql); }
     }
 
     object Scalar(string expression, Translator tr)
@@ -379,7 +381,7 @@ sealed class Engine : IDisposable
             var v = cmd.ExecuteScalar();
             return v is DBNull ? null : v;
         }
-        catch (SqliteException ex) { throw Map(ex); }
+        catch (SqliteException ex) { throw Map(ex, expression); }
     }
 
     /// <summary>Runs a query and writes COLMETADATA, the rows and DONE.</summary>
@@ -404,7 +406,7 @@ sealed class Engine : IDisposable
                 rows.Add(row);
             }
         }
-        catch (SqliteException ex) { throw Map(ex); }
+        catch (SqliteException ex) { throw Map(ex, sql); }
         for (int i = 0; i < cols.Count; i++)
         {
             string type = hints != null && hints.Count == cols.Count && hints[i].Type != null ? hints[i].Type : declared[i];

@@ -60,6 +60,7 @@ static class Functions
         c.CreateFunction("tsql_replicate", (object s, object n) => Null(s) || Null(n) ? DBNull.Value : (object)string.Concat(Enumerable.Repeat(Text(s), Math.Max(0, System.Convert.ToInt32(n)))), true);
         c.CreateFunction("tsql_space", (object n) => Null(n) ? DBNull.Value : (object)new string(' ', Math.Max(0, System.Convert.ToInt32(n))), true);
         c.CreateFunction("tsql_round", (object[] a) => Round(a), true);
+        c.CreateFunction("tsql_format", (object[] a) => Format(a, dateFormat()), true);
         c.CreateFunction<object, object, object>("tsql_fail", (n, m) => throw Fail(System.Convert.ToInt32(n), Text(m)), true);
     }
 
@@ -192,6 +193,23 @@ static class Functions
         }
         double v = System.Convert.ToDouble(Number(a[0], "float")), f = Math.Pow(10, n);
         return truncate ? Math.Truncate(v * f) / f : Math.Round((decimal)v * (decimal)f, MidpointRounding.AwayFromZero) is var r ? (double)(r / (decimal)f) : 0;
+    }
+
+    // FORMAT(value, format[, culture]): .NET format strings, as T-SQL uses them.
+    static object Format(object[] a, string dateFormat)
+    {
+        if (Null(a[0]) || Null(a[1])) return DBNull.Value;
+        bool isDate = Text(a[a.Length - 1]) == "date";
+        var culture = a.Length > 3 && !Null(a[2]) ? CultureInfo.GetCultureInfo(Text(a[2])) : CultureInfo.GetCultureInfo("en-US");
+        string f = Text(a[1]);
+        try
+        {
+            if (isDate || IsStoredDate(a[0])) return ToDate(a[0], 0, dateFormat).ToString(f, culture);
+            if (a[0] is long l) return l.ToString(f, culture);
+            if (a[0] is double d) return d.ToString(f, culture);
+        }
+        catch (FormatException) { return DBNull.Value; }
+        throw Fail(8116, "Argument data type varchar is invalid for argument 1 of format function.");
     }
 
     static string Right(string s, int n) => n <= 0 ? "" : n >= s.Length ? s : s.Substring(s.Length - n);

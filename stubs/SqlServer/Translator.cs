@@ -276,6 +276,9 @@ sealed class Translator
             case "AVG":
                 return IsInteger(TypeOf(a[0])) ? "CAST(" + Self(f) + " AS INTEGER)" : Self(f);
             case "TRIM": return "trim(" + Args(a) + ", ' ')";
+            case "FORMAT": return "tsql_format(" + Args(a) + ", " + Lit(IsDate(TypeOf(a[0])) ? "date" : "") + ")";
+            case "CHAR": case "NCHAR": return "char(" + Args(a) + ")";
+            case "ASCII": case "UNICODE": return "unicode(" + Args(a) + ")";
             case "FLOOR": return "CAST(floor(" + Args(a) + ") AS INTEGER)";
             case "CEILING": return "CAST(ceil(" + Args(a) + ") AS INTEGER)";
             case "ISNUMERIC": return "(CASE WHEN trim(" + Emit(a[0]) + ") GLOB '*[0-9]*' AND trim(" + Emit(a[0]) + ") NOT GLOB '*[^0-9.+-]*' THEN 1 ELSE 0 END)";
@@ -593,10 +596,10 @@ sealed class Translator
                     }
                     case "GETDATE": case "SYSDATETIME": case "GETUTCDATE": case "DATEADD": return "datetime";
                     case "LEN": case "CHARINDEX": case "PATINDEX": case "COUNT": case "DATEDIFF": case "DATEPART":
-                    case "YEAR": case "MONTH": case "DAY": case "ISNUMERIC": case "FLOOR": case "CEILING": case "OBJECT_ID": return "int";
+                    case "YEAR": case "MONTH": case "DAY": case "ISNUMERIC": case "ASCII": case "UNICODE": case "FLOOR": case "CEILING": case "OBJECT_ID": return "int";
                     case "ROW_NUMBER": case "COUNT_BIG": return "bigint";
                     case "LTRIM": case "RTRIM": case "TRIM": case "UPPER": case "LOWER": case "SUBSTRING": case "REPLACE": case "STR":
-                    case "REPLICATE": case "SPACE": case "CONCAT": case "DB_NAME": return "varchar";
+                    case "REPLICATE": case "SPACE": case "CONCAT": case "DB_NAME": case "FORMAT": case "CHAR": case "NCHAR": return "varchar";
                 }
                 return null;
         }
