@@ -125,6 +125,9 @@ sealed class Engine : IDisposable
             var script = (TSqlScript)fragment;
             try
             {
+                // GO separates batches for client tools; the server itself does not know it.
+                if (script.Batches.Count > 1)
+                    throw new TsqlException(102, "Incorrect syntax near 'GO'.", 15);
                 foreach (var batch in script.Batches)
                     foreach (var st in batch.Statements)
                         Execute(st, script.ScriptTokenStream);
@@ -132,6 +135,18 @@ sealed class Engine : IDisposable
             catch (TsqlException ex)
             {
                 t.Message(true, ex.Number, 1, ex.Class, ex.Message, Catalog.ServerName, 1);
+                failed = true;
+            }
+            catch (SqliteException ex)
+            {
+                var m = Map(ex, sql);
+                t.Message(true, m.Number, 1, m.Class, m.Message, Catalog.ServerName, 1);
+                failed = true;
+            }
+            catch (Exception ex) when (ex is not IOException)
+            {
+                Console.Error.WriteLine(ex);
+                t.Message(true, 50000, 1, 16, "The SQL Server stand-in could not run this statement: " + ex.Message, Catalog.ServerName, 1);
                 failed = true;
             }
         }
@@ -283,6 +298,37 @@ sealed class Engine : IDisposable
                 }
                 Done(0, 0, false);
                 return;
+            case ExecuteStatement ex:
+            {
+                string proc = ex.ExecuteSpecification.ExecutableEntity is ExecutableProcedureReference pr && pr.ProcedureReference?.ProcedureReference?.Name is SchemaObjectName pn
+                    ? pn.BaseIdentifier.Value : tr.Text(ex.ExecuteSpecification.ExecutableEntity);
+                throw new TsqlException(2812, $"Could not find stored procedure '{proc}'.");
+            }
+            case DbccStatement db when db.Command == DbccCommand.CheckIdent:
+            {
+                var m = Regex.Match(tr.Text(db), @"\(\s*N?'?\[?([^\]',\s]+)\]?'?\s*(?:,\s*reseed\s*(?:,\s*(-?\d+))?)?\s*\)", RegexOptions.IgnoreCase);
+                if (!m.Success) throw new TsqlException(40000, "This form of DBCC CHECKIDENT is not supported by the SQL Server stand-in.");
+                string table = m.Groups[1].Value.Split('.').Last();
+                if (!TableExists(table, null)) throw new TsqlException(2501, $"Cannot find a table or object with the name \"{table}\". Check the system catalog.");
+                var cols = Columns(table, null);
+                if (!cols.Any(c => c.Identity)) throw new TsqlException(7997, $"'{table}' does not contain an identity column.");
+                using (var cmd = Connection.CreateCommand())
+                {
+                    cmd.CommandText = "SELECT seq FROM sqlite_sequence WHERE name = $t COLLATE NOCASE";
+                    cmd.Parameters.AddWithValue("$t", table);
+                    object cur = cmd.ExecuteScalar();
+                    if (m.Groups[2].Success)
+                    {
+                        cmd.CommandText = "DELETE FROM sqlite_sequence WHERE name = $t COLLATE NOCASE; INSERT INTO sqlite_sequence (name, seq) VALUES ($t, $v)";
+                        cmd.Parameters.AddWithValue("$v", long.Parse(m.Groups[2].Value));
+                        cmd.ExecuteNonQuery();
+                    }
+                    _t.Message(false, 2559, 1, 0, $"Checking identity information: current identity value '{(cur is DBNull || cur == null ? "NULL" : cur)}'.", Catalog.ServerName, 1);
+                }
+                _t.Message(false, 2528, 1, 0, "DBCC execution completed. If DBCC printed error messages, contact your system administrator.", Catalog.ServerName, 1);
+                Done(0, 0, false);
+                return;
+            }
             default:
                 throw new TsqlException(40000, $"The statement {st.GetType().Name.Replace("Statement", "").ToUpperInvariant()} is not supported by the SQL Server stand-in.");
         }
@@ -351,7 +397,8 @@ sealed class Engine : IDisposable
         if (!Regex.IsMatch(m, "no such (table|column)")) Console.Error.WriteLine($"SQLite: {m}\n    {sql}");
         Match g;
         if ((g = Regex.Match(m, @"no such table: (?:[\w#]+\.)?([^'\s]+)")).Success) return new TsqlException(208, $"Invalid object name '{g.Groups[1].Value}'.");
-        if ((g = Regex.Match(m, @"no such column: ([^'\s]+)")).Success) return new TsqlException(207, $"Invalid column name '{g.Groups[1].Value.Split('.').Last()}'.");
+        if ((g = Regex.Match(m, @"no such column: ([^'\s]+)")).Success) return new TsqlException(207, $"Invalid column name '{g.Groups[1].Value.Split('.').Last().Trim('\"')}'.");
+        if ((g = Regex.Match(m, @"duplicate column name: (\w+)")).Success) return new TsqlException(2705, $"Column names in each table must be unique. Column name '{g.Groups[1].Value}' is specified more than once.");
         if ((g = Regex.Match(m, @"ambiguous column name: (?:\w+\.)?(\w+)")).Success) return new TsqlException(209, $"Ambiguous column name '{g.Groups[1].Value}'.");
         if ((g = Regex.Match(m, @"table ""?([^""\s]+)""? already exists")).Success) return new TsqlException(2714, $"There is already an object named '{g.Groups[1].Value}' in the database.");
         if ((g = Regex.Match(m, @"UNIQUE constraint failed: (\w+)\.")).Success) return new TsqlException(2627, $"Violation of PRIMARY KEY constraint. Cannot insert duplicate key in object 'dbo.{g.Groups[1].Value}'.", 14);

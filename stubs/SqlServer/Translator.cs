@@ -37,7 +37,7 @@ sealed class Translator
             switch (node)
             {
                 case QuerySpecification q when q.TopRowFilter != null:
-                case NamedTableReference: case SchemaObjectName: case BinaryExpression { BinaryExpressionType: BinaryExpressionType.Add }:
+                case NamedTableReference: case SchemaObjectName: case BinaryExpression { BinaryExpressionType: BinaryExpressionType.Add or BinaryExpressionType.Subtract }:
                 case FunctionCall: case ConvertCall: case CastCall: case TryConvertCall: case TryCastCall: case IIfCall:
                 case LeftFunctionCall: case RightFunctionCall: case GlobalVariableExpression: case ParameterlessCall:
                 case BooleanComparisonExpression: case BooleanTernaryExpression: case SelectScalarExpression:
@@ -168,6 +168,8 @@ sealed class Translator
             {
                 string lt = TypeOf(b.FirstExpression), rt = TypeOf(b.SecondExpression);
                 string l = Emit(b.FirstExpression), r = Emit(b.SecondExpression);
+                if (b.BinaryExpressionType == BinaryExpressionType.Subtract)
+                    return IsDate(lt) && !IsDate(rt) ? "tsql_add(" + l + ", -(" + r + "))" : "(" + l + " - " + r + ")";
                 if (IsText(lt) && IsText(rt) || IsText(lt) && rt == null || lt == null && IsText(rt)) return "(" + l + " || " + r + ")";
                 if (IsNumber(lt) && IsNumber(rt)) return "(" + l + " + " + r + ")";
                 return "tsql_add(" + l + ", " + r + ")";
@@ -428,7 +430,7 @@ sealed class Translator
         // SELECT a INTO t FROM ... : the INTO clause's tokens are left out of the query.
         int s = into.FirstTokenIndex;
         while (s > 0 && _tokens[s - 1].TokenType is TSqlTokenType.WhiteSpace) s--;
-        s--;
+        s -= 2;
         string query = Range(sel.QueryExpression.FirstTokenIndex, s) + " " + Range(into.LastTokenIndex + 1, sel.LastTokenIndex);
         string name = into.BaseIdentifier.Value;
         return "CREATE " + (name.StartsWith("#") ? "TEMP " : "") + "TABLE " + Quote(name) + " AS " + query;
@@ -469,7 +471,8 @@ sealed class Translator
         if (cd.ComputedColumnExpression != null) throw Unsupported("A computed column");
         if (cd.IdentityOptions != null) return col + " INTEGER PRIMARY KEY AUTOINCREMENT";
         string type = TypeText(cd.DataType);
-        var sb = new StringBuilder(col).Append(' ').Append(type);
+        // SQLite takes only numbers in a declared type's parentheses.
+        var sb = new StringBuilder(col).Append(' ').Append(type.Replace("(max)", "(2147483647)"));
         if (IsCharType(type)) sb.Append(" COLLATE TSQL");
         foreach (var c in cd.Constraints)
         {
@@ -554,6 +557,7 @@ sealed class Translator
             case BinaryExpression b:
             {
                 string l = TypeOf(b.FirstExpression), r = TypeOf(b.SecondExpression);
+                if (b.BinaryExpressionType == BinaryExpressionType.Subtract && IsDate(l) && !IsDate(r)) return "datetime";
                 if (b.BinaryExpressionType == BinaryExpressionType.Add)
                 {
                     if (IsDate(l) || IsDate(r)) return "datetime";
@@ -589,10 +593,17 @@ sealed class Translator
                 {
                     case "ISNULL": case "COALESCE": case "NULLIF": case "MIN": case "MAX": case "ABS": case "SIGN":
                         return f.Parameters.Select(TypeOf).FirstOrDefault(t => t != null);
-                    case "SUM": case "ROUND": case "AVG":
+                    case "ROUND": return f.Parameters.Count > 0 ? TypeOf(f.Parameters[0]) : null;
+                    case "SUM": case "AVG":
                     {
                         var t = f.Parameters.Count > 0 ? TypeOf(f.Parameters[0]) : null;
-                        return t != null && t.StartsWith("decimal") ? "float" : t;
+                        var m = t == null ? null : System.Text.RegularExpressions.Regex.Match(t, @"^(decimal|numeric)(?:\(\d+,(\d+)\))?");
+                        if (m != null && m.Success)
+                        {
+                            int sc = m.Groups[2].Success ? int.Parse(m.Groups[2].Value) : 0;
+                            return name(f) == "AVG" ? $"decimal(38,{Math.Max(6, sc)})" : $"decimal(38,{sc})";
+                        }
+                        return t;
                     }
                     case "GETDATE": case "SYSDATETIME": case "GETUTCDATE": case "DATEADD": return "datetime";
                     case "LEN": case "CHARINDEX": case "PATINDEX": case "COUNT": case "DATEDIFF": case "DATEPART":
@@ -605,6 +616,8 @@ sealed class Translator
         }
         return null;
     }
+
+    static string name(FunctionCall f) => f.FunctionName.Value.ToUpperInvariant();
 
     string ColumnType(ColumnReferenceExpression c)
     {
