@@ -60,6 +60,9 @@ static class Functions
         c.CreateFunction("tsql_replicate", (object s, object n) => Null(s) || Null(n) ? DBNull.Value : (object)string.Concat(Enumerable.Repeat(Text(s), Math.Max(0, System.Convert.ToInt32(n)))), true);
         c.CreateFunction("tsql_space", (object n) => Null(n) ? DBNull.Value : (object)new string(' ', Math.Max(0, System.Convert.ToInt32(n))), true);
         c.CreateFunction("tsql_round", (object[] a) => Round(a), true);
+        c.CreateFunction("tsql_div", (object a, object b) => Divide(a, b, false), true);
+        c.CreateFunction("tsql_mod", (object a, object b) => Divide(a, b, true), true);
+        c.CreateFunction("tsql_newid", () => Guid.NewGuid().ToString().ToUpperInvariant(), false);
         c.CreateFunction("tsql_format", (object[] a) => Format(a, dateFormat()), true);
         c.CreateFunction<object, object, object>("tsql_fail", (n, m) => throw Fail(System.Convert.ToInt32(n), Text(m)), true);
     }
@@ -150,6 +153,16 @@ static class Functions
         var x = Number(a, b is double ? "float" : "int"); var y = Number(b, a is double ? "float" : "int");
         if (x is long lx && y is long ly) return lx + ly;
         return System.Convert.ToDouble(x) + System.Convert.ToDouble(y);
+    }
+
+    static object Divide(object a, object b, bool modulo)
+    {
+        if (Null(a) || Null(b)) return DBNull.Value;
+        var x = Number(a, "float"); var y = Number(b, "float");
+        if (System.Convert.ToDouble(y) == 0) throw Fail(8134, "Divide by zero error encountered.");
+        if (x is long lx && y is long ly) return modulo ? lx % ly : lx / ly;
+        double dx = System.Convert.ToDouble(x), dy = System.Convert.ToDouble(y);
+        return modulo ? dx % dy : dx / dy;
     }
 
     /// <summary>A value as a number: long for whole numbers, double otherwise.</summary>
@@ -297,8 +310,12 @@ static class Functions
     /// m/d/y or d/m/y by style or DATEFORMAT, month names), or a number of days since 1900.</summary>
     public static DateTime ToDate(object v, int style, string dateFormat)
     {
-        if (v is long l) return Base.AddDays(l);
-        if (v is double dd) return Base.AddDays(dd);
+        if (v is long || v is double)
+        {
+            double days = System.Convert.ToDouble(v);
+            if (days < -53690 || days > 2958463) throw Fail(8115, "Arithmetic overflow error converting expression to data type datetime.");
+            return Base.AddDays(days);
+        }
         string s = Text(v);
         if (StoredDate.IsMatch(s)) return ParseStored(s);
         if (s.Trim() == "") return Base;

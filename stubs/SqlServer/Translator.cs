@@ -37,7 +37,7 @@ sealed class Translator
             switch (node)
             {
                 case QuerySpecification q when q.TopRowFilter != null:
-                case NamedTableReference: case SchemaObjectName: case BinaryExpression { BinaryExpressionType: BinaryExpressionType.Add or BinaryExpressionType.Subtract }:
+                case NamedTableReference: case SchemaObjectName: case BinaryExpression { BinaryExpressionType: BinaryExpressionType.Add or BinaryExpressionType.Subtract or BinaryExpressionType.Divide or BinaryExpressionType.Modulo }:
                 case FunctionCall: case ConvertCall: case CastCall: case TryConvertCall: case TryCastCall: case IIfCall:
                 case LeftFunctionCall: case RightFunctionCall: case GlobalVariableExpression: case ParameterlessCall:
                 case BooleanComparisonExpression: case BooleanTernaryExpression: case SelectScalarExpression:
@@ -168,6 +168,8 @@ sealed class Translator
             {
                 string lt = TypeOf(b.FirstExpression), rt = TypeOf(b.SecondExpression);
                 string l = Emit(b.FirstExpression), r = Emit(b.SecondExpression);
+                if (b.BinaryExpressionType is BinaryExpressionType.Divide or BinaryExpressionType.Modulo)
+                    return (b.BinaryExpressionType == BinaryExpressionType.Divide ? "tsql_div(" : "tsql_mod(") + l + ", " + r + ")";
                 if (b.BinaryExpressionType == BinaryExpressionType.Subtract)
                     return IsDate(lt) && !IsDate(rt) ? "tsql_add(" + l + ", -(" + r + "))" : "(" + l + " - " + r + ")";
                 if (IsText(lt) && IsText(rt) || IsText(lt) && rt == null || lt == null && IsText(rt)) return "(" + l + " || " + r + ")";
@@ -258,6 +260,8 @@ sealed class Translator
         switch (name)
         {
             case "ISNULL": return "ifnull(" + Args(a) + ")";
+            case "SCOPE_IDENTITY": return "last_insert_rowid()";
+            case "NEWID": return "tsql_newid()";
             case "GETDATE": case "SYSDATETIME": case "GETUTCDATE": return "tsql_getdate()";
             case "LEN": return "tsql_len(" + Args(a) + ")";
             case "STR": return "tsql_str(" + Args(a) + ")";
@@ -380,7 +384,10 @@ sealed class Translator
                 })));
                 return sb.ToString();
             case SelectInsertSource s:
-                return sb.Append(Emit(s.Select)).ToString();
+                // The selected values are converted into the columns' types, as on assignment.
+                var names = cols.Select((c, i) => Quote("c" + i)).ToList();
+                return sb.Append("WITH \"src\"(").Append(string.Join(", ", names)).Append(") AS (").Append(Emit(s.Select)).Append(") SELECT ")
+                    .Append(string.Join(", ", cols.Select((c, i) => Assign(c.Type, names[i])))).Append(" FROM \"src\"").ToString();
             default:
                 throw Unsupported("This INSERT source");
         }
@@ -607,7 +614,8 @@ sealed class Translator
                     }
                     case "GETDATE": case "SYSDATETIME": case "GETUTCDATE": case "DATEADD": return "datetime";
                     case "LEN": case "CHARINDEX": case "PATINDEX": case "COUNT": case "DATEDIFF": case "DATEPART":
-                    case "YEAR": case "MONTH": case "DAY": case "ISNUMERIC": case "ASCII": case "UNICODE": case "FLOOR": case "CEILING": case "OBJECT_ID": return "int";
+                    case "YEAR": case "MONTH": case "DAY": case "ISNUMERIC": case "ASCII": case "UNICODE": case "FLOOR": case "CEILING": case "OBJECT_ID": case "SCOPE_IDENTITY": return "int";
+                    case "NEWID": return "uniqueidentifier";
                     case "ROW_NUMBER": case "COUNT_BIG": return "bigint";
                     case "LTRIM": case "RTRIM": case "TRIM": case "UPPER": case "LOWER": case "SUBSTRING": case "REPLACE": case "STR":
                     case "REPLICATE": case "SPACE": case "CONCAT": case "DB_NAME": case "FORMAT": case "CHAR": case "NCHAR": return "varchar";
