@@ -34,6 +34,8 @@ sealed class Catalog
     /// <summary>A new database file; its tables come from the schema file, run as T-SQL.</summary>
     public void Create(string name, string schemaFile)
     {
+        if (name.Length == 0 || name.StartsWith(".") || name.IndexOfAny(Path.GetInvalidFileNameChars()) >= 0 || name.IndexOfAny(new[] { '\\', '/', ':', '"' }) >= 0)
+            throw new TsqlException(5105, $"A file activation error occurred. The database name '{name}' cannot be a file name of the stand-in's data folder.");
         lock (_lock)
         {
             if (Find(name) != null)
@@ -126,7 +128,7 @@ sealed class Engine : IDisposable
             try
             {
                 // GO separates batches for client tools; the server itself does not know it.
-                if (script.Batches.Count > 1)
+                if (script.ScriptTokenStream.Any(k => k.TokenType == TSqlTokenType.Go))
                     throw new TsqlException(102, "Incorrect syntax near 'GO'.", 15);
                 foreach (var batch in script.Batches)
                     foreach (var st in batch.Statements)

@@ -58,7 +58,7 @@ sealed class Session
                 var msg = _io.Read();
                 if (msg == null) break;
                 var (type, status, data) = msg.Value;
-                if ((status & 0x08) != 0 && _engine != null) _engine.Reset();
+                if ((status & 0x18) != 0 && _engine != null) _engine.Reset();
                 switch (type)
                 {
                     case 0x12: _io.Send(0x04, PreLogin()); break;
