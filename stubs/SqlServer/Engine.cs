@@ -119,7 +119,7 @@ sealed class Engine : IDisposable
         if (errors.Count > 0)
         {
             var e = errors[0];
-            t.Message(true, 102, 1, 15, e.Message.Replace("Incorrect syntax near", "Incorrect syntax near"), Catalog.ServerName, e.Line);
+            t.Message(true, 102, 1, 15, e.Message, Catalog.ServerName, e.Line);
             failed = true;
         }
         else

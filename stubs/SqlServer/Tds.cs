@@ -77,7 +77,6 @@ sealed class TokenWriter
     public bool HasError;
 
     void BVarChar(string s) { s ??= ""; _w.Write((byte)s.Length); _w.Write(Encoding.Unicode.GetBytes(s)); }
-    void UsVarChar(string s) { _w.Write((ushort)s.Length); _w.Write(Encoding.Unicode.GetBytes(s)); }
 
     byte[] Sub(Action<BinaryWriter> body)
     {

@@ -642,7 +642,6 @@ sealed class Translator
             }
             catch (TsqlException) { }
         }
-        if (_vars.Count > 0 && ids.Count == 1 && col.StartsWith("@")) return null;
         return null;
     }
 }
