@@ -498,7 +498,9 @@ sealed class Engine : IDisposable
         string b = m?.Groups[1].Value;
         switch (b)
         {
-            case "int": case "smallint": case "tinyint": case "integer": c.Kind = TdsKind.Int; c.Size = b == "integer" && values.Any(v => v is long l && (l > int.MaxValue || l < int.MinValue)) ? 8 : 4; return;
+            case "tinyint": c.Kind = TdsKind.Int; c.Size = 1; return;
+            case "smallint": c.Kind = TdsKind.Int; c.Size = 2; return;
+            case "int": case "integer": c.Kind = TdsKind.Int; c.Size = values.Any(v => v is long l && (l > int.MaxValue || l < int.MinValue)) ? 8 : 4; return;
             case "bigint": c.Kind = TdsKind.Int; c.Size = 8; return;
             case "bit": c.Kind = TdsKind.Bit; return;
             case "float": case "real": case "double": c.Kind = TdsKind.Float; return;

@@ -239,9 +239,18 @@ static class Functions
         switch (baseType)
         {
             case "int": case "bigint": case "smallint": case "tinyint": case "integer":
-                if (v is double d) return (long)Math.Truncate(d);
-                if (IsStoredDate(v)) return (long)Math.Round((ParseStored((string)v) - Base).TotalDays);
-                return Number(v, baseType == "integer" ? "int" : baseType);
+            {
+                object n = v is double d ? Math.Truncate(d)
+                    : IsStoredDate(v) ? Math.Round((ParseStored((string)v) - Base).TotalDays)
+                    : Number(v, baseType == "integer" ? "int" : baseType);
+                double x = System.Convert.ToDouble(n);
+                (double min, double max) = baseType switch { "tinyint" => (0d, 255d), "smallint" => (-32768d, 32767d), "bigint" => (long.MinValue, long.MaxValue), _ => (int.MinValue, int.MaxValue) };
+                if (x < min || x > max)
+                    throw baseType is "tinyint" or "smallint"
+                        ? Fail(220, $"Arithmetic overflow error for data type {baseType}, value = {NumberText(x)}.")
+                        : Fail(8115, $"Arithmetic overflow error converting expression to data type {(baseType == "integer" ? "int" : baseType)}.");
+                return n is long ? n : (long)x;
+            }
             case "bit":
                 if (v is string bs)
                 {

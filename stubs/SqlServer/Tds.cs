@@ -163,7 +163,10 @@ sealed class TokenWriter
                 case TdsKind.Int:
                     if (isNull) { _w.Write((byte)0); break; }
                     _w.Write((byte)c.Size);
-                    if (c.Size == 8) _w.Write(Convert.ToInt64(v)); else _w.Write(Convert.ToInt32(v));
+                    if (c.Size == 8) _w.Write(Convert.ToInt64(v));
+                    else if (c.Size == 2) _w.Write(Convert.ToInt16(v));
+                    else if (c.Size == 1) _w.Write(Convert.ToByte(v));
+                    else _w.Write(Convert.ToInt32(v));
                     break;
                 case TdsKind.Float:
                     if (isNull) { _w.Write((byte)0); break; }

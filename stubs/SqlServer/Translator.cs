@@ -305,6 +305,9 @@ sealed class Translator
         string l = Emit(bc.FirstExpression), r = Emit(bc.SecondExpression);
         if (IsDate(lt) && !IsDate(rt)) r = "tsql_date(" + r + ")";
         else if (IsDate(rt) && !IsDate(lt)) l = "tsql_date(" + l + ")";
+        // Text against a number is converted to the number's type, as SQL Server's type precedence does.
+        else if (IsNumber(lt) && IsText(rt)) r = "tsql_convert(" + Lit(NumberType(lt)) + ", " + r + ", NULL, '')";
+        else if (IsText(lt) && IsNumber(rt)) l = "tsql_convert(" + Lit(NumberType(rt)) + ", " + l + ", NULL, '')";
         string op = bc.ComparisonType switch
         {
             BooleanComparisonType.Equals => "=", BooleanComparisonType.NotEqualToBrackets => "<>", BooleanComparisonType.NotEqualToExclamation => "<>",
@@ -522,6 +525,8 @@ sealed class Translator
     }
 
     // ---- types ----------------------------------------------------------------------------------
+
+    static string NumberType(string t) => IsInteger(t) ? (t == "bit" ? "bit" : t.StartsWith("bigint") ? "bigint" : "int") : "float";
 
     static bool IsText(string t) => t != null && (t.Contains("char") || t.Contains("text") || t == "sysname");
     static bool IsDate(string t) => t != null && (t.StartsWith("date") || t == "smalldatetime");
