@@ -190,8 +190,11 @@ sealed class Engine : IDisposable
                 Done(0, 0, false);
                 return;
             case PredicateSetStatement ps:
+                // The session options are SQL Server's defaults and stay so; ANSI_PADDING OFF, which
+                // script generators add after a CREATE TABLE, is taken without effect.
                 if (ps.Options.HasFlag(SetOptions.NoCount)) _noCount = ps.IsOn;
-                else if (!ps.IsOn || (ps.Options & ~(SetOptions.AnsiNulls | SetOptions.QuotedIdentifier | SetOptions.AnsiPadding | SetOptions.AnsiWarnings | SetOptions.ConcatNullYieldsNull)) != 0)
+                else if (ps.Options == SetOptions.AnsiPadding) { }
+                else if (!ps.IsOn || (ps.Options & ~(SetOptions.AnsiNulls | SetOptions.QuotedIdentifier | SetOptions.AnsiWarnings | SetOptions.ConcatNullYieldsNull)) != 0)
                     throw new TsqlException(40000, $"This SET option is not supported by the SQL Server stand-in.");
                 Done(0, 0, false);
                 return;
@@ -281,9 +284,15 @@ sealed class Engine : IDisposable
                 Done(0, 0, false);
                 return;
             case AlterTableAddTableElementStatement at:
-                foreach (var sql in tr.AlterTableAdd(at)) NonQuery(sql, tr);
+            {
+                var steps = tr.AlterTableAdd(at);
+                NonQuery("SAVEPOINT alter_table", tr);
+                try { foreach (var sql in steps) NonQuery(sql, tr); }
+                catch { NonQuery("ROLLBACK TO alter_table", tr); NonQuery("RELEASE alter_table", tr); throw; }
+                NonQuery("RELEASE alter_table", tr);
                 Done(0, 0, false);
                 return;
+            }
             case CreateIndexStatement ci:
                 NonQuery(tr.CreateIndex(ci), tr);
                 Done(0, 0, false);
@@ -334,6 +343,20 @@ sealed class Engine : IDisposable
             default:
                 throw new TsqlException(40000, $"The statement {st.GetType().Name.Replace("Statement", "").ToUpperInvariant()} is not supported by the SQL Server stand-in.");
         }
+    }
+
+    /// <summary>A table's CREATE statement and those of its indexes.</summary>
+    public (string Sql, List<string> Indexes) TableSql(string table)
+    {
+        using var cmd = Connection.CreateCommand();
+        cmd.CommandText = "SELECT type, sql FROM sqlite_master WHERE tbl_name = $t COLLATE NOCASE AND sql IS NOT NULL ORDER BY type DESC";
+        cmd.Parameters.AddWithValue("$t", table);
+        string sql = null; var indexes = new List<string>();
+        using (var rd = cmd.ExecuteReader())
+            while (rd.Read())
+                if (rd.GetString(0) == "table") sql = rd.GetString(1); else indexes.Add(rd.GetString(1));
+        if (sql == null) throw new TsqlException(4902, $"Cannot find the object \"{table}\" because it does not exist or you do not have permissions.");
+        return (sql, indexes);
     }
 
     public bool TableExists(string table, string database)
@@ -405,6 +428,7 @@ sealed class Engine : IDisposable
         if ((g = Regex.Match(m, @"table ""?([^""\s]+)""? already exists")).Success) return new TsqlException(2714, $"There is already an object named '{g.Groups[1].Value}' in the database.");
         if ((g = Regex.Match(m, @"UNIQUE constraint failed: (\w+)\.")).Success) return new TsqlException(2627, $"Violation of PRIMARY KEY constraint. Cannot insert duplicate key in object 'dbo.{g.Groups[1].Value}'.", 14);
         if ((g = Regex.Match(m, @"NOT NULL constraint failed: (\w+)\.(\w+)")).Success) return new TsqlException(515, $"Cannot insert the value NULL into column '{g.Groups[2].Value}', table 'dbo.{g.Groups[1].Value}'; column does not allow nulls.");
+        if (Regex.IsMatch(m, "CHECK constraint failed")) return new TsqlException(547, "The statement conflicted with a CHECK constraint.");
         if (Regex.IsMatch(m, @"has \d+ columns but \d+ values were supplied|\d+ values for \d+ columns")) return new TsqlException(213, "Column name or number of supplied values does not match table definition.");
         if ((g = Regex.Match(m, @"no such function: (\w+)")).Success) return new TsqlException(195, $"'{g.Groups[1].Value}' is not a recognized built-in function name.");
         if ((g = Regex.Match(m, @"near ""([^""]*)"": syntax error")).Success) return new TsqlException(102, $"Incorrect syntax near '{g.Groups[1].Value}'.", 15);

@@ -453,12 +453,12 @@ sealed class Translator
         Collect(ct);
         string name = ct.SchemaObjectName.BaseIdentifier.Value;
         var parts = new List<string>();
-        string identity = null;
+        string identity = ct.Definition.ColumnDefinitions.FirstOrDefault(cd => cd.IdentityOptions != null)?.ColumnIdentifier.Value;
+        bool identityKey = ct.Definition.ColumnDefinitions.Any(cd => cd.IdentityOptions != null && cd.Constraints.Any(c => c is UniqueConstraintDefinition { IsPrimaryKey: true }))
+            || ct.Definition.TableConstraints.Any(tc => tc is UniqueConstraintDefinition { IsPrimaryKey: true } u && u.Columns.Count == 1
+                && u.Columns[0].Column.MultiPartIdentifier.Identifiers.Last().Value.Equals(identity, StringComparison.OrdinalIgnoreCase));
         foreach (var cd in ct.Definition.ColumnDefinitions)
-        {
-            parts.Add(ColumnDefinition(cd));
-            if (cd.IdentityOptions != null) identity = cd.ColumnIdentifier.Value;
-        }
+            parts.Add(ColumnDefinition(cd) + (cd.IdentityOptions != null && !identityKey ? " " + IdentityMark : ""));
         foreach (var tc in ct.Definition.TableConstraints)
         {
             if (tc is UniqueConstraintDefinition u)
@@ -472,6 +472,9 @@ sealed class Translator
         string table = ct.SchemaObjectName.DatabaseIdentifier != null ? TableName(ct.SchemaObjectName) : Quote(name);
         return "CREATE " + (name.StartsWith("#") ? "TEMP " : "") + "TABLE " + table + " (" + string.Join(", ", parts) + ")";
     }
+
+    // An identity column is SQLite's INTEGER PRIMARY KEY; this mark says T-SQL named no key for it yet.
+    const string IdentityMark = "/* IDENTITY */";
 
     static bool IsCharType(string t) => t.Contains("char") || t.Contains("text") || t == "sysname";
 
@@ -493,28 +496,92 @@ sealed class Translator
                 case CheckConstraintDefinition ck: sb.Append(" CHECK (").Append(Emit(ck.CheckCondition)).Append(')'); break;
             }
         }
-        if (cd.DefaultConstraint != null)
-        {
-            var e = cd.DefaultConstraint.Expression;
-            while (e is ParenthesisExpression p) e = p.Expression;
-            // A constant default is stored already converted to the column's type.
-            string v = e is Literal && e is not NullLiteral ? Emit(e) : "(" + Emit(e) + ")";
-            if (e is Literal && e is not NullLiteral)
-            {
-                object conv = Functions.Convert(type, e is StringLiteral s ? s.Value : (object)(e is IntegerLiteral il ? long.Parse(il.Value) : double.Parse(((Literal)e).Value, System.Globalization.CultureInfo.InvariantCulture)), 0, false, false, "mdy");
-                v = conv is string cs ? Lit(cs) : Convert.ToString(conv, System.Globalization.CultureInfo.InvariantCulture);
-            }
-            sb.Append(" DEFAULT ").Append(v);
-        }
+        if (cd.DefaultConstraint != null) sb.Append(" DEFAULT ").Append(DefaultValue(type, cd.DefaultConstraint.Expression));
         return sb.ToString();
     }
 
-    public IEnumerable<string> AlterTableAdd(AlterTableAddTableElementStatement at)
+    /// <summary>A column default; a constant is stored already converted to the column's type.</summary>
+    string DefaultValue(string type, ScalarExpression e)
+    {
+        while (e is ParenthesisExpression p) e = p.Expression;
+        if (e is not Literal || e is NullLiteral) return "(" + Emit(e) + ")";
+        object conv = Functions.Convert(type, e is StringLiteral s ? s.Value : (object)(e is IntegerLiteral il ? long.Parse(il.Value) : double.Parse(((Literal)e).Value, System.Globalization.CultureInfo.InvariantCulture)), 0, false, false, "mdy");
+        return conv is string cs ? Lit(cs) : Convert.ToString(conv, System.Globalization.CultureInfo.InvariantCulture);
+    }
+
+    /// <summary>ALTER TABLE ... ADD: columns are added in place; a constraint (DEFAULT ... FOR, PRIMARY
+    /// KEY, UNIQUE, CHECK) rebuilds the table with its definition changed, as SQLite cannot alter one.</summary>
+    public List<string> AlterTableAdd(AlterTableAddTableElementStatement at)
     {
         Collect(at);
-        if (at.Definition.TableConstraints.Count > 0) throw Unsupported("ALTER TABLE ADD CONSTRAINT");
+        var list = new List<string>();
         foreach (var cd in at.Definition.ColumnDefinitions)
-            yield return "ALTER TABLE " + TableName(at.SchemaObjectName) + " ADD COLUMN " + ColumnDefinition(cd);
+            list.Add("ALTER TABLE " + TableName(at.SchemaObjectName) + " ADD COLUMN " + ColumnDefinition(cd));
+        if (at.Definition.TableConstraints.Count == 0) return list;
+        if (at.SchemaObjectName.DatabaseIdentifier != null) throw Unsupported("ALTER TABLE ADD CONSTRAINT on another database");
+        string table = at.SchemaObjectName.BaseIdentifier.Value;
+        var (sql, indexes) = _e.TableSql(table);
+        int open = sql.IndexOf('(');
+        var parts = SplitParts(sql.Substring(open + 1, sql.LastIndexOf(')') - open - 1));
+        var cols = TableColumns(null, table);
+        foreach (var tc in at.Definition.TableConstraints)
+        {
+            switch (tc)
+            {
+                case DefaultConstraintDefinition d:
+                {
+                    int i = parts.FindIndex(p => p.StartsWith(Quote(d.Column.Value), StringComparison.OrdinalIgnoreCase));
+                    if (i < 0) throw new TsqlException(1752, $"Column '{d.Column.Value}' in table '{table}' is invalid for creating a default constraint.");
+                    if (parts[i].Contains(" DEFAULT ")) throw new TsqlException(1781, "Column already has a DEFAULT bound to it.");
+                    parts[i] += " DEFAULT " + DefaultValue(cols.First(c => c.Name.Equals(d.Column.Value, StringComparison.OrdinalIgnoreCase)).Type, d.Expression);
+                    break;
+                }
+                case UniqueConstraintDefinition u:
+                {
+                    if (u.IsPrimaryKey && parts.Any(p => p.Contains("PRIMARY KEY", StringComparison.OrdinalIgnoreCase) && !p.Contains(IdentityMark)))
+                        throw new TsqlException(1779, $"Table '{table}' already has a primary key defined on it.");
+                    int id = parts.FindIndex(p => p.Contains(IdentityMark));
+                    if (u.IsPrimaryKey && id >= 0)
+                    {
+                        if (u.Columns.Count != 1 || !parts[id].StartsWith(Quote(u.Columns[0].Column.MultiPartIdentifier.Identifiers.Last().Value) + " ", StringComparison.OrdinalIgnoreCase))
+                            throw Unsupported("A primary key that leaves out the identity column");
+                        parts[id] = parts[id].Replace(" " + IdentityMark, "");
+                        break;
+                    }
+                    parts.Add((u.IsPrimaryKey ? "PRIMARY KEY (" : "UNIQUE (") + string.Join(", ", u.Columns.Select(c => Quote(c.Column.MultiPartIdentifier.Identifiers.Last().Value))) + ")");
+                    break;
+                }
+                case CheckConstraintDefinition ck:
+                    parts.Add("CHECK (" + Emit(ck.CheckCondition) + ")");
+                    break;
+                default:
+                    throw Unsupported("This table constraint");
+            }
+        }
+        string tmp = Quote("rebuild_" + table);
+        list.Add("CREATE TABLE " + tmp + " (" + string.Join(", ", parts) + ")");
+        list.Add("INSERT INTO " + tmp + " SELECT * FROM " + Quote(table));
+        list.Add("DROP TABLE " + Quote(table));
+        list.Add("ALTER TABLE " + tmp + " RENAME TO " + Quote(table));
+        list.AddRange(indexes);
+        return list;
+    }
+
+    /// <summary>The comma-separated parts of a table definition, outside quotes and parentheses.</summary>
+    static List<string> SplitParts(string body)
+    {
+        var r = new List<string>(); var sb = new StringBuilder(); int depth = 0; char quote = '\0';
+        foreach (char ch in body)
+        {
+            if (quote != '\0') { if (ch == quote) quote = '\0'; }
+            else if (ch is '\'' or '"') quote = ch;
+            else if (ch == '(') depth++;
+            else if (ch == ')') depth--;
+            else if (ch == ',' && depth == 0) { r.Add(sb.ToString().Trim()); sb.Clear(); continue; }
+            sb.Append(ch);
+        }
+        if (sb.ToString().Trim() != "") r.Add(sb.ToString().Trim());
+        return r;
     }
 
     public string CreateIndex(CreateIndexStatement ci)
