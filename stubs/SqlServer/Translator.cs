@@ -43,6 +43,7 @@ sealed class Translator
                 case BooleanComparisonExpression: case BooleanTernaryExpression: case SelectScalarExpression:
                 case ColumnReferenceExpression { MultiPartIdentifier.Count: > 2 }:
                 case InsertSpecification: case UpdateSpecification: case DeleteSpecification:
+                case ExpressionWithSortOrder: case ExpressionGroupingSpecification: case InPredicate:
                     _t.Add(node); break;
             }
             if (node is VariableReference v) _t.Variables.Add(v.Name);
@@ -215,12 +216,21 @@ sealed class Translator
                 if (se.ColumnName != null && se.ColumnName.FirstTokenIndex >= 0 && se.ColumnName.FirstTokenIndex < se.Expression.FirstTokenIndex)
                     return Emit(se.Expression) + " AS " + Quote(se.ColumnName.Value);
                 return Self(se);
+            // Text that is not a plain column sorts, groups and matches without regard to case too.
+            case ExpressionWithSortOrder so:
+                return Caseless(so.Expression) + (so.SortOrder == SortOrder.Descending ? " DESC" : so.SortOrder == SortOrder.Ascending ? " ASC" : "");
+            case ExpressionGroupingSpecification gs: return Caseless(gs.Expression);
+            case InPredicate ip when ip.Subquery == null:
+                return Caseless(ip.Expression) + (ip.NotDefined ? " NOT IN (" : " IN (") + Args(ip.Values) + ")";
             case InsertSpecification ins: return Insert(ins);
             case UpdateSpecification up: return Update(up);
             case DeleteSpecification del: return Delete(del);
         }
         return Self(f);
     }
+
+    string Caseless(ScalarExpression e) =>
+        e is not ColumnReferenceExpression && IsText(TypeOf(e)) ? "(" + Emit(e) + ") COLLATE TSQL" : Emit(e);
 
     /// <summary>The catalog views the program reads, as subqueries.</summary>
     string Special(string schema, string name)
