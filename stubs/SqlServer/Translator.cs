@@ -636,7 +636,7 @@ sealed class Translator
         {
             case StringLiteral: return "varchar";
             case IntegerLiteral: return "int";
-            case NumericLiteral: return "decimal";
+            case NumericLiteral n: return $"decimal(38,{(n.Value.Contains('.') ? n.Value.Length - n.Value.IndexOf('.') - 1 : 0)})";
             case RealLiteral: return "float";
             case MoneyLiteral: return "money";
             case ParenthesisExpression p: return TypeOf(p.Expression);
