@@ -462,16 +462,14 @@ sealed class Engine : IDisposable
     {
         var rows = new List<object[]>();
         var cols = new List<Column>();
-        var declared = new List<string>();
+        List<string> declared = null;
         try
         {
             using var cmd = Command(sql, tr);
             using var rd = cmd.ExecuteReader();
             for (int i = 0; i < rd.FieldCount; i++)
-            {
                 cols.Add(new Column { Name = hints != null && hints.Count == rd.FieldCount && hints[i].Name != null ? hints[i].Name : rd.GetName(i) });
-                declared.Add(DeclaredType(rd, i, this));
-            }
+            if (hints == null || hints.Count != rd.FieldCount || hints.Any(h => h.Type == null)) declared = DeclaredTypes(rd, this);
             while (rd.Read())
             {
                 var row = new object[rd.FieldCount];
@@ -482,7 +480,7 @@ sealed class Engine : IDisposable
         catch (SqliteException ex) { throw Map(ex, sql); }
         for (int i = 0; i < cols.Count; i++)
         {
-            string type = hints != null && hints.Count == cols.Count && hints[i].Type != null ? hints[i].Type : declared[i];
+            string type = hints != null && hints.Count == cols.Count && hints[i].Type != null ? hints[i].Type : declared?[i];
             Describe(cols[i], type, rows.Select(r => r[i]));
             foreach (var r in rows) r[i] = Value(cols[i], r[i]);
         }
@@ -491,27 +489,27 @@ sealed class Engine : IDisposable
         Done(0xC1, rows.Count, true);
     }
 
-    /// <summary>The column's declared type, or null for an expression.</summary>
-    static string DeclaredType(SqliteDataReader rd, int i, Engine e)
+    /// <summary>Each column's declared type, or null for an expression.</summary>
+    static List<string> DeclaredTypes(SqliteDataReader rd, Engine e)
     {
+        var r = Enumerable.Repeat<string>(null, rd.FieldCount).ToList();
         try
         {
-            var t = rd.GetSchemaTable();
-            foreach (System.Data.DataRow r in t.Rows)
-                if (Convert.ToInt32(r["ColumnOrdinal"]) == i)
+            foreach (System.Data.DataRow row in rd.GetSchemaTable().Rows)
+            {
+                int i = Convert.ToInt32(row["ColumnOrdinal"]);
+                if (row["BaseColumnName"] is string bc && bc != "" && row["DataTypeName"] is string dt && dt != "")
                 {
-                    if (r["BaseColumnName"] is string bc && bc != "" && r["DataTypeName"] is string dt && dt != "")
-                    {
-                        dt = dt.ToLowerInvariant();
-                        if ((dt == "decimal" || dt == "numeric") && r["BaseTableName"] is string bt)
-                            return e.Columns(bt, null).FirstOrDefault(c => c.Name.Equals(bc, StringComparison.OrdinalIgnoreCase)).Type ?? dt;
-                        return dt;
-                    }
-                    return null;
+                    dt = dt.ToLowerInvariant();
+                    // the reader leaves out a decimal's precision and scale
+                    if ((dt == "decimal" || dt == "numeric") && row["BaseTableName"] is string bt)
+                        dt = e.Columns(bt, null).FirstOrDefault(c => c.Name.Equals(bc, StringComparison.OrdinalIgnoreCase)).Type ?? dt;
+                    r[i] = dt;
                 }
+            }
         }
         catch (Exception) { }
-        return null;
+        return r;
     }
 
     /// <summary>Chooses the TDS type from the declared or inferred type, else from the values.</summary>
