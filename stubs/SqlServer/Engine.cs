@@ -12,6 +12,8 @@ sealed class Catalog
     public const string ServerName = "STANDIN";
     public const string AdminDatabase = "CompacWAdmin";
     public readonly string Folder;
+    // The one SQL login, when the stand-in is started with --user and --password; else any login is taken.
+    public string User, Password;
     readonly object _lock = new();
 
     public Catalog(string folder) { Folder = folder; }

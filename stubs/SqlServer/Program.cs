@@ -1,6 +1,7 @@
 // SQL Server stand-in (not the real server): a TDS listener for the program's System.Data.SqlClient
 // connections. Each database is one SQLite file in the data folder; each T-SQL statement is parsed
-// with ScriptDom and run on SQLite. Start: dotnet SqlServerStandIn.dll --port 14330 --data <folder>
+// with ScriptDom and run on SQLite. Start: dotnet SqlServerStandIn.dll --host 127.0.0.1 --port 14330
+// --data <folder> [--user sa --password secret: only that SQL login is taken; without them any is].
 using System.Net;
 using System.Net.Sockets;
 using System.Text;
@@ -11,7 +12,7 @@ static class Program
 {
     static int Main(string[] args)
     {
-        string host = "127.0.0.1", data = "SqlServerData"; int port = 1433;
+        string host = "127.0.0.1", data = "SqlServerData", user = null, password = null; int port = 1433;
         for (int i = 0; i + 1 < args.Length; i += 2)
         {
             switch (args[i])
@@ -19,10 +20,12 @@ static class Program
                 case "--host": host = args[i + 1]; break;
                 case "--port": port = int.Parse(args[i + 1]); break;
                 case "--data": data = args[i + 1]; break;
-                default: Console.Error.WriteLine("usage: SqlServerStandIn [--host 127.0.0.1] [--port 1433] [--data folder]"); return 2;
+                case "--user": user = args[i + 1]; break;
+                case "--password": password = args[i + 1]; break;
+                default: Console.Error.WriteLine("usage: SqlServerStandIn [--host 127.0.0.1] [--port 1433] [--data folder] [--user name --password secret]"); return 2;
             }
         }
-        var catalog = new Catalog(Path.GetFullPath(data));
+        var catalog = new Catalog(Path.GetFullPath(data)) { User = user, Password = password };
         catalog.Prepare();
         var listener = new TcpListener(IPAddress.Parse(host), port);
         listener.Start();
@@ -106,6 +109,17 @@ sealed class Session
         string database = r.TextAt(BitConverter.ToUInt16(d, 68), BitConverter.ToUInt16(d, 70));
         if (database == "") database = "master";
         var t = new TokenWriter();
+        string user = r.TextAt(BitConverter.ToUInt16(d, 40), BitConverter.ToUInt16(d, 42));
+        // The password travels with each byte's halves swapped and XORed with 0xA5.
+        var pw = new byte[BitConverter.ToUInt16(d, 46) * 2];
+        for (int i = 0; i < pw.Length; i++) { int b = d[BitConverter.ToUInt16(d, 44) + i] ^ 0xA5; pw[i] = (byte)((b << 4 | b >> 4) & 0xFF); }
+        if (_catalog.Password != null && (user != _catalog.User || Encoding.Unicode.GetString(pw) != _catalog.Password))
+        {
+            t.Message(true, 18456, 1, 14, $"Login failed for user '{user}'.", Catalog.ServerName, 1);
+            t.DoneToken(TokenWriter.Done, TokenWriter.DoneError, 0, 0);
+            _io.Send(0x04, t.ToArray());
+            return false;
+        }
         string name = _catalog.Find(database);
         if (name == null)
         {
