@@ -248,7 +248,7 @@ sealed class Engine : IDisposable
             }
             case IfStatement ifs:
             {
-                object v = Scalar("CASE WHEN " + tr.Expression(ifs.Predicate) + " THEN 1 ELSE 0 END", tr);
+                object v = Scalar("CASE WHEN " + tr.Condition(ifs) + " THEN 1 ELSE 0 END", tr);
                 var next = Convert.ToInt64(v) == 1 ? ifs.ThenStatement : ifs.ElseStatement;
                 if (next != null) Execute(next, tokens);
                 return;

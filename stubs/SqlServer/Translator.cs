@@ -74,6 +74,9 @@ sealed class Translator
 
     public string Expression(TSqlFragment expression) { Collect(expression); return Emit(expression); }
 
+    /// <summary>An IF's condition: the tokens after IF (an EXISTS predicate's span leaves out its keyword).</summary>
+    public string Condition(IfStatement ifs) { Collect(ifs.Predicate); return Range(ifs.FirstTokenIndex + 1, ifs.Predicate.LastTokenIndex); }
+
     public string Emit(TSqlFragment f) => f == null ? "" : Range(f.FirstTokenIndex, f.LastTokenIndex);
 
     /// <summary>The tokens from s to e, with each rewritten node in between written anew.</summary>
