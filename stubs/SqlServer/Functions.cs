@@ -42,7 +42,12 @@ static class Functions
     public static void Register(SqliteConnection c, Func<string> dateFormat)
     {
         c.CreateCollation("TSQL", (a, b) => Compare(a, b));
-        c.CreateFunction("like", (object[] a) => Like(a[0], a[1]) , isDeterministic: true);
+        c.CreateFunction("like", (object[] a) => Like(a[0], a[1], a.Length > 2 ? a[2] : null), isDeterministic: true);
+        // SQLite's own upper/lower know ASCII only, and its replace minds case; SQL Server's do not.
+        c.CreateFunction("upper", (object v) => Null(v) ? DBNull.Value : (object)Text(v).ToUpperInvariant(), true);
+        c.CreateFunction("lower", (object v) => Null(v) ? DBNull.Value : (object)Text(v).ToLowerInvariant(), true);
+        c.CreateFunction("replace", (object v, object o, object n) => Null(v) || Null(o) || Null(n) ? DBNull.Value
+            : Text(o) == "" ? Text(v) : (object)Regex.Replace(Text(v), Regex.Escape(Text(o)), Text(n).Replace("$", "$$"), RegexOptions.IgnoreCase | RegexOptions.CultureInvariant), true);
         c.CreateFunction("tsql_add", (object a, object b) => Add(a, b), true);
         c.CreateFunction("tsql_getdate", () => DateText(DateTime.Now), false);
         c.CreateFunction("tsql_len", (object a) => Null(a) ? DBNull.Value : (object)(long)Text(a).TrimEnd(' ').Length, true);
@@ -83,19 +88,22 @@ static class Functions
         Inv.CompareInfo.Compare(a.TrimEnd(' '), b.TrimEnd(' '), CompareOptions.IgnoreCase);
 
     // T-SQL LIKE: % _ [set] [^set] [a-z], case-insensitive, trailing blanks of the value kept.
-    static object Like(object pattern, object value)
+    static object Like(object pattern, object value, object escape)
     {
         if (Null(pattern) || Null(value)) return DBNull.Value;
-        return Pattern(Text(pattern), true).IsMatch(Text(value)) ? 1L : 0L;
+        string esc = Null(escape) ? "" : Text(escape);
+        if (esc.Length > 1) throw Fail(506, $"The invalid escape character \"{esc}\" was specified in a LIKE predicate.");
+        return Pattern(Text(pattern), true, esc).IsMatch(Text(value)) ? 1L : 0L;
     }
 
-    static Regex Pattern(string p, bool whole) => Patterns.GetOrAdd((whole ? "1" : "0") + p, _ =>
+    static Regex Pattern(string p, bool whole, string esc = "") => Patterns.GetOrAdd((whole ? "1" : "0") + esc + "\u0001" + p, _ =>
     {
         var sb = new StringBuilder(whole ? "^" : "");
         for (int i = 0; i < p.Length; i++)
         {
             char ch = p[i];
-            if (ch == '%') sb.Append(".*");
+            if (esc != "" && ch == esc[0] && i + 1 < p.Length) sb.Append(Regex.Escape(p[++i].ToString()));
+            else if (ch == '%') sb.Append(".*");
             else if (ch == '_') sb.Append('.');
             else if (ch == '[')
             {
