@@ -7,7 +7,7 @@ Public Class ClsAEM
     Dim iClsManttoTablas As New ClsManttoTablas
     Dim dtsEnlaza As DataSet
     Dim dgv_menu As New DataGridView
-    Dim ODBConexion As New OleDb.OleDbConnection
+    Dim ODBConexion As OleDb.OleDbConnection
     ''' <summary>
     ''' One row per catalog entry: 0 idmenu, 1 nombrem, 2 edom as "0" or "1", 3 image name. More
     ''' than 256 catalog rows would overrun it.
@@ -227,7 +227,7 @@ Public Class ClsAEM
         Finally
             ' Only the OleDb connection is closed here; the SQL Server connection stays open for
             ' reuse.
-            ODBConexion.Close()
+            ODBConexion?.Close()
         End Try
     End Function
 

@@ -30,7 +30,6 @@ Public Class ClsGeneraTablas
         ' separator.
         appPath = Application.StartupPath & "\ReportesPRINOVIO\"
         StrRutaDatosAnt = StrRutaDatos
-        OleDbConexion = New OleDb.OleDbConnection
     End Sub
 
 

@@ -38,7 +38,7 @@ Public Class ClsManttoTablas
 
     Sub operacion(ByVal cadena As String)
 
-        Dim cn As New OleDbConnection
+        Dim cn As OleDbConnection = Nothing
         Dim cn2 As New SqlConnection
         Try
 
@@ -92,7 +92,7 @@ Public Class ClsManttoTablas
             MessageBox.Show(ex.Detail.Mensaje)
         Finally
 
-            cn.Close()
+            cn?.Close()
             cn2.Close()
 
         End Try

@@ -19,7 +19,7 @@ Public Class FrmGen001_Empresas
     Dim appPath As String = Application.StartupPath & "\ReportesPRINOVIO1\"
     Private WithEvents bdsDatos As New BindingSource
     Private dtsEnlaza As DataSet
-    Dim oleConexion As New OleDbConnection
+    Dim oleConexion As OleDbConnection
     Dim StrCadRuta As String
     Dim StrCadPrograma As String
 
@@ -212,7 +212,7 @@ Public Class FrmGen001_Empresas
 
             ' Only state 3 releases oleConexion and rushSK and closes the main window.
             If bInicializaPri = 3 Then
-                oleConexion.Dispose()
+                oleConexion?.Dispose()
                 rushSK.Destruir()
                 FrmPrincipal.Close()
             End If
@@ -403,6 +403,19 @@ Public Class FrmGen001_Empresas
 
     Private Sub FRMGEN0001_Empresas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         StrRutaDatosAnt = StrRutaDatos
+        ' The company list is read from the database that lists them; the current connection is
+        ' restored afterwards.
+        Dim sRutaActual As String = OdbConnection.ruta
+        If OdbConnection.sTipoSistema = "AdminPAQ" Then
+            OdbConnection.CreaConnection(iRegistroAdminPaq.get_information_winpaq(2, "AdminPAQ"), OdbConnection.sTipoSistema)
+            dtsEnlaza = ClsCreaConnect.DevuelveDTS("CidEmpresa, Cnombree01, CrutaDatos, CrutaRes01", "MGW00001", "WHERE CidEmpresa>1")
+        Else
+            OdbConnection.CreaConnection(OdbConnection.sBaseDatos, OdbConnection.sTipoSistema)
+            dtsEnlaza = ClsCreaConnect.DevuelveDTS("CIDEMPRESA AS CidEmpresa, CNOMBREEMPRESA AS Cnombree01, CRUTADATOS AS CrutaDatos, CRUTARESPALDO AS CrutaRes01", "Empresas", "")
+        End If
+        OdbConnection.CreaConnection(sRutaActual, OdbConnection.sTipoSistema)
+        bdsDatos.DataSource = dtsEnlaza.Tables(0)
+        ClsLlenaControlI.llenarGrid(GrdEmpresas, bdsDatos)
     End Sub
 End Class
 End Namespace

@@ -18,6 +18,23 @@ Public Class FrmGen06
         AddHandler Load, AddressOf FrmGen06_Load
     End Sub
 
+    ''' <summary>
+    ''' Reads the system type and the connection settings from the registry (the first run asks
+    ''' for the system type in FrmGen18) and connects to the database that holds tbl00001tk.
+    ''' </summary>
+    Private Sub FrmGen06_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+        OdbConnection.sTipoSistema = iRegistroAdminPaq.set_TipoSystem()
+        If iRegistroAdminPaq.get_TipoSistema() = 1 Then
+            FrmGen18.ShowDialog()
+        End If
+        iRegistroAdminPaq.get_informacion_Produccion()
+        If OdbConnection.sTipoSistema = "AdminPAQ" Then
+            OdbConnection.CreaConnection(iRegistroAdminPaq.get_information_winpaq(2, "AdminPAQ"), OdbConnection.sTipoSistema)
+        Else
+            OdbConnection.CreaConnection(OdbConnection.sBaseDatos, OdbConnection.sTipoSistema)
+        End If
+    End Sub
+
     Private Sub ShowSplash()
         Dim splash As New FrmGen16
         splash.Owner = Me
@@ -31,7 +48,7 @@ Public Class FrmGen06
         aceptar()
     End Sub
     Private acceso As String
-    Private OleDbConexion As New OleDbConnection
+    Private OleDbConexion As OleDbConnection
 
     Private Function TextoSql(ByVal valor As String) As String
         If valor Is Nothing Then Return ""

@@ -55,7 +55,7 @@ Public Class FrmGen18
         Dim key As RegistryKey
         ' If neither option was clicked, sTipoSistema keeps whatever value it already had.
         If bSelecAdmin = True Then
-            OdbConnection.sTipoSistema = "RalvoTor"
+            OdbConnection.sTipoSistema = "AdminPAQ"
         End If
         If bSelecComer = True Then
             OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL"

@@ -56,7 +56,7 @@ Partial Public Class FrmPrincipal
         End Set
     End Property
 
-    Private Sub FrmPrincipal_Activated(sender As Object, e As EventArgs)
+    Private Sub FrmPrincipal_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
         Dim myProcess As Process = Process.GetCurrentProcess
         ' Passing -1 for both sizes asks Windows to trim the process's working set. Pages come
         ' back on demand, so repeating this on every activation costs only page faults, not data.

@@ -15,7 +15,7 @@ Namespace COMERCIAL
 Partial Public Class FrmPrincipal
     Inherits System.Windows.Forms.Form
 
-    Private Sub FRMPrincipal_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FRMPrincipal_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             ' The dialog blocks until it closes. If no company path is set afterwards, none of the
             ' setup below runs.

@@ -8,7 +8,7 @@ Partial Public Class FrmPrincipal
     ''' Runs when the window's handle is torn down. CerrarBD runs outside the Try, so if it throws,
     ''' neither the SDK shutdown nor the folder rename below happens.
     ''' </summary>
-    Private Sub FRMPrincipal_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FRMPrincipal_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.HandleDestroyed
         Funciones_Globales.CerrarBD()
         Try
             ' In VB a Nothing string compares equal to "", so this block runs only when a company

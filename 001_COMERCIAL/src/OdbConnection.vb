@@ -17,7 +17,7 @@ Module OdbConnection
 
     Public lstCaracteristicas As List(Of String) = New List(Of String)
 
-    Public ODBConnection As New OleDbConnection
+    Public ODBConnection As OleDbConnection
     Public SQLConnection As New SqlConnection
     Public SQLConnection2 As New SqlConnection
 

@@ -8,7 +8,7 @@ Imports System.ServiceModel.Channels
 Namespace COMERCIAL
 Public Class CLSdevuelveDts
     Public Function DevuelveDTS(ByVal campos As String, ByVal tabla As String, ByVal condicion As String, Optional ByVal estatus As Byte = 0) As DataSet
-        Dim oledCon As New OleDbConnection
+        Dim oledCon As OleDbConnection = Nothing
         Dim ds As New DataSet
         Dim ServicioPRINOVIO As String = ""
         Dim index As Int32
@@ -64,11 +64,7 @@ Public Class CLSdevuelveDts
                 If OdbConnection.SQLConnection.State = ConnectionState.Closed Then
                     OdbConnection.SQLConnection.Open()
                 End If
-                If estatus = 2 Then
-                    sVerify = "SELECT " + campos + " From " + tabla + " " + condicion
-                Else
-                    sVerify = campos + " From " + tabla + " " + condicion
-                End If
+                sVerify = "SELECT " + campos + " From " + tabla + " " + condicion
                 Dim adaptorTablas As New SqlDataAdapter()
                 Dim Epelero As New SqlCommand(sVerify, OdbConnection.SQLConnection)
                 Epelero.CommandTimeout = 60
@@ -84,7 +80,7 @@ Public Class CLSdevuelveDts
         Catch err As OleDbException
                 MessageBox.Show(err.Message)
         Finally
-            oledCon.Close()
+            oledCon?.Close()
             OdbConnection.SQLConnection.Close()
         End Try
 
@@ -140,7 +136,7 @@ Public Class CLSdevuelveDts
                         cadena = False
                     End If
                 Else
-                    cadena = Trim(dtsTabla.Rows(0).Item(2).ToString)
+                    cadena = Trim(dtsTabla.Rows(0).Item(0).ToString)
                 End If
             End If
         Else

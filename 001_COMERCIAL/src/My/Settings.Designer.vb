@@ -86,6 +86,30 @@ Namespace My
                 Me("IsConected") = value
             End Set
         End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
+        Public Property BloqueaControles() As Boolean
+            Get
+                Return CType(Me("BloqueaControles"),Boolean)
+            End Get
+            Set
+                Me("BloqueaControles") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+        Public Property TIPOSISTEMA() As Integer
+            Get
+                Return CType(Me("TIPOSISTEMA"),Integer)
+            End Get
+            Set
+                Me("TIPOSISTEMA") = value
+            End Set
+        End Property
     End Class
 End Namespace
 
