@@ -411,7 +411,7 @@ Public Class FrmGen001_Empresas
             dtsEnlaza = ClsCreaConnect.DevuelveDTS("CidEmpresa, Cnombree01, CrutaDatos, CrutaRes01", "MGW00001", "WHERE CidEmpresa>1")
         Else
             OdbConnection.CreaConnection(OdbConnection.sBaseDatos, OdbConnection.sTipoSistema)
-            dtsEnlaza = ClsCreaConnect.DevuelveDTS("CIDEMPRESA AS CidEmpresa, CNOMBREEMPRESA AS Cnombree01, CRUTADATOS AS CrutaDatos, CRUTARESPALDO AS CrutaRes01", "Empresas", "")
+            dtsEnlaza = ClsCreaConnect.DevuelveDTS("CidEmpresa, Cnombree01, CrutaDatos, CrutaRes01", "Empresas", "")
         End If
         OdbConnection.CreaConnection(sRutaActual, OdbConnection.sTipoSistema)
         bdsDatos.DataSource = dtsEnlaza.Tables(0)
