@@ -161,7 +161,6 @@ Public Class FrmGen06
 
     Private Sub FrmGen06_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.HandleDestroyed
         Try
-            Me.Dispose(True)
             If salir = 1 Then
                 FrmPrincipal.Usuario = sIdUser
                 FrmPrincipal.ShowDialog()

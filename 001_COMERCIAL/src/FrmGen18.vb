@@ -68,7 +68,6 @@ Public Class FrmGen18
             key = Registry.ClassesRoot.CreateSubKey(".xlns\xl360sys", RegistryKeyPermissionCheck.ReadWriteSubTree)
             key.SetValue("tipoSys", OdbConnection.sTipoSistema)
         End If
-        Me.Dispose()
         Me.Close()
     End Sub
 

@@ -96,7 +96,7 @@ Public Class Start001Tests
     Private Function AbreEmpresa(ByVal lista As Form) As Boolean
         Dim grid = CType(Busca(lista, "GrdEmpresas"), DataGridView)
         For Each fila As DataGridViewRow In grid.Rows
-            If CStr(fila.Cells("Cnombree01").Value).Trim() = "Empresa " & empresa Then
+            If Convert.ToString(fila.Cells("Cnombree01").Value).Trim() = "Empresa " & empresa Then
                 grid.CurrentCell = fila.Cells("Cnombree01")
                 For Each boton As ToolStripItem In CType(Busca(lista, "ToolStrip1"), ToolStrip).Items
                     If boton.Name = "Abrir" Then boton.PerformClick()
