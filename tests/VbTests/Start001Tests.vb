@@ -70,6 +70,10 @@ Public Class Start001Tests
         End Using
     End Sub
 
+    Private Shared Function Forma(ByVal nombre As String) As Form
+        Return CType(Activator.CreateInstance(Programa.GetType(nombre)), Form)
+    End Function
+
     Private Shared Function Busca(ByVal padre As Control, ByVal nombre As String) As Control
         Dim hallados = padre.Controls.Find(nombre, True)
         Return If(hallados.Length > 0, hallados(0), Nothing)
@@ -157,7 +161,7 @@ Public Class Start001Tests
         Dim intentos = 0
         Dim elegida = False
         Dim titulo As String = Nothing
-        Dim login As New COMERCIAL.FrmGen06
+        Dim login = Forma("COMERCIAL.FrmGen06")
         Conduce(Sub() login.ShowDialog(),
             Function()
                 Dim sistema = Abierta("FrmGen18")
@@ -204,7 +208,7 @@ Public Class Start001Tests
         Odb.GetField("sTipoSistema").SetValue(Nothing, "LORLEREL I COMERCIAL")
         Odb.GetMethod("CreaConnection").Invoke(Nothing, {"CompacWAdmin", "LORLEREL I COMERCIAL"})
 
-        Dim lista As New COMERCIAL.FrmGen001_Empresas
+        Dim lista = Forma("COMERCIAL.FrmGen001_Empresas")
         Dim abierta = False
         Conduce(Sub() lista.ShowDialog(),
             Function()
