@@ -74,7 +74,6 @@ public static class qsmdmrhx { public static bool zgiyuuit(int left, int right) 
 public static class qvulqxfm { public static int todhmjmk(int value) { return Neutral.Value; } }
 public static class qxebmegz { public static int cxbdsqur(int value) { return Neutral.Value; } }
 public static class qzultemr { public static int tfdrgwnd(int value) { return Neutral.Value; } }
-public static class registro { public static int producto(int value) { return Neutral.Value; } }
 public static class rfxgojvt { public static int imesbzwg(int value) { return Neutral.Value; } }
 public static class rgnsiddv { public static int smvxpyrw(int left, int right) { return Neutral.Value; } }
 public static class rlmdwweo { public static int lozkltfj(int value) { return Neutral.Value; } }
