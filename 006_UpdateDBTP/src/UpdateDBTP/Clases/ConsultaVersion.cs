@@ -435,7 +435,7 @@ namespace UpdateDBTP.Clases
                     if (ARREGLO[i, 0] != null)
                     {
                         TABLA = CLSEstructuraTabla.DevuelveConsulta(RUTA, ARREGLO[i, 4], "Select * from " + ARREGLO[i, 1],"").Tables[0];
-                        TABLAN = CLSEstructuraTabla.DevuelveConsulta(NRUTA, ARREGLO[i, 1]  , "Select * From "+ARREGLO[i,1],RUTA).Tables[6];
+                        TABLAN = CLSEstructuraTabla.DevuelveConsulta(NRUTA, ARREGLO[i, 1]  , "Select * From "+ARREGLO[i,1],RUTA).Tables[0];
                     
                         int CANTIDADTABLA = TABLA.Rows.Count;
                         int CANTIDADTABLAN = TABLAN.Rows.Count;
