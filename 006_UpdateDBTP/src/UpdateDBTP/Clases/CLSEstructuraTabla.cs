@@ -84,7 +84,7 @@ namespace UpdateDBTP.Clases
                     ESTRUCTURA[i, 3] = Convert.ToString(COLUMNA["NumericPrecision"]);
                     ESTRUCTURA[i, 4] = Convert.ToString(COLUMNA["NumericScale"]);
                     ESTRUCTURA[i, 5] = Convert.ToString(COLUMNA["AllowDBNull"]);
-                    if (OPCION == 16 && Convert.ToBoolean(COLUMNA["IsAutoIncrement"]) && n < AUTOINCREMENTO.GetLength(0))
+                    if (OPCION == 16 && Equals(COLUMNA["IsAutoIncrement"], true) && n < AUTOINCREMENTO.GetLength(0))
                     {
                         AUTOINCREMENTO[n, 0] = ESTRUCTURA[i, 0];
                         AUTOINCREMENTO[n, 1] = TABLA;

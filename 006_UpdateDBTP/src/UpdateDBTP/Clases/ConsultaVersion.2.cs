@@ -9,7 +9,7 @@ namespace UpdateDBTP.Clases
     {
         /// <summary>
         /// Brings the company table NOMBRETABLA to the template's structure: each template column the
-        /// company copy lacks is added, and each one whose type, width or decimals differ is altered,
+        /// company copy lacks is added, and each one whose type, width, precision or decimals differ is altered,
         /// through CLSEstructuraTabla.AGREGAREGISTROS in the company folder. A column the template
         /// reads as auto-increment for this company is added with AUTOINC. Returns 20 when the table
         /// was changed, 21 when it already matched and 22 on error.
@@ -43,7 +43,7 @@ namespace UpdateDBTP.Clases
                         if (string.Equals(ARREGLOTABLAADBF[j, 0], ARREGLOTABLANDBF[i, 0], StringComparison.OrdinalIgnoreCase))
                         {
                             ACCION = ARREGLOTABLAADBF[j, 1] == ARREGLOTABLANDBF[i, 1] && ARREGLOTABLAADBF[j, 2] == ARREGLOTABLANDBF[i, 2]
-                                && ARREGLOTABLAADBF[j, 4] == ARREGLOTABLANDBF[i, 4] ? "" : "ALTER";
+                                && ARREGLOTABLAADBF[j, 3] == ARREGLOTABLANDBF[i, 3] && ARREGLOTABLAADBF[j, 4] == ARREGLOTABLANDBF[i, 4] ? "" : "ALTER";
                             break;
                         }
                     }

@@ -1,0 +1,70 @@
+using System;
+using System.IO;
+using System.Linq;
+using System.Windows.Forms;
+using com.cyvafen.api;
+using UpdateDBTP;
+using Xunit;
+
+namespace CsTests
+{
+    /// <summary>
+    /// 006, the database-update program, as 001 uses it: the update form for a company folder, and
+    /// the licence client. A message box the code shows is closed as soon as it opens.
+    /// </summary>
+    public class UpdateDBTPTests
+    {
+        static string Empresa()
+        {
+            string ruta = Path.Combine(Path.GetTempPath(), "i10-" + Guid.NewGuid().ToString("N"), "Empresas", "Emp1");
+            Directory.CreateDirectory(ruta);
+            return ruta;
+        }
+
+        /// <summary>Runs the action with a timer that closes every message box it finds open.</summary>
+        static void SinMensajes(Action accion)
+        {
+            using (var timer = new Timer { Interval = 100 })
+            {
+                timer.Tick += (s, e) =>
+                {
+                    foreach (Form f in Application.OpenForms.Cast<Form>().Where(f => f.GetType().Name == "MessageBoxForm").ToList())
+                        f.Close();
+                };
+                timer.Start();
+                accion();
+            }
+        }
+
+        [Fact]
+        public void TheFormRunsTheUpdateForTheCompanyPathAndLeavesBand()
+        {
+            string ruta = Empresa();
+            FrmCng03.BAND = 0;
+            var forma = new FrmCng03();
+            forma.Ruta = ruta;
+            forma.Shown += (s, e) =>
+            {
+                forma.Controls.Find("btnActualizar", true).OfType<Button>().Single().PerformClick();
+                forma.Close();
+            };
+            SinMensajes(() => forma.ShowDialog());
+
+            Assert.Equal(ruta, forma.Controls.Find("txtRuta", true).Single().Text);
+            Assert.True(File.Exists(ruta + "/TKTemp/ VersionPRINOVIO.prinovio"));
+            Assert.True(Directory.Exists(ruta + "/DEElroRex"));
+            bool registrada = Directory.GetFiles(ruta + "/DEElroRex", "*.TKSPROD").Length > 0;
+            Assert.Equal(registrada ? 1 : 2, FrmCng03.BAND);
+        }
+
+        [Fact]
+        public void TheLicenceClientRefusesWithoutItsNativeLibrary()
+        {
+            var api = new CShellApi();
+            string serie;
+            Assert.NotEqual(0, api.querySerial(out serie));
+            Assert.Equal("", serie);
+            Assert.NotEqual(0, api.showActivationWizard());
+        }
+    }
+}
