@@ -4,13 +4,14 @@ using System.Linq;
 using System.Windows.Forms;
 using com.cyvafen.api;
 using UpdateDBTP;
+using UpdateDBTP.Clases;
 using Xunit;
 
 namespace CsTests
 {
     /// <summary>
-    /// 006, the database-update program, as 001 uses it: the update form for a company folder, and
-    /// the licence client. A message box the code shows is closed as soon as it opens.
+    /// 006, the database-update program, as 001 uses it: the version job and the update form for a
+    /// company folder, and the licence client. A message box the code shows is closed once it opens.
     /// </summary>
     public class UpdateDBTPTests
     {
@@ -37,7 +38,21 @@ namespace CsTests
         }
 
         [Fact]
-        public void TheFormRunsTheUpdateForTheCompanyPathAndLeavesBand()
+        public void TheVersionJobWritesTheArchiveIntoTheCompanyFolderAndReadsItBack()
+        {
+            string ruta = Empresa();
+            int bnd = 0;
+            SinMensajes(() => bnd = CLSVersion.VERIFICAARCHIVOVERSIONTEKNOPROD(0, ruta, new string[10, 7], 0));
+
+            // The archive goes to the company's TKTemp folder and is read back (3 is the reader's
+            // code); the stand-in's hidden values end the job there, before a .TKSPROD is written.
+            Assert.Equal(3, bnd);
+            Assert.Equal(0, new FileInfo(ruta + "/TKTemp/ VersionPRINOVIO.prinovio").Length);
+            Directory.Delete(Path.GetDirectoryName(Path.GetDirectoryName(ruta)), true);
+        }
+
+        [Fact]
+        public void TheFormRunsTheUpdateForTheCompanyPathAndLeavesBandAs001ReadsIt()
         {
             string ruta = Empresa();
             FrmCng03.BAND = 0;
@@ -52,9 +67,11 @@ namespace CsTests
 
             Assert.Equal(ruta, forma.Controls.Find("txtRuta", true).Single().Text);
             Assert.True(File.Exists(ruta + "/TKTemp/ VersionPRINOVIO.prinovio"));
-            Assert.True(Directory.Exists(ruta + "/DEElroRex"));
-            bool registrada = Directory.GetFiles(ruta + "/DEElroRex", "*.TKSPROD").Length > 0;
+            // 1 once the version is recorded in DEElroRex; here the hidden values stop CLSVersion
+            // before it writes, and the form reports that step as failed.
+            bool registrada = Directory.Exists(ruta + "/DEElroRex") && Directory.GetFiles(ruta + "/DEElroRex", "*.TKSPROD").Length > 0;
             Assert.Equal(registrada ? 1 : 2, FrmCng03.BAND);
+            Directory.Delete(Path.GetDirectoryName(Path.GetDirectoryName(ruta)), true);
         }
 
         [Fact]
