@@ -25,12 +25,15 @@ sealed class Catalog
 
     public string Find(string name) => Names().FirstOrDefault(n => n.Equals(name, StringComparison.OrdinalIgnoreCase));
 
-    /// <summary>Makes master and the host's company list database when the folder lacks them.</summary>
-    public void Prepare()
+    /// <summary>Makes master and the host's company list database when the folder lacks them; true
+    /// when it made the company list database.</summary>
+    public bool Prepare()
     {
         Directory.CreateDirectory(Folder);
         if (Find("master") == null) Create("master", null);
-        if (Find(AdminDatabase) == null) Create(AdminDatabase, "CompacWAdmin.sql");
+        if (Find(AdminDatabase) != null) return false;
+        Create(AdminDatabase, "CompacWAdmin.sql");
+        return true;
     }
 
     /// <summary>A new database file; its tables come from the schema file, run as T-SQL.</summary>

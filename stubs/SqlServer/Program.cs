@@ -1,7 +1,8 @@
 // SQL Server stand-in (not the real server): a TDS listener for the program's System.Data.SqlClient
 // connections. Each database is one SQLite file in the data folder; each T-SQL statement is parsed
 // with ScriptDom and run on SQLite. Start: dotnet SqlServerStandIn.dll --host 127.0.0.1 --port 14330
-// --data <folder> [--user sa --password secret: only that SQL login is taken; without them any is].
+// --data <folder> [--user sa --password secret: only that SQL login is taken; without them any is]
+// [--script file: T-SQL run once in CompacWAdmin when the data folder is new, e.g. Prueba.sql].
 using System.Net;
 using System.Net.Sockets;
 using System.Text;
@@ -12,7 +13,7 @@ static class Program
 {
     static int Main(string[] args)
     {
-        string host = "127.0.0.1", data = "SqlServerData", user = null, password = null; int port = 1433;
+        string host = "127.0.0.1", data = "SqlServerData", user = null, password = null, script = null; int port = 1433;
         for (int i = 0; i + 1 < args.Length; i += 2)
         {
             switch (args[i])
@@ -22,11 +23,18 @@ static class Program
                 case "--data": data = args[i + 1]; break;
                 case "--user": user = args[i + 1]; break;
                 case "--password": password = args[i + 1]; break;
-                default: Console.Error.WriteLine("usage: SqlServerStandIn [--host 127.0.0.1] [--port 1433] [--data folder] [--user name --password secret]"); return 2;
+                case "--script": script = args[i + 1]; break;
+                default: Console.Error.WriteLine("usage: SqlServerStandIn [--host 127.0.0.1] [--port 1433] [--data folder] [--user name --password secret] [--script file]"); return 2;
             }
         }
         var catalog = new Catalog(Path.GetFullPath(data)) { User = user, Password = password };
-        catalog.Prepare();
+        if (catalog.Prepare() && script != null)
+        {
+            using var e = new Engine(catalog, Catalog.AdminDatabase);
+            var t = new TokenWriter();
+            e.Run(File.ReadAllText(script), null, t, false);
+            if (t.HasError) Console.Error.WriteLine($"{script}: a statement failed; the data folder keeps what ran.");
+        }
         var listener = new TcpListener(IPAddress.Parse(host), port);
         listener.Start();
         Console.WriteLine($"SQL Server stand-in listening on {host},{port}, data in {catalog.Folder}");
