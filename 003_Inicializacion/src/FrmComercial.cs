@@ -13,7 +13,7 @@ namespace Inicializacion
     {
         private readonly TripleDESCryptoServiceProvider des = new TripleDESCryptoServiceProvider();
         private readonly MD5CryptoServiceProvider hasHmd5 = new MD5CryptoServiceProvider();
-        private readonly string sMyKet = "CHANGE_ME_KEY";
+        private readonly string sMyKet = "YOUR_ENCRYPTION_KEY";
 
         private SqlConnection SQLCon;
 
@@ -27,7 +27,7 @@ namespace Inicializacion
 
         private void FrmComercial_Load(System.Object sender, System.EventArgs e)
         {
-            if (FrmPrincipal.sTipo == "CONTPAQ I COMERCIAL PRO")
+            if (FrmPrincipal.sTipo == "LORLEREL I COMERCIAL")
             {
                 cmbDB.Visible = true;
                 label3.Visible = true;
@@ -39,22 +39,29 @@ namespace Inicializacion
                 label3.Visible = false;
                 btnBuca.Visible = false;
             }
-            RegistryKey infogral = Registry.LocalMachine.OpenSubKey(@"SOFTWARE\Wow6432Node\Computación en Acción, SA CV\CONTPAQ I PRODUCCION", true);
+            RegistryKey infogral = Registry.LocalMachine.OpenSubKey(@"SOFTWARE\Wow6432Node\Computación en Acción, SA CV\LORLEREL I PRODUCCION", true);
 
             iTipoSisBit = 64;
             if (infogral == null)
             {
-                infogral = Registry.LocalMachine.OpenSubKey(@"SOFTWARE\Computación en Acción, SA CV\CONTPAQ I PRODUCCION", true);
+                infogral = Registry.LocalMachine.CreateSubKey(@"SOFTWARE\Computación en Acción, SA CV\LORLEREL I PRODUCCION");
                 iTipoSisBit = 32;
             }
             if ((infogral != null))
             {
-                txtIP.Text = infogral.GetValue("NOMBRESERVIDOR").ToString().Trim();
+                txtIP.Text = infogral.GetValue("NOMBRESERVIDOR", Environment.MachineName).ToString().Trim();
             }
 
             SqlDataSourceEnumerator instance = SqlDataSourceEnumerator.Instance;
 
-            System.Data.DataTable dataTable = instance.GetDataSources();
+            System.Data.DataTable dataTable = new System.Data.DataTable();
+            try
+            {
+                dataTable = instance.GetDataSources();
+            }
+            catch (NotImplementedException)
+            {
+            }
             for (int i = 0; i < dataTable.Rows.Count; i++)
             {
 
@@ -66,11 +73,11 @@ namespace Inicializacion
         {
             if (iTipoSisBit == 64)
             {
-                Registry.LocalMachine.DeleteSubKeyTree(@"SOFTWARE\Wow6432Node\Computación en Acción, SA CV\CONTPAQ I PRODUCCION");
+                Registry.LocalMachine.DeleteSubKeyTree(@"SOFTWARE\Wow6432Node\Computación en Acción, SA CV\LORLEREL I PRODUCCION");
             }
             else if (iTipoSisBit == 32)
             {
-                Registry.LocalMachine.DeleteSubKeyTree(@"SOFTWARE\Computación en Acción, SA CV\CONTPAQ I PRODUCCION");
+                Registry.LocalMachine.DeleteSubKeyTree(@"SOFTWARE\Computación en Acción, SA CV\LORLEREL I PRODUCCION");
             }
             Close();
         }
@@ -83,11 +90,11 @@ namespace Inicializacion
                 string clave = Encriptar(mskContraseña.Text);
                 if (iTipoSisBit == 64)
                 {
-                    infogral = Registry.LocalMachine.OpenSubKey(@"SOFTWARE\Wow6432Node\Computación en Acción, SA CV\CONTPAQ I PRODUCCION", true);
+                    infogral = Registry.LocalMachine.OpenSubKey(@"SOFTWARE\Wow6432Node\Computación en Acción, SA CV\LORLEREL I PRODUCCION", true);
                 }
                 else
                 {
-                    infogral = Registry.LocalMachine.OpenSubKey(@"SOFTWARE\Computación en Acción, SA CV\CONTPAQ I PRODUCCION", true);
+                    infogral = Registry.LocalMachine.OpenSubKey(@"SOFTWARE\Computación en Acción, SA CV\LORLEREL I PRODUCCION", true);
                 }
                 if ((infogral != null))
                 {
