@@ -84,25 +84,37 @@ namespace CsTests
         }
 
         [Fact]
-        public void SiguienteSavesTheConnectionThat001ReadsAndOpens()
+        public void SiguienteSavesTheConnectionThat001Reads()
         {
             var frm = Pagina(Contraseña);
             Clic(frm, "Button3");
             Assert.Equal(new[] { "El proceso concluyó de forma satisfactoria" }, Clic(frm, "Button1"));
             Assert.True(frm.IsDisposed);
 
-            Assert.Equal(1, new COMERCIAL.RegistroAdminPaq().get_informacion_Produccion());
-            Type odb = typeof(COMERCIAL.RegistroAdminPaq).Assembly.GetType("COMERCIAL.OdbConnection");
-            Assert.Equal(Instancia, odb.GetField("sInstancia").GetValue(null));
-            Assert.Equal(Usuario, odb.GetField("sUsuario").GetValue(null));
-            Assert.Equal(Contraseña, odb.GetField("sPassword").GetValue(null));
-            Assert.Equal("CompacWAdmin", odb.GetField("sBaseDatos").GetValue(null));
-            odb.GetMethod("CreaConnection").Invoke(null, new object[] { "CompacWAdmin", "LORLEREL I COMERCIAL" });
-            using (var con = (System.Data.SqlClient.SqlConnection)odb.GetProperty("getConnectionSQL").GetValue(null))
-            {
-                con.Open();
-            }
+            // The values under the names 001's RegistroAdminPaq.get_informacion_Produccion reads, the
+            // password decrypted by its own Desencriptar (get_informacion_Produccion itself sets
+            // OdbConnection, whose OleDbConnection field Mono can't make yet).
+            RegistryKey clave = Registry.LocalMachine.OpenSubKey(Clave);
+            var admin = new COMERCIAL.RegistroAdminPaq();
+            MethodInfo desencriptar = admin.GetType().GetMethod("Desencriptar", BindingFlags.NonPublic | BindingFlags.Instance);
+            Assert.Equal(Instancia, clave.GetValue("Instancia"));
+            Assert.Equal(Usuario, clave.GetValue("Usuario"));
+            Assert.Equal(Contraseña, desencriptar.Invoke(admin, new[] { clave.GetValue("Contraseña") }));
+            Assert.Equal("CompacWAdmin", clave.GetValue("BASE DE DATOS"));
             Assert.Contains("Instancia=" + Instancia, File.ReadAllLines(Path.ChangeExtension(typeof(FrmComercial).Assembly.Location, ".ini")));
+        }
+
+        [Fact]
+        public void LupaListsTheDatabasesOfTheServer()
+        {
+            FrmPrincipal.sTipo = "LORLEREL I COMERCIAL";
+            using (var frm = Pagina(Contraseña))
+            {
+                Assert.Empty(Clic(frm, "btnBuca"));
+                ComboBox cmbDB = Ctl<ComboBox>(frm, "cmbDB");
+                Assert.Contains("CompacWAdmin", cmbDB.Items.Cast<string>());
+                Assert.Equal(cmbDB.Items[0], cmbDB.Text);
+            }
         }
 
         [Fact]
