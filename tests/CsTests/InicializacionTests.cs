@@ -3,6 +3,8 @@ using System.Collections.Generic;
 using System.IO;
 using System.Linq;
 using System.Reflection;
+using System.Runtime.ExceptionServices;
+using System.Threading;
 using System.Windows.Forms;
 using Microsoft.Win32;
 using Inicializacion;
@@ -34,6 +36,21 @@ namespace CsTests
             Registry.LocalMachine.DeleteSubKeyTree(Clave64, false);
         }
 
+        /// <summary>Runs the test on a UI thread of its own, as the program runs the page (STA).</summary>
+        private static void EnHilo(Action prueba)
+        {
+            Exception error = null;
+            var hilo = new Thread(() =>
+            {
+                try { prueba(); }
+                catch (Exception e) { error = e; }
+            });
+            hilo.SetApartmentState(ApartmentState.STA);
+            hilo.Start();
+            hilo.Join();
+            if (error != null) ExceptionDispatchInfo.Capture(error).Throw();
+        }
+
         private static T Ctl<T>(Form frm, string nombre) where T : Control
         {
             return (T)frm.Controls.Find(nombre, true)[0];
@@ -53,7 +70,7 @@ namespace CsTests
         private static List<string> Clic(Form frm, string boton)
         {
             var textos = new List<string>();
-            var timer = new Timer { Interval = 50 };
+            var timer = new System.Windows.Forms.Timer { Interval = 50 };
             timer.Tick += (s, e) =>
             {
                 foreach (Form caja in Application.OpenForms.Cast<Form>().Where(f => f.GetType().Name == "MessageBoxForm").ToList())
@@ -71,74 +88,89 @@ namespace CsTests
         [Fact]
         public void TestDeConexionEnablesSiguienteOnlyWithGoodCredentials()
         {
-            using (var frm = Pagina(Contraseña))
+            EnHilo(() =>
             {
-                Assert.Equal(new[] { "La conexión ocurrió de forma satisfactoria" }, Clic(frm, "Button3"));
-                Assert.True(Ctl<Button>(frm, "Button1").Enabled);
-            }
-            using (var frm = Pagina(Contraseña + "x"))
-            {
-                Assert.Equal(new[] { "Error al intentar la Conexión" }, Clic(frm, "Button3"));
-                Assert.False(Ctl<Button>(frm, "Button1").Enabled);
-            }
+                using (var frm = Pagina(Contraseña))
+                {
+                    Assert.Equal(new[] { "La conexión ocurrió de forma satisfactoria" }, Clic(frm, "Button3"));
+                    Assert.True(Ctl<Button>(frm, "Button1").Enabled);
+                }
+                using (var frm = Pagina(Contraseña + "x"))
+                {
+                    Assert.Equal(new[] { "Error al intentar la Conexión" }, Clic(frm, "Button3"));
+                    Assert.False(Ctl<Button>(frm, "Button1").Enabled);
+                }
+            });
         }
 
         [Fact]
         public void SiguienteSavesTheConnectionThat001Reads()
         {
-            var frm = Pagina(Contraseña);
-            Clic(frm, "Button3");
-            Assert.Equal(new[] { "El proceso concluyó de forma satisfactoria" }, Clic(frm, "Button1"));
-            Assert.True(frm.IsDisposed);
+            EnHilo(() =>
+            {
+                var frm = Pagina(Contraseña);
+                Assert.Equal(new[] { "La conexión ocurrió de forma satisfactoria" }, Clic(frm, "Button3"));
+                Assert.Equal(new[] { "El proceso concluyó de forma satisfactoria" }, Clic(frm, "Button1"));
+                Assert.True(frm.IsDisposed);
 
-            // The values under the names 001's RegistroAdminPaq.get_informacion_Produccion reads, the
-            // password decrypted by its own Desencriptar (get_informacion_Produccion itself sets
-            // OdbConnection, whose OleDbConnection field Mono can't make yet).
-            RegistryKey clave = Registry.LocalMachine.OpenSubKey(Clave);
-            var admin = new COMERCIAL.RegistroAdminPaq();
-            MethodInfo desencriptar = admin.GetType().GetMethod("Desencriptar", BindingFlags.NonPublic | BindingFlags.Instance);
-            Assert.Equal(Instancia, clave.GetValue("Instancia"));
-            Assert.Equal(Usuario, clave.GetValue("Usuario"));
-            Assert.Equal(Contraseña, desencriptar.Invoke(admin, new[] { clave.GetValue("Contraseña") }));
-            Assert.Equal("CompacWAdmin", clave.GetValue("BASE DE DATOS"));
-            Assert.Contains("Instancia=" + Instancia, File.ReadAllLines(Path.ChangeExtension(typeof(FrmComercial).Assembly.Location, ".ini")));
+                // The values under the names 001's RegistroAdminPaq.get_informacion_Produccion reads, the
+                // password decrypted by its own Desencriptar (get_informacion_Produccion itself sets
+                // OdbConnection, whose OleDbConnection field Mono can't make yet).
+                RegistryKey clave = Registry.LocalMachine.OpenSubKey(Clave);
+                var admin = new COMERCIAL.RegistroAdminPaq();
+                MethodInfo desencriptar = admin.GetType().GetMethod("Desencriptar", BindingFlags.NonPublic | BindingFlags.Instance);
+                Assert.Equal(Instancia, clave.GetValue("Instancia"));
+                Assert.Equal(Usuario, clave.GetValue("Usuario"));
+                Assert.Equal(Contraseña, desencriptar.Invoke(admin, new[] { clave.GetValue("Contraseña") }));
+                Assert.Equal("CompacWAdmin", clave.GetValue("BASE DE DATOS"));
+                Assert.Contains("Instancia=" + Instancia, File.ReadAllLines(Path.ChangeExtension(typeof(FrmComercial).Assembly.Location, ".ini")));
+            });
         }
 
         [Fact]
         public void LupaListsTheDatabasesOfTheServer()
         {
-            FrmPrincipal.sTipo = "LORLEREL I COMERCIAL";
-            using (var frm = Pagina(Contraseña))
+            EnHilo(() =>
             {
-                Assert.Empty(Clic(frm, "btnBuca"));
-                ComboBox cmbDB = Ctl<ComboBox>(frm, "cmbDB");
-                Assert.Contains("CompacWAdmin", cmbDB.Items.Cast<string>());
-                Assert.Equal(cmbDB.Items[0], cmbDB.Text);
-            }
+                FrmPrincipal.sTipo = "LORLEREL I COMERCIAL";
+                using (var frm = Pagina(Contraseña))
+                {
+                    Assert.Empty(Clic(frm, "btnBuca"));
+                    ComboBox cmbDB = Ctl<ComboBox>(frm, "cmbDB");
+                    Assert.Contains("CompacWAdmin", cmbDB.Items.Cast<string>());
+                    Assert.Equal(cmbDB.Items[0], cmbDB.Text);
+                }
+            });
         }
 
         [Fact]
         public void CancelarRemovesTheKey()
         {
-            Registry.LocalMachine.CreateSubKey(Clave).SetValue("NOMBRESERVIDOR", "servidor ");
-            var frm = Pagina(Contraseña);
-            Assert.Equal("servidor", Ctl<TextBox>(frm, "txtIP").Text);
-            Clic(frm, "Button2");
-            Assert.True(frm.IsDisposed);
-            Assert.Null(Registry.LocalMachine.OpenSubKey(Clave));
+            EnHilo(() =>
+            {
+                Registry.LocalMachine.CreateSubKey(Clave).SetValue("NOMBRESERVIDOR", "servidor ");
+                var frm = Pagina(Contraseña);
+                Assert.Equal("servidor", Ctl<TextBox>(frm, "txtIP").Text);
+                Clic(frm, "Button2");
+                Assert.True(frm.IsDisposed);
+                Assert.Null(Registry.LocalMachine.OpenSubKey(Clave));
+            });
         }
 
         [Fact]
         public void SiguienteWithAnEmptyFieldSavesNothing()
         {
-            using (var frm = Pagina(Contraseña))
+            EnHilo(() =>
             {
-                Clic(frm, "Button3");
-                Ctl<TextBox>(frm, "txtUsuario").Text = "";
-                Assert.Equal(new[] { "Faltan datos por introducir" }, Clic(frm, "Button1"));
-                Assert.False(frm.IsDisposed);
-                Assert.Null(Registry.LocalMachine.OpenSubKey(Clave).GetValue("Usuario"));
-            }
+                using (var frm = Pagina(Contraseña))
+                {
+                    Assert.Equal(new[] { "La conexión ocurrió de forma satisfactoria" }, Clic(frm, "Button3"));
+                    Ctl<TextBox>(frm, "txtUsuario").Text = "";
+                    Assert.Equal(new[] { "Faltan datos por introducir" }, Clic(frm, "Button1"));
+                    Assert.False(frm.IsDisposed);
+                    Assert.Null(Registry.LocalMachine.OpenSubKey(Clave).GetValue("Usuario"));
+                }
+            });
         }
     }
 }
