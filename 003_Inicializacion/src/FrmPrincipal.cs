@@ -49,7 +49,7 @@ namespace Inicializacion
             // cmbTipo
             //
             cmbTipo.DropDownStyle = ComboBoxStyle.DropDownList;
-            cmbTipo.Items.AddRange(new object[] { "RalvoTor", "LORLEREL I COMERCIAL" });
+            cmbTipo.Items.AddRange(new object[] { "AdminPAQ", "LORLEREL I COMERCIAL" });
             cmbTipo.Location = new System.Drawing.Point(174, 37);
             cmbTipo.Name = "cmbTipo";
             cmbTipo.Size = new System.Drawing.Size(262, 21);
