@@ -14,15 +14,15 @@ namespace CsTests
 {
     /// <summary>
     /// 003's setup page FrmComercial in a real window under Xvfb, against the SQL Server stand-in
-    /// (SQLSERVER_INSTANCE, SQLSERVER_USER, SQLSERVER_PASSWORD), on a machine where the key is absent.
+    /// (SQLSERVER_INSTANCE, login sa/Prueba.01 as test.sh starts it), on a machine where the key is absent.
     /// </summary>
     public class InicializacionTests : IDisposable
     {
         private const string Clave = @"SOFTWARE\Computación en Acción, SA CV\LORLEREL I PRODUCCION";
         private const string Clave64 = @"SOFTWARE\Wow6432Node\Computación en Acción, SA CV\LORLEREL I PRODUCCION";
         private static readonly string Instancia = Environment.GetEnvironmentVariable("SQLSERVER_INSTANCE") ?? "127.0.0.1,14330";
-        private static readonly string Usuario = Environment.GetEnvironmentVariable("SQLSERVER_USER") ?? "sa";
-        private static readonly string Contraseña = Environment.GetEnvironmentVariable("SQLSERVER_PASSWORD") ?? "sa";
+        private const string Usuario = "sa";
+        private const string Contraseña = "Prueba.01";
 
         public InicializacionTests()
         {
