@@ -104,7 +104,7 @@ namespace CsTests
         }
 
         [Fact]
-        public void SiguienteSavesTheConnectionThat001Reads()
+        public void SiguienteSavesTheConnectionThat001Opens()
         {
             EnHilo(() =>
             {
@@ -113,16 +113,19 @@ namespace CsTests
                 Assert.Equal(new[] { "El proceso concluyó de forma satisfactoria" }, Clic(frm, "Button1"));
                 Assert.True(frm.IsDisposed);
 
-                // The values under the names 001's RegistroAdminPaq.get_informacion_Produccion reads, the
-                // password decrypted by its own Desencriptar (get_informacion_Produccion itself sets
-                // OdbConnection, whose OleDbConnection field Mono can't make yet).
-                RegistryKey clave = Registry.LocalMachine.OpenSubKey(Clave);
-                var admin = new COMERCIAL.RegistroAdminPaq();
-                MethodInfo desencriptar = admin.GetType().GetMethod("Desencriptar", BindingFlags.NonPublic | BindingFlags.Instance);
-                Assert.Equal(Instancia, clave.GetValue("Instancia"));
-                Assert.Equal(Usuario, clave.GetValue("Usuario"));
-                Assert.Equal(Contraseña, desencriptar.Invoke(admin, new[] { clave.GetValue("Contraseña") }));
-                Assert.Equal("CompacWAdmin", clave.GetValue("BASE DE DATOS"));
+                // 001's start reads the key (RegistroAdminPaq.get_informacion_Produccion, the password
+                // decrypted) and opens the connection that OdbConnection.CreaConnection builds from it.
+                Assert.Equal(1, new COMERCIAL.RegistroAdminPaq().get_informacion_Produccion());
+                Type odb = typeof(COMERCIAL.RegistroAdminPaq).Assembly.GetType("COMERCIAL.OdbConnection");
+                Assert.Equal(Instancia, odb.GetField("sInstancia").GetValue(null));
+                Assert.Equal(Usuario, odb.GetField("sUsuario").GetValue(null));
+                Assert.Equal(Contraseña, odb.GetField("sPassword").GetValue(null));
+                Assert.Equal("CompacWAdmin", odb.GetField("sBaseDatos").GetValue(null));
+                odb.GetMethod("CreaConnection").Invoke(null, new[] { odb.GetField("sBaseDatos").GetValue(null), "LORLEREL I COMERCIAL" });
+                using (var con = (System.Data.SqlClient.SqlConnection)odb.GetProperty("getConnectionSQL").GetValue(null))
+                {
+                    con.Open();
+                }
                 Assert.Contains("Instancia=" + Instancia, File.ReadAllLines(Path.ChangeExtension(typeof(FrmComercial).Assembly.Location, ".ini")));
             });
         }
