@@ -98,5 +98,16 @@ Partial Public Class FRMPLN04
             MyBase.Dispose(disposing)
         End Try
     End Sub
+
+    ''' <summary>
+    ''' One grouped order line: the source document and movement, and the document and movement
+    ''' (first the row index, then the id) it was grouped into.
+    ''' </summary>
+    Friend Class agrupaPedido
+        Public idDocumentoOrigen As String
+        Public idMovimientoOrigen As String
+        Public IdDocumentoDestino As String
+        Public idMovimientoDestino As String
+    End Class
 End Class
 End Namespace

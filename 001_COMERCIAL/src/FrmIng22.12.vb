@@ -172,22 +172,6 @@ Partial Public Class FrmIng22
 #End Region
 
 
-    ''' <summary>
-    ''' bLbl05 holds an image; the other fields hold label text.
-    ''' </summary>
-    Public Structure strEtiqueta
-        Public sLbl01 As String
-        Public sLbl02 As String
-        Public sLbl03 As String
-        Public sLbl04 As String
-        Public bLbl05 As Bitmap
-        Public sLbl06 As String
-        Public sLbl07 As String
-        Public sLbl08 As String
-        Public sLbl09 As String
-        Public sLbl10 As String
-        Public sLbl11 As String
-    End Structure
 
 End Class
 End Namespace

@@ -113,22 +113,6 @@ Partial Public Class FrmIng22
     Dim textGrid As String
     Dim iNumBulto As Integer
     Dim iPosAct As Integer
-    ''' <summary>
-    ''' Value type, so an item read from lstEtiqueta is a copy. To change a field, read the item
-    ''' into a variable, change it and assign it back to the list; assigning straight to
-    ''' lstEtiqueta(i).cod_proc does not compile. A new item starts with Nothing in every String
-    ''' field and 0 in id_cupon.
-    ''' </summary>
-    Structure strEtiqueta
-        Dim cod_proc As String
-        Dim nombre_proc As String
-        Dim cod_act As String
-        Dim nombre_act As String
-        Dim num_bulto As String
-        Dim num_piezas As String
-        Dim id_cupon As Integer
-
-    End Structure
 
 #End Region
 
