@@ -9,14 +9,14 @@ Partial Public Class FrmIng09
     ''' <summary>
     ''' When the window handle goes away, the three workers are disposed before the form itself.
     ''' </summary>
-    Private Sub FRMING09_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FRMING09_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.HandleDestroyed
         Me.BackgroundWorker1.Dispose() 'Liberamos de la memoria  
         Me.BackgroundWorker2.Dispose() 'Liberamos de la memoria  
         Me.BackgroundWorker3.Dispose() 'Liberamos de la memoria  
         Me.Dispose() 'Liberamos de la memoria  
     End Sub
 
-    Private Sub FRMING09_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FRMING09_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call ICLSConfiguraControl.InicializaForm(Me, "Consulta Operación - Centro de Trabajo")
         Call ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Espere un momento... Proceso activo", MENSAJEERROR.MENSAJEINFORMACION)
         Call ICLSLlenaControl.BloqueaControl(Me, InicioBloqueo = True)

@@ -7,7 +7,7 @@ Partial Public Class FRMPLN04
     ''' whatever Operacion holds at this point, so Operacion must already name the load before
     ''' RunWorkerAsync is called.
     ''' </summary>
-    Private Sub Agrupar_pedidos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Agrupar_pedidos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call ICLSConfiguraControl.InicializaForm(Me, "Pedidos Agrupados")
         txtFolio.Text = iCLSDocumento.getSiguienteFolio("2")
         Txtserie.Text = iCLSDocumento.getSerie("2")
@@ -44,7 +44,7 @@ Partial Public Class FRMPLN04
         ExError = ""
         BW.RunWorkerAsync()
     End Sub
-    Private Sub Agrupar_pedidos_HandleDestroyed(sender As Object, e As System.EventArgs)
+    Private Sub Agrupar_pedidos_HandleDestroyed(sender As Object, e As System.EventArgs) Handles MyBase.HandleDestroyed
         Me.BW.Dispose()
         MyBase.Dispose()
     End Sub

@@ -4,7 +4,7 @@ Partial Public Class FrmIng01
 
 
 
-    Private Sub FRMING001_Aestructuras_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FRMING001_Aestructuras_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ICLSConfiguraControl.InicializaForm(Me, " Estructura de productos")
         Me.BackColor = SystemColors.Control
 

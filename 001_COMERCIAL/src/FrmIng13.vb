@@ -98,5 +98,9 @@ Partial Public Class FrmIng13
     Dim iRen As Integer
     Dim iRenPadre As Integer
 
+
+    Private Sub tstSalir_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tstSalir.Click
+        Me.Close()
+    End Sub
 End Class
 End Namespace

@@ -296,5 +296,17 @@ Public Class FrmIng14
     Private Sub TreeGridView1_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles TreeGridView1.CellContentClick
 
     End Sub
+
+    ''' <summary>
+    ''' Records each collapsible group as expanded at its designed size, then builds the tree of
+    ''' the product in Gcodigo.
+    ''' </summary>
+    Private Sub FrmIng14_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+        For Each p As PictureBox In New PictureBox() {pic1, pic2, pic3}
+            expanded.Add(True)
+            grSize.Add(p.Parent.Parent.Size)
+        Next
+        estructura()
+    End Sub
 End Class
 End Namespace

@@ -322,5 +322,23 @@ Public Class FrmIng20
         End If
 
     End Sub
+
+    ''' <summary>
+    ''' Changing the search kind refilters the loaded table by the text already typed.
+    ''' </summary>
+    Private Sub rdoProducto_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If rdoProducto.Checked Then txtDatBuscar_TextChanged(sender, e)
+        txtDatBuscar.Focus()
+    End Sub
+
+    Private Sub rdoMolde_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If rdoMolde.Checked Then txtDatBuscar_TextChanged(sender, e)
+        txtDatBuscar.Focus()
+    End Sub
+
+    Private Sub rdoMaquina_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If rdoMaquina.Checked Then txtDatBuscar_TextChanged(sender, e)
+        txtDatBuscar.Focus()
+    End Sub
 End Class
 End Namespace

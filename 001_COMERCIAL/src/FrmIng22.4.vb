@@ -14,7 +14,7 @@ Partial Public Class FrmIng22
         MyBase.Dispose()
     End Sub
 
-    Private Sub FrmIng22_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmIng22_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             PnlEtiqueta.Hide()
 
@@ -50,7 +50,7 @@ Partial Public Class FrmIng22
         End Try
     End Sub
 
-    Private Sub FrmIng22_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmIng22_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.HandleDestroyed
         Me.Dispose(Not LOGIN)
         Me.Close()
     End Sub

@@ -32,5 +32,9 @@ Partial Public Class FrmPln01
     Private Sub grdExplosion_CellBeginEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles grdExplosion.CellBeginEdit
     End Sub
 
+
+    Private Sub tstSalir_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tstSalir.Click
+        Me.Close()
+    End Sub
 End Class
 End Namespace

@@ -14,7 +14,7 @@ Partial Public Class FrmPln02
     ''' <summary>
     ''' Disposes the background worker before the form itself is disposed.
     ''' </summary>
-    Private Sub FRMPLN02_HandleDestroyed(sender As Object, e As EventArgs)
+    Private Sub FRMPLN02_HandleDestroyed(sender As Object, e As EventArgs) Handles MyBase.HandleDestroyed
         Me.bgwPedidos.Dispose()
         MyBase.Dispose()
     End Sub
@@ -23,7 +23,7 @@ Partial Public Class FrmPln02
     ''' Sets up the form's title, the two reason lists, the permission locks and the production
     ''' concept, then starts the order load.
     ''' </summary>
-    Private Sub FRMPLN02_Load(sender As Object, e As EventArgs)
+    Private Sub FRMPLN02_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             Me.ICLSConfiguraControl.InicializaForm(Me, "Asignación de Recursos - Orden de Producción ")
             Me.ICLSLlenaControl.Mensaje(Me.Mensajes, Me.Mensaje, "Espere un momento... Proceso activo", 2)

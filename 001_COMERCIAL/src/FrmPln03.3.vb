@@ -34,6 +34,7 @@ Namespace COMERCIAL
                     Dim estado As Byte = 0
                     Dim bdiaAdi As Boolean = False
                     Dim bdiaaDi1Lunes As Boolean = False
+                    Dim bBanDiaNoLaboral As Boolean = False
 
                     Dim foliOIni1 As Integer = CInt(txtFolioIniId.Text.Trim)
                     Dim folFin1 As Integer = CInt(txtFolioFinId.Text.Trim)

@@ -986,5 +986,6 @@ Partial Class FrmPln03
     Friend WithEvents Panel7 As System.Windows.Forms.Panel
     Friend WithEvents Button2 As System.Windows.Forms.Button
     Friend WithEvents Button1 As System.Windows.Forms.Button
+    Private components As System.ComponentModel.IContainer
 End Class
 End Namespace

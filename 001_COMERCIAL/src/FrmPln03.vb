@@ -41,12 +41,12 @@ Partial Public Class FrmPln03
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
     Friend WithEvents NumUpDownFrec As System.Windows.Forms.NumericUpDown
 
-    Private Sub FrmPln03_HandleDestroyed(sender As Object, e As EventArgs)
+    Private Sub FrmPln03_HandleDestroyed(sender As Object, e As EventArgs) Handles MyBase.HandleDestroyed
         BackgroundWorker1.Dispose()
         MyBase.Dispose()
     End Sub
 
-    Private Sub FrmMapa_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmMapa_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
 
             scroll1 = 219

@@ -6,7 +6,7 @@ Partial Class FrmPln06
     ''' The signature matches System.EventHandler, so this method can be attached to a
     ''' HandleDestroyed event with AddHandler or a Handles clause.
     ''' </summary>
-    Private Sub FrmPln06_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmPln06_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.HandleDestroyed
         Me.Dispose(True)
         Me.Close()
     End Sub

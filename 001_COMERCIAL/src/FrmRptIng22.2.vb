@@ -2,7 +2,7 @@ Namespace COMERCIAL
 Partial Public Class FrmRptIng22
     Inherits System.Windows.Forms.Form
 
-    Private Sub FrmRptIng22_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmRptIng22_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         CAMBIOS_TEMPORALES_USUARIOS()
         Try
             ICLSConfiguraControl.InicializaForm(Me, "Reporte Kardex Global")
@@ -100,7 +100,7 @@ Partial Public Class FrmRptIng22
         Me.Close()
         Me.Dispose()
     End Sub
-    Private Sub FrmRptIng22_HandleDestroyed(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmRptIng22_HandleDestroyed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.HandleDestroyed
         CAMBIOS_TEMPORALES_USUARIOS()
         Me.Close()
         Me.Dispose()

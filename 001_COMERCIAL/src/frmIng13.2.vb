@@ -8,11 +8,11 @@ Partial Public Class FrmIng13
 
 #Region "Eventos del Formulario"
 
-    Private Sub FRMING11_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FRMING11_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.HandleDestroyed
         Me.Dispose()
     End Sub
 
-    Private Sub FRMPLN011_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FRMPLN011_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ICLSConfiguraControl.InicializaForm(Me, "Simulador de Lista de Materiales")
         ICLSLlenaControl.BloqueaControl(Me, My.Settings.BloqueaControles)
         ' RunWorkerAsync returns at once, so the focus below is set before the products have
