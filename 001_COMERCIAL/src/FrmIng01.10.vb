@@ -397,5 +397,39 @@ Partial Public Class FrmIng01
         ICLSLlenaControl.Mensaje(Mensajes, picMsj, "", 44)
     End Sub
 
+
+    ''' <summary>
+    ''' Opens the services panel for a service charged per production order ("orden") or per unit
+    ''' produced; the panel's caption tells ToolStripButton2_Click which amount to check and keep.
+    ''' </summary>
+    Private Sub agregaServicio(ByVal sTipo As String)
+        If sTipo = "orden" Then
+            lblServicio.Text = "Servicio por orden de producción"
+        Else
+            lblServicio.Text = "Servicio por unidad de producción"
+        End If
+        txtCodMon.Text = ""
+        TxtDescrip.Text = ""
+        TxtUnidMed.Text = ""
+        txtUnidad.Text = ""
+        txtCantidadServ.Text = ""
+        txtUnidad.Enabled = (sTipo <> "orden")
+        txtCantidadServ.Enabled = (sTipo = "orden")
+        pnlServicios.Visible = True
+        pnlServicios.BringToFront()
+    End Sub
+
+    Private Sub btnServicio2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnServicio2.Click
+        agregaServicio("unidad")
+    End Sub
+
+    ''' <summary>
+    ''' Adds one line to the structure tree: the code and description, with the image of its kind
+    ''' (the grid's grdComp_mt for a component).
+    ''' </summary>
+    Private Sub AgregarNodo(ByVal iTipoSec As Integer, ByVal sCodigo As String, ByVal sDescrip As String)
+        nodoP = TreeGridView1.Nodes.Add(sCodigo, sDescrip)
+        nodoP.ImageIndex = iTipoSec
+    End Sub
 End Class
 End Namespace

@@ -384,7 +384,7 @@ Partial Public Class FrmIng01
             ' ojo esto va en la cantidad del minimo
             oScriptControl.Language = "VBScript"
 
-            grdContDatos.Item(vlrcantidad1.Index, grdContDatos.CurrentRow.Index).Value = FormatNumber(CDbl(oScriptControl.Eval(sFormula)), OdbConnection.iDecimalesUnidades)
+            grdContDatos.Item(grdCantidad.Index, grdContDatos.CurrentRow.Index).Value = FormatNumber(CDbl(oScriptControl.Eval(sFormula)), OdbConnection.iDecimalesUnidades)
 
             grdContDatos.Item(cFormula.Index, grdContDatos.CurrentRow.Index).Value = sIDFORMULA & ":" & sFormulaEstruc
 

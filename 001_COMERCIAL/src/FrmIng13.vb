@@ -102,5 +102,63 @@ Partial Public Class FrmIng13
     Private Sub tstSalir_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tstSalir.Click
         Me.Close()
     End Sub
+
+    Public Sub New()
+        InitializeComponent()
+        ICLSDevuelveDts = New CLSdevuelveDts
+        ICLSLlenaControl = New CLSLlenaControl
+        ICLSConfiguraControl = New CLSConfiguraControl
+        IClsFuncionesTK = New ClsFuncionesTK
+    End Sub
+
+    ''' <summary>
+    ''' Unit cost of a component, by the costing method of its product.
+    ''' </summary>
+    Private Function dCostoProd(ByVal sIdProd As String) As Double
+        Return IClsFuncionesTK.dCostoMP(sIdProd, "")
+    End Function
+
+    ''' <summary>
+    ''' Forgets the previous explosion before a new one is built.
+    ''' </summary>
+    Private Sub LimpiaVariablesExplosion()
+        tgvListaMat.Nodes.Clear()
+        sCodPadre = ""
+        dCostoComp = 0
+        iRen = 0
+        iRenPadre = 0
+    End Sub
+
+    ''' <summary>
+    ''' The background explosion shows its rows in grdExplosion, so the tree is hidden.
+    ''' </summary>
+    Private Sub ocultaform()
+        tgvListaMat.Visible = False
+        grdExplosion.Visible = True
+    End Sub
+
+    Private Sub tstExcel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tstExcel.Click
+        Dim IClsAutomatizacionOffice As New ClsAutomatizacionOffice
+        ICLSLlenaControl.Mensaje(Mensajes, Mensaje, "Espere un momento... Proceso activo", 1)
+        ICLSLlenaControl.BloqueaControl(Me, True)
+        Dim Resultado As Short = IClsAutomatizacionOffice.ExportarGridAExcel(tgvListaMat, "Simulador de Lista de Materiales", "", "Fecha de impresión de Reporte:" & Space(1) & FormatDateTime(Now, DateFormat.GeneralDate), "")
+        If Resultado = 1 Then
+            MessageBox.Show("La exportación no se pudo realizar")
+        ElseIf Resultado = 2 Then
+            MessageBox.Show("La aplicación MS Excel no se encuentra instalada")
+        End If
+        ICLSLlenaControl.BloqueaControl(Me, False)
+        ICLSLlenaControl.Mensaje(Mensajes, Mensaje, "", 0)
+    End Sub
+
+    ''' <summary>
+    ''' Shows the structure of the product being simulated as a tree (FrmIng14).
+    ''' </summary>
+    Private Sub tstGrafico_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tstGrafico.Click
+        If txtIdProd.Text.Trim = "" Then Exit Sub
+        FrmIng14.Gcodigo = txtCodigoP.Text.Trim
+        GCampo1 = ICLSDevuelveDts.DevuelveValor("MAX(N_optimo)", "estruc_producto", "WHERE idprodu01=" & CInt(txtIdProd.Text.Trim) & " AND padre='0'", "S").Trim
+        FrmIng14.ShowDialog()
+    End Sub
 End Class
 End Namespace

@@ -163,7 +163,7 @@ Namespace COMERCIAL
                                 ' An order that began before the window is clipped to the first
                                 ' day column. If the count comes out as 0, only the shifts up to
                                 ' Tfinal are filled.
-                                CmbAux = CInt((DateDiff("d", fInicio, ffin, vFirstDayOfWeek:=FirstDayOfWeek.Sunday) + 1) * turno - (tfinalNew + TinicialNew))
+                                CmbAux = CInt((DateDiff("d", fInicio, ffin, DayOfWeek:=FirstDayOfWeek.Sunday) + 1) * turno - (tfinalNew + TinicialNew))
 
                                 If CmbAux = 0 Then
                                     CmbAux = turno - tfinalNew
@@ -180,13 +180,13 @@ Namespace COMERCIAL
                             If rdbDetalle.Checked() = True Then
                                 ' For "d" intervals DateDiff counts calendar days, and the
                                 ' week-start argument has no effect.
-                                CmbAux = CInt(DateDiff("d", fini, ffin, vFirstDayOfWeek:=FirstDayOfWeek.Monday))
+                                CmbAux = CInt(DateDiff("d", fini, ffin, DayOfWeek:=FirstDayOfWeek.Monday))
                                 ' Example: turno = 3, start and end on the same day, Tinicial = 2
                                 ' and Tfinal = 3 give 1 * 3 - (0 + 1) = 2 cells.
-                                CmbAux = CInt((DateDiff("d", fini, ffin, vFirstDayOfWeek:=FirstDayOfWeek.Monday) + 1) * turno - (tfinalNew + TinicialNew))
+                                CmbAux = CInt((DateDiff("d", fini, ffin, DayOfWeek:=FirstDayOfWeek.Monday) + 1) * turno - (tfinalNew + TinicialNew))
                             Else
                                 ' The summary view uses one cell per calendar day of the order.
-                                CmbAux = CInt(DateDiff("d", fini, ffin, vFirstDayOfWeek:=FirstDayOfWeek.Friday) + 1)
+                                CmbAux = CInt(DateDiff("d", fini, ffin, DayOfWeek:=FirstDayOfWeek.Friday) + 1)
                             End If
 
 
@@ -202,7 +202,7 @@ Namespace COMERCIAL
                             End If
                             ' Detail column for a date and shift: days from fInicio * turno + 3 +
                             ' zero-based shift.
-                            iColInicio = CInt(DateDiff("d", fInicio, fini, vFirstDayOfWeek:=FirstDayOfWeek.Saturday) * turno + 3 + TinicialNew)
+                            iColInicio = CInt(DateDiff("d", fInicio, fini, DayOfWeek:=FirstDayOfWeek.Saturday) * turno + 3 + TinicialNew)
                             iColumna = (proximoLunesIni - proximoLunes1) * turno + 3
                             iColumna = iColInicio
                         End If
@@ -332,7 +332,7 @@ Namespace COMERCIAL
                                 For k As Integer = 0 To dtFinl.Rows.Count - 1
                                     Dim fechaila As Date = dtFinl.Rows(k).Item("fecha")
                                     Dim turnoila As Integer = dtFinl.Rows(k).Item("turno")
-                                    Dim DiasaDiferenciar As Integer = DateDiff("d", fInicio, fechaila, vFirstDayOfWeek:=FirstDayOfWeek.Sunday)
+                                    Dim DiasaDiferenciar As Integer = DateDiff("d", fInicio, fechaila, DayOfWeek:=FirstDayOfWeek.Sunday)
                                     ' Non-working day shifts are shaded on every grid row, using
                                     ' the same date and shift column formula as the orders.
                                     DiasaDiferenciar = (DiasaDiferenciar * turno) + 3 - 1 + turnoila
@@ -365,7 +365,7 @@ Namespace COMERCIAL
                                 If rdbDetalle.Checked Then
 
 
-                                    iColumn = DateDiff("d", fInicio, fecha, vFirstDayOfWeek:=FirstDayOfWeek.Sunday)
+                                    iColumn = DateDiff("d", fInicio, fecha, DayOfWeek:=FirstDayOfWeek.Sunday)
                                     ' Detail view: one cell per maintenance shift.
                                     iColumn = (iColumn * turno) + 3 - 1 + turmantto
 
@@ -375,7 +375,7 @@ Namespace COMERCIAL
                                     ' Summary view: one column per day. A cell is shaded only when
                                     ' the mould differs from the previous maintenance row.
                                     If molde <> dtMantto.Rows(j).Item("molde").ToString.Trim Then
-                                        iColumn = DateDiff("d", fInicio, fecha, vFirstDayOfWeek:=FirstDayOfWeek.Sunday)
+                                        iColumn = DateDiff("d", fInicio, fecha, DayOfWeek:=FirstDayOfWeek.Sunday)
 
                                         iColumn = iColumn + 3
                                         molde = dtMantto.Rows(j).Item("molde").ToString.Trim

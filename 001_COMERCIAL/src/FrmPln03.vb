@@ -150,5 +150,13 @@ Partial Public Class FrmPln03
         End Try
     End Sub
 
+
+    Public Sub New()
+        InitializeComponent()
+        ICLSLlenaControl = New CLSLlenaControl
+        ICLSConfiguraControl = New CLSConfiguraControl
+        ICLSdevuelveDts = New CLSdevuelveDts
+        lOrdProd = New List(Of String)
+    End Sub
 End Class
 End Namespace
