@@ -79,11 +79,11 @@ Partial Public Class FrmPln06
                                 MsgBox("El pedido no se encuentra en el área de responsabilidad", MsgBoxStyle.Critical)
                                 Exit Sub
                             End If
-                            ' Only lines with a Csolicitado value have a stored movement, keyed by
-                            ' the Cidpedido cell. The database delete runs before the grid
+                            ' Only lines with a CidMov value have a stored movement, keyed by
+                            ' that cell. The database delete runs before the grid
                             ' removal, so if it throws, the row stays in the grid.
-                            If DgvPedidos.Item(Csolicitado.Index, DgvPedidos.CurrentRow.Index).Value <> "" Then
-                                iClsManttoTablas.operacion("DELETE FROM transacciomovi WHERE idmovi=" & DgvPedidos.Item(Cidpedido.Index, DgvPedidos.CurrentRow.Index).Value)
+                            If DgvPedidos.Item(CidMov.Index, DgvPedidos.CurrentRow.Index).Value <> "" Then
+                                iClsManttoTablas.operacion("DELETE FROM transacciomovi WHERE idmovi=" & DgvPedidos.Item(CidMov.Index, DgvPedidos.CurrentRow.Index).Value)
 
                             End If
                         End If
@@ -262,7 +262,7 @@ Partial Public Class FrmPln06
                     ' EndEdit commits the pending keystroke first, so the value assigned next is
                     ' what stays in the cell.
                     Me.DgvPedidos.EndEdit()
-                    Me.DgvPedidos.Item(Cprod.Index, Me.DgvPedidos.CurrentRow.Index).Value = sValor
+                    Me.DgvPedidos.Item(Ccodigo.Index, Me.DgvPedidos.CurrentRow.Index).Value = sValor
                     OdbConnection.sTextoF3 = ""
                 ElseIf DgvPedidos.CurrentCell.ColumnIndex = Calmacen.Index Then
                     OdbConnection.sTextoF3 = e.KeyChar

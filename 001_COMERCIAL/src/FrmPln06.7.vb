@@ -170,5 +170,12 @@ Partial Public Class FrmPln06
             MessageBox.Show(ex.Message)
         End Try
     End Sub
+
+    ''' <summary>
+    ''' Clears the message line before a save reports on it.
+    ''' </summary>
+    Private Sub LimpiaError()
+        ICLSLlenaControl.Mensaje(LblInfo, picMensajes, "", 0)
+    End Sub
 End Class
 End Namespace
