@@ -137,6 +137,14 @@ Public Class FrmIng03
         Return Comando(sql, valores).ExecuteScalar()
     End Function
 
+    Friend Shared Function Tabla(ByVal sql As String, ByVal ParamArray valores() As Object) As DataTable
+        Dim dt As New DataTable
+        Using rd As System.Data.Common.DbDataReader = Comando(sql, valores).ExecuteReader()
+            dt.Load(rd)
+        End Using
+        Return dt
+    End Function
+
     Private Shared Function Comando(ByVal sql As String, ByVal valores() As Object) As System.Data.Common.DbCommand
         Dim marcas As MatchCollection = Regex.Matches(sql, "@p(\d+)")
         If OdbConnection.sTipoSistema = "AdminPAQ" Then
