@@ -72,7 +72,7 @@ Public Class FrmIng03
                 Exit Sub
             End If
             If Not IsNumeric(txtCavidades.Text) Or Not IsNumeric(txtTCambio.Text) Then
-                ICLSLlenaControl.Mensaje(LblInfo, PictureBox2, "Las cavidades y el tiempo de cambio deben ser números", 1)
+                ICLSLlenaControl.Mensaje(LblInfo, PictureBox2, "Las cavidades y el tiempo de cambio deben ser números enteros", 1)
                 Exit Sub
             End If
             Dim proceso As String = cboProceso.SelectedValue.ToString.Trim
@@ -84,10 +84,10 @@ Public Class FrmIng03
                 ' The code doubles as codigo_m, the code shown in structures; state, ownership and
                 ' integrator flag take the values FrmIng11 gives a new operation.
                 Ejecuta("INSERT INTO moldes(Cve_molde,nombre,n_cav,Tcambiom,codigo_m,estado,proceso,observacio,propiedad,integrador) VALUES (@p0,@p1,@p2,@p3,@p0,1,@p4,@p5,1,0)",
-                        txtClave.Text.Trim, txtNombre.Text.Trim, CDbl(txtCavidades.Text), CDbl(txtTCambio.Text), proceso, txtObserv.Text.Trim)
+                        txtClave.Text.Trim, txtNombre.Text.Trim, CInt(txtCavidades.Text), CInt(txtTCambio.Text), proceso, txtObserv.Text.Trim)
             Else
                 Ejecuta("UPDATE moldes SET nombre=@p0,n_cav=@p1,Tcambiom=@p2,proceso=@p3,observacio=@p4 WHERE id_molde=@p5",
-                        txtNombre.Text.Trim, CDbl(txtCavidades.Text), CDbl(txtTCambio.Text), proceso, txtObserv.Text.Trim, idMolde)
+                        txtNombre.Text.Trim, CInt(txtCavidades.Text), CInt(txtTCambio.Text), proceso, txtObserv.Text.Trim, idMolde)
             End If
             llenar()
             limpiar()
@@ -107,7 +107,7 @@ Public Class FrmIng03
                 Exit Sub
             End If
             If CInt(Valor("SELECT COUNT(*) FROM estruc_producto WHERE id_molde=@p0", idMolde)) > 0 Or
-               CInt(Valor("SELECT COUNT(*) FROM moldes_maquina WHERE cve_molde=@p0", idMolde)) > 0 Then
+               CInt(Valor("SELECT COUNT(*) FROM moldes_maquina WHERE cve_molde=@p0", idMolde.ToString)) > 0 Then
                 ICLSLlenaControl.Mensaje(LblInfo, PictureBox2, "La operación no se puede eliminar, ya que esta asignada a una estructura o a un centro de trabajo", 2)
                 Exit Sub
             End If

@@ -89,7 +89,7 @@ Public Class FrmIng10
                 ICLSLlenaControl.Mensaje(LblInfo, PictureBox2, "Ya existe una jornada con ese nombre", 1)
                 Exit Sub
             End If
-            Dim valores As New List(Of Object) From {txtNombreGrupo.Text.Trim, CDbl(txtDiasSemana.Text), CDbl(txtTurnosDia.Text), CDbl(txtHoraIni.Text), CDbl(txtDiaAdicional.Text), CDbl(txtTurnosAdic.Text)}
+            Dim valores As New List(Of Object) From {txtNombreGrupo.Text.Trim, CInt(txtDiasSemana.Text), CInt(txtTurnosDia.Text), CDbl(txtHoraIni.Text), CInt(txtDiaAdicional.Text), CInt(txtTurnosAdic.Text)}
             Dim campos As String = ""
             Dim marcas As String = ""
             Dim asignaciones As String = ""
