@@ -30,8 +30,8 @@ Public Class EngineeringFormsTests
     End Function
 
     ''' <summary>
-    ''' A company database with the program's own tables (My.Resources.&lt;tabla&gt;C), the host's
-    ''' product table, and the program connected to it as the company it works on.
+    ''' A company database (the stand-in gives it the host's tables) with the program's own tables
+    ''' (My.Resources.&lt;tabla&gt;C), and the program connected to it as the company it works on.
     ''' </summary>
     Private Sub CreaEmpresa(ByVal ParamArray tablas() As String)
         Using con As New System.Data.SqlClient.SqlConnection("Data Source=" & Instancia & ";Initial Catalog=CompacWAdmin;User Id=sa;Password=Prueba.01")
@@ -42,7 +42,6 @@ Public Class EngineeringFormsTests
         For Each t In tablas
             Ejecuta(recursos.GetString(t & "C"))
         Next
-        Ejecuta("CREATE TABLE admProductos (CIDPRODUCTO int, CCODIGOPRODUCTO varchar(30), CNOMBREPRODUCTO varchar(60))")
         Odb.GetField("sInstancia").SetValue(Nothing, Instancia)
         Odb.GetField("sUsuario").SetValue(Nothing, "sa")
         Odb.GetField("sPassword").SetValue(Nothing, "Prueba.01")
@@ -207,7 +206,7 @@ Public Class EngineeringFormsTests
     ''' <summary>Two orders of the same product, each with one material row.</summary>
     Private Sub DosOrdenes()
         CreaEmpresa("planea_produccion")
-        Ejecuta("INSERT INTO admProductos VALUES (1, 'TAPA', 'Tapa 38 mm'), (2, 'RESINA', 'Resina PP')")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO) VALUES (1, 'TAPA', 'Tapa 38 mm'), (2, 'RESINA', 'Resina PP')")
         For Each orden In {10, 11}
             Ejecuta("INSERT INTO planea_produccion (orden, folio, padre, codigo, idprodu01, proceso, seccion, CANTIDAD, TOTALPROD, maquina) VALUES (" & orden & ", 'A', '0', '1', 1, 'INY', 3, 1000, 1000, 'M1')")
             Ejecuta("INSERT INTO planea_produccion (orden, folio, padre, codigo, idprodu01, proceso, seccion, CANTIDAD, TOTALPROD) VALUES (" & orden & ", 'A', '1', '2', 2, 'INY', 2, 2.5, " & (orden - 5) & ")")
@@ -252,7 +251,7 @@ Public Class EngineeringFormsTests
     <Fact>
     Public Sub EstructurasDeProductosListaLosRenglonesDelRango()
         CreaEmpresa("estruc_producto")
-        Ejecuta("INSERT INTO admProductos VALUES (1, 'TAPA', 'Tapa 38 mm'), (2, 'RESINA', 'Resina PP'), (3, 'VASO', 'Vaso')")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO) VALUES (1, 'TAPA', 'Tapa 38 mm'), (2, 'RESINA', 'Resina PP'), (3, 'VASO', 'Vaso')")
         Ejecuta("INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, proceso, cantidad, n_optimo) VALUES ('0', '1', '15', 1, 'INY', 1, 1), ('1', '2', '15', 2, 'INY', 2.5, 1), ('0', '9', '35', 3, 'INY', 1, 1)")
         Dim grid = Reporte("FrmRpEst01", "TAPA", "TAPA")
         Assert.Equal(2, grid.RowCount)
