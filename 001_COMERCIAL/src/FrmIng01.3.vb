@@ -236,7 +236,7 @@ Partial Public Class FrmIng01
             OdbConnection.sTextoF3 = txtCodigoP.Text
 
             ICLSConfiguraControl.BuscaF3(txtCodigoP, 15, 1, Nothing)
-            OdbConnection.sTextoF3 = "" : txtCodigoP.Text = My.Forms.FrmGen002_Busquedas.GCodigo()
+            OdbConnection.sTextoF3 = "" : txtCodigoP.Text = My.Forms.FrmGen002_Busquedas.GCodigo
             ' The tree is cleared even when the search returns no product.
             TreeGridView1.Nodes.Clear()
 
@@ -264,8 +264,8 @@ Partial Public Class FrmIng01
                         End If
                     End If
                 End If
-                txtNombreP.Text = My.Forms.FrmGen002_Busquedas.GDescripcion()
-                txtIdProd.Text = My.Forms.FrmGen002_Busquedas.Gidentificador()
+                txtNombreP.Text = My.Forms.FrmGen002_Busquedas.GDescripcion
+                txtIdProd.Text = My.Forms.FrmGen002_Busquedas.Gidentificador
                 Dim idMolde As String = ""
 
                 ' The result is treated three ways below. An empty value always rejects the
@@ -384,9 +384,9 @@ Partial Public Class FrmIng01
             OdbConnection.sTextoF3 = txtCodigoM.Text
             ICLSConfiguraControl.BuscaF3(txtCodigoM, 0, 0, Nothing)
             OdbConnection.sTextoF3 = ""
-            txtCodigoM.Text = My.Forms.FrmGen002_Busquedas.GCodigo()
+            txtCodigoM.Text = My.Forms.FrmGen002_Busquedas.GCodigo
             txtNombreM.Text = My.Forms.FrmGen002_Busquedas.GDescripcion
-            txtIdMolde.Text = My.Forms.FrmGen002_Busquedas.Gidentificador()
+            txtIdMolde.Text = My.Forms.FrmGen002_Busquedas.Gidentificador
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try

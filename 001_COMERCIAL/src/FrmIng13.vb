@@ -96,6 +96,11 @@ Partial Public Class FrmIng13
     ''' Row indices start at 0, which is also a valid first row, so 0 cannot serve as "not set yet".
     ''' </summary>
     Dim iRen As Integer
+    ''' <summary>
+    ''' cargarExplosion locks the form with BloqueaControl(Me, Bloquear = 1) and unlocks it with
+    ''' Bloquear = 0.
+    ''' </summary>
+    Private Const Bloquear As Integer = 1
     Dim iRenPadre As Integer
 
 
