@@ -553,10 +553,6 @@ Partial Public Class FrmPrincipal
 
     End Sub
 
-    Private Sub M21013_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        FrmGen21.ShowDialog()
-    End Sub
-
     Private Sub M50181_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles M50181.Click
         ' FrmRpOp01 is shared by two menus, and the only difference between them is the title set
         ' before ShowDialog.
