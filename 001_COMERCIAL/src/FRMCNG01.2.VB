@@ -4,13 +4,13 @@ Namespace COMERCIAL
 Partial Public Class FrmCng01
     Inherits System.Windows.Forms.Form
 
-    Private Sub FRMCNG01_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FRMCNG01_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
         Me.BackgroundWorker1.Dispose()
         Me.BackgroundWorker2.Dispose()
         Me.Dispose()
     End Sub
 
-    Private Sub FRMCNG01_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FRMCNG01_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         rutactual = FrmPrincipal.PRutaEmpresa
 

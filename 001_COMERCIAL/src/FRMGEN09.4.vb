@@ -8,14 +8,14 @@ Partial Public Class FrmGen09
     ''' <summary>
     ''' Releases the three workers first and then the form's own resources.
     ''' </summary>
-    Private Sub FRMGEN09_HandleDestroyed(sender As Object, e As System.EventArgs)
+    Private Sub FRMGEN09_HandleDestroyed(sender As Object, e As System.EventArgs) Handles Me.HandleDestroyed
         BackgroundWorker1.Dispose()
         BackgroundWorker2.Dispose()
         BackgroundWorker3.Dispose()
         MyBase.Dispose()
     End Sub
 
-    Private Sub FRMGEN09_Load(sender As System.Object, e As System.EventArgs)
+    Private Sub FRMGEN09_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ' Reset to 0 on every load. As a Byte it can only hold 0 to 255.
         datCargados = 0
 

@@ -2,7 +2,7 @@ Namespace COMERCIAL
 Partial Public Class FrmGen21
     Inherits System.Windows.Forms.Form
 
-    Private Sub FrmGen21_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmGen21_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             iclsConfiguraControl.InicializaForm(Me, "Asignación de Actividades a un Operacion")
             Me.BackColor = System.Drawing.SystemColors.Control

@@ -265,7 +265,7 @@ Partial Public Class FrmGen21
 
         grbBotones.Enabled = 0
     End Sub
-    Private Sub tsbSalir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsbSalir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbSalir.Click
 
         FrmGen20.ShowDialog()
     End Sub

@@ -237,11 +237,11 @@ Partial Public Class FrmGen21
         AddHandler e.Control.KeyPress, New KeyPressEventHandler(AddressOf Valid)
 
     End Sub
-    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
         Dispose()
         Close()
     End Sub
-    Private Sub FrmGen21_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmGen21_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
 
         Dispose()
     End Sub

@@ -3,7 +3,7 @@ Namespace COMERCIAL
 Partial Public Class FrmGen22
     Inherits System.Windows.Forms.Form
 
-    Private Sub FrmGen22_Load(sender As System.Object, e As System.EventArgs)
+    Private Sub FrmGen22_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         iclsConfiguraControl.InicializaForm(Me, "Asignación de cupones a Operarios")
         Me.BackColor = SystemColors.Control
         txtMinJornadas.Text = OptMinJornada

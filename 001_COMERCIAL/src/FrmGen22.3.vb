@@ -156,7 +156,7 @@ Partial Public Class FrmGen22
         End Try
     End Sub
 
-    Private Sub FrmGen22_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmGen22_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
         MyBase.Dispose()
     End Sub
     Private Sub Folios()

@@ -76,7 +76,7 @@ Partial Public Class FrmPrincipal
     End Sub
 
 
-    Private Sub tsmDoctoR_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmDoctoR_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles M21008.Click
         FrmIng12.ShowDialog()
     End Sub
 

@@ -81,7 +81,7 @@ Partial Public Class FrmPrincipal
         FrmEmb01.ShowDialog()
     End Sub
 
-    Private Sub M10004_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub M10004_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles M10006.Click
         Uti02LegacyGuard.Check()
 
         FrmUti02.ShowDialog()

@@ -260,7 +260,7 @@ Partial Public Class FrmTes01
     End Sub
 
 
-    Private Sub CmbTipoDoc_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CmbTipoDoc_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbTipoDoc.SelectedIndexChanged
 
 
     End Sub

@@ -63,7 +63,7 @@ Partial Public Class FrmTes01
         IClsLlenaControl.Mensaje(LblInfo, PictureBox2, "", 0)
     End Sub
 
-    Private Sub txtPwd_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtPwd_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPwd.TextChanged
 
 
     End Sub

@@ -33,7 +33,7 @@ Partial Public Class FrmTes01
     Dim campo As String
     Dim tablas As String
     Dim iIdConcep As Integer
-    Private Sub FrmTes01_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmTes01_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
         '----------------------------
         'Referenciadas al final
         '----------------------------
@@ -43,7 +43,7 @@ Partial Public Class FrmTes01
 
 #End Region
 
-    Private Sub Frmtes01_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Frmtes01_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Try
 

@@ -4,7 +4,7 @@ Namespace COMERCIAL
 Partial Public Class FrmUti02
     Inherits System.Windows.Forms.Form
 
-    Private Sub FrmUti02_Load(sender As System.Object, e As System.EventArgs)
+    Private Sub FrmUti02_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Dim iRec3 As Integer
         Dim bseleccionar As Byte
         Dim bExiste As Boolean

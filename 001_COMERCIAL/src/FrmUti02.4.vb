@@ -44,7 +44,7 @@ Partial Public Class FrmUti02
         Me.Close()
     End Sub
 
-    Private Sub FrmUti02_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmUti02_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
         MyBase.Dispose()
     End Sub
 #End Region
