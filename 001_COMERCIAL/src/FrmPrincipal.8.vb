@@ -166,7 +166,7 @@ Partial Public Class FrmPrincipal
                 GCondicion = "WHERE padre='0' AND CSTATUSPRODUCTO = 1 AND CCODIGOPRODUCTO <> '(Ninguno)' AND "
             End If
             ' The G* search globals must be set before BuscaF3 runs.
-            Call BuscaF3(txtCodProd, cCodigoProducto, 0, Nothing)
+            Call ICLSConfiguracontrol.BuscaF3(txtCodProd, 0, 0, Nothing)
             ' An empty GCodigo means no product was picked, and the fields and list stay as they
             ' were.
             If FrmGen002_Busquedas.GCodigo <> "" Then
@@ -367,9 +367,9 @@ Partial Public Class FrmPrincipal
         ' The toolbar buttons are rebuilt after the dialog closes, in this order:
         ' AgregaIconosBotones, BIconos, then HabilitaBoton for the current user.
         MenuPrinovio.ShowDialog()
-        AgregaIconosBotones(tst1, tst2, tst3, tst4, tst5, tst6, tst7, tst8, bole)
-        BIconos(bole, tst1, tst2, tst3, tst4, tst5, tst6, tst7, tst8)
-        HabilitaBoton(tst1, tst2, tst3, tst4, tst5, tst6, tst7, tst8, Usuario, bole)
+        aem.AgregaIconosBotones(tst1, tst2, tst3, tst4, tst5, tst6, tst7, tst8, bole)
+        aem.BIconos(bole, tst1, tst2, tst3, tst4, tst5, tst6, tst7, tst8)
+        aem.HabilitaBoton(tst1, tst2, tst3, tst4, tst5, tst6, tst7, tst8, Usuario, bole)
         ' This runs after HabilitaBoton, so the configuration row overrides the enabled state it
         ' gave tst3 and tst7, and exactly one of the two stays enabled. The string is converted to
         ' Boolean for the comparison, so text that is neither a Boolean word nor a number throws.
