@@ -6,6 +6,10 @@ Public Class FrmGen002_Busquedas
     Dim IclsConfiguraControl As New CLSConfiguraControl
     Public dt As DataTable
     Public cargaMiDT As Byte = 0
+    ''' <summary>
+    ''' Handed by FrmGen21 to BuscaF3 as its cargaMiDT: 0, the search reads the G* globals.
+    ''' </summary>
+    Public PosColumnaClave As Byte = 0
     Public GCodigo As String
     Public GDescripcion As String
     Public Gidentificador As String

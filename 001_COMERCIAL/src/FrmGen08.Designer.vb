@@ -182,6 +182,7 @@ Partial Class FrmGen08
         Me.Panel8 = New System.Windows.Forms.Panel
         Me.Label9 = New System.Windows.Forms.Label
         Me.Panel12 = New System.Windows.Forms.Panel
+        Me.txtIdAlmacen = New System.Windows.Forms.TextBox
         Me.chkEntradaLotesCompletos = New System.Windows.Forms.CheckBox
         Me.chkAlmAdmon = New System.Windows.Forms.CheckBox
         Me.chkFechaMov = New System.Windows.Forms.CheckBox
@@ -909,5 +910,6 @@ Partial Class FrmGen08
         InitializeComponentPart7()
     End Sub
 
+    Friend WithEvents txtIdAlmacen As System.Windows.Forms.TextBox
 End Class
 End Namespace

@@ -95,5 +95,27 @@ Partial Public Class FrmGen08
 
 #End Region
 
+    ''' <summary>
+    ''' Fills the lists the handlers index (the twelve expandable groups, the weekday boxes in
+    ''' sSemana order, the permission grids in the document-type order 1001 to 1004), shows the
+    ''' day times and the permissions, and starts the worker that loads the catalogs; its
+    ''' completion binds them and unlocks the form.
+    ''' </summary>
+    Private Sub FrmGen08_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ICLSConfiguraControl.InicializaForm(Me, "Configuración general")
+        For Each ptb As PictureBox In New PictureBox() {ptbOpc1, ptbOpc2, ptbOpc3, ptbOpc4, ptbOpc5, ptbOpc6, ptbOpc7, ptbOpc8, ptbOpc9, ptbOpc10, ptbOpc11, ptbOpc12}
+            expanded.Add(True)
+            grSize.Add(ptb.Parent.Parent.Size)
+        Next
+        txtJornadaSem.AddRange(New TextBox() {txtJornadaLun, txtJornadaMar, txtJornadaMir, txtJornadaJue, txtJornadaVir, txtJornadaSab, txtJornadaDom})
+        txtComidaSem.AddRange(New TextBox() {txtComidaLun, txtComidaMar, txtComidaMir, txtComidaJue, txtComidaVir, txtComidaSab, txtComidaDom})
+        lDgvPermisos.AddRange(New DataGridView() {dgvPedidos, dgvEntregas, dgvConsumos, dgvDevoluciones})
+        cargarJornada()
+        cargarPermisos()
+        ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Espere un momento... Proceso activo", 3)
+        ICLSLlenaControl.BloqueaControl(Me, True)
+        MandarCargarDatos()
+    End Sub
+
 End Class
 End Namespace

@@ -10,9 +10,10 @@ Partial Public Class FrmGen21
             iCLSLlenaControl.Mensaje(Me.LblInfo, Me.PicMsg, "", "satisfactorio")
             textGrid = ""
 
-            ' Starts the grid with one row whose cNo is the row count, e.g. 1 after the first Add.
+            ' Starts the grid with one row whose sequence is the row count, e.g. 1 after the first Add,
+            ' as llenarGrid suggests the next sequence.
             dgvAsignacion.Rows.Add()
-            dgvAsignacion.Item(cNo.Index, dgvAsignacion.Rows.Count - 1).Value = dgvAsignacion.Rows.Count
+            dgvAsignacion.Item(cSecuencia.Index, dgvAsignacion.Rows.Count - 1).Value = dgvAsignacion.Rows.Count
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)

@@ -31,6 +31,24 @@ Partial Public Class FrmGen21
         End If
     End Sub
 
+    ''' <summary>
+    ''' Fills the grid with the activities of the product chosen to clone from (lblID) on operation
+    ''' idOperacion, as new rows of the current product: idasig "0" and idprodu01 idProduc, so that
+    ''' tsbGuardar inserts them.
+    ''' </summary>
+    Private Sub llenarGridClon()
+        Dim ldtMoldeAsig As DataTable = Consulta("SELECT codactiv,nomactiv,ASG.secuencia,costo,idmolde,idactivida,idasig,idprodu01,MINACTIV,COSTACTIV,nombre FROM tblasignacion ASG " & _
+                                                 "inner join tblactividades ACT on ASG.idactivida=ACT.idactivid " & _
+                                                 "inner join procesos PRO on ACT.IDPROCE=PRO.id_pross WHERE idmolde=? and idprodu01=? order by ASG.secuencia", idOperacion, CLng(Val(lblID.Text)))
+
+        dgvAsignacion.Rows.Clear()
+        For i As Integer = 0 To ldtMoldeAsig.Rows.Count - 1
+            dgvAsignacion.Rows.Add(ldtMoldeAsig.Rows(i).Item(0), ldtMoldeAsig.Rows(i).Item(1), ldtMoldeAsig.Rows(i).Item(2), FormatNumber(ldtMoldeAsig.Rows(i).Item(3), 2, TriState.False, TriState.False, TriState.False), ldtMoldeAsig.Rows(i).Item(4), ldtMoldeAsig.Rows(i).Item(5), "0", idProduc, ldtMoldeAsig.Rows(i).Item(8), ldtMoldeAsig.Rows(i).Item(9), ldtMoldeAsig.Rows(i).Item(10))
+        Next
+        dgvAsignacion.Rows.Add()
+        dgvAsignacion(2, dgvAsignacion.Rows.Count - 1).Value = dgvAsignacion.Rows.Count
+    End Sub
+
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOperacion.Click
         If idProduc = 0 Then
             iCLSLlenaControl.Mensaje(LblInfo, PicMsg, "No existe producto seleccionado", 2)
