@@ -67,6 +67,11 @@ Partial Public Class FrmCng01
     ''' </summary>
     Dim servidorSMTP As String
     Dim operacion, subopera As Integer
+    ''' <summary>
+    ''' Whether the grids show their key and flag columns (para_to, para_cc, para_bcc, ident, iduser,
+    ''' valor): False, so they stay hidden; the users grid shows the mail flags.
+    ''' </summary>
+    Dim para_To, para_Cc, para_Bcc, ident, iduser, valor As Boolean
     Dim rutactual, rutatemp As String
 #End Region
 

@@ -4,6 +4,15 @@ Partial Public Class FrmGen22
 
 #Region "Funciones Privadas"
 
+    ''' <summary>
+    ''' Clears the folio, its operator and its status before another folio is looked up.
+    ''' </summary>
+    Private Sub limpiaCampos()
+        txtFolio.Text = ""
+        txtNomOper.Text = ""
+        lblEstatus.Text = ""
+    End Sub
+
     Private Sub obtenFolio()
         Call limpiaCampos()
         Try

@@ -6,14 +6,10 @@ Partial Public Class FrmGen22
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
-    ''' <summary>
-    ''' Reference fields start as Nothing. Any member call before the instance is assigned raises
-    ''' NullReferenceException, so assignment has to happen before first use.
-    ''' </summary>
-    Private iclsConfiguraControl As CLSConfiguraControl
-    Private iCLSdevuelveDts As CLSdevuelveDts
-    Private iCLSLlenaControl As CLSLlenaControl
-    Private iClsManttoTablas As ClsManttoTablas
+    Private iclsConfiguraControl As New CLSConfiguraControl
+    Private iCLSdevuelveDts As New CLSdevuelveDts
+    Private iCLSLlenaControl As New CLSLlenaControl
+    Private iClsManttoTablas As New ClsManttoTablas
     ''' <summary>
     ''' Integer fields default to 0 until assigned. A read before assignment gets 0, not an error.
     ''' </summary>
@@ -25,11 +21,10 @@ Partial Public Class FrmGen22
     ''' </summary>
     Dim dTotalMinCup As Double
     ''' <summary>
-    ''' The array starts as Nothing, so Length or an index read before it is assigned throws. An
-    ''' array assigned with zero elements has Length 0, and reading index 0 throws
-    ''' IndexOutOfRangeException.
+    ''' Weekday names as FrmGen08 stores the day times (descrip of ctipodoc 661 and 663), indexed by
+    ''' DayOfWeek, Sunday first.
     ''' </summary>
-    Dim sDia As String()
+    Dim sDia As String() = {"DOMINGO", "LUNES", "MARTES", "MIERCOLES", "JUEVES", "VIERNES", "SABADO"}
     ''' <summary>
     ''' This list starts as Nothing and must be created with New before Add or For Each is used.
     ''' Otherwise a NullReferenceException is thrown at run time.
@@ -52,6 +47,13 @@ Partial Public Class FrmGen22
     ''' call on it before assignment throws.
     ''' </summary>
     Dim sFechaLab As String
+    ''' <summary>
+    ''' Day times shown until dtpFechaLab's weekday reads its own from tblconfiguraciontk: the
+    ''' 480-minute shift that reading assumes when no row is stored, with no lunch.
+    ''' </summary>
+    Private Const OptMinJornada As Integer = 480
+    Private Const OptMinComida As Integer = 0
+    Private Const OptNumJornada As Integer = OptMinJornada - OptMinComida
 
 End Class
 End Namespace

@@ -10,7 +10,7 @@ Partial Public Class FrmTes01
     Dim idDetalle, idCli As Integer
     Dim dtDocumento As DataTable
     Dim dtProducto As DataTable
-    Dim decCantidad, decPrecio As Integer
+    Dim decCantidad, decPrecio, decTipoCa As Integer
 
 
     ''' <summary>

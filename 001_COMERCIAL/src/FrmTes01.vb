@@ -33,6 +33,7 @@ Partial Public Class FrmTes01
     Dim campo As String
     Dim tablas As String
     Dim iIdConcep As Integer
+    Dim tipoDocto As Integer         'Determina el tipo de Documento
     Private Sub FrmTes01_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
         '----------------------------
         'Referenciadas al final

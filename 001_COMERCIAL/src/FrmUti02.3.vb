@@ -13,7 +13,7 @@ Partial Public Class FrmUti02
                 pgbProceso.Minimum = 0
 
                 Dim lnNumFilas As Integer = (sTablas.Length - 3) / 2
-                If s2.Item(s2.Length - 1) = "\" Then
+                If s2.Chars(s2.Length - 1) = "\" Then
                     s2 = s2.Substring(0, (s2.Length) - 1)
                 End If
                 For c As Integer = 0 To lnNumFilas - 1

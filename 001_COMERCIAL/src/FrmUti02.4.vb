@@ -40,6 +40,16 @@ Partial Public Class FrmUti02
         pnlConfig.Visible = False
     End Sub
 
+    ''' <summary>
+    ''' Closes the connection to the source company's files left open by an earlier analysis, so
+    ''' the next one opens them anew.
+    ''' </summary>
+    Private Sub CierraArchivos()
+        If ODBConnectionAdm IsNot Nothing AndAlso ODBConnectionAdm.State <> ConnectionState.Closed Then
+            ODBConnectionAdm.Close()
+        End If
+    End Sub
+
     Private Sub tstSalir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tstSalir.Click
         Me.Close()
     End Sub

@@ -59,6 +59,18 @@ Partial Public Class FrmUti02
     Private iRegistroAdminPaq As New RegistroAdminPaq
     Private ODBConnectionAdm As New System.Data.OleDb.OleDbConnection
     ''' <summary>
+    ''' BuscaF3's window position for the company search: 0, under the text box.
+    ''' </summary>
+    Private Enum iTipoOpcion As Byte
+        iDatosTablas = 0
+    End Enum
+    ''' <summary>
+    ''' BuscaF3's cargaMiDT: 1, the search lists the DataTable it is handed.
+    ''' </summary>
+    Private Enum TipoOpcion As Byte
+        iString = 1
+    End Enum
+    ''' <summary>
     ''' The upper bound is 383, so the array holds 384 elements, indexed 0 to 383.
     ''' </summary>
     Private bOpcChk(383) As Byte

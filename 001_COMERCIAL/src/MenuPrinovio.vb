@@ -17,6 +17,18 @@ Public Class MenuPrinovio
 
     Dim bol As Boolean
 
+    ''' <summary>
+    ''' Mensaje kinds: 3 shows the loading picture while the catalog loads, 0 the plain state.
+    ''' </summary>
+    Private Const PMU_Proceso As Short = 3
+    Private Const PMU_EstadoNormal As Short = 0
+    ''' <summary>
+    ''' Modificar is enabled while editing is off (bol False), as ClsAEM.bandera sets it; with the
+    ''' ident 44 setting off, tst3 and tst7 both stay enabled, as FrmGen08 leaves them on closing.
+    ''' </summary>
+    Private Const PMU_Guardar As Boolean = False
+    Private Const PMU_CambioLRE As Boolean = True
+
     Private Sub tstSalir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tstSalir.Click
         Close()
     End Sub
