@@ -241,6 +241,15 @@ Partial Public Class FrmGen21
         Dispose()
         Close()
     End Sub
+    ''' <summary>
+    ''' Exports the activities assigned to the product and operation on screen, as FrmGen20 exports
+    ''' its catalog.
+    ''' </summary>
+    Private Sub tsbExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbExport.Click
+        Dim excel As New ClsAutomatizacionOffice
+        excel.ExportarGridAExcel(dgvAsignacion, "ACTIVIDADES ASIGNADAS", txtCodProd.Text.Trim & " " & txtNomProd.Text.Trim, txtCodOpe.Text.Trim & " " & txtNomOpe.Text.Trim, "")
+    End Sub
+
     Private Sub FrmGen21_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
 
         Dispose()

@@ -1,0 +1,133 @@
+Imports System.Data.SqlClient
+Imports System.Reflection
+
+''' <summary>
+''' Jobs of the main window's general screens (issue 11), each through the form the menu opens, on
+''' a company database of the SQL Server stand-in that test.sh starts (SQLSERVER_INSTANCE).
+''' </summary>
+Public Class MainWindowFormsTests
+
+    Private Const Empresa As String = "VbTestsGenerales"
+
+    ''' <summary>
+    ''' Points the program's connection (OdbConnection, a Friend module) at the test company the way
+    ''' the company choice does, and returns a connection of its own for the test's rows.
+    ''' </summary>
+    Private Shared Function Conecta() As SqlConnection
+        Dim odb As Type = GetType(COMERCIAL.FRMGEN14).Assembly.GetType("COMERCIAL.OdbConnection")
+        Dim instancia As String = Environment.GetEnvironmentVariable("SQLSERVER_INSTANCE")
+        odb.GetField("sInstancia").SetValue(Nothing, instancia)
+        odb.GetField("sUsuario").SetValue(Nothing, "sa")
+        odb.GetField("sPassword").SetValue(Nothing, "sa")
+        odb.GetField("sTipoSistema").SetValue(Nothing, "LORLEREL I COMERCIAL")
+        odb.GetMethod("CreaConnection").Invoke(Nothing, New Object() {Empresa, "LORLEREL I COMERCIAL"})
+        Dim cn As New SqlConnection("Data Source=" & instancia & ";Initial Catalog=" & Empresa & ";User Id=sa;Password=sa")
+        cn.Open()
+        Return cn
+    End Function
+
+    Private Shared Sub Ejecuta(ByVal cn As SqlConnection, ByVal ParamArray sql() As String)
+        For Each s As String In sql
+            Using cmd As New SqlCommand(s, cn)
+                cmd.ExecuteNonQuery()
+            End Using
+        Next
+    End Sub
+
+    Private Shared Function Valor(ByVal cn As SqlConnection, ByVal sql As String) As Object
+        Using cmd As New SqlCommand(sql, cn)
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    Private Shared Sub Tabla(ByVal cn As SqlConnection, ByVal nombre As String, ByVal columnas As String)
+        If CInt(Valor(cn, "SELECT COUNT(*) FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = '" & nombre & "'")) > 0 Then
+            Ejecuta(cn, "DROP TABLE dbo." & nombre)
+        End If
+        Ejecuta(cn, "CREATE TABLE " & nombre & " (" & columnas & ")")
+    End Sub
+
+    Private Shared Function Control(Of T As Control)(ByVal f As Form, ByVal nombre As String) As T
+        Return CType(f.Controls.Find(nombre, True)(0), T)
+    End Function
+
+    Private Shared Sub Pulsa(ByVal f As Form, ByVal barra As String, ByVal boton As String)
+        Control(Of ToolStrip)(f, barra).Items(boton).PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    <Fact>
+    Public Sub TiemposMuertosListsTheDowntimeOfThePeriodWithItsTotal()
+        Using cn As SqlConnection = Conecta()
+            Tabla(cn, "tblconceptostk", "ident int, clave varchar(50), descrip varchar(100), depto int, ctipodoc int, valida int")
+            Tabla(cn, "planea_produccion", "ident int, orden int, folio varchar(20), codigo varchar(30)")
+            Tabla(cn, "tiempome", "ident int, identpp int, tipo int, Fecha datetime, Horas float, Identtc int")
+            Ejecuta(cn, "INSERT INTO tblconceptostk VALUES (5, 'PNOP', 'Falla de energía', 0, 70, 0)",
+                        "INSERT INTO tblconceptostk VALUES (6, 'PNOP', 'Horas extra', 0, 72, 0)",
+                        "INSERT INTO planea_produccion VALUES (40, 7, 'A', 'PT-100')",
+                        "INSERT INTO tiempome VALUES (1, 40, 1, '20261203', 2.5, 5)",
+                        "INSERT INTO tiempome VALUES (2, 40, 1, '20261210', 1.5, 5)",
+                        "INSERT INTO tiempome VALUES (3, 40, 2, '20261204', 4, 6)",
+                        "INSERT INTO tiempome VALUES (4, 40, 1, '20261120', 8, 5)")
+
+            Using f As New COMERCIAL.FRMGEN14
+                f.Show()
+                Control(Of DateTimePicker)(f, "dtpDel").Value = New Date(2026, 12, 1)
+                Control(Of DateTimePicker)(f, "dtpAl").Value = New Date(2026, 12, 31)
+                Pulsa(f, "tstMenu", "tstConsultar")
+
+                Dim grid As DataGridView = Control(Of DataGridView)(f, "dgvTiempos")
+                Assert.Equal(2, grid.Rows.Count)
+                Assert.Equal("Falla de energía", grid.Rows(0).Cells("descrip").Value.ToString.Trim)
+                Assert.Equal("PT-100", grid.Rows(1).Cells("codigo").Value.ToString.Trim)
+                Assert.Equal(FormatNumber(4, 2), Control(Of TextBox)(f, "txtTotal").Text)
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ConfiguracionDeEtiquetaSavesTheEditedLayout()
+        Using cn As SqlConnection = Conecta()
+            Tabla(cn, "tblEtiqueta", "Id int, Tipo int, Descrip varchar(50), Abrevia varchar(10), Ancho int, Alto int")
+            Ejecuta(cn, "INSERT INTO tblEtiqueta VALUES (1, 1, 'Cupón productivo', 'C. P.', 300, 120)",
+                        "INSERT INTO tblEtiqueta VALUES (2, 2, 'Cupón improductivo', 'C. I.', 300, 120)")
+
+            Using f As New COMERCIAL.FrmEti01
+                f.Show()
+                Dim grid As DataGridView = Control(Of DataGridView)(f, "dgvEtiquetas")
+                Assert.Equal(2, grid.Rows.Count)
+                grid.Rows(1).Cells("Ancho").Value = 420
+                Pulsa(f, "tstMenu", "tstGuardar")
+            End Using
+
+            Assert.Equal(420, CInt(Valor(cn, "SELECT Ancho FROM tblEtiqueta WHERE Id = 2")))
+            Assert.Equal(300, CInt(Valor(cn, "SELECT Ancho FROM tblEtiqueta WHERE Id = 1")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EtiquetasDeProductosPrintsTheAskedLabelsOfTheProduct()
+        Using cn As SqlConnection = Conecta()
+            Ejecuta(cn, "DELETE FROM admProductos WHERE CCODIGOPRODUCTO = 'PT-100'",
+                        "INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO) VALUES (9100, 'PT-100', 'Tapa roscada 38 mm')")
+
+            Using f As New COMERCIAL.FrmGen11
+                f.Show()
+                Dim paginas As New Printing.PreviewPrintController
+                CType(f.GetType.GetField("_pdEtiquetas", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), Printing.PrintDocument).PrintController = paginas
+                Control(Of TextBox)(f, "TxtProd").Text = "PT-100"
+                Control(Of TextBox)(f, "txtCant").Text = "12"
+                Pulsa(f, "tstMenu", "tstImprimir")
+
+                Assert.Equal("Tapa roscada 38 mm", Control(Of Label)(f, "lblNombre").Text)
+                Assert.Equal(2, paginas.GetPreviewPageInfo().Length)
+
+                Control(Of TextBox)(f, "TxtProd").Text = "NO-EXISTE"
+                Pulsa(f, "tstMenu", "tstImprimir")
+                Assert.Equal("", Control(Of Label)(f, "lblNombre").Text)
+                Assert.Equal("No existe el producto", Control(Of Label)(f, "lblMensajes").Text)
+            End Using
+        End Using
+    End Sub
+
+End Class
