@@ -56,6 +56,47 @@ Public Class MainWindowFormsTests
         Application.DoEvents()
     End Sub
 
+    ''' <summary>
+    ''' Clicks a menu item of the main window, as a user does once the company's settings have
+    ''' shown it, and runs accion on the dialog its handler opens before closing that dialog.
+    ''' Returns the dialog's type.
+    ''' </summary>
+    Private Shared Function DesdeMenu(ByVal item As String, ByVal accion As Action(Of Form)) As Type
+        Dim abierto As Type = Nothing
+        Dim fallo As Exception = Nothing
+        Using principal As New COMERCIAL.FrmPrincipal
+            Dim menu As ToolStripItem = Control(Of MenuStrip)(principal, "tsmPrincipal").Items.Find(item, True)(0)
+            Dim padre As ToolStripItem = menu
+            While padre IsNot Nothing
+                padre.Visible = True
+                padre.Enabled = True
+                padre = padre.OwnerItem
+            End While
+            Using reloj As New Timer With {.Interval = 50}
+                AddHandler reloj.Tick, Sub()
+                                           For Each f As Form In Application.OpenForms
+                                               If f IsNot principal AndAlso f.Visible Then
+                                                   reloj.Stop()
+                                                   abierto = f.GetType
+                                                   Try
+                                                       accion(f)
+                                                   Catch ex As Exception
+                                                       fallo = ex
+                                                   End Try
+                                                   f.Close()
+                                                   Exit For
+                                               End If
+                                           Next
+                                       End Sub
+                reloj.Start()
+                menu.PerformClick()
+                reloj.Stop()
+            End Using
+        End Using
+        If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
+        Return abierto
+    End Function
+
     <Fact>
     Public Sub TiemposMuertosListsTheDowntimeOfThePeriodWithItsTotal()
         Using cn As SqlConnection = Conecta()
@@ -70,18 +111,22 @@ Public Class MainWindowFormsTests
                         "INSERT INTO tiempome VALUES (3, 40, 2, '20261204', 4, 6)",
                         "INSERT INTO tiempome VALUES (4, 40, 1, '20261120', 8, 5)")
 
-            Using f As New COMERCIAL.FRMGEN14
-                f.Show()
-                Control(Of DateTimePicker)(f, "dtpDel").Value = New Date(2026, 12, 1)
-                Control(Of DateTimePicker)(f, "dtpAl").Value = New Date(2026, 12, 31)
-                Pulsa(f, "tstMenu", "tstConsultar")
-
-                Dim grid As DataGridView = Control(Of DataGridView)(f, "dgvTiempos")
-                Assert.Equal(2, grid.Rows.Count)
-                Assert.Equal("Falla de energía", grid.Rows(0).Cells("descrip").Value.ToString.Trim)
-                Assert.Equal("PT-100", grid.Rows(1).Cells("codigo").Value.ToString.Trim)
-                Assert.Equal(FormatNumber(4, 2), Control(Of TextBox)(f, "txtTotal").Text)
-            End Using
+            Dim filas As Integer, descrip As String = "", codigo As String = "", total As String = ""
+            Dim abierto As Type = DesdeMenu("M50009", Sub(f)
+                                                          Control(Of DateTimePicker)(f, "dtpDel").Value = New Date(2026, 12, 1)
+                                                          Control(Of DateTimePicker)(f, "dtpAl").Value = New Date(2026, 12, 31)
+                                                          Pulsa(f, "tstMenu", "tstConsultar")
+                                                          Dim grid As DataGridView = Control(Of DataGridView)(f, "dgvTiempos")
+                                                          filas = grid.Rows.Count
+                                                          descrip = grid.Rows(0).Cells("descrip").Value.ToString.Trim
+                                                          codigo = grid.Rows(1).Cells("codigo").Value.ToString.Trim
+                                                          total = Control(Of TextBox)(f, "txtTotal").Text
+                                                      End Sub)
+            Assert.Equal(GetType(COMERCIAL.FRMGEN14), abierto)
+            Assert.Equal(2, filas)
+            Assert.Equal("Falla de energía", descrip)
+            Assert.Equal("PT-100", codigo)
+            Assert.Equal(FormatNumber(4, 2), total)
         End Using
     End Sub
 
@@ -92,14 +137,15 @@ Public Class MainWindowFormsTests
             Ejecuta(cn, "INSERT INTO tblEtiqueta VALUES (1, 1, 'Cupón productivo', 'C. P.', 300, 120)",
                         "INSERT INTO tblEtiqueta VALUES (2, 2, 'Cupón improductivo', 'C. I.', 300, 120)")
 
-            Using f As New COMERCIAL.FrmEti01
-                f.Show()
-                Dim grid As DataGridView = Control(Of DataGridView)(f, "dgvEtiquetas")
-                Assert.Equal(2, grid.Rows.Count)
-                grid.Rows(1).Cells("Ancho").Value = 420
-                Pulsa(f, "tstMenu", "tstGuardar")
-            End Using
-
+            Dim filas As Integer
+            Dim abierto As Type = DesdeMenu("M60007", Sub(f)
+                                                          Dim grid As DataGridView = Control(Of DataGridView)(f, "dgvEtiquetas")
+                                                          filas = grid.Rows.Count
+                                                          grid.Rows(1).Cells("Ancho").Value = 420
+                                                          Pulsa(f, "tstMenu", "tstGuardar")
+                                                      End Sub)
+            Assert.Equal(GetType(COMERCIAL.FrmEti01), abierto)
+            Assert.Equal(2, filas)
             Assert.Equal(420, CInt(Valor(cn, "SELECT Ancho FROM tblEtiqueta WHERE Id = 2")))
             Assert.Equal(300, CInt(Valor(cn, "SELECT Ancho FROM tblEtiqueta WHERE Id = 1")))
         End Using
@@ -111,22 +157,57 @@ Public Class MainWindowFormsTests
             Ejecuta(cn, "DELETE FROM admProductos WHERE CCODIGOPRODUCTO = 'PT-100'",
                         "INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO) VALUES (9100, 'PT-100', 'Tapa roscada 38 mm')")
 
-            Using f As New COMERCIAL.FrmGen11
-                f.Show()
-                Dim paginas As New Printing.PreviewPrintController
-                CType(f.GetType.GetField("_pdEtiquetas", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), Printing.PrintDocument).PrintController = paginas
-                Control(Of TextBox)(f, "TxtProd").Text = "PT-100"
-                Control(Of TextBox)(f, "txtCant").Text = "12"
-                Pulsa(f, "tstMenu", "tstImprimir")
+            Dim paginas As New Printing.PreviewPrintController
+            Dim nombre As String = "", nombreSinProducto As String = "x", mensaje As String = ""
+            Dim abierto As Type = DesdeMenu("M50022", Sub(f)
+                                                          Dim documento As FieldInfo = f.GetType.GetField("_pdEtiquetas", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                                          CType(documento.GetValue(f), Printing.PrintDocument).PrintController = paginas
+                                                          Control(Of TextBox)(f, "TxtProd").Text = "PT-100"
+                                                          Control(Of TextBox)(f, "txtCant").Text = "12"
+                                                          Pulsa(f, "tstMenu", "tstImprimir")
+                                                          nombre = Control(Of Label)(f, "lblNombre").Text
 
-                Assert.Equal("Tapa roscada 38 mm", Control(Of Label)(f, "lblNombre").Text)
-                Assert.Equal(2, paginas.GetPreviewPageInfo().Length)
+                                                          Control(Of TextBox)(f, "TxtProd").Text = "NO-EXISTE"
+                                                          Pulsa(f, "tstMenu", "tstImprimir")
+                                                          nombreSinProducto = Control(Of Label)(f, "lblNombre").Text
+                                                          mensaje = Control(Of Label)(f, "lblMensajes").Text
+                                                      End Sub)
+            Assert.Equal(GetType(COMERCIAL.FrmGen11), abierto)
+            Assert.Equal("Tapa roscada 38 mm", nombre)
+            Assert.Equal(2, paginas.GetPreviewPageInfo().Length)
+            Assert.Equal("", nombreSinProducto)
+            Assert.Equal("No existe el producto", mensaje)
+        End Using
+    End Sub
 
-                Control(Of TextBox)(f, "TxtProd").Text = "NO-EXISTE"
-                Pulsa(f, "tstMenu", "tstImprimir")
-                Assert.Equal("", Control(Of Label)(f, "lblNombre").Text)
-                Assert.Equal("No existe el producto", Control(Of Label)(f, "lblMensajes").Text)
-            End Using
+    ''' <summary>
+    ''' Departamentos (M21013): the menu's one handler opens the department catalogue, which adds a
+    ''' department and refuses a second one with the same code.
+    ''' </summary>
+    <Fact>
+    Public Sub DepartamentosAddsADepartmentOnceByCode()
+        Using cn As SqlConnection = Conecta()
+            Tabla(cn, "tbldepartamentos", "codigo varchar(10), nombre varchar(60), responsab varchar(60), id int IDENTITY(1,1)")
+            Tabla(cn, "tblConceptos_Improductivos", "id int, codigo varchar(10), nombre varchar(60), id_depto int")
+
+            Dim filas As Integer, mensaje As String = ""
+            Dim abierto As Type = DesdeMenu("M21013", Sub(f)
+                                                          Control(Of TextBox)(f, "txtCodDepto").Text = "MOL"
+                                                          Control(Of TextBox)(f, "txtNomDepto").Text = "Moldeo"
+                                                          Control(Of TextBox)(f, "txtRespDepto").Text = "J. Pérez"
+                                                          Pulsa(f, "tstMenu", "tsbGuardar")
+                                                          Pulsa(f, "tstMenu", "tsbNuevo")
+                                                          Control(Of TextBox)(f, "txtCodDepto").Text = "MOL"
+                                                          Control(Of TextBox)(f, "txtNomDepto").Text = "Otro"
+                                                          Control(Of TextBox)(f, "txtRespDepto").Text = "Otro"
+                                                          Pulsa(f, "tstMenu", "tsbGuardar")
+                                                          filas = Control(Of DataGridView)(f, "dgvDepto").Rows.Count
+                                                          mensaje = Control(Of Label)(f, "LblInfo").Text
+                                                      End Sub)
+            Assert.Equal(GetType(COMERCIAL.FrmGen25), abierto)
+            Assert.Equal(1, filas)
+            Assert.Equal("El código de Departamento ya existe!!", mensaje)
+            Assert.Equal("Moldeo", Valor(cn, "SELECT nombre FROM tbldepartamentos WHERE codigo = 'MOL'").ToString.Trim)
         End Using
     End Sub
 
