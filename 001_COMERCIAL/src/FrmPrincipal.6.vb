@@ -256,7 +256,9 @@ Partial Public Class FrmPrincipal
                         OdbConnection.CreaConnection(rutaConexion, OdbConnection.sTipoSistema)
                         Dim cusr As String = iCLSdevuelveDts.DevuelveValor("clave", "tbl00001tk", "WHERE iduser=" & Usuario, "S")
                         OdbConnection.CreaConnection(rutaEmpresa, OdbConnection.sTipoSistema)
-                        Dim var As Integer = iclsLlenaControl.AutorizaProceso(cusr)
+                        ' Only whether the user's autoproces is above 0 decides 2 here, so the process
+                        ' number only has to be one that divides: 1.
+                        Dim var As Integer = iclsLlenaControl.AutorizaProceso(cusr, 1)
                         ' Pending documents are replayed only when the result is 2.
                         If var = 2 Then
                             MsgBox("Existen Transacciones pendientes... Favor de avisar al administrador", vbCritical)
@@ -289,7 +291,7 @@ Partial Public Class FrmPrincipal
 
 
                                 End If
-                                Dim resultado As Long = iclsFuncionesSDK.documentoAltonivel(op, MovFolio, Me.DgvEntradas, serie, 35, concep)
+                                Dim resultado As Long = iclsFuncionesSDK.documentoAltonivel(op, MovFolio, Me.DgvEntradas, serie, 35, concep, "", 1)
 
                                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
                                     iclsFuncionesSDK.terminaSDK()
