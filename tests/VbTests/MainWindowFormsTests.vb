@@ -151,21 +151,31 @@ Public Class MainWindowFormsTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Etiquetas de productos (M50022): the labels of the product asked for, ten a page. This machine
+    ''' has no printer, so the pages the print document asks for are drawn here on a bitmap.
+    ''' </summary>
     <Fact>
     Public Sub EtiquetasDeProductosPrintsTheAskedLabelsOfTheProduct()
         Using cn As SqlConnection = Conecta()
             Ejecuta(cn, "DELETE FROM admProductos WHERE CCODIGOPRODUCTO = 'PT-100'",
                         "INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO) VALUES (9100, 'PT-100', 'Tapa roscada 38 mm')")
 
-            Dim paginas As New Printing.PreviewPrintController
-            Dim nombre As String = "", nombreSinProducto As String = "x", mensaje As String = ""
+            Dim nombre As String = "", paginas As Integer, nombreSinProducto As String = "x", mensaje As String = ""
             Dim abierto As Type = DesdeMenu("M50022", Sub(f)
-                                                          Dim documento As FieldInfo = f.GetType.GetField("_pdEtiquetas", BindingFlags.NonPublic Or BindingFlags.Instance)
-                                                          CType(documento.GetValue(f), Printing.PrintDocument).PrintController = paginas
                                                           Control(Of TextBox)(f, "TxtProd").Text = "PT-100"
                                                           Control(Of TextBox)(f, "txtCant").Text = "12"
                                                           Pulsa(f, "tstMenu", "tstImprimir")
                                                           nombre = Control(Of Label)(f, "lblNombre").Text
+                                                          Dim pagina As MethodInfo = f.GetType.GetMethod("pdEtiquetas_PrintPage", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                                          Using hoja As New Bitmap(850, 1100), g As Graphics = Graphics.FromImage(hoja)
+                                                              Dim e As Printing.PrintPageEventArgs
+                                                              Do
+                                                                  e = New Printing.PrintPageEventArgs(g, New Rectangle(100, 100, 650, 900), New Rectangle(0, 0, 850, 1100), Nothing)
+                                                                  pagina.Invoke(f, New Object() {Nothing, e})
+                                                                  paginas += 1
+                                                              Loop While e.HasMorePages
+                                                          End Using
 
                                                           Control(Of TextBox)(f, "TxtProd").Text = "NO-EXISTE"
                                                           Pulsa(f, "tstMenu", "tstImprimir")
@@ -174,7 +184,7 @@ Public Class MainWindowFormsTests
                                                       End Sub)
             Assert.Equal(GetType(COMERCIAL.FrmGen11), abierto)
             Assert.Equal("Tapa roscada 38 mm", nombre)
-            Assert.Equal(2, paginas.GetPreviewPageInfo().Length)
+            Assert.Equal(2, paginas)
             Assert.Equal("", nombreSinProducto)
             Assert.Equal("No existe el producto", mensaje)
         End Using
