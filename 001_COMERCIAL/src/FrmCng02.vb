@@ -21,8 +21,11 @@ Public Class FrmCng02
     Private Sub FRMCNG02_v2_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         rutactual = FrmPrincipal.PRutaEmpresa
         ' Mid is 1-based and LastIndexOf is 0-based, so this keeps the text before the last "\";
-        ' "C:\Emp\E01" gives "C:\Emp". A path with no "\" makes the length -1, which Mid rejects.
-        rutatemp = Mid(rutactual, 1, rutactual.LastIndexOf("\"))
+        ' "C:\Emp\E01" gives "C:\Emp". Only an AdminPAQ company is a folder path; the other systems
+        ' name a database, as the other configuration forms take it.
+        If OdbConnection.sTipoSistema = "AdminPAQ" Then
+            rutatemp = Mid(rutactual, 1, rutactual.LastIndexOf("\"))
+        End If
         CreaConnection(rutactual, sTipoSistema)
         ICLSConfiguraControl.InicializaForm(Me, "Fecha del Servidor")
         ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Espere un momento... Proceso activo")

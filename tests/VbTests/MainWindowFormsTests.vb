@@ -21,10 +21,34 @@ Public Class MainWindowFormsTests
         odb.GetField("sPassword").SetValue(Nothing, "sa")
         odb.GetField("sTipoSistema").SetValue(Nothing, "LORLEREL I COMERCIAL")
         odb.GetMethod("CreaConnection").Invoke(Nothing, New Object() {Empresa, "LORLEREL I COMERCIAL"})
+        Principal().PRutaEmpresa = Empresa
         Dim cn As New SqlConnection("Data Source=" & instancia & ";Initial Catalog=" & Empresa & ";User Id=sa;Password=sa")
         cn.Open()
         Return cn
     End Function
+
+    ''' <summary>
+    ''' The main window the program runs: the default instance (My.Forms) that the screens read the
+    ''' company from.
+    ''' </summary>
+    Private Shared Function Principal() As COMERCIAL.FrmPrincipal
+        Dim todas As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static Or BindingFlags.Instance
+        Dim proyecto As Type = GetType(COMERCIAL.FrmPrincipal).Assembly.GetType("My.MyProject")
+        Dim formas As Object = proyecto.GetProperty("Forms", todas).GetValue(Nothing)
+        Return CType(formas.GetType.GetProperty("FrmPrincipal", todas).GetValue(formas), COMERCIAL.FrmPrincipal)
+    End Function
+
+    ''' <summary>
+    ''' Lets the form's background workers finish, as the user waits for the message to change.
+    ''' </summary>
+    Private Shared Sub Espera(ByVal listo As Func(Of Boolean))
+        Dim limite As Date = Now.AddSeconds(20)
+        Do Until listo() OrElse Now > limite
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+        Application.DoEvents()
+    End Sub
 
     Private Shared Sub Ejecuta(ByVal cn As SqlConnection, ByVal ParamArray sql() As String)
         For Each s As String In sql
@@ -64,7 +88,8 @@ Public Class MainWindowFormsTests
     Private Shared Function DesdeMenu(ByVal item As String, ByVal accion As Action(Of Form)) As Type
         Dim abierto As Type = Nothing
         Dim fallo As Exception = Nothing
-        Using principal As New COMERCIAL.FrmPrincipal
+        Dim principal As COMERCIAL.FrmPrincipal = Principal()
+        If principal IsNot Nothing Then
             Dim menu As ToolStripItem = Control(Of MenuStrip)(principal, "tsmPrincipal").Items.Find(item, True)(0)
             Dim padre As ToolStripItem = menu
             While padre IsNot Nothing
@@ -92,7 +117,7 @@ Public Class MainWindowFormsTests
                 menu.PerformClick()
                 reloj.Stop()
             End Using
-        End Using
+        End If
         If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
         Return abierto
     End Function
@@ -100,11 +125,11 @@ Public Class MainWindowFormsTests
     <Fact>
     Public Sub TiemposMuertosListsTheDowntimeOfThePeriodWithItsTotal()
         Using cn As SqlConnection = Conecta()
-            Tabla(cn, "tblconceptostk", "ident int, clave varchar(50), descrip varchar(100), depto int, ctipodoc int, valida int")
+            Tabla(cn, "tblconceptostk", "ident int, clave varchar(50), descrip varchar(100), depto varchar(20), ctipodoc int, valida int")
             Tabla(cn, "planea_produccion", "ident int, orden int, folio varchar(20), codigo varchar(30)")
             Tabla(cn, "tiempome", "ident int, identpp int, tipo int, Fecha datetime, Horas float, Identtc int")
-            Ejecuta(cn, "INSERT INTO tblconceptostk VALUES (5, 'PNOP', 'Falla de energía', 0, 70, 0)",
-                        "INSERT INTO tblconceptostk VALUES (6, 'PNOP', 'Horas extra', 0, 72, 0)",
+            Ejecuta(cn, "INSERT INTO tblconceptostk VALUES (5, 'PNOP', 'Falla de energía', '', 70, 0)",
+                        "INSERT INTO tblconceptostk VALUES (6, 'PNOP', 'Horas extra', '', 72, 0)",
                         "INSERT INTO planea_produccion VALUES (40, 7, 'A', 'PT-100')",
                         "INSERT INTO tiempome VALUES (1, 40, 1, '20261203', 2.5, 5)",
                         "INSERT INTO tiempome VALUES (2, 40, 1, '20261210', 1.5, 5)",
@@ -218,6 +243,28 @@ Public Class MainWindowFormsTests
             Assert.Equal(1, filas)
             Assert.Equal("El código de Departamento ya existe!!", mensaje)
             Assert.Equal("Moldeo", Valor(cn, "SELECT nombre FROM tbldepartamentos WHERE codigo = 'MOL'").ToString.Trim)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Fecha del Servidor (M60006): the server address is kept in tblconceptostk (ident 2, ctipodoc
+    ''' 5001), created empty the first time the form opens.
+    ''' </summary>
+    <Fact>
+    Public Sub FechaDelServidorSavesTheServerAddress()
+        Using cn As SqlConnection = Conecta()
+            Tabla(cn, "tblconceptostk", "ident int, clave varchar(50), descrip varchar(100), depto varchar(20), ctipodoc int, valida int")
+
+            Dim abierto As Type = DesdeMenu("M60006", Sub(f)
+                                                          Dim ip As TextBox = Control(Of TextBox)(f, "txtIPServidor")
+                                                          Espera(Function() f.ControlBox)
+                                                          ip.Text = "192.168.10.5"
+                                                          Pulsa(f, "tstMenu", "tstGuardar")
+                                                          Espera(Function() f.ControlBox)
+                                                      End Sub)
+            Assert.Equal(GetType(COMERCIAL.FrmCng02), abierto)
+            Assert.Equal("192.168.10.5", Valor(cn, "SELECT clave FROM tblconceptostk WHERE ident = 2 AND ctipodoc = 5001").ToString.Trim)
+            Assert.Equal(1, CInt(Valor(cn, "SELECT COUNT(*) FROM tblconceptostk WHERE ident = 3 AND ctipodoc = 5002")))
         End Using
     End Sub
 
