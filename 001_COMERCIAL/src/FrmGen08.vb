@@ -93,6 +93,24 @@ Partial Public Class FrmGen08
     'Variable para Ingenieria
     Private sLetraIdent As String
 
+    ''' <summary>
+    ''' Idents of the warehouse-catalog rows (tblconceptostk, ctipodoc 1000) whose concept grid
+    ''' takes a click at once instead of through the polling worker. The files name these rows but
+    ''' give no number for them; they are numbered here after the idents the program reads by
+    ''' number (2, 3, 6 to 12, 14, 15 and 19), so a company whose rows carry other numbers keeps the
+    ''' polling mode, which also saves.
+    ''' </summary>
+    Private Const eliminarAlmGrid As Integer = 16
+    Private Const agregarAlmGrid As Integer = 17
+    Private Const oConcepAlm As Integer = 18
+    Private Const CA_PaqSug As Integer = 20
+    Private Const CT1_Almacenes As Integer = 21
+    Private Const CTM2_Concepto As Integer = 22
+    Private Const PO_AgenNom As Integer = 23
+    Private Const PO_ZonaCam As Integer = 24
+    Private Const VP_MonedaP As Integer = 25
+    Private Const PEV_AOrig As Integer = 26
+
 #End Region
 
     ''' <summary>
