@@ -171,6 +171,7 @@ Partial Public Class FrmGen22
         dTotalMinCup = 0
         txtTotPza.Text = FormatNumber(0, OdbConnection.iDecimalesUnidades)
         dgvAsignacion.Rows.Clear()
+        iFR_RegistrosNuevos = 0
         txtCodOpe.Text = ""
         txtCodOper.Text = ""
         txtNomOpe.Text = ""

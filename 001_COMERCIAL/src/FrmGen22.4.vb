@@ -79,6 +79,7 @@ Partial Public Class FrmGen22
 
                 Next
 
+                iFR_RegistrosNuevos = Dt2.Rows.Count
                 dTotalMinCup = CDbl(txtTotalMin.Text)
 
                 If Dt2(0).Item(11) Then

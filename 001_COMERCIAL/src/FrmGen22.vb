@@ -54,6 +54,15 @@ Partial Public Class FrmGen22
     Private Const OptMinJornada As Integer = 480
     Private Const OptMinComida As Integer = 0
     Private Const OptNumJornada As Integer = OptMinJornada - OptMinComida
+    ''' <summary>
+    ''' AutorizaProceso's answer for a user without the privilege: 2, as the other screens that
+    ''' authorize with it read it (1 authorized, anything else a wrong password).
+    ''' </summary>
+    Private Const USUARIONOAUTORIZADO As Integer = 2
+    ''' <summary>
+    ''' How many rows of the grid are captures read from the folio; rows added after them are new.
+    ''' </summary>
+    Dim iFR_RegistrosNuevos As Integer
 
 End Class
 End Namespace
