@@ -16,6 +16,14 @@ Public Class MainWindowFormsTests
     Private Shared Function Conecta() As SqlConnection
         Dim odb As Type = GetType(COMERCIAL.FRMGEN14).Assembly.GetType("COMERCIAL.OdbConnection")
         Dim instancia As String = Environment.GetEnvironmentVariable("SQLSERVER_INSTANCE")
+        Using master As New SqlConnection("Data Source=" & instancia & ";Initial Catalog=master;User Id=sa;Password=sa")
+            master.Open()
+            Try
+                Ejecuta(master, "CREATE DATABASE " & Empresa)
+            Catch ex As SqlException When ex.Number = 1801
+                ' made by an earlier test of this run
+            End Try
+        End Using
         odb.GetField("sInstancia").SetValue(Nothing, instancia)
         odb.GetField("sUsuario").SetValue(Nothing, "sa")
         odb.GetField("sPassword").SetValue(Nothing, "sa")
