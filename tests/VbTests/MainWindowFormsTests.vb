@@ -96,9 +96,9 @@ Public Class MainWindowFormsTests
     Private Shared Function DesdeMenu(ByVal item As String, ByVal accion As Action(Of Form)) As Type
         Dim abierto As Type = Nothing
         Dim fallo As Exception = Nothing
-        Dim principal As COMERCIAL.FrmPrincipal = Principal()
-        If principal IsNot Nothing Then
-            Dim menu As ToolStripItem = Control(Of MenuStrip)(principal, "tsmPrincipal").Items.Find(item, True)(0)
+        Dim ventana As COMERCIAL.FrmPrincipal = Principal()
+        If ventana IsNot Nothing Then
+            Dim menu As ToolStripItem = Control(Of MenuStrip)(ventana, "tsmPrincipal").Items.Find(item, True)(0)
             Dim padre As ToolStripItem = menu
             While padre IsNot Nothing
                 padre.Visible = True
@@ -108,7 +108,7 @@ Public Class MainWindowFormsTests
             Using reloj As New Timer With {.Interval = 50}
                 AddHandler reloj.Tick, Sub()
                                            For Each f As Form In Application.OpenForms
-                                               If f IsNot principal AndAlso f.Visible Then
+                                               If f IsNot ventana AndAlso f.Visible Then
                                                    reloj.Stop()
                                                    abierto = f.GetType
                                                    Try
