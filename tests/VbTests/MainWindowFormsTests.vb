@@ -72,11 +72,14 @@ Public Class MainWindowFormsTests
         End Using
     End Function
 
-    Private Shared Sub Tabla(ByVal cn As SqlConnection, ByVal nombre As String, ByVal columnas As String)
+    ''' <summary>
+    ''' Makes the table anew from the program's own CREATE TABLE script (My.Resources.&lt;tabla&gt;C).
+    ''' </summary>
+    Private Shared Sub Tabla(ByVal cn As SqlConnection, ByVal nombre As String)
         If CInt(Valor(cn, "SELECT COUNT(*) FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = '" & nombre & "'")) > 0 Then
             Ejecuta(cn, "DROP TABLE dbo." & nombre)
         End If
-        Ejecuta(cn, "CREATE TABLE " & nombre & " (" & columnas & ")")
+        Ejecuta(cn, New Resources.ResourceManager("COMERCIAL.Resources", GetType(COMERCIAL.FRMGEN14).Assembly).GetString(nombre & "C"))
     End Sub
 
     Private Shared Function Control(Of T As Control)(ByVal f As Form, ByVal nombre As String) As T
@@ -133,16 +136,17 @@ Public Class MainWindowFormsTests
     <Fact>
     Public Sub TiemposMuertosListsTheDowntimeOfThePeriodWithItsTotal()
         Using cn As SqlConnection = Conecta()
-            Tabla(cn, "tblconceptostk", "ident int, clave varchar(50), descrip varchar(100), depto varchar(20), ctipodoc int, valida int")
-            Tabla(cn, "planea_produccion", "ident int, orden int, folio varchar(20), codigo varchar(30)")
-            Tabla(cn, "tiempome", "ident int, identpp int, tipo int, Fecha datetime, Horas float, Identtc int")
-            Ejecuta(cn, "INSERT INTO tblconceptostk VALUES (5, 'PNOP', 'Falla de energía', '', 70, 0)",
-                        "INSERT INTO tblconceptostk VALUES (6, 'PNOP', 'Horas extra', '', 72, 0)",
-                        "INSERT INTO planea_produccion VALUES (40, 7, 'A', 'PT-100')",
-                        "INSERT INTO tiempome VALUES (1, 40, 1, '20261203', 2.5, 5)",
-                        "INSERT INTO tiempome VALUES (2, 40, 1, '20261210', 1.5, 5)",
-                        "INSERT INTO tiempome VALUES (3, 40, 2, '20261204', 4, 6)",
-                        "INSERT INTO tiempome VALUES (4, 40, 1, '20261120', 8, 5)")
+            Tabla(cn, "tblconceptostk")
+            Tabla(cn, "planea_produccion")
+            Tabla(cn, "tiempome")
+            Ejecuta(cn, "INSERT INTO tblconceptostk (Ident, Clave, Descrip, Depto, ctipodoc, valida) VALUES (5, 'PNOP', 'Falla de energía', '', 70, 0)",
+                        "INSERT INTO tblconceptostk (Ident, Clave, Descrip, Depto, ctipodoc, valida) VALUES (6, 'PNOP', 'Horas extra', '', 72, 0)",
+                        "INSERT INTO planea_produccion (orden, folio, codigo) VALUES (7, 'A', 'PT-100')")
+            Dim op As Integer = CInt(Valor(cn, "SELECT ident FROM planea_produccion WHERE orden = 7"))
+            Ejecuta(cn, "INSERT INTO tiempome (identpp, tipo, Fecha, Horas, identtc) VALUES (" & op & ", 1, '20261203', 2.5, 5)",
+                        "INSERT INTO tiempome (identpp, tipo, Fecha, Horas, identtc) VALUES (" & op & ", 1, '20261210', 1.5, 5)",
+                        "INSERT INTO tiempome (identpp, tipo, Fecha, Horas, identtc) VALUES (" & op & ", 2, '20261204', 4, 6)",
+                        "INSERT INTO tiempome (identpp, tipo, Fecha, Horas, identtc) VALUES (" & op & ", 1, '20261120', 8, 5)")
 
             Dim filas As Integer, descrip As String = "", codigo As String = "", total As String = ""
             Dim abierto As Type = DesdeMenu("M50009", Sub(f)
@@ -166,15 +170,15 @@ Public Class MainWindowFormsTests
     <Fact>
     Public Sub ConfiguracionDeEtiquetaSavesTheEditedLayout()
         Using cn As SqlConnection = Conecta()
-            Tabla(cn, "tblEtiqueta", "Id int, Tipo int, Descrip varchar(50), Abrevia varchar(10), Ancho int, Alto int")
-            Ejecuta(cn, "INSERT INTO tblEtiqueta VALUES (1, 1, 'Cupón productivo', 'C. P.', 300, 120)",
-                        "INSERT INTO tblEtiqueta VALUES (2, 2, 'Cupón improductivo', 'C. I.', 300, 120)")
+            Tabla(cn, "tblEtiqueta")
+            Ejecuta(cn, "INSERT INTO tblEtiqueta (Id, tipo, Descrip, Abrevia, Ancho, Alto) VALUES (1, '1', 'Cupón productivo', 'C. P.', '300', '120')",
+                        "INSERT INTO tblEtiqueta (Id, tipo, Descrip, Abrevia, Ancho, Alto) VALUES (2, '2', 'Cupón improductivo', 'C. I.', '300', '120')")
 
             Dim filas As Integer
             Dim abierto As Type = DesdeMenu("M60007", Sub(f)
                                                           Dim grid As DataGridView = Control(Of DataGridView)(f, "dgvEtiquetas")
                                                           filas = grid.Rows.Count
-                                                          grid.Rows(1).Cells("Ancho").Value = 420
+                                                          grid.Rows(1).Cells("Ancho").Value = "420"
                                                           Pulsa(f, "tstMenu", "tstGuardar")
                                                       End Sub)
             Assert.Equal(GetType(COMERCIAL.FrmEti01), abierto)
@@ -230,10 +234,10 @@ Public Class MainWindowFormsTests
     <Fact>
     Public Sub DepartamentosAddsADepartmentOnceByCode()
         Using cn As SqlConnection = Conecta()
-            Tabla(cn, "tbldepartamentos", "codigo varchar(10), nombre varchar(60), responsab varchar(60), id int IDENTITY(1,1)")
-            Tabla(cn, "tblConceptos_Improductivos", "id int, codigo varchar(10), nombre varchar(60), id_depto int")
+            Tabla(cn, "tbldepartamentos")
+            Tabla(cn, "tblConceptos_Improductivos")
 
-            Dim filas As Integer, mensaje As String = ""
+            Dim filas As Integer, mensaje As String = "", codigoEnLista As String = ""
             Dim abierto As Type = DesdeMenu("M21013", Sub(f)
                                                           Control(Of TextBox)(f, "txtCodDepto").Text = "MOL"
                                                           Control(Of TextBox)(f, "txtNomDepto").Text = "Moldeo"
@@ -244,11 +248,14 @@ Public Class MainWindowFormsTests
                                                           Control(Of TextBox)(f, "txtNomDepto").Text = "Otro"
                                                           Control(Of TextBox)(f, "txtRespDepto").Text = "Otro"
                                                           Pulsa(f, "tstMenu", "tsbGuardar")
-                                                          filas = Control(Of DataGridView)(f, "dgvDepto").Rows.Count
+                                                          Dim grid As DataGridView = Control(Of DataGridView)(f, "dgvDepto")
+                                                          filas = grid.Rows.Count
+                                                          codigoEnLista = grid.Rows(0).Cells(0).Value.ToString.Trim
                                                           mensaje = Control(Of Label)(f, "LblInfo").Text
                                                       End Sub)
             Assert.Equal(GetType(COMERCIAL.FrmGen25), abierto)
             Assert.Equal(1, filas)
+            Assert.Equal("MOL", codigoEnLista)
             Assert.Equal("El código de Departamento ya existe!!", mensaje)
             Assert.Equal("Moldeo", Valor(cn, "SELECT nombre FROM tbldepartamentos WHERE codigo = 'MOL'").ToString.Trim)
         End Using
@@ -261,7 +268,7 @@ Public Class MainWindowFormsTests
     <Fact>
     Public Sub FechaDelServidorSavesTheServerAddress()
         Using cn As SqlConnection = Conecta()
-            Tabla(cn, "tblconceptostk", "ident int, clave varchar(50), descrip varchar(100), depto varchar(20), ctipodoc int, valida int")
+            Tabla(cn, "tblconceptostk")
 
             Dim abierto As Type = DesdeMenu("M60006", Sub(f)
                                                           Dim ip As TextBox = Control(Of TextBox)(f, "txtIPServidor")
