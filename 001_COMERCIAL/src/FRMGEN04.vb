@@ -18,6 +18,29 @@ Public Class FrmGen04
     Private rutatemp As String
 
     ''' <summary>
+    ''' Index of the one table DevuelveDTS returns, the first loop index and the one row a lookup
+    ''' must find; xTodos is the plain read DevuelveDTS takes by default.
+    ''' </summary>
+    Private Const ZERO As Integer = 0
+    Private Const CERO As Integer = 0
+    Private Const UN_NIVEL_ARRIBA As Integer = 1
+    Private Const xTodos As Byte = 0
+    ''' <summary>
+    ''' FiltrarExistencias: every lot, or only the lots with units.
+    ''' </summary>
+    Private Enum eTipoDeFiltro As Byte
+        TfConDisponibilidad = 0
+        TfSinDisponibilidad = 1
+    End Enum
+    ''' <summary>
+    ''' Process numbers AutorizaProceso checks for taking lots of a sale and of a purchase (its bits
+    ''' in the user's autoproces). The files name them but give no number; they are numbered here
+    ''' apart from the numbers the other screens pass.
+    ''' </summary>
+    Private Const COMERCIALVENTA As Integer = 16
+    Private Const COMERCIALCOMPRAS As Integer = 32
+
+    ''' <summary>
     ''' Three versions of each query, one per value of OdbConnection.sTipoSistema. {0} takes the
     ''' product code or id.
     ''' </summary>
