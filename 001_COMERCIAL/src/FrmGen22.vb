@@ -60,6 +60,10 @@ Partial Public Class FrmGen22
     ''' </summary>
     Private Const USUARIONOAUTORIZADO As Integer = 2
     ''' <summary>
+    ''' The plain read DevuelveDTS takes by default, for the week list.
+    ''' </summary>
+    Private Const OEVARSISTEMA As Byte = 0
+    ''' <summary>
     ''' How many rows of the grid are captures read from the folio; rows added after them are new.
     ''' </summary>
     Dim iFR_RegistrosNuevos As Integer
