@@ -7,7 +7,7 @@ Imports System.ServiceModel.Channels
 
 Namespace COMERCIAL
 Public Class CLSdevuelveDts
-    Public Function DevuelveDTS(ByVal campos As String, ByVal tabla As String, ByVal condicion As String, Optional ByVal estatus As Byte = 0) As DataSet
+    Public Function DevuelveDTS(ByVal campos As String, ByVal tabla As String, Optional ByVal condicion As String = "", Optional ByVal estatus As Byte = 0) As DataSet
         Dim oledCon As OleDbConnection = Nothing
         Dim ds As New DataSet
         Dim ServicioPRINOVIO As String = ""
@@ -118,7 +118,7 @@ Public Class CLSdevuelveDts
             DevuelveBand = 0
         End If
     End Function
-    Public Function DevuelveValor(ByVal campos As String, ByVal tabla As String, ByVal condicion As String, Optional ByVal opcion As String = "S") As String
+    Public Function DevuelveValor(ByVal campos As String, ByVal tabla As String, Optional ByVal condicion As String = "", Optional ByVal opcion As String = "S") As String
 
         Dim dtsTabla As DataTable
         dtsTabla = DevuelveDTS(campos, tabla, condicion, 0).Tables(0)
@@ -167,5 +167,10 @@ Public Class CLSdevuelveDts
             My.Computer.FileSystem.RenameDirectory(Application.StartupPath + "\ReportesPRINOVIO1", "ReportesPRINOVIO")
         End If
     End Sub
+
+    ''' The estatus argument of DevuelveDTS under the name some callers use.
+    Public Enum DataSetDevuelve As Byte
+        DEVUELVEDATTABLE = 0
+    End Enum
 End Class
 End Namespace
