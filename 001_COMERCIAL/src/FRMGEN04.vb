@@ -39,6 +39,16 @@ Public Class FrmGen04
     ''' </summary>
     Private Const COMERCIALVENTA As Integer = 16
     Private Const COMERCIALCOMPRAS As Integer = 32
+    ''' <summary>
+    ''' State of the product box and answer of AutorizaProceso: Falso (2) is a code typed by hand,
+    ''' which leaving the box looks up; Verdadero (0) a code picked with F3, and the answer of an
+    ''' authorized key; Fatal (1) a load running, and a key that finds no user.
+    ''' </summary>
+    Private Enum Enero As Byte
+        Verdadero = 0
+        Fatal = 1
+        Falso = 2
+    End Enum
 
     ''' <summary>
     ''' Three versions of each query, one per value of OdbConnection.sTipoSistema. {0} takes the

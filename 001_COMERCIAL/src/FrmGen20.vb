@@ -198,7 +198,7 @@ Public Class FrmGen20
 
     End Sub
     Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCosto.KeyPress
-        iCLSLlenaControl.numeros(e, txtCosto, CLSLlenaControl.y, OdbConnection.iDecimalesUnidades)
+        iCLSLlenaControl.numeros(e, txtCosto, nDecimales:=OdbConnection.iDecimalesUnidades)
     End Sub
 
     Private Sub txtMinutos_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMinutos.TextChanged
@@ -206,7 +206,7 @@ Public Class FrmGen20
     End Sub
 
     Private Sub txtMinutos_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtMinutos.KeyPress
-        iCLSLlenaControl.numeros(e, txtMinutos, CLSLlenaControl.no, OdbConnection.iDecimalesUnidades)
+        iCLSLlenaControl.numeros(e, txtMinutos, nDecimales:=OdbConnection.iDecimalesUnidades)
     End Sub
 
     Private Sub DgvActividades_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DgvActividades.SelectionChanged
