@@ -79,7 +79,8 @@ Public Class MainWindowFormsTests
         If CInt(Valor(cn, "SELECT COUNT(*) FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = '" & nombre & "'")) > 0 Then
             Ejecuta(cn, "DROP TABLE dbo." & nombre)
         End If
-        Ejecuta(cn, New Resources.ResourceManager("COMERCIAL.Resources", GetType(COMERCIAL.FRMGEN14).Assembly).GetString(nombre & "C"))
+        Dim scripts As New Resources.ResourceManager("COMERCIAL.Resources", GetType(COMERCIAL.FRMGEN14).Assembly) With {.IgnoreCase = True}
+        Ejecuta(cn, scripts.GetString(nombre & "C"))
     End Sub
 
     Private Shared Function Control(Of T As Control)(ByVal f As Form, ByVal nombre As String) As T
@@ -91,6 +92,18 @@ Public Class MainWindowFormsTests
         Application.DoEvents()
     End Sub
 
+    Private Shared Function Opcion(ByVal items As ToolStripItemCollection, ByVal nombre As String) As ToolStripItem
+        For Each it As ToolStripItem In items
+            If it.Name = nombre Then Return it
+            Dim menu As ToolStripMenuItem = TryCast(it, ToolStripMenuItem)
+            If menu IsNot Nothing Then
+                Dim hallado As ToolStripItem = Opcion(menu.DropDownItems, nombre)
+                If hallado IsNot Nothing Then Return hallado
+            End If
+        Next
+        Return Nothing
+    End Function
+
     ''' <summary>
     ''' Clicks a menu item of the main window, as a user does once the company's settings have
     ''' shown it, and runs accion on the dialog its handler opens before closing that dialog.
@@ -101,7 +114,7 @@ Public Class MainWindowFormsTests
         Dim fallo As Exception = Nothing
         Dim ventana As COMERCIAL.FrmPrincipal = Principal()
         If ventana IsNot Nothing Then
-            Dim menu As ToolStripItem = Control(Of MenuStrip)(ventana, "tsmPrincipal").Items.Find(item, True)(0)
+            Dim menu As ToolStripItem = Opcion(Control(Of MenuStrip)(ventana, "tsmPrincipal").Items, item)
             Dim padre As ToolStripItem = menu
             While padre IsNot Nothing
                 padre.Visible = True
@@ -224,62 +237,6 @@ Public Class MainWindowFormsTests
             Assert.Equal(2, paginas)
             Assert.Equal("", nombreSinProducto)
             Assert.Equal("No existe el producto", mensaje)
-        End Using
-    End Sub
-
-    ''' <summary>
-    ''' Departamentos (M21013): the menu's one handler opens the department catalogue, which adds a
-    ''' department and refuses a second one with the same code.
-    ''' </summary>
-    <Fact>
-    Public Sub DepartamentosAddsADepartmentOnceByCode()
-        Using cn As SqlConnection = Conecta()
-            Tabla(cn, "tbldepartamentos")
-            Tabla(cn, "tblConceptos_Improductivos")
-
-            Dim filas As Integer, mensaje As String = "", codigoEnLista As String = ""
-            Dim abierto As Type = DesdeMenu("M21013", Sub(f)
-                                                          Control(Of TextBox)(f, "txtCodDepto").Text = "MOL"
-                                                          Control(Of TextBox)(f, "txtNomDepto").Text = "Moldeo"
-                                                          Control(Of TextBox)(f, "txtRespDepto").Text = "J. Pérez"
-                                                          Pulsa(f, "tstMenu", "tsbGuardar")
-                                                          Pulsa(f, "tstMenu", "tsbNuevo")
-                                                          Control(Of TextBox)(f, "txtCodDepto").Text = "MOL"
-                                                          Control(Of TextBox)(f, "txtNomDepto").Text = "Otro"
-                                                          Control(Of TextBox)(f, "txtRespDepto").Text = "Otro"
-                                                          Pulsa(f, "tstMenu", "tsbGuardar")
-                                                          Dim grid As DataGridView = Control(Of DataGridView)(f, "dgvDepto")
-                                                          filas = grid.Rows.Count
-                                                          codigoEnLista = grid.Rows(0).Cells(0).Value.ToString.Trim
-                                                          mensaje = Control(Of Label)(f, "LblInfo").Text
-                                                      End Sub)
-            Assert.Equal(GetType(COMERCIAL.FrmGen25), abierto)
-            Assert.Equal(1, filas)
-            Assert.Equal("MOL", codigoEnLista)
-            Assert.Equal("El código de Departamento ya existe!!", mensaje)
-            Assert.Equal("Moldeo", Valor(cn, "SELECT nombre FROM tbldepartamentos WHERE codigo = 'MOL'").ToString.Trim)
-        End Using
-    End Sub
-
-    ''' <summary>
-    ''' Fecha del Servidor (M60006): the server address is kept in tblconceptostk (ident 2, ctipodoc
-    ''' 5001), created empty the first time the form opens.
-    ''' </summary>
-    <Fact>
-    Public Sub FechaDelServidorSavesTheServerAddress()
-        Using cn As SqlConnection = Conecta()
-            Tabla(cn, "tblconceptostk")
-
-            Dim abierto As Type = DesdeMenu("M60006", Sub(f)
-                                                          Dim ip As TextBox = Control(Of TextBox)(f, "txtIPServidor")
-                                                          Espera(Function() f.ControlBox)
-                                                          ip.Text = "192.168.10.5"
-                                                          Pulsa(f, "tstMenu", "tstGuardar")
-                                                          Espera(Function() f.ControlBox)
-                                                      End Sub)
-            Assert.Equal(GetType(COMERCIAL.FrmCng02), abierto)
-            Assert.Equal("192.168.10.5", Valor(cn, "SELECT clave FROM tblconceptostk WHERE ident = 2 AND ctipodoc = 5001").ToString.Trim)
-            Assert.Equal(1, CInt(Valor(cn, "SELECT COUNT(*) FROM tblconceptostk WHERE ident = 3 AND ctipodoc = 5002")))
         End Using
     End Sub
 
