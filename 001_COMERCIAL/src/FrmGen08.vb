@@ -93,7 +93,47 @@ Partial Public Class FrmGen08
     'Variable para Ingenieria
     Private sLetraIdent As String
 
+    ''' <summary>
+    ''' Idents of the warehouse-catalog rows (tblconceptostk, ctipodoc 1000) whose concept grid
+    ''' takes a click at once instead of through the polling worker. The files name these rows but
+    ''' give no number for them; they are numbered here after the idents the program reads by
+    ''' number (2, 3, 6 to 12, 14, 15 and 19), so a company whose rows carry other numbers keeps the
+    ''' polling mode, which also saves.
+    ''' </summary>
+    Private Const eliminarAlmGrid As Integer = 16
+    Private Const agregarAlmGrid As Integer = 17
+    Private Const oConcepAlm As Integer = 18
+    Private Const CA_PaqSug As Integer = 20
+    Private Const CT1_Almacenes As Integer = 21
+    Private Const CTM2_Concepto As Integer = 22
+    Private Const PO_AgenNom As Integer = 23
+    Private Const PO_ZonaCam As Integer = 24
+    Private Const VP_MonedaP As Integer = 25
+    Private Const PEV_AOrig As Integer = 26
+
 #End Region
+
+    ''' <summary>
+    ''' Fills the lists the handlers index (the twelve expandable groups, the weekday boxes in
+    ''' sSemana order, the permission grids in the document-type order 1001 to 1004), shows the
+    ''' day times and the permissions, and starts the worker that loads the catalogs; its
+    ''' completion binds them and unlocks the form.
+    ''' </summary>
+    Private Sub FrmGen08_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ICLSConfiguraControl.InicializaForm(Me, "Configuración general")
+        For Each ptb As PictureBox In New PictureBox() {ptbOpc1, ptbOpc2, ptbOpc3, ptbOpc4, ptbOpc5, ptbOpc6, ptbOpc7, ptbOpc8, ptbOpc9, ptbOpc10, ptbOpc11, ptbOpc12}
+            expanded.Add(True)
+            grSize.Add(ptb.Parent.Parent.Size)
+        Next
+        txtJornadaSem.AddRange(New TextBox() {txtJornadaLun, txtJornadaMar, txtJornadaMir, txtJornadaJue, txtJornadaVir, txtJornadaSab, txtJornadaDom})
+        txtComidaSem.AddRange(New TextBox() {txtComidaLun, txtComidaMar, txtComidaMir, txtComidaJue, txtComidaVir, txtComidaSab, txtComidaDom})
+        lDgvPermisos.AddRange(New DataGridView() {dgvPedidos, dgvEntregas, dgvConsumos, dgvDevoluciones})
+        cargarJornada()
+        cargarPermisos()
+        ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Espere un momento... Proceso activo", 3)
+        ICLSLlenaControl.BloqueaControl(Me, True)
+        MandarCargarDatos()
+    End Sub
 
 End Class
 End Namespace
