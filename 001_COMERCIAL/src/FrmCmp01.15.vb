@@ -196,7 +196,7 @@ Partial Public Class FrmCmp01
         Me.Close()
         Me.Dispose()
     End Sub
-    Private Sub FrmCmp01_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmCmp01_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
         Me.Dispose()
     End Sub
     ''' <summary>

@@ -7,11 +7,11 @@ Namespace COMERCIAL
 Partial Public Class FrmCmp02
     Inherits System.Windows.Forms.Form
 
-    Private Sub FRM_MRP_HandleDestroyed(sender As Object, e As System.EventArgs)
+    Private Sub FRM_MRP_HandleDestroyed(sender As Object, e As System.EventArgs) Handles Me.HandleDestroyed
         Me.Dispose()
     End Sub
 
-    Private Sub FRM_MRP_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FRM_MRP_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ICLSConfiguraControl.InicializaForm(Me, "Liberación de MRP")
         Dim MiDr As DataRow
         Dim dttAlmacen As DataTable

@@ -6,7 +6,7 @@ Partial Public Class FrmEmb01
     ''' Runs cancelaFolio before disposing the worker and the form, so it can still reach the form's
     ''' members.
     ''' </summary>
-    Private Sub FrmEmb01_HandleDestroyed(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmEmb01_HandleDestroyed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
         cancelaFolio()
         BackgroundWorker1.Dispose()
         Me.Dispose()
@@ -17,7 +17,7 @@ Partial Public Class FrmEmb01
     ''' exception up to the last step is shown in a message box, and the background load is then
     ''' never started.
     ''' </summary>
-    Private Sub FrmEmb01_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmEmb01_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             ActivarDesactivar(False, False, False, False, False, False, False)
             Me.IClsConfiguraControl.InicializaForm(Me, "Hoja de Embarque")
@@ -107,7 +107,7 @@ Partial Public Class FrmEmb01
         End Try
     End Sub
 
-    Private Sub dgvDocumento_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgvDocumento_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvDocumento.CellContentClick
 
     End Sub
 

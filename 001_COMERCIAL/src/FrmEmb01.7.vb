@@ -57,7 +57,7 @@ Partial Public Class FrmEmb01
         End Try
     End Sub
 
-    Private Sub DgvDetalle_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub DgvDetalle_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DgvDetalle.CellEnter
 
     End Sub
 

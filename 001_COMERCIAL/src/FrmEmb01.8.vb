@@ -208,5 +208,86 @@ Partial Public Class FrmEmb01
         End If
     End Sub
 
+    ''' <summary>
+    ''' Takes the next shipping folio from configuration row 19/1000 and keeps it there, so
+    ''' cancelaFolio can hand it back when the sheet is left unsaved.
+    ''' </summary>
+    Private Sub damefolio()
+        Dim folio As Long = CLng(Val(IClsDevuelveDts.DevuelveValor("valor", "tblconfiguraciontk", "WHERE ident =19 AND ctipodoc =1000", "S"))) + 1
+        IClsManttoTablas.operacion("UPDATE tblconfiguraciontk SET Valor =" & folio & " WHERE ident =19 AND ctipodoc =1000")
+        txtFolio.Text = folio
+    End Sub
+
+    ''' <summary>
+    ''' Enables the toolbar buttons in their order on the bar: Agregar, Guardar, Eliminar, Imprimir,
+    ''' Actualizar, Liberar and Suspensión. Nuevo and Salir stay as they are.
+    ''' </summary>
+    Private Sub ActivarDesactivar(ByVal agregar As Boolean, ByVal aceptar As Boolean, ByVal elimina As Boolean, ByVal imprimir As Boolean,
+                                  ByVal actualizar As Boolean, ByVal liberar As Boolean, ByVal suspencion As Boolean)
+        tstAgregar.Enabled = agregar
+        tstaceptar.Enabled = aceptar
+        tstElimina.Enabled = elimina
+        tstImprimir.Enabled = imprimir
+        tstActualizar.Enabled = actualizar
+        tstLiberar.Enabled = liberar
+        tstSuspencion.Enabled = suspencion
+    End Sub
+
+    ''' <summary>
+    ''' Starts a new sheet: a sheet opened for update gives way to a new folio.
+    ''' </summary>
+    Private Sub nuevo()
+        If operacion = "actualizar" Then
+            damefolio()
+        End If
+        operacion = "nuevo"
+        nuevoFolio = txtFolio.Text
+    End Sub
+
+    ''' <summary>
+    ''' Shows the name of the transport unit whose code is in TxtCodUni.
+    ''' </summary>
+    Private Sub despliega()
+        If TxtCodUni.Text.Trim = "" Then
+            txtNomUni.Text = ""
+        Else
+            txtNomUni.Text = IClsDevuelveDts.DevuelveValor("Nombre", "Cat_Unidades", "WHERE Estado=1 AND Unidad=" & Val(TxtCodUni.Text), "S").Trim
+            If txtNomUni.Text = "NULL" Then txtNomUni.Text = ""
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' F3 search of the product typed in txtProducto; the chosen code is then read as on leaving the box.
+    ''' </summary>
+    Private Sub buscaProducto()
+        Try
+            If OdbConnection.sTipoSistema = "AdminPAQ" Then
+                OdbConnection.GCampo1 = "Ccodigop01"
+                OdbConnection.GCampo2 = "Cnombrep01"
+                OdbConnection.GCampo3 = "Cidprodu01"
+                OdbConnection.Gtabla = "mgw10005"
+            Else
+                OdbConnection.GCampo1 = "CCODIGOPRODUCTO"
+                OdbConnection.GCampo2 = "CNOMBREPRODUCTO"
+                OdbConnection.GCampo3 = "CIDPRODUCTO"
+                OdbConnection.Gtabla = "admProductos"
+            End If
+            OdbConnection.GCondicion = "WHERE "
+            IClsConfiguraControl.BuscaF3(Me.txtProducto, 1, 5, Nothing)
+            Me.txtProducto.Text = FrmGen002_Busquedas.GCodigo
+            txtProducto_LostFocus(txtProducto, EventArgs.Empty)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub btnBuscar2_Click(sender As Object, e As EventArgs) Handles btnBuscar2.Click
+        buscaProducto()
+    End Sub
+
+    Private Sub TxtCodUni_LostFocus(sender As Object, e As EventArgs) Handles TxtCodUni.LostFocus
+        despliega()
+    End Sub
+
 End Class
 End Namespace

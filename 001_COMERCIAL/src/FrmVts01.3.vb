@@ -2,12 +2,12 @@ Namespace COMERCIAL
 Partial Public Class FrmVts01
     Inherits System.Windows.Forms.Form
 
-    Private Sub FrmVts01_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmVts01_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
         BackgroundWorker1.Dispose()
         Dispose()
     End Sub
 
-    Private Sub FrmVts001_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmVts001_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Dim sRuta As String = FrmPrincipal.PRutaEmpresa
             ' Keeps everything before the last backslash, i.e. the parent folder. For

@@ -271,7 +271,7 @@ salir:
         'inicia el pocesor en segundo plano
         BackgroundWorker1.RunWorkerAsync()
     End Sub
-    Private Sub txtPwd_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtPwd_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPwd.GotFocus
         'modifica el mensaje de la forma
         If bandera = 0 Then
             IClsLlenaControl.Mensaje(LblInfo, picMensajes, "", gMsgClear)

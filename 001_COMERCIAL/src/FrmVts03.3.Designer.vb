@@ -47,8 +47,6 @@ Partial Class FrmVts03
     Friend WithEvents DataGridViewTextBoxColumn11 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents DataGridViewTextBoxColumn12 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents DataGridViewTextBoxColumn13 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Private WithEvents bsPedidos As System.Windows.Forms.BindingSource
-    Private WithEvents bsDetalles As System.Windows.Forms.BindingSource
 
 End Class
 End Namespace

@@ -4,7 +4,7 @@ Namespace COMERCIAL
 Partial Public Class FrmVts03
     Inherits System.Windows.Forms.Form
 
-    Private Sub FRMVTS03_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FRMVTS03_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         rutactual = FrmPrincipal.PRutaEmpresa
         ' Keeps the path up to its last backslash. "C:\Empresas\Demo" gives "C:\Empresas". The
         ' path must contain a backslash, or Mid gets a negative length.
@@ -40,7 +40,7 @@ Partial Public Class FrmVts03
     ''' <summary>
     ''' Releases the five background workers when the window handle goes away.
     ''' </summary>
-    Private Sub FRMVTS03_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FRMVTS03_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
         BackgroundWorker1.Dispose()
         BackgroundWorker2.Dispose()
         BackgroundWorker3.Dispose()

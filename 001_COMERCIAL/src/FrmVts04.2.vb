@@ -7,12 +7,12 @@ Partial Public Class FrmVts04
 #End Region
 
 
-    Private Sub FRMVTS04_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FRMVTS04_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
         Me.Dispose()
     End Sub
 
 
-    Private Sub FRMVTS04_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FRMVTS04_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Me.ICLSConfiguraControl.InicializaForm(Me, "Requerimientos de Material - Ventas")
             Me.ICLSLlenaControl.Mensaje(Me.Mensajes, Me.Mensaje, "Espere un momento... Proceso activo", EnumTiposMensaje.PROCESOACTIVO)

@@ -2,7 +2,7 @@ Namespace COMERCIAL
 Partial Public Class FrmVts05
     Inherits System.Windows.Forms.Form
 
-    Private Sub FRMVTS05_v2_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FRMVTS05_v2_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         rutactual = FrmPrincipal.PRutaEmpresa
 
         If OdbConnection.sTipoSistema <> "AdminPAQ" Then
@@ -38,7 +38,7 @@ Partial Public Class FrmVts05
         Call ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "", 3)
     End Sub
 
-    Private Sub FRMVTS05_v2_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FRMVTS05_v2_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
         MyBase.Dispose()
 
     End Sub

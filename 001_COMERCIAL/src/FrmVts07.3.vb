@@ -5,7 +5,7 @@ Partial Public Class FrmVts07
 
 #Region "Eventos"
 
-    Private Sub FrmVts07_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmVts07_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ObtenerEstadoAcceso(Name)
         ' With this check off, touching controls from the worker thread raises no cross-thread

@@ -98,6 +98,7 @@ Partial Class FrmVts07
         Me.lblFolio = New System.Windows.Forms.Label()
         Me.lblSerie = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
+        Me.lblFecha = New System.Windows.Forms.Label()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.dgvDocumento = New System.Windows.Forms.DataGridView()
         Me.DataGridViewTextBoxColumn1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -953,6 +954,7 @@ Partial Class FrmVts07
         Me.Panel5.Controls.Add(Me.lblFolio)
         Me.Panel5.Controls.Add(Me.lblSerie)
         Me.Panel5.Controls.Add(Me.Label2)
+        Me.Panel5.Controls.Add(Me.lblFecha)
         Me.Panel5.Location = New System.Drawing.Point(237, 9)
         Me.Panel5.Name = "Panel5"
         Me.Panel5.Size = New System.Drawing.Size(451, 49)
@@ -1013,6 +1015,14 @@ Partial Class FrmVts07
         Me.Label2.Size = New System.Drawing.Size(37, 15)
         Me.Label2.TabIndex = 2
         Me.Label2.Text = "Folio"
+        '
+        'lblFecha
+        '
+        Me.lblFecha.AutoSize = True
+        Me.lblFecha.Location = New System.Drawing.Point(250, 4)
+        Me.lblFecha.Name = "lblFecha"
+        Me.lblFecha.Size = New System.Drawing.Size(0, 14)
+        Me.lblFecha.TabIndex = 3
         '
         'Label1
         '

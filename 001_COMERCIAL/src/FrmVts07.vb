@@ -23,6 +23,8 @@ Partial Public Class FrmVts07
     Friend WithEvents grb02 As System.Windows.Forms.GroupBox
     Friend WithEvents Panel8 As System.Windows.Forms.Panel
     Friend WithEvents lblPestaña As System.Windows.Forms.Label
+    Friend WithEvents azx As System.Windows.Forms.Label
+    Friend WithEvents lblFecha As System.Windows.Forms.Label
     Friend WithEvents Label14 As System.Windows.Forms.Label
     Friend WithEvents dgvFacturasP As System.Windows.Forms.DataGridView
     Friend WithEvents pnlMsg As System.Windows.Forms.Panel

@@ -6,11 +6,11 @@ Partial Public Class FrmVts11
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub FrmVts11_HandleDestroyed(sender As Object, e As System.EventArgs)
+    Private Sub FrmVts11_HandleDestroyed(sender As Object, e As System.EventArgs) Handles Me.HandleDestroyed
         MyBase.Dispose()
     End Sub
 
-    Private Sub FrmVts11_Load(sender As System.Object, e As System.EventArgs)
+    Private Sub FrmVts11_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         IClsConfiguraControl.InicializaForm(Me, "Factura Posfechada")
         Me.BackColor = SystemColors.Control
 
