@@ -26,9 +26,9 @@ Partial Public Class FrmVts01
                     TxtRfc.Text = registro.pedido("crfc").ToString
                     TxtFechaVen.Text = Date.Parse(registro.pedido("Cfechave01").ToString)
 
-                    TxtNeto.Text = FormatNumber(registro.pedido("Cnetosinimp").ToString, , Microsoft.VisualBasic.VbTriState.True)
-                    TxtImpuesto.Text = FormatNumber(registro.pedido("Cimpuestos").ToString, , , , Microsoft.VisualBasic.VbTriState.False)
-                    TxtTotal.Text = FormatNumber(registro.pedido("Ctotal").ToString, , Microsoft.VisualBasic.VbTriState.True)
+                    TxtNeto.Text = FormatNumber(registro.pedido("Cnetosinimp").ToString, , TriState.True)
+                    TxtImpuesto.Text = FormatNumber(registro.pedido("Cimpuestos").ToString, , , , TriState.False)
+                    TxtTotal.Text = FormatNumber(registro.pedido("Ctotal").ToString, , TriState.True)
                     idDetalle = registro.pedido("CIDDOCUM01").ToString
                     dtClie = IClsDevuelveDts.DevuelveDTS("CNOMBREC01,CCOLONIA,CCIUDAD,CPAIS", "MGW10011", "WHERE CIDCATAL01=" & registro.pedido("Cidclien01").ToString).Tables("MGW10011")
 
@@ -57,12 +57,12 @@ Partial Public Class FrmVts01
                 DgvPedidos.Rows.Add()
                 DgvPedidos.Item(0, idM).Value = Trim(registro.producto("Ccodigop01").ToString)
                 DgvPedidos.Item(1, idM).Value = Trim(registro.producto("Cnombrep01").ToString)
-                DgvPedidos.Item(2, idM).Value = FormatNumber(registro.pedido("Cunidades").ToString, , Microsoft.VisualBasic.VbTriState.True)
-                DgvPedidos.Item(3, idM).Value = FormatNumber(registro.pedido("Cprecio").ToString, , , , Microsoft.VisualBasic.VbTriState.True)
-                DgvPedidos.Item(4, idM).Value = FormatNumber(registro.pedido("Cdescuento").ToString, , Microsoft.VisualBasic.VbTriState.True)
-                DgvPedidos.Item(5, idM).Value = FormatNumber(registro.pedido("Cprepaga01").ToString, , Microsoft.VisualBasic.VbTriState.True)
+                DgvPedidos.Item(2, idM).Value = FormatNumber(registro.pedido("Cunidades").ToString, , TriState.True)
+                DgvPedidos.Item(3, idM).Value = FormatNumber(registro.pedido("Cprecio").ToString, , , , TriState.True)
+                DgvPedidos.Item(4, idM).Value = FormatNumber(registro.pedido("Cdescuento").ToString, , TriState.True)
+                DgvPedidos.Item(5, idM).Value = FormatNumber(registro.pedido("Cprepaga01").ToString, , TriState.True)
                 DgvPedidos.Item(6, idM).Value = registro.pedido("Cretenci01").ToString
-                DgvPedidos.Item(7, idM).Value = FormatNumber(registro.pedido("Cantidade01").ToString, , Microsoft.VisualBasic.VbTriState.True)
+                DgvPedidos.Item(7, idM).Value = FormatNumber(registro.pedido("Cantidade01").ToString, , TriState.True)
                 DgvPedidos.Item(8, idM).Value = Trim(registro.pedido("Cimporte01").ToString)
                 Dim dato As String = Mid(registro.pedido("Cfechaex01").ToString, 1, 10)
 
