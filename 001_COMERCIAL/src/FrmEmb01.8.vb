@@ -289,5 +289,34 @@ Partial Public Class FrmEmb01
         despliega()
     End Sub
 
+    Private Sub btnBuscar1_Click(sender As Object, e As EventArgs) Handles btnBuscar1.Click
+        Try
+            OdbConnection.GCampo1 = "Ccodigoc01"
+            OdbConnection.GCampo2 = "Crazonso01"
+            OdbConnection.GCampo3 = "Cidclien01"
+            OdbConnection.Gtabla = "mgw10002"
+            OdbConnection.GCondicion = "WHERE "
+            IClsConfiguraControl.BuscaF3(Me.txtCliente, 1, 5, Nothing)
+            Me.txtCliente.Text = FrmGen002_Busquedas.GCodigo
+            txtCliente_LostFocus(txtCliente, EventArgs.Empty)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub txtCliente_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs) Handles txtCliente.KeyUp
+        If e.KeyCode = Windows.Forms.Keys.Enter Then
+            btnBuscar1.Focus()
+        End If
+    End Sub
+
+    Private Sub txtCantidad_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles txtCantidad.KeyPress, txtCantidad2.KeyPress
+        IClsLlenaControl.numeros(e, CType(sender, TextBox), 15, iDecimal)
+    End Sub
+
+    Private Sub picMsg_LostFocus(ByVal sender As Object, ByVal e As EventArgs) Handles picMsg.LostFocus
+        IClsLlenaControl.Mensaje(LblInfo, picMsg, "")
+    End Sub
+
 End Class
 End Namespace
