@@ -1,0 +1,91 @@
+Imports System.Data.SqlClient
+Imports COMERCIAL
+
+' Sales jobs of 001 against the SQL Server stand-in (SQLSERVER_INSTANCE), on a company database of
+' the host system ("LORLEREL I COMERCIAL"), each form opened as the program opens it.
+Public Class SalesFormsTests
+
+    Private Shared Function Empresa(ByVal nombre As String) As String
+        Dim instancia As String = Environment.GetEnvironmentVariable("SQLSERVER_INSTANCE")
+        Using cn As New SqlConnection("Data Source=" & instancia & ";Initial Catalog=master;User Id=sa;Password=sa")
+            cn.Open()
+            Using cmd As New SqlCommand("CREATE DATABASE " & nombre, cn)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+        OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL"
+        OdbConnection.sInstancia = instancia
+        OdbConnection.sUsuario = "sa"
+        OdbConnection.sPassword = "sa"
+        OdbConnection.CreaConnection(nombre, OdbConnection.sTipoSistema)
+        Ejecuta("CREATE TABLE Seguimiento (cfolio int, serie varchar(10) DEFAULT '', tipodoc varchar(2) DEFAULT 'P', Estado int DEFAULT 0, Observacio int DEFAULT 0)")
+        Ejecuta("CREATE TABLE mov_embarque (folio int, pedido int)")
+        Return nombre
+    End Function
+
+    Private Shared Sub Ejecuta(ByVal sql As String)
+        Using cn As New SqlConnection(OdbConnection.getConnectionSQL.ConnectionString)
+            cn.Open()
+            Using cmd As New SqlCommand(sql, cn)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
+    Private Shared Function Valor(ByVal sql As String) As Object
+        Using cn As New SqlConnection(OdbConnection.getConnectionSQL.ConnectionString)
+            cn.Open()
+            Using cmd As New SqlCommand(sql, cn)
+                Return cmd.ExecuteScalar()
+            End Using
+        End Using
+    End Function
+
+    Private Shared Function Rejilla(ByVal f As Form) As DataGridView
+        Return CType(f.Controls.Find("dgvPedidos", True)(0), DataGridView)
+    End Function
+
+    Private Shared Function Boton(ByVal f As Form, ByVal nombre As String) As ToolStripItem
+        Return CType(f.Controls.Find("ToolStrip1", True)(0), ToolStrip).Items(nombre)
+    End Function
+
+    Private Shared Sub Pedido(ByVal id As Integer, ByVal folio As Integer, ByVal cliente As String)
+        Ejecuta("INSERT INTO admDocumentos (CIDDOCUMENTO, CFOLIO, CIDDOCUMENTODE, CRAZONSOCIAL, CUNIDADESPENDIENTES, CTOTAL) VALUES (" & id & ", " & folio & ", 2, '" & cliente & "', 5, 100)")
+        Ejecuta("INSERT INTO Seguimiento (cfolio, Estado) VALUES (" & folio & ", 10)")
+    End Sub
+
+    ' M31003 "Cerrar Pedidos": the ticked order is closed and leaves the list; the other stays open.
+    <Fact>
+    Public Sub CerrarPedidos_CierraElPedidoMarcado()
+        Empresa("VtsCerrar")
+        Pedido(1, 101, "Cliente A")
+        Pedido(2, 102, "Cliente B")
+        Using f As New FrmVts02()
+            f.Show()
+            Dim rejilla As DataGridView = Rejilla(f)
+            Assert.Equal(2, rejilla.RowCount)
+            rejilla.Rows(0).Cells("colCerrar").Value = True
+            Boton(f, "tsbAceptar").PerformClick()
+            Assert.Equal(99, CInt(Valor("SELECT Observacio FROM Seguimiento WHERE cfolio=101")))
+            Assert.Equal(0, CInt(Valor("SELECT Observacio FROM Seguimiento WHERE cfolio=102")))
+            Assert.Equal(1, rejilla.RowCount)
+            f.Close()
+        End Using
+    End Sub
+
+    ' M80006 "Facturas sin Hoja de Embarque": only the orders no shipping sheet holds are listed.
+    <Fact>
+    Public Sub FacturasSinHojaDeEmbarque_ListaSoloPedidosSinHoja()
+        Empresa("VtsSinHoja")
+        Pedido(1, 201, "Cliente A")
+        Pedido(2, 202, "Cliente B")
+        Ejecuta("INSERT INTO mov_embarque (folio, pedido) VALUES (1, 201)")
+        Using f As New FrmVts10()
+            f.Show()
+            Assert.Equal(1, Rejilla(f).RowCount)
+            Assert.Equal(202, CInt(Rejilla(f).Rows(0).Cells("Cfolio").Value))
+            f.Close()
+        End Using
+    End Sub
+
+End Class
