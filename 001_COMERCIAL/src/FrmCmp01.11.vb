@@ -204,7 +204,7 @@ Partial Public Class FrmCmp01
         If ICLSdevuelveDts.DevuelveValor("Validar", "tblconfiguraciontk", "WHERE ident = 14", "S") = True Then
             Dim fecha As String = ICLSdevuelveDts.DevuelveValor("Valor", "tblconfiguraciontk", "WHERE ident = 14", "S")
             If CDbl(fecha) <> 0 Or fecha <> "NULL" Then
-                Dim diferencia As Integer = DateDiff(DateInterval.Day, dtpFechaPed.Text, dtpFechaProd.Text)
+                Dim diferencia As Integer = DateDiff(DateInterval.Day, dtpFechaPed.Value, dtpFechaProd.Value)
                 If diferencia < fecha Then
                     ICLSLlenaControl.Mensaje(LblInfo, picMensajes, "No cuenta con los " & CInt(fecha) & " días de producción", Keys.F7)
                     picMensajes.Focus()

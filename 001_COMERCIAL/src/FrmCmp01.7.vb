@@ -14,7 +14,7 @@ Partial Public Class FrmCmp01
             TxtCodigo.Text = dtPedido.Rows(0).Item(1).ToString.Trim
             TxtNombre.Text = dtPedido.Rows(0).Item(2).ToString.Trim
             txtMoneda.Text = dtPedido.Rows(0).Item(5).ToString.Trim
-            txtTipo.Text = FormatNumber(dtPedido.Rows(0).Item(6).ToString.Trim, iDecimalesMoneda, TriState.True, TriState.True, TriState.True)
+            txtTipo.Text = FormatNumber(dtPedido.Rows(0).Item(6).ToString.Trim, OdbConnection.iDecimalesTipoCambio, TriState.True, TriState.True, TriState.True)
             dtpFechaPed.Value = dtPedido.Rows(0).Item(3).ToString.Trim
             dtpfechaVen.Value = dtPedido.Rows(0).Item(4).ToString.Trim
             dtpFechaEnt.Value = dtPedido.Rows(0).Item(22).ToString.Trim
