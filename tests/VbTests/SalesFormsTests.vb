@@ -88,4 +88,25 @@ Public Class SalesFormsTests
         End Using
     End Sub
 
+    ' M20003 "Unidades de transporte" (FrmEmb03): a new unit saved from the form is in the catalogue.
+    <Fact>
+    Public Sub UnidadesDeTransporte_AltaGuardaLaUnidad()
+        Empresa("EmbUnidades")
+        Ejecuta("CREATE TABLE tblconceptostk (Ident int, Clave varchar(60) DEFAULT '', Descrip varchar(100), Depto varchar(60) DEFAULT '', ctipodoc int, Edo int DEFAULT 0)")
+        Ejecuta("INSERT INTO tblconceptostk (Ident, Descrip, ctipodoc) VALUES (1, 'ACTIVO', 30)")
+        Ejecuta("CREATE TABLE cat_unidades (Unidad int, Nombre varchar(60), Placas varchar(20), Nocircula int, Estado int)")
+        Using f As New FrmEmb03()
+            f.Show()
+            Boton(f, "tstNuevo").PerformClick()
+            f.Controls.Find("txtIdTrans", True)(0).Text = "7"
+            f.Controls.Find("txtTrans", True)(0).Text = "TORTON"
+            f.Controls.Find("txtPlacas", True)(0).Text = "ABC123"
+            f.Controls.Find("txtNocircula", True)(0).Text = "3"
+            Boton(f, "TstEmbarque").PerformClick()
+            Assert.Equal("TORTON", CStr(Valor("SELECT Nombre FROM cat_unidades WHERE Unidad=7")))
+            Assert.Equal(1, CInt(Valor("SELECT Estado FROM cat_unidades WHERE Unidad=7")))
+            f.Close()
+        End Using
+    End Sub
+
 End Class
