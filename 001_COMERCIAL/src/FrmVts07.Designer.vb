@@ -41,7 +41,7 @@ Partial Class FrmVts07
         Me.Column1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Column14 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Column16 = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.Column4 = New System.Windows.Forms.DataGridViewCheckBoxColumn()
+        Me.colESTATUS = New System.Windows.Forms.DataGridViewCheckBoxColumn()
         Me.Cfolio = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Label15 = New System.Windows.Forms.Label()
         Me.BackgroundWorker1 = New System.ComponentModel.BackgroundWorker()
@@ -101,17 +101,21 @@ Partial Class FrmVts07
         Me.lblFecha = New System.Windows.Forms.Label()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.dgvDocumento = New System.Windows.Forms.DataGridView()
-        Me.DataGridViewTextBoxColumn1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.codigo = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colCont = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colCodigo = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.descrip = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.cant = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.precio = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.importe = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.Idmov = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colKilos = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colPin = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colTotal = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colAgente = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Column6 = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.almacen = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.folio = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.idemb = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colALMA = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colPedido = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colID = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.IdRef = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colCantidad = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colImporte = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colUMEDIDA = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.pnlMsg = New System.Windows.Forms.Panel()
         Me.PictureBox2 = New System.Windows.Forms.PictureBox()
         Me.LblInfo = New System.Windows.Forms.Label()
@@ -350,7 +354,7 @@ Partial Class FrmVts07
         DataGridViewCellStyle1.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.dgvFacturasP.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle1
         Me.dgvFacturasP.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.dgvFacturasP.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column1, Me.Column14, Me.Column16, Me.Column4, Me.Cfolio})
+        Me.dgvFacturasP.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column1, Me.Column14, Me.Column16, Me.colESTATUS, Me.Cfolio})
         DataGridViewCellStyle2.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
         DataGridViewCellStyle2.BackColor = System.Drawing.SystemColors.Window
         DataGridViewCellStyle2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -403,11 +407,11 @@ Partial Class FrmVts07
         '
         'Column4
         '
-        Me.Column4.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.AllCells
-        Me.Column4.DataPropertyName = "estatus"
-        Me.Column4.HeaderText = "Selec."
-        Me.Column4.Name = "Column4"
-        Me.Column4.Resizable = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.colESTATUS.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.AllCells
+        Me.colESTATUS.DataPropertyName = "estatus"
+        Me.colESTATUS.HeaderText = "Selec."
+        Me.colESTATUS.Name = "Column4"
+        Me.colESTATUS.Resizable = System.Windows.Forms.DataGridViewTriState.[True]
         '
         'Cfolio
         '
@@ -1050,7 +1054,7 @@ Partial Class FrmVts07
         DataGridViewCellStyle7.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.dgvDocumento.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle7
         Me.dgvDocumento.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.dgvDocumento.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn1, Me.codigo, Me.descrip, Me.cant, Me.precio, Me.importe, Me.Idmov, Me.Column6, Me.almacen, Me.folio, Me.idemb})
+        Me.dgvDocumento.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colCont, Me.colCodigo, Me.descrip, Me.colKilos, Me.colPin, Me.colTotal, Me.colAgente, Me.Column6, Me.colALMA, Me.colPedido, Me.colID, Me.IdRef, Me.colCantidad, Me.colImporte, Me.colUMEDIDA})
         DataGridViewCellStyle8.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle8.BackColor = System.Drawing.SystemColors.Window
         DataGridViewCellStyle8.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -1078,21 +1082,21 @@ Partial Class FrmVts07
         '
         'DataGridViewTextBoxColumn1
         '
-        Me.DataGridViewTextBoxColumn1.DataPropertyName = "cfolio"
-        Me.DataGridViewTextBoxColumn1.HeaderText = "Part."
-        Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1"
-        Me.DataGridViewTextBoxColumn1.ReadOnly = True
-        Me.DataGridViewTextBoxColumn1.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
-        Me.DataGridViewTextBoxColumn1.Width = 50
+        Me.colCont.DataPropertyName = "cfolio"
+        Me.colCont.HeaderText = "Part."
+        Me.colCont.Name = "DataGridViewTextBoxColumn1"
+        Me.colCont.ReadOnly = True
+        Me.colCont.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        Me.colCont.Width = 50
         '
         'codigo
         '
-        Me.codigo.DataPropertyName = "Crazonso01"
-        Me.codigo.HeaderText = "Código"
-        Me.codigo.Name = "codigo"
-        Me.codigo.ReadOnly = True
-        Me.codigo.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
-        Me.codigo.Width = 97
+        Me.colCodigo.DataPropertyName = "Crazonso01"
+        Me.colCodigo.HeaderText = "Código"
+        Me.colCodigo.Name = "codigo"
+        Me.colCodigo.ReadOnly = True
+        Me.colCodigo.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        Me.colCodigo.Width = 97
         '
         'descrip
         '
@@ -1105,43 +1109,43 @@ Partial Class FrmVts07
         '
         'cant
         '
-        Me.cant.DataPropertyName = "Ctextoex01"
+        Me.colKilos.DataPropertyName = "Ctextoex01"
         DataGridViewCellStyle10.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
-        Me.cant.DefaultCellStyle = DataGridViewCellStyle10
-        Me.cant.HeaderText = "Cantidad"
-        Me.cant.Name = "cant"
-        Me.cant.ReadOnly = True
-        Me.cant.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
-        Me.cant.Width = 86
+        Me.colKilos.DefaultCellStyle = DataGridViewCellStyle10
+        Me.colKilos.HeaderText = "Cantidad"
+        Me.colKilos.Name = "cant"
+        Me.colKilos.ReadOnly = True
+        Me.colKilos.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        Me.colKilos.Width = 86
         '
         'precio
         '
-        Me.precio.DataPropertyName = "Cidclien01"
+        Me.colPin.DataPropertyName = "Cidclien01"
         DataGridViewCellStyle11.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
-        Me.precio.DefaultCellStyle = DataGridViewCellStyle11
-        Me.precio.HeaderText = "P. Unitario"
-        Me.precio.Name = "precio"
-        Me.precio.ReadOnly = True
-        Me.precio.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
-        Me.precio.Width = 132
+        Me.colPin.DefaultCellStyle = DataGridViewCellStyle11
+        Me.colPin.HeaderText = "P. Unitario"
+        Me.colPin.Name = "precio"
+        Me.colPin.ReadOnly = True
+        Me.colPin.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        Me.colPin.Width = 132
         '
         'importe
         '
         DataGridViewCellStyle12.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
-        Me.importe.DefaultCellStyle = DataGridViewCellStyle12
-        Me.importe.HeaderText = "Total"
-        Me.importe.Name = "importe"
-        Me.importe.ReadOnly = True
-        Me.importe.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
-        Me.importe.Width = 83
+        Me.colTotal.DefaultCellStyle = DataGridViewCellStyle12
+        Me.colTotal.HeaderText = "Total"
+        Me.colTotal.Name = "importe"
+        Me.colTotal.ReadOnly = True
+        Me.colTotal.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        Me.colTotal.Width = 83
         '
         'Idmov
         '
-        Me.Idmov.HeaderText = "Idmov"
-        Me.Idmov.Name = "Idmov"
-        Me.Idmov.ReadOnly = True
-        Me.Idmov.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
-        Me.Idmov.Visible = False
+        Me.colAgente.HeaderText = "Idmov"
+        Me.colAgente.Name = "Idmov"
+        Me.colAgente.ReadOnly = True
+        Me.colAgente.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        Me.colAgente.Visible = False
         '
         'Column6
         '
@@ -1153,27 +1157,55 @@ Partial Class FrmVts07
         '
         'almacen
         '
-        Me.almacen.HeaderText = "IdAlm"
-        Me.almacen.Name = "almacen"
-        Me.almacen.ReadOnly = True
-        Me.almacen.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
-        Me.almacen.Visible = False
+        Me.colALMA.HeaderText = "IdAlm"
+        Me.colALMA.Name = "almacen"
+        Me.colALMA.ReadOnly = True
+        Me.colALMA.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        Me.colALMA.Visible = False
         '
         'folio
         '
-        Me.folio.HeaderText = "PedCli"
-        Me.folio.Name = "folio"
-        Me.folio.ReadOnly = True
-        Me.folio.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
-        Me.folio.Visible = False
+        Me.colPedido.HeaderText = "PedCli"
+        Me.colPedido.Name = "folio"
+        Me.colPedido.ReadOnly = True
+        Me.colPedido.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        Me.colPedido.Visible = False
         '
         'idemb
         '
-        Me.idemb.HeaderText = "idemb"
-        Me.idemb.Name = "idemb"
-        Me.idemb.ReadOnly = True
-        Me.idemb.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
-        Me.idemb.Visible = False
+        Me.colID.HeaderText = "idemb"
+        Me.colID.Name = "idemb"
+        Me.colID.ReadOnly = True
+        Me.colID.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        Me.colID.Visible = False
+        '
+        'IdRef
+        '
+        Me.IdRef.HeaderText = "IdRef"
+        Me.IdRef.Name = "IdRef"
+        Me.IdRef.ReadOnly = True
+        Me.IdRef.Visible = False
+        '
+        'colCantidad
+        '
+        Me.colCantidad.HeaderText = "colCantidad"
+        Me.colCantidad.Name = "colCantidad"
+        Me.colCantidad.ReadOnly = True
+        Me.colCantidad.Visible = False
+        '
+        'colImporte
+        '
+        Me.colImporte.HeaderText = "colImporte"
+        Me.colImporte.Name = "colImporte"
+        Me.colImporte.ReadOnly = True
+        Me.colImporte.Visible = False
+        '
+        'colUMEDIDA
+        '
+        Me.colUMEDIDA.HeaderText = "colUMEDIDA"
+        Me.colUMEDIDA.Name = "colUMEDIDA"
+        Me.colUMEDIDA.ReadOnly = True
+        Me.colUMEDIDA.Visible = False
         '
         'pnlMsg
         '

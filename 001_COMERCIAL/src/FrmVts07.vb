@@ -103,21 +103,25 @@ Partial Public Class FrmVts07
     Friend WithEvents cmbAgente As System.Windows.Forms.ComboBox
     Friend WithEvents Label17 As System.Windows.Forms.Label
     Friend WithEvents tsbEmbarques As System.Windows.Forms.ToolStripButton
-    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents codigo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colCont As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colCodigo As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents descrip As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents cant As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents precio As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents importe As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents Idmov As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colKilos As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colPin As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colTotal As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colAgente As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Column6 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents almacen As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents folio As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents idemb As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colALMA As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colPedido As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colID As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents IdRef As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colCantidad As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colImporte As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colUMEDIDA As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Column1 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Column14 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Column16 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents Column4 As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents colESTATUS As System.Windows.Forms.DataGridViewCheckBoxColumn
     Friend WithEvents Cfolio As System.Windows.Forms.DataGridViewTextBoxColumn
 
 
