@@ -103,7 +103,7 @@ Partial Public Class FrmCmp01
                 ' A nonzero result is an SDK error code. It is shown, but the folio box is still
                 ' filled from dFolio.
                 If lError <> 0 Then
-                    Call Galsano.Funciones_Globales.MensajeError(lError)
+                    Call Funciones_Globales.MensajeError(lError)
                 End If
                 txtFolio.Text = dFolio
 

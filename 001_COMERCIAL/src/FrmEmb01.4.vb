@@ -38,7 +38,7 @@ Partial Public Class FrmEmb01
                         i = 1
                         Me.DgvDetalle.Rows.Clear()
 
-                        If LORLEREL_DEVUELVE_DATOS.OdbConnection.sTipoSistema = "AdminPAQ" Then
+                        If OdbConnection.sTipoSistema = "AdminPAQ" Then
                             Me.dgvLote.DataSource = Me.IClsDevuelveDts.DevuelveDTS("Cunidades,lote,Disponible,Cnombrea01,Mgw10003.cidalmacen", "acumuladolotestk INNER JOIN Mgw10003 ON acumuladolotestk.cidalmacen = Mgw10003.cidalmacen", "WHERE Cidprodu01=0", 3).Tables(0)
                         Else
                             Me.dgvLote.DataSource = Me.IClsDevuelveDts.DevuelveDTS("Cunidades,lote,Disponible,CNOMBREALMACEN as Cnombrea01,M3.cidalmacen", "acumuladolotestk INNER JOIN admAlmacenes M3 ON acumuladolotestk.cidalmacen = M3.cidalmacen", "WHERE Cidprodu01=0", 3).Tables(0)
