@@ -4,27 +4,34 @@ Imports COMERCIAL
 ' Sales jobs of 001 against the SQL Server stand-in (SQLSERVER_INSTANCE), on a company database of
 ' the host system ("LORLEREL I COMERCIAL"), each form opened as the program opens it.
 Public Class SalesFormsTests
+    Private Shared ReadOnly Instancia As String = If(Environment.GetEnvironmentVariable("SQLSERVER_INSTANCE"), "127.0.0.1,14330")
+    Private Shared ReadOnly Odb As Type = GetType(FrmVts02).Assembly.GetType("COMERCIAL.OdbConnection")
 
-    Private Shared Function Empresa(ByVal nombre As String) As String
-        Dim instancia As String = Environment.GetEnvironmentVariable("SQLSERVER_INSTANCE")
-        Using cn As New SqlConnection("Data Source=" & instancia & ";Initial Catalog=master;User Id=sa;Password=sa")
+    Private Shared Function Empresa(ByVal prefijo As String) As String
+        Dim nombre As String = prefijo & "_" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Using cn As New SqlConnection("Data Source=" & Instancia & ";Initial Catalog=master;User Id=sa;Password=Prueba.01")
             cn.Open()
             Using cmd As New SqlCommand("CREATE DATABASE " & nombre, cn)
                 cmd.ExecuteNonQuery()
             End Using
         End Using
-        OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL"
-        OdbConnection.sInstancia = instancia
-        OdbConnection.sUsuario = "sa"
-        OdbConnection.sPassword = "sa"
-        OdbConnection.CreaConnection(nombre, OdbConnection.sTipoSistema)
-        Ejecuta("CREATE TABLE Seguimiento (cfolio int, serie varchar(10) DEFAULT '', tipodoc varchar(2) DEFAULT 'P', Estado int DEFAULT 0, Observacio int DEFAULT 0)")
-        Ejecuta("CREATE TABLE mov_embarque (folio int, pedido int)")
+        Odb.GetField("sInstancia").SetValue(Nothing, Instancia)
+        Odb.GetField("sUsuario").SetValue(Nothing, "sa")
+        Odb.GetField("sPassword").SetValue(Nothing, "Prueba.01")
+        Odb.GetField("sTipoSistema").SetValue(Nothing, "LORLEREL I COMERCIAL")
+        Odb.GetMethod("CreaConnection").Invoke(Nothing, {nombre, "LORLEREL I COMERCIAL"})
+        For Each tabla As String In {"seguimientoC", "mov_embarqueC", "cat_unidadesC", "tblconceptostkC"}
+            Ejecuta(New System.Resources.ResourceManager("COMERCIAL.Resources", Odb.Assembly).GetString(tabla))
+        Next
         Return nombre
     End Function
 
+    Private Shared Function Conexion() As String
+        Return "Data Source=" & Instancia & ";Initial Catalog=" & CStr(Odb.GetField("ruta").GetValue(Nothing)) & ";User Id=sa;Password=Prueba.01"
+    End Function
+
     Private Shared Sub Ejecuta(ByVal sql As String)
-        Using cn As New SqlConnection(OdbConnection.getConnectionSQL.ConnectionString)
+        Using cn As New SqlConnection(Conexion())
             cn.Open()
             Using cmd As New SqlCommand(sql, cn)
                 cmd.ExecuteNonQuery()
@@ -33,7 +40,7 @@ Public Class SalesFormsTests
     End Sub
 
     Private Shared Function Valor(ByVal sql As String) As Object
-        Using cn As New SqlConnection(OdbConnection.getConnectionSQL.ConnectionString)
+        Using cn As New SqlConnection(Conexion())
             cn.Open()
             Using cmd As New SqlCommand(sql, cn)
                 Return cmd.ExecuteScalar()
@@ -51,7 +58,7 @@ Public Class SalesFormsTests
 
     Private Shared Sub Pedido(ByVal id As Integer, ByVal folio As Integer, ByVal cliente As String)
         Ejecuta("INSERT INTO admDocumentos (CIDDOCUMENTO, CFOLIO, CIDDOCUMENTODE, CRAZONSOCIAL, CUNIDADESPENDIENTES, CTOTAL) VALUES (" & id & ", " & folio & ", 2, '" & cliente & "', 5, 100)")
-        Ejecuta("INSERT INTO Seguimiento (cfolio, Estado) VALUES (" & folio & ", 10)")
+        Ejecuta("INSERT INTO seguimiento (cfolio, ESTADO, tipodoc, serie, Observacio) VALUES (" & folio & ", 10, 'P', '', 0)")
     End Sub
 
     ' M31003 "Cerrar Pedidos": the ticked order is closed and leaves the list; the other stays open.
@@ -66,8 +73,8 @@ Public Class SalesFormsTests
             Assert.Equal(2, rejilla.RowCount)
             rejilla.Rows(0).Cells("colCerrar").Value = True
             Boton(f, "tsbAceptar").PerformClick()
-            Assert.Equal(99, CInt(Valor("SELECT Observacio FROM Seguimiento WHERE cfolio=101")))
-            Assert.Equal(0, CInt(Valor("SELECT Observacio FROM Seguimiento WHERE cfolio=102")))
+            Assert.Equal(99, CInt(Valor("SELECT Observacio FROM seguimiento WHERE cfolio=101")))
+            Assert.Equal(0, CInt(Valor("SELECT Observacio FROM seguimiento WHERE cfolio=102")))
             Assert.Equal(1, rejilla.RowCount)
             f.Close()
         End Using
@@ -92,9 +99,7 @@ Public Class SalesFormsTests
     <Fact>
     Public Sub UnidadesDeTransporte_AltaGuardaLaUnidad()
         Empresa("EmbUnidades")
-        Ejecuta("CREATE TABLE tblconceptostk (Ident int, Clave varchar(60) DEFAULT '', Descrip varchar(100), Depto varchar(60) DEFAULT '', ctipodoc int, Edo int DEFAULT 0)")
         Ejecuta("INSERT INTO tblconceptostk (Ident, Descrip, ctipodoc) VALUES (1, 'ACTIVO', 30)")
-        Ejecuta("CREATE TABLE cat_unidades (Unidad int, Nombre varchar(60), Placas varchar(20), Nocircula int, Estado int)")
         Using f As New FrmEmb03()
             f.Show()
             Boton(f, "tstNuevo").PerformClick()
