@@ -318,5 +318,15 @@ Partial Public Class FrmEmb01
         IClsLlenaControl.Mensaje(LblInfo, picMsg, "")
     End Sub
 
+    Private Sub TxtCodUni_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles TxtCodUni.KeyPress
+        IClsLlenaControl.Enteros(e, TxtCodUni, 10)
+    End Sub
+
+    Private Sub TxtCodUni_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs) Handles TxtCodUni.KeyUp
+        If e.KeyCode = Windows.Forms.Keys.Enter Then
+            despliega()
+        End If
+    End Sub
+
 End Class
 End Namespace
