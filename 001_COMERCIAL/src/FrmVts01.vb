@@ -76,6 +76,19 @@ Partial Public Class FrmVts01
     ''' </summary>
     Public bandera As Byte = 0
     ''' <summary>
+    ''' The form's state in bandera: 0 once the tables are loaded, 1 while they reload.
+    ''' </summary>
+    Private Enum TipoOperacion As Byte
+        Nuevo = 0
+        Actualiza = 1
+    End Enum
+    ''' <summary>
+    ''' The host's document type of the orders this form releases (ciddocum02 = 2, sales orders).
+    ''' </summary>
+    Private Enum DocumentosMgw
+        PedidoVtas = 2
+    End Enum
+    ''' <summary>
     ''' These arrays have no bounds until sized with ReDim or assigned; reading them before that
     ''' throws a NullReferenceException.
     ''' </summary>
