@@ -13,7 +13,7 @@ Partial Public Class FrmEmb01
         If txtCliente.Text <> "" Then
             Dim codigoCliente As Long
             If Not Long.TryParse(txtCliente.Text.Trim, NumberStyles.Integer, CultureInfo.InvariantCulture, codigoCliente) OrElse IClsDevuelveDts.DevuelveBand("Ccodigoc01", "mgw10002", "WHERE Ccodigoc01 = " & codigoCliente.ToString(CultureInfo.InvariantCulture)) = 0 Then
-                IClsLlenaControl.Mensaje(LblInfo, picMsg, "El código de cliente no existe", MensajeError)
+                IClsLlenaControl.Mensaje(LblInfo, picMsg, "El código de cliente no existe", MENSAJE_ERROR)
                 picMsg.Focus()
             Else
                 dtCliente = IClsDevuelveDts.DevuelveDTS("Cidclien01,Crazonso01", "mgw10002", "WHERE Ccodigoc01 = " & codigoCliente.ToString(CultureInfo.InvariantCulture), 0).Tables(0)
@@ -36,7 +36,7 @@ Partial Public Class FrmEmb01
 
             If txtProducto.Text <> "" Then
                 If IClsDevuelveDts.DevuelveBand("Ccodigop01", "mgw10005", "WHERE Ccodigop01 = '" & txtProducto.Text.Replace("'", "''") & "'") = 0 Then
-                    IClsLlenaControl.Mensaje(LblInfo, picMsg, "El código de cliente no existe", MensajeError)
+                    IClsLlenaControl.Mensaje(LblInfo, picMsg, "El código de cliente no existe", MENSAJE_ERROR)
                     picMsg.Focus()
                 Else
                     dtProducto = IClsDevuelveDts.DevuelveDTS("Cidprodu01,Cnombrep01", "mgw10005", "WHERE Ccodigop01 = '" & txtProducto.Text.Replace("'", "''") & "'", 0).Tables(0)
