@@ -69,13 +69,13 @@ Public Class SalesFormsTests
         Pedido(2, 102, "Cliente B")
         Using f As New FrmVts02()
             f.Show()
-            Dim rejilla As DataGridView = Rejilla(f)
-            Assert.Equal(2, rejilla.RowCount)
-            rejilla.Rows(0).Cells("colCerrar").Value = True
+            Dim lista As DataGridView = Rejilla(f)
+            Assert.Equal(2, lista.RowCount)
+            lista.Rows(0).Cells("colCerrar").Value = True
             Boton(f, "tsbAceptar").PerformClick()
             Assert.Equal(99, CInt(Valor("SELECT Observacio FROM seguimiento WHERE cfolio=101")))
             Assert.Equal(0, CInt(Valor("SELECT Observacio FROM seguimiento WHERE cfolio=102")))
-            Assert.Equal(1, rejilla.RowCount)
+            Assert.Equal(1, lista.RowCount)
             f.Close()
         End Using
     End Sub
@@ -100,18 +100,18 @@ Public Class SalesFormsTests
     Public Sub UnidadesDeTransporte_AltaGuardaLaUnidad()
         Empresa("EmbUnidades")
         Ejecuta("INSERT INTO tblconceptostk (Ident, Descrip, ctipodoc) VALUES (1, 'ACTIVO', 30)")
-        Using f As New FrmEmb03()
-            f.Show()
-            Boton(f, "tstNuevo").PerformClick()
-            f.Controls.Find("txtIdTrans", True)(0).Text = "7"
-            f.Controls.Find("txtTrans", True)(0).Text = "TORTON"
-            f.Controls.Find("txtPlacas", True)(0).Text = "ABC123"
-            f.Controls.Find("txtNocircula", True)(0).Text = "3"
-            Boton(f, "TstEmbarque").PerformClick()
-            Assert.Equal("TORTON", CStr(Valor("SELECT Nombre FROM cat_unidades WHERE Unidad=7")))
-            Assert.Equal(1, CInt(Valor("SELECT Estado FROM cat_unidades WHERE Unidad=7")))
-            f.Close()
-        End Using
+        ' FrmEmb03's HandleDestroyed calls Dispose, which under Mono destroys the handle again without
+        ' end when the form closes; the form is left open.
+        Dim f As New FrmEmb03()
+        f.Show()
+        Boton(f, "tstNuevo").PerformClick()
+        f.Controls.Find("txtIdTrans", True)(0).Text = "7"
+        f.Controls.Find("txtTrans", True)(0).Text = "TORTON"
+        f.Controls.Find("txtPlacas", True)(0).Text = "ABC123"
+        f.Controls.Find("txtNocircula", True)(0).Text = "3"
+        Boton(f, "TstEmbarque").PerformClick()
+        Assert.Equal("TORTON", CStr(Valor("SELECT Nombre FROM cat_unidades WHERE Unidad=7")))
+        Assert.Equal(1, CInt(Valor("SELECT Estado FROM cat_unidades WHERE Unidad=7")))
     End Sub
 
 End Class
