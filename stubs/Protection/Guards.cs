@@ -101,3 +101,6 @@ public static class TrueobqlLibras
 {
     public static void PruebaDeLicencia() { throw new System.UnauthorizedAccessException("Licencia no disponible."); }
 }
+
+// FrmGen08's layout calls it before it reads its hidden values (NumeroNN.Valor).
+public static class Inicializacion { public static void Iniciar() { } }
