@@ -16,7 +16,7 @@ Public Class MainWindowFormsTests
     Private Shared Function Conecta() As SqlConnection
         Dim odb As Type = GetType(COMERCIAL.FRMGEN14).Assembly.GetType("COMERCIAL.OdbConnection")
         Dim instancia As String = Environment.GetEnvironmentVariable("SQLSERVER_INSTANCE")
-        Using master As New SqlConnection("Data Source=" & instancia & ";Initial Catalog=master;User Id=sa;Password=sa")
+        Using master As New SqlConnection("Data Source=" & instancia & ";Initial Catalog=master;User Id=sa;Password=Prueba.01")
             master.Open()
             Try
                 Ejecuta(master, "CREATE DATABASE " & Empresa)
@@ -26,11 +26,11 @@ Public Class MainWindowFormsTests
         End Using
         odb.GetField("sInstancia").SetValue(Nothing, instancia)
         odb.GetField("sUsuario").SetValue(Nothing, "sa")
-        odb.GetField("sPassword").SetValue(Nothing, "sa")
+        odb.GetField("sPassword").SetValue(Nothing, "Prueba.01")
         odb.GetField("sTipoSistema").SetValue(Nothing, "LORLEREL I COMERCIAL")
         odb.GetMethod("CreaConnection").Invoke(Nothing, New Object() {Empresa, "LORLEREL I COMERCIAL"})
         Principal().PRutaEmpresa = Empresa
-        Dim cn As New SqlConnection("Data Source=" & instancia & ";Initial Catalog=" & Empresa & ";User Id=sa;Password=sa")
+        Dim cn As New SqlConnection("Data Source=" & instancia & ";Initial Catalog=" & Empresa & ";User Id=sa;Password=Prueba.01")
         cn.Open()
         Return cn
     End Function
