@@ -2,7 +2,7 @@ Namespace COMERCIAL
 Partial Public Class FrmAlm05
     Inherits System.Windows.Forms.Form
 
-    Private Sub tsbagregar_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub tsbagregar_Click(sender As System.Object, e As System.EventArgs) Handles tsbExisten.Click
         Dim oledbDr As DataTable
         Dim bSatisfactorio As Integer
 
@@ -210,7 +210,7 @@ Partial Public Class FrmAlm05
     ''' <summary>
     ''' Messages move focus to picMsg, so leaving it clears the message.
     ''' </summary>
-    Private Sub picMsg_LostFocus(sender As Object, e As System.EventArgs)
+    Private Sub picMsg_LostFocus(sender As Object, e As System.EventArgs) Handles picMsg.LostFocus
         ICLSLlenacontrol.Mensaje(LblInfo, picMsg, "")
     End Sub
 

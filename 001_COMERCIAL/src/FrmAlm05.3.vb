@@ -6,7 +6,7 @@ Namespace COMERCIAL
 Partial Public Class FrmAlm05
     Inherits Form
 
-    Private Sub tsbElimina_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsbElimina_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbGenera.Click
         Dim dtSalidas As DataTable
         Dim dtLotes As DataTable
         Dim dtDestino As DataTable

@@ -50,7 +50,7 @@ Partial Public Class FrmAlm05
     ''' present in lSustitutos. Rows of any other colour ignore clicks, and header clicks (RowIndex
     ''' -1) are skipped.
     ''' </summary>
-    Private Sub dgvExistencias_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgvExistencias_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvExistencias.CellClick
         If e.RowIndex < 0 Then Exit Sub
         Dim oSustituto As New cSustitutos
         If dgvExistencias.Rows(e.RowIndex).DefaultCellStyle.BackColor = Color.SkyBlue Then
@@ -87,11 +87,11 @@ Partial Public Class FrmAlm05
         End If
     End Sub
 
-    Private Sub tsbGuardar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsbGuardar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbGuardar.Click
 
     End Sub
 
-    Private Sub btnOrdProd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnOrdProd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOrdProd.Click
         Try
             llenarTablas()
             IClsConfiguraControl.BuscaF3(txtOrdProd, 0, 1, dtOrdProd)
@@ -144,6 +144,89 @@ Partial Public Class FrmAlm05
         Catch ex As Exception
             ' Any failure only shows its message, and the grid may be left cleared or partly
             ' filled.
+            MessageBox.Show(ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Creates the helper objects and lists that FrmAlm05.vb declares without New, and opens the
+    ''' form clear, as the menu item "Movimientos en automático" shows it.
+    ''' </summary>
+    Private Sub FrmAlm05_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        IClsConfiguraControl = New CLSConfiguraControl
+        ICLSLlenacontrol = New CLSLlenaControl
+        iclsDevuelveDts = New CLSdevuelveDts
+        iclsFuncionesTk = New ClsFuncionesTK
+        iclsManttoTablas = New ClsManttoTablas
+        iclsFuncionesSDK = New ClsFuncionesSDK
+        lIdentMov = New List(Of Integer)
+        lSustitutos = New List(Of cSustitutos)
+        IClsConfiguraControl.InicializaForm(Me, "Movimientos en automático")
+        tsbNuevo_Click(sender, e)
+    End Sub
+
+    ''' <summary>
+    ''' Fills dtOrdProd, the list of open orders that btnOrdProd's search offers, the same way
+    ''' FrmAmp01 fills it.
+    ''' </summary>
+    Private Sub llenarTablas()
+        Try
+            Dim s As String = Nothing
+            Dim dtOrdProd2 As DataTable
+
+            If OdbConnection.sTipoSistema = "AdminPAQ" Then
+                dtMovimientos = iclsDevuelveDts.DevuelveDTS("ALLTRIM(STR(orden))+ALLTRIM(folio) as lote,M.Ccodigop01,M.Cnombrep01,P.codigo,P.Cantidad,P.salida_act,U.Cdesplie01,P.ident,P.Idprodu01,P.Padre,M.Cidunida01,P.Unidad,P.Sufijo", "Planea_Produccion as P INNER JOIN MGW10005 as M ON P.Idprodu01=M.Cidprodu01 INNER JOIN Mgw10026 as U ON P.unidad=U.Cidunidad", "WHERE Ctipopro01 <> 2").Tables("Prod")
+            ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
+                dtMovimientos = iclsDevuelveDts.DevuelveDTS("STR(orden)+folio as lote,Ccodigoproducto,Cnombreproducto,codigo,Cantidad,salida_act,CDESPLIEGUE,ident,Idprodu01,Padre,CIDUNIDADBASE,Unidad,Sufijo", "Planea_Produccion INNER JOIN admProductos ON Planea_Produccion.Idprodu01=admProductos.Cidproducto INNER JOIN admUnidadesMedidaPeso ON Planea_Produccion.unidad=admUnidadesMedidaPeso.Cidunidad", "WHERE CTIPOPRODUCTO != 2").Tables("Prod")
+            Else
+                dtMovimientos = iclsDevuelveDts.DevuelveDTS("STR(orden)+folio as lote,ProductKey,ProductName,codigo,Cantidad,salida_act,ItemValue,ident,Idprodu01,Padre,ComboID,Unidad,Sufijo", "Planea_Produccion INNER JOIN orgProduct ON Planea_Produccion.Idprodu01=orgProduct.ProductID INNER JOIN engRefCombo ON Planea_Produccion.unidad=engRefCombo.ComboID", "where ProductTypeID<>4").Tables("Prod")
+            End If
+
+            If chkPlanea.Checked Then
+                If OdbConnection.sTipoSistema = "AdminPAQ" Then
+                    dtOrdProd = iclsDevuelveDts.DevuelveDTS("IIF(seriedoc='', allTRIM(STR(PP.orden)) + allTRIM(folio) + '->' + PP.tipodoc,allTRIM(STR(PP.orden)) + allTRIM(folio) + '->' + allTRIM(PP.tipodoc)+'_'+allTRIM(seriedoc)) as lote ", "Planea_Produccion as PP INNER JOIN Mgw10008 ON (PP.orden =Mgw10008.cfolio AND pp.seriedoc=Mgw10008.cseriedo01) INNER JOIN seguimiento ON (PP.orden = seguimiento.cfolio and PP.tipodoc=seguimiento.tipodoc and PP.seriedoc=seguimiento.serie and val(SUBSTR(folio,2,2))=seguimiento.partida)", "WHERE padre='0' AND PP.serie=1 AND Cancel_vir=.F. and mgw10008.CIDCONCE01=" & sIdConcep & " AND mgw10008.ccancelado =0 AND mgw10008.cunidade01 > 0 and seguimiento.estado>=21 and PP.tipodoc='P' and PP.tipodoc=seguimiento.tipodoc and bcierrecos=.F. order by orden").Tables("OrdProd")
+                    dtOrdProd2 = iclsDevuelveDts.DevuelveDTS("IIF(seriedoc='', allTRIM(STR(orden)) + allTRIM(folio) + '->' + PP.tipodoc, allTRIM(STR(orden)) + allTRIM(folio) + '->' + allTRIM(PP.tipodoc)+'_'+allTRIM(seriedoc)) as lote ", "Planea_Produccion PP inner join seguimiento S on (PP.orden=s.cfolio and PP.tipodoc=s.tipodoc and PP.SERIEDOC=s.SERIE and val(SUBSTR(PP.folio,2,2))=s.partida)", "WHERE PP.tipodoc='OP' and s.estado>=21 and padre='0' AND PP.serie=1 AND Cancel_vir=.F. and bcierrecos=.F. ").Tables("DtOrdProd")
+                ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
+                    dtOrdProd = iclsDevuelveDts.DevuelveDTS("CASE WHEN (seriedoc=NULL or seriedoc='') THEN LTRIM(RTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(PP.tipodoc)) ELSE LTRIM(RTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(PP.tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END as lote", "Planea_Produccion PP INNER JOIN admDocumentos ON (PP.orden =admDocumentos.CFOLIO and CSERIEDOCUMENTO=pp.SERIEDOC) INNER JOIN seguimiento ON (PP.orden = seguimiento.cfolio and PP.tipodoc=seguimiento.tipodoc and PP.seriedoc=seguimiento.serie and cast(SUBSTRING(pp.folio,2,2) as int)=seguimiento.PARTIDA )", "WHERE padre='0' AND PP.serie=1 AND Cancel_vir=0 and admDocumentos.CIDCONCEPTODOCUMENTO=" & sIdConcep & " AND admDocumentos.ccancelado =0 AND admDocumentos.CUNIDADESPENDIENTES > 0 and seguimiento.estado>=21 and PP.tipodoc='P' and PP.tipodoc=seguimiento.tipodoc and bcierrecos=0 order by orden").Tables("OrdProd")
+                    dtOrdProd2 = iclsDevuelveDts.DevuelveDTS("CASE WHEN (seriedoc=NULL or seriedoc='') THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+LTRIM(RTRIM(pp.tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+LTRIM(RTRIM(pp.tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END as lote", "Planea_Produccion PP inner join seguimiento S on (PP.orden=s.cfolio and PP.tipodoc=s.tipodoc and PP.SERIEDOC=s.SERIE and cast(SUBSTRING(pp.folio,2,2) as int)=s.PARTIDA)", "WHERE PP.tipodoc='OP' and padre='0' AND pp.serie=1 and s.estado>=21 AND Cancel_vir=0 and bcierrecos=0").Tables("DtOrdProd")
+                Else
+                    dtOrdProd = iclsDevuelveDts.DevuelveDTS("LTRIM(RTRIM(STR(PP.orden)+PP.folio))+'->'+LTRIM(RTRIM(PP.tipodoc)) as lote",
+                                                            "Planea_Produccion PP INNER JOIN docDocument doc ON PP.orden = doc.DocumentID INNER JOIN seguimiento ON PP.orden = seguimiento.cfolio",
+                                                            "WHERE PP.padre='0' AND PP.serie=1 AND PP.Cancel_vir=0 AND doc.DocumentTypeID = 40 AND " &
+                                                            "doc.CancelledOn is NULL AND doc.StatusDeliveryID = 3 AND " &
+                                                            "seguimiento.estado>=21 AND PP.tipodoc='P' AND PP.tipodoc=seguimiento.tipodoc AND PP.bcierrecos=0 AND " &
+                                                            "doc.OwnedBusinessEntityID = " & OdbConnection.iIdEmpresa & " order by PP.orden").Tables("OrdProd")
+                    dtOrdProd2 = iclsDevuelveDts.DevuelveDTS("RTRIM(LTRIM(STR(orden)+folio))+'->'+LTRIM(RTRIM(pp.tipodoc)) as lote", "Planea_Produccion PP inner join seguimiento S on (PP.orden = s.cfolio and PP.tipodoc=s.tipodoc and PP.SERIEDOC=s.SERIE and cast(SUBSTRING(pp.folio,2,2) as int)=s.PARTIDA)", "WHERE PP.tipodoc='OP' and padre='0' AND pp.serie=1 and s.estado>=21 AND Cancel_vir=0 and bcierrecos=0").Tables("DtOrdProd")
+                End If
+            Else
+                If OdbConnection.sTipoSistema = "AdminPAQ" Then
+                    dtOrdProd = iclsDevuelveDts.DevuelveDTS("IIF (seriedoc='', allTRIM(STR(orden)) + allTRIM(folio) + '->' + PP.tipodoc, allTRIM(STR(orden)) + allTRIM(folio) + '->' + ALLTRIM(PP.tipodoc)+'_'+ALLTRIM(seriedoc)) as lote ", "Planea_Produccion as PP INNER JOIN Mgw10008 ON (PP.orden =Mgw10008.cfolio and PP.seriedoc=mgw10008.cseriedo01) INNER JOIN seguimiento ON (PP.orden = seguimiento.cfolio and PP.tipodoc=seguimiento.tipodoc and PP.seriedoc=seguimiento.serie and val(SUBSTR(folio,2,2))=seguimiento.partida)", "WHERE padre='0' AND PP.serie=1 AND Cancel_vir=.F. and mgw10008.CIDCONCE01 =" & sIdConcep & " AND mgw10008.ccancelado =0 AND mgw10008.cunidade01 > 0 and (seguimiento.estado=20 or seguimiento.estado=22) and PP.tipodoc='P' and PP.tipodoc=seguimiento.tipodoc and bcierrecos=.F. order by orden").Tables("OrdProd")
+                    dtOrdProd2 = iclsDevuelveDts.DevuelveDTS("IIF (seriedoc='', allTRIM(STR(orden)) + allTRIM(folio) + '->' + PP.tipodoc, allTRIM(STR(orden)) + allTRIM(folio) + '->' + ALLTRIM(PP.tipodoc)+'_'+ALLTRIM(seriedoc)) as lote ", "Planea_Produccion PP inner join seguimiento S on (PP.orden=S.cfolio and PP.tipodoc=s.tipodoc and PP.SERIEDOC=s.SERIE and val(SUBSTR(PP.folio,2,2))=s.partida)", "WHERE PP.tipodoc='OP' and (s.estado=21 or s.estado=22) and padre='0' AND PP.serie=1 AND Cancel_vir=.F. and bcierrecos=.F.").Tables("DtOrdProd")
+                ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
+                    dtOrdProd = iclsDevuelveDts.DevuelveDTS("CASE WHEN (seriedoc=NULL or seriedoc='') THEN LTRIM(RTRIM(STR(orden)+folio))+'->'+LTRIM(RTRIM(PP.tipodoc)) ELSE LTRIM(RTRIM(STR(orden)+folio))+'->'+LTRIM(RTRIM(PP.tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END as lote", "Planea_Produccion PP INNER JOIN admDocumentos ON (PP.orden =admDocumentos.CFOLIO and PP.SERIEDOC=admDocumentos.CSERIEDOCUMENTO) INNER JOIN seguimiento ON (PP.orden = seguimiento.cfolio and PP.tipodoc=seguimiento.tipodoc and PP.seriedoc=seguimiento.serie and cast(SUBSTRING(pp.folio,2,2) as int)=seguimiento.PARTIDA)", "WHERE padre='0' AND PP.serie=1 AND Cancel_vir=0 and admDocumentos.CIDCONCEPTODOCUMENTO =" & sIdConcep & " AND admDocumentos.ccancelado =0 AND admDocumentos.CUNIDADESPENDIENTES > 0 and (seguimiento.estado=20 or seguimiento.estado=22) and PP.tipodoc='P' and (PP.tipodoc=seguimiento.tipodoc and PP.SERIEDOC=seguimiento.SERIE) and bcierrecos=0 order by orden").Tables("OrdProd")
+                    dtOrdProd2 = iclsDevuelveDts.DevuelveDTS("CASE WHEN (seriedoc=NULL or seriedoc='') THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+LTRIM(RTRIM(pp.tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+LTRIM(RTRIM(pp.tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END as lote", "Planea_Produccion PP inner join seguimiento S on (PP.orden=S.cfolio and  PP.tipodoc=s.tipodoc and PP.SERIEDOC=s.SERIE and cast(SUBSTRING(pp.folio,2,2) as int)=s.PARTIDA)", "WHERE PP.tipodoc='OP' and padre='0' AND pp.serie=1 and (s.estado=21 or s.estado=22) AND Cancel_vir=0 and bcierrecos=0").Tables("DtOrdProd")
+                Else
+                    dtOrdProd = iclsDevuelveDts.DevuelveDTS("LTRIM(RTRIM(STR(PP.orden)+PP.folio))+'->'+LTRIM(RTRIM(PP.tipodoc)) as lote",
+                                                            "Planea_Produccion PP INNER JOIN docDocument doc ON PP.orden = doc.DocumentID INNER JOIN seguimiento ON PP.orden = seguimiento.cfolio",
+                                                            "WHERE PP.padre='0' AND PP.serie=1 AND PP.Cancel_vir=0 AND doc.DocumentTypeID = 40 AND " &
+                                                            "doc.CancelledOn is NULL AND doc.StatusDeliveryID = 3 AND " &
+                                                            "seguimiento.estado<>22 AND PP.tipodoc='P' AND PP.tipodoc=seguimiento.tipodoc AND PP.bcierrecos=0 AND " &
+                                                            "doc.OwnedBusinessEntityID = " & OdbConnection.iIdEmpresa & " order by PP.orden").Tables("OrdProd")
+                    dtOrdProd2 = iclsDevuelveDts.DevuelveDTS("RTRIM(LTRIM(STR(orden)+folio))+'->'+LTRIM(RTRIM(pp.tipodoc)) as lote",
+                                                             "Planea_Produccion PP inner join seguimiento S on (PP.tipodoc=s.tipodoc and PP.SERIEDOC=s.SERIE)",
+                                                             "WHERE PP.tipodoc='OP' and padre='0' AND pp.serie=1 and s.estado<>22 AND Cancel_vir=0 and bcierrecos=0").Tables("OrdProd")
+                End If
+            End If
+
+            For i As Integer = 0 To dtOrdProd2.Rows.Count - 1
+                dtOrdProd.Rows.Add(dtOrdProd2.Rows(i).ItemArray)
+            Next
+
+            Dim dtTemSC As DataTable = iclsDevuelveDts.DevuelveDTS("DISTINCT RTRIM(LTRIM(STR(orden))) + RTRIM(LTRIM(folio)) as lote", "Planea_Produccion", "WHERE folio like 'X%' AND padre='0' AND estado=0").Tables("OrdProd")
+            For i As Integer = 0 To dtTemSC.Rows.Count - 1
+                dtOrdProd.Rows.Add(dtTemSC.Rows(i).ItemArray)
+            Next
+        Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
     End Sub

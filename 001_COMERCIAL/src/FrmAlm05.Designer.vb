@@ -27,6 +27,7 @@ Partial Class FrmAlm05
         Dim DataGridViewCellStyle25 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim DataGridViewCellStyle19 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Me.pnlMsg = New System.Windows.Forms.Panel()
+        Me.colIdComponent = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.ProgressBar1 = New System.Windows.Forms.ProgressBar()
         Me.picMsg = New System.Windows.Forms.PictureBox()
         Me.LblInfo = New System.Windows.Forms.Label()
@@ -412,7 +413,7 @@ Partial Class FrmAlm05
         DataGridViewCellStyle1.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.dgvComponente.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle1
         Me.dgvComponente.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
-        Me.dgvComponente.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn31, Me.cSelec, Me.DataGridViewTextBoxColumn36, Me.cExist, Me.cCodigo, Me.cEstado, Me.cCantidad, Me.cReque, Me.cSolic, Me.cSelecMov})
+        Me.dgvComponente.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn31, Me.cSelec, Me.DataGridViewTextBoxColumn36, Me.cExist, Me.cCodigo, Me.cEstado, Me.cCantidad, Me.cReque, Me.cSolic, Me.cSelecMov, Me.colIdComponent})
         DataGridViewCellStyle4.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle4.BackColor = System.Drawing.SystemColors.Window
         DataGridViewCellStyle4.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -429,6 +430,12 @@ Partial Class FrmAlm05
         Me.dgvComponente.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.dgvComponente.Size = New System.Drawing.Size(577, 298)
         Me.dgvComponente.TabIndex = 1321
+        '
+        'colIdComponent
+        '
+        Me.colIdComponent.HeaderText = "colIdComponent"
+        Me.colIdComponent.Name = "colIdComponent"
+        Me.colIdComponent.Visible = False
         '
         'DataGridViewTextBoxColumn31
         '

@@ -144,7 +144,7 @@ Partial Public Class FrmAlm05
             MessageBox.Show(ex.Message)
         End Try
     End Sub
-    Private Sub tsbNuevo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsbNuevo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbNuevo.Click
 
         txtAlmEnt.Text = ""
         txtAlmSal.Text = ""
@@ -163,16 +163,16 @@ Partial Public Class FrmAlm05
         End If
     End Sub
 
-    Private Sub ToolStripButton8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton8.Click
         Me.Close()
         MyBase.Dispose()
     End Sub
 
-    Private Sub FrmAlm05_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmAlm05_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.HandleDestroyed
         Me.Close()
     End Sub
 
-    Private Sub btnAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAceptar.Click
 
         grbMovimientos.Enabled = True
         pnlMenu.Enabled = True
@@ -187,7 +187,7 @@ Partial Public Class FrmAlm05
 
     End Sub
 
-    Private Sub btnConcep_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnConcep_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConcep.Click
         Try
             If OdbConnection.sTipoSistema = "AdminPAQ" Then
                 GCampo1 = "ccodigoc01"
@@ -211,11 +211,11 @@ Partial Public Class FrmAlm05
         End Try
     End Sub
 
-    Private Sub CmbOrdPro_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CmbOrdPro_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbOrdPro.SelectedIndexChanged
 
     End Sub
 
-    Private Sub dgvComponente_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgvComponente_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvComponente.CellContentClick
         If e.ColumnIndex = 8 Then
             If dgvComponente.Item(6, e.RowIndex).Value = 0 Then
                 MsgBox("No se puede realizar el movimiento, este componente ya fue consumido en su totalidad", MsgBoxStyle.Information)
@@ -244,20 +244,20 @@ Partial Public Class FrmAlm05
             End If
         End If
     End Sub
-    Private Sub dgvComponente_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs)
+    Private Sub dgvComponente_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgvComponente.EditingControlShowing
 
         RemoveHandler e.Control.KeyPress, AddressOf Valid
         AddHandler e.Control.KeyPress, AddressOf Valid
     End Sub
 
-    Private Sub dgvComponente_CurrentCellDirtyStateChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub dgvComponente_CurrentCellDirtyStateChanged(ByVal sender As Object, ByVal e As EventArgs) Handles dgvComponente.CurrentCellDirtyStateChanged
         If dgvComponente.IsCurrentCellDirty Then
             dgvComponente.CommitEdit(DataGridViewDataErrorContexts.Commit)
         End If
 
     End Sub
 
-    Private Sub dgvComponente_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgvComponente_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvComponente.CellEndEdit
         If dgvComponente.CurrentCell.ColumnIndex = 8 Then
             If CDbl(dgvComponente.Item(11, dgvComponente.CurrentRow.Index).Value) < CDbl(dgvComponente.Item(6, dgvComponente.CurrentRow.Index).Value) Then
                 MsgBox("El valor solicitado es mayor a lo requerido", vbDefaultButton2)

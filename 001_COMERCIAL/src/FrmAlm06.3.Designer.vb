@@ -54,5 +54,18 @@ Partial Class FrmAlm06
     Friend WithEvents cConsumos As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents DataGridViewTextBoxColumn8 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents cAlmacfen As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cMateriaPrima As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cCantidadADist As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cId02 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents unidad As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cId03 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cUnidad As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cId04 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cId01 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cLote As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cUnidades As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cCantidad As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents fcaducidad As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cPlaneacion As System.Windows.Forms.DataGridViewTextBoxColumn
 End Class
 End Namespace

@@ -193,5 +193,12 @@ Partial Public Class FrmAlm06
         grbProrra.Enabled = False
     End Sub
 
+    ''' <summary>
+    ''' Clears the message bar, the same as LblInfo_LostFocus does.
+    ''' </summary>
+    Private Sub LimpiaMensajes()
+        ICLSLlenacontrol.Mensaje(LblInfo, PicMsg, "", 0)
+    End Sub
+
 End Class
 End Namespace

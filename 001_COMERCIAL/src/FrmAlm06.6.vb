@@ -5,6 +5,15 @@ Partial Public Class FrmAlm06
     Inherits System.Windows.Forms.Form
 
 
+    ''' <summary>
+    ''' Column of DgvEntradas that holds the planning id (idplanea), the same column as cPlaneacion.
+    ''' </summary>
+    Private ReadOnly Property m_siIDPlanea As Short
+        Get
+            Return cPlaneacion.Index
+        End Get
+    End Property
+
     Private Function totalDistribucion() As Double
         Dim total As Double = 0
         For i = 0 To dgvMateriaPrima.RowCount - 1

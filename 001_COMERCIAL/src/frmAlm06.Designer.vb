@@ -40,6 +40,19 @@ Partial Class FrmAlm06
         Dim DataGridViewCellStyle33 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim DataGridViewCellStyle34 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Me.pnlMsg = New System.Windows.Forms.Panel()
+        Me.cUnidad = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.cId04 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.cId01 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.cLote = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.cUnidades = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.cCantidad = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.fcaducidad = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.cPlaneacion = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.cId02 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.unidad = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.cId03 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.cMateriaPrima = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.cCantidadADist = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.PicMsg = New System.Windows.Forms.PictureBox()
         Me.LblInfo = New System.Windows.Forms.Label()
         Me.grbDocto = New System.Windows.Forms.GroupBox()
@@ -589,7 +602,7 @@ Partial Class FrmAlm06
         DataGridViewCellStyle6.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.dgvDistribucion.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle6
         Me.dgvDistribucion.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
-        Me.dgvDistribucion.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.cMP01, Me.cMP05, Me.cMP06, Me.cMP02, Me.cMP03, Me.cCostoTotal, Me.cMP04, Me.cIdMovi, Me.idDocumento, Me.cFolio})
+        Me.dgvDistribucion.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.cMP01, Me.cMP05, Me.cMP06, Me.cMP02, Me.cMP03, Me.cCostoTotal, Me.cMP04, Me.cIdMovi, Me.idDocumento, Me.cFolio, Me.cId02, Me.unidad, Me.cId03})
         DataGridViewCellStyle7.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle7.BackColor = System.Drawing.SystemColors.Window
         DataGridViewCellStyle7.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -612,6 +625,24 @@ Partial Class FrmAlm06
         Me.dgvDistribucion.RowHeadersWidth = 170
         Me.dgvDistribucion.Size = New System.Drawing.Size(934, 220)
         Me.dgvDistribucion.TabIndex = 132
+        '
+        'cId02
+        '
+        Me.cId02.HeaderText = "cId02"
+        Me.cId02.Name = "cId02"
+        Me.cId02.Visible = False
+        '
+        'unidad
+        '
+        Me.unidad.HeaderText = "unidad"
+        Me.unidad.Name = "unidad"
+        Me.unidad.Visible = False
+        '
+        'cId03
+        '
+        Me.cId03.HeaderText = "cId03"
+        Me.cId03.Name = "cId03"
+        Me.cId03.Visible = False
         '
         'cMP01
         '
@@ -815,7 +846,7 @@ Partial Class FrmAlm06
         DataGridViewCellStyle18.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.dgvMateriaPrima.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle18
         Me.dgvMateriaPrima.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
-        Me.dgvMateriaPrima.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn1, Me.DataGridViewTextBoxColumn2, Me.cAlmacen, Me.cExisten, Me.DataGridViewTextBoxColumn3, Me.cidProd})
+        Me.dgvMateriaPrima.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn1, Me.DataGridViewTextBoxColumn2, Me.cAlmacen, Me.cExisten, Me.DataGridViewTextBoxColumn3, Me.cidProd, Me.cMateriaPrima, Me.cCantidadADist})
         DataGridViewCellStyle19.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle19.BackColor = System.Drawing.SystemColors.Window
         DataGridViewCellStyle19.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -838,6 +869,18 @@ Partial Class FrmAlm06
         Me.dgvMateriaPrima.RowHeadersWidth = 170
         Me.dgvMateriaPrima.Size = New System.Drawing.Size(697, 183)
         Me.dgvMateriaPrima.TabIndex = 131
+        '
+        'cMateriaPrima
+        '
+        Me.cMateriaPrima.HeaderText = "cMateriaPrima"
+        Me.cMateriaPrima.Name = "cMateriaPrima"
+        Me.cMateriaPrima.Visible = False
+        '
+        'cCantidadADist
+        '
+        Me.cCantidadADist.HeaderText = "cCantidadADist"
+        Me.cCantidadADist.Name = "cCantidadADist"
+        Me.cCantidadADist.Visible = False
         '
         'DataGridViewTextBoxColumn1
         '
@@ -1286,7 +1329,7 @@ Partial Class FrmAlm06
         DataGridViewCellStyle31.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.DgvEntradas.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle31
         Me.DgvEntradas.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
-        Me.DgvEntradas.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.codigo, Me.descrip, Me.cant, Me.Column4, Me.Column5, Me.Column6, Me.Column18, Me.almacen, Me.Column23, Me.ctipo, Me.cseries, Me.cReserv2, Me.cObserv1})
+        Me.DgvEntradas.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.codigo, Me.descrip, Me.cant, Me.Column4, Me.Column5, Me.Column6, Me.Column18, Me.almacen, Me.Column23, Me.ctipo, Me.cseries, Me.cReserv2, Me.cObserv1, Me.cUnidad, Me.cId04, Me.cId01, Me.cLote, Me.cUnidades, Me.cCantidad, Me.fcaducidad, Me.cPlaneacion})
         DataGridViewCellStyle32.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle32.BackColor = System.Drawing.SystemColors.Window
         DataGridViewCellStyle32.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -1310,6 +1353,54 @@ Partial Class FrmAlm06
         Me.DgvEntradas.RowHeadersWidth = 85
         Me.DgvEntradas.Size = New System.Drawing.Size(2422, 300)
         Me.DgvEntradas.TabIndex = 73
+        '
+        'cUnidad
+        '
+        Me.cUnidad.HeaderText = "cUnidad"
+        Me.cUnidad.Name = "cUnidad"
+        Me.cUnidad.Visible = False
+        '
+        'cId04
+        '
+        Me.cId04.HeaderText = "cId04"
+        Me.cId04.Name = "cId04"
+        Me.cId04.Visible = False
+        '
+        'cId01
+        '
+        Me.cId01.HeaderText = "cId01"
+        Me.cId01.Name = "cId01"
+        Me.cId01.Visible = False
+        '
+        'cLote
+        '
+        Me.cLote.HeaderText = "cLote"
+        Me.cLote.Name = "cLote"
+        Me.cLote.Visible = False
+        '
+        'cUnidades
+        '
+        Me.cUnidades.HeaderText = "cUnidades"
+        Me.cUnidades.Name = "cUnidades"
+        Me.cUnidades.Visible = False
+        '
+        'cCantidad
+        '
+        Me.cCantidad.HeaderText = "cCantidad"
+        Me.cCantidad.Name = "cCantidad"
+        Me.cCantidad.Visible = False
+        '
+        'fcaducidad
+        '
+        Me.fcaducidad.HeaderText = "fcaducidad"
+        Me.fcaducidad.Name = "fcaducidad"
+        Me.fcaducidad.Visible = False
+        '
+        'cPlaneacion
+        '
+        Me.cPlaneacion.HeaderText = "cPlaneacion"
+        Me.cPlaneacion.Name = "cPlaneacion"
+        Me.cPlaneacion.Visible = False
         '
         'codigo
         '
