@@ -99,7 +99,7 @@ Partial Public Class FrmAlm06
         End If
     End Sub
 
-    Private Sub FrmAlm06_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmAlm06_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         grb01.Enabled = False
         grb02.Enabled = False
         IClsConfiguraControl.InicializaForm(Me, "Distribución de Inventario ->>Salidas")
