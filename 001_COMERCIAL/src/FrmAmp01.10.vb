@@ -149,7 +149,7 @@ Partial Public Class FrmAmp01
                             Requerido = salpro - devolusalpro
                         End If
                         If i2 = 0 Then
-                            DgvComponente.Item(colReservado.Index, DgvComponente.RowCount - 1).Value = "SP"
+                            DgvComponente.Item(cReserv.Index, DgvComponente.RowCount - 1).Value = "SP"
                         End If
                         If sMovimiento = "Salida" Then
                             ValExiste = FormatNumber(iclsFuncionesTk.ExistenciasAdmin(dtablapsustitutos(i2).Item("Ccodigo3").ToString.Trim, filtro2), iDecimal, TriState.True, TriState.False, TriState.False)
@@ -193,7 +193,7 @@ Partial Public Class FrmAmp01
                 End If
                 If sMovimiento = "Salida" Then
                     If NumProdR(i1).Item("seccion").ToString.Trim = "4" Then
-                        DgvComponente.Item(colCodigoBarra.Index, DgvComponente.RowCount - 1).Value = "P-Mz" & i1
+                        DgvComponente.Item(Column17.Index, DgvComponente.RowCount - 1).Value = "P-Mz" & i1
                         Dim prcmDtsa As DataTable
                         If sSerie = "1" Then
                             If OdbConnection.sTipoSistema = "AdminPAQ" Then

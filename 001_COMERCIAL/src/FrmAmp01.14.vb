@@ -202,5 +202,262 @@ Partial Public Class FrmAmp01
     Private Sub dgvDevCapas_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvDevCapas.GotFocus
 
     End Sub
+    ''' <summary>
+    ''' Opens the form for the movement the menu chose: M33002 sets tipoMovimiento "Salida"
+    ''' (issue of materials to an order), M33001 "Entrada" (their return).
+    ''' </summary>
+    Private Sub FrmAmp01_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        sMovimiento = OdbConnection.tipoMovimiento
+        iDecimal = OdbConnection.iDecimalesUnidades
+        If sMovimiento = "Salida" Then
+            IClsConfiguraControl.InicializaForm(Me, "Insumos ->> Salidas")
+        Else
+            IClsConfiguraControl.InicializaForm(Me, "Insumos ->> Devoluciones")
+        End If
+        tsbNuevo_Click(sender, e)
+    End Sub
+
+    Private Sub tsbNuevo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbNuevo.Click
+        TxtTipo.Clear()
+        txtCodConcep.Clear()
+        txtDesConcep.Clear()
+        CmbOrdPro.Items.Clear()
+        CmbOrdPro.Text = ""
+        TxtCodigo.Clear()
+        DgvComponente.Rows.Clear()
+        DgvEntradas.Rows.Clear()
+        lSustitutos.Clear()
+        sIdConcep = ""
+        serie = ""
+        ICLSLlenacontrol.Mensaje(lblInfo, picMsg, "", 0)
+    End Sub
+
+    Private Sub ToolStripButton8_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton8.Click
+        Me.Close()
+    End Sub
+
+    Private Sub btnMovimiento_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnMovimiento.Click
+        buscaTipo()
+    End Sub
+
+    Private Sub btnProd_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnProd.Click
+        buscarConcepto()
+    End Sub
+
+    Private Sub btnComponente_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnComponente.Click
+        Button3_Click(sender, e)
+    End Sub
+
+    ''' <summary>
+    ''' The movement type is the concept of the document: the same search as the concept field.
+    ''' </summary>
+    Private Sub buscaTipo()
+        buscarConcepto()
+        TxtTipo.Text = txtDesConcep.Text
+    End Sub
+
+    ''' <summary>
+    ''' F3 over the host's concepts of the movement's document type (32 entries, 33 issues). The
+    ''' chosen concept gives sIdConcep and serie, its warehouse gives idAlmacen, and the open
+    ''' orders of that concept fill CmbOrdPro.
+    ''' </summary>
+    Private Sub buscarConcepto()
+        Try
+            If OdbConnection.sTipoSistema = "AdminPAQ" Then
+                OdbConnection.GCampo1 = "Ccodigoc01"
+                OdbConnection.GCampo2 = "Cnombrec01"
+                OdbConnection.Gtabla = "Mgw10006"
+                OdbConnection.GCampo3 = "Cidconce01"
+                OdbConnection.GCondicion = If(sMovimiento = "Salida", "WHERE Ciddocum01 = 33 AND ", "WHERE Ciddocum01 = 32 AND ")
+            Else
+                OdbConnection.GCampo1 = "CCODIGOCONCEPTO"
+                OdbConnection.GCampo2 = "CNOMBRECONCEPTO"
+                OdbConnection.Gtabla = "admConceptos"
+                OdbConnection.GCampo3 = "CIDCONCEPTODOCUMENTO"
+                OdbConnection.GCondicion = If(sMovimiento = "Salida", "WHERE CIDDOCUMENTODE = 33 AND ", "WHERE CIDDOCUMENTODE = 32 AND ")
+            End If
+            IClsConfiguraControl.BuscaF3(txtCodConcep, 1, 0, Nothing)
+            If FrmGen002_Busquedas.GCodigo <> "" Then
+                txtCodConcep.Text = FrmGen002_Busquedas.GCodigo
+                txtDesConcep.Text = FrmGen002_Busquedas.GDescripcion
+                serie = FrmGen002_Busquedas.GCodigo
+                sIdConcep = FrmGen002_Busquedas.Gidentificador
+                idAlmacen = almacenConcepto(sIdConcep)
+                llenarTablas()
+                CmbOrdPro.Items.Clear()
+                For i As Integer = 0 To dtOrdProd.Rows.Count - 1
+                    CmbOrdPro.Items.Add(dtOrdProd(i)(0).ToString.Trim)
+                Next
+            End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The concept's default warehouse (CIDALMASUM), read with the concept id as a parameter.
+    ''' </summary>
+    Private Function almacenConcepto(ByVal sIdConcepto As String) As String
+        Dim oValor As Object
+        If OdbConnection.sTipoSistema = "AdminPAQ" Then
+            Dim cmd As New OleDb.OleDbCommand("SELECT Cidalmasum FROM Mgw10006 WHERE Cidconce01 = ?", OdbConnection.getConnection)
+            cmd.Parameters.AddWithValue("p1", CInt(sIdConcepto))
+            If cmd.Connection.State = ConnectionState.Closed Then cmd.Connection.Open()
+            oValor = cmd.ExecuteScalar()
+            cmd.Connection.Close()
+        Else
+            Dim cmd As New SqlClient.SqlCommand("SELECT CIDALMASUM FROM admConceptos WHERE CIDCONCEPTODOCUMENTO = @id", OdbConnection.getConnectionSQL)
+            cmd.Parameters.AddWithValue("@id", CInt(sIdConcepto))
+            If cmd.Connection.State = ConnectionState.Closed Then cmd.Connection.Open()
+            oValor = cmd.ExecuteScalar()
+            cmd.Connection.Close()
+        End If
+        Return If(oValor Is Nothing OrElse IsDBNull(oValor), "0", oValor.ToString.Trim)
+    End Function
+
+    ''' <summary>
+    ''' F3 over the products of the chosen order (dtMovimientos, filled by llenarTablas). The
+    ''' chosen one gives identif, and llenaMp lists its materials.
+    ''' </summary>
+    Private Sub Button3_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        Try
+            If CmbOrdPro.Text = "" Or dtMovimientos Is Nothing Then Exit Sub
+            Dim sOrden As String = CmbOrdPro.Text.Trim
+            If sOrden.Contains("->") Then sOrden = sOrden.Substring(0, sOrden.IndexOf("->"))
+            Dim dtProductos As New DataTable
+            dtProductos.Columns.Add("codigo")
+            dtProductos.Columns.Add("nombre")
+            dtProductos.Columns.Add("ident")
+            For Each dr As DataRow In dtMovimientos.Rows
+                If dr(0).ToString.Trim = sOrden Then dtProductos.Rows.Add(dr(1).ToString.Trim, dr(2).ToString.Trim, dr(7).ToString.Trim)
+            Next
+            IClsConfiguraControl.BuscaF3(TxtCodigo, 0, 1, dtProductos)
+            If FrmGen002_Busquedas.GCodigo <> "" Then
+                TxtCodigo.Text = FrmGen002_Busquedas.GCodigo
+                identif = CInt(FrmGen002_Busquedas.Gidentificador)
+                llenaMp()
+            End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub CmbOrdPro_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbOrdPro.SelectedValueChanged
+        TxtCodigo.Clear()
+        DgvComponente.Rows.Clear()
+    End Sub
+
+    ''' <summary>
+    ''' Quantity of a material already captured in DgvEntradas from one warehouse, so the stock
+    ''' shown for a new row leaves out what earlier rows take.
+    ''' </summary>
+    Private Function buscaCodigo(ByVal sCodigo As String, ByVal sAlmacen As String) As Double
+        Dim dSuma As Double = 0
+        For i As Integer = 0 To DgvEntradas.RowCount - 1
+            If CStr(DgvEntradas.Item(0, i).Value) = sCodigo And CStr(DgvEntradas.Item(7, i).Value) = sAlmacen Then
+                dSuma += CDbl(DgvEntradas.Item(2, i).Value)
+            End If
+        Next
+        Return dSuma
+    End Function
+
+    ''' <summary>
+    ''' Quantity of a material already captured in DgvEntradas for the same order, product and
+    ''' substitute mark (columns 4, 5 and 9 as tsbAceptarMovEnl writes them), so the requirement
+    ''' shown leaves it out.
+    ''' </summary>
+    Private Function buscaRequerido(ByVal sCodigo As String, ByVal sProducto As String, ByVal sOrden As String, ByVal sSustituto As String, ByVal sNombre As String, ByVal iColumna As Integer) As Double
+        Dim dSuma As Double = 0
+        For i As Integer = 0 To DgvEntradas.RowCount - 1
+            If CStr(DgvEntradas.Item(0, i).Value) = sCodigo And CStr(DgvEntradas.Item(4, i).Value) = sOrden And _
+               CStr(DgvEntradas.Item(5, i).Value) = sProducto And CStr(DgvEntradas.Item(9, i).Value) = sSustituto Then
+                dSuma += CDbl(DgvEntradas.Item(2, i).Value)
+            End If
+        Next
+        Return dSuma
+    End Function
+
+    ''' <summary>
+    ''' Clears the fields of the add-material panel; bAlmacen also clears the warehouse.
+    ''' </summary>
+    Private Sub limpiaMp(ByVal bAlmacen As Boolean)
+        txtCodMp.Clear()
+        txtDesMp.Clear()
+        txtMpDescrip.Clear()
+        txtMpCant.Clear()
+        txtMpExis.Clear()
+        If bAlmacen Then cmbAlmMp.Text = ""
+    End Sub
+
+    ''' <summary>
+    ''' Number of serials marked "1" in column 1 of dgvSeries.
+    ''' </summary>
+    Private Sub totalSel()
+        Dim s As Integer = 0
+        For i As Integer = 0 To dgvSeries.RowCount - 1
+            s += CInt(dgvSeries.Item(1, i).Value)
+        Next
+        txtCantidadSerie.Text = s
+    End Sub
+
+    ''' <summary>
+    ''' Adds column 8 over the component rows of the same material (column 4); returns 1 when
+    ''' that sum passes the row's total dTot, 0 otherwise.
+    ''' </summary>
+    Private Function totalLista(ByRef iCode As String, ByRef sDescr As String, ByRef dRes As Double, ByRef dTot As Double) As Byte
+        Dim dSuma As Double = 0
+        For i As Integer = 0 To DgvComponente.RowCount - 1
+            If CStr(DgvComponente.Item(4, i).Value) = iCode Then dSuma += Val(DgvComponente.Item(8, i).Value)
+        Next
+        Return If(dSuma > dTot, CByte(1), CByte(0))
+    End Function
+
+    ''' <summary>
+    ''' Moves every component row with a quantity (column 6) into DgvEntradas, in the column order
+    ''' tsbAceptarMovEnl uses.
+    ''' </summary>
+    Private Sub agregar()
+        For i As Integer = 0 To DgvComponente.RowCount - 1
+            If Val(DgvComponente.Item(6, i).Value) > 0 Then
+                DgvEntradas.Rows.Add(DgvComponente.Item(0, i).Value, DgvComponente.Item(1, i).Value, _
+                                     FormatNumber(DgvComponente.Item(6, i).Value, iDecimal, TriState.True, TriState.False, TriState.True), _
+                                     "", CmbOrdPro.Text, TxtCodigo.Text, DgvComponente.Item(3, i).Value, DgvComponente.Item(4, i).Value, _
+                                     "*", DgvComponente.Item(9, i).Value, sSerMov)
+            End If
+        Next
+    End Sub
+
+    Private Sub tsbElimina_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbElimina.Click
+        If DgvEntradas.CurrentRow IsNot Nothing Then DgvEntradas.Rows.RemoveAt(DgvEntradas.CurrentRow.Index)
+    End Sub
+
+    ''' <summary>
+    ''' Saves the captured rows as one movement document of the chosen concept, as FrmAlm05.Salidas
+    ''' does: the pending transaction, then the host document, then the planning totals.
+    ''' </summary>
+    Private Sub tsbGuardar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbGuardar.Click
+        Try
+            If serie = "" Or DgvEntradas.RowCount = 0 Then
+                ICLSLlenacontrol.Mensaje(lblInfo, picMsg, "Faltan el concepto o los movimientos", 1)
+                Exit Sub
+            End If
+            Dim dtFecha As Date = dtpfechaMov.Value
+            OdbConnection.tipoMovimiento = sMovimiento
+            iclsFuncionesSDK.guardarTransaccion(dtFecha.ToString("dd/MM/yyyy"), serie, DgvEntradas, "PRODUCCION", 0, "(Ninguno)", "", 1, 0, 8, "", 0, 1, sMovimiento, "MP", 0, "")
+            Dim iCodDoct As Integer = CInt(iclsDevuelveDts.DevuelveValor("TOP 1 iddocto", "transacciodocto", "ORDER BY iddocto desc", "S").Trim)
+            iclsFuncionesSDK.iniciaSDK()
+            Dim iResult As Long = CLng(iclsFuncionesSDK.documentoAltonivel(dtFecha.ToString("MM/dd/yyyy"), serie, DgvEntradas, "PRODUCCION", 0, "(Ninguno)", "", 1, 1, 0, "", 0, 0, iCodDoct, 0, "", 1))
+            iclsFuncionesSDK.terminaSDK()
+            If iResult = 0 Then
+                iclsFuncionesSDK.actualizaPlaneacion(DgvEntradas, iDecimal)
+                ICLSLlenacontrol.Mensaje(lblInfo, picMsg, "Movimiento guardado", 0)
+                DgvEntradas.Rows.Clear()
+                DgvComponente.Rows.Clear()
+            End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+    End Sub
+
 End Class
 End Namespace

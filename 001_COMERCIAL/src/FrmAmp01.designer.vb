@@ -182,7 +182,7 @@ Partial Class FrmAmp01
         Me.cSaldo = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.Label19 = New System.Windows.Forms.Label
         Me.DataGridViewTextBoxColumn1 = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.DataGridViewTextBoxColumn2 = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.DataGridViewTextBoxColumn2 = New System.Windows.Forms.DataGridViewImageColumn
         Me.DataGridViewTextBoxColumn3 = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.DataGridViewTextBoxColumn4 = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.DataGridViewTextBoxColumn5 = New System.Windows.Forms.DataGridViewTextBoxColumn
@@ -957,6 +957,7 @@ Partial Class FrmAmp01
         Me.DgvEntradas.BackgroundColor = System.Drawing.SystemColors.ButtonHighlight
         Me.DgvEntradas.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.DgvEntradas.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.DgvEntradas.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.codigo, Me.descrip, Me.cant, Me.Column4, Me.Column5, Me.Column6, Me.Column18, Me.almacen, Me.Column23, Me.ctipo, Me.cseries, Me.cReserv2, Me.cObserv1})
         Me.DgvEntradas.Location = New System.Drawing.Point(2, 15)
         Me.DgvEntradas.Name = "DgvEntradas"
         Me.DgvEntradas.RowHeadersVisible = False
@@ -1876,7 +1877,6 @@ Partial Class FrmAmp01
         Me.TreeGridView1.CellBorderStyle = System.Windows.Forms.DataGridViewCellBorderStyle.None
         Me.TreeGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.cCodigo1, Me.cDescrip1, Me.cConsumo1, Me.cEntregas, Me.cSaldo})
         Me.TreeGridView1.DefaultCellStyle.SelectionBackColor = System.Drawing.Color.FromArgb(CType(CType(12, Byte), Integer), CType(CType(205, Byte), Integer), CType(CType(246, Byte), Integer))
-        Me.TreeGridView1.ItemTemplate = Me.DataGridViewTextBoxColumn2
         Me.TreeGridView1.Location = New System.Drawing.Point(-1, 25)
         Me.TreeGridView1.Name = "TreeGridView1"
         Me.TreeGridView1.RowHeadersWidth = 10
