@@ -356,6 +356,17 @@ Public Class FrmAmp04
         Return "'" & valor.Replace("'", "''") & "'"
     End Function
 
+    ''' <summary>
+    ''' For a product made in an integrating mold: the materials of every product of the order
+    ''' (rows whose parent is not "0"), each with its mixes, as ObtenerDatosTabla gathers them.
+    ''' </summary>
+    Private Sub ObtenerComponentesMPsMZC()
+        Dim orden_prod As String = Trim(cmbOrdenesProd.SelectedValue)
+        Dim filtroComponentesMP() As DataRow = dtDatosProduccion.Select("orden_prod = '" & orden_prod.Replace("'", "''") & "' AND padre <> '0'")
+        dgvAutoMP.DataSource = ObtenerDatosTabla(orden_prod, filtroComponentesMP, dtDatosProduccion)
+        Call ICLSLlenaControl.TrimDataGridView(dgvAutoMP)
+    End Sub
+
     Private Function ObtenerDatosTabla(ByVal ordenProd As String, ByVal componentesRows() As DataRow, ByVal dttPlanea As DataTable) As DataTable
         Dim dtTodos As DataTable = dtDatosProduccion.Clone()
 

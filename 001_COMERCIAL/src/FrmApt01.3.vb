@@ -12,7 +12,7 @@ Partial Public Class FrmApt01
         buscaTipo()
     End Sub
 
-    Private Sub FrmEntradaAlm_PT_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmEntradaAlm_PT_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.HandleDestroyed
         ' The worker is disposed before the form itself.
         bgwMovimientos.Dispose()
         If OdbConnection.sTipoSistema = "AdminPAQ" Then
@@ -20,11 +20,11 @@ Partial Public Class FrmApt01
         Dispose()
     End Sub
 
-    Private Sub FrmEntradaAlm_PT_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub FrmEntradaAlm_PT_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         If e.KeyCode = Keys.F2 Then
         End If
     End Sub
-    Private Sub FrmEntradaAlm_PT_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmEntradaAlm_PT_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Dim ColIdProd1 As New DataColumn
             Dim ColIdAlm1 As New DataColumn

@@ -70,7 +70,7 @@ Partial Public Class FrmApt01
 
     End Sub
 
-    Private Sub btnAlmacen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAlmacen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAlmacen.Click
         Try
             buscaAlmacen()
         Catch ex As Exception
@@ -92,11 +92,11 @@ Partial Public Class FrmApt01
         End If
     End Sub
 
-    Private Sub TxtAlm_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub TxtAlm_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtAlm.KeyPress
         iclsLlenaControl.Letras(e, TxtAlm, KeyAsciiConstants.vbKeyBack)
     End Sub
 
-    Private Sub TxtAlm_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TxtAlm_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtAlm.KeyUp
         If e.KeyCode = Keys.Enter Then
             buscaAlmacen()
         End If
@@ -293,7 +293,7 @@ Partial Public Class FrmApt01
 
 
 
-    Private Sub TxtAlm_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtAlm_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtAlm.LostFocus
         Try
             If TxtAlm.Text <> "" Then
                 Dim dtSet As DataTable

@@ -103,7 +103,7 @@ Partial Public Class FrmApt01
         End If
     End Sub
 
-    Private Sub ToolStripButton4_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton4_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton4.Click
 
     End Sub
 

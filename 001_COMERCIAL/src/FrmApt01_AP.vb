@@ -52,5 +52,151 @@ Partial Public Class FrmApt01
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Access flags of the open user for this screen (new, delete, change). No code reads them
+    ''' from the user's rights, so every action starts allowed.
+    ''' </summary>
+    Private nuevof4 As Boolean = True
+    Private elimina As Boolean = True
+    Private modifica As Boolean = True
+
+    ''' <summary>
+    ''' Code of the warehouse chosen in TxtAlm.
+    ''' </summary>
+    Private ReadOnly Property sAlmacen As String
+        Get
+            Return TxtAlm.Text.Trim
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' F3 over the host's concepts of the movement's document type (32 entries, 33 issues), as
+    ''' FrmApt02.buscaTipo does; the concept code goes to TxtTipo and serie, its id to idMov1.
+    ''' </summary>
+    Private Sub buscaTipo()
+        Try
+            If OdbConnection.sTipoSistema = "AdminPAQ" Then
+                OdbConnection.GCampo1 = "Ccodigoc01"
+                OdbConnection.GCampo2 = "Cnombrec01"
+                OdbConnection.Gtabla = "Mgw10006"
+                OdbConnection.GCampo3 = "Cidconce01"
+                OdbConnection.GCondicion = If(OdbConnection.tipoMovimiento = "Entrada", "WHERE Ciddocum01 = 32 AND ", "WHERE Ciddocum01 = 33 AND ")
+            Else
+                OdbConnection.GCampo1 = "CCODIGOCONCEPTO"
+                OdbConnection.GCampo2 = "CNOMBRECONCEPTO"
+                OdbConnection.Gtabla = "admConceptos"
+                OdbConnection.GCampo3 = "CIDCONCEPTODOCUMENTO"
+                OdbConnection.GCondicion = If(OdbConnection.tipoMovimiento = "Entrada", "WHERE CIDDOCUMENTODE = 32 AND ", "WHERE CIDDOCUMENTODE = 33 AND ")
+            End If
+            iclsConfiguraControl.BuscaF3(TxtTipo, 0, 0, Nothing)
+            If FrmGen002_Busquedas.GCodigo <> "" Then
+                TxtTipo.Text = FrmGen002_Busquedas.GCodigo
+                serie = FrmGen002_Busquedas.GCodigo
+                idMov1 = FrmGen002_Busquedas.Gidentificador
+            End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' F3 over the host's warehouses; the chosen one fills TxtAlm, its name and idAlmacen, and
+    ''' the product's stock there.
+    ''' </summary>
+    Private Sub buscaAlmacen()
+        If OdbConnection.sTipoSistema = "AdminPAQ" Then
+            OdbConnection.GCampo1 = "Ccodigoa01"
+            OdbConnection.GCampo2 = "Cnombrea01"
+            OdbConnection.Gtabla = "Mgw10003"
+            OdbConnection.GCampo3 = "Cidalmacen"
+        Else
+            OdbConnection.GCampo1 = "CCODIGOALMACEN"
+            OdbConnection.GCampo2 = "CNOMBREALMACEN"
+            OdbConnection.Gtabla = "admAlmacenes"
+            OdbConnection.GCampo3 = "CIDALMACEN"
+        End If
+        OdbConnection.GCondicion = "WHERE "
+        iclsConfiguraControl.BuscaF3(TxtAlm, 0, 0, Nothing)
+        If FrmGen002_Busquedas.GCodigo <> "" Then
+            TxtAlm.Text = FrmGen002_Busquedas.GCodigo
+            mktAlmacen.Text = FrmGen002_Busquedas.GDescripcion
+            idAlmacen = FrmGen002_Busquedas.Gidentificador
+            existencias()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Stock of the chosen product (idprod) in the chosen warehouse (idAlmacen) into txtExis.
+    ''' </summary>
+    Private Sub existencias()
+        If idprod = "" Or idAlmacen = "" Then Exit Sub
+        txtExis.Text = FormatNumber(iClsFuncionesTK.ExistenciasAdmin(idprod, "cidalmacen=" & CInt(idAlmacen)), OdbConnection.iDecimalesUnidades)
+    End Sub
+
+    ''' <summary>
+    ''' Shows one of the form's floating panels and locks the rest of the form while it is open.
+    ''' </summary>
+    Private Sub ventana(ByVal bMostrar As Boolean, ByVal pnl As Panel)
+        pnl.Visible = bMostrar
+        If bMostrar Then pnl.BringToFront()
+        grbEncabezado.Enabled = Not bMostrar
+        grbDetalle.Enabled = Not bMostrar
+        tstMenu.Enabled = Not bMostrar
+    End Sub
+
+    ''' <summary>
+    ''' Opens a search or capture dialog: FrmGen002_Busquedas over a table, or Frmvts09 for the
+    ''' quantity of the product in cmp1. Both hand back their result in FrmGen002_Busquedas.GCodigo.
+    ''' </summary>
+    Private Function catalogoF3(ByRef cmp1 As String, ByRef cmp2 As String, ByRef cmp3 As String, ByRef tbl As String, ByRef cond As String, ByRef f As Form) As String
+        OdbConnection.GCampo1 = cmp1
+        If f.Name = "FrmGen002_Busquedas" Then
+            OdbConnection.GCampo2 = cmp2
+            OdbConnection.GCampo3 = cmp3
+            OdbConnection.Gtabla = tbl
+            OdbConnection.GCondicion = cond
+        End If
+        f.StartPosition = FormStartPosition.CenterParent
+        f.ShowDialog()
+        Return FrmGen002_Busquedas.GCodigo
+    End Function
+
+    ''' <summary>
+    ''' Clears the hidden administrative movements grid.
+    ''' </summary>
+    Private Sub limpiaGridEntradas()
+        dgvEntradas2.Rows.Clear()
+    End Sub
+
+    ''' <summary>
+    ''' Saves the captured lines as one document of the chosen concept (serie), as
+    ''' FrmAlm05.Entradas saves finished goods: the pending transaction, the host document, then
+    ''' the planning totals.
+    ''' </summary>
+    Private Sub cargar()
+        guardaMovimientos(DgvEntradas)
+    End Sub
+
+    ''' <summary>
+    ''' Saves the hidden administrative movements of dgvEntradas2 the same way.
+    ''' </summary>
+    Private Sub cargaMovAdmin()
+        guardaMovimientos(dgvEntradas2)
+    End Sub
+
+    Private Sub guardaMovimientos(ByVal dgvMovimientos As DataGridView)
+        Dim fecha As Date = dtpfechaMov.Value
+        iclsFuncionesSDK.guardarTransaccion(fecha.ToString("dd/MM/yyyy"), serie, dgvMovimientos, "Produccion", 3, "(Ninguno)", "", 1, 0, 0, "", 0, 1, OdbConnection.tipoMovimiento, "PT", 1, "")
+        Dim iId As Integer = CInt(iclsDevuelveDts.DevuelveValor("TOP 1 iddocto", "transacciodocto", "ORDER BY iddocto desc", "S").Trim)
+        iclsFuncionesSDK.iniciaSDK()
+        Dim iResultado As Long = iclsFuncionesSDK.documentoAltonivel(fecha.ToString("MM/dd/yyyy"), serie, dgvMovimientos, "Produccion", 2, "(Ninguno)", "", 1, 1, 0, "", 0, 1, iId, 1, "", 1)
+        iclsFuncionesSDK.terminaSDK()
+        If iResultado = 0 Then
+            iclsFuncionesSDK.actualizaPlaneacion(dgvMovimientos, OdbConnection.iDecimalesUnidades)
+            iclsLlenaControl.Mensaje(LblInfo, PicMsg, "Movimiento guardado", 0)
+            dgvMovimientos.Rows.Clear()
+        End If
+    End Sub
+
 End Class
 End Namespace
