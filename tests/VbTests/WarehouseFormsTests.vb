@@ -11,8 +11,16 @@ Public Class WarehouseFormsTests
     ''' SeleccionaEmpresa does, and gives the company the rows a test needs.
     ''' </summary>
     Private Shared Sub PreparaEmpresa(ByVal ParamArray sentencias() As String)
+        Dim instancia As String = Environment.GetEnvironmentVariable("SQLSERVER_INSTANCE")
+        Using cnHost As New System.Data.SqlClient.SqlConnection("Data Source=" & instancia & ";Initial Catalog=CompacWAdmin;User Id=sa;Password=sa")
+            cnHost.Open()
+            Try
+                Using cmd As New System.Data.SqlClient.SqlCommand("CREATE DATABASE " & Empresa, cnHost) : cmd.ExecuteNonQuery() : End Using
+            Catch ex As System.Data.SqlClient.SqlException
+            End Try
+        End Using
         Dim modulo As Type = GetType(COMERCIAL.FrmRpAlm03).Assembly.GetType("COMERCIAL.OdbConnection")
-        modulo.GetField("sInstancia").SetValue(Nothing, Environment.GetEnvironmentVariable("SQLSERVER_INSTANCE"))
+        modulo.GetField("sInstancia").SetValue(Nothing, instancia)
         modulo.GetField("sUsuario").SetValue(Nothing, "sa")
         modulo.GetField("sPassword").SetValue(Nothing, "sa")
         modulo.GetField("sTipoSistema").SetValue(Nothing, "LORLEREL I COMERCIAL")
