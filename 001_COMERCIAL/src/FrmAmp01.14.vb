@@ -459,5 +459,85 @@ Partial Public Class FrmAmp01
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Opens the panel that adds a raw material outside the order's list.
+    ''' </summary>
+    Private Sub btnAgregar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAgregar.Click
+        limpiaMp(True)
+        PnlAgregaMp.Visible = True
+        PnlAgregaMp.BringToFront()
+    End Sub
+
+    Private Sub tsbCancelarMovEnl_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbCancelarMovEnl.Click
+        PnlAgregaMp.Visible = False
+        limpiaMp(True)
+    End Sub
+
+    Private Sub tsbCancelarDevLotes_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbCancelarDevLotes.Click
+        pnlDevLotes.Visible = False
+    End Sub
+
+    ''' <summary>
+    ''' F3 over the active products for the material to add; its stock follows as when the code
+    ''' is typed.
+    ''' </summary>
+    Private Sub btnMp_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnMp.Click
+        If OdbConnection.sTipoSistema = "AdminPAQ" Then
+            OdbConnection.GCampo1 = "Ccodigop01"
+            OdbConnection.GCampo2 = "Cnombrep01"
+            OdbConnection.GCampo3 = "Cidprodu01"
+            OdbConnection.Gtabla = "Mgw10005"
+            OdbConnection.GCondicion = "WHERE CSTATUSP01 = 1 AND Ccodigop01 <> '(Ninguno)' AND "
+        Else
+            OdbConnection.GCampo1 = "CCODIGOPRODUCTO"
+            OdbConnection.GCampo2 = "CNOMBREPRODUCTO"
+            OdbConnection.GCampo3 = "CIDPRODUCTO"
+            OdbConnection.Gtabla = "admProductos"
+            OdbConnection.GCondicion = "WHERE CSTATUSPRODUCTO = 1 AND CCODIGOPRODUCTO <> '(Ninguno)' AND "
+        End If
+        IClsConfiguraControl.BuscaF3(txtCodMp, 0, 0, Nothing)
+        If FrmGen002_Busquedas.GCodigo <> "" Then
+            txtCodMp.Text = FrmGen002_Busquedas.GCodigo
+            txtCodMp_LostFocus(sender, e)
+        End If
+    End Sub
+
+    Private Sub txtCodMp_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtCodMp.KeyUp
+        If e.KeyCode = Keys.Enter Then txtCodMp_LostFocus(sender, e)
+    End Sub
+
+    Private Sub picMsg_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles picMsg.LostFocus
+        ICLSLlenacontrol.Mensaje(LblInfo, picMsg, "", 0)
+    End Sub
+
+    ''' <summary>
+    ''' The checkbox switches the tracking-state filter of the orders offered (see llenarTablas).
+    ''' </summary>
+    Private Sub chkPlanea_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkPlanea.CheckedChanged
+        If sIdConcep = "" Then Exit Sub
+        llenarTablas()
+        CmbOrdPro.Items.Clear()
+        For i As Integer = 0 To dtOrdProd.Rows.Count - 1
+            CmbOrdPro.Items.Add(dtOrdProd(i)(0).ToString.Trim)
+        Next
+    End Sub
+
+    Private Sub pnlDevLotes_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnlDevLotes.MouseDown
+        dragging = True
+        posicionX = e.X
+        posicionY = e.Y
+    End Sub
+
+    Private Sub pnlDevLotes_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnlDevLotes.MouseMove
+        If dragging = True Then
+            pnlDevLotes.Location = New System.Drawing.Point(pnlDevLotes.Location.X + e.X - posicionX, pnlDevLotes.Location.Y + e.Y - posicionY)
+            Me.Refresh()
+        End If
+    End Sub
+
+    Private Sub pnlDevLotes_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnlDevLotes.MouseUp
+        dragging = False
+    End Sub
+
 End Class
 End Namespace

@@ -198,5 +198,24 @@ Partial Public Class FrmApt01
         End If
     End Sub
 
+    ''' <summary>
+    ''' The Cancelar buttons of the floating panels close their panel and give the form back.
+    ''' </summary>
+    Private Sub tsbCancelarMovEnl_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbCancelarMovEnl.Click
+        ventana(False, PnlMovAuto)
+    End Sub
+
+    Private Sub ToolStripButton7_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton7.Click
+        ventana(False, pnlSeries)
+    End Sub
+
+    Private Sub ToolStripButton11_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton11.Click
+        ventana(False, pnlGenMasi)
+    End Sub
+
+    Private Sub ToolStripButton15_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton15.Click
+        ventana(False, pnlSubProd)
+    End Sub
+
 End Class
 End Namespace
