@@ -100,6 +100,13 @@ Partial Public Class FrmAlm06
     End Sub
 
     Private Sub FrmAlm06_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' The helpers FrmALM06.vb declares without New.
+        iclsDevuelveDts = New CLSdevuelveDts
+        IClsConfiguraControl = New CLSConfiguraControl
+        ICLSLlenacontrol = New CLSLlenaControl
+        iclsFuncionesSDK = New ClsFuncionesSDK
+        iclsManttoTablas = New ClsManttoTablas
+        iclsFuncionesTk = New ClsFuncionesTK
         grb01.Enabled = False
         grb02.Enabled = False
         IClsConfiguraControl.InicializaForm(Me, "Distribución de Inventario ->>Salidas")
