@@ -2251,6 +2251,15 @@ Partial Class FrmAmp01
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1087, 531)
+        Me.Controls.Add(Me.pnlSeguimiento)
+        Me.Controls.Add(Me.pnlMovCapas)
+        Me.Controls.Add(Me.pnlDevLotes)
+        Me.Controls.Add(Me.PnlAgregaMp)
+        Me.Controls.Add(Me.pnlSeries)
+        Me.Controls.Add(Me.pnlMsg)
+        Me.Controls.Add(Me.Panel1)
+        Me.Controls.Add(Me.grbMovMp)
+        Me.Controls.Add(Me.grbDetalle)
         Me.Name = "FrmAmp01"
         Me.Text = "MOVIMIENTOS DE PRODUCCION"
         Me.Panel1.ResumeLayout(False)
