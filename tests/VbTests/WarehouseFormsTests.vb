@@ -1,60 +1,50 @@
 ''' <summary>
-''' The warehouse screens (FrmRpAlm*, FrmAmp02, FrmApt04-06) as the menu opens them, against the
-''' SQL Server stand-in that test.sh starts (SQLSERVER_INSTANCE), on a company database of their own.
+''' The warehouse screens (FrmRpAlm03-05, FrmAmp02, FrmApt04) made as the menu makes them, against
+''' the SQL Server stand-in (SQLSERVER_INSTANCE), each test on a company database of its own. The
+''' forms are made by name, so this file builds while their code is outside the build.
 ''' </summary>
 Public Class WarehouseFormsTests
+    Private Shared ReadOnly Instancia As String = If(Environment.GetEnvironmentVariable("SQLSERVER_INSTANCE"), "127.0.0.1,14330")
+    Private Shared ReadOnly Programa As System.Reflection.Assembly = GetType(COMERCIAL.CLSdevuelveDts).Assembly
+    Private ReadOnly empresa As String = "Almacen_" & Guid.NewGuid().ToString("N").Substring(0, 8)
 
-    Private Const Empresa As String = "PruebasAlmacen"
+    Private Shared Function Forma(ByVal nombre As String) As Object
+        Return Activator.CreateInstance(Programa.GetType("COMERCIAL." & nombre))
+    End Function
 
     ''' <summary>
-    ''' Points the program's connection (OdbConnection, a Friend module) at the stand-in the way
-    ''' SeleccionaEmpresa does, and gives the company the rows a test needs.
+    ''' A company database with the rows a test needs, opened as the program's connection
+    ''' (OdbConnection, a Friend module) the way SeleccionaEmpresa opens it.
     ''' </summary>
-    Private Shared Sub PreparaEmpresa(ByVal ParamArray sentencias() As String)
-        Dim instancia As String = Environment.GetEnvironmentVariable("SQLSERVER_INSTANCE")
-        Using cnHost As New System.Data.SqlClient.SqlConnection("Data Source=" & instancia & ";Initial Catalog=CompacWAdmin;User Id=sa;Password=sa")
-            cnHost.Open()
-            Try
-                Using cmd As New System.Data.SqlClient.SqlCommand("CREATE DATABASE " & Empresa, cnHost) : cmd.ExecuteNonQuery() : End Using
-            Catch ex As System.Data.SqlClient.SqlException
-            End Try
+    Private Sub PreparaEmpresa(ByVal ParamArray sentencias() As String)
+        Using con As New System.Data.SqlClient.SqlConnection("Data Source=" & Instancia & ";Initial Catalog=CompacWAdmin;User Id=sa;Password=Prueba.01")
+            con.Open()
+            Using cmd As New System.Data.SqlClient.SqlCommand("CREATE DATABASE [" & empresa & "]", con) : cmd.ExecuteNonQuery() : End Using
         End Using
-        Dim modulo As Type = GetType(COMERCIAL.FrmRpAlm03).Assembly.GetType("COMERCIAL.OdbConnection")
-        modulo.GetField("sInstancia").SetValue(Nothing, instancia)
-        modulo.GetField("sUsuario").SetValue(Nothing, "sa")
-        modulo.GetField("sPassword").SetValue(Nothing, "sa")
-        modulo.GetField("sTipoSistema").SetValue(Nothing, "LORLEREL I COMERCIAL")
-        modulo.GetMethod("CreaConnection").Invoke(Nothing, New Object() {Empresa, "LORLEREL I COMERCIAL"})
-        Dim cn As System.Data.SqlClient.SqlConnection = CType(modulo.GetProperty("getConnectionSQL").GetValue(Nothing), System.Data.SqlClient.SqlConnection)
-        cn.Open()
-        Try
-            For Each tabla As String In {"planea_produccion", "seguimiento", "sustitucionmulti"}
-                Try
-                    Using cmd As New System.Data.SqlClient.SqlCommand("DROP TABLE dbo." & tabla, cn) : cmd.ExecuteNonQuery() : End Using
-                Catch ex As System.Data.SqlClient.SqlException
-                End Try
+        Dim esquema() As String = {
+            "CREATE TABLE planea_produccion (ident INT, orden INT, folio NVARCHAR(10), tipodoc NVARCHAR(5), seriedoc NVARCHAR(10), codigo NVARCHAR(30), padre NVARCHAR(30), seccion INT, cantidad FLOAT, ent_prod FLOAT, salida_act FLOAT, idprodu01 INT)",
+            "CREATE TABLE seguimiento (cfolio INT, tipodoc NVARCHAR(5), serie NVARCHAR(10), partida INT, estado INT)",
+            "CREATE TABLE sustitucionmulti (idmulti INT, idprodp INT, idprodh INT)"}
+        Using con As New System.Data.SqlClient.SqlConnection("Data Source=" & Instancia & ";Initial Catalog=" & empresa & ";User Id=sa;Password=Prueba.01")
+            con.Open()
+            For Each s As String In esquema.Concat(sentencias)
+                Using cmd As New System.Data.SqlClient.SqlCommand(s, con) : cmd.ExecuteNonQuery() : End Using
             Next
-            Dim esquema() As String = {
-                "CREATE TABLE planea_produccion (ident INT, orden INT, folio NVARCHAR(10), tipodoc NVARCHAR(5), seriedoc NVARCHAR(10), codigo NVARCHAR(30), padre NVARCHAR(30), seccion INT, cantidad FLOAT, ent_prod FLOAT, salida_act FLOAT, idprodu01 INT)",
-                "CREATE TABLE seguimiento (cfolio INT, tipodoc NVARCHAR(5), serie NVARCHAR(10), partida INT, estado INT)",
-                "CREATE TABLE sustitucionmulti (idmulti INT, idprodp INT, idprodh INT)"}
-            For Each s As String In esquema
-                Using cmd As New System.Data.SqlClient.SqlCommand(s, cn) : cmd.ExecuteNonQuery() : End Using
-            Next
-            For Each s As String In sentencias
-                Using cmd As New System.Data.SqlClient.SqlCommand(s, cn) : cmd.ExecuteNonQuery() : End Using
-            Next
-        Finally
-            cn.Close()
-        End Try
+        End Using
+        Dim odb As Type = Programa.GetType("COMERCIAL.OdbConnection")
+        odb.GetField("sInstancia").SetValue(Nothing, Instancia)
+        odb.GetField("sUsuario").SetValue(Nothing, "sa")
+        odb.GetField("sPassword").SetValue(Nothing, "Prueba.01")
+        odb.GetField("sTipoSistema").SetValue(Nothing, "LORLEREL I COMERCIAL")
+        odb.GetMethod("CreaConnection").Invoke(Nothing, New Object() {empresa, "LORLEREL I COMERCIAL"})
     End Sub
 
     <Fact>
     Public Sub RequiredAgainstProducedGivesTheDifferencePerProduct()
         PreparaEmpresa("INSERT INTO planea_produccion VALUES (1, 12, 'A01', 'P', '', 'PT-1', '0', 1, 10, 4, 0, 7)",
-                    "INSERT INTO planea_produccion VALUES (2, 12, 'A01', 'P', '', 'MP-1', 'PT-1', 3, 20, 0, 5, 8)",
-                    "INSERT INTO planea_produccion VALUES (3, 13, 'A01', 'P', '', 'PT-2', '0', 1, 3, 3, 0, 9)")
-        Dim dt As System.Data.DataTable = New COMERCIAL.FrmRpAlm03().consulta("%12A01%")
+                       "INSERT INTO planea_produccion VALUES (2, 12, 'A01', 'P', '', 'MP-1', 'PT-1', 3, 20, 0, 5, 8)",
+                       "INSERT INTO planea_produccion VALUES (3, 13, 'A01', 'P', '', 'PT-2', '0', 1, 3, 3, 0, 9)")
+        Dim dt As System.Data.DataTable = Forma("FrmRpAlm03").consulta("%12A01%")
         Assert.Equal(1, dt.Rows.Count)
         Assert.Equal("12A01->P", dt.Rows(0)("orden").ToString)
         Assert.Equal(6.0, CDbl(dt.Rows(0)("diferencia")))
@@ -63,8 +53,8 @@ Public Class WarehouseFormsTests
     <Fact>
     Public Sub TrackingShowsTheStateOfEachOrder()
         PreparaEmpresa("INSERT INTO planea_produccion VALUES (1, 12, 'A01', 'P', '', 'PT-1', '0', 1, 10, 4, 0, 7)",
-                    "INSERT INTO seguimiento VALUES (12, 'P', '', 1, 21)")
-        Dim dt As System.Data.DataTable = New COMERCIAL.FrmRpAlm04().consulta("%")
+                       "INSERT INTO seguimiento VALUES (12, 'P', '', 1, 21)")
+        Dim dt As System.Data.DataTable = Forma("FrmRpAlm04").consulta("%")
         Assert.Equal(1, dt.Rows.Count)
         Assert.Equal(21, CInt(dt.Rows(0)("estado")))
     End Sub
@@ -72,9 +62,9 @@ Public Class WarehouseFormsTests
     <Fact>
     Public Sub MaterialInProcessListsOnlyIssuedMaterials()
         PreparaEmpresa("INSERT INTO planea_produccion VALUES (1, 12, 'A01', 'P', '', 'PT-1', '0', 1, 10, 4, 0, 7)",
-                    "INSERT INTO planea_produccion VALUES (2, 12, 'A01', 'P', '', 'MP-1', 'PT-1', 3, 20, 0, 5, 8)",
-                    "INSERT INTO planea_produccion VALUES (3, 12, 'A01', 'P', '', 'MP-2', 'PT-1', 3, 20, 0, 0, 9)")
-        Dim dt As System.Data.DataTable = New COMERCIAL.FrmRpAlm05().consulta("%")
+                       "INSERT INTO planea_produccion VALUES (2, 12, 'A01', 'P', '', 'MP-1', 'PT-1', 3, 20, 0, 5, 8)",
+                       "INSERT INTO planea_produccion VALUES (3, 12, 'A01', 'P', '', 'MP-2', 'PT-1', 3, 20, 0, 0, 9)")
+        Dim dt As System.Data.DataTable = Forma("FrmRpAlm05").consulta("%")
         Assert.Equal(1, dt.Rows.Count)
         Assert.Equal("MP-1", dt.Rows(0)("codigo").ToString)
         Assert.Equal(15.0, CDbl(dt.Rows(0)("pendiente")))
@@ -83,30 +73,32 @@ Public Class WarehouseFormsTests
     <Fact>
     Public Sub SubstitutionPutsTheAuthorizedSubstituteOnThePlanningRow()
         PreparaEmpresa("INSERT INTO planea_produccion VALUES (2, 12, 'A01', 'P', '', 'MP-1', 'PT-1', 3, 20, 0, 5, 8)",
-                    "INSERT INTO sustitucionmulti VALUES (1, 8, 11)")
-        Dim f As New COMERCIAL.FrmAmp02()
+                       "INSERT INTO sustitucionmulti VALUES (1, 8, 11)")
+        Dim f As Object = Forma("FrmAmp02")
         Dim sustitutos As System.Data.DataTable = f.consulta("SELECT idprodh FROM sustitucionmulti WHERE idprodp = @valor", 8)
         Assert.Equal(11, CInt(sustitutos.Rows(0)(0)))
         f.sustituye(2, 11)
-        Assert.Equal(11, CInt(f.consulta("SELECT idprodu01 FROM planea_produccion WHERE ident = @valor", 2).Rows(0)(0)))
+        Dim plan As System.Data.DataTable = f.consulta("SELECT idprodu01 FROM planea_produccion WHERE ident = @valor", 2)
+        Assert.Equal(11, CInt(plan.Rows(0)(0)))
     End Sub
 
     <Fact>
     Public Sub AMovementIsRefusedUntilEveryLineIsComplete()
-        Dim f As New COMERCIAL.FrmApt04()
+        Dim f As Form = CType(Forma("FrmApt04"), Form)
         Dim lineas As DataGridView = CType(f.Controls("DgvEntradas"), DataGridView)
-        Assert.Equal("Falta el concepto", f.validaRenglones())
+        Dim pantalla As Object = f
+        Assert.Equal("Falta el concepto", pantalla.validaRenglones())
         f.Controls("txtConcepto").Text = "TRASP"
-        Assert.Equal("No hay movimientos que guardar", f.validaRenglones())
+        Assert.Equal("No hay movimientos que guardar", pantalla.validaRenglones())
         Dim i As Integer = lineas.Rows.Add()
         lineas.Item("codigo", i).Value = "PT-1"
         lineas.Item("cant", i).Value = "0"
-        Assert.Equal("La cantidad debe ser mayor a 0 en el renglón 1", f.validaRenglones())
+        Assert.Equal("La cantidad debe ser mayor a 0 en el renglón 1", pantalla.validaRenglones())
         lineas.Item("cant", i).Value = "5"
         lineas.Item("almacen", i).Value = "1"
-        Assert.Equal("Falta el almacén destino en el renglón 1", f.validaRenglones())
+        Assert.Equal("Falta el almacén destino en el renglón 1", pantalla.validaRenglones())
         lineas.Item("idalmacenD", i).Value = "2"
-        Assert.Equal("", f.validaRenglones())
+        Assert.Equal("", pantalla.validaRenglones())
     End Sub
 
 End Class
