@@ -27,7 +27,7 @@ Partial Class FrmAlm05
         Dim DataGridViewCellStyle25 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim DataGridViewCellStyle19 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Me.pnlMsg = New System.Windows.Forms.Panel()
-        Me.colIdComponent = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colIdComponent = New System.Windows.Forms.DataGridViewCheckBoxColumn()
         Me.ProgressBar1 = New System.Windows.Forms.ProgressBar()
         Me.picMsg = New System.Windows.Forms.PictureBox()
         Me.LblInfo = New System.Windows.Forms.Label()
@@ -433,9 +433,8 @@ Partial Class FrmAlm05
         '
         'colIdComponent
         '
-        Me.colIdComponent.HeaderText = "colIdComponent"
+        Me.colIdComponent.HeaderText = "Mover"
         Me.colIdComponent.Name = "colIdComponent"
-        Me.colIdComponent.Visible = False
         '
         'DataGridViewTextBoxColumn31
         '

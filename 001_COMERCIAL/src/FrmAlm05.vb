@@ -186,6 +186,6 @@ Partial Public Class FrmAlm05
     ''' list above.
     ''' </summary>
     Private lSustitutos As List(Of cSustitutos)
-    Friend WithEvents colIdComponent As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colIdComponent As System.Windows.Forms.DataGridViewCheckBoxColumn
 End Class
 End Namespace
