@@ -522,6 +522,10 @@ Partial Public Class FrmAmp01
         Next
     End Sub
 
+    Private Sub TxtTipo_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtTipo.KeyUp
+        If e.KeyCode = Keys.Enter Then buscaTipo()
+    End Sub
+
     Private Sub pnlDevLotes_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnlDevLotes.MouseDown
         dragging = True
         posicionX = e.X
