@@ -209,8 +209,17 @@ Partial Public Class FrmApt01
         ventana(False, pnlSeries)
     End Sub
 
+    ''' <summary>
+    ''' " Gen Masiva" of the serials panel opens the mass-generation panel over it; its Cancelar
+    ''' goes back to the serials panel.
+    ''' </summary>
+    Private Sub ToolStripButton8_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton8.Click
+        pnlGenMasi.Visible = True
+        pnlGenMasi.BringToFront()
+    End Sub
+
     Private Sub ToolStripButton11_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton11.Click
-        ventana(False, pnlGenMasi)
+        pnlGenMasi.Visible = False
     End Sub
 
     Private Sub ToolStripButton15_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton15.Click
