@@ -53,6 +53,42 @@ Partial Public Class FrmApt01
     End Sub
 
     ''' <summary>
+    ''' The process number AutorizaProceso checks when fewer units than planned are delivered; the
+    ''' other path of the same check (FrmApt01.9) passes it as 11.
+    ''' </summary>
+    Private Enum PrivilegiosOperation
+        OpApt01 = 11
+    End Enum
+
+    ''' <summary>
+    ''' AutorizaProceso's answers: 0 authorized, -1 the user lacks this process.
+    ''' </summary>
+    Private Enum AutorizaUsuario
+        AutorizaOk = 0
+        AutorizaNoPrivilegios = -1
+    End Enum
+
+    ''' <summary>
+    ''' The ASCII code of the backspace key.
+    ''' </summary>
+    Private Enum KeyAsciiConstants
+        vbKeyBack = 8
+    End Enum
+
+    ''' <summary>
+    ''' DevuelveDTS's estatus for the host system of each query; both ask for the plain table.
+    ''' </summary>
+    Private Const iTabla_Comercial As Byte = CLSdevuelveDts.DataSetDevuelve.DEVUELVEDATTABLE
+    Private Const iTabla_Microsip As Byte = CLSdevuelveDts.DataSetDevuelve.DEVUELVEDATTABLE
+
+    ''' <summary>
+    ''' Font size and spacing of the concept search; no code sets them, so the search takes the
+    ''' defaults buscaConcepto names (9 and 10).
+    ''' </summary>
+    Private cFuenteSize As String = ""
+    Private cEspaciado As String = ""
+
+    ''' <summary>
     ''' Access flags of the open user for this screen (new, delete, change). No code reads them
     ''' from the user's rights, so every action starts allowed.
     ''' </summary>
