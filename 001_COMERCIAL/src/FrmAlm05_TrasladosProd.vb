@@ -168,7 +168,7 @@ Partial Public Class FrmAlm05
         MyBase.Dispose()
     End Sub
 
-    Private Sub FrmAlm05_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.HandleDestroyed
+    Private Sub FrmAlm05_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs)
         Me.Close()
     End Sub
 

@@ -161,7 +161,7 @@ Partial Public Class FrmAlm06
         dgvTotales.Rows.Clear()
     End Sub
 
-    Private Sub FrmAlm06_HandleDestroyed(sender As Object, e As EventArgs) Handles MyBase.HandleDestroyed
+    Private Sub FrmAlm06_HandleDestroyed(sender As Object, e As EventArgs)
         Me.Close()
         Me.Dispose()
     End Sub

@@ -15,7 +15,7 @@ Partial Public Class FrmAlm07
     ''' There is no Handles clause, so this runs only if attached elsewhere with AddHandler. By the
     ''' time it runs, the window handle is already destroyed.
     ''' </summary>
-    Private Sub FrmAlm07_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.HandleDestroyed
+    Private Sub FrmAlm07_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs)
         ' Close is called during teardown, after the handle is gone, not from a live window.
         Me.Close()
         ' Dispose releases the form and its child controls. A Component tolerates repeated Dispose

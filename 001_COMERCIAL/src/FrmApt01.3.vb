@@ -12,7 +12,7 @@ Partial Public Class FrmApt01
         buscaTipo()
     End Sub
 
-    Private Sub FrmEntradaAlm_PT_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.HandleDestroyed
+    Private Sub FrmEntradaAlm_PT_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs)
         ' The worker is disposed before the form itself.
         bgwMovimientos.Dispose()
         If OdbConnection.sTipoSistema = "AdminPAQ" Then
