@@ -76,7 +76,7 @@ Partial Public Class FrmPrincipal
     End Sub
 
 
-    Private Sub tsmDoctoR_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmDoctoR_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles M21008.Click
         FrmIng12.ShowDialog()
     End Sub
 
@@ -551,10 +551,6 @@ Partial Public Class FrmPrincipal
     Private Sub M21010_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         FrmGen20.ShowDialog()
 
-    End Sub
-
-    Private Sub M21013_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        FrmGen21.ShowDialog()
     End Sub
 
     Private Sub M50181_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles M50181.Click
