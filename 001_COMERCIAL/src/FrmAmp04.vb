@@ -119,6 +119,9 @@ Public Class FrmAmp04
     End Sub
 
     Private Sub FRMAMP04_HandleDestroyed(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.HandleDestroyed
+        ' Disposing destroys the handle too: the form is already going, and disposing it again from here
+        ' recurses until the stack overflows.
+        If Disposing Then Return
         Me.BackgroundWorker1.Dispose()
         Me.BackgroundWorker2.Dispose()
         MyBase.Dispose()
@@ -355,6 +358,17 @@ Public Class FrmAmp04
         End If
         Return "'" & valor.Replace("'", "''") & "'"
     End Function
+
+    ''' <summary>
+    ''' For a product made in an integrating mold: the materials of every product of the order
+    ''' (rows whose parent is not "0"), each with its mixes, as ObtenerDatosTabla gathers them.
+    ''' </summary>
+    Private Sub ObtenerComponentesMPsMZC()
+        Dim orden_prod As String = Trim(cmbOrdenesProd.SelectedValue)
+        Dim filtroComponentesMP() As DataRow = dtDatosProduccion.Select("orden_prod = '" & orden_prod.Replace("'", "''") & "' AND padre <> '0'")
+        dgvAutoMP.DataSource = ObtenerDatosTabla(orden_prod, filtroComponentesMP, dtDatosProduccion)
+        Call ICLSLlenaControl.TrimDataGridView(dgvAutoMP)
+    End Sub
 
     Private Function ObtenerDatosTabla(ByVal ordenProd As String, ByVal componentesRows() As DataRow, ByVal dttPlanea As DataTable) As DataTable
         Dim dtTodos As DataTable = dtDatosProduccion.Clone()
