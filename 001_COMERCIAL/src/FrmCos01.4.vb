@@ -201,11 +201,11 @@ Partial Public Class FrmCos01
 
     End Sub
 
-    Private Sub FrmCos01_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmCos01_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.HandleDestroyed
         Dispose()
     End Sub
 
-    Private Sub FrmCos01_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmCos01_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         IClsConfiguraControl.InicializaForm(Me, "Simulador de Costos")
         ICLSLlenaControl.Mensaje(LblInfo, picMensajes)
 

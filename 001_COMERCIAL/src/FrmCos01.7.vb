@@ -71,7 +71,7 @@ Partial Public Class FrmCos01
         End If
         formula = "=SUMA(C" & inicioRen & ":C" & renExcel - 1 & ")"
         Hoja.Cells(renExcel, "C") = formula
-        pintaCell(renExcel, Excel.XlBorderWeight.xlThick, Hoja, Excel.XlColorIndex.xlColorIndexAutomatic, Excel.XlColorIndex.xlColorIndexAutomatic)
+        pintaCell(renExcel, Excel.XlBorderWeight.xlThick, Hoja, Excel.XlColorIndex.xlColorIndexAutomatic, Excel.XlColorIndex.xlColorIndexAutomatic, 3)
         ' colunid 1 totals column F and any other value totals column E.
         If colunid = 1 Then
             formula = "=SUMA(F" & inicioRen & ":F" & renExcel - 1 & ")"
@@ -102,6 +102,11 @@ Partial Public Class FrmCos01
         Else
             MsgBox("No se ha cargado ningún producto para calcular", MsgBoxStyle.Information)
         End If
+    End Sub
+
+    ' Ends the edit of the grid cell in use, so the export takes the value just typed.
+    Private Sub borderSelectedcell()
+        If TypeOf Me.ActiveControl Is DataGridView Then CType(Me.ActiveControl, DataGridView).EndEdit()
     End Sub
 
     Private Sub TsbNuevo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TsbCalcular.Click

@@ -8,7 +8,7 @@ Partial Public Class FrmCos10
 #End Region
 
 
-    Private Sub FrmCos10_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmCos10_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             iclsConfiguraControl.InicializaForm(Me, "Distribución de gastos por factor")
             Me.BackColor = SystemColors.Control
@@ -184,7 +184,7 @@ Partial Public Class FrmCos10
         MyBase.Dispose()
     End Sub
 
-    Private Sub FrmCos10_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmCos10_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.HandleDestroyed
         Me.Close()
         MyBase.Dispose()
     End Sub

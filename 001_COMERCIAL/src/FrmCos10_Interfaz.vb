@@ -5,6 +5,29 @@ Namespace COMERCIAL
     Partial Public Class FrmCos10
 
 #Region "Declaraciones"
+        ' Column indexes of dgvServicios (Código, Servicio, Selecc., idProducto, Seleccion, Importe)
+        Private Const ColPedId As Integer = 0
+        Private Const ColSId As Integer = 3
+        Private Const ColSPedido As Integer = 5
+        Private Const ColPedCosto As Integer = 5
+        ' Column indexes of dgvProrrateo (Orden, Código, Producto, Costo Unidad, Unidades, Costo orden,
+        ' Factor, Resultado, Composición, Distribución)
+        Private Const ColP As Integer = 0
+        Private Const ColPed As Integer = 0
+        Private Const cDestino As Integer = 0
+        Private Const ProrUnidadesD As Integer = 4
+        Private Const ProrCostosD As Integer = 7
+        Private Const ProrUnidades As Integer = 7
+        Private Const ProrPorc As Integer = 8
+        Private Const ProrProRaUni As Integer = 8
+        Private Const ProrProRaCosto As Integer = 8
+        Private Const ProrSumaRUni As Integer = 8
+        Private Const ProrCostos As Integer = 9
+        Private Const ProrSuma As Integer = 9
+        Private Const ProrCostosR As Integer = 9
+        Private Const ProrSumaR As Integer = 9
+        Private Const ProrCostosTotal As Integer = 9
+
         Private Sub tsbAceptarMovEnl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbAceptarMovEnl.Click
             Try
                 Dim sServiciosP, sFolioI, sFolioF As String

@@ -108,7 +108,7 @@ Partial Public Class FrmRpCos01
         llenarFiltros()
     End Sub
 
-    Private Sub FrmRpCos01_HandleDestroyed(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmRpCos01_HandleDestroyed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.HandleDestroyed
         Me.Close()
         Me.Dispose()
     End Sub

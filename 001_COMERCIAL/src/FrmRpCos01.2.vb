@@ -53,7 +53,7 @@ Partial Public Class FrmRpCos01
     ''' Sets up the form and date range, enables the cost options for the cost-elements summary,
     ''' loads the default concept and fills the filters.
     ''' </summary>
-    Private Sub FrmRpCos01_Load(sender As Object, e As System.EventArgs)
+    Private Sub FrmRpCos01_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
 
         Try
             ICLSConfiguraControl.InicializaForm(Me, "Reportes Costos")

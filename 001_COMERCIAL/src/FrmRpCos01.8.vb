@@ -9,6 +9,13 @@ Namespace COMERCIAL
 Partial Public Class FrmRpCos01
     Inherits System.Windows.Forms.Form
 
+    ' Ends the Excel processes left open by a previous export before a new one starts.
+    Private Sub MatarProcesosExcel()
+        For Each proceso As Process In Process.GetProcessesByName("EXCEL")
+            proceso.Kill()
+        Next
+    End Sub
+
     Private Sub rptFaltantes(ByVal sCondicion As String, ByVal stipoCosto As String)
         MatarProcesosExcel()
         Dim cont As Integer = 0

@@ -9,6 +9,10 @@ Namespace COMERCIAL
 Partial Public Class FrmRpCos01
     Inherits System.Windows.Forms.Form
 
+    Private Sub MouseEstadoWait()
+        Me.Cursor = Cursors.WaitCursor
+    End Sub
+
     Private Sub rptServicios(ByVal scondicion As String)
         MouseEstadoWait()
         Try

@@ -40,6 +40,13 @@ Partial Public Class FrmRptDsj04
     Private incidencia As Integer = Incidencias.VentaConCaja
 
     ''' <summary>
+    ''' The form's starting state: no range check has failed yet (0), the value the report asks for.
+    ''' </summary>
+    Private Enum Incidencias
+        VentaConCaja = 0
+    End Enum
+
+    ''' <summary>
     ''' InitializeComponent must run first, because every control field is Nothing until it does and
     ''' any code that touches one would fail.
     ''' </summary>

@@ -13,7 +13,7 @@ Partial Public Class FrmRptDsj01
     Private WithEvents gb0 As System.Windows.Forms.GroupBox
     Private WithEvents Panel17 As System.Windows.Forms.Panel
 
-    Private Sub FrmRptDsj01_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmRptDsj01_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Try
 
@@ -228,7 +228,7 @@ Partial Public Class FrmRptDsj01
         Me.Dispose()
     End Sub
 
-    Private Sub FrmRptDsj01_HandleDestroyed(sender As Object, e As EventArgs)
+    Private Sub FrmRptDsj01_HandleDestroyed(sender As Object, e As EventArgs) Handles MyBase.HandleDestroyed
         Me.Close()
         Me.Dispose()
     End Sub

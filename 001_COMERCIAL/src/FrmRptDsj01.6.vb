@@ -6,7 +6,6 @@ Imports System.Runtime.InteropServices
 Imports System.Net.Mail
 Imports System.Math
 Imports System.Data.OleDb
-Imports System.String
 
 Namespace COMERCIAL
 Partial Public Class FrmRptDsj01

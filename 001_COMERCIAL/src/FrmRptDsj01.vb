@@ -65,6 +65,10 @@ Partial Public Class FrmRptDsj01
     ''' </summary>
     Dim incidencia As Integer = incidenciaM
     ''' <summary>
+    ''' The value every new form starts with: 0, no range check has failed.
+    ''' </summary>
+    Private Shared incidenciaM As Integer = 0
+    ''' <summary>
     ''' This holds 0 until code assigns it.
     ''' </summary>
     Dim sIdConcep As Integer

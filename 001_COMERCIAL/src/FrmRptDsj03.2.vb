@@ -12,7 +12,7 @@ Partial Public Class FrmRptDsj03
     ''' This sets the permission-based enabling, pre-fills the operator and process ranges, and sets
     ''' the limits for the end date.
     ''' </summary>
-    Private Sub FrmRptDsj03_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmRptDsj03_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' A control is enabled only when its permission value is exactly 1. Any other value leaves
         ' it disabled.

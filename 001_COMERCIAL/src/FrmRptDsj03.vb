@@ -63,6 +63,8 @@ Partial Public Class FrmRptDsj03
     ''' Reading Length or an element before then throws.
     ''' </summary>
     Private sDia() As String
+    ' Name of the table that devuelveDts fills.
+    Private Const sTabla As String = "Tabla"
     Private sCol() As String
     ''' <summary>
     ''' Integer fields start at 0 until assigned. These four hold the ids for the lower and upper

@@ -5,10 +5,10 @@ Partial Class FrmRptDsj04
     Private WithEvents gbSemana As System.Windows.Forms.GroupBox
     Private WithEvents Panel1 As System.Windows.Forms.Panel
 
-    Private Sub FrmRptDsj04_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmRptDsj04_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Try
-            Call InicializaForm(Me, "Bitacora de cupones")
+            Call ICLSConfiguraControl.InicializaForm(Me, "Bitacora de cupones")
             Me.BackColor = SystemColors.Control
             Call iCLSLlenaControl.Mensaje(LblInfo, PicMsg, "", MsgCodes.A_PrintCLIENTES)
 
@@ -308,7 +308,7 @@ Partial Class FrmRptDsj04
         Dispose()
     End Sub
 
-    Private Sub FrmRptDsj04_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmRptDsj04_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.HandleDestroyed
         Close()
         Dispose()
     End Sub

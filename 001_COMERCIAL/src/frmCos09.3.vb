@@ -8,12 +8,12 @@ Partial Public Class frmCos09
 
     Private WithEvents Panel1 As System.Windows.Forms.Panel
 
-    Private Sub frmCos09_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmCos09_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.HandleDestroyed
         MyBase.Dispose()
         Me.Close()
     End Sub
 
-    Private Sub frmCos09_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmCos09_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             iclsConfiguraControl.InicializaForm(Me, "Cierre de Ordenes de Producción por recosteo")
 

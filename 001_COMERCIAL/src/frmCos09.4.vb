@@ -19,6 +19,26 @@ Partial Public Class frmCos09
         Call HABILITALIBRE()
     End Sub
 
+    ' Panel30 holds the folio option: a click on it picks that option.
+    Private Sub Btnimpcp1_Click()
+        Me.rdbFolio.Checked = True
+    End Sub
+
+    ' The folio range lists the open orders again.
+    Private Sub BUSCAVENTA()
+        If Me.rdbFolio.Checked = True Then llenarFiltros()
+    End Sub
+
+    ' Free selection enables the source and destination lists and their buttons.
+    Private Sub HABILITALIBRE()
+        If Me.rdbLibre.Checked = True Then estadoControl(True, True, False, False, True, True, True, True, True, True)
+    End Sub
+
+    ' Empties the orders chosen for the process.
+    Private Sub limpiar()
+        Me.lsbDestino.Items.Clear()
+    End Sub
+
     Private Sub rdbReal_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdbReal.CheckedChanged
         ' CheckedChanged also fires when this option loses its check, so the form is cleared on
         ' every switch.
