@@ -2,7 +2,7 @@ Namespace COMERCIAL
 Partial Public Class FrmRpCos01
     Inherits System.Windows.Forms.Form
 
-    Private iCLSdevuelveDts As CLSdevuelveDts
+    Private iCLSdevuelveDts As New CLSdevuelveDts
     Private validaAnexo As Boolean
     Private validaPlaneacion As Boolean
     Private cclavesat As String

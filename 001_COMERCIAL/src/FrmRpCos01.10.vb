@@ -4,7 +4,7 @@ Namespace COMERCIAL
 Partial Public Class FrmRpCos01
     Inherits System.Windows.Forms.Form
 
-    Dim ICLSConfiguraControl As CLSConfiguraControl
+    Dim ICLSConfiguraControl As New CLSConfiguraControl
     Public Function dCostoDir(ByRef sCodProd As String, ByRef sIdProd As String, Optional ByRef sOrdProd As String = "") As Double
         Dim sTipoCosteo As String = ""
         Dim sCosto As String = "0"

@@ -40,7 +40,7 @@ Partial Public Class FrmRpCos01
                 End If
                 If validaAnexo = True Then
 
-                    dtsRegistros = iclsFuncionesTK.reporteAnexo20(dtsRegistros, "CodigosSAT", "codigo", "cclavesat")
+                    dtsRegistros = iCLSdevuelveDts.reporteAnexo20(dtsRegistros, "CodigosSAT", "codigo", "cclavesat")
                 End If
 
             ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then 'BD DEL LORLEREL I COMERCIAL
@@ -62,7 +62,7 @@ Partial Public Class FrmRpCos01
 
                 If validaAnexo = True Then
 
-                    dtsRegistros = iclsFuncionesTK.reporteAnexo20(dtsRegistros, "CodigosSAT", "ccodigoproducto", "cclavesat")
+                    dtsRegistros = iCLSdevuelveDts.reporteAnexo20(dtsRegistros, "CodigosSAT", "ccodigoproducto", "cclavesat")
                 End If
 
             Else 'BD DEL SISTEMA
@@ -77,12 +77,12 @@ Partial Public Class FrmRpCos01
                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
                     dtsInsumos = iCLSdevuelveDts.DevuelveDTS("ccodigop01,mgw10005.cnombrep01,codigo,cidprodu01,proceso,procesos.nombre," & cclavesat & ", ident, serie,subgrupo", "planea_produccion inner join mgw10005 on planea_produccion.idprodu01=mgw10005.cidprodu01 left JOIN procesos on planea_produccion.proceso=procesos.clave", "WHERE seccion<=2 and orden=" & dtsRegistros.Rows(i)("orden") & " AND tipodoc='" & dtsRegistros.Rows(i)("tipodoc") & "' AND folio='" & dtsRegistros.Rows(i)("folio").ToString.Trim & "' and seriedoc='" & dtsRegistros.Rows(i)("seriedoc").ToString.Trim & "'").Tables("DatosPI")
                     If validaAnexo = True Then
-                        dtsInsumos = iclsFuncionesTK.reporteAnexo20(dtsInsumos, "CodigosSAT", "ccodigop01", "cclavesat")
+                        dtsInsumos = iCLSdevuelveDts.reporteAnexo20(dtsInsumos, "CodigosSAT", "ccodigop01", "cclavesat")
                     End If
                 Else
                     dtsInsumos = iCLSdevuelveDts.DevuelveDTS("CCODIGOPRODUCTO,CNOMBREPRODUCTO,codigo,cidproducto,proceso,procesos.nombre," & cclavesat & ", ident, serie,subgrupo", "planea_produccion inner join admProductos on planea_produccion.idprodu01=admProductos.CIDPRODUCTO left JOIN procesos on planea_produccion.proceso=procesos.clave", "WHERE seccion<=2 and orden=" & dtsRegistros.Rows(i)("orden") & " AND tipodoc='" & dtsRegistros.Rows(i)("tipodoc") & "' AND folio='" & dtsRegistros.Rows(i)("folio").ToString.Trim & "' and seriedoc='" & dtsRegistros.Rows(i)("seriedoc").ToString.Trim & "'").Tables("DatosPI")
                     If validaAnexo = True Then
-                        dtsInsumos = iclsFuncionesTK.reporteAnexo20(dtsInsumos, "CodigosSAT", "ccodigoproducto", "cclavesat")
+                        dtsInsumos = iCLSdevuelveDts.reporteAnexo20(dtsInsumos, "CodigosSAT", "ccodigoproducto", "cclavesat")
                     End If
                 End If
                 For e As Integer = CInt(0) To CInt(dtsInsumos.Rows.Count) - 1 'insumos
@@ -110,8 +110,8 @@ Partial Public Class FrmRpCos01
                                     End If
                                 Next
                             End If
-                            dtsProds = iclsFuncionesTK.reporteAnexo20(dtsProds, "CodigosSAT", "ccodigop01", "serie", "cclavesat")
-                            dtsProds = iclsFuncionesTK.reporteAnexo20(dtsProds, "UMSAT", "cclavesat", "cclaveint", "ccontrol01")
+                            dtsProds = iCLSdevuelveDts.reporteAnexo20(dtsProds, "CodigosSAT", "ccodigop01", "serie", "cclavesat")
+                            dtsProds = iCLSdevuelveDts.reporteAnexo20(dtsProds, "UMSAT", "cclavesat", "cclaveint", "ccontrol01")
                         End If
                     ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
                         If CDbl(dtsInsumos.Rows(e)("subgrupo").ToString.Trim) = 1 Then
@@ -134,8 +134,8 @@ Partial Public Class FrmRpCos01
                                     End If
                                 Next
                             End If
-                            dtsProds = iclsFuncionesTK.reporteAnexo20(dtsProds, "CodigosSAT", "ccodigoproducto", "serie", "cclavesat")
-                            dtsProds = iclsFuncionesTK.reporteAnexo20(dtsProds, "UMSAT", "cclavesat", "cclaveint", "cobservamov")
+                            dtsProds = iCLSdevuelveDts.reporteAnexo20(dtsProds, "CodigosSAT", "ccodigoproducto", "serie", "cclavesat")
+                            dtsProds = iCLSdevuelveDts.reporteAnexo20(dtsProds, "UMSAT", "cclavesat", "cclaveint", "cobservamov")
                         End If
                     Else
                         dtsProds = iCLSdevuelveDts.DevuelveDTS("", "", "").Tables("ConsultaR")

@@ -59,6 +59,39 @@ Partial Public Class FrmRptDsj03
         Next
 
     End Sub
+    ''' <summary>
+    ''' The report that tsbAceptarMovEnl starts on its own thread: the headers of dgvReporte, then,
+    ''' for each operator of the chosen range, one sheet row per coupon of the chosen dates
+    ''' (cupImp), in a new Excel book that is shown at the end.
+    ''' </summary>
+    Private Sub thrReporte()
+        Try
+            Dim dtOper As DataTable = devuelveDts("codoper,nomoper,idoperario", "tbloperarios", "where idoperario between " & iIdOper1 & " and " & iIdOper2 & " group by codoper,nomoper,idoperario order by idoperario").Tables(sTabla)
+            Dim objAplicEx As Excel.Application = New Excel.ApplicationClass
+            Dim objLibroEx As Excel.Workbook = objAplicEx.Workbooks.Add
+            Dim hojaExc As Excel.Worksheet = objLibroEx.Worksheets(1)
+            Dim sFormato As String = "#,##0." & New String("0"c, Math.Max(iDecimalesUnidades, 1))
+            Dim rValores As DataGridViewRow = dgvReporte.RowTemplate.Clone()
+            rValores.CreateCells(dgvReporte)
+            ReDim sCol(41)
+            Dim iFila As Integer = 1
+            Dim iCol As Integer = 1
+            For Each oColumna As DataGridViewColumn In dgvReporte.Columns
+                If oColumna.Visible = True Then
+                    hojaExc.Cells(iFila, iCol) = oColumna.HeaderText
+                    iCol += 1
+                End If
+            Next
+            iFila += 1
+            For Each oOper As DataRow In dtOper.Rows
+                cupImp(CInt(oOper("idoperario")), dtpFechaI.Value, dtpFechaF.Value, oOper("codoper").ToString.Trim, oOper("nomoper").ToString.Trim, hojaExc, iFila, rValores, sFormato)
+            Next
+            objAplicEx.Visible = True
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+    End Sub
+
     Private Sub limpiaArreglo()
         For iPos As Integer = 4 - 2 To 36 - 2
             sCol(iPos) = ""

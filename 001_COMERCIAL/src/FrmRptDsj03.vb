@@ -51,13 +51,13 @@ Partial Public Class FrmRptDsj03
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
 
-    Private iclsConfiguraControl As CLSConfiguraControl
-    Private iCLSdevuelveDts As CLSdevuelveDts
-    Private iCLSLlenaControl As CLSLlenaControl
+    Private iclsConfiguraControl As New CLSConfiguraControl
+    Private iCLSdevuelveDts As New CLSdevuelveDts
+    Private iCLSLlenaControl As New CLSLlenaControl
     ''' <summary>
     ''' A field declared with Dim at class level is Private, the same as the fields around it.
     ''' </summary>
-    Dim iClsManttoTablas As ClsManttoTablas
+    Dim iClsManttoTablas As New ClsManttoTablas
     ''' <summary>
     ''' These arrays are declared without bounds, so they are Nothing until assigned or ReDim'd.
     ''' Reading Length or an element before then throws.

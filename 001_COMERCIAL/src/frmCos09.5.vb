@@ -52,6 +52,40 @@ Partial Public Class frmCos09
         Me.Close()
     End Sub
 
+    ''' <summary>
+    ''' Closes the chosen orders with a recost. terminar closes them and lists the open orders
+    ''' again, so the orders that left the list are the ones closed. With "Actual" (rdbReal) the
+    ''' cost lines of those orders (tblmovcostos) take the latest cost of their product; with "Por
+    ''' movimiento" they keep the cost of their movements.
+    ''' </summary>
+    Private Sub cerrar()
+        Dim lstAbiertas As New List(Of String)
+        For Each oFolio As Object In cmbFolioInicio.Items
+            lstAbiertas.Add(oFolio.ToString.Trim)
+        Next
+        terminar()
+        For Each oFolio As Object In cmbFolioInicio.Items
+            lstAbiertas.Remove(oFolio.ToString.Trim)
+        Next
+        If rdbReal.Checked = False Or lstAbiertas.Count = 0 Then Exit Sub
+        Try
+            OdbConnection.SQLConnection2 = OdbConnection.getConnectionSQL2
+            If OdbConnection.SQLConnection2.State = ConnectionState.Closed Then
+                OdbConnection.SQLConnection2.Open()
+            End If
+            For Each sOrdProd As String In lstAbiertas
+                Dim SQLComm As New SqlClient.SqlCommand("UPDATE tblmovcostos SET costo=(SELECT TOP 1 H.CCOSTOH FROM admCostosHistoricos H WHERE H.CIDPRODUCTO=tblmovcostos.idprodu01 AND H.CIDALMACEN=0 ORDER BY H.CFECHACOSTOH DESC) " &
+                                                        "WHERE ordprod=@ordprod AND EXISTS(SELECT 1 FROM admCostosHistoricos H WHERE H.CIDPRODUCTO=tblmovcostos.idprodu01 AND H.CIDALMACEN=0)", OdbConnection.SQLConnection2)
+                SQLComm.Parameters.AddWithValue("@ordprod", sOrdProd)
+                SQLComm.ExecuteNonQuery()
+            Next
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        Finally
+            OdbConnection.SQLConnection2.Close()
+        End Try
+    End Sub
+
     Private Sub btnTerminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTerminar.Click
         terminar()
     End Sub
