@@ -16,6 +16,9 @@ Partial Public Class FrmCos01
     ''' </summary>
     Public iTotalNodos As Integer = My.DalApp.DAConexionConfig.ObtieneConfiguracion(Configuracion.TotalNodos)
     Public listaProc1 As New List(Of ClsConceptosCos)
+    ' Placement of the product search below the code box, with the search's own list (BuscaF3).
+    Private Const Cons_tAlMac As Byte = 0
+    Private Const Cons_tSERV As Byte = 0
     Dim dtcomponet As New DataTable
     Dim dtMatPrim As New DataTable
     Dim dtEmpaque As New DataTable

@@ -42,6 +42,17 @@ Partial Public Class FrmCos10
     Private iClsManttoTablas As New ClsManttoTablas
     Private iclsFuncionesSDK As New ClsFuncionesSDK
 
+    ' The first row of a grid, and the zero amount of a service.
+    Private Const IniciaCero As Integer = 0
+    Private Enum Valores
+        Zero = 0
+    End Enum
+    ' The base that DevuelveDTS reads: the other system's branch passes 0 for the same query.
+    Private Enum eMtoTabla As Byte
+        Zero = 0
+        banCosOBlig = 0
+    End Enum
+
 #End Region
 
     ''' <summary>

@@ -3,6 +3,17 @@ Partial Public Class FrmRpCos01
     Inherits System.Windows.Forms.Form
 
     Private iCLSdevuelveDts As New CLSdevuelveDts
+
+    ''' <summary>
+    ''' How the cost reports are laid out: the range panel is used, and the cost options of the
+    ''' summary report are offered.
+    ''' </summary>
+    Private NotInheritable Class DatosAplicacion
+        Public NotInheritable Class AuxConfiguracion
+            Public Const UtilizaRango As Boolean = True
+            Public Const MuestraCO As Boolean = True
+        End Class
+    End Class
     Private validaAnexo As Boolean
     Private validaPlaneacion As Boolean
     Private cclavesat As String

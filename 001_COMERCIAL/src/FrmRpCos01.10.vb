@@ -5,11 +5,16 @@ Partial Public Class FrmRpCos01
     Inherits System.Windows.Forms.Form
 
     Dim ICLSConfiguraControl As New CLSConfiguraControl
+    ' Costing methods of a product (CMETODOCOSTEO) that dCostoDir tells apart; 3 is written as is.
+    Private Const Dm_Ultimo As String = "1"
+    Private Const Dm_PromPond As String = "2"
+    Private Const Dm_CostoEstandar As String = "6"
+    Private Const Dm_PrecioUBase As String = "7"
     Public Function dCostoDir(ByRef sCodProd As String, ByRef sIdProd As String, Optional ByRef sOrdProd As String = "") As Double
         Dim sTipoCosteo As String = ""
         Dim sCosto As String = "0"
         Dim dDia As DateTime = Now
-        Dim iDecimProd As Integer = goPropApp.DecimPresentaRep
+        Dim iDecimProd As Integer = OdbConnection.iDecimalesCostos
         Dim sCostSelec As String = ""
         If OdbConnection.sTipoSistema = "AdminPAQ" Then
             sCostSelec = iCLSdevuelveDts.DevuelveValor("CCONTROL01", "mgw10005", "where Cidprodu01=" + sIdProd, "S").Trim

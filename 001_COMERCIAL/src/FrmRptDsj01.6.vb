@@ -45,7 +45,7 @@ Partial Public Class FrmRptDsj01
         dv.Sort = " Identificador ASC"
 
         idtsC = dv.ToTable()
-        ICLSConfiguraControl.BuscaF3(txtFolioFin, 5, 300, idtsC)
+        ICLSConfiguraControl.BuscaF3(txtFolioFin, 5, 1, idtsC)
 
 
         iCdoc = Trim(FrmGen002_Busquedas.GCodigo)

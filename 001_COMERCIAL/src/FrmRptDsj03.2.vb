@@ -31,7 +31,7 @@ Partial Public Class FrmRptDsj03
 
         ' Rows are ordered by idoperario, so the first row and the last row give the lowest and
         ' highest operator. Together they span every operator by default.
-        Dim dtConsulta As DataTable = iCLSdevuelveDts.DevuelveDTS("codoper,nomoper,idoperario", "tbloperarios", "group by codoper,nomoper,idoperario order by idoperario", TipoConexion.Comercial).Tables("tabla")
+        Dim dtConsulta As DataTable = iCLSdevuelveDts.DevuelveDTS("codoper,nomoper,idoperario", "tbloperarios", "group by codoper,nomoper,idoperario order by idoperario", eTipoBase.Comercial).Tables("tabla")
         ' With no rows, the operator fields and ids stay unset. With one row, both ends hold the
         ' same operator.
         If dtConsulta.Rows.Count > 0 Then
@@ -44,7 +44,7 @@ Partial Public Class FrmRptDsj03
 
         End If
         ' This has the same first-and-last rule as the operators, ordered by id_pross.
-        dtConsulta = iCLSdevuelveDts.DevuelveDTS("clave,nombre,id_pross", "procesos", "order by id_pross", TipoConexion.Comercial).Tables("tabla")
+        dtConsulta = iCLSdevuelveDts.DevuelveDTS("clave,nombre,id_pross", "procesos", "order by id_pross", eTipoBase.Comercial).Tables("tabla")
         If dtConsulta.Rows.Count > 0 Then
             txtCodProc1.Text = dtConsulta(0).Item(0).ToString.Trim
             txtDesProc1.Text = dtConsulta(0).Item(1).ToString.Trim

@@ -56,9 +56,9 @@ Partial Public Class frmCos09
             ' ordered by ident. Each appears as orden+folio->tipodoc, with _seriedoc added when a
             ' series exists. Other handlers rebuild this text to match rows, so the format must
             ' stay the same everywhere.
-            dtwtmp = iCLSdevuelveDts.DevuelveDTS("IIF(seriedoc='',RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)),RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc+'_'+seriedoc))) as folio,ident", "planea_produccion", "WHERE seccion=1 AND padre='0' and bcierrecos=" & cierre & " order by ident", conexiones.sysconex.ComerProd).Tables(0)
+            dtwtmp = iCLSdevuelveDts.DevuelveDTS("IIF(seriedoc='',RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)),RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc+'_'+seriedoc))) as folio,ident", "planea_produccion", "WHERE seccion=1 AND padre='0' and bcierrecos=" & cierre & " order by ident", eTipoBase.Comercial).Tables(0)
         Else
-            dtwtmp = iCLSdevuelveDts.DevuelveDTS("CASE WHEN (seriedoc='' or seriedoc=NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc+'_'+seriedoc)) END as folio,ident", "planea_produccion", "WHERE seccion=1 AND padre='0' and bcierrecos=" & cierre & " order by ident", conexiones.sysconex.ComerProd).Tables(0)
+            dtwtmp = iCLSdevuelveDts.DevuelveDTS("CASE WHEN (seriedoc='' or seriedoc=NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc+'_'+seriedoc)) END as folio,ident", "planea_produccion", "WHERE seccion=1 AND padre='0' and bcierrecos=" & cierre & " order by ident", eTipoBase.Comercial).Tables(0)
         End If
 
         ' The destination list is cleared too, so a reload drops any orders picked earlier.
@@ -149,10 +149,10 @@ Partial Public Class frmCos09
             If OdbConnection.sTipoSistema = "AdminPAQ" Then
                 ' Only orders whose ident is at or after the chosen start are offered as the end
                 ' folio, so the range can never run backwards.
-                Me.cmbFolioFin.DataSource = iCLSdevuelveDts.DevuelveDTS("IIF(seriedoc='',RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)),RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc+'_'+seriedoc))) as folio", "planea_produccion", "WHERE seccion=1 AND ident>=" & presin & " AND padre='0' and bcierrecos=" & cierre & " order by ident", conexiones.sysconex.ComerProd).Tables(0)
+                Me.cmbFolioFin.DataSource = iCLSdevuelveDts.DevuelveDTS("IIF(seriedoc='',RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)),RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc+'_'+seriedoc))) as folio", "planea_produccion", "WHERE seccion=1 AND ident>=" & presin & " AND padre='0' and bcierrecos=" & cierre & " order by ident", eTipoBase.Comercial).Tables(0)
 
             Else
-                Me.cmbFolioFin.DataSource = iCLSdevuelveDts.DevuelveDTS("CASE WHEN (seriedoc='' or seriedoc=NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc+'_'+seriedoc)) END as folio", "planea_produccion", "WHERE seccion=1 AND ident>=" & presin & " AND padre='0' and bcierrecos=" & cierre & " order by ident", conexiones.sysconex.ComerProd).Tables(0)
+                Me.cmbFolioFin.DataSource = iCLSdevuelveDts.DevuelveDTS("CASE WHEN (seriedoc='' or seriedoc=NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc+'_'+seriedoc)) END as folio", "planea_produccion", "WHERE seccion=1 AND ident>=" & presin & " AND padre='0' and bcierrecos=" & cierre & " order by ident", eTipoBase.Comercial).Tables(0)
             End If
 
         Catch ex As Exception
