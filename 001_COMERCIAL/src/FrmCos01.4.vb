@@ -201,7 +201,7 @@ Partial Public Class FrmCos01
 
     End Sub
 
-    Private Sub FrmCos01_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.HandleDestroyed
+    Private Sub FrmCos01_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs)
         Dispose()
     End Sub
 

@@ -12,7 +12,7 @@ Partial Public Class FrmCos06
 
     Dim pic As PictureBox
     Dim expanderPanel As Panel, expanderGroup As GroupBox
-    Private Sub FrmCos06_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.HandleDestroyed
+    Private Sub FrmCos06_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs)
         dispose()
     End Sub
 

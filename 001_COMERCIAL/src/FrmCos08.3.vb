@@ -2,7 +2,7 @@ Namespace COMERCIAL
 Partial Public Class FrmCos08
     Inherits System.Windows.Forms.Form
 
-    Private Sub FrmCos08_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.HandleDestroyed
+    Private Sub FrmCos08_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs)
         Me.Close()
         MyBase.Dispose()
     End Sub

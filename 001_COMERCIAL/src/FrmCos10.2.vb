@@ -184,7 +184,7 @@ Partial Public Class FrmCos10
         MyBase.Dispose()
     End Sub
 
-    Private Sub FrmCos10_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.HandleDestroyed
+    Private Sub FrmCos10_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs)
         Me.Close()
         MyBase.Dispose()
     End Sub

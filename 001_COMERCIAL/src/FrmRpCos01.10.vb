@@ -113,7 +113,7 @@ Partial Public Class FrmRpCos01
         llenarFiltros()
     End Sub
 
-    Private Sub FrmRpCos01_HandleDestroyed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.HandleDestroyed
+    Private Sub FrmRpCos01_HandleDestroyed(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Me.Close()
         Me.Dispose()
     End Sub

@@ -228,7 +228,7 @@ Partial Public Class FrmRptDsj01
         Me.Dispose()
     End Sub
 
-    Private Sub FrmRptDsj01_HandleDestroyed(sender As Object, e As EventArgs) Handles MyBase.HandleDestroyed
+    Private Sub FrmRptDsj01_HandleDestroyed(sender As Object, e As EventArgs)
         Me.Close()
         Me.Dispose()
     End Sub

@@ -308,7 +308,7 @@ Partial Class FrmRptDsj04
         Dispose()
     End Sub
 
-    Private Sub FrmRptDsj04_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.HandleDestroyed
+    Private Sub FrmRptDsj04_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs)
         Close()
         Dispose()
     End Sub

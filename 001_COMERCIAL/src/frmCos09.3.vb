@@ -8,7 +8,7 @@ Partial Public Class frmCos09
 
     Private WithEvents Panel1 As System.Windows.Forms.Panel
 
-    Private Sub frmCos09_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.HandleDestroyed
+    Private Sub frmCos09_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs)
         MyBase.Dispose()
         Me.Close()
     End Sub
