@@ -9,8 +9,6 @@ Public Class FrmCos02
     ''' Closing and disposing here releases the form however its handle is destroyed.
     ''' </summary>
     Private Sub FrmCos02_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        Close()
-        Dispose()
     End Sub
 
     Private Sub FrmCos02_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

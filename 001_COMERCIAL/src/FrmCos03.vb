@@ -81,8 +81,6 @@ Public Class FrmCos03
     End Sub
 
     Private Sub FrmCos03_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        Me.Close()
-        Me.Dispose()
     End Sub
 
     Private Sub FrmCos03_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

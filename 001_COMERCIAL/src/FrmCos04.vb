@@ -9,8 +9,6 @@ Public Class FrmCos04
     Dim IClsManttoTablas As New ClsManttoTablas
     Public porcentaje As Integer
     Private Sub FrmCos04_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        Close()
-        Dispose()
     End Sub
 
     Private Sub FrmCos04_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

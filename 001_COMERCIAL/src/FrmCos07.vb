@@ -20,7 +20,6 @@ Public Class FrmCos07
     ''' Disposes the form once its window handle is gone.
     ''' </summary>
     Private Sub FrmCos07_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        Me.Dispose()
     End Sub
 
     Private Sub FrmCos07_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -159,7 +159,6 @@ Public Class FrmCos11
     End Sub
 
     Private Sub FrmCos11_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.HandleDestroyed
-        Dispose()
     End Sub
 
     Private Sub btnConcepto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConcepto.Click

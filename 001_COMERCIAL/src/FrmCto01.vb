@@ -25,7 +25,6 @@ Partial Public Class FrmCto01
     Private Sub FRMCTO01_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
         BackgroundWorker1.Dispose()
         BackgroundWorker2.Dispose()
-        Dispose()
     End Sub
 
     Private Sub FRMCTO01_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -210,8 +210,6 @@ Public Class FrmRptDsj06
     End Sub
 
     Private Sub FrmRptDsj06_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        Me.Close()
-        Me.Dispose()
     End Sub
 
     ''' <summary>
