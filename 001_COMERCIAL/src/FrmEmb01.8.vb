@@ -13,7 +13,7 @@ Partial Public Class FrmEmb01
         If txtCliente.Text <> "" Then
             Dim codigoCliente As Long
             If Not Long.TryParse(txtCliente.Text.Trim, NumberStyles.Integer, CultureInfo.InvariantCulture, codigoCliente) OrElse IClsDevuelveDts.DevuelveBand("Ccodigoc01", "mgw10002", "WHERE Ccodigoc01 = " & codigoCliente.ToString(CultureInfo.InvariantCulture)) = 0 Then
-                IClsLlenaControl.Mensaje(LblInfo, picMsg, "El código de cliente no existe", MensajeError)
+                IClsLlenaControl.Mensaje(LblInfo, picMsg, "El código de cliente no existe", MENSAJE_ERROR)
                 picMsg.Focus()
             Else
                 dtCliente = IClsDevuelveDts.DevuelveDTS("Cidclien01,Crazonso01", "mgw10002", "WHERE Ccodigoc01 = " & codigoCliente.ToString(CultureInfo.InvariantCulture), 0).Tables(0)
@@ -36,7 +36,7 @@ Partial Public Class FrmEmb01
 
             If txtProducto.Text <> "" Then
                 If IClsDevuelveDts.DevuelveBand("Ccodigop01", "mgw10005", "WHERE Ccodigop01 = '" & txtProducto.Text.Replace("'", "''") & "'") = 0 Then
-                    IClsLlenaControl.Mensaje(LblInfo, picMsg, "El código de cliente no existe", MensajeError)
+                    IClsLlenaControl.Mensaje(LblInfo, picMsg, "El código de cliente no existe", MENSAJE_ERROR)
                     picMsg.Focus()
                 Else
                     dtProducto = IClsDevuelveDts.DevuelveDTS("Cidprodu01,Cnombrep01", "mgw10005", "WHERE Ccodigop01 = '" & txtProducto.Text.Replace("'", "''") & "'", 0).Tables(0)
@@ -205,6 +205,126 @@ Partial Public Class FrmEmb01
             IClsManttoTablas.operacion("DELETE FROM doc_embarque WHERE folio =" & folioEmbarque.ToString(CultureInfo.InvariantCulture))
             limpia()
             damefolio()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Takes the next shipping folio from configuration row 19/1000 and keeps it there, so
+    ''' cancelaFolio can hand it back when the sheet is left unsaved.
+    ''' </summary>
+    Private Sub damefolio()
+        Dim folio As Long = CLng(Val(IClsDevuelveDts.DevuelveValor("valor", "tblconfiguraciontk", "WHERE ident =19 AND ctipodoc =1000", "S"))) + 1
+        IClsManttoTablas.operacion("UPDATE tblconfiguraciontk SET Valor =" & folio & " WHERE ident =19 AND ctipodoc =1000")
+        txtFolio.Text = folio
+    End Sub
+
+    ''' <summary>
+    ''' Enables the toolbar buttons in their order on the bar: Agregar, Guardar, Eliminar, Imprimir,
+    ''' Actualizar, Liberar and Suspensión. Nuevo and Salir stay as they are.
+    ''' </summary>
+    Private Sub ActivarDesactivar(ByVal agregar As Boolean, ByVal aceptar As Boolean, ByVal elimina As Boolean, ByVal imprimir As Boolean,
+                                  ByVal actualizar As Boolean, ByVal liberar As Boolean, ByVal suspencion As Boolean)
+        tstAgregar.Enabled = agregar
+        tstaceptar.Enabled = aceptar
+        tstElimina.Enabled = elimina
+        tstImprimir.Enabled = imprimir
+        tstActualizar.Enabled = actualizar
+        tstLiberar.Enabled = liberar
+        tstSuspencion.Enabled = suspencion
+    End Sub
+
+    ''' <summary>
+    ''' Starts a new sheet: a sheet opened for update gives way to a new folio.
+    ''' </summary>
+    Private Sub nuevo()
+        If operacion = "actualizar" Then
+            damefolio()
+        End If
+        operacion = "nuevo"
+        nuevoFolio = txtFolio.Text
+    End Sub
+
+    ''' <summary>
+    ''' Shows the name of the transport unit whose code is in TxtCodUni.
+    ''' </summary>
+    Private Sub despliega()
+        If TxtCodUni.Text.Trim = "" Then
+            txtNomUni.Text = ""
+        Else
+            txtNomUni.Text = IClsDevuelveDts.DevuelveValor("Nombre", "Cat_Unidades", "WHERE Estado=1 AND Unidad=" & Val(TxtCodUni.Text), "S").Trim
+            If txtNomUni.Text = "NULL" Then txtNomUni.Text = ""
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' F3 search of the product typed in txtProducto; the chosen code is then read as on leaving the box.
+    ''' </summary>
+    Private Sub buscaProducto()
+        Try
+            If OdbConnection.sTipoSistema = "AdminPAQ" Then
+                OdbConnection.GCampo1 = "Ccodigop01"
+                OdbConnection.GCampo2 = "Cnombrep01"
+                OdbConnection.GCampo3 = "Cidprodu01"
+                OdbConnection.Gtabla = "mgw10005"
+            Else
+                OdbConnection.GCampo1 = "CCODIGOPRODUCTO"
+                OdbConnection.GCampo2 = "CNOMBREPRODUCTO"
+                OdbConnection.GCampo3 = "CIDPRODUCTO"
+                OdbConnection.Gtabla = "admProductos"
+            End If
+            OdbConnection.GCondicion = "WHERE "
+            IClsConfiguraControl.BuscaF3(Me.txtProducto, 1, 5, Nothing)
+            Me.txtProducto.Text = FrmGen002_Busquedas.GCodigo
+            txtProducto_LostFocus(txtProducto, EventArgs.Empty)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub btnBuscar2_Click(sender As Object, e As EventArgs) Handles btnBuscar2.Click
+        buscaProducto()
+    End Sub
+
+    Private Sub TxtCodUni_LostFocus(sender As Object, e As EventArgs) Handles TxtCodUni.LostFocus
+        despliega()
+    End Sub
+
+    Private Sub btnBuscar1_Click(sender As Object, e As EventArgs) Handles btnBuscar1.Click
+        Try
+            OdbConnection.GCampo1 = "Ccodigoc01"
+            OdbConnection.GCampo2 = "Crazonso01"
+            OdbConnection.GCampo3 = "Cidclien01"
+            OdbConnection.Gtabla = "mgw10002"
+            OdbConnection.GCondicion = "WHERE "
+            IClsConfiguraControl.BuscaF3(Me.txtCliente, 1, 5, Nothing)
+            Me.txtCliente.Text = FrmGen002_Busquedas.GCodigo
+            txtCliente_LostFocus(txtCliente, EventArgs.Empty)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub txtCliente_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs) Handles txtCliente.KeyUp
+        If e.KeyCode = Windows.Forms.Keys.Enter Then
+            btnBuscar1.Focus()
+        End If
+    End Sub
+
+    Private Sub txtCantidad_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles txtCantidad.KeyPress, txtCantidad2.KeyPress
+        IClsLlenaControl.numeros(e, CType(sender, TextBox), 15, iDecimal)
+    End Sub
+
+    Private Sub picMsg_LostFocus(ByVal sender As Object, ByVal e As EventArgs) Handles picMsg.LostFocus
+        IClsLlenaControl.Mensaje(LblInfo, picMsg, "")
+    End Sub
+
+    Private Sub TxtCodUni_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles TxtCodUni.KeyPress
+        IClsLlenaControl.Enteros(e, TxtCodUni, 10)
+    End Sub
+
+    Private Sub TxtCodUni_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs) Handles TxtCodUni.KeyUp
+        If e.KeyCode = Windows.Forms.Keys.Enter Then
+            despliega()
         End If
     End Sub
 

@@ -10,7 +10,7 @@ Partial Public Class FrmTes01
     Dim idDetalle, idCli As Integer
     Dim dtDocumento As DataTable
     Dim dtProducto As DataTable
-    Dim decCantidad, decPrecio As Integer
+    Dim decCantidad, decPrecio, decTipoCa As Integer
 
 
     ''' <summary>
@@ -260,7 +260,7 @@ Partial Public Class FrmTes01
     End Sub
 
 
-    Private Sub CmbTipoDoc_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CmbTipoDoc_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbTipoDoc.SelectedIndexChanged
 
 
     End Sub

@@ -1,0 +1,243 @@
+Imports System.Data.SqlClient
+Imports System.Reflection
+
+''' <summary>
+''' Jobs of the main window's general screens (issue 11), each through the form the menu opens, on
+''' a company database of the SQL Server stand-in that test.sh starts (SQLSERVER_INSTANCE).
+''' </summary>
+Public Class MainWindowFormsTests
+
+    Private Const Empresa As String = "VbTestsGenerales"
+
+    ''' <summary>
+    ''' Points the program's connection (OdbConnection, a Friend module) at the test company the way
+    ''' the company choice does, and returns a connection of its own for the test's rows.
+    ''' </summary>
+    Private Shared Function Conecta() As SqlConnection
+        Dim odb As Type = GetType(COMERCIAL.FRMGEN14).Assembly.GetType("COMERCIAL.OdbConnection")
+        Dim instancia As String = Environment.GetEnvironmentVariable("SQLSERVER_INSTANCE")
+        Using master As New SqlConnection("Data Source=" & instancia & ";Initial Catalog=master;User Id=sa;Password=sa")
+            master.Open()
+            Try
+                Ejecuta(master, "CREATE DATABASE " & Empresa)
+            Catch ex As SqlException When ex.Number = 1801
+                ' made by an earlier test of this run
+            End Try
+        End Using
+        odb.GetField("sInstancia").SetValue(Nothing, instancia)
+        odb.GetField("sUsuario").SetValue(Nothing, "sa")
+        odb.GetField("sPassword").SetValue(Nothing, "sa")
+        odb.GetField("sTipoSistema").SetValue(Nothing, "LORLEREL I COMERCIAL")
+        odb.GetMethod("CreaConnection").Invoke(Nothing, New Object() {Empresa, "LORLEREL I COMERCIAL"})
+        Principal().PRutaEmpresa = Empresa
+        Dim cn As New SqlConnection("Data Source=" & instancia & ";Initial Catalog=" & Empresa & ";User Id=sa;Password=sa")
+        cn.Open()
+        Return cn
+    End Function
+
+    ''' <summary>
+    ''' The main window the program runs: the default instance (My.Forms) that the screens read the
+    ''' company from.
+    ''' </summary>
+    Private Shared Function Principal() As COMERCIAL.FrmPrincipal
+        Dim todas As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static Or BindingFlags.Instance
+        Dim proyecto As Type = GetType(COMERCIAL.FrmPrincipal).Assembly.GetType("My.MyProject")
+        Dim formas As Object = proyecto.GetProperty("Forms", todas).GetValue(Nothing)
+        Return CType(formas.GetType.GetProperty("FrmPrincipal", todas).GetValue(formas), COMERCIAL.FrmPrincipal)
+    End Function
+
+    ''' <summary>
+    ''' Lets the form's background workers finish, as the user waits for the message to change.
+    ''' </summary>
+    Private Shared Sub Espera(ByVal listo As Func(Of Boolean))
+        Dim limite As Date = Now.AddSeconds(20)
+        Do Until listo() OrElse Now > limite
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Sub Ejecuta(ByVal cn As SqlConnection, ByVal ParamArray sql() As String)
+        For Each s As String In sql
+            Using cmd As New SqlCommand(s, cn)
+                cmd.ExecuteNonQuery()
+            End Using
+        Next
+    End Sub
+
+    Private Shared Function Valor(ByVal cn As SqlConnection, ByVal sql As String) As Object
+        Using cmd As New SqlCommand(sql, cn)
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' Makes the table anew from the program's own CREATE TABLE script (My.Resources.&lt;tabla&gt;C).
+    ''' </summary>
+    Private Shared Sub Tabla(ByVal cn As SqlConnection, ByVal nombre As String)
+        If CInt(Valor(cn, "SELECT COUNT(*) FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = '" & nombre & "'")) > 0 Then
+            Ejecuta(cn, "DROP TABLE dbo." & nombre)
+        End If
+        Dim scripts As New Resources.ResourceManager("COMERCIAL.Resources", GetType(COMERCIAL.FRMGEN14).Assembly) With {.IgnoreCase = True}
+        Ejecuta(cn, scripts.GetString(nombre & "C"))
+    End Sub
+
+    Private Shared Function Control(Of T As Control)(ByVal f As Form, ByVal nombre As String) As T
+        Return CType(f.Controls.Find(nombre, True)(0), T)
+    End Function
+
+    Private Shared Sub Pulsa(ByVal f As Form, ByVal barra As String, ByVal boton As String)
+        Control(Of ToolStrip)(f, barra).Items(boton).PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Function Opcion(ByVal items As ToolStripItemCollection, ByVal nombre As String) As ToolStripItem
+        For Each it As ToolStripItem In items
+            If it.Name = nombre Then Return it
+            Dim menu As ToolStripMenuItem = TryCast(it, ToolStripMenuItem)
+            If menu IsNot Nothing Then
+                Dim hallado As ToolStripItem = Opcion(menu.DropDownItems, nombre)
+                If hallado IsNot Nothing Then Return hallado
+            End If
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>
+    ''' Clicks a menu item of the main window, as a user does once the company's settings have
+    ''' shown it, and runs accion on the dialog its handler opens before closing that dialog.
+    ''' Returns the dialog's type.
+    ''' </summary>
+    Private Shared Function DesdeMenu(ByVal item As String, ByVal accion As Action(Of Form)) As Type
+        Dim abierto As Type = Nothing
+        Dim fallo As Exception = Nothing
+        Dim ventana As COMERCIAL.FrmPrincipal = Principal()
+        If ventana IsNot Nothing Then
+            Dim menu As ToolStripItem = Opcion(Control(Of MenuStrip)(ventana, "tsmPrincipal").Items, item)
+            Dim padre As ToolStripItem = menu
+            While padre IsNot Nothing
+                padre.Visible = True
+                padre.Enabled = True
+                padre = padre.OwnerItem
+            End While
+            Using reloj As New Timer With {.Interval = 50}
+                AddHandler reloj.Tick, Sub()
+                                           For Each f As Form In Application.OpenForms
+                                               If f IsNot ventana AndAlso f.Visible Then
+                                                   reloj.Stop()
+                                                   abierto = f.GetType
+                                                   Try
+                                                       accion(f)
+                                                   Catch ex As Exception
+                                                       fallo = ex
+                                                   End Try
+                                                   f.Close()
+                                                   Exit For
+                                               End If
+                                           Next
+                                       End Sub
+                reloj.Start()
+                menu.PerformClick()
+                reloj.Stop()
+            End Using
+        End If
+        If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
+        Return abierto
+    End Function
+
+    <Fact>
+    Public Sub TiemposMuertosListsTheDowntimeOfThePeriodWithItsTotal()
+        Using cn As SqlConnection = Conecta()
+            Tabla(cn, "tblconceptostk")
+            Tabla(cn, "planea_produccion")
+            Tabla(cn, "tiempome")
+            Ejecuta(cn, "INSERT INTO tblconceptostk (Ident, Clave, Descrip, Depto, ctipodoc, valida) VALUES (5, 'PNOP', 'Falla de energía', '', 70, 0)",
+                        "INSERT INTO tblconceptostk (Ident, Clave, Descrip, Depto, ctipodoc, valida) VALUES (6, 'PNOP', 'Horas extra', '', 72, 0)",
+                        "INSERT INTO planea_produccion (orden, folio, codigo) VALUES (7, 'A', 'PT-100')")
+            Dim op As Integer = CInt(Valor(cn, "SELECT ident FROM planea_produccion WHERE orden = 7"))
+            Ejecuta(cn, "INSERT INTO tiempome (identpp, tipo, Fecha, Horas, identtc) VALUES (" & op & ", 1, '20261203', 2.5, 5)",
+                        "INSERT INTO tiempome (identpp, tipo, Fecha, Horas, identtc) VALUES (" & op & ", 1, '20261210', 1.5, 5)",
+                        "INSERT INTO tiempome (identpp, tipo, Fecha, Horas, identtc) VALUES (" & op & ", 2, '20261204', 4, 6)",
+                        "INSERT INTO tiempome (identpp, tipo, Fecha, Horas, identtc) VALUES (" & op & ", 1, '20261120', 8, 5)")
+
+            Dim filas As Integer, descrip As String = "", codigo As String = "", total As String = ""
+            Dim abierto As Type = DesdeMenu("M50009", Sub(f)
+                                                          Control(Of DateTimePicker)(f, "dtpDel").Value = New Date(2026, 12, 1)
+                                                          Control(Of DateTimePicker)(f, "dtpAl").Value = New Date(2026, 12, 31)
+                                                          Pulsa(f, "tstMenu", "tstConsultar")
+                                                          Dim grid As DataGridView = Control(Of DataGridView)(f, "dgvTiempos")
+                                                          filas = grid.Rows.Count
+                                                          descrip = grid.Rows(0).Cells("descrip").Value.ToString.Trim
+                                                          codigo = grid.Rows(1).Cells("codigo").Value.ToString.Trim
+                                                          total = Control(Of TextBox)(f, "txtTotal").Text
+                                                      End Sub)
+            Assert.Equal(GetType(COMERCIAL.FRMGEN14), abierto)
+            Assert.Equal(2, filas)
+            Assert.Equal("Falla de energía", descrip)
+            Assert.Equal("PT-100", codigo)
+            Assert.Equal(FormatNumber(4, 2), total)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ConfiguracionDeEtiquetaSavesTheEditedLayout()
+        Using cn As SqlConnection = Conecta()
+            Tabla(cn, "tblEtiqueta")
+            Ejecuta(cn, "INSERT INTO tblEtiqueta (Id, tipo, Descrip, Abrevia, Ancho, Alto) VALUES (1, '1', 'Cupón productivo', 'C. P.', '300', '120')",
+                        "INSERT INTO tblEtiqueta (Id, tipo, Descrip, Abrevia, Ancho, Alto) VALUES (2, '2', 'Cupón improductivo', 'C. I.', '300', '120')")
+
+            Dim filas As Integer
+            Dim abierto As Type = DesdeMenu("M60007", Sub(f)
+                                                          Dim grid As DataGridView = Control(Of DataGridView)(f, "dgvEtiquetas")
+                                                          filas = grid.Rows.Count
+                                                          grid.Rows(1).Cells("Ancho").Value = "420"
+                                                          Pulsa(f, "tstMenu", "tstGuardar")
+                                                      End Sub)
+            Assert.Equal(GetType(COMERCIAL.FrmEti01), abierto)
+            Assert.Equal(2, filas)
+            Assert.Equal(420, CInt(Valor(cn, "SELECT Ancho FROM tblEtiqueta WHERE Id = 2")))
+            Assert.Equal(300, CInt(Valor(cn, "SELECT Ancho FROM tblEtiqueta WHERE Id = 1")))
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Etiquetas de productos (M50022): the labels of the product asked for, ten a page. This machine
+    ''' has no printer, so the pages the print document asks for are drawn here on a bitmap.
+    ''' </summary>
+    <Fact>
+    Public Sub EtiquetasDeProductosPrintsTheAskedLabelsOfTheProduct()
+        Using cn As SqlConnection = Conecta()
+            Ejecuta(cn, "DELETE FROM admProductos WHERE CCODIGOPRODUCTO = 'PT-100'",
+                        "INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO) VALUES (9100, 'PT-100', 'Tapa roscada 38 mm')")
+
+            Dim nombre As String = "", paginas As Integer, nombreSinProducto As String = "x", mensaje As String = ""
+            Dim abierto As Type = DesdeMenu("M50022", Sub(f)
+                                                          Control(Of TextBox)(f, "TxtProd").Text = "PT-100"
+                                                          Control(Of TextBox)(f, "txtCant").Text = "12"
+                                                          Pulsa(f, "tstMenu", "tstImprimir")
+                                                          nombre = Control(Of Label)(f, "lblNombre").Text
+                                                          Dim pagina As MethodInfo = f.GetType.GetMethod("pdEtiquetas_PrintPage", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                                          Using hoja As New Bitmap(850, 1100), g As Graphics = Graphics.FromImage(hoja)
+                                                              Dim e As Printing.PrintPageEventArgs
+                                                              Do
+                                                                  e = New Printing.PrintPageEventArgs(g, New Rectangle(100, 100, 650, 900), New Rectangle(0, 0, 850, 1100), Nothing)
+                                                                  pagina.Invoke(f, New Object() {Nothing, e})
+                                                                  paginas += 1
+                                                              Loop While e.HasMorePages
+                                                          End Using
+
+                                                          Control(Of TextBox)(f, "TxtProd").Text = "NO-EXISTE"
+                                                          Pulsa(f, "tstMenu", "tstImprimir")
+                                                          nombreSinProducto = Control(Of Label)(f, "lblNombre").Text
+                                                          mensaje = Control(Of Label)(f, "lblMensajes").Text
+                                                      End Sub)
+            Assert.Equal(GetType(COMERCIAL.FrmGen11), abierto)
+            Assert.Equal("Tapa roscada 38 mm", nombre)
+            Assert.Equal(2, paginas)
+            Assert.Equal("", nombreSinProducto)
+            Assert.Equal("No existe el producto", mensaje)
+        End Using
+    End Sub
+
+End Class
