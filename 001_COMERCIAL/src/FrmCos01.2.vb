@@ -11,10 +11,10 @@ Partial Public Class FrmCos01
     Dim ICLSLlenaControl As New CLSLlenaControl
     Dim IClsManttoTablas As New ClsManttoTablas
     ''' <summary>
-    ''' Read once, when the form is built and before InitializeComponent runs; the count stays fixed
-    ''' while the window is open.
+    ''' The nodes of the product tree: obtenProducto sets it to 0 and counts every node it adds,
+    ''' before actCostoRealMp reads it.
     ''' </summary>
-    Public iTotalNodos As Integer = My.DalApp.DAConexionConfig.ObtieneConfiguracion(Configuracion.TotalNodos)
+    Public iTotalNodos As Integer
     Public listaProc1 As New List(Of ClsConceptosCos)
     ' Placement of the product search below the code box, with the search's own list (BuscaF3).
     Private Const Cons_tAlMac As Byte = 0
