@@ -205,7 +205,7 @@ Partial Public Class FrmCos01
         Dispose()
     End Sub
 
-    Private Sub FrmCos01_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmCos01_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         IClsConfiguraControl.InicializaForm(Me, "Simulador de Costos")
         ICLSLlenaControl.Mensaje(LblInfo, picMensajes)
 

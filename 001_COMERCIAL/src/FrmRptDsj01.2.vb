@@ -13,7 +13,7 @@ Partial Public Class FrmRptDsj01
     Private WithEvents gb0 As System.Windows.Forms.GroupBox
     Private WithEvents Panel17 As System.Windows.Forms.Panel
 
-    Private Sub FrmRptDsj01_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmRptDsj01_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Try
 

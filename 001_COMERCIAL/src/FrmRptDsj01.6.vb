@@ -6,7 +6,6 @@ Imports System.Runtime.InteropServices
 Imports System.Net.Mail
 Imports System.Math
 Imports System.Data.OleDb
-Imports System.String
 
 Namespace COMERCIAL
 Partial Public Class FrmRptDsj01
@@ -46,7 +45,7 @@ Partial Public Class FrmRptDsj01
         dv.Sort = " Identificador ASC"
 
         idtsC = dv.ToTable()
-        ICLSConfiguraControl.BuscaF3(txtFolioFin, 5, 300, idtsC)
+        ICLSConfiguraControl.BuscaF3(txtFolioFin, 5, 1, idtsC)
 
 
         iCdoc = Trim(FrmGen002_Busquedas.GCodigo)

@@ -27,9 +27,9 @@ Partial Public Class frmCos09
             cmbAbrir2.Items.Clear()
 
             If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                recibetb = iCLSdevuelveDts.DevuelveDTS("IIF(seriedoc='',RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)),RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc+'_'+seriedoc))) as folio", "planea_produccion", "WHERE seccion=1 AND padre='0' and bcierrecos=" & coincidir & " order by orden", CInt(EnmBases.Comercial)).Tables(0)
+                recibetb = iCLSdevuelveDts.DevuelveDTS("IIF(seriedoc='',RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)),RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc+'_'+seriedoc))) as folio", "planea_produccion", "WHERE seccion=1 AND padre='0' and bcierrecos=" & coincidir & " order by orden", CInt(eTipoBase.Comercial)).Tables(0)
             Else
-                recibetb = iCLSdevuelveDts.DevuelveDTS("CASE WHEN (seriedoc='' or seriedoc=NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc+'_'+seriedoc)) END as folio", "planea_produccion", "WHERE seccion=1 AND padre='0' and bcierrecos=" & coincidir & " order by orden", CInt(EnmBases.Comercial)).Tables(0)
+                recibetb = iCLSdevuelveDts.DevuelveDTS("CASE WHEN (seriedoc='' or seriedoc=NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc+'_'+seriedoc)) END as folio", "planea_produccion", "WHERE seccion=1 AND padre='0' and bcierrecos=" & coincidir & " order by orden", CInt(eTipoBase.Comercial)).Tables(0)
             End If
 
             If recibetb.Rows.Count > 0 Then
@@ -50,6 +50,40 @@ Partial Public Class frmCos09
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Me.Dispose()
         Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Closes the chosen orders with a recost. terminar closes them and lists the open orders
+    ''' again, so the orders that left the list are the ones closed. With "Actual" (rdbReal) the
+    ''' cost lines of those orders (tblmovcostos) take the latest cost of their product; with "Por
+    ''' movimiento" they keep the cost of their movements.
+    ''' </summary>
+    Private Sub cerrar()
+        Dim lstAbiertas As New List(Of String)
+        For Each oFolio As Object In cmbFolioInicio.Items
+            lstAbiertas.Add(oFolio.ToString.Trim)
+        Next
+        terminar()
+        For Each oFolio As Object In cmbFolioInicio.Items
+            lstAbiertas.Remove(oFolio.ToString.Trim)
+        Next
+        If rdbReal.Checked = False Or lstAbiertas.Count = 0 Then Exit Sub
+        Try
+            OdbConnection.SQLConnection2 = OdbConnection.getConnectionSQL2
+            If OdbConnection.SQLConnection2.State = ConnectionState.Closed Then
+                OdbConnection.SQLConnection2.Open()
+            End If
+            For Each sOrdProd As String In lstAbiertas
+                Dim SQLComm As New SqlClient.SqlCommand("UPDATE tblmovcostos SET costo=(SELECT TOP 1 H.CCOSTOH FROM admCostosHistoricos H WHERE H.CIDPRODUCTO=tblmovcostos.idprodu01 AND H.CIDALMACEN=0 ORDER BY H.CFECHACOSTOH DESC) " &
+                                                        "WHERE ordprod=@ordprod AND EXISTS(SELECT 1 FROM admCostosHistoricos H WHERE H.CIDPRODUCTO=tblmovcostos.idprodu01 AND H.CIDALMACEN=0)", OdbConnection.SQLConnection2)
+                SQLComm.Parameters.AddWithValue("@ordprod", sOrdProd)
+                SQLComm.ExecuteNonQuery()
+            Next
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        Finally
+            OdbConnection.SQLConnection2.Close()
+        End Try
     End Sub
 
     Private Sub btnTerminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTerminar.Click
@@ -155,7 +189,7 @@ Partial Public Class frmCos09
                 End If
                 dtsRecibido = iCLSdevuelveDts.DevuelveDTS(stocar, debase, filtro, 0).Tables(0)
             Else
-                dtsRecibido = iCLSdevuelveDts.DevuelveDTS("orden,folio,tipodoc,idprodu01,seriedoc", "planea_produccion", filtro, CInt(EnmBases.Comercial)).Tables(0)
+                dtsRecibido = iCLSdevuelveDts.DevuelveDTS("orden,folio,tipodoc,idprodu01,seriedoc", "planea_produccion", filtro, CInt(eTipoBase.Comercial)).Tables(0)
             End If
 
 
