@@ -165,5 +165,8 @@ Partial Public Class FrmIng13
         GCampo1 = ICLSDevuelveDts.DevuelveValor("MAX(N_optimo)", "estruc_producto", "WHERE idprodu01=" & CInt(txtIdProd.Text.Trim) & " AND padre='0'", "S").Trim
         FrmIng14.ShowDialog()
     End Sub
+    ' The color constant of the node's cPadre cell as the structure rows are added (black, 0).
+    Private Const vbBlack As Integer = 0
+
 End Class
 End Namespace

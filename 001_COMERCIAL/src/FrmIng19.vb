@@ -182,7 +182,7 @@ Public Class FrmIng19
         ofrmReporte03.addParametros("Empresa", FrmPrincipal.PNomEmpresa)
 
         Dim ObjCLSRegAdminPaq As RegistroAdminPaq = New RegistroAdminPaq
-        Dim rutaImagenes As String = ObjCLSRegAdminPaq.get_information_winpaq(TypeWinPaq.PathImages, OdbConnection.sTipoSistema)
+        Dim rutaImagenes As String = ObjCLSRegAdminPaq.get_information_winpaq(RegistroAdminPaq.TipoInformacion.DirectorioBase, OdbConnection.sTipoSistema)
 
         Do
             ICLSDevuelveDts.activaReporte(ofrmReporte03)
