@@ -156,7 +156,7 @@ Partial Public Class FrmGen22
         End Try
     End Sub
 
-    Private Sub FrmGen22_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmGen22_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
         MyBase.Dispose()
     End Sub
     Private Sub Folios()
@@ -171,6 +171,7 @@ Partial Public Class FrmGen22
         dTotalMinCup = 0
         txtTotPza.Text = FormatNumber(0, OdbConnection.iDecimalesUnidades)
         dgvAsignacion.Rows.Clear()
+        iFR_RegistrosNuevos = 0
         txtCodOpe.Text = ""
         txtCodOper.Text = ""
         txtNomOpe.Text = ""
