@@ -3,7 +3,6 @@ Partial Public Class FrmPln01
     Inherits System.Windows.Forms.Form
 
     Private Sub FRMPLN01_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.HandleDestroyed
-        MyBase.Dispose()
     End Sub
 
     Private Sub FRMPLN01_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -10,9 +10,9 @@ Public Class EngineeringFormsTests
     Private Shared ReadOnly Odb As Type = Programa.GetType("COMERCIAL.OdbConnection")
 
     Private ReadOnly empresa As String = "Ing_" & Guid.NewGuid().ToString("N").Substring(0, 8)
-    Private ReadOnly mensajes As New System.Collections.Generic.List(Of String)
+    Friend ReadOnly mensajes As New System.Collections.Generic.List(Of String)
 
-    Private Sub Ejecuta(ByVal sql As String)
+    Friend Sub Ejecuta(ByVal sql As String)
         Using con As New System.Data.SqlClient.SqlConnection("Data Source=" & Instancia & ";Initial Catalog=" & empresa & ";User Id=sa;Password=Prueba.01")
             con.Open()
             Using cmd As New System.Data.SqlClient.SqlCommand(sql, con)
@@ -21,7 +21,7 @@ Public Class EngineeringFormsTests
         End Using
     End Sub
 
-    Private Function Consulta(ByVal sql As String) As System.Data.DataTable
+    Friend Function Consulta(ByVal sql As String) As System.Data.DataTable
         Dim tabla As New System.Data.DataTable
         Using da As New System.Data.SqlClient.SqlDataAdapter(sql, "Data Source=" & Instancia & ";Initial Catalog=" & empresa & ";User Id=sa;Password=Prueba.01")
             da.Fill(tabla)
@@ -33,7 +33,7 @@ Public Class EngineeringFormsTests
     ''' A company database (the stand-in gives it the host's tables) with the program's own tables
     ''' (My.Resources.&lt;tabla&gt;C), and the program connected to it as the company it works on.
     ''' </summary>
-    Private Sub CreaEmpresa(ByVal ParamArray tablas() As String)
+    Friend Sub CreaEmpresa(ByVal ParamArray tablas() As String)
         Using con As New System.Data.SqlClient.SqlConnection("Data Source=" & Instancia & ";Initial Catalog=CompacWAdmin;User Id=sa;Password=Prueba.01")
             con.Open()
             Call New System.Data.SqlClient.SqlCommand("CREATE DATABASE [" & empresa & "]", con).ExecuteNonQuery()
@@ -49,15 +49,15 @@ Public Class EngineeringFormsTests
         Odb.GetMethod("CreaConnection").Invoke(Nothing, {empresa, "LORLEREL I COMERCIAL"})
     End Sub
 
-    Private Shared Function NuevaForma(ByVal nombre As String) As Form
+    Friend Shared Function NuevaForma(ByVal nombre As String) As Form
         Return CType(Activator.CreateInstance(Programa.GetType("COMERCIAL." & nombre)), Form)
     End Function
 
-    Private Shared Function Busca(Of T As Control)(ByVal padre As Control, ByVal nombre As String) As T
+    Friend Shared Function Busca(Of T As Control)(ByVal padre As Control, ByVal nombre As String) As T
         Return CType(padre.Controls.Find(nombre, True)(0), T)
     End Function
 
-    Private Shared Sub Boton(ByVal forma As Form, ByVal nombre As String)
+    Friend Shared Sub Boton(ByVal forma As Form, ByVal nombre As String)
         For Each barra In forma.Controls.Find("ToolStrip1", True).Cast(Of ToolStrip)()
             For Each b As ToolStripItem In barra.Items
                 If b.Name = nombre Then b.PerformClick()
@@ -69,7 +69,7 @@ Public Class EngineeringFormsTests
     ''' Shows the form modally, as the menu does, and runs the user's steps once it is up; message
     ''' boxes are closed and their text kept.
     ''' </summary>
-    Private Sub Muestra(ByVal forma As Form, ByVal pasos As Action)
+    Friend Sub Muestra(ByVal forma As Form, ByVal pasos As Action)
         Dim reloj As New Timer With {.Interval = 200}
         Dim hecho = False
         Dim limite = DateTime.Now.AddSeconds(60)
