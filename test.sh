@@ -20,8 +20,9 @@ trap 'kill $sqlserver 2>/dev/null; rm -rf "$sqldata"' EXIT
 for _ in $(seq 1 100); do (exec 3<>/dev/tcp/127.0.0.1/14330) 2>/dev/null && break; sleep 0.2; done
 export SQLSERVER_INSTANCE="127.0.0.1,14330"
 status=0
-mono "$runner/xunit.console.exe" tests/VbTests/bin/Debug/VbTests.dll -parallel none -noappdomain -xml TestResults/VbTests.xml || status=1
-mono TestResults/runner/xunit.console.exe tests/CsTests/bin/Debug/CsTests.dll -parallel none -xml TestResults/CsTests.xml || status=1
+# A window left open by a failing job must not hold the run: each runner has a time limit.
+timeout 1500 mono "$runner/xunit.console.exe" tests/VbTests/bin/Debug/VbTests.dll -parallel none -noappdomain -xml TestResults/VbTests.xml || status=1
+timeout 900 mono TestResults/runner/xunit.console.exe tests/CsTests/bin/Debug/CsTests.dll -parallel none -xml TestResults/CsTests.xml || status=1
 python3 - <<'PY'
 import glob, xml.etree.ElementTree as ET
 p = f = 0

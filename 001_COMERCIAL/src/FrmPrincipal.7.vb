@@ -93,7 +93,7 @@ Partial Public Class FrmPrincipal
     End Sub
 
     Private Sub tsmPedidosC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        FrmVts08.ShowDialog()
+        FrmVts01.ShowDialog()
     End Sub
     Private Sub tsmConsultaPedidos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         FrmVts03.ShowDialog()
@@ -241,7 +241,7 @@ Partial Public Class FrmPrincipal
     End Sub
 
     Private Sub M50006_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles M50006.Click
-        FrmRptIng01.ShowDialog()
+        FrmRptIng22.ShowDialog()
     End Sub
 
     Private Sub tsmGeneradorDeInventarios_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

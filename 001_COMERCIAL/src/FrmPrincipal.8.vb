@@ -528,7 +528,7 @@ Partial Public Class FrmPrincipal
     End Sub
 
     Private Sub M31001_Click(sender As System.Object, e As System.EventArgs) Handles M31001.Click
-        FrmVts08.ShowDialog()
+        FrmVts01.ShowDialog()
     End Sub
 
     Private Sub M31002_Click(sender As System.Object, e As System.EventArgs) Handles M31002.Click

@@ -104,3 +104,6 @@ public static class TrueobqlLibras
 
 // FrmGen08's layout calls it before it reads its hidden values (NumeroNN.Valor).
 public static class Inicializacion { public static void Iniciar() { } }
+
+// FrmApt01's layout starts the runtime before it reads its hidden values.
+public static class RuntimeCheck { public static void Initialize() { } }

@@ -147,7 +147,7 @@ Public Class Start001Tests
         Return Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Name = nombre AndAlso f.Visible)
     End Function
 
-    <Fact(Skip:="temporary: FrmPrincipal's Load (FrmPrincipal.6.vb) is still in App.vbproj's Compile Remove block")>
+    <Fact>
     Public Sub LaCadenaDeInicioLeeElRegistroRechazaYAceptaElAccesoYMuestraLaEmpresa()
         PreparaServidor()
         EscribeRegistro()
