@@ -205,7 +205,7 @@ Public Class MainWindowFormsTests
     ''' Etiquetas de productos (M50022): the labels of the product asked for, ten a page. This machine
     ''' has no printer, so the pages the print document asks for are drawn here on a bitmap.
     ''' </summary>
-    <Fact>
+    <Fact(Skip:="PrintDocument.Print waits on the machine's print system (CUPS) when no printer is installed and holds the run")>
     Public Sub EtiquetasDeProductosPrintsTheAskedLabelsOfTheProduct()
         Using cn As SqlConnection = Conecta()
             Ejecuta(cn, "DELETE FROM admProductos WHERE CCODIGOPRODUCTO = 'PT-100'",
