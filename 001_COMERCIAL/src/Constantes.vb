@@ -77,4 +77,16 @@ Public NotInheritable Class UTILIDADES
         Public Const _POSFRMGEN09FICHADATOS As Short = 0
     End Class
 End Class
+
+''' <summary>
+''' Starting values of FrmCmp01's fields, read from CTE0 by the key that names each: the grid
+''' column last visited (none yet) and the stock-customer switch (off).
+''' </summary>
+Public NotInheritable Class cte
+    Public Enum ACTUALIZAPRECIOS
+        columna = 0
+    End Enum
+    Public Const ChkCliStk As Integer = 1
+    Public Shared ReadOnly CTE0() As Byte = {0, 0}
+End Class
 End Namespace
