@@ -197,6 +197,7 @@ Partial Public Class FrmCmp01
         Me.Dispose()
     End Sub
     Private Sub FrmCmp01_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
+        If Disposing Then Return
         Me.Dispose()
     End Sub
     ''' <summary>

@@ -23,6 +23,10 @@ Partial Public Class FrmCmp01
     Dim columna As Integer = COMERCIAL.cte.CTE0(COMERCIAL.cte.ACTUALIZAPRECIOS.columna)
     Dim LlaveDocto As New SDK_ADMW.tLlaveDocto
     Dim varClienteStock As Byte = COMERCIAL.cte.CTE0(Cte.ChkCliStk)
+    ''' <summary>
+    ''' Step between the consecutive numbers of a document's movements, as gravar numbers them.
+    ''' </summary>
+    Const iValCuenta As Integer = 100
 #End Region
 
     Public Sub New()

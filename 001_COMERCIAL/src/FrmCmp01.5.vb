@@ -7,6 +7,14 @@ Partial Public Class FrmCmp01
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
+    ''' Starts ultimaCol at the code column, the one column always shown, before ponColumna records
+    ''' the last column it handles.
+    ''' </summary>
+    Private Sub pasa()
+        ultimaCol = Ccodigo.Index
+    End Sub
+
+    ''' <summary>
     ''' Shows or hides each line-item grid column from the concept's settings row, sets whether it
     ''' is editable, and records the last column handled in ultimaCol.
     ''' </summary>

@@ -9,6 +9,11 @@ Partial Class FrmCmp02
     Friend WithEvents pnlMsg As System.Windows.Forms.Panel
     Friend WithEvents picMensajes As System.Windows.Forms.PictureBox
     Friend WithEvents lblMensajes As System.Windows.Forms.Label
+    ''' <summary>
+    ''' Hidden; its Maximum gives the kind of the message line: a third of it (3) shows the loading
+    ''' icon while the requirements are read.
+    ''' </summary>
+    Friend WithEvents pbTimer As System.Windows.Forms.ProgressBar
     Friend WithEvents pnlFecha As System.Windows.Forms.Panel
     Friend WithEvents cbSelectTodos As System.Windows.Forms.CheckBox
     Friend WithEvents Label9 As System.Windows.Forms.Label

@@ -8,6 +8,7 @@ Partial Public Class FrmCmp02
     Inherits System.Windows.Forms.Form
 
     Private Sub FRM_MRP_HandleDestroyed(sender As Object, e As System.EventArgs) Handles Me.HandleDestroyed
+        If Disposing Then Return
         Me.Dispose()
     End Sub
 

@@ -34,6 +34,7 @@ Partial Class FrmCmp02
         Me.pnlMsg = New System.Windows.Forms.Panel()
         Me.picMensajes = New System.Windows.Forms.PictureBox()
         Me.lblMensajes = New System.Windows.Forms.Label()
+        Me.pbTimer = New System.Windows.Forms.ProgressBar()
         Me.pnlFecha = New System.Windows.Forms.Panel()
         Me.dtp2 = New System.Windows.Forms.DateTimePicker()
         Me.Label1 = New System.Windows.Forms.Label()
@@ -227,10 +228,17 @@ Partial Class FrmCmp02
         Me.pnlMsg.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.pnlMsg.Controls.Add(Me.picMensajes)
         Me.pnlMsg.Controls.Add(Me.lblMensajes)
+        Me.pnlMsg.Controls.Add(Me.pbTimer)
         Me.pnlMsg.Location = New System.Drawing.Point(0, 33)
         Me.pnlMsg.Name = "pnlMsg"
         Me.pnlMsg.Size = New System.Drawing.Size(853, 21)
         Me.pnlMsg.TabIndex = 36
+        '
+        'pbTimer
+        '
+        Me.pbTimer.Maximum = 9
+        Me.pbTimer.Name = "pbTimer"
+        Me.pbTimer.Visible = False
         '
         'picMensajes
         '

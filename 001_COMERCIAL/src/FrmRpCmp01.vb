@@ -93,6 +93,7 @@ Public Class FrmRpCmp01
     End Sub
 
     Private Sub FrmRpCmp01_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.HandleDestroyed
+        If Disposing Then Return
         Me.Dispose()
     End Sub
 
