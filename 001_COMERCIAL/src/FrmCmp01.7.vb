@@ -11,53 +11,54 @@ Partial Public Class FrmCmp01
         limpiar()
         If dtPedido.Rows.Count > 0 Then
 
-            TxtCodigo.Text = dtPedido.Rows(0).Item(1).ToString.Trim
-            TxtNombre.Text = dtPedido.Rows(0).Item(2).ToString.Trim
-            txtMoneda.Text = dtPedido.Rows(0).Item(5).ToString.Trim
-            txtTipo.Text = FormatNumber(dtPedido.Rows(0).Item(6).ToString.Trim, OdbConnection.iDecimalesTipoCambio, TriState.True, TriState.True, TriState.True)
-            dtpFechaPed.Value = dtPedido.Rows(0).Item(3).ToString.Trim
-            dtpfechaVen.Value = dtPedido.Rows(0).Item(4).ToString.Trim
-            dtpFechaEnt.Value = dtPedido.Rows(0).Item(22).ToString.Trim
-            Txtserie.Text = dtPedido.Rows(0).Item(9).ToString.Trim
-            dIdPedido = dtPedido.Rows(0).Item(21).ToString.Trim
-            txtobserv.Text = dtPedido.Rows(0).Item(18).ToString.Trim
-            txtRef.Text = dtPedido.Rows(0).Item(25).ToString.Trim
-            txtExt1.Text = dtPedido.Rows(0).Item(2).ToString.Trim
-            txtExt2.Text = dtPedido.Rows(0).Item(16).ToString.Trim
-            txtExt3.Text = dtPedido.Rows(0).Item(17).ToString.Trim
-            txtImp1.Text = dtPedido.Rows(0).Item(23).ToString.Trim
-            txtImp2.Text = dtPedido.Rows(0).Item(24).ToString.Trim
-            txtImp3.Text = dtPedido.Rows(0).Item(25).ToString.Trim
-            ' Reference columns 26 to 33 are trimmed and joined. The references icon shows if any
-            ' one of them is non-blank, and stays hidden only when all eight are empty.
-            Dim sCadRef As String = dtPedido.Rows(0).Item(26).ToString.Trim & dtPedido.Rows(0).Item(27).ToString.Trim & dtPedido.Rows(0).Item(28).ToString.Trim _
-            & dtPedido.Rows(0).Item(29).ToString.Trim & dtPedido.Rows(0).Item(30).ToString.Trim & dtPedido.Rows(0).Item(31).ToString.Trim & dtPedido.Rows(0).Item(32).ToString.Trim _
-            & dtPedido.Rows(0).Item(33).ToString.Trim
+            TxtCodigo.Text = dtPedido.Rows(0).Item(0).ToString.Trim
+            TxtNombre.Text = dtPedido.Rows(0).Item(1).ToString.Trim
+            txtMoneda.Text = dtPedido.Rows(0).Item(2).ToString.Trim
+            txtTipo.Text = FormatNumber(dtPedido.Rows(0).Item(3).ToString.Trim, OdbConnection.iDecimalesTipoCambio, TriState.True, TriState.True, TriState.True)
+            dtpFechaPed.Value = dtPedido.Rows(0).Item(4).ToString.Trim
+            dtpfechaVen.Value = dtPedido.Rows(0).Item(5).ToString.Trim
+            dtpFechaEnt.Value = dtPedido.Rows(0).Item(6).ToString.Trim
+            Txtserie.Text = dtPedido.Rows(0).Item(7).ToString.Trim
+            dIdPedido = dtPedido.Rows(0).Item(24).ToString.Trim
+            txtobserv.Text = dtPedido.Rows(0).Item(8).ToString.Trim
+            txtRef.Text = dtPedido.Rows(0).Item(9).ToString.Trim
+            txtExt1.Text = dtPedido.Rows(0).Item(18).ToString.Trim
+            txtExt2.Text = dtPedido.Rows(0).Item(19).ToString.Trim
+            txtExt3.Text = dtPedido.Rows(0).Item(20).ToString.Trim
+            txtImp1.Text = dtPedido.Rows(0).Item(21).ToString.Trim
+            txtImp2.Text = dtPedido.Rows(0).Item(22).ToString.Trim
+            txtImp3.Text = dtPedido.Rows(0).Item(23).ToString.Trim
+            ' The observations, reference, extra texts and extra amounts are trimmed and joined. The
+            ' references icon shows if any one of them is non-blank, and stays hidden only when all
+            ' eight are empty.
+            Dim sCadRef As String = dtPedido.Rows(0).Item(8).ToString.Trim & dtPedido.Rows(0).Item(9).ToString.Trim & dtPedido.Rows(0).Item(18).ToString.Trim _
+            & dtPedido.Rows(0).Item(19).ToString.Trim & dtPedido.Rows(0).Item(20).ToString.Trim & dtPedido.Rows(0).Item(21).ToString.Trim & dtPedido.Rows(0).Item(22).ToString.Trim _
+            & dtPedido.Rows(0).Item(23).ToString.Trim
             If sCadRef <> "" Then picRef.Visible = True Else picRef.Visible = False
-            txtSub.Text = FormatNumber(dtPedido.Rows(0).Item(15).ToString.Trim, iDecimalesUnidades, TriState.True, TriState.True, TriState.True)
-            txtIva.Text = FormatNumber(dtPedido.Rows(0).Item(14).ToString.Trim, iDecimalesUnidades, TriState.UseDefault, TriState.UseDefault, TriState.True)
-            txtTotal.Text = FormatNumber(dtPedido.Rows(0).Item(19).ToString.Trim, iDecimalesUnidades, TriState.True, TriState.True, TriState.True)
-            txtDesc.Text = FormatNumber(dtPedido.Rows(0).Item(8).ToString.Trim, iDecimalesUnidades, TriState.True, TriState.True, TriState.False)
+            txtSub.Text = FormatNumber(dtPedido.Rows(0).Item(10).ToString.Trim, iDecimalesUnidades, TriState.True, TriState.True, TriState.True)
+            txtIva.Text = FormatNumber(dtPedido.Rows(0).Item(11).ToString.Trim, iDecimalesUnidades, TriState.UseDefault, TriState.UseDefault, TriState.True)
+            txtTotal.Text = FormatNumber(dtPedido.Rows(0).Item(12).ToString.Trim, iDecimalesUnidades, TriState.True, TriState.True, TriState.True)
+            txtDesc.Text = FormatNumber(dtPedido.Rows(0).Item(25).ToString.Trim, iDecimalesUnidades, TriState.True, TriState.True, TriState.False)
             lblEstado.Visible = True
             ' This is the label's starting text. The supply state below is appended to it, giving
             ' for example "Impreso/Surtido".
-            If dtPedido.Rows(0).Item(20).ToString.Trim = "1" Then lblEstado.Text = "Impreso/" Else lblEstado.Text = ""
+            If dtPedido.Rows(0).Item(13).ToString.Trim = "1" Then lblEstado.Text = "Impreso/" Else lblEstado.Text = ""
 
-            Dim IctaClienteOdbc As String = dtPedido.Rows(0).Item(7)
-            Dim sNombreOdbc As String = dtPedido.Rows(0).Item(13)
-            ' Zero means "Sin Surtir". For example, 100 - 100 gives 0. Otherwise column 11
-            ' decides: 0 gives "Surtido", and any other value gives "Parcialmente Surtido".
-            Dim dDiferenciaNeto As Double = CDbl(dtPedido.Rows(0).Item(33)) - CDbl(dtPedido.Rows(0).Item(12))
+            Dim IctaClienteOdbc As String = dtPedido.Rows(0).Item(16)
+            Dim sNombreOdbc As String = dtPedido.Rows(0).Item(1)
+            ' Zero means "Sin Surtir". For example, 100 - 100 gives 0. Otherwise the pending units
+            ' decide: 0 gives "Surtido", and any other value gives "Parcialmente Surtido".
+            Dim dDiferenciaNeto As Double = CDbl(dtPedido.Rows(0).Item(14)) - CDbl(dtPedido.Rows(0).Item(15))
 
             ' The cancel flag is checked first and replaces the whole label text, so a cancelled
             ' order loses the "Impreso/" prefix and shows no supply state.
-            If CDbl(dtPedido.Rows(0).Item(37)) = 1 Then
+            If CDbl(dtPedido.Rows(0).Item(17)) = 1 Then
                 lblEstado.Text = "Documento Cancelado"
             Else
                 If dDiferenciaNeto = 0 Then
                     lblEstado.Text += "Sin Surtir"
                 Else
-                    If CDbl(dtPedido.Rows(0).Item(11)) = 0 Then
+                    If CDbl(dtPedido.Rows(0).Item(15)) = 0 Then
                         lblEstado.Text += "Surtido"
                     Else
                         lblEstado.Text += "Parcialmente Surtido"
@@ -65,26 +66,26 @@ Partial Public Class FrmCmp01
                 End If
             End If
 
-            txtTotalProd.Text = FormatNumber(dtPedido.Rows(0).Item(20), decCantidad, TriState.False, TriState.True, TriState.UseDefault)
+            txtTotalProd.Text = FormatNumber(dtPedido.Rows(0).Item(14), decCantidad, TriState.False, TriState.True, TriState.UseDefault)
 
             If dtPedido.Rows.Count > 1 Then
                 DgvCompras.Rows.Add(dtPedido.Rows.Count)
                 For i As Integer = 0 To dtPedido.Rows.Count - 1
-                    DgvCompras.Item(Ccodigo.Index, i).Value = dtPedido.Rows(i).Item(17).ToString.Trim
-                    DgvCompras.Item(Cnombre.Index, i).Value = dtPedido.Rows(i).Item(3).ToString.Trim
-                    DgvCompras.Item(Ccantidad.Index, i).Value = FormatNumber(dtPedido.Rows(i).Item(37).ToString.Trim, iDecimalesUnidades, TriState.UseDefault, TriState.True, TriState.False)
-                    DgvCompras.Item(Cprecio.Index, i).Value = FormatNumber(dtPedido.Rows(i).Item(33).ToString.Trim, iDecimalesUnidades, TriState.False, TriState.UseDefault, TriState.True)
-                    DgvCompras.Item(Calmacen.Index, i).Value = dtPedido.Rows(i).Item(38).ToString.Trim
-                    DgvCompras.Item(Cunidad.Index, i).Value = dtPedido.Rows(i).Item(49).ToString.Trim
-                    DgvCompras.Item(Cneto.Index, i).Value = FormatNumber((dtPedido.Rows(i).Item(39).ToString.Trim), iDecimalesUnidades, TriState.UseDefault, TriState.False, TriState.UseDefault)
+                    DgvCompras.Item(Ccodigo.Index, i).Value = dtPedido.Rows(i).Item(28).ToString.Trim
+                    DgvCompras.Item(Cnombre.Index, i).Value = dtPedido.Rows(i).Item(29).ToString.Trim
+                    DgvCompras.Item(Ccantidad.Index, i).Value = FormatNumber(dtPedido.Rows(i).Item(30).ToString.Trim, iDecimalesUnidades, TriState.UseDefault, TriState.True, TriState.False)
+                    DgvCompras.Item(Cprecio.Index, i).Value = FormatNumber(dtPedido.Rows(i).Item(31).ToString.Trim, iDecimalesUnidades, TriState.False, TriState.UseDefault, TriState.True)
+                    DgvCompras.Item(Calmacen.Index, i).Value = dtPedido.Rows(i).Item(32).ToString.Trim
+                    DgvCompras.Item(Cunidad.Index, i).Value = dtPedido.Rows(i).Item(33).ToString.Trim
+                    DgvCompras.Item(Cneto.Index, i).Value = FormatNumber((dtPedido.Rows(i).Item(34).ToString.Trim), iDecimalesUnidades, TriState.UseDefault, TriState.False, TriState.UseDefault)
                     DgvCompras.Item(CIva.Index, i).Value = FormatNumber((dtPedido.Rows(i).Item(35).ToString.Trim), iDecimalesUnidades, TriState.True, TriState.UseDefault, TriState.False)
-                    DgvCompras.Item(Ctotal.Index, i).Value = FormatNumber(dtPedido.Rows(i).Item(31).ToString.Trim, iDecimalesUnidades, TriState.False, TriState.True, TriState.True)
+                    DgvCompras.Item(Ctotal.Index, i).Value = FormatNumber(dtPedido.Rows(i).Item(36).ToString.Trim, iDecimalesUnidades, TriState.False, TriState.True, TriState.True)
                     Dim sFecha As String = dtPedido.Rows(i).Item(2).ToString.Trim
-                    DgvCompras.Item(CidMov.Index, i).Value = dtPedido.Rows(i).Item(36).ToString.Trim
-                    DgvCompras.Item(Cfechaext.Index, i).Value = FormatDateTime(dtPedido.Rows(i).Item(4).ToString.Trim, vbShortDate)
-                    DgvCompras.Item(Cobserv.Index, i).Value = dtPedido.Rows(i).Item(24).ToString.Trim
-                    DgvCompras.Item(Cdescuento2.Index, i).Value = FormatNumber(dtPedido.Rows(i).Item(18).ToString.Trim, iDecimalesUnidades, TriState.False, TriState.False, TriState.True)
-                    DgvCompras.Item(Cdescuento1.Index, i).Value = FormatNumber(dtPedido.Rows(i).Item(16).ToString.Trim, iDecimalesUnidades, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault) & "%"
+                    DgvCompras.Item(CidMov.Index, i).Value = dtPedido.Rows(i).Item(37).ToString.Trim
+                    DgvCompras.Item(Cfechaext.Index, i).Value = FormatDateTime(dtPedido.Rows(i).Item(38).ToString.Trim, vbShortDate)
+                    DgvCompras.Item(Cobserv.Index, i).Value = dtPedido.Rows(i).Item(39).ToString.Trim
+                    DgvCompras.Item(Cdescuento2.Index, i).Value = FormatNumber(dtPedido.Rows(i).Item(40).ToString.Trim, iDecimalesUnidades, TriState.False, TriState.False, TriState.True)
+                    DgvCompras.Item(Cdescuento1.Index, i).Value = FormatNumber(dtPedido.Rows(i).Item(41).ToString.Trim, iDecimalesUnidades, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault) & "%"
                 Next
             Else
                 DgvCompras.Rows.Add()
