@@ -91,6 +91,11 @@ Partial Public Class FrmCmp01
                 Else
                     Txtserie.Text = ICLSdevuelveDts.DevuelveValor("CSERIEPOROMISION", "admConceptos", "WHERE CCODIGOCONCEPTO='" & Replace(CStr(cmbConceptoCom.SelectedValue), "'", "''") & "'", "S").Trim
                 End If
+                ' As in Load, a missing series comes back as the text "NULL": the folio is asked
+                ' for the empty series.
+                If Txtserie.Text = "NULL" Then
+                    Txtserie.Text = ""
+                End If
                 sCodConcepto = cmbConceptoCom.SelectedValue.ToString.Trim
 
                 ' The SDK is opened and closed around this one call. terminaSDK runs even when the

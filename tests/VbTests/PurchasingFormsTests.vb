@@ -1,0 +1,133 @@
+Imports System.Data.SqlClient
+Imports COMERCIAL
+
+' Purchasing jobs of 001 against the SQL Server stand-in (SQLSERVER_INSTANCE), on a company database
+' of the host system ("LORLEREL I COMERCIAL"), each form opened as the program opens it.
+Public Class PurchasingFormsTests
+    Private Shared ReadOnly Instancia As String = If(Environment.GetEnvironmentVariable("SQLSERVER_INSTANCE"), "127.0.0.1,14330")
+    Private Shared ReadOnly Odb As Type = GetType(FrmCmp01).Assembly.GetType("COMERCIAL.OdbConnection")
+    Private Const Privado As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+
+    Private Shared Function Empresa(ByVal prefijo As String) As String
+        Dim nombre As String = prefijo & "_" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Using cn As New SqlConnection("Data Source=" & Instancia & ";Initial Catalog=master;User Id=sa;Password=Prueba.01")
+            cn.Open()
+            Using cmd As New SqlCommand("CREATE DATABASE " & nombre, cn)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+        Odb.GetField("sInstancia").SetValue(Nothing, Instancia)
+        Odb.GetField("sUsuario").SetValue(Nothing, "sa")
+        Odb.GetField("sPassword").SetValue(Nothing, "Prueba.01")
+        Odb.GetField("sTipoSistema").SetValue(Nothing, "LORLEREL I COMERCIAL")
+        Odb.GetMethod("CreaConnection").Invoke(Nothing, {nombre, "LORLEREL I COMERCIAL"})
+        ' The company's data path, as the company list sets it; the SDK opens the database named by
+        ' its last folder.
+        Odb.GetField("StrRutaDatos2").SetValue(Nothing, "C:\Compac\Empresas\" & nombre)
+        For Each tabla As String In {"seguimientoC", "tblconceptostkC", "tblconfiguraciontkC"}
+            Ejecuta(New System.Resources.ResourceManager("COMERCIAL.Resources", Odb.Assembly).GetString(tabla))
+        Next
+        Ejecuta("INSERT INTO admParametros (CDECIMALESUNIDADES, CDECIMALESPRECIOVENTA, CDECIMALESTIPOSCAMBIO, CIMPUESTO1) VALUES (2, 2, 4, 16)")
+        Ejecuta("INSERT INTO admMonedas (CIDMONEDA, CNOMBREMONEDA) VALUES (1, 'Peso Mexicano')")
+        Ejecuta("INSERT INTO admAlmacenes (CIDALMACEN, CCODIGOALMACEN, CNOMBREALMACEN) VALUES (1, 'MP', 'Materia prima')")
+        Ejecuta("INSERT INTO admUnidadesMedidaPeso (CIDUNIDAD, CNOMBREUNIDAD) VALUES (1, 'KILO')")
+        Ejecuta("INSERT INTO admClientes (CIDCLIENTEPROVEEDOR, CCODIGOCLIENTE, CRAZONSOCIAL, CESTATUS, CTIPOCLIENTE, CIDMONEDA, CIDMONEDA2) VALUES (7, 'PRV01', 'Aceros del Norte', 1, 3, 1, 1)")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE) VALUES (1, 'MP-01', 'Lamina', 1)")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE) VALUES (2, 'MP-02', 'Tornillo', 1)")
+        ' The purchase-order concept (document 17) and the purchases concept (19) whose settings
+        ' show the line columns.
+        Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE) VALUES (17, '17', 'Orden de Compra', 17)")
+        Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE, CUSANOMBREPRODUCTO, CUSAALMACEN, CUSAPRECIO) VALUES (19, '19', 'Compra', 19, 1, 1, 2)")
+        Return nombre
+    End Function
+
+    Private Shared Function Conexion() As String
+        Return "Data Source=" & Instancia & ";Initial Catalog=" & CStr(Odb.GetField("ruta").GetValue(Nothing)) & ";User Id=sa;Password=Prueba.01"
+    End Function
+
+    Private Shared Sub Ejecuta(ByVal sql As String)
+        Using cn As New SqlConnection(Conexion())
+            cn.Open()
+            Using cmd As New SqlCommand(sql, cn)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>A purchase order of the supplier PRV01 with one line per product given.</summary>
+    Private Shared Sub Orden(ByVal id As Integer, ByVal folio As Integer, ByVal fecha As String, ParamArray lineas() As Object)
+        Ejecuta("INSERT INTO admDocumentos (CIDDOCUMENTO, CFOLIO, CIDDOCUMENTODE, CIDCONCEPTODOCUMENTO, CIDCLIENTEPROVEEDOR, CRAZONSOCIAL, CIDMONEDA, CTIPOCAMBIO, CFECHA, CFECHAVENCIMIENTO, CFECHAENTREGARECEPCION, CREFERENCIA, CNETO, CIMPUESTO1, CTOTAL, CTOTALUNIDADES, CUNIDADESPENDIENTES) VALUES (" &
+                id & ", " & folio & ", 17, 17, 7, 'Aceros del Norte', 1, 1, '" & fecha & "', '" & fecha & "', '" & fecha & "', 'REF-" & folio & "', 250, 40, 290, 15, 15)")
+        For i As Integer = 0 To lineas.Length - 1 Step 3
+            Ejecuta("INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTO, CIDPRODUCTO, CIDALMACEN, CIDUNIDAD, CUNIDADES, CPRECIO, CNETO, CTOTAL, CFECHAEXTRA) VALUES (" &
+                    id * 100 + i & ", " & id & ", " & lineas(i) & ", 1, 1, " & lineas(i + 1) & ", " & lineas(i + 2) & ", " & CInt(lineas(i + 1)) * CInt(lineas(i + 2)) & ", " & CInt(lineas(i + 1)) * CInt(lineas(i + 2)) & ", '" & fecha & "')")
+        Next
+    End Sub
+
+    Private Shared Function Control(ByVal f As Form, ByVal nombre As String) As Control
+        Return f.Controls.Find(nombre, True)(0)
+    End Function
+
+    Private Shared Sub Dispara(ByVal ctl As Control, ByVal evento As String)
+        GetType(Control).GetMethod("On" & evento, Privado).Invoke(ctl, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Lets the form's background work and its completion run, up to a time limit.</summary>
+    Private Shared Sub Espera(ByVal listo As Func(Of Boolean))
+        Dim limite = DateTime.Now.AddSeconds(30)
+        While Not listo() AndAlso DateTime.Now < limite
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+    End Sub
+
+    ' M45001 "Orden de compra" (FrmCmp01): the form opens on the purchase-order concept with its next
+    ' folio; a folio typed in loads that order with its supplier and lines.
+    <Fact>
+    Public Sub OrdenDeCompra_ConsultaLaOrdenDelFolio()
+        Empresa("CmpOrden")
+        Orden(1, 5, "2026-12-01", 1, 10, 20, 2, 5, 10)
+        Dim f As New FrmCmp01()
+        f.Show()
+        Assert.Equal("6", Control(f, "txtFolio").Text)
+        Control(f, "txtFolio").Text = "5"
+        Dispara(Control(f, "txtFolio"), "LostFocus")
+        Dim lineas = CType(Control(f, "DgvCompras"), DataGridView)
+        Espera(Function() Control(f, "TxtCodigo").Text <> "")
+        Assert.Equal("PRV01", Control(f, "TxtCodigo").Text)
+        Assert.Equal("Aceros del Norte", Control(f, "TxtNombre").Text)
+        Assert.Equal("REF-5", Control(f, "txtRef").Text)
+        Assert.Equal("MP-01", CStr(lineas.Rows(0).Cells("Ccodigo").Value))
+        Assert.Equal("Tornillo", CStr(lineas.Rows(1).Cells("Cnombre").Value))
+        Assert.Equal("Sin liberar", Control(f, "LblEdo").Text)
+        f.Close()
+    End Sub
+
+    ' M50021 "Órdenes de compra" (FrmRpCmp01): the orders of the folio range go to Excel, grouped by
+    ' order, one line per product.
+    <Fact>
+    Public Sub ReporteOrdenesDeCompra_ExportaElRangoDeFolios()
+        Empresa("CmpReporte")
+        Orden(1, 5, "2026-12-01", 1, 10, 20)
+        Orden(2, 6, "2026-12-02", 2, 5, 10)
+        Orden(3, 7, "2026-12-03", 1, 1, 20)
+        Dim antes = DateTime.Now.AddSeconds(-1)
+        Dim f As New FrmRpCmp01()
+        f.Show()
+        Dim folio = CType(Control(f, "rdbFolio"), RadioButton)
+        folio.Checked = True
+        Dispara(folio, "Click")
+        Dim fin = CType(Control(f, "cmbFolioFin"), ComboBox)
+        fin.SelectedIndex = 1
+        CType(Control(f, "ToolStrip6"), ToolStrip).Items("tsbAceptarMovEnl").PerformClick()
+        Dim reporte = CType(Control(f, "DgvReporte"), DataGridView)
+        Assert.Equal(2, reporte.RowCount)
+        Dim libro = IO.Directory.GetFiles(IO.Path.GetTempPath(), "Libro*.xlsx").Where(Function(a) IO.File.GetLastWriteTime(a) >= antes).Single()
+        Dim hoja = CType(New Microsoft.Office.Interop.Excel.Application().Workbooks.Open(libro).Worksheets(1), Microsoft.Office.Interop.Excel.Worksheet)
+        Assert.StartsWith("5 -> PRV01", CStr(hoja.Cells(2, 1).Value))
+        Assert.Equal("MP-01", CStr(hoja.Cells(4, 1).Value))
+        Assert.Equal("MP-02", CStr(hoja.Cells(9, 1).Value))
+        f.Close()
+    End Sub
+
+End Class
