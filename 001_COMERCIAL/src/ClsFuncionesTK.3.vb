@@ -50,7 +50,7 @@ Partial Public Class ClsFuncionesTK
         iejercicio = Year(dfechaserver)
         iEtapa = Month(dfechaserver)
 
-        If OdbConnection.sTipoSistema <> "AdminPAQ" Then
+        If OdbConnection.sTipoSistema = "AdminPAQ" Then
             If iEtapa < 10 Then
                 sCENTRADA = "CENTRADA0" & Trim(CStr(iEtapa + 12))
                 sCSALIDAS = "CSALIDAS0" & Trim(CStr(iEtapa + 12))
