@@ -18,18 +18,18 @@ Partial Public Class FrmCmp02
         Dim dttAlmacen As DataTable
         ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "", pbTimer.Maximum)
 
-        dttProcesos = ICLSdevuelveDTS.DevuelveDTS("clave,nombre", "procesos", "").Tables("CatProcesos")
+        dttProcesos = ICLSdevuelveDTS.DevuelveDTS("clave,nombre", "procesos", "").Tables(0)
 
         If OdbConnection.sTipoSistema = "AdminPAQ" Then
             ' AdminPAQ uses IIF and .F. where the other backend uses CASE and 0; both build the
             ' same "orden+folio->tipodoc[_serie]" text.
-            CmbOrdProdIni.DataSource = ICLSdevuelveDTS.DevuelveDTS("IIF(seriedoc='',LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc)),LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc+'_'+seriedoc))) orden,ident", "planea_produccion inner join seguimiento on (planea_produccion.orden=seguimiento.cfolio and planea_produccion.tipodoc=seguimiento.tipodoc and planea_produccion.seriedoc=seguimiento.SERIE)", "where seguimiento.estado>=21 and bcierrecos=.F. and padre='0'", 150).Tables("CmbOrdenProd")
+            CmbOrdProdIni.DataSource = ICLSdevuelveDTS.DevuelveDTS("IIF(seriedoc='',LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc)),LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc+'_'+seriedoc))) orden,ident", "planea_produccion inner join seguimiento on (planea_produccion.orden=seguimiento.cfolio and planea_produccion.tipodoc=seguimiento.tipodoc and planea_produccion.seriedoc=seguimiento.SERIE)", "where seguimiento.estado>=21 and bcierrecos=.F. and padre='0'", 150).Tables(0)
         Else
             ' Only open parent orders are listed: estado 21 or higher, bcierrecos false and padre
             ' '0'. Here the join also matches partida to characters 2-3 of folio, e.g. folio "X05"
             ' gives partida 5. The display text must match the expression used later to find the
             ' last ident.
-            CmbOrdProdIni.DataSource = ICLSdevuelveDTS.DevuelveDTS("CASE WHEN (seriedoc='' or seriedoc=NULL) THEN LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc)) ELSE LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc+'_'+seriedoc)) END orden,ident", "planea_produccion inner join seguimiento on (planea_produccion.orden=seguimiento.cfolio and planea_produccion.tipodoc=seguimiento.tipodoc and planea_produccion.SERIEDOC=seguimiento.SERIE and CAST(SUBSTRING(planea_produccion.folio,2,2) as int)=seguimiento.partida )", "where seguimiento.estado>=21 and bcierrecos=0 and padre='0'").Tables("CmbOrdenProd")
+            CmbOrdProdIni.DataSource = ICLSdevuelveDTS.DevuelveDTS("CASE WHEN (seriedoc='' or seriedoc=NULL) THEN LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc)) ELSE LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc+'_'+seriedoc)) END orden,ident", "planea_produccion inner join seguimiento on (planea_produccion.orden=seguimiento.cfolio and planea_produccion.tipodoc=seguimiento.tipodoc and planea_produccion.SERIEDOC=seguimiento.SERIE and CAST(SUBSTRING(planea_produccion.folio,2,2) as int)=seguimiento.partida )", "where seguimiento.estado>=21 and bcierrecos=0 and padre='0'").Tables(0)
         End If
 
         'Procesos Maquilas
@@ -47,9 +47,9 @@ Partial Public Class FrmCmp02
         If (OdbConnection.sTipoSistema = "AdminPAQ") Then
             ' Both branches name the column cnombrea01, so the loop below reads one name whatever
             ' the backend.
-            dttAlmacen = ICLSdevuelveDTS.DevuelveDTS("cidalmacen,cnombrea01", "mgw10003", "WHERE cidalmacen>0").Tables("catalmacen")
+            dttAlmacen = ICLSdevuelveDTS.DevuelveDTS("cidalmacen,cnombrea01", "mgw10003", "WHERE cidalmacen>0").Tables(0)
         Else
-            dttAlmacen = ICLSdevuelveDTS.DevuelveDTS("CIDALMACEN ,CNOMBREALMACEN cnombrea01", "admalmacenes", "where CIDALMACEN>0").Tables("catalmacen")
+            dttAlmacen = ICLSdevuelveDTS.DevuelveDTS("CIDALMACEN ,CNOMBREALMACEN cnombrea01", "admalmacenes", "where CIDALMACEN>0").Tables(0)
         End If
 
         For Each MiDr In dttAlmacen.Rows

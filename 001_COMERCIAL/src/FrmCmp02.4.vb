@@ -66,7 +66,7 @@ Partial Public Class FrmCmp02
                                                                          "INNER JOIN MGW10005 M51 ON(PP2.idprodu01=M51.cidprodu01) " &
                                                                          "INNER JOIN MGW10005 M52 ON(PP3.idprodu01=M52.cidprodu01) " &
                                                                          "INNER JOIN MGW10026 M26 ON (PP3.unidad=M26.cidunidad)",
-                                                                         "", 4).Tables(1)
+                                                                         "", 4).Tables(0)
                     Else
                         ' Here the date range applies to M08.CFECHA of the document whose cfolio
                         ' equals the order number. Only rows with M08.ciddocum02=2 and
@@ -99,7 +99,7 @@ Partial Public Class FrmCmp02
                                                                          "(PP1.orden=M08.cfolio) AND " &
                                                                          "BETWEEN(PP1.Finicial,DATE(" & dtp1.Value.Year & "," & dtp1.Value.Month & "," & dtp1.Value.Day & "), " &
                                                                          "DATE(" & dtp2.Value.Year & "," & dtp2.Value.Month & "," & dtp2.Value.Day & "))",
-                                                                         "WHERE M08.ciddocum02=2 AND PP1.tipodoc='P'", 13).Tables(1)
+                                                                         "WHERE M08.ciddocum02=2 AND PP1.tipodoc='P'", 13).Tables(0)
 
                         'Obtener materias primas solo de aquellas OP donde 1º existan todas las clases y materias primas y así sacar el costo promedio necesario
                         Dim dttTemp1 As DataTable = ICLSdevuelveDTS.DevuelveDTS("PP2.ident,PP1.cidmovim01,M52.CCodigoP01 codigo,M52.cnombrep01 Materia,PP2.cantidad cantidad,PP2.idprodu01 idmat,M51.cnombrep01 Componente" +
@@ -109,7 +109,7 @@ Partial Public Class FrmCmp02
                                                                                 "INNER JOIN MGW10005 M52 ON(PP2.idprodu01=M52.cidprodu01) " &
                                                                                 "INNER JOIN MGW10026 M26 ON (PP2.unidad=M26.cidunidad) " &
                                                                                 "INNER JOIN transacciodocto TD ON PP1.orden=TD.folio AND BETWEEN(CTOD(SUBSTR(fecha,4,2)+'/'+SUBSTR(fecha,1,2)+'/'+SUBSTR(fecha,7,4)),DATE(" & dtp1.Value.Year & "," & dtp1.Value.Month & "," & dtp1.Value.Day & "), DATE(" & dtp2.Value.Year & "," & dtp2.Value.Month & "," & dtp2.Value.Day & "))",
-                                                                                "WHERE TD.concep='OP' AND PP1.tipodoc='P' ORDER BY PP1.Orden,PP2.ident", 12).Tables(1)
+                                                                                "WHERE TD.concep='OP' AND PP1.tipodoc='P' ORDER BY PP1.Orden,PP2.ident", 12).Tables(0)
 
                         'Obtener materias primas de despiece
                         Dim dttTemp2 As DataTable = ICLSdevuelveDTS.DevuelveDTS("PP3.ident,PP2.cidmovim01,M52.CCodigoP01 codigo,M52.cnombrep01 Materia,PP3.cantidad cantidad,PP3.idprodu01 idmat,M51.cnombrep01 Componente" +
@@ -124,7 +124,7 @@ Partial Public Class FrmCmp02
                                                                                 "INNER JOIN transacciodocto TD ON " &
                                                                                 "(PP1.orden=TD.folio) AND BETWEEN(CTOD(SUBSTR(fecha,4,2)+'/'+SUBSTR(fecha,1,2)+'/'+SUBSTR(fecha,7,4)),DATE(" & dtp1.Value.Year & "," & dtp1.Value.Month & "," & dtp1.Value.Day & "), " &
                                                                                 "DATE(" & dtp2.Value.Year & "," & dtp2.Value.Month & "," & dtp2.Value.Day & "))",
-                                                                                "WHERE TD.concep='OP' AND PP1.tipodoc='P'", 13).Tables(1)
+                                                                                "WHERE TD.concep='OP' AND PP1.tipodoc='P'", 13).Tables(0)
 
                         'Agregar las materias primas de las OP sin despiece a las que si tuvieron
                         dttMateriasPrimas.Merge(dttTemp1)
@@ -153,7 +153,7 @@ Partial Public Class FrmCmp02
                                                                      "And PP3.seccion=3) INNER JOIN MGW10005 M51 On(PP2.idprodu01=M51.cidprodu01) " &
                                                                      "INNER JOIN MGW10005 M52 On(PP3.idprodu01=M52.cidprodu01) " &
                                                                      "INNER JOIN MGW10026 M26 On (PP3.unidad=M26.cidunidad)",
-                                                                     "where PP1.ident between " & iIdentIni & " and " & iIdentFin, 4).Tables(1)
+                                                                     "where PP1.ident between " & iIdentIni & " and " & iIdentFin, 4).Tables(0)
                 End If
             Else
                 ' SQL-based branch. Orden also carries the document type: order 15, folio "B" and
@@ -175,7 +175,7 @@ Partial Public Class FrmCmp02
                                                                         procesos & ") " &
                                                                         "INNER JOIN admproductos M51 ON(PP1.idprodu01=M51.CIDPRODUCTO) " &
                                                                         "INNER JOIN admproductos M52 ON(PP2.idprodu01=M52.CIDPRODUCTO) " &
-                                                                        "INNER JOIN admUnidadesMedidaPeso M26 ON (PP2.unidad=M26.cidunidad)", " ORDER BY PP1.Orden,PP2.ident", 81).Tables(1)
+                                                                        "INNER JOIN admUnidadesMedidaPeso M26 ON (PP2.unidad=M26.cidunidad)", " ORDER BY PP1.Orden,PP2.ident", 81).Tables(0)
                         ' In this branch the three planea_produccion rows are linked by the
                         ' trimmed order, folio and tipodoc text, so rows that differ only in
                         ' tipodoc do not join each other.
@@ -189,7 +189,7 @@ Partial Public Class FrmCmp02
                                                                          "INNER JOIN admproductos M51 ON(PP2.idprodu01=M51.CIDPRODUCTO) " &
                                                                          "INNER JOIN admproductos M52 ON(PP3.idprodu01=M52.CIDPRODUCTO) " &
                                                                          "INNER JOIN admUnidadesMedidaPeso M26 ON (PP3.unidad=M26.cidunidad)",
-                                                                         "", 80).Tables(1)
+                                                                         "", 80).Tables(0)
                     Else
                         ' Style 103 reads dd/mm/yyyy text, and the range test on the document date
                         ' is made on date values, not on text. Only rows with M08.CIDDOCUMENTODE=2
@@ -203,7 +203,7 @@ Partial Public Class FrmCmp02
                                                                         "INNER JOIN admproductos M52 ON(PP2.idprodu01=M52.CIDPRODUCTO) " &
                                                                         "INNER JOIN admUnidadesMedidaPeso M26 ON (PP2.unidad=M26.cidunidad) " &
                                                                         "inner join admDocumentos M08 on PP1.orden=M08.CFOLIO AND CONVERT(date, M08.CFECHA,103) BETWEEN '" & dt1.ToString("yyyy/MM/dd") & "' and '" & dt2.ToString("yyyy/MM/dd") & "'",
-                                                                        "WHERE M08.CIDDOCUMENTODE=2 AND PP1.tipodoc='P' ORDER BY PP1.Orden,PP2.ident", 13).Tables(1)
+                                                                        "WHERE M08.CIDDOCUMENTODE=2 AND PP1.tipodoc='P' ORDER BY PP1.Orden,PP2.ident", 13).Tables(0)
                         ' Sub-assembly list over admDocumentos, with the same document filter as
                         ' the direct list; procesos is not applied here either.
                         dttMateriasPrimasM = ICLSdevuelveDTS.DevuelveDTS("PP3.ident,PP2.cidmovim01,M52.CCODIGOPRODUCTO codigo,M52.CNOMBREPRODUCTO Materia,PP3.cantidad cantidad,PP3.idprodu01 idmat,M51.CNOMBREPRODUCTO Componente" &
@@ -216,7 +216,7 @@ Partial Public Class FrmCmp02
                                                                          "INNER JOIN admproductos M52 ON(PP3.idprodu01=M52.CIDPRODUCTO) " &
                                                                          "INNER JOIN admUnidadesMedidaPeso M26 ON (PP3.unidad=M26.cidunidad) " &
                                                                          "inner join admDocumentos M08 on PP1.orden=M08.CFOLIO AND CONVERT(date, M08.CFECHA,103) BETWEEN '" & dt1.ToString("yyyy/MM/dd") & "' and '" & dt2.ToString("yyyy/MM/dd") & "'",
-                                                                         "WHERE M08.CIDDOCUMENTODE=2 AND PP1.tipodoc='P'", 77).Tables(1)
+                                                                         "WHERE M08.CIDDOCUMENTODE=2 AND PP1.tipodoc='P'", 77).Tables(0)
 
                         'Obtener materias primas solo de aquellas OP donde 1º existan todas las clases y materias primas y así sacar el costo promedio necesario
                         Dim dttTemp1 As DataTable = ICLSdevuelveDTS.DevuelveDTS("PP2.ident,PP1.cidmovim01,M52.CCODIGOPRODUCTO codigo,M52.CNOMBREPRODUCTO Materia,PP2.cantidad cantidad,PP2.idprodu01 idmat,M51.CNOMBREPRODUCTO Componente" +
@@ -228,7 +228,7 @@ Partial Public Class FrmCmp02
                                                                                 "INNER JOIN admproductos M52 ON(PP2.idprodu01=M52.CIDPRODUCTO) " &
                                                                                 "INNER JOIN admUnidadesMedidaPeso M26 ON (PP2.unidad=M26.cidunidad) " &
                                                                                 "inner join transacciodocto TD on PP1.orden=TD.FOLIO AND convert(date,TD.fecha,103) BETWEEN '" & dt1.ToString("yyyy/MM/dd") & "' and '" & dt2.ToString("yyyy/MM/dd") & "'",
-                                                                                "WHERE TD.concep='OP' AND PP1.tipodoc='OP' ORDER BY PP1.Orden,PP2.ident", 26).Tables(1)
+                                                                                "WHERE TD.concep='OP' AND PP1.tipodoc='OP' ORDER BY PP1.Orden,PP2.ident", 26).Tables(0)
                         'Obtener materias primas de despiece
                         Dim dttTemp2 As DataTable = ICLSdevuelveDTS.DevuelveDTS("PP3.ident,PP2.cidmovim01,M52.CCODIGOPRODUCTO codigo,M52.CNOMBREPRODUCTO Materia,PP3.cantidad cantidad,PP3.idprodu01 idmat,M51.CNOMBREPRODUCTO Componente" &
                                                                         ",PP2.idprodu01 idcomp,RTRIM(LTRIM(STR(PP3.orden)+PP3.folio+'->'+PP3.tipodoc)) Orden, PP3.unidad,CNOMBREUNIDAD CNOMBREU01,PP2.proceso,PP1.finicial,PP1.salida_act",
@@ -240,7 +240,7 @@ Partial Public Class FrmCmp02
                                                                         "INNER JOIN admproductos M52 ON(PP3.idprodu01=M52.CIDPRODUCTO) " &
                                                                         "INNER JOIN admUnidadesMedidaPeso M26 ON (PP3.unidad=M26.cidunidad) " &
                                                                         "inner join transacciodocto TD on PP1.orden=TD.FOLIO AND convert(date,TD.fecha,103) BETWEEN '" & dt1.ToString("yyyy/MM/dd") & "' and '" & dt2.ToString("yyyy/MM/dd") & "'",
-                                                                        "WHERE TD.concep='OP' AND PP1.tipodoc='OP'", 224).Tables(1)
+                                                                        "WHERE TD.concep='OP' AND PP1.tipodoc='OP'", 224).Tables(0)
                         'Agregar las materias primas de las OP sin despiece a las que si tuvieron
                         dttMateriasPrimas.Merge(dttTemp1)
                         ' The transacciodocto queries above read TD.fecha through style 103 as
@@ -271,7 +271,7 @@ Partial Public Class FrmCmp02
                                                                      "INNER JOIN admproductos M51 ON(PP2.idprodu01=M51.CIDPRODUCTO) " &
                                                                      "INNER JOIN admproductos M52 ON(PP3.idprodu01=M52.CIDPRODUCTO) " &
                                                                      "INNER JOIN admUnidadesMedidaPeso M26 ON (PP3.unidad=M26.cidunidad)",
-                                                                     "where PP1.ident between " & iIdentIni & " and " & iIdentFin, 80).Tables(1)
+                                                                     "where PP1.ident between " & iIdentIni & " and " & iIdentFin, 80).Tables(0)
                 End If
             End If
             ' Appends the sub-assembly rows after the direct ones, so the ORDER BY of the first

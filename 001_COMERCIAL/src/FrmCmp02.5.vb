@@ -169,9 +169,8 @@ Partial Public Class FrmCmp02
                     dgvResumen.Rows(index).Cells("Solicitados").Value = FormatNumber(0, OdbConnection.iDecimalesUnidades)
                 End If
             Next
-            ' The sort column is picked by position, so reordering the columns of dgvResumen
-            ' changes the sort key.
-            dgvResumen.Sort(dgvResumen.Columns(13), System.ComponentModel.ListSortDirection.Descending)
+            ' The largest quantities to order come first.
+            dgvResumen.Sort(dgvResumen.Columns("Solicitados"), System.ComponentModel.ListSortDirection.Descending)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try

@@ -44,8 +44,8 @@ Partial Public Class FrmCmp02
                                 For i = 0 To dTablaProv.Rows.Count - 1
 
                                     Dim codProv As String = dTablaProv(i).Item(0).ToString.Trim()
-                                    If (busca(codProv) > 0) Then
-                                        OdbConnection.sCodProv.Add(dTablaProv(i).Item(1).ToString.Trim())
+                                    If (busca(codProv) = 0) Then
+                                        OdbConnection.sCodProv.Add(codProv)
                                     End If
                                     ' One purchase line is queued per supplier that has a purchase
                                     ' price for the material; a material with three suppliers
@@ -53,8 +53,8 @@ Partial Public Class FrmCmp02
                                     Dim ClsCompMRP As New ClsCompMRP
 
                                     ClsCompMRP.sCodPro_CompMRP = dTablaProv(i).Item(0).ToString.Trim()
-                                    ClsCompMRP.sCodigo_CompMRP = Fila.Cells(1).Value.ToString.Trim()
-                                    ClsCompMRP.sDescrip_CompMrp = Fila.Cells(0).Value.ToString.Trim()
+                                    ClsCompMRP.sCodigo_CompMRP = Fila.Cells(0).Value.ToString.Trim()
+                                    ClsCompMRP.sDescrip_CompMrp = Fila.Cells(1).Value.ToString.Trim()
                                     ClsCompMRP.dCantidad_CompMRP = Fila.Cells(cSugerido.Index).Value
 
                                     If OdbConnection.sTipoSistema = "AdminPAQ" Then
@@ -79,8 +79,8 @@ Partial Public Class FrmCmp02
                                 Next
                             Else
                                 ' Materials with no supplier price row are collected by the name
-                                ' in column 4, one per line, and listed together after the loop.
-                                sxMensajeErr = sxMensajeErr & Fila.Cells(4).Value.ToString.Trim() & Chr(13)
+                                ' in column 1, one per line, and listed together after the loop.
+                                sxMensajeErr = sxMensajeErr & Fila.Cells(1).Value.ToString.Trim() & Chr(13)
                             End If
                         End If
                     End If

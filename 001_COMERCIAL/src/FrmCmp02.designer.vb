@@ -355,7 +355,7 @@ Partial Class FrmCmp02
         '
         Me.Column4.DataPropertyName = "value"
         Me.Column4.HeaderText = " "
-        Me.Column4.Name = "Column4"
+        Me.Column4.Name = "Sel"
         Me.Column4.ReadOnly = True
         Me.Column4.Width = 20
         '
@@ -387,7 +387,7 @@ Partial Class FrmCmp02
         '
         Me.DataGridViewTextBoxColumn12.DataPropertyName = "codigo"
         Me.DataGridViewTextBoxColumn12.HeaderText = "Codigo"
-        Me.DataGridViewTextBoxColumn12.Name = "DataGridViewTextBoxColumn12"
+        Me.DataGridViewTextBoxColumn12.Name = "codigo"
         Me.DataGridViewTextBoxColumn12.ReadOnly = True
         Me.DataGridViewTextBoxColumn12.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
         Me.DataGridViewTextBoxColumn12.Visible = False
@@ -396,7 +396,7 @@ Partial Class FrmCmp02
         '
         Me.Column7.DataPropertyName = "Materia"
         Me.Column7.HeaderText = "Materia Prima"
-        Me.Column7.Name = "Column7"
+        Me.Column7.Name = "codand"
         Me.Column7.ReadOnly = True
         Me.Column7.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
         Me.Column7.Width = 196
@@ -405,7 +405,7 @@ Partial Class FrmCmp02
         '
         Me.Column1.DataPropertyName = "cantidad"
         Me.Column1.HeaderText = "Cantidad"
-        Me.Column1.Name = "Column1"
+        Me.Column1.Name = "convRequeridos"
         Me.Column1.ReadOnly = True
         '
         'idcomp
@@ -469,7 +469,7 @@ Partial Class FrmCmp02
         '
         Me.Consumo.DataPropertyName = "salida_act"
         Me.Consumo.HeaderText = "Consumos"
-        Me.Consumo.Name = "Consumo"
+        Me.Consumo.Name = "convSurtir"
         Me.Consumo.ReadOnly = True
         '
         'dgvResumen
@@ -507,7 +507,7 @@ Partial Class FrmCmp02
         DataGridViewCellStyle1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
         Me.Cantidad.DefaultCellStyle = DataGridViewCellStyle1
         Me.Cantidad.HeaderText = "Cantidad"
-        Me.Cantidad.Name = "Cantidad"
+        Me.Cantidad.Name = "uSurtir"
         Me.Cantidad.ReadOnly = True
         Me.Cantidad.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
         Me.Cantidad.Width = 115
@@ -517,7 +517,7 @@ Partial Class FrmCmp02
         DataGridViewCellStyle2.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
         Me.cConsumidos.DefaultCellStyle = DataGridViewCellStyle2
         Me.cConsumidos.HeaderText = "Consumidos"
-        Me.cConsumidos.Name = "cConsumidos"
+        Me.cConsumidos.Name = "uRequeridos"
         Me.cConsumidos.ReadOnly = True
         Me.cConsumidos.Width = 115
         '
@@ -526,7 +526,7 @@ Partial Class FrmCmp02
         DataGridViewCellStyle3.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
         Me.cExisten.DefaultCellStyle = DataGridViewCellStyle3
         Me.cExisten.HeaderText = "Existencias"
-        Me.cExisten.Name = "cExisten"
+        Me.cExisten.Name = "Existencia"
         Me.cExisten.ReadOnly = True
         Me.cExisten.Width = 115
         '
@@ -535,7 +535,7 @@ Partial Class FrmCmp02
         DataGridViewCellStyle4.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
         Me.cMaximo.DefaultCellStyle = DataGridViewCellStyle4
         Me.cMaximo.HeaderText = "Máximos"
-        Me.cMaximo.Name = "cMaximo"
+        Me.cMaximo.Name = "Excedente"
         Me.cMaximo.ReadOnly = True
         Me.cMaximo.Width = 88
         '
@@ -553,7 +553,7 @@ Partial Class FrmCmp02
         DataGridViewCellStyle6.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
         Me.cTransito.DefaultCellStyle = DataGridViewCellStyle6
         Me.cTransito.HeaderText = "Transito"
-        Me.cTransito.Name = "cTransito"
+        Me.cTransito.Name = "Transito"
         Me.cTransito.ReadOnly = True
         '
         'cSugerido
@@ -561,7 +561,7 @@ Partial Class FrmCmp02
         DataGridViewCellStyle7.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
         Me.cSugerido.DefaultCellStyle = DataGridViewCellStyle7
         Me.cSugerido.HeaderText = "Sugerido"
-        Me.cSugerido.Name = "cSugerido"
+        Me.cSugerido.Name = "Solicitados"
         Me.cSugerido.Width = 93
         '
         'Cselec

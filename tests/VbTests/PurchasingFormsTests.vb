@@ -81,6 +81,26 @@ Public Class PurchasingFormsTests
         End While
     End Sub
 
+    Private Shared Function Boton(ByVal f As Form, ByVal nombre As String) As ToolStripItem
+        Return CType(f.Controls.Find("tstMenu", True)(0), ToolStrip).Items(nombre)
+    End Function
+
+    ''' <summary>
+    ''' A production order 10 released to production (seguimiento estado 21) for product PT-1, with
+    ''' the raw materials MP-01 (50 required) and MP-02 (8 required), nothing issued yet.
+    ''' </summary>
+    Private Shared Sub OrdenDeProduccion()
+        For Each tabla As String In {"planea_produccionC", "procesosC"}
+            Ejecuta(New System.Resources.ResourceManager("COMERCIAL.Resources", Odb.Assembly).GetString(tabla))
+        Next
+        Ejecuta("INSERT INTO procesos (nombre, clave) VALUES ('Corte', 'COR')")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE) VALUES (3, 'PT-1', 'Mesa', 1)")
+        Ejecuta("INSERT INTO planea_produccion (codigo, orden, folio, tipodoc, padre, idprodu01, proceso, seriedoc, seccion, CANTIDAD, UNIDAD, SALIDA_ACT, bcierrecos, cidmovim01, finicial) VALUES ('PT-1', 10, 'A01', 'P', '0', 3, 'COR', '', 1, 5, 1, 0, 0, 1, '2026-12-01')")
+        Ejecuta("INSERT INTO planea_produccion (codigo, orden, folio, tipodoc, padre, idprodu01, proceso, seriedoc, seccion, CANTIDAD, UNIDAD, SALIDA_ACT, bcierrecos, cidmovim01, finicial) VALUES ('PT-1-1', 10, 'A01', 'P', 'PT-1', 1, 'COR', '', 3, 50, 1, 0, 0, 1, '2026-12-01')")
+        Ejecuta("INSERT INTO planea_produccion (codigo, orden, folio, tipodoc, padre, idprodu01, proceso, seriedoc, seccion, CANTIDAD, UNIDAD, SALIDA_ACT, bcierrecos, cidmovim01, finicial) VALUES ('PT-1-2', 10, 'A01', 'P', 'PT-1', 2, 'COR', '', 3, 8, 1, 0, 0, 1, '2026-12-01')")
+        Ejecuta("INSERT INTO seguimiento (cfolio, ESTADO, tipodoc, serie, partida) VALUES (10, 21, 'P', '', 1)")
+    End Sub
+
     ' M45001 "Orden de compra" (FrmCmp01): the form opens on the purchase-order concept with its next
     ' folio; a folio typed in loads that order with its supplier and lines.
     <Fact>
@@ -128,6 +148,44 @@ Public Class PurchasingFormsTests
         Assert.Equal("MP-01", CStr(hoja.Cells(4, 1).Value))
         Assert.Equal("MP-02", CStr(hoja.Cells(9, 1).Value))
         f.Close()
+    End Sub
+
+    ' M80009 "MRP" (FrmCmp02): the raw materials of the chosen production orders are listed, the
+    ' ticked ones summed into what is still to buy, and "Crear Orden" queues one purchase line per
+    ' supplier price for the purchase-order form.
+    <Fact>
+    Public Sub Mrp_ListaLosRequerimientosYCreaLasLineasDeCompra()
+        Empresa("CmpMrp")
+        OrdenDeProduccion()
+        Ejecuta("INSERT INTO admPreciosCompra (CIDPRODUCTO, CIDPROVEEDOR, CPRECIOCOMPRA) VALUES (1, 7, 12.5)")
+        Ejecuta("INSERT INTO admPreciosCompra (CIDPRODUCTO, CIDPROVEEDOR, CPRECIOCOMPRA) VALUES (2, 7, 3)")
+        Dim cola = CType(Odb.GetField("lDatosComp").GetValue(Nothing), List(Of ClsCompMRP))
+        Dim proveedores = CType(Odb.GetField("sCodProv").GetValue(Nothing), List(Of String))
+        cola.Clear()
+        proveedores.Clear()
+        Dim f As New FrmCmp02()
+        f.Show()
+        CType(Control(f, "rdbFolio"), RadioButton).Checked = True
+        Boton(f, "ToolStripButton3").PerformClick()
+        Dim materias = CType(Control(f, "dgvMateriasPrimas"), DataGridView)
+        Espera(Function() materias.RowCount > 0)
+        Assert.Equal(2, materias.RowCount)
+        CType(Control(f, "cbSelectTodos"), CheckBox).Checked = True
+        Dim resumen = CType(Control(f, "dgvResumen"), DataGridView)
+        Assert.Equal(2, resumen.RowCount)
+        Dim pedir = resumen.Rows.Cast(Of DataGridViewRow).ToDictionary(Function(r) CStr(r.Cells("Codigo").Value), Function(r) CDbl(r.Cells("Solicitados").Value))
+        Assert.Equal(50, pedir("MP-01"))
+        Assert.Equal(8, pedir("MP-02"))
+        Boton(f, "tstCompras").PerformClick()
+        Assert.False(f.Visible)
+        Assert.Equal({"PRV01"}, proveedores.ToArray())
+        Assert.Equal(2, cola.Count)
+        Dim lamina = cola.Single(Function(c) CStr(c.sCodigo_CompMRP) = "MP-01")
+        Assert.Equal("Lamina", CStr(lamina.sDescrip_CompMrp))
+        Assert.Equal("PRV01", CStr(lamina.sCodPro_CompMRP))
+        Assert.Equal(50.0, CDbl(lamina.dCantidad_CompMRP))
+        Assert.Equal(12.5, CDbl(lamina.dPrecio_CompMRP))
+        Assert.Equal("MP", CStr(lamina.sCodAlm_CompMRP))
     End Sub
 
 End Class
