@@ -81,6 +81,15 @@ Public Class PurchasingFormsTests
         End While
     End Sub
 
+    ''' <summary>
+    ''' The first sheet of the workbook the Excel stand-in wrote last (when the program made Excel
+    ''' visible) since the given moment.
+    ''' </summary>
+    Private Shared Function LibroEscrito(ByVal desde As DateTime) As Microsoft.Office.Interop.Excel.Worksheet
+        Dim libro = IO.Directory.GetFiles(IO.Path.GetTempPath(), "Libro*.xlsx").Where(Function(a) IO.File.GetLastWriteTime(a) >= desde).OrderByDescending(Function(a) IO.File.GetLastWriteTime(a)).First()
+        Return CType(New Microsoft.Office.Interop.Excel.Application().Workbooks.Open(libro).Worksheets(1), Microsoft.Office.Interop.Excel.Worksheet)
+    End Function
+
     Private Shared Function Boton(ByVal f As Form, ByVal nombre As String) As ToolStripItem
         Return CType(f.Controls.Find("tstMenu", True)(0), ToolStrip).Items(nombre)
     End Function
@@ -123,6 +132,30 @@ Public Class PurchasingFormsTests
         f.Close()
     End Sub
 
+    ' FrmCmp01's delete: an order that production has already taken up (its seguimiento stage is
+    ' past 0) is refused with a message and stays.
+    <Fact>
+    Public Sub OrdenDeCompra_NoEliminaUnaOrdenConEtapa()
+        Empresa("CmpElimina")
+        Orden(1, 5, "2026-12-01", 1, 10, 20, 2, 5, 10)
+        Ejecuta("INSERT INTO tblconceptostk (Ident, Clave, Descrip, ctipodoc) VALUES (5, 'Liberado', 'Liberado', 10)")
+        Ejecuta("INSERT INTO seguimiento (cfolio, ESTADO, tipodoc, serie) VALUES (5, 5, 'P', '')")
+        Dim f As New FrmCmp01()
+        f.Show()
+        Control(f, "txtFolio").Text = "5"
+        Dispara(Control(f, "txtFolio"), "LostFocus")
+        Espera(Function() Control(f, "LblEdo").Text <> "")
+        Assert.Equal("Liberado", Control(f, "LblEdo").Text)
+        CType(Control(f, "ToolStrip1"), ToolStrip).Items("tsbEliminar").PerformClick()
+        Assert.Equal("El pedido no se puede eliminar", Control(f, "LblInfo").Text)
+        Using cn As New SqlConnection(Conexion())
+            cn.Open()
+            Assert.Equal(1, CInt(New SqlCommand("SELECT COUNT(*) FROM admDocumentos WHERE CFOLIO = 5", cn).ExecuteScalar()))
+        End Using
+        f.Close()
+    End Sub
+
+
     ' M50021 "Órdenes de compra" (FrmRpCmp01): the orders of the folio range go to Excel, grouped by
     ' order, one line per product.
     <Fact>
@@ -131,7 +164,7 @@ Public Class PurchasingFormsTests
         Orden(1, 5, "2026-12-01", 1, 10, 20)
         Orden(2, 6, "2026-12-02", 2, 5, 10)
         Orden(3, 7, "2026-12-03", 1, 1, 20)
-        Dim antes = DateTime.Now.AddSeconds(-1)
+        Dim antes = DateTime.Now
         Dim f As New FrmRpCmp01()
         f.Show()
         Dim folio = CType(Control(f, "rdbFolio"), RadioButton)
@@ -142,8 +175,7 @@ Public Class PurchasingFormsTests
         CType(Control(f, "ToolStrip6"), ToolStrip).Items("tsbAceptarMovEnl").PerformClick()
         Dim reporte = CType(Control(f, "DgvReporte"), DataGridView)
         Assert.Equal(2, reporte.RowCount)
-        Dim libro = IO.Directory.GetFiles(IO.Path.GetTempPath(), "Libro*.xlsx").Where(Function(a) IO.File.GetLastWriteTime(a) >= antes).Single()
-        Dim hoja = CType(New Microsoft.Office.Interop.Excel.Application().Workbooks.Open(libro).Worksheets(1), Microsoft.Office.Interop.Excel.Worksheet)
+        Dim hoja = LibroEscrito(antes)
         Assert.StartsWith("5 -> PRV01", CStr(hoja.Cells(2, 1).Value))
         Assert.Equal("MP-01", CStr(hoja.Cells(4, 1).Value))
         Assert.Equal("MP-02", CStr(hoja.Cells(9, 1).Value))
@@ -186,6 +218,33 @@ Public Class PurchasingFormsTests
         Assert.Equal(50.0, CDbl(lamina.dCantidad_CompMRP))
         Assert.Equal(12.5, CDbl(lamina.dPrecio_CompMRP))
         Assert.Equal("MP", CStr(lamina.sCodAlm_CompMRP))
+    End Sub
+
+    ' FrmCmp02's export: the purchase projection of the ticked materials goes to an Excel sheet.
+    <Fact>
+    Public Sub Mrp_ExportaLaProyeccionAExcel()
+        Empresa("CmpMrpExcel")
+        OrdenDeProduccion()
+        Dim antes = DateTime.Now
+        Dim f As New FrmCmp02()
+        f.Show()
+        CType(Control(f, "rdbFolio"), RadioButton).Checked = True
+        Boton(f, "ToolStripButton3").PerformClick()
+        Dim materias = CType(Control(f, "dgvMateriasPrimas"), DataGridView)
+        Espera(Function() materias.RowCount > 0)
+        CType(Control(f, "cbSelectTodos"), CheckBox).Checked = True
+        Boton(f, "tstExcel").PerformClick()
+        Dim hoja = LibroEscrito(antes)
+        Dim textos As New List(Of String)
+        For fila As Integer = 1 To 40
+            For columna As Integer = 1 To 12
+                textos.Add(CStr(hoja.Cells(fila, columna).Value))
+            Next
+        Next
+        Assert.Contains("MP-01", textos)
+        Assert.Contains("Tornillo", textos)
+        Assert.Equal("", Control(f, "lblMensajes").Text)
+        f.Close()
     End Sub
 
 End Class
