@@ -121,10 +121,12 @@ Public Class MainWindowFormsTests
                 padre.Enabled = True
                 padre = padre.OwnerItem
             End While
+            ' Forms left open by earlier tests are not the dialog: only one that the click opens is.
+            Dim antes As New List(Of Form)(Application.OpenForms.Cast(Of Form))
             Using reloj As New Timer With {.Interval = 50}
                 AddHandler reloj.Tick, Sub()
                                            For Each f As Form In Application.OpenForms
-                                               If f IsNot ventana AndAlso f.Visible Then
+                                               If Not antes.Contains(f) AndAlso f.Visible Then
                                                    reloj.Stop()
                                                    abierto = f.GetType
                                                    Try
@@ -146,7 +148,7 @@ Public Class MainWindowFormsTests
         Return abierto
     End Function
 
-    <Fact(Skip:="temporary: the menu's modal forms have held the run under Xvfb; to be made safe")>
+    <Fact>
     Public Sub TiemposMuertosListsTheDowntimeOfThePeriodWithItsTotal()
         Using cn As SqlConnection = Conecta()
             Tabla(cn, "tblconceptostk")
@@ -180,7 +182,7 @@ Public Class MainWindowFormsTests
         End Using
     End Sub
 
-    <Fact(Skip:="temporary: the menu's modal forms have held the run under Xvfb; to be made safe")>
+    <Fact>
     Public Sub ConfiguracionDeEtiquetaSavesTheEditedLayout()
         Using cn As SqlConnection = Conecta()
             Tabla(cn, "tblEtiqueta")
@@ -205,7 +207,7 @@ Public Class MainWindowFormsTests
     ''' Etiquetas de productos (M50022): the labels of the product asked for, ten a page. This machine
     ''' has no printer, so the pages the print document asks for are drawn here on a bitmap.
     ''' </summary>
-    <Fact(Skip:="PrintDocument.Print waits on the machine's print system (CUPS) when no printer is installed and holds the run")>
+    <Fact>
     Public Sub EtiquetasDeProductosPrintsTheAskedLabelsOfTheProduct()
         Using cn As SqlConnection = Conecta()
             Ejecuta(cn, "DELETE FROM admProductos WHERE CCODIGOPRODUCTO = 'PT-100'",
