@@ -132,6 +132,45 @@ Public Class PurchasingFormsTests
         f.Close()
     End Sub
 
+    ' FrmCmp01's "Nuevo": after an order was shown, the form is cleared for a new order with the
+    ' concept's next folio.
+    <Fact>
+    Public Sub OrdenDeCompra_NuevaLimpiaYDaElSiguienteFolio()
+        Empresa("CmpNueva")
+        Orden(1, 5, "2026-12-01", 1, 10, 20, 2, 5, 10)
+        Dim f As New FrmCmp01()
+        f.Show()
+        Control(f, "txtFolio").Text = "5"
+        Dispara(Control(f, "txtFolio"), "LostFocus")
+        Espera(Function() Control(f, "TxtCodigo").Text <> "")
+        CType(Control(f, "ToolStrip1"), ToolStrip).Items("TsbNuevo").PerformClick()
+        Assert.Equal("6", Control(f, "txtFolio").Text)
+        Assert.Equal("", Control(f, "TxtCodigo").Text)
+        Dim lineas = CType(Control(f, "DgvCompras"), DataGridView)
+        Assert.Equal(1, lineas.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+        Assert.Null(lineas.Rows(0).Cells("Ccodigo").Value)
+        f.Close()
+    End Sub
+
+    ' What FrmCmp01's save rests on: a supplier code that is not in the catalogue is refused when
+    ' typed, and an order without supplier is not saved.
+    <Fact>
+    Public Sub OrdenDeCompra_SinProveedorValidoNoSeGuarda()
+        Empresa("CmpSinProv")
+        Dim f As New FrmCmp01()
+        f.Show()
+        Control(f, "TxtCodigo").Text = "NOEXISTE"
+        Dispara(Control(f, "TxtCodigo"), "LostFocus")
+        Assert.Equal("El código de proveedor no existe", Control(f, "LblInfo").Text)
+        Control(f, "TxtCodigo").Text = ""
+        CType(Control(f, "ToolStrip1"), ToolStrip).Items("tsbGuardar").PerformClick()
+        Using cn As New SqlConnection(Conexion())
+            cn.Open()
+            Assert.Equal(0, CInt(New SqlCommand("SELECT COUNT(*) FROM admDocumentos", cn).ExecuteScalar()))
+        End Using
+        f.Close()
+    End Sub
+
     ' FrmCmp01's delete: an order that production has already taken up (its seguimiento stage is
     ' past 0) is refused with a message and stays.
     <Fact>
