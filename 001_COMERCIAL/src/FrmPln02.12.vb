@@ -196,6 +196,14 @@ Partial Public Class FrmPln02
     End Sub
     'Fin de Agrupa por materia prima->clientes
 
+    ''' <summary>
+    ''' The lines of the order picked in cboOrdenP with the given document series, as the grid
+    ''' lists them.
+    ''' </summary>
+    Private Function CanWhere(ByVal sSerieDoc As String, ByVal OrdenProd As DataRow) As Boolean
+        Return ValidaRegistro(OrdenProd, sSerieDoc, Val(Mid(Trim(grdPartidas.CurrentRow.Cells("FOLIO").Value.ToString), 2)))
+    End Function
+
     Private Sub EtiquetasDeProductosToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TsmEtiquetasDeProductos.Click
         imprimeEtiquetas("rpt Eti 03.rdlc")
     End Sub

@@ -5,7 +5,7 @@ Partial Public Class FrmPln02
     ''' <summary>
     ''' Closes FrmGen09 only while it is showing, so it does not stay open after this form is gone.
     ''' </summary>
-    Private Sub FrmPln02_Disposed(sender As Object, e As System.EventArgs)
+    Private Sub FrmPln02_Disposed(sender As Object, e As System.EventArgs) Handles Me.Disposed
         If FrmGen09.Visible = True Then
             FrmGen09.Close()
         End If
@@ -15,6 +15,7 @@ Partial Public Class FrmPln02
     ''' Disposes the background worker before the form itself is disposed.
     ''' </summary>
     Private Sub FRMPLN02_HandleDestroyed(sender As Object, e As EventArgs) Handles MyBase.HandleDestroyed
+        If Disposing Then Return
         Me.bgwPedidos.Dispose()
         MyBase.Dispose()
     End Sub

@@ -176,29 +176,29 @@ Partial Public Class FrmPln02
                                       On OrdenProd.Item("IDPRODU01") Equals Productos.Item("CIDPRODU01")
                                       Where ValidaRegistro(OrdenProd, sSerieDoc, iFolioS)
                                       Order By OrdenProd("ZSecuencia") Descending, OrdenProd("SUFIJO"), OrdenProd("SERIE")
-                                      Select CCODIGOP01 = Productos("CCODIGOP01"), CNOMBREP01 = Productos("CNOMBREP01"),
-                                             ASIGNA_T = OrdenProd("ASIGNA_T"), FINICIAL = OrdenProd("FINICIAL"),
-                                             TINICIAL = OrdenProd("TINICIAL"), FFINAL = OrdenProd("FFINAL"),
-                                             TFINAL = OrdenProd("TFINAL"), SERIE = OrdenProd("SERIE"),
-                                             IDPRODU01 = OrdenProd("IDPRODU01"), CANTIDAD = OrdenProd("CANTIDAD"),
-                                             CANTIDAD_U = OrdenProd("CANTIDAD_U"), RESERVADO = OrdenProd("RESERVADO"),
-                                             PRODUCIR = OrdenProd("PRODUCIR"), TOTALPROD = OrdenProd("TOTALPROD"),
-                                             MOLDE = OrdenProd("MOLDE"), MAQUINA = OrdenProd("MAQUINA"),
-                                             BTCAMBIOM = OrdenProd("BTCAMBIOM"), SUFIJO = OrdenProd("SUFIJO"),
-                                             IDENT = OrdenProd("IDENT"), CODIGO = OrdenProd("CODIGO"),
-                                             ORDEN = OrdenProd("ORDEN"), FOLIO = OrdenProd("FOLIO"),
-                                             BMANTO = OrdenProd("BMANTO"), BNOLABORAL = OrdenProd("BNOLABORAL"),
-                                             PXHORA = OrdenProd("PXHORA").ToString(), PROCESO = OrdenProd("PROCESO"),
-                                             SECCION = OrdenProd("SECCION"), UNIDAD = OrdenProd("UNIDAD"),
-                                             PADRE = OrdenProd("PADRE"), RECHUMANO = OrdenProd("RECHUMANO"),
-                                             MRP = OrdenProd("MRP"), CTEXTOEX01 = Productos("CTEXTOEX01"), CIMPORTE01 = Productos("CIMPORTE01"),
-                                             CANCEL_VIR = OrdenProd("CANCEL_VIR"), IDPRODU01B = OrdenProd("IDPRODU01B"),
-                                             PRODUCTO = OrdenProd("PRODUCTO"), CFECHAEX01 = OrdenProd("CFECHAEX01"),
-                                             DURHORAS = OrdenProd("DURHORAS"),
-                                             HORAS_EXT = OrdenProd("HORAS_EXT"), CIDVALOR04 = Productos("CIDVALOR04"), CIDMOVIM01 = OrdenProd("CIDMOVIM01"),
-                                             DIAS = OrdenProd("DIAS"), TURNOS = OrdenProd("TURNOS"),
-                                             TURNO_EX = OrdenProd("TURNO_EX"), SALIDA_ACT = OrdenProd("SALIDA_ACT"), GOP = OrdenProd("GOP"), ZSECUENCIA = OrdenProd("ZSecuencia"),
-                                             MOVDESTINO = OrdenProd("MOVDESTINO"), TMUERTO = OrdenProd("TMUERTO"), TIPODOC = OrdenProd("TIPODOC")).ToArray()
+                                      Select New With {.CCODIGOP01 = Productos("CCODIGOP01"), .CNOMBREP01 = Productos("CNOMBREP01"),
+                                             .ASIGNA_T = OrdenProd("ASIGNA_T"), .FINICIAL = OrdenProd("FINICIAL"),
+                                             .TINICIAL = OrdenProd("TINICIAL"), .FFINAL = OrdenProd("FFINAL"),
+                                             .TFINAL = OrdenProd("TFINAL"), .SERIE = OrdenProd("SERIE"),
+                                             .IDPRODU01 = OrdenProd("IDPRODU01"), .CANTIDAD = OrdenProd("CANTIDAD"),
+                                             .CANTIDAD_U = OrdenProd("CANTIDAD_U"), .RESERVADO = OrdenProd("RESERVADO"),
+                                             .PRODUCIR = OrdenProd("PRODUCIR"), .TOTALPROD = OrdenProd("TOTALPROD"),
+                                             .MOLDE = OrdenProd("MOLDE"), .MAQUINA = OrdenProd("MAQUINA"),
+                                             .BTCAMBIOM = OrdenProd("BTCAMBIOM"), .SUFIJO = OrdenProd("SUFIJO"),
+                                             .IDENT = OrdenProd("IDENT"), .CODIGO = OrdenProd("CODIGO"),
+                                             .ORDEN = OrdenProd("ORDEN"), .FOLIO = OrdenProd("FOLIO"),
+                                             .BMANTO = OrdenProd("BMANTO"), .BNOLABORAL = OrdenProd("BNOLABORAL"),
+                                             .PXHORA = OrdenProd("PXHORA").ToString(), .PROCESO = OrdenProd("PROCESO"),
+                                             .SECCION = OrdenProd("SECCION"), .UNIDAD = OrdenProd("UNIDAD"),
+                                             .PADRE = OrdenProd("PADRE"), .RECHUMANO = OrdenProd("RECHUMANO"),
+                                             .MRP = OrdenProd("MRP"), .CTEXTOEX01 = Productos("CTEXTOEX01"), .CIMPORTE01 = Productos("CIMPORTE01"),
+                                             .CANCEL_VIR = OrdenProd("CANCEL_VIR"), .IDPRODU01B = OrdenProd("IDPRODU01B"),
+                                             .PRODUCTO = OrdenProd("PRODUCTO"), .CFECHAEX01 = OrdenProd("CFECHAEX01"),
+                                             .DURHORAS = OrdenProd("DURHORAS"),
+                                             .HORAS_EXT = OrdenProd("HORAS_EXT"), .CIDVALOR04 = Productos("CIDVALOR04"), .CIDMOVIM01 = OrdenProd("CIDMOVIM01"),
+                                             .DIAS = OrdenProd("DIAS"), .TURNOS = OrdenProd("TURNOS"),
+                                             .TURNO_EX = OrdenProd("TURNO_EX"), .SALIDA_ACT = OrdenProd("SALIDA_ACT"), .GOP = OrdenProd("GOP"), .ZSECUENCIA = OrdenProd("ZSecuencia"),
+                                             .MOVDESTINO = OrdenProd("MOVDESTINO"), .TMUERTO = OrdenProd("TMUERTO"), .TIPODOC = OrdenProd("TIPODOC")}).ToArray()
 
                     Dim dI As Integer
                     Dim dC As Double
@@ -284,6 +284,17 @@ Partial Public Class FrmPln02
             MessageBox.Show(ex.Message)
         End Try
     End Sub
+
+    ''' <summary>
+    ''' A planning line belongs to the order picked in cboOrdenP when its lot is the order's lot
+    ''' (sLote, without the series suffix), its document series is the order's and its folio,
+    ''' after the key letter, is the order's folio (iFolio).
+    ''' </summary>
+    Private Function ValidaRegistro(ByVal OrdenProd As DataRow, ByVal sSerieDoc As String, ByVal iFolio As Integer) As Boolean
+        Return Trim(OrdenProd("LOTE").ToString) = sLote AndAlso
+               Trim(OrdenProd("SERIEDOC").ToString) = sSerieDoc AndAlso
+               Val(Mid(Trim(OrdenProd("FOLIO").ToString), 2)) = iFolio
+    End Function
 
     Private Sub grdPartidas_Click(sender As Object, e As EventArgs) Handles grdPartidas.Click
         Try

@@ -233,6 +233,90 @@ Inicio:
         tstPlanear.Enabled = True
     End Sub
 
+    ''' <summary>
+    ''' Saves the plan of the grid's current line: dates and cycles, mold, machine and its group of
+    ''' shifts, pieces per hour, hours, dead time, staff and the quantity to produce. A partial plan
+    ''' (a new series from Parc. Plan.) is saved on a new line of the same order and product. The
+    ''' orders are then read again and the line is shown with its plan.
+    ''' </summary>
+    Private Sub GuardaPlaneacion()
+        Try
+            If SelOrden() = False Then Exit Sub
+            If txtMolde.Text.Trim = "" Or txtMaquina.Text.Trim = "" Then
+                ICLSLlenaControl.Mensaje(Mensajes, Mensaje, "Seleccione el molde y la máquina", ADVERTENCIA)
+                Exit Sub
+            End If
+            If IsNumeric(txtCantidadP.Text) = False OrElse CDbl(txtCantidadP.Text) <= 0 Then
+                ICLSLlenaControl.Mensaje(Mensajes, Mensaje, "Capture la cantidad a producir", ADVERTENCIA)
+                Exit Sub
+            End If
+            cboMolde.ValueMember = "CODIGO_MO"
+            cboMaquina.ValueMember = "CLAVE_MAQ"
+            Dim iIdent As Integer = grdPartidas.CurrentRow.Cells("IDENT").Value
+            Dim iSerie As Integer = CInt(Val(txtSerie.Text))
+            If iSerie < 1 Then iSerie = 1
+            Dim bNuevaSerie As Boolean = (tstSerie.Text = "Cancelar" And iSerie >= 2)
+
+            If bNuevaSerie Then
+                EjecutaPlaneacion("INSERT INTO planea_produccion (codigo, orden, folio, tipodoc, padre, idprodu01, proceso, seriedoc, seccion, CANTIDAD, TOTALPROD, CANTIDAD_U, UNIDAD, SUFIJO, PRODUCTO, Cnombrep01, cidmovim01, CFECHAEX01, idprodu01b, movdestino, estado, RESERVADO, Mrp, SALIDA_ACT, cancel_vir, serie) " &
+                                  "SELECT codigo, orden, folio, tipodoc, padre, idprodu01, proceso, seriedoc, seccion, CANTIDAD, TOTALPROD, CANTIDAD_U, UNIDAD, SUFIJO, PRODUCTO, Cnombrep01, cidmovim01, CFECHAEX01, idprodu01b, movdestino, estado, 0, 0, 0, 0, @serie FROM planea_produccion WHERE ident=@ident",
+                                  New Object() {iSerie, iIdent})
+                iIdent = EjecutaPlaneacion("SELECT MAX(ident) FROM planea_produccion WHERE serie=@serie AND idprodu01=@idprodu01",
+                                           New Object() {iSerie, CInt(grdPartidas.CurrentRow.Cells("IDPRODU01").Value)})
+            End If
+
+            EjecutaPlaneacion("UPDATE planea_produccion SET finicial=@finicial, tinicial=@tinicial, ffinal=@ffinal, tfinal=@tfinal, molde=@molde, maquina=@maquina, grupo=@grupo, pxhora=@pxhora, Dias=@dias, Turnos=@turnos, Turno_Ex=@turnoex, BNoLaboral=@nolaboral, btcambiom=@tcambiom, DurHoras=@durhoras, Tmuerto=@tmuerto, RECHUMANO=@rechumano, producir=@producir, serie=@serie WHERE ident=@ident",
+                              New Object() {dtpFechaI.Value.Date, CInt(Val(txtTurnoI.Text)), dtpFechaF.Value.Date, CInt(Val(txtTurnoF.Text)),
+                                            Trim(cboMolde.SelectedValue), Trim(cboMaquina.SelectedValue), CInt(Val(txtIdGTurnos.Text)), CDbl(txtpxHora.Text),
+                                            CInt(Val(txtdSemana.Text)), CInt(Val(txtturnos.Text)), CInt(Val(txtTurnoE.Text)), chkNoLaboral.Checked, chkTCambioM.Checked,
+                                            CDbl(txtHTotales.Text), CDbl(txtTMuerto.Text), CDbl(TxtRecursoHumano.Text), CDbl(txtCantidadP.Text), iSerie, iIdent})
+
+            If bNuevaSerie Then
+                tstSerie.Text = "Parc. Plan."
+                grdPartidas.Enabled = True
+            End If
+            cboOrdenP.ValueMember = "LOTE"
+            Dim BOrden As String = cboOrdenP.SelectedValue
+            Dim ReglonSelec As Integer = grdPartidas.CurrentRow.Index
+            cargarDatos()
+            CARGARFOLIOS(ESTADO_LOTE)
+            cboOrdenP.Text = BOrden
+            SeleccionaOrden()
+            If grdPartidas.RowCount > ReglonSelec Then
+                grdPartidas.CurrentCell = grdPartidas.Item(0, ReglonSelec)
+                SeleccionaReg()
+            End If
+            ICLSLlenaControl.Mensaje(Mensajes, Mensaje, "Planeación guardada... Puede continuar", OPERACION_EFECTUADA)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Runs one statement of the plan on the company's connection, its values as parameters in the
+    ''' order in which the statement names them, and returns the first value it reads, if any.
+    ''' </summary>
+    Private Function EjecutaPlaneacion(ByVal sSql As String, ByVal valores() As Object) As Object
+        Dim nombres = System.Text.RegularExpressions.Regex.Matches(sSql, "@[a-z]+")
+        If OdbConnection.sTipoSistema = "AdminPAQ" Then
+            Dim cmd As New OleDb.OleDbCommand(System.Text.RegularExpressions.Regex.Replace(sSql, "@[a-z]+", "?"), OdbConnection.getConnection)
+            For i As Integer = 0 To valores.Length - 1
+                cmd.Parameters.AddWithValue(nombres(i).Value.Substring(1), valores(i))
+            Next
+            If cmd.Connection.State = ConnectionState.Closed Then cmd.Connection.Open()
+            EjecutaPlaneacion = cmd.ExecuteScalar()
+            cmd.Connection.Close()
+        Else
+            Dim cmd As New SqlClient.SqlCommand(sSql, OdbConnection.getConnectionSQL)
+            For i As Integer = 0 To valores.Length - 1
+                cmd.Parameters.AddWithValue(nombres(i).Value, valores(i))
+            Next
+            If cmd.Connection.State = ConnectionState.Closed Then cmd.Connection.Open()
+            EjecutaPlaneacion = cmd.ExecuteScalar()
+            cmd.Connection.Close()
+        End If
+    End Function
+
 #End Region
 
 End Class

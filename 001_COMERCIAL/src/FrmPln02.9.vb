@@ -75,12 +75,12 @@ Partial Public Class FrmPln02
                 If cEstadoPed = 4 Or cEstadoPed = 1 Then
                     If ValidaUsuario(Trim(mskAcceso.Text)) = True Then
                         Dim idmotivS As Integer = Me.CboMotivoS.SelectedValue
-                        Dim bndSuspen As Short = bndproceso
+                        Dim bndSuspen As Short = cEstadoPed
                         ' Lote is re-read with a wider segment (offset 4, six characters), and
                         ' this value, not the earlier one, drives the log, the state re-read and
                         ' the cost updates.
                         Lote = sLote.Substring(sLote.IndexOf(IdCOnceptoOP) + 4, 6)
-                        IClsManttoTablas.mtoSeguimientoLog(nOrden, bndproceso, ESTADO_SUSPENDIDO, idmotivS, "", ".F.", ".F.", Cod, Me.txtSerieDoc.Text, Lote)
+                        IClsManttoTablas.mtoSeguimientoLog(nOrden, cEstadoPed, ESTADO_SUSPENDIDO, idmotivS, "", ".F.", ".F.", Cod, Me.txtSerieDoc.Text, Lote)
                         'Establece lote en cero de la op.
                         IClsManttoTablas.operacion("update seguimiento set explo=0 where cfolio=" & nOrden & " and tipodoc='" & Cod.Replace("'", "''") & "' and SERIE='" & sSerie.Replace("'", "''") & "' and tipodoc='" & Cod.Replace("'", "''") & "'")
                         ' State is re-read after the log write so the label shows the new state.

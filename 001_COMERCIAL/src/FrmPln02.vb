@@ -96,5 +96,47 @@ Partial Public Class FrmPln02
     ''' earlier value".
     ''' </summary>
     Private iTurnoAnt As Integer
+
+    ''' <summary>
+    ''' The table of the structures the access check is made for; empty, the check reads the
+    ''' users of the program's own folder.
+    ''' </summary>
+    Private cstruc As String = ""
+
+    'Tipo de registro de tiempome que abre el panel por omisión: 1 tiempo muerto, 2 tiempo extra
+    Private Const FTPP33 As Byte = 1
+
+    'Tabla del DataSet que devuelve DevuelveDTS y su estatus
+    Private Const [CSTR] As Integer = 0
+    Private Const LOTE As Byte = 0
+    Private Const PARTIDA As Byte = 0
+
+    'CARGARFOLIOS: CFalse (ESTADO_NINGUNO) limpia los datos y la rejilla; ESTADO_LOTE los deja
+    Private Const CFalse As Byte = 0
+    Private Const ESTADO_NINGUNO As Byte = 0
+    Private Const ESTADO_LOTE As Byte = 1
+    'mtoSeguimientoLog: 1 actualiza el seguimiento de la partida
+    Private Const ESTADO_SUSPENDIDO As Byte = 1
+
+    'Estados de seguimiento (tblconceptostk ctipodoc=10) de las órdenes que se planean
+    Private Const ICOMPROMETIDOM1 As Integer = 21
+    Private Const IINICIOSURTIDO As Integer = 22
+    'Las órdenes de folio X se toman como comprometidas con el estado que les da cargarDatos
+    Private Const IDCOMPROMETIDO As Integer = 22
+
+    'Columnas de grdPartidas
+    Private Const CLOTE As String = "ZSecuencia"
+    Private Const CSUFIJO As String = "SUFIJO"
+    Private Const COrden As String = "ORDEN"
+    Private Const CFINICIAL As String = "FINICIAL"
+    Private Const CTINICIAL As String = "TINICIAL"
+    Private Const CFFINAL As String = "FFINAL"
+
+    'Nivel de permiso con el que Load bloquea la forma mientras carga
+    Private Class PermisosModulos
+        Public Enum VerModulo As Integer
+            Si = 1
+        End Enum
+    End Class
 End Class
 End Namespace
