@@ -297,9 +297,9 @@ Inicio:
     ''' order in which the statement names them, and returns the first value it reads, if any.
     ''' </summary>
     Private Function EjecutaPlaneacion(ByVal sSql As String, ByVal valores() As Object) As Object
-        Dim nombres = System.Text.RegularExpressions.Regex.Matches(sSql, "@[a-z]+")
+        Dim nombres = System.Text.RegularExpressions.Regex.Matches(sSql, "@\w+")
         If OdbConnection.sTipoSistema = "AdminPAQ" Then
-            Dim cmd As New OleDb.OleDbCommand(System.Text.RegularExpressions.Regex.Replace(sSql, "@[a-z]+", "?"), OdbConnection.getConnection)
+            Dim cmd As New OleDb.OleDbCommand(System.Text.RegularExpressions.Regex.Replace(sSql, "@\w+", "?"), OdbConnection.getConnection)
             For i As Integer = 0 To valores.Length - 1
                 cmd.Parameters.AddWithValue(nombres(i).Value.Substring(1), valores(i))
             Next
