@@ -125,7 +125,7 @@ Partial Public Class FrmPln02
     Private Const IDCOMPROMETIDO As Integer = 22
 
     'Columnas de grdPartidas
-    Private Const CLOTE As String = "ZSecuencia"
+    Private Const CLOTE As String = "Secuencia"
     Private Const CSUFIJO As String = "SUFIJO"
     Private Const COrden As String = "ORDEN"
     Private Const CFINICIAL As String = "FINICIAL"
