@@ -45,6 +45,7 @@ Partial Public Class FRMPLN04
         BW.RunWorkerAsync()
     End Sub
     Private Sub Agrupar_pedidos_HandleDestroyed(sender As Object, e As System.EventArgs) Handles MyBase.HandleDestroyed
+        If Disposing Then Return
         Me.BW.Dispose()
         MyBase.Dispose()
     End Sub
@@ -152,7 +153,8 @@ Partial Public Class FRMPLN04
 
 
         End Select
-        Call ICLSLlenaControl.BloqueaControl(Me, (Constantes.Habilitar))
+        ' BloqueaControl locks on True: the form is given back unlocked once the task has ended.
+        Call ICLSLlenaControl.BloqueaControl(Me, False)
     End Sub
     Private Sub dgvPedidos_SelectionChanged(sender As Object, e As System.EventArgs) Handles dgvPedidos.SelectionChanged
         getDetalles()
@@ -162,7 +164,7 @@ Partial Public Class FRMPLN04
         ' but the folio list is rebuilt either way.
         If cbSelectTodos.CheckState = (Constantes.Seleccionar) Then
             For Each elemento As DataGridViewRow In dgvPedidos.Rows
-                elemento.Cells(2).Value = cbSelectTodos.CheckState
+                elemento.Cells(3).Value = cbSelectTodos.CheckState
             Next
         End If
         getFolios()
@@ -236,7 +238,7 @@ Partial Public Class FRMPLN04
     Private Sub tsbCancelar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbCancelar.Click
         ' Only an order that was opened, not a new one, can be deleted.
         If isNewPedido = Constantes.Deshabilitar Then
-            If MsgBox("¿Borrar el pedido " & iCLSDocumento.lFolio() & "?", Constantes.SinRetornoDeCarro) = Constantes.SiBoton Then
+            If MsgBox("¿Borrar el pedido " & iCLSDocumento.lFolio & "?", Constantes.SinRetornoDeCarro) = Constantes.SiBoton Then
 
                 Call ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Espere un momento... Proceso activo")
                 Call ICLSLlenaControl.BloqueaControl(Me, Constantes.Deshabilitar)
@@ -261,10 +263,11 @@ Partial Public Class FRMPLN04
                 Call ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Espere un momento... Proceso activo")
                 Call ICLSLlenaControl.BloqueaControl(Me, Constantes.Habilitar)
 
+                ' A new grouping is saved as a new order; an opened one has its lines updated.
                 If isNewPedido Then
-                    Operacion = Constantes.Nuevo_Pedido
+                    Operacion = Constantes.Agrupa_Pedidos
                 Else
-                    Operacion = Constantes.Carga_Pedido_Agrupado
+                    Operacion = Constantes.Modifica_Agrupamiento
                 End If
                 ExError = ""
 
@@ -308,11 +311,11 @@ Partial Public Class FRMPLN04
         ' Pending lines come from sales documents of type 2 whose folio has tracking state 20. A
         ' movement is left out once tbl00005tk lists it as an origin (ocidmovim) or as a
         ' destination (dcidmovim), so each line can be grouped only once.
-        dttDatos = ICLSdevuelveDTS.DevuelveDTS("distinct(M10.cidmovim01) IDM, M10.Ciddocum01 IDDOC, M10.ciddocum02 IDDOC2,M8.cfolio folio, M8.cfecha fecha, M8.crazonso01 Cliente, M5.CCODIGOP01 CODIGOP,M5.CNOMBREP01 NOMBRE, M10.cunidades U", " (MGW10010 M10 INNER JOIN MGW10005 M5 ON (M10.cidprodu01=M5.cidprodu01)) INNER JOIN (seguimiento SE INNER JOIN MGW10008 M8 ON (M8.cfolio=SE.cfolio AND SE.estado=20 AND ciddocum02=2)) ON (M10.ciddocum01=M8.ciddocum01) LEFT JOIN tbl00005tk T5 ON(M10.cidmovim01=T5.ocidmovim)", "WHERE T5.id IS NULL AND NOT M10.cidmovim01 IN (SELECT distinct(dcidmovim) from TBL00005tk)").Tables("DevuelveDTS")
+        dttDatos = ICLSdevuelveDTS.DevuelveDTS("distinct(M10.cidmovim01) IDM, M10.Ciddocum01 IDDOC, M10.ciddocum02 IDDOC2,M8.cfolio folio, M8.cfecha fecha, M8.crazonso01 Cliente, M5.CCODIGOP01 CODIGOP,M5.CNOMBREP01 NOMBRE, M10.cunidades U", " (MGW10010 M10 INNER JOIN MGW10005 M5 ON (M10.cidprodu01=M5.cidprodu01)) INNER JOIN (seguimiento SE INNER JOIN MGW10008 M8 ON (M8.cfolio=SE.cfolio AND SE.estado=20 AND ciddocum02=2)) ON (M10.ciddocum01=M8.ciddocum01) LEFT JOIN tbl00005tk T5 ON(M10.cidmovim01=T5.ocidmovim)", "WHERE T5.id IS NULL AND NOT M10.cidmovim01 IN (SELECT distinct(dcidmovim) from TBL00005tk)").Tables(0)
         ' Grouped lines join each origin movement to its destination document and movement in
         ' tbl00005tk. Both documents must be in state 20. Rows are sorted by grouped folio and
         ' then by product code.
-        dttPedidosAgrupados = ICLSdevuelveDTS.DevuelveDTS("M10.cidmovim01 IDM, M10.Ciddocum01 IDDOC, M8.cfolio folio, M82.crazonso01 Descripcion, M8.crazonso01 Cliente, M5.CCODIGOP01 CODIGOP,M5.CNOMBREP01 NOMBRE, M10.cunidades U, M82.cfolio CODIGO,T5.dciddocum Identificador,M102.cfechaex01 FECHA,M82.cfecha ", "(MGW10010 M10 INNER JOIN MGW10005 M5 ON (M10.cidprodu01=M5.cidprodu01)) INNER JOIN (seguimiento SE INNER JOIN MGW10008 M8 ON (M8.cfolio=SE.cfolio AND SE.estado=20 AND ciddocum02=2)) ON (M10.ciddocum01=M8.ciddocum01) LEFT JOIN tbl00005tk T5 ON(M10.cidmovim01=T5.ocidmovim) INNER JOIN MGW10008 M82 ON (M82.ciddocum01=T5.dciddocum)INNER JOIN MGW10010 M102 ON (M102.cidmovim01=T5.dcidmovim) INNER JOIN SEGUIMIENTO SE2 ON (M82.cfolio=SE2.cfolio AND SE2.estado=20)", " ORDER BY codigo, codigop").Tables("DevuelveDTS")
+        dttPedidosAgrupados = ICLSdevuelveDTS.DevuelveDTS("M10.cidmovim01 IDM, M10.Ciddocum01 IDDOC, M8.cfolio folio, M82.crazonso01 Descripcion, M8.crazonso01 Cliente, M5.CCODIGOP01 CODIGOP,M5.CNOMBREP01 NOMBRE, M10.cunidades U, M82.cfolio CODIGO,T5.dciddocum Identificador,M102.cfechaex01 FECHA,M82.cfecha ", "(MGW10010 M10 INNER JOIN MGW10005 M5 ON (M10.cidprodu01=M5.cidprodu01)) INNER JOIN (seguimiento SE INNER JOIN MGW10008 M8 ON (M8.cfolio=SE.cfolio AND SE.estado=20 AND ciddocum02=2)) ON (M10.ciddocum01=M8.ciddocum01) LEFT JOIN tbl00005tk T5 ON(M10.cidmovim01=T5.ocidmovim) INNER JOIN MGW10008 M82 ON (M82.ciddocum01=T5.dciddocum)INNER JOIN MGW10010 M102 ON (M102.cidmovim01=T5.dcidmovim) INNER JOIN SEGUIMIENTO SE2 ON (M82.cfolio=SE2.cfolio AND SE2.estado=20)", " ORDER BY codigo, codigop").Tables(0)
     End Sub
 End Class
 End Namespace

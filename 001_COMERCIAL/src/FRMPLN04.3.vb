@@ -20,12 +20,11 @@ Partial Public Class FRMPLN04
         If dgvPedidos.SelectedRows.Count > 0 Then
             dgvDetalles.Rows.Clear()
             If isNewPedido = True Then
-                ' New orders are read from dttDatos with the folio in cell 0. Existing ones use
-                ' dttTodosPedidos with the folio in cell 1. The folio is concatenated unquoted, so
-                ' it must be numeric.
+                ' New orders are read from dttDatos, existing ones from dttTodosPedidos, with the
+                ' folio in cell 0. The folio is concatenated unquoted, so it must be numeric.
                 ditemsP = dttDatos.Select(("folio=" & dgvPedidos.SelectedRows(0).Cells(0).Value))
             Else
-                ditemsP = dttTodosPedidos.Select("folio=" & dgvPedidos.SelectedRows(0).Cells(1).Value.ToString)
+                ditemsP = dttTodosPedidos.Select("folio=" & dgvPedidos.SelectedRows(0).Cells(0).Value.ToString)
             End If
 
             For Each Detall As DataRow In ditemsP
@@ -42,7 +41,7 @@ Partial Public Class FRMPLN04
             If isNewPedido Then
                 iCLSDocumento = New CLSDocumento("2", DateTime.Now, CodStock, 1, "(Ninguno)", "", 1)
                 For Each mov As DataGridViewRow In dgvDetallesNP.Rows
-                    iCLSDocumento.addDetail(mov.Cells(0).Value.ToString, "(Ninguno)", 1, CDbl(mov.Cells(2).Value.ToString), mov.Cells(3).Value.ToString)
+                    iCLSDocumento.addDetail(mov.Cells(2).Value.ToString, "(Ninguno)", 1, CDbl(mov.Cells(4).Value.ToString), mov.Cells(6).Value.ToString)
                 Next
 
                 Dim listmovs As List(Of CLSMovimiento) = iCLSDocumento.getMovimientos()
@@ -79,7 +78,7 @@ Partial Public Class FRMPLN04
                         For Each fila As DataGridViewRow In dgvDetallesNP.Rows
                             ' Cell 6 must hold a DateTime, or DirectCast throws. The product is
                             ' matched by its code, quoted through LiteralTexto.
-                            ICLSManttoTablas.operacion("UPDATE MGW10010 SET cfechaex01=DATE(" & (DirectCast(fila.Cells(6).Value, DateTime).Year).ToString & "," & (DirectCast(fila.Cells(6).Value, DateTime).Month).ToString & "," & DirectCast(fila.Cells(6).Value, DateTime).Day.ToString & ") where ciddocum01=" & iCLSDocumento.idDocumento & " AND CIDPRODU01=(SELECT CIDPRODU01 FROM MGW10005 WHERE CCODIGOP01==" & LiteralTexto(fila.Cells(1).Value.ToString) & ")")
+                            ICLSManttoTablas.operacion("UPDATE MGW10010 SET cfechaex01=DATE(" & (DirectCast(fila.Cells(6).Value, DateTime).Year).ToString & "," & (DirectCast(fila.Cells(6).Value, DateTime).Month).ToString & "," & DirectCast(fila.Cells(6).Value, DateTime).Day.ToString & ") where ciddocum01=" & iCLSDocumento.idDocumento & " AND CIDPRODU01=(SELECT CIDPRODU01 FROM MGW10005 WHERE CCODIGOP01==" & LiteralTexto(fila.Cells(2).Value.ToString) & ")")
 
                         Next
                     End If
@@ -160,7 +159,7 @@ Partial Public Class FRMPLN04
         getFechaGrid = ""
         For Each fila As DataGridViewRow In dgvDetallesNP.Rows
             ' The grid value is compared untrimmed against the trimmed code.
-            If fila.Cells(0).Value.ToString = cod.Trim Then
+            If fila.Cells(2).Value.ToString = cod.Trim Then
                 getFechaGrid = fila.Cells(6).Value.ToString
                 Exit For
             End If

@@ -92,12 +92,12 @@ Partial Public Class FRMPLN04
         For Each Renglon As DataRow In dtAux.Rows
             PedidoAgrupado = New agrupaPedido
             If CodigoAnteriorP = Renglon.Item("Codigop").Trim Then
-                dgvDetallesNP.Rows(dgvDetallesNP.Rows.Count - 1).Cells(1).Value = dgvDetallesNP.Rows(dgvDetallesNP.Rows.Count - 1).Cells(1).Value.ToString & " / " & _
+                dgvDetallesNP.Rows(dgvDetallesNP.Rows.Count - 1).Cells(5).Value = dgvDetallesNP.Rows(dgvDetallesNP.Rows.Count - 1).Cells(5).Value.ToString & " / " & _
                    Renglon.Item("Cliente").ToString.Trim & "(" & Renglon.Item("U").ToString.Trim & ")"
-                dgvDetallesNP.Rows(dgvDetallesNP.Rows.Count - 1).Cells(4).ToolTipText = dgvDetallesNP.Rows(dgvDetallesNP.Rows.Count - 1).Cells(4).ToolTipText & _
+                dgvDetallesNP.Rows(dgvDetallesNP.Rows.Count - 1).Cells(5).ToolTipText = dgvDetallesNP.Rows(dgvDetallesNP.Rows.Count - 1).Cells(5).ToolTipText & _
                            Renglon.Item("Cliente").ToString.Trim & "(" & Renglon.Item("U").ToString.Trim & ")" & vbCrLf
                 ' The quantity text is converted to Integer, so a non-numeric U value throws here.
-                dgvDetallesNP.Rows(dgvDetallesNP.Rows.Count - 1).Cells(3).Value = CType(dgvDetallesNP.Rows(dgvDetallesNP.Rows.Count - 1).Cells(3).Value.ToString, Integer) + CType(Renglon.Item("U").ToString.Trim, Integer).ToString
+                dgvDetallesNP.Rows(dgvDetallesNP.Rows.Count - 1).Cells(4).Value = CType(dgvDetallesNP.Rows(dgvDetallesNP.Rows.Count - 1).Cells(4).Value.ToString, Integer) + CType(Renglon.Item("U").ToString.Trim, Integer).ToString
                 PedidoAgrupado.idDocumentoOrigen = Renglon.Item("IDDOC").ToString.Trim
                 PedidoAgrupado.idMovimientoOrigen = Renglon.Item("IDM").ToString.Trim
                 PedidoAgrupado.IdDocumentoDestino = NoDocumento.ToString
@@ -170,11 +170,11 @@ Partial Public Class FRMPLN04
         For Each Renglon As DataRow In dtAux.Rows
             PedidoAgrupadoActualizado = New agrupaPedido
             If CodigoAnteriorP = Renglon.Item("Codigop").Trim Then
-                dgvDetallesNP.Rows(dgvDetallesNP.Rows.Count - 1).Cells(1).Value = dgvDetallesNP.Rows(dgvDetallesNP.Rows.Count - 1).Cells(1).Value.ToString & " / " & _
+                dgvDetallesNP.Rows(dgvDetallesNP.Rows.Count - 1).Cells(5).Value = dgvDetallesNP.Rows(dgvDetallesNP.Rows.Count - 1).Cells(5).Value.ToString & " / " & _
                    Renglon.Item("Cliente").ToString.Trim & "(" & Renglon.Item("U").ToString.Trim & ")"
-                dgvDetallesNP.Rows(dgvDetallesNP.Rows.Count - 1).Cells(4).ToolTipText = dgvDetallesNP.Rows(dgvDetallesNP.Rows.Count - 1).Cells(4).ToolTipText & _
+                dgvDetallesNP.Rows(dgvDetallesNP.Rows.Count - 1).Cells(5).ToolTipText = dgvDetallesNP.Rows(dgvDetallesNP.Rows.Count - 1).Cells(5).ToolTipText & _
                            Renglon.Item("Cliente").ToString.Trim & "(" & Renglon.Item("U").ToString.Trim & ")" & vbCrLf
-                dgvDetallesNP.Rows(dgvDetallesNP.Rows.Count - 1).Cells(3).Value = CType(dgvDetallesNP.Rows(dgvDetallesNP.Rows.Count - 1).Cells(3).Value.ToString, Integer) + CType(Renglon.Item("U").ToString.Trim, Integer).ToString
+                dgvDetallesNP.Rows(dgvDetallesNP.Rows.Count - 1).Cells(4).Value = CType(dgvDetallesNP.Rows(dgvDetallesNP.Rows.Count - 1).Cells(4).Value.ToString, Integer) + CType(Renglon.Item("U").ToString.Trim, Integer).ToString
                 PedidoAgrupadoActualizado.idDocumentoOrigen = Renglon.Item("IDDOC").ToString.Trim
                 PedidoAgrupadoActualizado.idMovimientoOrigen = Renglon.Item("IDM").ToString.Trim
                 PedidoAgrupadoActualizado.IdDocumentoDestino = NoDocumento.ToString
@@ -233,7 +233,7 @@ Partial Public Class FRMPLN04
         folios.Clear()
         For Each rw As DataGridViewRow In dgvPedidos.Rows
             If rw.Cells(3).Value = CBool(1) Then
-                folios.Add(rw.Cells(1).Value.ToString)
+                folios.Add(rw.Cells(0).Value.ToString)
             End If
         Next
     End Sub
@@ -317,6 +317,72 @@ Partial Public Class FRMPLN04
             ExError = ""
             BW.RunWorkerAsync()
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Seleccionar when no grouped line (cell 6) is to be delivered after the order's delivery date,
+    ''' Deshabilitar otherwise. A line with no date passes.
+    ''' </summary>
+    Private Function ValidaFechasGrid() As Integer
+        For Each fila As DataGridViewRow In dgvDetallesNP.Rows
+            If IsDate(fila.Cells(6).Value) AndAlso CDate(fila.Cells(6).Value).Date > dtpFechaEnt.Value.Date Then
+                Return Constantes.Deshabilitar
+            End If
+        Next
+        Return Constantes.Seleccionar
+    End Function
+
+    ''' <summary>
+    ''' The order lines (origin movements) that the new grouping holds and the opened one did not.
+    ''' </summary>
+    Private Function partidasParaAgregar() As List(Of String)
+        Dim antes As List(Of String) = PedidosAgrupados.Select(Function(p) p.idMovimientoOrigen).ToList
+        Return PedidosAgrupadosActualizados.Select(Function(p) p.idMovimientoOrigen).Where(Function(m) Not antes.Contains(m)).ToList
+    End Function
+
+    ''' <summary>
+    ''' The order lines that the opened grouping held and the new one leaves out.
+    ''' </summary>
+    Private Function partidasParaEliminar() As List(Of String)
+        Dim ahora As List(Of String) = PedidosAgrupadosActualizados.Select(Function(p) p.idMovimientoOrigen).ToList
+        Return PedidosAgrupados.Select(Function(p) p.idMovimientoOrigen).Where(Function(m) Not ahora.Contains(m)).ToList
+    End Function
+
+    ''' <summary>
+    ''' Opens the grouped order of txtFolio: its document, the orders it holds (checked) beside the
+    ''' ones still pending, and its grouped lines with their dates. A folio that no grouping has, or
+    ''' a document that cannot be read, leaves the reason in ExError.
+    ''' </summary>
+    Private Sub cargaPedidoAgrupado()
+        Try
+            Dim filas() As DataRow = dttPedidosAgrupados.Select("CODIGO=" & Val(txtFolio.Text))
+            If filas.Length = 0 Then
+                ExError = "No existe un pedido agrupado con el folio " & txtFolio.Text
+                Exit Sub
+            End If
+            iCLSDocumento = New CLSDocumento("2", Val(txtFolio.Text), Txtserie.Text)
+            PedidosAgrupados.Clear()
+            folios.Clear()
+            dttTodosPedidos = dttDatos.Copy()
+            For Each fila As DataRow In filas
+                PedidoAgrupado = New agrupaPedido
+                PedidoAgrupado.idDocumentoOrigen = fila("IDDOC").ToString.Trim
+                PedidoAgrupado.idMovimientoOrigen = fila("IDM").ToString.Trim
+                PedidoAgrupado.IdDocumentoDestino = fila("Identificador").ToString.Trim
+                PedidosAgrupados.Add(PedidoAgrupado)
+                dttTodosPedidos.ImportRow(fila)
+                If Not folios.Contains(fila("folio").ToString.Trim) Then folios.Add(fila("folio").ToString.Trim)
+            Next
+            dttPedidos = dttTodosPedidos.DefaultView.ToTable(True, "FOLIO", "FECHA", "CLIENTE")
+            dttPedidos.Columns.Add("AGREGA", System.Type.GetType("System.Boolean"))
+            For Each row As DataRow In dttPedidos.Rows
+                row("AGREGA") = folios.Contains(row("FOLIO").ToString.Trim)
+            Next
+            dgvPedidos.DataSource = dttPedidos
+            agruparEnGridPrueba1()
+        Catch ex As Exception
+            ExError = ex.Message
+        End Try
     End Sub
 
 #End Region

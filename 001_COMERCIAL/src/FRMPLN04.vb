@@ -74,6 +74,20 @@ Partial Public Class FRMPLN04
     ''' </summary>
     Private usuario As Object = FrmPrincipal.Usuario
     Private ExError As Object = ""
+    ''' <summary>
+    ''' 0 until the first load has ended: the form opens locked.
+    ''' </summary>
+    Private miinifin As Byte = 0
+    ''' <summary>
+    ''' Where the numbering of a new grouping starts: documents and movements are counted from 0,
+    ''' the position of each line in the new order's movement list that AgrupaPedidos reads back.
+    ''' </summary>
+    Private IDP As Integer = 0
+    Private numIDM As Integer = 0
+    ''' <summary>
+    ''' The search (BuscaF3) lists the table it is given, the grouped orders, not a query of its own.
+    ''' </summary>
+    Private Temporada As Byte = 1
 
     ''' <summary>
     ''' Field initializers run before this call, so they must not touch any control, which is still
@@ -98,16 +112,5 @@ Partial Public Class FRMPLN04
             MyBase.Dispose(disposing)
         End Try
     End Sub
-
-    ''' <summary>
-    ''' One grouped order line: the source document and movement, and the document and movement
-    ''' (first the row index, then the id) it was grouped into.
-    ''' </summary>
-    Friend Class agrupaPedido
-        Public idDocumentoOrigen As String
-        Public idMovimientoOrigen As String
-        Public IdDocumentoDestino As String
-        Public idMovimientoDestino As String
-    End Class
 End Class
 End Namespace

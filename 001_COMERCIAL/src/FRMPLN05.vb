@@ -96,36 +96,5 @@ Partial Public Class FRMPLN05
             MyBase.Dispose(disposing)
         End Try
     End Sub
-
-    ''' <summary>
-    ''' One component grouped by code and process over the planning rows; the arrays are parallel,
-    ''' one entry per planning row.
-    ''' </summary>
-    Friend Class componenteAgrupado
-        Public codigo As String
-        Public idProdu01 As Decimal
-        Public detalle As String
-        Public producto As String
-        Public orden As Decimal()
-        Public folio As String()
-        Public unidades As Decimal
-        Public proceso As String
-        Public agrupado As Integer
-        Public sufijo As Decimal()
-        Public padres As String()
-        Public codigoP As String()
-        Public idProducto As Integer
-        Public codigoPadre As String
-        Public codigoEstructura As String
-        Public Mfolios As String
-        Public MOrdenes As String
-        Public Msufijo As String
-        Public Mpadres As String
-        Public Mcodigop As String
-        Public folioProducto As String
-        Public ordenProducto As Decimal
-        Public cidmovim01 As Decimal()
-        Public cidmovim01Agrupado As Decimal
-    End Class
 End Class
 End Namespace

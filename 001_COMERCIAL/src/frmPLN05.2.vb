@@ -372,5 +372,36 @@ Partial Public Class FRMPLN05
         ICLSLlenaControl.TrimDataGridView(dgvAgrupado)
     End Sub
 
+    ''' <summary>
+    ''' How many components hang below the structure code codigoPadre, at every level, in the planning
+    ''' rows of the given order lines, added to cuenta. getPedidosAgrupados takes the candidate with
+    ''' the most as the head of a group.
+    ''' </summary>
+    Private Function VerificarPadre(ByVal componentes As IEnumerable(Of componenteAgrupado), ByVal codigoPadre As String, ByVal cuenta As Integer, ByVal movimientos As List(Of Decimal)) As Integer
+        For Each componente In componentes
+            For i As Integer = 0 To componente.padres.Length - 1
+                If componente.padres(i).Trim = codigoPadre.Trim AndAlso movimientos.Contains(componente.cidmovim01(i)) Then
+                    cuenta = VerificarPadre(componentes, componente.codigoP(i), cuenta + 1, movimientos)
+                End If
+            Next
+        Next
+        Return cuenta
+    End Function
+
+    ''' <summary>
+    ''' Puts every component below the structure code codigoPadre, at every level, in the planning rows
+    ''' of the given order lines, into group idUnico, unless it already has a group.
+    ''' </summary>
+    Private Sub buscarHijos(ByVal componentes As IEnumerable(Of componenteAgrupado), ByVal codigoPadre As String, ByVal idUnico As Integer, ByVal movimientos As List(Of Decimal))
+        For Each componente In componentes
+            For i As Integer = 0 To componente.padres.Length - 1
+                If componente.padres(i).Trim = codigoPadre.Trim AndAlso movimientos.Contains(componente.cidmovim01(i)) Then
+                    If componente.idProducto = 0 Then componente.idProducto = idUnico
+                    buscarHijos(componentes, componente.codigoP(i), idUnico, movimientos)
+                End If
+            Next
+        Next
+    End Sub
+
 End Class
 End Namespace
