@@ -128,7 +128,7 @@ Partial Public Class FrmPln01
 
     End Sub
 
-    Private Sub grdExplosion_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub grdExplosion_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdExplosion.CellDoubleClick
         Try
             With grdExplosion
                 ' GrdPadre holds the Grd_Codigo of the parent row. The loop reports the first row

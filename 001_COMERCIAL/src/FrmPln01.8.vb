@@ -36,5 +36,28 @@ Partial Public Class FrmPln01
     Private Sub tstSalir_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tstSalir.Click
         Me.Close()
     End Sub
+
+    ''' <summary>
+    ''' Exports the material list of the analysed line to Excel; the result is told in the message line.
+    ''' </summary>
+    Private Sub tstExcel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tstExcel.Click
+        Try
+            If grdExplosion.Rows.Count > 0 Then
+                Dim IClsAutomatizacionOffice As New ClsAutomatizacionOffice
+                Select Case IClsAutomatizacionOffice.ExportarGridAExcel(grdExplosion, "Requerimientos de Material", "", "Orden: " & Trim(grdPartidas.CurrentRow.Cells("GrdOrden").Value), "")
+                    Case 0
+                        ICLSLlenaControl.Mensaje(Mensajes, Mensaje, "", 0)
+                    Case 1
+                        ICLSLlenaControl.Mensaje(Mensajes, Mensaje, "Error al tratar de exportar a MS Excel", 2)
+                    Case 2
+                        ICLSLlenaControl.Mensaje(Mensajes, Mensaje, "Esta computadora no tiene instalado MS Excel", 2)
+                End Select
+            Else
+                ICLSLlenaControl.Mensaje(Mensajes, Mensaje, "No hay datos para mostrar", 1)
+            End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+    End Sub
 End Class
 End Namespace

@@ -403,5 +403,90 @@ Partial Public Class FRMPLN05
         Next
     End Sub
 
+    ''' <summary>
+    ''' Opens on a new grouping: the order lines whose planning is not yet in a grouping are loaded
+    ''' in the background.
+    ''' </summary>
+    Private Sub FRMPLN05_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ICLSConfiguraControl.InicializaForm(Me, "Agrupación de Pedidos")
+        isNewPedido = True
+        ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Espere un momento... Cargando Información")
+        ICLSLlenaControl.BloqueaControl(Me, True)
+        BW.RunWorkerAsync()
+    End Sub
+
+    ''' <summary>
+    ''' The order lines with planning rows of no grouping (movdestino 0), one row a line; Agregar
+    ''' marks the lines the user takes into the grouping.
+    ''' </summary>
+    Private Sub BW_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BW.DoWork
+        dttTodosPedidos = ICLSdevuelveDTS.DevuelveDTS("M8.cfolio folio, M8.cfecha fecha, M8.crazonso01 cliente, M10.cidmovim01 MOVIMIENTO, M5.ccodigop01 codigo, M5.cnombrep01 nombre, M10.cunidades unidades, M10.cfechaex01 entrega",
+                                                      "MGW10010 M10 INNER JOIN MGW10008 M8 ON M10.ciddocum01=M8.ciddocum01 INNER JOIN MGW10005 M5 ON M10.cidprodu01=M5.cidprodu01",
+                                                      "WHERE M10.cidmovim01 IN (SELECT cidmovim01 FROM planea_produccion WHERE movdestino=0) ORDER BY M8.cfolio, M10.cidmovim01", 0).Tables(0)
+        dttTodosPedidos.Columns.Add("Agregar", GetType(Boolean)).DefaultValue = False
+        For Each fila As DataRow In dttTodosPedidos.Rows
+            fila("Agregar") = False
+        Next
+    End Sub
+
+    Private Sub BW_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BW.RunWorkerCompleted
+        dgvPedidos.Rows.Clear()
+        For Each fila As DataRow In dttTodosPedidos.DefaultView.ToTable(True, "folio", "fecha", "cliente").Rows
+            dgvPedidos.Rows.Add(fila("folio"), fila("fecha"), fila("cliente").ToString.Trim)
+        Next
+        ICLSLlenaControl.TrimDataGridView(dgvPedidos)
+        ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "")
+        ICLSLlenaControl.BloqueaControl(Me, False)
+    End Sub
+
+    ''' <summary>
+    ''' Shows the lines of the chosen order; each row keeps its movement in Tag.
+    ''' </summary>
+    Private Sub dgvPedidos_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvPedidos.SelectionChanged
+        dgvDetalles.Rows.Clear()
+        If dgvPedidos.CurrentRow Is Nothing Then Exit Sub
+        For Each fila As DataRow In dttTodosPedidos.Select("folio=" & Val(dgvPedidos.CurrentRow.Cells(0).Value))
+            Dim i As Integer = dgvDetalles.Rows.Add(fila("codigo").ToString.Trim, fila("nombre").ToString.Trim, fila("entrega"), fila("unidades"), fila("Agregar"))
+            dgvDetalles.Rows(i).Tag = fila("MOVIMIENTO")
+        Next
+    End Sub
+
+    Private Sub dgvDetalles_CurrentCellDirtyStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvDetalles.CurrentCellDirtyStateChanged
+        If dgvDetalles.IsCurrentCellDirty Then
+            dgvDetalles.CommitEdit(DataGridViewDataErrorContexts.Commit)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' A line checked or unchecked in Agregar joins or leaves the grouping, which is shown again.
+    ''' </summary>
+    Private Sub dgvDetalles_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvDetalles.CellValueChanged
+        If e.RowIndex < 0 OrElse e.ColumnIndex <> Agregar.Index OrElse dgvDetalles.Rows(e.RowIndex).Tag Is Nothing Then Exit Sub
+        For Each fila As DataRow In dttTodosPedidos.Select("MOVIMIENTO=" & dgvDetalles.Rows(e.RowIndex).Tag.ToString)
+            fila("Agregar") = CBool(dgvDetalles.Rows(e.RowIndex).Cells(e.ColumnIndex).Value)
+        Next
+        getPedidosAgrupados()
+    End Sub
+
+    ''' <summary>
+    ''' Starts a new grouping: no line is taken.
+    ''' </summary>
+    Private Sub tsbNuevo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbNuevo.Click
+        isNewPedido = True
+        isEdited = False
+        folioPedido = ""
+        For Each fila As DataRow In dttTodosPedidos.Rows
+            fila("Agregar") = False
+        Next
+        dgvDetalles.Rows.Clear()
+        dgvAgrupado.Rows.Clear()
+        dgvComponentes.Rows.Clear()
+        ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Seleccione las partidas de los pedidos a agrupar.")
+    End Sub
+
+    Private Sub tstSalir1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tstSalir1.Click
+        Close()
+    End Sub
+
 End Class
 End Namespace
