@@ -112,7 +112,7 @@ Partial Public Class FRMPLN04
                     ''
                     Call ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "El nuevo pedido se creó correctamente")
                 Else
-                    Call ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, CStr(ExError), True)
+                    Call ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, CStr(ExError), 2)
                 End If
             Case Constantes.Modifica_Agrupamiento
                 If ExError = "" Then
@@ -121,7 +121,7 @@ Partial Public Class FRMPLN04
                     ''
                     Call ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "El pedido " & CStr(iCLSDocumento.lFolio) & " se actualizó correctamente")
                 Else
-                    Call ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, CStr(ExError), True)
+                    Call ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, CStr(ExError), 2)
                 End If
 
             Case Constantes.Elimina_Pedido
@@ -132,7 +132,7 @@ Partial Public Class FRMPLN04
                     Call ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "El pedido se eliminó correctamente")
                     txtFolio.Text = ""
                 Else
-                    Call ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, CStr(ExError), True)
+                    Call ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, CStr(ExError), 2)
                 End If
 
 
@@ -148,7 +148,7 @@ Partial Public Class FRMPLN04
                     Call ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Se cargó el Pedido con el Folio: " & CStr(iCLSDocumento.lFolio))
                 Else
 
-                    Call ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, CStr(ExError), True)
+                    Call ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, CStr(ExError), 2)
                 End If
 
 
@@ -273,12 +273,12 @@ Partial Public Class FRMPLN04
 
                 BW.RunWorkerAsync()
             Else
-                Call ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Ningún Movimiento puede tener una fecha mayor a la de la fecha de entrega del pedido.", True)
+                Call ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Ningún Movimiento puede tener una fecha mayor a la de la fecha de entrega del pedido.", 2)
 
             End If
 
         Else
-            Call ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Debe de definir una agrupación.", True)
+            Call ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Debe de definir una agrupación.", 2)
 
 
         End If

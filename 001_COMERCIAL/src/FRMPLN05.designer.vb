@@ -185,6 +185,11 @@ Partial Class FRMPLN05
         Me.dgvAgrupado.Name = "dgvAgrupado"
         Me.dgvAgrupado.ReadOnly = True
         Me.dgvAgrupado.RowHeadersVisible = False
+        Me.OrdenesAgrupadas.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        Me.CodigoAgrupado.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        Me.NombreAgrupado.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        Me.UnidadesAgrupadas.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
+        Me.ClientesAgrupados.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
         Me.dgvAgrupado.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullColumnSelect
         Me.dgvAgrupado.Size = New System.Drawing.Size(639, 198)
         Me.dgvAgrupado.StandardTab = True
