@@ -173,4 +173,41 @@ Public Class GroupedOrdersTests
         Assert.Equal(130.0, CDbl(agrupado.Rows(0).Cells(3).Value))
         Assert.Equal("Cliente A, Cliente B", CStr(agrupado.Rows(0).Cells(4).Value))
     End Sub
+
+    ' M32001 "Lista de materiales", Excel: the material list of the analysed line goes to a workbook.
+    <Fact>
+    Public Sub ListaDeMaterialesSeExportaAExcel()
+        ing.CreaEmpresa("tblconfiguraciontk", "tblconceptostk", "seguimiento", "transacciodocto", "transacciomovi", "procesos", "unidad_conversion", "planea_produccion", "estruc_producto")
+        ing.Ejecuta("INSERT INTO tblconceptostk (clave, descrip, ident, ctipodoc) VALUES ('K', 'Empresa', 3, 1000)")
+        ing.Ejecuta("INSERT INTO procesos (clave, nombre, merma) VALUES ('INY', 'Inyección', 0)")
+        ing.Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CIDUNIDADBASE) VALUES (1, 'TAPA', 'Tapa 38 mm', 1, 1)")
+        ing.Ejecuta("INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, proceso, comp_mt, cantidad, n_optimo, unidad) VALUES ('0', '1', '11', 1, 'INY', '1', 1, 1, 1)")
+        Dim forma = EngineeringFormsTests.NuevaForma("FrmPln01")
+        Dim inicio = DateTime.Now.AddSeconds(-1)
+        Dim antes, despues As String
+        antes = Nothing : despues = Nothing
+        ing.Muestra(forma,
+            Sub()
+                Dim cierre = Cierra()
+                Dim explosion = EngineeringFormsTests.Busca(Of DataGridView)(forma, "grdExplosion")
+                Dim bgw = CType(Campo(forma, "BackgroundWorker1"), ComponentModel.BackgroundWorker)
+                Espera(Function() Not bgw.IsBusy AndAlso EngineeringFormsTests.Busca(Of ToolStrip)(forma, "ToolStrip1").Enabled)
+                ' with nothing analysed there is nothing to export
+                EngineeringFormsTests.Boton(forma, "tstExcel")
+                antes = EngineeringFormsTests.Busca(Of Label)(forma, "Mensajes").Text
+                Dim partidas = EngineeringFormsTests.Busca(Of DataGridView)(forma, "grdPartidas")
+                partidas.Rows.Add("00010K01", "TAPA", "Tapa 38 mm", 100, Nothing, 1, 1, 0, 1, "", 1)
+                partidas.CurrentCell = partidas.Rows(0).Cells(1)
+                forma.GetType().GetField("IestadoPedido", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(forma, CShort(9))
+                EngineeringFormsTests.Boton(forma, "tstAnalizar")
+                Espera(Function() explosion.RowCount >= 1 AndAlso EngineeringFormsTests.Busca(Of ToolStrip)(forma, "ToolStrip1").Enabled)
+                EngineeringFormsTests.Boton(forma, "tstExcel")
+                despues = EngineeringFormsTests.Busca(Of Label)(forma, "Mensajes").Text
+                cierre.Stop()
+            End Sub)
+        Assert.Empty(ing.mensajes)
+        Assert.Equal("No hay datos para mostrar", antes)
+        Assert.Equal("", despues)
+        Assert.Contains(IO.Directory.GetFiles(IO.Path.GetTempPath(), "Libro*.xlsx"), Function(f) IO.File.GetLastWriteTime(f) >= inicio)
+    End Sub
 End Class
