@@ -107,6 +107,32 @@ Public Class GroupedOrdersTests
         Assert.Equal({"12>0", "11>1", "21>1"}, lineas.Select(Function(l) l.idMovimientoOrigen & ">" & l.idMovimientoDestino).ToArray())
     End Sub
 
+    ' The line of a grouping: with the line range of the settings (characters 3 to 4 of the code),
+    ' only the products of the line written are grouped.
+    <Fact>
+    Public Sub AgrupacionDePedidosDeUnaLineaTomaSoloSusProductos()
+        DosPedidos()
+        ing.Ejecuta("UPDATE tblconfiguraciontk SET valor=3 WHERE ident=28")
+        ing.Ejecuta("UPDATE tblconfiguraciontk SET valor=4 WHERE ident=29")
+        Dim forma = EngineeringFormsTests.NuevaForma("FRMPLN04")
+        Dim filas As New List(Of String)
+        ing.Muestra(forma,
+            Sub()
+                Dim cierre = Cierra()
+                Espera(Function() Cargado(forma))
+                Pulsa(forma, "tsbNuevo")
+                EngineeringFormsTests.Busca(Of TextBox)(forma, "txtLinea").Text = "PA"
+                EngineeringFormsTests.Busca(Of CheckBox)(forma, "cbSelectTodos").Checked = True
+                Pulsa(forma, "tsbAgrupar")
+                For Each fila As DataGridViewRow In EngineeringFormsTests.Busca(Of DataGridView)(forma, "dgvDetallesNP").Rows
+                    filas.Add(fila.Cells(2).Value & "|" & fila.Cells(4).Value)
+                Next
+                cierre.Stop()
+            End Sub)
+        Assert.Empty(ing.mensajes)
+        Assert.Equal({"TAPA|130"}, filas.ToArray())
+    End Sub
+
     ' What Agrupar and Guardar refuse: nothing chosen to group, no grouping to save, and a line to be
     ' delivered after the order's delivery date; nothing is saved.
     <Fact>
