@@ -9,6 +9,9 @@ Partial Public Class FrmEmb01
     Private Sub FrmEmb01_HandleDestroyed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
         cancelaFolio()
         BackgroundWorker1.Dispose()
+        ' Disposing destroys the handle too: when the form is already going, disposing it again
+        ' from here recurses until the stack overflows.
+        If Disposing Then Return
         Me.Dispose()
     End Sub
 

@@ -9,7 +9,7 @@ Partial Public Class FrmEmb01
     ''' was.
     ''' </summary>
     Private Sub tstAgregar_Click(sender As System.Object, e As System.EventArgs) Handles tstAgregar.Click
-        Licencia()
+        TrueobqlLibras.PruebaDeLicencia()
 
         Try
             ' Either quantity box is enough to continue; which one is used depends on

@@ -6,6 +6,7 @@ Public Class FrmEmb03
     Dim IClsManttoTablas As New ClsManttoTablas
     Public operacion As String = Nothing
     Private Sub FrmEmb03_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
+        If Disposing Then Return
         Dispose()
     End Sub
     Dim anterior As String
@@ -191,7 +192,8 @@ Public Class FrmEmb03
 
     End Sub
     Private Sub dgvTransportes_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvTransportes.SelectionChanged
-        If dgvTransportes.RowCount > 0 Then
+        ' Binding the list raises this before a row is current.
+        If dgvTransportes.RowCount > 0 AndAlso dgvTransportes.CurrentRow IsNot Nothing Then
             txtIdTrans.Text = dgvTransportes.Item("unidad", dgvTransportes.CurrentRow.Index).Value.ToString.Trim
             CmbEstadoTrans.Text = dgvTransportes.Item("estado", dgvTransportes.CurrentRow.Index).Value.ToString.Trim
             txtTrans.Text = dgvTransportes.Item("nombre", dgvTransportes.CurrentRow.Index).Value.ToString.Trim

@@ -1,0 +1,176 @@
+Imports System.Data.SqlClient
+Imports System.Reflection
+Imports COMERCIAL
+
+' Shipping jobs of 001 (FrmEmb01 "Hoja de embarque", FrmEmb03 "Unidades de embarque") against the SQL
+' Server stand-in (SQLSERVER_INSTANCE), on a company database of the host system, each form opened as
+' the program opens it.
+Public Class ShippingFormsTests
+    Private Shared ReadOnly Instancia As String = If(Environment.GetEnvironmentVariable("SQLSERVER_INSTANCE"), "127.0.0.1,14330")
+    Private Shared ReadOnly Odb As Type = GetType(FrmEmb01).Assembly.GetType("COMERCIAL.OdbConnection")
+
+    Private Shared Sub Empresa(ByVal prefijo As String)
+        Dim nombre As String = prefijo & "_" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Using cn As New SqlConnection("Data Source=" & Instancia & ";Initial Catalog=master;User Id=sa;Password=Prueba.01")
+            cn.Open()
+            Using cmd As New SqlCommand("CREATE DATABASE " & nombre, cn)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+        Odb.GetField("sInstancia").SetValue(Nothing, Instancia)
+        Odb.GetField("sUsuario").SetValue(Nothing, "sa")
+        Odb.GetField("sPassword").SetValue(Nothing, "Prueba.01")
+        Odb.GetField("sTipoSistema").SetValue(Nothing, "LORLEREL I COMERCIAL")
+        Odb.GetMethod("CreaConnection").Invoke(Nothing, {nombre, "LORLEREL I COMERCIAL"})
+        For Each tabla As String In {"seguimientoC", "mov_embarqueC", "doc_embarqueC", "cat_unidadesC", "tblconceptostkC", "tblconfiguraciontkC", "acumuladolotestkC"}
+            Ejecuta(New System.Resources.ResourceManager("COMERCIAL.Resources", Odb.Assembly).GetString(tabla))
+        Next
+    End Sub
+
+    Private Shared Function Conexion() As String
+        Return "Data Source=" & Instancia & ";Initial Catalog=" & CStr(Odb.GetField("ruta").GetValue(Nothing)) & ";User Id=sa;Password=Prueba.01"
+    End Function
+
+    Private Shared Sub Ejecuta(ByVal sql As String)
+        Using cn As New SqlConnection(Conexion())
+            cn.Open()
+            Using cmd As New SqlCommand(sql, cn)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
+    Private Shared Function Valor(ByVal sql As String) As Object
+        Using cn As New SqlConnection(Conexion())
+            cn.Open()
+            Using cmd As New SqlCommand(sql, cn)
+                Return cmd.ExecuteScalar()
+            End Using
+        End Using
+    End Function
+
+    Private Shared Function Campo(Of T As Control)(ByVal f As Form, ByVal nombre As String) As T
+        Return CType(f.Controls.Find(nombre, True)(0), T)
+    End Function
+
+    Private Shared Function Boton(ByVal f As Form, ByVal nombre As String) As ToolStripItem
+        Return Campo(Of ToolStrip)(f, "ToolStrip1").Items(nombre)
+    End Function
+
+    ' The settings the shipping sheet reads when it opens: unit decimals, the order filter (row 44) and
+    ' the last shipping folio (row 19), here 41.
+    Private Shared Sub Configuracion()
+        Ejecuta("INSERT INTO admParametros (CDECIMALESUNIDADES) VALUES (2)")
+        Ejecuta("INSERT INTO tblconfiguraciontk (ident, valor, Validar, ctipodoc) VALUES (44, 0, 1, 102)")
+        Ejecuta("INSERT INTO tblconfiguraciontk (ident, valor, Validar, ctipodoc) VALUES (19, 41, 0, 1000)")
+        Ejecuta("INSERT INTO tblconceptostk (Ident, Clave, Descrip, ctipodoc) VALUES (3, 'L', 'LOTE', 1000)")
+    End Sub
+
+    Private Shared Sub Pedido(ByVal id As Integer, ByVal folio As Integer, ByVal cliente As String, ByVal pendientes As Integer)
+        Ejecuta("INSERT INTO admDocumentos (CIDDOCUMENTO, CFOLIO, CIDDOCUMENTODE, CRAZONSOCIAL, CUNIDADESPENDIENTES) VALUES (" & id & ", " & folio & ", 2, '" & cliente & "', " & pendientes & ")")
+        Ejecuta("INSERT INTO seguimiento (cfolio, ESTADO, tipodoc, serie, Observacio) VALUES (" & folio & ", 10, 'P', '', 0)")
+    End Sub
+
+    ' FrmEmb01 loads its orders in the background: the folio is on screen once the load has ended.
+    Private Shared Function HojaAbierta() As FrmEmb01
+        Dim f As New FrmEmb01()
+        f.Show()
+        Dim limite As Date = Date.Now.AddSeconds(30)
+        Do While Campo(Of TextBox)(f, "txtFolio").Text = "" AndAlso Date.Now < limite
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+        Return f
+    End Function
+
+    ' M32003 "Hoja de embarque": the sheet lists the orders still to ship, takes the next shipping folio,
+    ' and hands it back when it is left unsaved.
+    <Fact>
+    Public Sub HojaDeEmbarque_ListaPedidosPendientesYTomaElFolio()
+        Empresa("EmbHoja")
+        Configuracion()
+        Pedido(1, 301, "Cliente A", 5)
+        Pedido(2, 302, "Cliente B", 0)
+        Dim f As FrmEmb01 = HojaAbierta()
+        Dim pedidos As DataGridView = Campo(Of DataGridView)(f, "dgvDocumento")
+        Assert.Equal(1, pedidos.RowCount)
+        Assert.Equal(301, CInt(pedidos.Rows(0).Cells("Column1").Value))
+        Assert.Equal("42", Campo(Of TextBox)(f, "txtFolio").Text)
+        Assert.Equal(42, CInt(Valor("SELECT valor FROM tblconfiguraciontk WHERE ident=19 AND ctipodoc=1000")))
+        f.Close()
+        Assert.Equal(41, CInt(Valor("SELECT valor FROM tblconfiguraciontk WHERE ident=19 AND ctipodoc=1000")))
+    End Sub
+
+    ' Adding a line to the sheet runs the licence test first; the licence can't be had, so the line is
+    ' refused and the sheet stays as it was.
+    <Fact>
+    Public Sub HojaDeEmbarque_AgregarSinLicenciaNoAgregaLaPartida()
+        Empresa("EmbLicencia")
+        Configuracion()
+        Pedido(1, 301, "Cliente A", 5)
+        Dim f As FrmEmb01 = HojaAbierta()
+        Boton(f, "tstNuevo").PerformClick()
+        Dim agregar As ToolStripItem = Boton(f, "tstAgregar")
+        Assert.True(agregar.Enabled)
+        Campo(Of TextBox)(f, "txtCantidad").Text = "5"
+        Assert.Throws(Of UnauthorizedAccessException)(Sub() agregar.PerformClick())
+        Assert.Equal(0, Campo(Of DataGridView)(f, "dgvEmbarques").RowCount)
+        f.Close()
+    End Sub
+
+    ' The sheet is saved only with lines, a transport unit and who made it: an empty sheet writes nothing.
+    <Fact>
+    Public Sub HojaDeEmbarque_GuardarSinPartidasNoGuardaNada()
+        Empresa("EmbVacia")
+        Configuracion()
+        Dim f As FrmEmb01 = HojaAbierta()
+        Boton(f, "tstNuevo").PerformClick()
+        Campo(Of TextBox)(f, "TxtElabora").Text = "JUAN"
+        Boton(f, "tstaceptar").PerformClick()
+        Assert.Equal("Faltan datos obligatorios", Campo(Of Label)(f, "LblInfo").Text)
+        Assert.Equal(0, CInt(Valor("SELECT COUNT(*) FROM doc_embarque")))
+        f.Close()
+    End Sub
+
+    ' Enter on the unit code shows the active transport unit of that code; a unit out of service is not
+    ' offered.
+    <Fact>
+    Public Sub HojaDeEmbarque_UnidadDeTransporteMuestraSoloUnidadesActivas()
+        Empresa("EmbUnidad")
+        Configuracion()
+        Ejecuta("INSERT INTO cat_unidades (unidad, Nombre, Placas, Nocircula, Estado) VALUES (7, 'TORTON', 'ABC123', 3, 1)")
+        Ejecuta("INSERT INTO cat_unidades (unidad, Nombre, Placas, Nocircula, Estado) VALUES (8, 'RABON', 'XYZ789', 2, 2)")
+        Dim f As FrmEmb01 = HojaAbierta()
+        Dim codigo As TextBox = Campo(Of TextBox)(f, "TxtCodUni")
+        Dim teclaArriba As MethodInfo = GetType(Control).GetMethod("OnKeyUp", BindingFlags.Instance Or BindingFlags.NonPublic)
+        codigo.Text = "7"
+        teclaArriba.Invoke(codigo, {New KeyEventArgs(Keys.Enter)})
+        Assert.Equal("TORTON", Campo(Of TextBox)(f, "txtNomUni").Text)
+        codigo.Text = "8"
+        teclaArriba.Invoke(codigo, {New KeyEventArgs(Keys.Enter)})
+        Assert.Equal("", Campo(Of TextBox)(f, "txtNomUni").Text)
+        f.Close()
+    End Sub
+
+    ' M20003 "Unidades de embarque" (FrmEmb03): the unit picked in the list is changed and saved.
+    <Fact>
+    Public Sub UnidadesDeTransporte_CambioGuardaLaUnidadElegida()
+        Empresa("EmbCambio")
+        Ejecuta("INSERT INTO tblconceptostk (Ident, Descrip, ctipodoc) VALUES (1, 'ACTIVO', 30)")
+        Ejecuta("INSERT INTO cat_unidades (unidad, Nombre, Placas, Nocircula, Estado) VALUES (7, 'TORTON', 'ABC123', 3, 1)")
+        Ejecuta("INSERT INTO cat_unidades (unidad, Nombre, Placas, Nocircula, Estado) VALUES (9, 'PIPA', 'JKL456', 5, 1)")
+        Using f As New FrmEmb03()
+            f.Show()
+            Dim lista As DataGridView = Campo(Of DataGridView)(f, "dgvTransportes")
+            lista.CurrentCell = lista.Rows(1).Cells("nombre")
+            Assert.Equal("PIPA", Campo(Of TextBox)(f, "txtTrans").Text)
+            Campo(Of TextBox)(f, "txtTrans").Text = "RABON"
+            Boton(f, "TstEmbarque").PerformClick()
+            Assert.Equal("RABON", CStr(Valor("SELECT Nombre FROM cat_unidades WHERE unidad=9")))
+            Assert.Equal("TORTON", CStr(Valor("SELECT Nombre FROM cat_unidades WHERE unidad=7")))
+            Assert.Equal(2, lista.RowCount)
+            f.Close()
+        End Using
+    End Sub
+
+End Class
