@@ -101,6 +101,20 @@ Public Class ShippingFormsTests
         Assert.Equal(41, CInt(Valor("SELECT valor FROM tblconfiguraciontk WHERE ident=19 AND ctipodoc=1000")))
     End Sub
 
+    ' A sheet left unsaved hands its folio back only while no later sheet has taken the next one.
+    <Fact>
+    Public Sub HojaDeEmbarque_NoDevuelveElFolioSiOtraHojaTomoElSiguiente()
+        Empresa("EmbFolios")
+        Configuracion()
+        Dim primera As FrmEmb01 = HojaAbierta()
+        Dim segunda As FrmEmb01 = HojaAbierta()
+        Assert.Equal("43", Campo(Of TextBox)(segunda, "txtFolio").Text)
+        primera.Close()
+        Assert.Equal(43, CInt(Valor("SELECT valor FROM tblconfiguraciontk WHERE ident=19 AND ctipodoc=1000")))
+        segunda.Close()
+        Assert.Equal(42, CInt(Valor("SELECT valor FROM tblconfiguraciontk WHERE ident=19 AND ctipodoc=1000")))
+    End Sub
+
     ' Adding a line to the sheet runs the licence test first; the licence can't be had, so the line is
     ' refused and the sheet stays as it was.
     <Fact>
