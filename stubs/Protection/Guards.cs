@@ -95,8 +95,9 @@ public static class yxvbxylg { public static void cuyylmkr() { } }
 public static class zhpprjij { public static void qogkiewf() { } }
 public static class zousipkd { public static void eczmeema() { } }
 
-// The licence test ClsFuncionesTK.Revisa_Ocupacion runs first. The licence it tests can't be had
-// here, so the stand-in always refuses: the test throws, as a failed licence test stops the job.
+// The licence test ClsFuncionesTK.Revisa_Ocupacion and FrmEmb01's Agregar run first. The licence it
+// tests can't be had here, so the stand-in always refuses: the test throws, as a failed licence test
+// stops the job.
 public static class TrueobqlLibras
 {
     public static void PruebaDeLicencia() { throw new System.UnauthorizedAccessException("Licencia no disponible."); }
