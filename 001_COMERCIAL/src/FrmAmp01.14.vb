@@ -543,5 +543,21 @@ Partial Public Class FrmAmp01
         dragging = False
     End Sub
 
+    ''' <summary>
+    ''' The Agregar buttons of the lot, return-lot and serial panels, shown when materials come back
+    ''' (DgvComponente_KeyDown): a new row to type the lot or serial that returns.
+    ''' </summary>
+    Private Sub tsbAgregaCapa_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbAgregaCapa.Click
+        dgvCapas.Rows.Add()
+    End Sub
+
+    Private Sub tsbAgregarDevLotes_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbAgregarDevLotes.Click
+        dgvDevCapas.Rows.Add()
+    End Sub
+
+    Private Sub tsbAgregarSerie_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbAgregarSerie.Click
+        dgvSeries.Rows.Add()
+    End Sub
+
 End Class
 End Namespace

@@ -262,5 +262,39 @@ Partial Public Class FrmApt01
         ventana(False, pnlSubProd)
     End Sub
 
+    ''' <summary>
+    ''' Aceptar of the authorization panel that Guardar opens for a concept subject to return: the
+    ''' key typed must hold this screen's process (as the short-delivery check asks); then the
+    ''' panel closes and the lines are saved as Guardar saves them without the panel.
+    ''' </summary>
+    Private Sub tsbAceptarCalidad_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbAceptarCalidad.Click
+        Select Case iclsLlenaControl.AutorizaProceso(txtPassCal.Text, PrivilegiosOperation.OpApt01)
+            Case AutorizaUsuario.AutorizaOk
+                btnCancela_Click(sender, e)
+                cargar()
+                If dgvEntradas2.RowCount > 0 Then cargaMovAdmin()
+            Case AutorizaUsuario.AutorizaNoPrivilegios
+                iclsLlenaControl.Mensaje(LblInfo, PicMsg, "El usuario no tiene privilegios para realizar esta operación", itwERROR)
+            Case Else
+                iclsLlenaControl.Mensaje(LblInfo, PicMsg, "Contraseña incorrecta", itwERROR)
+        End Select
+        txtPassCal.Text = ""
+    End Sub
+
+    ''' <summary>
+    ''' Closes the authorization panel and gives back what Guardar locked when it opened it.
+    ''' </summary>
+    Private Sub btnCancela_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCancela.Click
+        pnlAutoriza.Visible = False
+        tsbGuardar.Enabled = True
+        tstMenu.Enabled = True
+        grbEncabezado.Enabled = True
+        grbDetalle.Enabled = True
+    End Sub
+
+    Private Sub txtPassCal_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPassCal.KeyPress
+        If e.KeyChar = ChrW(Keys.Enter) Then tsbAceptarCalidad.PerformClick()
+    End Sub
+
 End Class
 End Namespace
