@@ -46,7 +46,7 @@ Partial Public Class ClsFuncionesSDK
             Dim unidades As Double = 0
             'Asignación de cód., unidades y costo
             Dim CodigoAux As String
-            For i As Integer = 0 To DgvMovimiento.RowCount - 2
+            For i As Integer = 0 To DgvMovimiento.RowCount - 1
                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
                     If bBanAuto = 1 Then
                         Dim cadenaConsulta As String = "Cprecio1" 'Consulto el precio normal
@@ -94,7 +94,7 @@ Partial Public Class ClsFuncionesSDK
                 Else
                     CodigoAux = Trim(DgvMovimiento.Item("CodigoAuto", i).Value)
                 End If
-                If bBanAuto = 0 Then
+                If bBanAuto = 1 Then
                     costo = precio * Trim(DgvMovimiento.Item("cant", i).Value)
                 Else
                     costo = precio * Trim(DgvMovimiento.Item("CantAuto", i).Value)
