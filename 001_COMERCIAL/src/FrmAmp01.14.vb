@@ -443,7 +443,7 @@ Partial Public Class FrmAmp01
             End If
             Dim dtFecha As Date = dtpfechaMov.Value
             OdbConnection.tipoMovimiento = sMovimiento
-            iclsFuncionesSDK.guardarTransaccion(dtFecha.ToString("dd/MM/yyyy"), serie, DgvEntradas, "PRODUCCION", 0, "(Ninguno)", "", 1, 0, 8, "", 0, 1, sMovimiento, "MP", 0, "")
+            iclsFuncionesSDK.guardarTransaccion(dtFecha.ToString("dd/MM/yyyy"), serie, DgvEntradas, "PRODUCCION", 0, "(Ninguno)", "", 1, 0, 8, "", 0, 1, sMovimiento, "MP", 1, "")
             Dim iCodDoct As Integer = CInt(iclsDevuelveDts.DevuelveValor("TOP 1 iddocto", "transacciodocto", "ORDER BY iddocto desc", "S").Trim)
             iclsFuncionesSDK.iniciaSDK()
             Dim iResult As Long = CLng(iclsFuncionesSDK.documentoAltonivel(dtFecha.ToString("MM/dd/yyyy"), serie, DgvEntradas, "PRODUCCION", 0, "(Ninguno)", "", 1, 1, 0, "", 0, 0, iCodDoct, 0, "", 1))

@@ -26,7 +26,7 @@ Partial Public Class FrmApt01
                 Dim seralm As String
                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
                     seralm = iclsDevuelveDts.DevuelveValor("Ccodigoa01", "Mgw10003", "WHERE Ccodigoa01='" & TxtAlm.Text & "'", "S").Trim
-                ElseIf OdbConnection.sTipoSistema = "CONTPAQ I COMERCIAL" Then
+                ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
                     seralm = iclsDevuelveDts.DevuelveValor("CCODIGOALMACEN", "admAlmacenes", "WHERE CCODIGOALMACEN='" & TxtAlm.Text & "'", "S").Trim
                 Else
                     seralm = iclsDevuelveDts.DevuelveValor("DepotID", "orgDepot", "WHERE DepotID='" & TxtAlm.Text & "'", "S").Trim
@@ -56,7 +56,7 @@ Partial Public Class FrmApt01
                         Dim finicio As String
                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
                             finicio = iclsDevuelveDts.DevuelveValor("ident", "planea_produccion INNER JOIN mgw10005 ON planea_produccion.idprodu01 = mgw10005.cidprodu01", "WHERE ALLTRIM(STR(orden)) + ALLTRIM(folio) + '->' + ALLTRIM(tipodoc)+ALLTRIM(" & cant & ")='" & CmbOrdPro.Text.Trim & "' AND ccodigop01='" & TxtProd.Text & "' AND finicial<>{/ /}", "S").Trim
-                        ElseIf OdbConnection.sTipoSistema = "CONTPAQ I COMERCIAL" Then
+                        ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
                             finicio = iclsDevuelveDts.DevuelveValor("ident", "planea_produccion INNER JOIN admProductos ON planea_produccion.idprodu01 = admProductos.CIDPRODUCTO", "WHERE RTRIM(LTRIM(STR(orden))) + RTRIM(LTRIM(folio)) + '->' + RTRIM(LTRIM(tipodoc))+RTRIM(LTRIM(" & cant & "))='" & CmbOrdPro.Text.Trim & "' AND CCODIGOPRODUCTO='" & TxtProd.Text & "' AND finicial<>''", "S").Trim
                         Else
                             finicio = iclsDevuelveDts.DevuelveValor("pp.ident", "planea_produccion pp INNER JOIN orgProduct p ON pp.idprodu01 = p.ProductID", "WHERE RTRIM(LTRIM(STR(pp.orden))) + RTRIM(LTRIM(pp.folio)) + '->' + pp.tipodoc+" & cant & "='" & CmbOrdPro.Text.Trim & "' AND p.ProductKey='" & TxtProd.Text & "' AND pp.finicial<>''", "S").Trim
@@ -213,7 +213,7 @@ Partial Public Class FrmApt01
                         Dim idp, dorden As String
                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
                             idp = iclsDevuelveDts.DevuelveValor("cidprodu01", "mgw10005", "WHERE ccodigop01='" & TxtProd.Text & "'", "S")
-                        ElseIf OdbConnection.sTipoSistema = "CONTPAQ I COMERCIAL" Then
+                        ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
                             idp = iclsDevuelveDts.DevuelveValor("cidproducto", "admProductos", "WHERE ccodigoproducto='" & TxtProd.Text & "'", "S")
                         Else
                             idp = iclsDevuelveDts.DevuelveValor("ProductID", "orgProduct", "WHERE ProductKey='" & TxtProd.Text & "'", "S")
@@ -254,7 +254,7 @@ Partial Public Class FrmApt01
                                         Dim idsuban As String
                                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
                                             idsuban = iclsDevuelveDts.DevuelveValor("cidprodu01", "mgw10005", "WHERE ccodigop01='" & DgvEntradas.Item(0, i).Value & "'", "S")
-                                        ElseIf OdbConnection.sTipoSistema = "CONTPAQ I COMERCIAL" Then
+                                        ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
                                             idsuban = iclsDevuelveDts.DevuelveValor("cidproducto", "admproductos", "WHERE ccodigoproducto='" & DgvEntradas.Item(0, i).Value & "'", "S")
                                         Else
                                             idsuban = iclsDevuelveDts.DevuelveValor("ProductID", "orgProduct", "WHERE ProductKey='" & DgvEntradas.Item(0, i).Value & "'", "S")
@@ -285,7 +285,7 @@ Partial Public Class FrmApt01
                         DgvEntradas.Rows(inum).Cells(10).Value = idprod
                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
                             DgvEntradas.Rows(inum).Cells(13).Value = iclsDevuelveDts.DevuelveValor("cidalmacen", "mgw10003", "WHERE ccodigoa01='" & TxtAlm.Text.Trim & "'", "S").Trim
-                        ElseIf OdbConnection.sTipoSistema = "CONTPAQ I COMERCIAL" Then
+                        ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
                             DgvEntradas.Rows(inum).Cells(13).Value = iclsDevuelveDts.DevuelveValor("CIDALMACEN", "admAlmacenes", "WHERE CCODIGOALMACEN='" & TxtAlm.Text.Trim & "'", "S").Trim
                         Else
                             DgvEntradas.Rows(inum).Cells(13).Value = iclsDevuelveDts.DevuelveValor("DepotID", "orgDepot", "WHERE DepotID='" & TxtAlm.Text.Trim & "'", "S").Trim
@@ -293,7 +293,7 @@ Partial Public Class FrmApt01
                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
                             DgvEntradas.Rows(inum).Cells(17).Value = iclsDevuelveDts.DevuelveValor("Cidunidad", "Mgw10026", "WHERE Cnombreu01 ='" & MaskedTextBox1.Text & "'", "S")
                         Else
-                            If OdbConnection.sTipoSistema = "CONTPAQ I COMERCIAL" Then
+                            If OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
                                 DgvEntradas.Rows(inum).Cells(20).Value = iclsDevuelveDts.DevuelveValor("CIDUNIDAD", "admUnidadesMedidaPeso", "WHERE CNOMBREUNIDAD ='" & MaskedTextBox1.Text & "'", "S")
                             Else
                                 DgvEntradas.Rows(inum).Cells(15).Value = iclsDevuelveDts.DevuelveValor("top 1 engRefCombo.ComboID", "planea_produccion INNER JOIN orgProduct ON planea_produccion.idprodu01 = orgProduct.ProductID inner join engRefCombo on orgProduct.Unit = engRefCombo.ItemValue", "WHERE orgProduct.Unit ='" & MaskedTextBox1.Text & "'", "S")
