@@ -9,6 +9,7 @@ Partial Public Class FrmGen09
     ''' Releases the three workers first and then the form's own resources.
     ''' </summary>
     Private Sub FRMGEN09_HandleDestroyed(sender As Object, e As System.EventArgs) Handles Me.HandleDestroyed
+        If Disposing Then Return
         BackgroundWorker1.Dispose()
         BackgroundWorker2.Dispose()
         BackgroundWorker3.Dispose()

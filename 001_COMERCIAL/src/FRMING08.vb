@@ -25,6 +25,7 @@ Public Class FrmIng08
     End Sub
 
     Private Sub FRMING08_HandleDestroyed(sender As Object, e As EventArgs) Handles Me.HandleDestroyed
+        If Disposing Then Return
 
         Me.BackgroundWorker1.Dispose()
         MyBase.Dispose()

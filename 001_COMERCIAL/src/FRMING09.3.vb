@@ -10,6 +10,7 @@ Partial Public Class FrmIng09
     ''' When the window handle goes away, the three workers are disposed before the form itself.
     ''' </summary>
     Private Sub FRMING09_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.HandleDestroyed
+        If Disposing Then Return
         Me.BackgroundWorker1.Dispose() 'Liberamos de la memoria  
         Me.BackgroundWorker2.Dispose() 'Liberamos de la memoria  
         Me.BackgroundWorker3.Dispose() 'Liberamos de la memoria  

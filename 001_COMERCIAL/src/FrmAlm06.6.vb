@@ -161,7 +161,8 @@ Partial Public Class FrmAlm06
         dgvTotales.Rows.Clear()
     End Sub
 
-    Private Sub FrmAlm06_HandleDestroyed(sender As Object, e As EventArgs)
+    Private Sub FrmAlm06_HandleDestroyed(sender As Object, e As EventArgs) Handles Me.HandleDestroyed
+        If Disposing Then Return
         Me.Close()
         Me.Dispose()
     End Sub

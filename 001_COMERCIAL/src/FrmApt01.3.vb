@@ -12,7 +12,8 @@ Partial Public Class FrmApt01
         buscaTipo()
     End Sub
 
-    Private Sub FrmEntradaAlm_PT_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmEntradaAlm_PT_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
+        If Disposing Then Return
         ' The worker is disposed before the form itself.
         bgwMovimientos.Dispose()
         If OdbConnection.sTipoSistema = "AdminPAQ" Then

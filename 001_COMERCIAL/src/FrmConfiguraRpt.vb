@@ -4,6 +4,7 @@ Public Class FrmConfiguraRpt
     Dim ICLSConfiguraControl As New CLSConfiguraControl
 
     Private Sub FrmConfiguraRpt_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
+        If Disposing Then Return
         Dispose()
     End Sub
 

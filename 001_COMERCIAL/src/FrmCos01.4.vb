@@ -201,7 +201,8 @@ Partial Public Class FrmCos01
 
     End Sub
 
-    Private Sub FrmCos01_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmCos01_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
+        If Disposing Then Return
         Dispose()
     End Sub
 

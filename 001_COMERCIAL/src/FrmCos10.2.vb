@@ -184,7 +184,8 @@ Partial Public Class FrmCos10
         MyBase.Dispose()
     End Sub
 
-    Private Sub FrmCos10_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmCos10_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
+        If Disposing Then Return
         Me.Close()
         MyBase.Dispose()
     End Sub

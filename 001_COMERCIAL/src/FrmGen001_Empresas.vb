@@ -206,6 +206,7 @@ Public Class FrmGen001_Empresas
     End Sub
 
     Private Sub FRMGEN001_Empresas_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
+        If Disposing Then Return
 
         Try
             Dispose(False)

@@ -17,6 +17,7 @@ Public Class FrmGen01
     ''' The worker and the form are disposed when the window handle goes away.
     ''' </summary>
     Private Sub FRMGEN05_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
+        If Disposing Then Return
         BackgroundWorker1.Dispose()
         MyBase.Dispose()
     End Sub

@@ -25,6 +25,7 @@ Public Class FrmGen05
     Dim txFolio As String
 
     Private Sub FRMGEN05_HandleDestroyed(sender As Object, e As EventArgs) Handles MyBase.HandleDestroyed
+        If Disposing Then Return
         'Liberar recursos por el destroy
         BackgroundWorker1.Dispose()
         BackgroundWorker2.Dispose()

@@ -16,6 +16,7 @@ Public Class FrmGen07
     End Sub
 
     Private Sub FrmGen07_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
+        If Disposing Then Return
         OdbConnection.CreaConnection(rutaActual, OdbConnection.sTipoSistema)
         Me.Dispose()
     End Sub

@@ -5,6 +5,7 @@ Partial Public Class FrmGen08
     Inherits System.Windows.Forms.Form
 
     Private Sub FRMConfigura_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
+        If Disposing Then Return
         Dim intValor As Integer
         ' Filled from stored text. VB turns "True" or "False" text into a Boolean and throws
         ' InvalidCastException on any other text. Nothing here catches it, so an unexpected value

@@ -128,6 +128,7 @@ Public Class FrmGen20
 
 
     Private Sub FrmGen20_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
+        If Disposing Then Return
         Me.Dispose()
     End Sub
 

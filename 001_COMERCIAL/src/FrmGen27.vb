@@ -211,6 +211,7 @@ Public Class FrmGen27
     End Sub
 
     Private Sub FrmGen27_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.HandleDestroyed
+        If Disposing Then Return
         Me.Close()
         Me.Dispose()
     End Sub

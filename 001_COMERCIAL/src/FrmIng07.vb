@@ -22,6 +22,7 @@ Public Class FrmIng07
 
 
     Private Sub FRMING07_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
+        If Disposing Then Return
 
         Me.BackgroundWorker1.Dispose()
         datCargados = 0

@@ -26,6 +26,7 @@ Public Class FrmIng11
     Public KeyAscii As Short
 
     Private Sub FrmIng11_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
+        If Disposing Then Return
         MyBase.Dispose()
     End Sub
 

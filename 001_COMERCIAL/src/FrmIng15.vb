@@ -14,6 +14,7 @@ Public Class FrmIng15
     ''' Disposes the worker together with the form when the window handle is destroyed.
     ''' </summary>
     Private Sub FRMING15_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
+        If Disposing Then Return
         BackgroundWorker1.Dispose()
         Dispose()
     End Sub

@@ -234,6 +234,7 @@ Public Class FrmIng18
         Next
     End Sub
     Private Sub FrmIng18_HandleDestroyed(sender As System.Object, e As System.EventArgs) Handles Me.HandleDestroyed
+        If Disposing Then Return
         Me.Dispose()
     End Sub
 

@@ -331,6 +331,7 @@ Public Class FrmIng21
     End Sub
 
     Private Sub FrmIng21_HandleDestroyed(sender As Object, e As EventArgs) Handles Me.HandleDestroyed
+        If Disposing Then Return
         Dispose(True)
         Me.Close()
     End Sub

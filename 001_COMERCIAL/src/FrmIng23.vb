@@ -309,6 +309,7 @@ Public Class FrmIng23
 
 
     Private Sub FrmIng23_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
+        If Disposing Then Return
         Me.Dispose()
     End Sub
 

@@ -42,6 +42,7 @@ Partial Public Class FrmPln03
     Friend WithEvents NumUpDownFrec As System.Windows.Forms.NumericUpDown
 
     Private Sub FrmPln03_HandleDestroyed(sender As Object, e As EventArgs) Handles MyBase.HandleDestroyed
+        If Disposing Then Return
         BackgroundWorker1.Dispose()
         MyBase.Dispose()
     End Sub

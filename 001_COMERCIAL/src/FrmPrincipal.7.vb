@@ -9,6 +9,7 @@ Partial Public Class FrmPrincipal
     ''' neither the SDK shutdown nor the folder rename below happens.
     ''' </summary>
     Private Sub FRMPrincipal_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.HandleDestroyed
+        If Disposing Then Return
         Funciones_Globales.CerrarBD()
         Try
             ' In VB a Nothing string compares equal to "", so this block runs only when a company

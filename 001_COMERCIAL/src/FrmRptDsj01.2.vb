@@ -228,7 +228,8 @@ Partial Public Class FrmRptDsj01
         Me.Dispose()
     End Sub
 
-    Private Sub FrmRptDsj01_HandleDestroyed(sender As Object, e As EventArgs)
+    Private Sub FrmRptDsj01_HandleDestroyed(sender As Object, e As EventArgs) Handles Me.HandleDestroyed
+        If Disposing Then Return
         Me.Close()
         Me.Dispose()
     End Sub

@@ -308,7 +308,8 @@ Partial Class FrmRptDsj04
         Dispose()
     End Sub
 
-    Private Sub FrmRptDsj04_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmRptDsj04_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
+        If Disposing Then Return
         Close()
         Dispose()
     End Sub

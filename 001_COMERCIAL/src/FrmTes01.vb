@@ -35,6 +35,7 @@ Partial Public Class FrmTes01
     Dim iIdConcep As Integer
     Dim tipoDocto As Integer         'Determina el tipo de Documento
     Private Sub FrmTes01_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
+        If Disposing Then Return
         '----------------------------
         'Referenciadas al final
         '----------------------------
