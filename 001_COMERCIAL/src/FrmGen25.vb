@@ -78,7 +78,8 @@ Public Class FrmGen25
     End Sub
     Private Sub dgvDepto_SelectionChanged(sender As Object, e As EventArgs) Handles dgvDepto.SelectionChanged
         Try
-            If dgvDepto.RowCount > 0 Then
+            ' Mono adds a row before it puts its values in, and the first row added selects itself.
+            If dgvDepto.RowCount > 0 AndAlso dgvDepto.Item(0, dgvDepto.CurrentRow.Index).Value IsNot Nothing Then
                 txtCodDepto.Text = dgvDepto.Item(0, dgvDepto.CurrentRow.Index).Value.ToString.Trim
                 txtNomDepto.Text = dgvDepto.Item(1, dgvDepto.CurrentRow.Index).Value.ToString.Trim
                 txtRespDepto.Text = dgvDepto.Item(2, dgvDepto.CurrentRow.Index).Value.ToString.Trim
