@@ -258,7 +258,7 @@ Public Class FrmGen19
                     DgvOperarios.Item(cCodPross.Index, DgvOperarios.CurrentRow.Index).Value = procesos
                     DgvOperarios.Item(cNombrePross.Index, DgvOperarios.CurrentRow.Index).Value = FrmGen002_Busquedas.GDescripcion.Trim()
                     DgvOperarios.Item(cIdPross.Index, DgvOperarios.CurrentRow.Index).Value = FrmGen002_Busquedas.Gidentificador.Trim()
-                    If DgvOperarios.CurrentRow.Index = DgvOperarios.RowCount - 1 Then
+                    If DgvOperarios.CurrentRow.Index = DgvOperarios.RowCount - 2 Then
                         DgvOperarios.Item(cIdOperario.Index, DgvOperarios.CurrentRow.Index).Value = "0"
                         DgvOperarios.Rows.Add()
                     End If

@@ -76,7 +76,8 @@ Public Class FrmGen26
 
     Private Sub dgvImpro_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvImpro.SelectionChanged
         Try
-            If dgvImpro.RowCount > 0 Then
+            ' Mono adds a row before it puts its values in, and the first row added selects itself.
+            If dgvImpro.RowCount > 0 AndAlso dgvImpro(0, dgvImpro.CurrentRow.Index).Value IsNot Nothing Then
                 ' Columns 0 to 4 follow the order used in llenaGrid. The department code is not in
                 ' the grid, so it is read from tbldepartamentos by id.
                 txtCodInpro.Text = dgvImpro(0, dgvImpro.CurrentRow.Index).Value.ToString.Trim

@@ -17,7 +17,7 @@ Public Class GeneralFormsTests
     ''' the way the company choice does.
     ''' </summary>
     Private Sub Empresa(ByVal ParamArray tablas() As String)
-        Ejecuta("master", "CREATE DATABASE " & baseEmpresa)
+        EjecutaEn("master", "CREATE DATABASE " & baseEmpresa)
         Odb.GetField("sInstancia").SetValue(Nothing, Instancia)
         Odb.GetField("sUsuario").SetValue(Nothing, "sa")
         Odb.GetField("sPassword").SetValue(Nothing, "Prueba.01")
@@ -25,7 +25,7 @@ Public Class GeneralFormsTests
         Odb.GetMethod("CreaConnection").Invoke(Nothing, {baseEmpresa, "LORLEREL I COMERCIAL"})
         Principal().PRutaEmpresa = baseEmpresa
         For Each tabla As String In tablas
-            Ejecuta(baseEmpresa, Script(tabla & "C"))
+            EjecutaEn(baseEmpresa, Script(tabla & "C"))
         Next
     End Sub
 
@@ -33,7 +33,7 @@ Public Class GeneralFormsTests
         Return New Resources.ResourceManager("COMERCIAL.Resources", Programa) With {.IgnoreCase = True}.GetString(nombre)
     End Function
 
-    Private Shared Sub Ejecuta(ByVal base As String, ByVal ParamArray sql() As String)
+    Private Shared Sub EjecutaEn(ByVal base As String, ByVal ParamArray sql() As String)
         Using cn As New SqlConnection("Data Source=" & Instancia & ";Initial Catalog=" & base & ";User Id=sa;Password=Prueba.01")
             cn.Open()
             For Each s As String In sql
@@ -45,7 +45,7 @@ Public Class GeneralFormsTests
     End Sub
 
     Private Sub Ejecuta(ByVal ParamArray sql() As String)
-        Ejecuta(baseEmpresa, sql)
+        EjecutaEn(baseEmpresa, sql)
     End Sub
 
     Private Function Valor(ByVal sql As String) As Object
@@ -56,6 +56,28 @@ Public Class GeneralFormsTests
             End Using
         End Using
     End Function
+
+    ''' <summary>
+    ''' Answers the next F3 search list (FrmGen002_Busquedas) as a user does: the row of the code,
+    ''' then Enter.
+    ''' </summary>
+    Private Shared Sub Elige(ByVal codigo As String)
+        Dim reloj As New Timer With {.Interval = 50}
+        AddHandler reloj.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms
+                                       If TypeOf f Is COMERCIAL.FrmGen002_Busquedas AndAlso f.Visible Then
+                                           reloj.Stop()
+                                           Dim lista As DataGridView = Control(Of DataGridView)(f, "ContieneDat")
+                                           For Each fila As DataGridViewRow In lista.Rows
+                                               If (fila.Cells(0).Value & "").Trim = codigo Then lista.CurrentCell = fila.Cells(0)
+                                           Next
+                                           f.GetType.GetMethod("SeleccionaRegistro", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, Nothing)
+                                           Exit For
+                                       End If
+                                   Next
+                               End Sub
+        reloj.Start()
+    End Sub
 
     ''' <summary>The main window the program runs: My.Forms' default instance.</summary>
     Private Shared Function Principal() As COMERCIAL.FrmPrincipal
@@ -177,6 +199,54 @@ Public Class GeneralFormsTests
         Assert.Equal(GetType(COMERCIAL.FrmGen25), forma)
         Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM tbldepartamentos")))
         Assert.Equal("Corte y costura", CStr(Valor("SELECT nombre FROM tbldepartamentos WHERE codigo='D01'")).Trim)
+    End Sub
+
+    ' M21014 "Conceptos Improductivos" (Frmgen26): a concept saved with a department code that the
+    ' code box looks up is stored against that department's id.
+    <Fact>
+    Public Sub ConceptosImproductivos_AltaConSuDepartamento()
+        Empresa("tblDepartamentos", "tblConceptos_Improductivos")
+        Ejecuta("INSERT INTO tbldepartamentos (codigo, nombre, responsab) VALUES ('X', 'Otro', ''), ('D02', 'Pintura', 'Luis')")
+        Dim forma As Type = DesdeMenu("M21014", Sub(f)
+                                                    Pulsa(f, "tsbNuevo")
+                                                    Escribe(f, "txtCodInpro", "C01")
+                                                    Escribe(f, "txtNomInpro", "Falta de material")
+                                                    Control(Of TextBox)(f, "txtCodDepto").Focus()
+                                                    Escribe(f, "txtCodDepto", "D02")
+                                                    Control(Of TextBox)(f, "txtCodInpro").Focus()
+                                                    Application.DoEvents()
+                                                    Assert.Equal("Pintura", Control(Of TextBox)(f, "txtNomDepto").Text)
+                                                    Pulsa(f, "tsbGuardar")
+                                                    Assert.Equal(1, Control(Of DataGridView)(f, "dgvImpro").RowCount)
+                                                End Sub)
+        Assert.Equal(GetType(COMERCIAL.FrmGen26), forma)
+        Assert.Equal(2, CInt(Valor("SELECT id_depto FROM tblConceptos_Improductivos WHERE codigo='C01'")))
+    End Sub
+
+    ' M21009 "Operarios" (FrmGen19): an operator with the processes put in its grid (as the F3 list
+    ' puts them) is saved once per process, and the grid shows them back with their ids.
+    <Fact>
+    Public Sub Operarios_AltaConSusProcesos()
+        Empresa("procesos", "tbloperarios")
+        Ejecuta("INSERT INTO procesos (nombre, clave) VALUES ('Corte', 'P1'), ('Pintura', 'P2')")
+        Dim forma As Type = DesdeMenu("M21009", Sub(f)
+                                                    Escribe(f, "txtCodOper", "OP7")
+                                                    Escribe(f, "txtNomOper", "JUAN")
+                                                    Dim rejilla As DataGridView = Control(Of DataGridView)(f, "DgvOperarios")
+                                                    For Each proceso As String In {"P1", "P2"}
+                                                        Dim r As Integer = rejilla.RowCount - 2
+                                                        rejilla.CurrentCell = rejilla.Item("cCodPross", r)
+                                                        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(rejilla, {New DataGridViewCellEventArgs(0, r)})
+                                                        Elige(proceso)
+                                                        Control(Of Button)(f, "btnGrid").PerformClick()
+                                                    Next
+                                                    Pulsa(f, "tsbGuardar")
+                                                    Assert.Equal(4, rejilla.RowCount)
+                                                    Assert.NotEqual("0", CStr(rejilla.Item("cIdOperario", 0).Value))
+                                                End Sub)
+        Assert.Equal(GetType(COMERCIAL.FrmGen19), forma)
+        Assert.Equal(2, CInt(Valor("SELECT COUNT(*) FROM tbloperarios WHERE codoper='OP7' AND nomoper='JUAN'")))
+        Assert.Equal(2, CInt(Valor("SELECT idproces FROM tbloperarios WHERE codoper='OP7' AND idproces=2")))
     End Sub
 
 End Class
