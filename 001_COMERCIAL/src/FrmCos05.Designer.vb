@@ -372,7 +372,6 @@ Partial Class FrmCos05
         Me.dgvActiva.Name = "dgvActiva"
         Me.dgvActiva.RowHeadersVisible = False
         Me.dgvActiva.RowHeadersWidth = 45
-        Me.dgvActiva.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.ColumnHeaderSelect
         Me.dgvActiva.Size = New System.Drawing.Size(594, 241)
         Me.dgvActiva.TabIndex = 22
         '
@@ -381,6 +380,7 @@ Partial Class FrmCos05
         Me.DataGridViewTextBoxColumn6.DataPropertyName = "codcosto"
         Me.DataGridViewTextBoxColumn6.HeaderText = "Código"
         Me.DataGridViewTextBoxColumn6.Name = "DataGridViewTextBoxColumn6"
+        Me.DataGridViewTextBoxColumn6.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
         Me.DataGridViewTextBoxColumn6.Width = 110
         '
         'DataGridViewTextBoxColumn7
@@ -388,6 +388,7 @@ Partial Class FrmCos05
         Me.DataGridViewTextBoxColumn7.DataPropertyName = "nomcosto"
         Me.DataGridViewTextBoxColumn7.HeaderText = "Descripción"
         Me.DataGridViewTextBoxColumn7.Name = "DataGridViewTextBoxColumn7"
+        Me.DataGridViewTextBoxColumn7.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
         Me.DataGridViewTextBoxColumn7.Width = 230
         '
         'cActivar
@@ -401,7 +402,9 @@ Partial Class FrmCos05
         Me.DataGridViewTextBoxColumn10.DataPropertyName = "tipo"
         Me.DataGridViewTextBoxColumn10.HeaderText = "Tipo"
         Me.DataGridViewTextBoxColumn10.Name = "DataGridViewTextBoxColumn10"
+        Me.DataGridViewTextBoxColumn10.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
         Me.DataGridViewTextBoxColumn10.Visible = False
+        Me.dgvActiva.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.ColumnHeaderSelect
         '
         'Panel13
         '

@@ -1,0 +1,179 @@
+''' <summary>
+''' 001's cost forms and the cost, piecework and process reports, each opened through FrmPrincipal's
+''' menu handler, against the SQL Server stand-in (SQLSERVER_INSTANCE). Each test makes its own company
+''' database with the program's table scripts, or the columns the job reads where the program ships no
+''' script, and enters the data the job reads. Runs under Xvfb.
+''' </summary>
+Public Class CostJobsTests
+    Private Shared ReadOnly Instancia As String = If(Environment.GetEnvironmentVariable("SQLSERVER_INSTANCE"), "127.0.0.1,14330")
+    Private Shared ReadOnly Programa As System.Reflection.Assembly = System.Reflection.Assembly.Load("COMERCIAL")
+    Private Shared ReadOnly Odb As Type = Programa.GetType("COMERCIAL.OdbConnection")
+    Private Const Privado As System.Reflection.BindingFlags = System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance
+
+    Private ReadOnly empresa As String = "Cj_" & Guid.NewGuid().ToString("N").Substring(0, 8)
+
+    Private Function Conexion() As System.Data.SqlClient.SqlConnection
+        Dim con As New System.Data.SqlClient.SqlConnection("Data Source=" & Instancia & ";Initial Catalog=" & empresa & ";User Id=sa;Password=Prueba.01")
+        con.Open()
+        Return con
+    End Function
+
+    Private Sub Ejecuta(ByVal sql As String)
+        Using con = Conexion(), cmd As New System.Data.SqlClient.SqlCommand(sql, con)
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    Private Function Valor(ByVal sql As String) As Object
+        Using con = Conexion(), cmd As New System.Data.SqlClient.SqlCommand(sql, con)
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    ''' <summary>The company database with the program's scripts (My.Resources.&lt;tabla&gt;C), connected as the company list leaves it.</summary>
+    Private Sub PreparaEmpresa(ByVal ParamArray tablas() As String)
+        Using con As New System.Data.SqlClient.SqlConnection("Data Source=" & Instancia & ";Initial Catalog=CompacWAdmin;User Id=sa;Password=Prueba.01")
+            con.Open()
+            Using cmd As New System.Data.SqlClient.SqlCommand("CREATE DATABASE [" & empresa & "]", con)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+        Dim recursos As New System.Resources.ResourceManager("COMERCIAL.Resources", Programa)
+        For Each tabla In tablas
+            Ejecuta(recursos.GetString(tabla & "C"))
+        Next
+        Odb.GetField("sInstancia").SetValue(Nothing, Instancia)
+        Odb.GetField("sUsuario").SetValue(Nothing, "sa")
+        Odb.GetField("sPassword").SetValue(Nothing, "Prueba.01")
+        Odb.GetField("sTipoSistema").SetValue(Nothing, "LORLEREL I COMERCIAL")
+        Odb.GetField("iDecimalesUnidades").SetValue(Nothing, 2)
+        Odb.GetField("iDecimalesCostos").SetValue(Nothing, 2)
+        Odb.GetMethod("CreaConnection").Invoke(Nothing, {empresa, "LORLEREL I COMERCIAL"})
+    End Sub
+
+    Private Shared Function Busca(ByVal padre As Control, ByVal nombre As String) As Control
+        Dim hallados = padre.Controls.Find(nombre, True)
+        If hallados.Length = 0 Then Throw New InvalidOperationException(nombre & " is not on " & padre.Name)
+        Return hallados(0)
+    End Function
+
+    Private Shared Sub Texto(ByVal forma As Form, ByVal nombre As String, ByVal valor As String)
+        Busca(forma, nombre).Text = valor
+    End Sub
+
+    Private Shared Sub Boton(ByVal forma As Form, ByVal nombre As String)
+        For Each barra In forma.Controls.Find("*", True).Concat(forma.Controls.Cast(Of Control)()).Concat(Todos(forma)).OfType(Of ToolStrip)()
+            For Each item As ToolStripItem In barra.Items
+                If item.Name = nombre Then item.PerformClick() : Return
+            Next
+        Next
+        CType(Busca(forma, nombre), Button).PerformClick()
+    End Sub
+
+    Private Shared Iterator Function Todos(ByVal padre As Control) As IEnumerable(Of Control)
+        For Each c As Control In padre.Controls
+            Yield c
+            For Each h In Todos(c)
+                Yield h
+            Next
+        Next
+    End Function
+
+    Private Shared Function Abierta(ByVal nombre As String) As Form
+        Return Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) String.Equals(f.Name, nombre, StringComparison.OrdinalIgnoreCase) AndAlso f.Visible)
+    End Function
+
+    Private Shared Function CierraMensajes(ByVal mensajes As List(Of String)) As Boolean
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If f.GetType().Name = "MessageBoxForm" OrElse f.GetType().Name = "ThreadExceptionDialog" Then
+                Dim campo = f.GetType().GetField("msgbox_text", Privado)
+                mensajes.Add(If(campo IsNot Nothing, CStr(campo.GetValue(f)), f.Text))
+                f.Close()
+                Return True
+            End If
+        Next
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' Runs a menu handler of FrmPrincipal (which opens its form modally); once the form named shows,
+    ''' the steps run one a tick until one returns True. Message boxes are closed and their texts returned.
+    ''' </summary>
+    Private Shared Function Menu(ByVal manejador As String, ByVal nombreForma As String, ByVal ParamArray pasos() As Func(Of Form, Boolean)) As List(Of String)
+        Dim mensajes As New List(Of String)
+        Dim principal = CType(Activator.CreateInstance(Programa.GetType("COMERCIAL.FrmPrincipal")), Form)
+        Dim ancla As New Control
+        ancla.CreateControl()
+        Dim reloj As New Timer With {.Interval = 300}
+        Dim pendiente = False, indice = 0
+        Dim limite = DateTime.Now.AddSeconds(60)
+        AddHandler reloj.Tick,
+            Sub()
+                If CierraMensajes(mensajes) OrElse pendiente Then Return
+                pendiente = True
+                ancla.BeginInvoke(New Action(
+                    Sub()
+                        pendiente = False
+                        Dim forma = Abierta(nombreForma)
+                        Dim fin = DateTime.Now > limite
+                        If Not fin AndAlso forma IsNot Nothing Then
+                            pasos(indice)(forma)
+                            indice += 1
+                            fin = indice >= pasos.Length
+                        End If
+                        If fin Then
+                            reloj.Stop()
+                            For Each f As Form In Application.OpenForms.Cast(Of Form).Reverse().ToList()
+                                If f.Modal Then f.Close()
+                            Next
+                        End If
+                    End Sub))
+            End Sub
+        reloj.Start()
+        principal.GetType().GetMethod(manejador, Privado).Invoke(principal, {principal, EventArgs.Empty})
+        reloj.Stop()
+        ancla.Dispose()
+        Return mensajes
+    End Function
+
+    Private Shared Function Celda(ByVal grid As DataGridView, ByVal fila As Integer, ByVal columna As Object) As String
+        Return Convert.ToString(grid.Rows(fila).Cells(columna).Value)
+    End Function
+
+    <Fact>
+    Public Sub CatalogoDeIndirectosAlta()
+        PreparaEmpresa("tbldetallecostostk")
+        Ejecuta("CREATE TABLE tblConcepGastosPrinovio (idconcepto int IDENTITY(1,1) NOT NULL, Codconcep varchar(255) NULL, Nomconcep varchar(255) NULL, tipogasto int NULL, estado int NULL)")
+        Dim filas = -1
+        Dim mensajes = Menu("M44003_Click_1", "FrmCos05",
+            Function(f)
+                Texto(f, "txtCodConcep", "LUZ")
+                Texto(f, "txtNombreConcep", "Energía eléctrica")
+                Texto(f, "cmbConcepto", "Gastos Indirectos")
+                Boton(f, "tstAnalizar")
+                filas = CType(Busca(f, "dgvConcepto"), DataGridView).RowCount
+                Return True
+            End Function)
+
+        Assert.Empty(mensajes)
+        Assert.Equal(1, filas)
+        Assert.Equal(0, CInt(Valor("SELECT tipogasto FROM tblConcepGastosPrinovio WHERE Codconcep='LUZ' AND estado=0")))
+    End Sub
+
+    <Fact>
+    Public Sub GastoExtraAltaConMonto()
+        PreparaEmpresa("tblgextras", "tblmonext")
+        Dim mensajes = Menu("M44006_Click", "FrmCos07",
+            Function(f)
+                Texto(f, "TxtCodigo", "FLE")
+                Texto(f, "TxtDescrip", "Fletes")
+                Texto(f, "txtMonto", "125.50")
+                Boton(f, "tsbGuardar")
+                Return True
+            End Function)
+
+        Assert.Empty(mensajes)
+        Dim id = CInt(Valor("SELECT idgtoext FROM tblgextras WHERE codgtoext='FLE'"))
+        Assert.Equal(125.5, CDbl(Valor("SELECT monto FROM tblmonext WHERE idgtoext=" & id)))
+    End Sub
+End Class
