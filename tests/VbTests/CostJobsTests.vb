@@ -176,4 +176,54 @@ Public Class CostJobsTests
         Dim id = CInt(Valor("SELECT idgtoext FROM tblgextras WHERE codgtoext='FLE'"))
         Assert.Equal(125.5, CDbl(Valor("SELECT monto FROM tblmonext WHERE idgtoext=" & id)))
     End Sub
+
+    ''' <summary>Product P1 and a second currency with its exchange rate of 1 Dec 2026.</summary>
+    Private Sub DatosCostoEstandar(ByVal tipoCambio As Boolean)
+        PreparaEmpresa("tblcostosetks", "tblsegcostoetks", "tblconceptostk")
+        Ejecuta("INSERT INTO admMonedas (CIDMONEDA, CNOMBREMONEDA) VALUES (1, 'Peso')")
+        Ejecuta("INSERT INTO admMonedas (CIDMONEDA, CNOMBREMONEDA) VALUES (2, 'Dólar')")
+        If tipoCambio Then Ejecuta("INSERT INTO admTiposCambio (CFECHA, CIDMONEDA, CIMPORTE) VALUES ('2026-12-01', 2, 20)")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO) VALUES (1, 'P1', 'Playera')")
+    End Sub
+
+    ''' <summary>M44002's save: the standard cost typed for P1 on 1 Dec 2026 in the second currency.</summary>
+    Private Function GuardaCostoEstandar() As List(Of String)
+        Return Menu("M44002_Click_1", "FrmCos02",
+            Function(f)
+                CType(Busca(f, "dtpFecha"), DateTimePicker).Value = New Date(2026, 12, 1)
+                CType(Busca(f, "cmbmonedas"), ComboBox).SelectedValue = 2
+                Texto(f, "txtCodigoP", "P1")
+                Busca(f, "txtCodigoP").Focus()
+                Return True
+            End Function,
+            Function(f)
+                Busca(f, "txtCantidad").Focus()
+                Return True
+            End Function,
+            Function(f)
+                Texto(f, "txtCantidad", "200")
+                Boton(f, "tstAnalizar")
+                Return True
+            End Function)
+    End Function
+
+    <Fact>
+    Public Sub CostoEstandarEnMonedaExtranjera()
+        DatosCostoEstandar(True)
+        Dim mensajes = GuardaCostoEstandar()
+
+        Assert.Equal({"Transacción exitosa"}, mensajes)
+        ' 200 at 20 to the peso is kept as 10, in the current table and in its history.
+        Assert.Equal(10.0, CDbl(Valor("SELECT costo FROM tblcostosetks WHERE Cidprodu01=1 AND idmoneda=2")))
+        Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM tblsegcostoetks WHERE Cidprodu01=1 AND costo=10")))
+    End Sub
+
+    <Fact>
+    Public Sub CostoEstandarSinTipoDeCambioNoSeGuarda()
+        DatosCostoEstandar(False)
+        Dim mensajes = GuardaCostoEstandar()
+
+        Assert.Empty(mensajes)
+        Assert.Equal(0, CInt(Valor("SELECT COUNT(*) FROM tblcostosetks")))
+    End Sub
 End Class
