@@ -226,4 +226,80 @@ Public Class CostJobsTests
         Assert.Empty(mensajes)
         Assert.Equal(0, CInt(Valor("SELECT COUNT(*) FROM tblcostosetks")))
     End Sub
+
+    Private Const TablaConceptos As String = "CREATE TABLE tblConcepGastosPrinovio (idconcepto int IDENTITY(1,1) NOT NULL, Codconcep varchar(255) NULL, Nomconcep varchar(255) NULL, tipogasto int NULL, estado int NULL)"
+
+    <Fact>
+    Public Sub MontoAIndirectoAlta()
+        PreparaEmpresa("tblcostosgraltk", "tblcostunidmtks", "procesos")
+        Dim filas As DataGridView = Nothing
+        Dim mensajes = Menu("M44004_Click_1", "FrmCos03",
+            Function(f)
+                Texto(f, "txtCodigoP", "REN")
+                Texto(f, "txtNombreP", "Renta")
+                Texto(f, "txtMonto", "19200")
+                ' The units are made on the first opening: Diario, Semanal, Quincenal, Mensual.
+                CType(Busca(f, "cmbunidad"), ComboBox).SelectedIndex = 3
+                Boton(f, "tstAnalizar")
+                filas = CType(Busca(f, "DgvCostos"), DataGridView)
+                Return True
+            End Function)
+
+        Assert.Empty(mensajes)
+        Assert.Equal(1, filas.RowCount)
+        Assert.Equal("Mensual", Celda(filas, 0, 2).Trim())
+        Assert.Equal(19200.0, CDbl(Valor("SELECT Montocosto FROM tblcostosgraltk WHERE Codcosto='REN' AND Tipo='M' AND Estado=0")))
+    End Sub
+
+    ''' <summary>A monthly machine cost of 19200 (192 hours), a process with two machines and a cost centre.</summary>
+    Private Sub DatosProrrateo()
+        PreparaEmpresa("tblcostosgraltk", "tblcostunidmtks", "procesos", "tbldetallecostostk", "grupos")
+        Ejecuta(TablaConceptos)
+        Ejecuta("INSERT INTO tblcostunidmtks (codi, nombre, cantidadhr) VALUES ('U004', 'Mensual', 192)")
+        Ejecuta("INSERT INTO tblcostosgraltk (Codcosto, Nomcosto, Montocosto, Tipo, Estado, idunidad) VALUES ('REN', 'Renta', 19200, 'M', 0, 1)")
+        Ejecuta("INSERT INTO procesos (nombre, clave) VALUES ('Costura', 'CST')")
+        Ejecuta("INSERT INTO procesos (nombre, clave) VALUES ('Corte', 'COR')")
+        Ejecuta("INSERT INTO grupos (Idturno, Proceso, Maquina) VALUES (1, 'CST', 'M1')")
+        Ejecuta("INSERT INTO grupos (Idturno, Proceso, Maquina) VALUES (1, 'CST', 'M2')")
+        Ejecuta("INSERT INTO tblConcepGastosPrinovio (Codconcep, Nomconcep, tipogasto, estado) VALUES ('IND', 'Indirectos', 0, 0)")
+    End Sub
+
+    <Fact>
+    Public Sub ProrrateoDeIndirectoPorProceso()
+        DatosProrrateo()
+        Dim grid As DataGridView = Nothing
+        Dim mensajes = Menu("M44005_Click_1", "FrmCos04",
+            Function(f)
+                CType(Busca(f, "cmbproceso"), ComboBox).SelectedIndex = 0
+                Texto(f, "txtPorcent", "50")
+                Boton(f, "tstAnalizar")
+                grid = CType(Busca(f, "DgvdetalleCostos"), DataGridView)
+                Return True
+            End Function)
+
+        Assert.Empty(mensajes)
+        Assert.Equal(1, grid.RowCount)
+        ' Half of 19200 over the process's two machines, per hour of the 192 a month.
+        Assert.Equal(25.0, CDbl(Celda(grid, 0, "Cfactor")))
+        Assert.Equal(2.0, CDbl(Valor("SELECT Cantidad FROM tbldetallecostostk WHERE idcosto=1 AND idproceso=1 AND porcentaje=50")))
+    End Sub
+
+    <Fact>
+    Public Sub ProrrateoNoPasaDelCienPorCiento()
+        DatosProrrateo()
+        Ejecuta("INSERT INTO tbldetallecostostk (idcosto, idproceso, porcentaje, idconcepto, Cantidad, Factor) VALUES (1, 1, 70, 1, 2, 0)")
+        Dim aviso = ""
+        Menu("M44005_Click_1", "FrmCos04",
+            Function(f)
+                CType(Busca(f, "cmbproceso"), ComboBox).SelectedIndex = 1
+                Texto(f, "txtPorcent", "40")
+                Boton(f, "tstAnalizar")
+                aviso = Busca(f, "txtPorcent").Text
+                Return True
+            End Function)
+
+        ' 70 + 40 passes 100: nothing is saved and the percentage stays to be corrected.
+        Assert.Equal("40", aviso)
+        Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM tbldetallecostostk")))
+    End Sub
 End Class
