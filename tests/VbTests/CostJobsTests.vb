@@ -302,4 +302,42 @@ Public Class CostJobsTests
         Assert.Equal("40", aviso)
         Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM tbldetallecostostk")))
     End Sub
+
+    ''' <summary>The rows (texts of columns A to T) of the first sheet of the workbook the Excel stand-in wrote last since the given moment.</summary>
+    Private Shared Function LibroEscrito(ByVal desde As DateTime) As List(Of String)
+        Dim libro = IO.Directory.GetFiles(IO.Path.GetTempPath(), "Libro*.xlsx").Where(Function(a) IO.File.GetLastWriteTime(a) >= desde).OrderByDescending(Function(a) IO.File.GetLastWriteTime(a)).First()
+        Dim hoja = CType(New Microsoft.Office.Interop.Excel.Application().Workbooks.Open(libro).Worksheets(1), Microsoft.Office.Interop.Excel.Worksheet)
+        Return Enumerable.Range(1, 40).Select(Function(r) String.Join("|", Enumerable.Range(1, 20).Select(Function(c) Convert.ToString(hoja.Cells(r, c).Value)))).ToList()
+    End Function
+
+    <Fact>
+    Public Sub TiemposImproductivosAExcel()
+        PreparaEmpresa("tblCupones", "planea_produccion", "tblActividades", "procesos", "tblConceptos_Improductivos", "tblDepartamentos", "tblcapturaoper", "tbloperarios", "tblcalendario")
+        Ejecuta("INSERT INTO planea_produccion (orden, folio, tipodoc, padre, seccion, seriedoc) VALUES (12, 'A', 'OP', '0', 1, '')")
+        Ejecuta("INSERT INTO tblActividades (codactiv, nomactiv, COSTACTIV) VALUES ('COS', 'Costura', 2)")
+        Ejecuta("INSERT INTO procesos (nombre, clave) VALUES ('Confección', 'CNF')")
+        Ejecuta("INSERT INTO tblDepartamentos (codigo, nombre) VALUES ('MAN', 'Mantenimiento')")
+        Ejecuta("INSERT INTO tblConceptos_Improductivos (codigo, nombre, id_depto) VALUES ('FLZ', 'Falta de luz', 1)")
+        Ejecuta("INSERT INTO tbloperarios (codoper, nomoper) VALUES ('OP1', 'Ana')")
+        Ejecuta("INSERT INTO tblCupones (id, Id_act, Id_docto, Tipo_cupon, Estatus, Id_ConImp, Id_proceso, Min_CI, Cod_barra) VALUES (1, 1, 1, '2', 1, 1, 1, '30', 'CB1')")
+        ' A coupon still open (estatus 0) is left out.
+        Ejecuta("INSERT INTO tblCupones (id, Id_act, Id_docto, Tipo_cupon, Estatus, Id_ConImp, Id_proceso, Min_CI, Cod_barra) VALUES (2, 1, 1, '2', 0, 1, 1, '15', 'CB2')")
+        Ejecuta("INSERT INTO tblcapturaoper (idoperador, cupones, fecha) VALUES (1, 1, '2026-12-08')")
+        Dim antes = DateTime.Now.AddSeconds(-1)
+        Dim grid As DataGridView = Nothing
+        Dim mensajes = Menu("M50235_Click", "FrmRptDsj06",
+            Function(f)
+                CType(Busca(f, "chkOP"), CheckBox).Checked = True
+                Boton(f, "tsbAceptarMovEnl")
+                grid = CType(Busca(f, "DgvReporte"), DataGridView)
+                Return True
+            End Function)
+
+        Assert.Empty(mensajes)
+        Assert.Equal(1, grid.RowCount)
+        Assert.Equal("12A->OP", Celda(grid, 0, "folio"))
+        ' 30 minutes at 2 a minute.
+        Assert.Equal(60.0, CDbl(Celda(grid, 0, "costo")))
+        Assert.Contains(LibroEscrito(antes), Function(r) r.Contains("Falta de luz") AndAlso r.Contains("CB1"))
+    End Sub
 End Class
