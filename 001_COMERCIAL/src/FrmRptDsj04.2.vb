@@ -108,7 +108,7 @@ Partial Class FrmRptDsj04
 
             dtsFolios = iCLSdevuelveDts.DevuelveDTS("top 1 id_doc, folio_doc", "tblBitacora_Cupones",
                                                      "order by id_doc desc")
-            dtFolioFin = dtsFolios.Tables(1)
+            dtFolioFin = dtsFolios.Tables(0)
 
             ' Column 0 is the key, kept in the Id box. Column 1 is the folio the user sees.
             txtFolioIniId.Text = dtFolios(0)(0).ToString
@@ -154,7 +154,7 @@ Partial Class FrmRptDsj04
 
                 dtsUsuarios = iCLSdevuelveDts.DevuelveDTS("top 1 iduser, ALLTRIM(nombre) as nombre", "tbl00001tk",
                                                              "order by iduser desc")
-                dtUsuariosFin = dtsUsuarios.Tables(1)
+                dtUsuariosFin = dtsUsuarios.Tables(0)
             Else
                 dtsUsuarios = iCLSdevuelveDts.DevuelveDTS("top 1 iduser, RTRIM(LTRIM(ISNULL(nombre, ''))) as nombre", "tbl00001tk",
                                                          "order by iduser asc")
@@ -162,7 +162,7 @@ Partial Class FrmRptDsj04
 
                 dtsUsuarios = iCLSdevuelveDts.DevuelveDTS("top 1 iduser, RTRIM(LTRIM(ISNULL(nombre, ''))) as nombre", "tbl00001tk",
                                                              "order by iduser desc")
-                dtUsuariosFin = dtsUsuarios.Tables(1)
+                dtUsuariosFin = dtsUsuarios.Tables(0)
             End If
 
             ' This must run before any other query on the company data, or that query would use
@@ -191,7 +191,7 @@ Partial Class FrmRptDsj04
             dt = dts.Tables(0)
 
             dts = iCLSdevuelveDts.DevuelveDTS("top 1 tipo, Abrevia", "tblEtiqueta", "order by tipo desc")
-            dtFin = dts.Tables(1)
+            dtFin = dts.Tables(0)
 
             txtTipoIniId.Text = dt(0)(0).ToString
             txtTipoIni.Text = dt(0)(1).ToString

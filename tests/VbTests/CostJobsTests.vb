@@ -49,7 +49,15 @@ Public Class CostJobsTests
         Odb.GetField("iDecimalesUnidades").SetValue(Nothing, 2)
         Odb.GetField("iDecimalesCostos").SetValue(Nothing, 2)
         Odb.GetMethod("CreaConnection").Invoke(Nothing, {empresa, "LORLEREL I COMERCIAL"})
+        Principal().PRutaEmpresa = empresa
     End Sub
+
+    ''' <summary>The main window the program runs: the default instance (My.Forms) that the screens read the company from.</summary>
+    Private Shared Function Principal() As COMERCIAL.FrmPrincipal
+        Dim todas = System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Static Or System.Reflection.BindingFlags.Instance
+        Dim formas As Object = Programa.GetType("My.MyProject").GetProperty("Forms", todas).GetValue(Nothing)
+        Return CType(formas.GetType.GetProperty("FrmPrincipal", todas).GetValue(formas), COMERCIAL.FrmPrincipal)
+    End Function
 
     Private Shared Function Busca(ByVal padre As Control, ByVal nombre As String) As Control
         Dim hallados = padre.Controls.Find(nombre, True)
@@ -101,7 +109,7 @@ Public Class CostJobsTests
     ''' </summary>
     Private Shared Function Menu(ByVal manejador As String, ByVal nombreForma As String, ByVal ParamArray pasos() As Func(Of Form, Boolean)) As List(Of String)
         Dim mensajes As New List(Of String)
-        Dim principal = CType(Activator.CreateInstance(Programa.GetType("COMERCIAL.FrmPrincipal")), Form)
+        Dim principal As Form = CostJobsTests.Principal()
         Dim ancla As New Control
         ancla.CreateControl()
         Dim reloj As New Timer With {.Interval = 300}
@@ -324,20 +332,68 @@ Public Class CostJobsTests
         Ejecuta("INSERT INTO tblCupones (id, Id_act, Id_docto, Tipo_cupon, Estatus, Id_ConImp, Id_proceso, Min_CI, Cod_barra) VALUES (2, 1, 1, '2', 0, 1, 1, '15', 'CB2')")
         Ejecuta("INSERT INTO tblcapturaoper (idoperador, cupones, fecha) VALUES (1, 1, '2026-12-08')")
         Dim antes = DateTime.Now.AddSeconds(-1)
-        Dim grid As DataGridView = Nothing
+        Dim filas As New List(Of String)
         Dim mensajes = Menu("M50235_Click", "FrmRptDsj06",
             Function(f)
                 CType(Busca(f, "chkOP"), CheckBox).Checked = True
                 Boton(f, "tsbAceptarMovEnl")
-                grid = CType(Busca(f, "DgvReporte"), DataGridView)
+                Dim grid = CType(Busca(f, "DgvReporte"), DataGridView)
+                For i = 0 To grid.RowCount - 1
+                    filas.Add(Celda(grid, i, "folio") & "|" & CDbl(Celda(grid, i, "costo")))
+                Next
                 Return True
             End Function)
 
         Assert.Empty(mensajes)
-        Assert.Equal(1, grid.RowCount)
-        Assert.Equal("12A->OP", Celda(grid, 0, "folio"))
         ' 30 minutes at 2 a minute.
-        Assert.Equal(60.0, CDbl(Celda(grid, 0, "costo")))
+        Assert.Equal({"12A->OP|60"}, filas)
         Assert.Contains(LibroEscrito(antes), Function(r) r.Contains("Falta de luz") AndAlso r.Contains("CB1"))
+    End Sub
+
+    ''' <summary>A user of the program in CompacWAdmin.tbl00001tk; returns its iduser.</summary>
+    Private Function Usuario(ByVal nombre As String) As Integer
+        Using con As New System.Data.SqlClient.SqlConnection("Data Source=" & Instancia & ";Initial Catalog=CompacWAdmin;User Id=sa;Password=Prueba.01")
+            con.Open()
+            Try
+                Using cmd As New System.Data.SqlClient.SqlCommand(New System.Resources.ResourceManager("COMERCIAL.Resources", Programa).GetString("tbl00001tkC"), con)
+                    cmd.ExecuteNonQuery()
+                End Using
+            Catch ex As System.Data.SqlClient.SqlException
+                ' made by an earlier test
+            End Try
+            Using cmd As New System.Data.SqlClient.SqlCommand("INSERT INTO tbl00001tk (nombre, paterno, clave, acceso) VALUES ('" & nombre & "', 'Ruiz', 'x', 0); SELECT MAX(iduser) FROM tbl00001tk WHERE nombre='" & nombre & "'", con)
+                Return CInt(cmd.ExecuteScalar())
+            End Using
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub BitacoraDeCuponesPorOrdenAExcel()
+        PreparaEmpresa("tblBitacora_Cupones", "tblActividades", "procesos", "tblEtiqueta", "tblcalendario")
+        Dim nombre = "U" & empresa
+        Dim idUsuario = Usuario(nombre)
+        Ejecuta("INSERT INTO tblActividades (codactiv, nomactiv) VALUES ('COS', 'Costura')")
+        Ejecuta("INSERT INTO procesos (nombre, clave) VALUES ('Confección', 'CNF')")
+        Ejecuta("INSERT INTO tblEtiqueta (tipo, Abrevia, Descrip) VALUES ('1', 'D', 'Destajo')")
+        Ejecuta("INSERT INTO tblBitacora_Cupones (id_doc, folio_doc, id, id_usuario, cod_barra, concepto, fecha, id_activ, id_proceso, tipo_cupon) VALUES (1, 12, 1, " & idUsuario & ", 'CB1', 'Captura', '2026-12-08', 1, 1, '1')")
+        Ejecuta("INSERT INTO tblBitacora_Cupones (id_doc, folio_doc, id, id_usuario, cod_barra, concepto, fecha, id_activ, id_proceso, tipo_cupon) VALUES (2, 13, 2, " & idUsuario & ", 'CB2', 'Captura', '2026-12-09', 1, 1, '1')")
+        Dim antes = DateTime.Now.AddSeconds(-1)
+        Dim filas As New List(Of String)
+        Dim mensajes = Menu("M50025_Click", "FrmRptDsj04",
+            Function(f)
+                CType(Busca(f, "chkOP"), CheckBox).Checked = True
+                ' The range loaded runs from the first order to the last; the report asks for the first.
+                Texto(f, "txtFolioFinId", Busca(f, "txtFolioIniId").Text)
+                Boton(f, "tsbAceptarMovEnl")
+                Dim grid = CType(Busca(f, "DgvReporte"), DataGridView)
+                For i = 0 To grid.RowCount - 1
+                    filas.Add(Celda(grid, i, "nombre") & "|" & Celda(grid, i, "ticket") & "|" & Celda(grid, i, "abreviacion"))
+                Next
+                Return True
+            End Function)
+
+        Assert.Empty(mensajes)
+        Assert.Equal({nombre & " Ruiz|CB1|D"}, filas)
+        Assert.Contains(LibroEscrito(antes), Function(r) r.Contains("CB1") AndAlso r.Contains("Costura"))
     End Sub
 End Class
