@@ -35,10 +35,10 @@ Partial Public Class frmCos09
             If recibetb.Rows.Count > 0 Then
                 For i As Integer = 0 To recibetb.Rows.Count - 1
                     cmbAbrir1.Items.Add(recibetb(i)(0).ToString().Trim())
-                    cmbAbrir2.Items.Add(recibetb(i)(1).ToString().Trim())
+                    cmbAbrir2.Items.Add(recibetb(i)(0).ToString().Trim())
                 Next
                 cmbAbrir1.Text = recibetb(0)(0).ToString().Trim()
-                cmbAbrir2.Text = recibetb(0)(1).ToString().Trim()
+                cmbAbrir2.Text = recibetb(0)(0).ToString().Trim()
             End If
 
         Catch ex As Exception

@@ -396,4 +396,54 @@ Public Class CostJobsTests
         Assert.Equal({nombre & " Ruiz|CB1|D"}, filas)
         Assert.Contains(LibroEscrito(antes), Function(r) r.Contains("CB1") AndAlso r.Contains("Costura"))
     End Sub
+
+    ''' <summary>Order 12A open with a cost line of 5; the product's latest historic cost is 7.25.</summary>
+    Private Sub DatosCierre(ByVal cerrada As Integer)
+        PreparaEmpresa("planea_produccion", "tblmovcostos")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO) VALUES (1, 'P1', 'Playera')")
+        Ejecuta("INSERT INTO admCostosHistoricos (CCOSTOH, CFECHACOSTOH, CIDALMACEN, CIDPRODUCTO) VALUES (7.25, '2026-12-05', 0, 1)")
+        Ejecuta("INSERT INTO planea_produccion (orden, folio, tipodoc, padre, seccion, idprodu01, seriedoc, bcierrecos, ent_prod) VALUES (12, 'A', 'OP', '0', 1, 1, '', " & cerrada & ", 10)")
+        Ejecuta("INSERT INTO tblmovcostos (ordprod, costo, idprodu01, cantidad, fecha, tipo) VALUES ('12A->OP', 5, 1, 4, '2026-12-07', 'MP')")
+    End Sub
+
+    <Fact>
+    Public Sub TerminarOrdenSinRecosteo()
+        DatosCierre(0)
+        Dim hecho = False
+        Dim mensajes = Menu("M44008_Click", "frmCos09",
+            Function(f)
+                Busca(f, "cmbFolioInicio").Text = "12A->OP"
+                Busca(f, "cmbFolioFin").Text = "12A->OP"
+                CType(Busca(f, "btnTerminar"), Button).PerformClick()
+                hecho = True
+                Return True
+            End Function)
+
+        Assert.True(hecho)
+        Assert.Contains(mensajes, Function(m) m.Contains("satisfactoria"))
+        Assert.Equal(1.0, CDbl(Valor("SELECT bcierrecos FROM planea_produccion WHERE orden=12")))
+        ' Terminating does not recost: the line keeps its cost.
+        Assert.Equal(5.0, CDbl(Valor("SELECT costo FROM tblmovcostos WHERE ordprod='12A->OP'")))
+    End Sub
+
+    <Fact>
+    Public Sub ReabrirOrdenCerrada()
+        DatosCierre(1)
+        Dim abiertas = -1
+        Dim mensajes = Menu("M44008_Click", "frmCos09",
+            Function(f)
+                CType(Busca(f, "btnActivar"), Button).PerformClick()
+                Return True
+            End Function,
+            Function(f)
+                CType(Busca(f, "Button1"), Button).PerformClick()
+                abiertas = CType(Busca(f, "cmbFolioInicio"), ComboBox).Items.Count
+                Return True
+            End Function)
+
+        Assert.Empty(mensajes)
+        Assert.Equal(0.0, CDbl(Valor("SELECT bcierrecos FROM planea_produccion WHERE orden=12")))
+        ' The reopened order is offered again for closing.
+        Assert.Equal(1, abiertas)
+    End Sub
 End Class
