@@ -115,11 +115,11 @@ Partial Public Class FrmRptDsj01
                 columna = 5
                 ' A header row is written whenever this row's group value differs from the last
                 ' one kept, so each group starts with its own column titles.
-                If value0 <> DgvReporte.Item(3, j).Value Then
-                    For k As Integer = 4 To DgvReporte.ColumnCount - 1
-                        Hoja.Cells(renglon, k + 1) = DgvReporte.Columns(k + 3).HeaderText
+                If value0 <> DgvReporte.Item(0, j).Value Then
+                    For k As Integer = 4 To DgvReporte.ColumnCount + 2
+                        Hoja.Cells(renglon, k + 1) = DgvReporte.Columns(k - 4).HeaderText
                     Next
-                    value0 = DgvReporte.Item(2, j).Value
+                    value0 = DgvReporte.Item(0, j).Value
                     ' Moves past the header row and leaves one empty row before the group's data.
                     renglon = renglon + 2
                 End If

@@ -446,4 +446,41 @@ Public Class CostJobsTests
         ' The reopened order is offered again for closing.
         Assert.Equal(1, abiertas)
     End Sub
+
+    <Fact>
+    Public Sub NominaGeneralDeDestajoAExcel()
+        PreparaEmpresa("tbloperarios", "tblcapturaoper", "tblCupones", "tblActividades", "tblasignacion", "moldes", "procesos", "planea_produccion")
+        Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO) VALUES (2, 'PED', 'Pedido')")
+        Ejecuta("INSERT INTO tbloperarios (codoper, nomoper) VALUES ('OP1', 'Ana')")
+        Ejecuta("INSERT INTO tbloperarios (codoper, nomoper) VALUES ('OP2', 'Beto')")
+        Ejecuta("INSERT INTO tblActividades (codactiv, nomactiv, COSTACTIV) VALUES ('COS', 'Costura', 2.5)")
+        Ejecuta("INSERT INTO procesos (nombre, clave) VALUES ('Confección', 'CST')")
+        Ejecuta("INSERT INTO moldes (Codigo_M, nombre, proceso) VALUES ('M1', 'Molde', 'CST')")
+        Ejecuta("INSERT INTO tblasignacion (idmolde, idactivida, IDPRODU01) VALUES (1, 1, 1)")
+        Ejecuta("INSERT INTO tblCupones (id, Id_prod, Id_act, Id_docto, Num_piezas, Tipo_cupon) VALUES (1, 1, 1, 1, 10, '1')")
+        Ejecuta("INSERT INTO tblCupones (id, Id_prod, Id_act, Id_docto, Num_piezas, Tipo_cupon) VALUES (2, 1, 1, 1, 5, '1')")
+        Ejecuta("INSERT INTO tblCupones (id, Id_prod, Id_act, Id_docto, Num_piezas, Tipo_cupon) VALUES (3, 1, 1, 1, 8, '1')")
+        Ejecuta("INSERT INTO tblcapturaoper (idoperador, cupones, fecha) VALUES (1, 1, '2026-12-08')")
+        Ejecuta("INSERT INTO tblcapturaoper (idoperador, cupones, fecha) VALUES (1, 2, '2026-12-09')")
+        Ejecuta("INSERT INTO tblcapturaoper (idoperador, cupones, fecha) VALUES (2, 3, '2026-12-09')")
+        Dim antes = DateTime.Now.AddSeconds(-1)
+        Dim filas As New List(Of String)
+        Dim mensajes = Menu("M50231_Click", "FrmRptDsj01",
+            Function(f)
+                CType(Busca(f, "chkOperario"), CheckBox).Checked = True
+                Boton(f, "tsbAceptarMovEnl")
+                Dim grid = CType(Busca(f, "DgvReporte"), DataGridView)
+                For i = 0 To grid.RowCount - 1
+                    filas.Add(Celda(grid, i, "codoper") & "|" & CDbl(Celda(grid, i, "unidades")) & "|" & CDbl(Celda(grid, i, "Pago")))
+                Next
+                Return True
+            End Function)
+
+        Assert.Empty(mensajes)
+        ' Pieces times the activity's 2.50, summed per operator.
+        Assert.Equal({"OP1|15|37.5", "OP2|8|20"}, filas)
+        Dim libro = LibroEscrito(antes)
+        Assert.Contains(libro, Function(r) r.Contains("Código del Operario|Nombre del Operario|Unidades"))
+        Assert.Contains(libro, Function(r) r.Contains("OP1|Ana|15"))
+    End Sub
 End Class
