@@ -447,9 +447,11 @@ Public Class CostJobsTests
         Assert.Equal(1, abiertas)
     End Sub
 
-    <Fact>
-    Public Sub NominaGeneralDeDestajoAExcel()
+    ''' <summary>Two operators: Ana with coupons of 10 and 5 pieces of order 12A, Beto with one of 8; the activity pays 2.50 a piece.</summary>
+    Private Sub DatosNomina()
         PreparaEmpresa("tbloperarios", "tblcapturaoper", "tblCupones", "tblActividades", "tblasignacion", "moldes", "procesos", "planea_produccion")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO) VALUES (1, 'P1', 'Playera')")
+        Ejecuta("INSERT INTO planea_produccion (orden, folio, tipodoc, padre, seccion, idprodu01, seriedoc) VALUES (12, 'A', 'OP', '0', 1, 1, '')")
         Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO) VALUES (2, 'PED', 'Pedido')")
         Ejecuta("INSERT INTO tbloperarios (codoper, nomoper) VALUES ('OP1', 'Ana')")
         Ejecuta("INSERT INTO tbloperarios (codoper, nomoper) VALUES ('OP2', 'Beto')")
@@ -463,6 +465,11 @@ Public Class CostJobsTests
         Ejecuta("INSERT INTO tblcapturaoper (idoperador, cupones, fecha) VALUES (1, 1, '2026-12-08')")
         Ejecuta("INSERT INTO tblcapturaoper (idoperador, cupones, fecha) VALUES (1, 2, '2026-12-09')")
         Ejecuta("INSERT INTO tblcapturaoper (idoperador, cupones, fecha) VALUES (2, 3, '2026-12-09')")
+    End Sub
+
+    <Fact>
+    Public Sub NominaGeneralDeDestajoAExcel()
+        DatosNomina()
         Dim antes = DateTime.Now.AddSeconds(-1)
         Dim filas As New List(Of String)
         Dim mensajes = Menu("M50231_Click", "FrmRptDsj01",
@@ -482,5 +489,29 @@ Public Class CostJobsTests
         Dim libro = LibroEscrito(antes)
         Assert.Contains(libro, Function(r) r.Contains("Código del Operario|Nombre del Operario|Unidades"))
         Assert.Contains(libro, Function(r) r.Contains("OP1|Ana|15"))
+    End Sub
+
+    <Fact>
+    Public Sub NominaPorOperarioAExcel()
+        DatosNomina()
+        Dim antes = DateTime.Now.AddSeconds(-1)
+        Dim filas As New List(Of String)
+        Dim mensajes = Menu("M50232_Click", "FrmRptDsj01",
+            Function(f)
+                CType(Busca(f, "chkOperario"), CheckBox).Checked = True
+                ' Only Ana: the range ends at the first operator.
+                Texto(f, "txtOperarioFinId", Busca(f, "txtOperarioIniId").Text)
+                Boton(f, "tsbAceptarMovEnl")
+                Dim grid = CType(Busca(f, "DgvReporte"), DataGridView)
+                For i = 0 To grid.RowCount - 1
+                    filas.Add(Celda(grid, i, "codoper") & "|" & Celda(grid, i, "OP") & "|" & CDbl(Celda(grid, i, "unidades")) & "|" & CDbl(Celda(grid, i, "Pago")))
+                Next
+                Return True
+            End Function)
+
+        Assert.Empty(mensajes)
+        ' One line per capture day.
+        Assert.Equal({"OP1|12A->OP|10|25", "OP1|12A->OP|5|12.5"}, filas.OrderBy(Function(r) r))
+        Assert.Contains(LibroEscrito(antes), Function(r) r.Contains("Costura|OP1|Ana|12A->OP|10"))
     End Sub
 End Class
