@@ -249,12 +249,12 @@ Partial Public Class ClsFuncionesTK
                 End If
 
                 Dim precio As Double
+                If (dtMatPrima.Rows(nLinea)("CostoMC") = "") Then
+                    precio = 0
+                Else
+                    precio = dtMatPrima.Rows(nLinea)("CostoMC")
+                End If
                 If (cosiguiente <> "NULL") Then
-                    If (dtMatPrima.Rows(nLinea)("CostoMC") = "") Then
-                        precio = 0
-                    Else
-                        precio = dtMatPrima.Rows(nLinea)("CostoMC")
-                    End If
 
 
                     dtMatPrima.Rows(nLinea)("imporMC") = FormatNumber(CDbl(dtMatPrima.Rows(nLinea)("factoMC")) * cosiguiente * precio, ndecimal, TriState.True, TriState.False, TriState.True)

@@ -26,8 +26,8 @@ Partial Public Class ClsFuncionesTK
     Public Function buscaelementodt(ByRef dtMp As DataTable, ByVal codigo$, ByRef valor#, ByRef pos As Integer) As Double
         Dim resultado As Double = 0
         For i = 0 To dtMp.Rows.Count - 1
-            If dtMp(i)("Codigo") = codigo Then
-                valor += dtMp(i)("Cantidad")
+            If dtMp(i)(0) = codigo Then
+                valor += dtMp(i)(2)
                 resultado = 1
                 pos = i
                 ' Only the first matching row counts; later duplicates of the code are ignored.
