@@ -60,9 +60,8 @@ Partial Public Class FrmCos01
 
             DgvComponentes.DataSource = dtcomponet
 
-            ' This relies on the component table having at least 22 columns in a fixed order.
-            ' Otherwise the call throws and the error is shown as a message.
-            DgvComponentes.Columns(21).Visible = False
+            ' The process key that Costos adds to the component table stays hidden.
+            DgvComponentes.Columns("proceso").Visible = False
 
             dgvMateriaPrima.DataSource = dtMatPrim
             dgvEmpaque.DataSource = dtEmpaque

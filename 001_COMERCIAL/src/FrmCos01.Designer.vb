@@ -1665,33 +1665,33 @@ Partial Class FrmCos01
         'cProceso
         '
         Me.cProceso.HeaderText = "Proceso"
-        Me.cProceso.Name = "cProceso"
+        Me.cProceso.Name = "cve_proceso"
         Me.cProceso.ReadOnly = True
         '
         'cMO
         '
         Me.cMO.HeaderText = "Mano de Obra"
-        Me.cMO.Name = "cMO"
+        Me.cMO.Name = "cc_costo"
         Me.cMO.ReadOnly = True
         '
         'Column6
         '
         Me.Column6.HeaderText = "Idmolde"
-        Me.Column6.Name = "Column6"
+        Me.Column6.Name = "Id_molde"
         Me.Column6.ReadOnly = True
         Me.Column6.Width = 140
         '
         'Column7
         '
         Me.Column7.HeaderText = "IdProd"
-        Me.Column7.Name = "Column7"
+        Me.Column7.Name = "Idprodu01"
         Me.Column7.ReadOnly = True
         Me.Column7.Width = 109
         '
         'Column8
         '
         Me.Column8.HeaderText = "ToltalHrs"
-        Me.Column8.Name = "Column8"
+        Me.Column8.Name = "cc_maquinas"
         Me.Column8.ReadOnly = True
         Me.Column8.Width = 140
         '
