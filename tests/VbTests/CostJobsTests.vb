@@ -515,8 +515,8 @@ Public Class CostJobsTests
         Assert.Contains(LibroEscrito(antes), Function(r) r.Contains("Costura|OP1|Ana|12A->OP|10"))
     End Sub
 
-    <Fact>
-    Public Sub SimuladorDeCostoPorEstructura()
+    ''' <summary>A cap made of 2.5 of resin, the resin at a standard cost of 4.</summary>
+    Private Sub DatosSimulador()
         PreparaEmpresa("tblconceptostk", "procesos", "planea_produccion", "tblcostosgraltk", "tbldetallecostostk", "tblcostunidmtks", "moldes", "moldes_maquina", "grupos", "tblturnos", "tblcostosetks", "tblsegcostoetks", "unidad_conversion")
         Ejecuta(TablaConceptos)
         Ejecuta("CREATE TABLE estruc_producto (padre varchar(255), codigo varchar(255), producto varchar(255), idprodu01 int, id_molde int, nombre varchar(255), lineas int, rh float, comp_mt varchar(255), unidad float, cantidad float, proceso varchar(255), n_optimo float, peso_u float, peso_c float, rango float, RetirarMP float, formula varchar(255), clasifi_presi bit)")
@@ -528,9 +528,11 @@ Public Class CostJobsTests
         Ejecuta("INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, id_molde, lineas, rh, proceso, comp_mt, cantidad, n_optimo, unidad, peso_u, peso_c, rango, RetirarMP, clasifi_presi) VALUES ('0', '1', '11', 1, 0, 1, 0, 'INY', '1', 1, 1, 1, 0, 0, 0, 0, 0), ('1', '2', '11', 2, 0, 1, 0, 'INY', '3', 2.5, 1, 1, 0, 0, 0, 0, 1)")
         ' The resin's standard cost as M44002 keeps it.
         Ejecuta("INSERT INTO tblcostosetks (Cidprodu01, Fechacos, costo, idmoneda) VALUES (2, '2026-12-01', 4, 1)")
-        Dim materias As New List(Of String)
-        Dim directo = ""
-        Dim mensajes = Menu("M44001_Click_1", "FrmCos01",
+    End Sub
+
+    ''' <summary>M44001's steps: the cap's code, 100 to make, Calcular.</summary>
+    Private Shared Function Simula(ByVal despues As Func(Of Form, Boolean)) As Func(Of Form, Boolean)()
+        Return {
             Function(f)
                 Texto(f, "txtCodigoP", "TAPA")
                 Busca(f, "txtCodigoP").Focus()
@@ -543,13 +545,24 @@ Public Class CostJobsTests
             Function(f)
                 Texto(f, "txtCantidad", "100")
                 Boton(f, "TsbCalcular")
+                Return despues(f)
+            End Function}
+    End Function
+
+    <Fact>
+    Public Sub SimuladorDeCostoPorEstructura()
+        DatosSimulador()
+        Dim materias As New List(Of String)
+        Dim directo = ""
+        Dim mensajes = Menu("M44001_Click_1", "FrmCos01", Simula(
+            Function(f)
                 Dim grid = CType(Busca(f, "dgvMateriaPrima"), DataGridView)
                 For i = 0 To grid.RowCount - 1
                     materias.Add(String.Join("|", grid.Rows(i).Cells.Cast(Of DataGridViewCell).Select(Function(c) Convert.ToString(c.Value))))
                 Next
                 directo = Busca(f, "txtCostoDir").Text
                 Return True
-            End Function)
+            End Function))
 
         Assert.Empty(mensajes)
         ' 2.5 of resin a cap for 100 caps, at the resin's standard cost of 4.
