@@ -120,7 +120,7 @@ Public Class FrmCos03
     Private Sub DgvCostos_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DgvCostos.SelectionChanged
         Dim tipo As String
         Try
-            If DgvCostos.Rows.Count > 0 Then
+            If DgvCostos.CurrentRow IsNot Nothing Then
                 ' Cells are read by index in designer column order: 0 code, 1 description, 2 unit
                 ' name, 3 amount, 4 tipo. Reordering the columns breaks these reads.
                 txtCodigoP.Text = DgvCostos.Item(0, DgvCostos.CurrentRow.Index).Value.ToString.Trim

@@ -569,4 +569,25 @@ Public Class CostJobsTests
         Assert.Equal({"RESINA|Resina PP|250.00|pz|4.00|1000.00"}, materias)
         Assert.Equal("1,000.00", directo)
     End Sub
+
+    <Fact>
+    Public Sub MontoAIndirectoNoRepiteElCodigo()
+        PreparaEmpresa("tblcostosgraltk", "tblcostunidmtks", "procesos")
+        Ejecuta("INSERT INTO tblcostunidmtks (codi, nombre, cantidadhr) VALUES ('U004', 'Mensual', 192)")
+        Ejecuta("INSERT INTO tblcostosgraltk (Codcosto, Nomcosto, Montocosto, Tipo, Estado, idunidad) VALUES ('REN', 'Renta', 19200, 'M', 0, 1)")
+        Dim mensajes = Menu("M44004_Click_1", "FrmCos03",
+            Function(f)
+                ' Nuevo, then a second cost under the code already in use.
+                Boton(f, "tstFormula")
+                Texto(f, "txtCodigoP", "REN")
+                Texto(f, "txtNombreP", "Renta de bodega")
+                Texto(f, "txtMonto", "500")
+                Boton(f, "tstAnalizar")
+                Return True
+            End Function)
+
+        Assert.Empty(mensajes)
+        Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM tblcostosgraltk WHERE Codcosto='REN'")))
+        Assert.Equal(19200.0, CDbl(Valor("SELECT Montocosto FROM tblcostosgraltk WHERE Codcosto='REN'")))
+    End Sub
 End Class
