@@ -162,12 +162,13 @@ Namespace COMERCIAL
         ''' Returns 0 on success or the SDK error code. Steps run in order: take the next folio,
         ''' copy it into the document and the key, save each line, stopping at the first non-zero
         ''' result, and post the document only when every line saved. Any other failure shows the
-        ''' message and calls f_Termina(0).
+        ''' message and calls f_Termina(0). Only a new document (type 1) is saved; one read back
+        ''' (type 0) answers FUNCION_NO_ADMITE_PARAMETROS.
         ''' </summary>
         Public Function grabar() As Integer
             Try
                 grabar = 0
-                If Me.type = 0 Then
+                If Me.type = 1 Then
                     grabar = SDK_ADMW.fSiguienteFolio(Me.lCodConcepto, Me.lSerie, Me.lFolio)
                     ' On this early exit lError is not updated, so getMessage still reports the
                     ' previous code.
