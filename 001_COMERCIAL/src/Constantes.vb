@@ -51,6 +51,26 @@ Public Enum WS_SERVICIO
 End Enum
 
 ''' <summary>
+''' Flags that FrmVts11 hands to ClsFuncionesSDK.documentoAltonivel for a postdated invoice: a charge
+''' to the customer, still to be received, with no reception document and no date prompt.
+''' </summary>
+Public Enum IDMA_C_Cargos_Abonos As Byte
+    CARGO = 1
+End Enum
+
+Public Enum IDMA_C_PorRecibir As Byte
+    SI_POR_RECIBIR = 1
+End Enum
+
+Public Enum DOC_GenerarRecepcion As Byte
+    NO = 0
+End Enum
+
+Public Enum IDMA_C_PreguntarFechaMovimientos As Byte
+    NO = 0
+End Enum
+
+''' <summary>
 ''' The estatus argument of DevuelveDTS under the names some callers use.
 ''' </summary>
 Public Enum OpcionOrder As Byte
