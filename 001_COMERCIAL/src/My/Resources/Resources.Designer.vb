@@ -3578,17 +3578,15 @@ Namespace My.Resources
             End Get
         End Property
 
-        Friend ReadOnly Property ident_01() As System.Drawing.Bitmap
+        Friend ReadOnly Property ident_01() As String
             Get
-                Dim obj As Object = ResourceManager.GetObject("ident_01", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return ResourceManager.GetString("ident_01", resourceCulture)
             End Get
         End Property
 
-        Friend ReadOnly Property ident_02() As System.Drawing.Bitmap
+        Friend ReadOnly Property ident_02() As String
             Get
-                Dim obj As Object = ResourceManager.GetObject("ident_02", resourceCulture)
-                Return CType(obj,System.Drawing.Bitmap)
+                Return ResourceManager.GetString("ident_02", resourceCulture)
             End Get
         End Property
 
