@@ -154,7 +154,7 @@ Partial Public Class FrmVts03
                             If dtrFila.RowState = DataRowState.Added Then
                                 ICLSManttoTablas.operacion("INSERT INTO LOG_ENTREGAS_PARCIALES (IDDOC, IDMOV, FPEDIDO, CODIGOC, NOMBREC, FECHAANT, FECHANUE, CANTIDAD, LOGACT, PRECIOANT, PRECIONVO, OBSERVA, embarque, cantidadr, fechar) value(" & CIDDOCUM04 & "," & CIDMOVIM04 & "," & FPEDIDO & ",'" & CODIGOC & "','" & nombre & "',{^" & FECHAANT.ToString("yyyy/MM/dd") & "},{^" & FECHANUE.ToString("yyyy/MM/dd") & "}," & strCantidad & ",{^" & fechaAuxiliar.ToString("yyyy/MM/dd HH:mm:ss") & "}," & PRECIOANT & "," & PRECIONVO & ", '" & OBSERVA & "', 0," & cantidadr & ",{^" & dteFechaR.ToString("yyyy/MM/dd") & "})")
 
-                                ICLSManttoTablas.mtoSeguimientoLog(FPEDIDO, 46, Modulo.Comercial)
+                                ICLSManttoTablas.mtoSeguimientoLog(FPEDIDO, 46, eTipoBase.Comercial)
                                 ICLSManttoTablas.operacion("UPDATE MGW10010 SET cimporte02 = 1 WHERE CIDMOVIM01 = " & idMovimG)
                             End If
 

@@ -7,7 +7,11 @@ Partial Public Class FrmVts04
     Inherits System.Windows.Forms.Form
 
 #Region "Declaración de variables de procesamiento"
-
+    ' The estatus argument of DevuelveDTS for the order-state and planning queries (DevuelveDTS does
+    ' not read it), and the row count under which no line is selected.
+    Const BaseIntelisis As Byte = 0
+    Const BasePtp As Byte = 0
+    Const carentonula As Integer = 0
 #End Region
 
 #Region "Manda llamar al formulario de consulta de folios"

@@ -57,7 +57,7 @@ Partial Public Class FrmVts04
                     FactConv = ICLSDevuelveDts.DevuelveValor("FactConv", "unidad_conversion", "where cidprodu01=" & IDPRODU01, "I")
                     If Cimporte02 = 1 Then
                         If COMP_MT = "1" Or COMP_MT = "2" Then
-                            Dim Filtro As String = ICLSLlenaControl.ElaboraFiltro(FrmVts01.ICLSLlenaControl.TX_NumItems(FrmVts01.GrdAlmacen), "Ccodigoa01", "'", "")
+                            Dim Filtro As String = ICLSLlenaControl.ElaboraFiltro(0, "Ccodigoa01", "'", "")
                             If Filtro = "0" Or Filtro = "" Then
                                 Dim Where As String = ICLSLlenaControl.obtieneCampos("cidalmacen", "MGW10003", "WHERE cidalmacen > 0")
                                 Filtro = ICLSLlenaControl.ElaboraFiltro("0", "cidalmacen", "", Where)

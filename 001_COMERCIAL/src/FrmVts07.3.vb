@@ -164,6 +164,21 @@ Partial Public Class FrmVts07
 
     End Sub
 
+    ''' <summary>
+    ''' Written from its caller, Load, which passes the form's name. The form opens only through the
+    ''' menu items that the user's permissions leave visible (CLSConfiguraControl.configuraMenu),
+    ''' so no further access state is read for it.
+    ''' </summary>
+    Private Sub ObtenerEstadoAcceso(ByVal nombreForm As String)
+    End Sub
+
+    ''' <summary>
+    ''' Written from its caller, llenarTablas: the queries take opc and the system type, which Load
+    ''' sets before it starts the worker, so nothing more is handed to the worker.
+    ''' </summary>
+    Private Sub RecibeParámetros()
+    End Sub
+
     Private Sub tstSalir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbSalir.Click
         Me.BackgroundWorker1.Dispose()
         Me.Dispose()

@@ -68,7 +68,7 @@ Partial Public Class FrmVts07
             End If
             cmbAgente.SelectedValue = txtIdAg.Text
             txtSub.Text = FormatNumber(Total, decPrecio, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)
-            txtIva.Text = FormatNumber(Total * 0.16, NDECIMALESMOSTRAR, TriState.True, TriState.True, TriState.True)
+            txtIva.Text = FormatNumber(Total * 0.16, decPrecio, TriState.True, TriState.True, TriState.True)
             txtTotal.Text = FormatNumber(CDbl(txtSub.Text) + CDbl(txtIva.Text), decPrecio, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)
         Catch ex As Exception
             MessageBox.Show(ex.Message)

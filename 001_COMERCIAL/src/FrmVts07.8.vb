@@ -57,7 +57,7 @@ Partial Public Class FrmVts07
 
                     ' If the SDK result is anything other than Ok, nothing below runs. No
                     ' quantities change and no message is shown.
-                    If resultado = WsResul.Ok Then
+                    If resultado = WS_SERVICIO.SIN_ERROR Then
                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
                             dts = IClsDevuelveDts.DevuelveDTS("*", "mgw10011 INNER JOIN Mgw10002 ON Mgw10011.cidcatal01 = Mgw10002.cidclien01", "WHERE Mgw10002.ccodigoc01 = '" & Replace(txtCodCli.Text, "'", "''") & "' AND mgw10011.ctipocat01 =1", 0).Tables(0)
                         Else

@@ -7,6 +7,13 @@ Partial Public Class FrmVts11
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
+    ''' Clears the message line before an order is added, as LblInfo_LostFocus does.
+    ''' </summary>
+    Private Sub offFocus()
+        iclsLlenaControl.Mensaje(LblInfo, PictureBox2, "", 9)
+    End Sub
+
+    ''' <summary>
     ''' Loads the lines of the order chosen in CmbOrdPro into DgvEntradas, capping quantities by
     ''' stock when the setting asks for it. It then lists products with no stock and refreshes the
     ''' totals.
