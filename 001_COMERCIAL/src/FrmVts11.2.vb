@@ -7,6 +7,8 @@ Partial Public Class FrmVts11
 
 
     Private Sub FrmVts11_HandleDestroyed(sender As Object, e As System.EventArgs) Handles Me.HandleDestroyed
+        ' Disposing destroys the handle too: disposing again from here recurses.
+        If Disposing Then Return
         MyBase.Dispose()
     End Sub
 
