@@ -6,16 +6,25 @@ Partial Public Class FrmVts03
 
     Private Sub FRMVTS03_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         rutactual = FrmPrincipal.PRutaEmpresa
-        ' Keeps the path up to its last backslash. "C:\Empresas\Demo" gives "C:\Empresas". The
-        ' path must contain a backslash, or Mid gets a negative length.
-        rutatemp = Mid(rutactual, 1, rutactual.LastIndexOf("\"))
+        If sTipoSistema = "AdminPAQ" Then
+            ' Keeps the path up to its last backslash. "C:\Empresas\Demo" gives "C:\Empresas". The
+            ' path must contain a backslash, or Mid gets a negative length.
+            rutatemp = Mid(rutactual, 1, rutactual.LastIndexOf("\"))
+        Else
+            ' The host system's company is a database name, with no folder: as FRMGEN04 does.
+            rutatemp = OdbConnection.StrRutaDatos2
+        End If
         CreaConnection(rutactual, sTipoSistema)
         lblEstado.Text = ""
 
         ICLSConfiguraControl.InicializaForm(Me, "Envíos Parciales de Producto")
 
         ' Number of decimals from the company settings, used to format prices on this form.
-        decim = ICLSDevuelveDts.DevuelveValor(" cdecimal02 ", " mgw10000 ", "", "S")
+        If sTipoSistema = "AdminPAQ" Then
+            decim = ICLSDevuelveDts.DevuelveValor(" cdecimal02 ", " mgw10000 ", "", "S")
+        Else
+            decim = ICLSDevuelveDts.DevuelveValor("CDECIMALESPRECIOVENTA", "admParametros", "", "S")
+        End If
 
         txtDPrecio.Text = FormatNumber(0.0, decim, TriState.True, TriState.UseDefault, TriState.UseDefault)
 
@@ -144,7 +153,7 @@ Partial Public Class FrmVts03
                                          COBSERVA01 = COBSERVA01_x,
                                          CCODIGOC01 = CCODIGOC01_x
 
-            bsPedidos.DataSource = consultaPedidos
+            bsPedidos.DataSource = consultaPedidos.ToList()
             dgvPedidos.DataSource = bsPedidos
 
             If dgvPedidos.Rows.Count > 0 Then
@@ -229,7 +238,7 @@ Partial Public Class FrmVts03
                                             porcentaje = files.Field(Of Object)("cimporte03")
 
 
-            bsDetalles.DataSource = consultaDetalles
+            bsDetalles.DataSource = consultaDetalles.ToList()
             dgvDetallesP.DataSource = bsDetalles
 
             If dgvDetallesP.Rows.Count > 0 Then

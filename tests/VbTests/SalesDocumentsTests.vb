@@ -24,8 +24,16 @@ Public Class SalesDocumentsTests
         For Each tabla As String In tablas
             Ejecuta(New System.Resources.ResourceManager("COMERCIAL.Resources", Odb.Assembly).GetString(tabla))
         Next
+        Principal().PRutaEmpresa = nombre
         Ejecuta("INSERT INTO admParametros (CDECIMALESUNIDADES, CDECIMALESPRECIOVENTA, CDECIMALESTIPOSCAMBIO, CDECIMALESCOSTOS) VALUES (2, 2, 4, 2)")
     End Sub
+
+    ' The main window the program runs (My.Forms' default instance): the forms read the company from it.
+    Private Shared Function Principal() As FrmPrincipal
+        Dim todas As Reflection.BindingFlags = Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static Or Reflection.BindingFlags.Instance
+        Dim formas As Object = Odb.Assembly.GetType("My.MyProject").GetProperty("Forms", todas).GetValue(Nothing)
+        Return CType(formas.GetType.GetProperty("FrmPrincipal", todas).GetValue(formas), FrmPrincipal)
+    End Function
 
     Private Shared Function Conexion() As String
         Return "Data Source=" & Instancia & ";Initial Catalog=" & CStr(Odb.GetField("ruta").GetValue(Nothing)) & ";User Id=sa;Password=Prueba.01"
@@ -82,5 +90,42 @@ Public Class SalesDocumentsTests
         Assert.Equal(7, CInt(lista.Rows(0).Cells(0).Value))
         Assert.Equal("TORTON", CStr(lista.Rows(0).Cells(1).Value))
         Assert.Equal("Facturar", Boton(f, "tsbFactura").Text)
+    End Sub
+    ' M31002 "Envios Parciales de Productos": FrmVts03 lists the open orders (concept 2, state 10) with
+    ' the lines that still have units to ship.
+    <Fact>
+    Public Sub EnviosParciales_ListaPedidosYPartidasPorSurtir()
+        Empresa("VtsParcial", "seguimientoC", "mov_embarqueC", "tblconceptostkC", "listaC", "fecha_clienteC", "log_entregas_parcialesC")
+        Ejecuta("INSERT INTO admClientes (CIDCLIENTEPROVEEDOR, CCODIGOCLIENTE, CRAZONSOCIAL, CESTATUS) VALUES (1, 'C001', 'Cliente A', 1)")
+        Ejecuta("INSERT INTO admUnidadesMedidaPeso (CIDUNIDAD, CNOMBREUNIDAD) VALUES (1, 'PIEZA')")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE) VALUES (1, 'P01', 'Producto 1', 1)")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE) VALUES (2, 'P02', 'Producto 2', 1)")
+        Ejecuta("INSERT INTO admDocumentos (CIDDOCUMENTO, CFOLIO, CIDCONCEPTODOCUMENTO, CIDDOCUMENTODE, CCANCELADO, CUNIDADESPENDIENTES, CIDCLIENTEPROVEEDOR, CRAZONSOCIAL, CFECHA) VALUES (1, 501, 2, 2, 0, 10, 1, 'Cliente A', '20261201')")
+        Ejecuta("INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTO, CIDPRODUCTO, CUNIDADES, CUNIDADESPENDIENTES, CFECHAEXTRA, CPRECIO) VALUES (1, 1, 1, 10, 10, '20261220', 5)")
+        Ejecuta("INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTO, CIDPRODUCTO, CUNIDADES, CUNIDADESPENDIENTES, CFECHAEXTRA, CPRECIO) VALUES (2, 1, 2, 4, 0, '20261220', 5)")
+        Ejecuta("INSERT INTO seguimiento (cfolio, ESTADO, tipodoc, serie, Observacio) VALUES (501, 10, 'P', '', 0)")
+        ' The form's date pickers take dates as the program's users write them (day first).
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-MX")
+        Dim dbg As New Timer With {.Interval = 500}
+        AddHandler dbg.Tick, Sub()
+                                 For Each o As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                     If o.GetType.Name.Contains("MessageBox") Then
+                                         Console.WriteLine("MSGBOX: " & o.Text & " | " & String.Join(" / ", o.Controls.Cast(Of Control).Select(Function(c) c.Text)))
+                                         Dim fi = o.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                         If fi IsNot Nothing Then Console.WriteLine("TEXT: " & CStr(fi.GetValue(o)))
+                                         o.Close()
+                                     End If
+                                 Next
+                             End Sub
+        dbg.Start()
+        Dim f As New FrmVts03()
+        f.Show()
+        Dim pedidos As DataGridView = Control(Of DataGridView)(f, "dgvPedidos")
+        Dim partidas As DataGridView = Control(Of DataGridView)(f, "dgvDetallesP")
+        Espera(Function() pedidos.RowCount > 0)
+        Assert.Equal(1, pedidos.RowCount)
+        Assert.Equal(501, CInt(pedidos.Rows(0).Cells("folioP").Value))
+        Assert.Equal(1, partidas.RowCount)
+        Assert.Equal("P01", CStr(partidas.Rows(0).Cells("codigoD").Value))
     End Sub
 End Class
