@@ -24,7 +24,7 @@ Partial Public Class FrmVts03
             DTS = ICLSDevuelveDts.DevuelveDTS("CANTIDAD, FECHANUE, OBSERVA, fechar, cantidadr, ident, FPEDIDO, IDMOV, NOMBREC, IDDOC, CODIGOC, FECHAANT, LOGACT, PRECIOANT, PRECIONVO, embarque",
              "LOG_ENTREGAS_PARCIALES", "WHERE FPEDIDO = " & Trim(dgvDetallesP.Item(dgvDetallesP.Columns("folioD").Index, dgvPedrow).Value) & " AND IDMOV = " & Trim(dgvDetallesP.Item(dgvDetallesP.Columns("CIDMOVIM01").Index, dgvPedrow).Value), 0)
 
-            dttDatosEntregasP = DTS.Tables("LOG_ENTREGAS_PARCIALES")
+            dttDatosEntregasP = DTS.Tables(0)
 
             datCargados = True
 
@@ -35,7 +35,7 @@ Partial Public Class FrmVts03
     Private Sub dgvPedidos_SelectionChanged(sender As Object, e As EventArgs) Handles dgvPedidos.SelectionChanged
         Dim dgvPedrow As Int16
 
-        If datCargados = True Then
+        If datCargados <> False Then
             ' Cleared before anything else so selection events raised while the order's lines
             ' reload do nothing.
             datCargados = False
@@ -83,7 +83,7 @@ Partial Public Class FrmVts03
     Private Sub dgvDetallesP_SelectionChanged(sender As Object, e As EventArgs) Handles dgvDetallesP.SelectionChanged
         Dim dgvPedrow As Int16
 
-        If datCargados = True Then
+        If datCargados <> False Then
             ' Reset so that a 1 set by MostrarDatosDetalle below can be detected.
             pnlMensaje = 0
 

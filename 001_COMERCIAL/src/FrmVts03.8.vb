@@ -152,10 +152,19 @@ Partial Public Class FrmVts03
                             End If
 
                             If dtrFila.RowState = DataRowState.Added Then
-                                ICLSManttoTablas.operacion("INSERT INTO LOG_ENTREGAS_PARCIALES (IDDOC, IDMOV, FPEDIDO, CODIGOC, NOMBREC, FECHAANT, FECHANUE, CANTIDAD, LOGACT, PRECIOANT, PRECIONVO, OBSERVA, embarque, cantidadr, fechar) value(" & CIDDOCUM04 & "," & CIDMOVIM04 & "," & FPEDIDO & ",'" & CODIGOC & "','" & nombre & "',{^" & FECHAANT.ToString("yyyy/MM/dd") & "},{^" & FECHANUE.ToString("yyyy/MM/dd") & "}," & strCantidad & ",{^" & fechaAuxiliar.ToString("yyyy/MM/dd HH:mm:ss") & "}," & PRECIOANT & "," & PRECIONVO & ", '" & OBSERVA & "', 0," & cantidadr & ",{^" & dteFechaR.ToString("yyyy/MM/dd") & "})")
+                                If sTipoSistema = "AdminPAQ" Then
+                                    ICLSManttoTablas.operacion("INSERT INTO LOG_ENTREGAS_PARCIALES (IDDOC, IDMOV, FPEDIDO, CODIGOC, NOMBREC, FECHAANT, FECHANUE, CANTIDAD, LOGACT, PRECIOANT, PRECIONVO, OBSERVA, embarque, cantidadr, fechar) value(" & CIDDOCUM04 & "," & CIDMOVIM04 & "," & FPEDIDO & ",'" & CODIGOC & "','" & nombre & "',{^" & FECHAANT.ToString("yyyy/MM/dd") & "},{^" & FECHANUE.ToString("yyyy/MM/dd") & "}," & strCantidad & ",{^" & fechaAuxiliar.ToString("yyyy/MM/dd HH:mm:ss") & "}," & PRECIOANT & "," & PRECIONVO & ", '" & OBSERVA & "', 0," & cantidadr & ",{^" & dteFechaR.ToString("yyyy/MM/dd") & "})")
+                                Else
+                                    ConsultaParametros.Ejecuta("INSERT INTO LOG_ENTREGAS_PARCIALES (IDDOC, IDMOV, FPEDIDO, CODIGOC, NOMBREC, FECHAANT, FECHANUE, CANTIDAD, LOGACT, PRECIOANT, PRECIONVO, OBSERVA, embarque, cantidadr, fechar) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, 0, ?, ?)",
+                                        CIDDOCUM04, CIDMOVIM04, FPEDIDO, CODIGOC, nombre, FECHAANT, FECHANUE, strCantidad, fechaAuxiliar, PRECIOANT, PRECIONVO, OBSERVA, cantidadr, dteFechaR)
+                                End If
 
                                 ICLSManttoTablas.mtoSeguimientoLog(FPEDIDO, 46, eTipoBase.Comercial)
-                                ICLSManttoTablas.operacion("UPDATE MGW10010 SET cimporte02 = 1 WHERE CIDMOVIM01 = " & idMovimG)
+                                If sTipoSistema = "AdminPAQ" Then
+                                    ICLSManttoTablas.operacion("UPDATE MGW10010 SET cimporte02 = 1 WHERE CIDMOVIM01 = " & idMovimG)
+                                Else
+                                    ConsultaParametros.Ejecuta("UPDATE admMovimientos SET CIMPORTEEXTRA2 = 1 WHERE CIDMOVIMIENTO = ?", idMovimG)
+                                End If
                             End If
 
                             If dtrFila.RowState <> DataRowState.Deleted Then

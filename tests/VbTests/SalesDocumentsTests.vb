@@ -106,18 +106,6 @@ Public Class SalesDocumentsTests
         Ejecuta("INSERT INTO seguimiento (cfolio, ESTADO, tipodoc, serie, Observacio) VALUES (501, 10, 'P', '', 0)")
         ' The form's date pickers take dates as the program's users write them (day first).
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-MX")
-        Dim dbg As New Timer With {.Interval = 500}
-        AddHandler dbg.Tick, Sub()
-                                 For Each o As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                     If o.GetType.Name.Contains("MessageBox") Then
-                                         Console.WriteLine("MSGBOX: " & o.Text & " | " & String.Join(" / ", o.Controls.Cast(Of Control).Select(Function(c) c.Text)))
-                                         Dim fi = o.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                                         If fi IsNot Nothing Then Console.WriteLine("TEXT: " & CStr(fi.GetValue(o)))
-                                         o.Close()
-                                     End If
-                                 Next
-                             End Sub
-        dbg.Start()
         Dim f As New FrmVts03()
         f.Show()
         Dim pedidos As DataGridView = Control(Of DataGridView)(f, "dgvPedidos")
@@ -127,5 +115,19 @@ Public Class SalesDocumentsTests
         Assert.Equal(501, CInt(pedidos.Rows(0).Cells("folioP").Value))
         Assert.Equal(1, partidas.RowCount)
         Assert.Equal("P01", CStr(partidas.Rows(0).Cells("codigoD").Value))
+    End Sub
+    ' M31004 "Remisión": with no closed shipment waiting, FrmVts07 opens for remissions and says so.
+    <Fact>
+    Public Sub Remision_SinEmbarquesLoAvisa()
+        Empresa("VtsRemision", "doc_embarqueC", "mov_embarqueC", "cat_unidadesC")
+        Embarque(9, 0, 303)
+        Odb.GetField("tipoMovimiento").SetValue(Nothing, "Remisiones")
+        Dim f As New FrmVts07()
+        f.Show()
+        Dim aviso As Label = Control(Of Label)(f, "LblInfo")
+        Espera(Function() aviso.Text = "No hay embarques para remisionar")
+        Assert.Equal("No hay embarques para remisionar", aviso.Text)
+        Assert.Equal(0, Control(Of DataGridView)(f, "dgvFacturasP").RowCount)
+        Assert.Equal("Remisión", Boton(f, "tsbFactura").Text)
     End Sub
 End Class
