@@ -443,7 +443,7 @@ Partial Public Class FrmAmp01
             End If
             Dim dtFecha As Date = dtpfechaMov.Value
             OdbConnection.tipoMovimiento = sMovimiento
-            iclsFuncionesSDK.guardarTransaccion(dtFecha.ToString("dd/MM/yyyy"), serie, DgvEntradas, "PRODUCCION", 0, "(Ninguno)", "", 1, 0, 8, "", 0, 1, sMovimiento, "MP", 0, "")
+            iclsFuncionesSDK.guardarTransaccion(dtFecha.ToString("dd/MM/yyyy"), serie, DgvEntradas, "PRODUCCION", 0, "(Ninguno)", "", 1, 0, 8, "", 0, 1, sMovimiento, "MP", 1, "")
             Dim iCodDoct As Integer = CInt(iclsDevuelveDts.DevuelveValor("TOP 1 iddocto", "transacciodocto", "ORDER BY iddocto desc", "S").Trim)
             iclsFuncionesSDK.iniciaSDK()
             Dim iResult As Long = CLng(iclsFuncionesSDK.documentoAltonivel(dtFecha.ToString("MM/dd/yyyy"), serie, DgvEntradas, "PRODUCCION", 0, "(Ninguno)", "", 1, 1, 0, "", 0, 0, iCodDoct, 0, "", 1))
@@ -541,6 +541,22 @@ Partial Public Class FrmAmp01
 
     Private Sub pnlDevLotes_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnlDevLotes.MouseUp
         dragging = False
+    End Sub
+
+    ''' <summary>
+    ''' The Agregar buttons of the lot, return-lot and serial panels, shown when materials come back
+    ''' (DgvComponente_KeyDown): a new row to type the lot or serial that returns.
+    ''' </summary>
+    Private Sub tsbAgregaCapa_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbAgregaCapa.Click
+        dgvCapas.Rows.Add()
+    End Sub
+
+    Private Sub tsbAgregarDevLotes_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbAgregarDevLotes.Click
+        dgvDevCapas.Rows.Add()
+    End Sub
+
+    Private Sub tsbAgregarSerie_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbAgregarSerie.Click
+        dgvSeries.Rows.Add()
     End Sub
 
 End Class
