@@ -22,9 +22,9 @@ Partial Public Class ClsFuncionesTK
     ''' <summary>
     ''' Fills the code and name columns of dtDatos in place from the tax catalogue, using one query
     ''' for all distinct codes. The same table is returned, untouched when it has no rows or no
-    ''' codes.
+    ''' codes. The columns go by index or by name; an output column left out is not written.
     ''' </summary>
-    Public Function reporteAnexo20(ByRef dtDatos As System.Data.DataTable, ByVal tipo As String, ByVal colCodigoSAT As Integer, ByVal colCodReturn As Integer, ByVal colNameReturn As Integer) As System.Data.DataTable
+    Public Function reporteAnexo20(ByRef dtDatos As System.Data.DataTable, ByVal tipo As String, ByVal colCodigoSAT As Object, Optional ByVal colCodReturn As Object = Nothing, Optional ByVal colNameReturn As Object = Nothing) As System.Data.DataTable
         Dim dtCodigos As DataTable
         Dim sRutaEmpresa As String = FrmPrincipal.PRutaEmpresa
         Dim sCodigos As String = ""
@@ -57,7 +57,7 @@ Partial Public Class ClsFuncionesTK
                     If tipo = "CodigosSAT" Then
                         dtCodigos = ICLSdevuelveDts.DevuelveDTS("cclave, cdescripcion", "satclaveprodserv", "Where cclave in (" + sCodigos + ")", 2).Tables(0)
                     Else
-                        dtCodigos = ICLSdevuelveDts.DevuelveDTS("cclave, cnombre", "satunidades", "Where cclave in (" + sCodigos + ")", 0).Tables("List")
+                        dtCodigos = ICLSdevuelveDts.DevuelveDTS("cclave, cnombre", "satunidades", "Where cclave in (" + sCodigos + ")", 0).Tables("Tabla")
                     End If
 
                 Else
@@ -73,8 +73,8 @@ Partial Public Class ClsFuncionesTK
                     For fila2 As Integer = 0 To dtCodigos.Rows.Count - 1
                         ' The first catalogue row with an equal code wins.
                         If sCodigoSAT = dtCodigos(fila2)(0).ToString.Trim = True Then
-                            dtDatos(fila)(colCodReturn) = dtCodigos(fila2)(0).ToString.Trim
-                            dtDatos(fila)(colNameReturn) = dtCodigos(fila2)(1).ToString.Trim
+                            If colCodReturn IsNot Nothing Then dtDatos(fila)(colCodReturn) = dtCodigos(fila2)(0).ToString.Trim
+                            If colNameReturn IsNot Nothing Then dtDatos(fila)(colNameReturn) = dtCodigos(fila2)(1).ToString.Trim
                             coinc = 1
                             Exit For
                         End If
@@ -83,8 +83,8 @@ Partial Public Class ClsFuncionesTK
                     ' Rows with no catalogue match get "N/A" in both output columns. coinc is
                     ' reset below for the next row.
                     If coinc = 0 Then
-                        dtDatos(fila)(colCodReturn) = "N/A"
-                        dtDatos(fila)(colNameReturn) = "N/A"
+                        If colCodReturn IsNot Nothing Then dtDatos(fila)(colCodReturn) = "N/A"
+                        If colNameReturn IsNot Nothing Then dtDatos(fila)(colNameReturn) = "N/A"
                     End If
                     coinc = 0
                 Next
