@@ -3,6 +3,7 @@ Partial Public Class FrmRpCos01
     Inherits System.Windows.Forms.Form
 
     Private iCLSdevuelveDts As New CLSdevuelveDts
+    Private iclsFuncionesTK As New ClsFuncionesTK
 
     ''' <summary>
     ''' How the cost reports are laid out: the range panel is used, and the cost options of the
@@ -181,11 +182,11 @@ Partial Public Class FrmRpCos01
             ElseIf rdbLibre.Checked Then
                 If dgvDestino.RowCount > 0 Then
                     Dim cadena As String = ""
-                    ' Each id is taken from the first column of the hand-picked grid. The trailing
-                    ' comma is trimmed on the next line, so the IN list is never left with a
-                    ' dangling separator.
+                    ' Each id is taken from the ident column (the fourth) of the hand-picked grid.
+                    ' The trailing comma is trimmed on the next line, so the IN list is never left
+                    ' with a dangling separator.
                     For i As Integer = 0 To dgvDestino.Rows.Count - 1
-                        cadena += dgvDestino.Item(0, i).Value.ToString & ","
+                        cadena += dgvDestino.Item(3, i).Value.ToString & ","
                     Next
                     cadena = cadena.Substring(0, cadena.LastIndexOf(","))
                     posConceptos = "WHERE seccion<=2 AND ident in (" & cadena & ")"

@@ -30,39 +30,39 @@ Partial Public Class FrmRpCos01
                     Exit Sub
                 End If
                 If rdbFecha.Checked = True Then
-                    dtsRegistros = iCLSdevuelveDts.DevuelveDTS(cadCampos, consultaTablas, sCondision & " and padre='0' order by orden").Tables("DatosP")
+                    dtsRegistros = iCLSdevuelveDts.DevuelveDTS(cadCampos, consultaTablas, sCondision & " and padre='0' order by orden").Tables("Tabla")
                 Else
-                    dtsRegistros = iCLSdevuelveDts.DevuelveDTS(cadCampos, consultaTablas, sCondision & " and padre='0' AND tipodoc='OP' order by orden").Tables("DatosOD") 'ORDEN DE PRODUCCION
-                    dtsTemp = iCLSdevuelveDts.DevuelveDTS(cadCampos, consultaTablasMod, sCondision & " and padre='0' AND ciddocum02=2 and tipodoc='P' order by orden").Tables("DatosODM") 'ORDEN DE PRODUCCION MODIFICADA
+                    dtsRegistros = iCLSdevuelveDts.DevuelveDTS(cadCampos, consultaTablas, sCondision & " and padre='0' AND tipodoc='OP' order by orden").Tables("Tabla") 'ORDEN DE PRODUCCION
+                    dtsTemp = iCLSdevuelveDts.DevuelveDTS(cadCampos, consultaTablasMod, sCondision & " and padre='0' AND ciddocum02=2 and tipodoc='P' order by orden").Tables("Tabla") 'ORDEN DE PRODUCCION MODIFICADA
 
                     dtsRegistros.Merge(dtsTemp)
 
                 End If
                 If validaAnexo = True Then
 
-                    dtsRegistros = iCLSdevuelveDts.reporteAnexo20(dtsRegistros, "CodigosSAT", "codigo", "cclavesat")
+                    dtsRegistros = iclsFuncionesTK.reporteAnexo20(dtsRegistros, "CodigosSAT", "codigo", "cclavesat")
                 End If
 
             ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then 'BD DEL LORLEREL I COMERCIAL
                 If rdbFecha.Checked = True Then
                     dtsRegistros = iCLSdevuelveDts.DevuelveDTS("orden,tipodoc,proceso,procesos.nombre,codigo,planea_produccion.folio,ccodigoproducto,cnombreproducto,idprodu01," & _
                                                                cclavesat & ",seriedoc", "planea_produccion INNER JOIN procesos on planea_produccion.proceso=procesos.clave INNER JOIN admproductos on planea_produccion.idprodu01=admproductos.cidproducto " & vbNewLine & _
-                                                              "                                                         INNER JOIN transacciodocto td on planea_produccion.orden = td.folio", " WHERE planea_produccion.seccion<=2 AND td.concep = 'OP' and planea_produccion.padre='0' and CONVERT(date,td.fecha,103) between '" & fechaI.ToString("yyyyMMdd") & "' and '" & fechaF.ToString("yyyyMMdd") & "'").Tables("DatosP")
+                                                              "                                                         INNER JOIN transacciodocto td on planea_produccion.orden = td.folio", " WHERE planea_produccion.seccion<=2 AND td.concep = 'OP' and planea_produccion.padre='0' and CONVERT(date,td.fecha,103) between '" & fechaI.ToString("yyyyMMdd") & "' and '" & fechaF.ToString("yyyyMMdd") & "'").Tables("Tabla")
 
                     dtsTemp = iCLSdevuelveDts.DevuelveDTS("orden,tipodoc,proceso,procesos.nombre,codigo,planea_produccion.folio,ccodigoproducto,cnombreproducto,idprodu01," & _
                                                                cclavesat & ",seriedoc", "planea_produccion INNER JOIN procesos on planea_produccion.proceso=procesos.clave INNER JOIN admproductos on planea_produccion.idprodu01=admproductos.cidproducto " & vbNewLine & _
                                                               "                                                        INNER JOIN admDocumentos mo on planea_produccion.orden = mo.CFOLIO", " WHERE planea_produccion.seccion<=2 AND mo.CIDDOCUMENTODE = 2 and planea_produccion.padre='0' and mo.CFECHA " & _
-                                                              " between '" & fechaI.ToString("yyyyMMdd") & "' and '" & fechaF.ToString("yyyyMMdd") & "'").Tables("DatosPm")
+                                                              " between '" & fechaI.ToString("yyyyMMdd") & "' and '" & fechaF.ToString("yyyyMMdd") & "'").Tables("Tabla")
 
                     dtsRegistros.Merge(dtsTemp)
                 Else
                     dtsRegistros = iCLSdevuelveDts.DevuelveDTS("orden,tipodoc,proceso,procesos.nombre,codigo,folio,ccodigoproducto,cnombreproducto,idprodu01," & _
-                                                                cclavesat & ",seriedoc", "planea_produccion INNER JOIN procesos on planea_produccion.proceso=procesos.clave INNER JOIN admproductos on planea_produccion.idprodu01=admproductos.cidproducto", sCondision & " and padre='0' order by orden").Tables("DatosP")
+                                                                cclavesat & ",seriedoc", "planea_produccion INNER JOIN procesos on planea_produccion.proceso=procesos.clave INNER JOIN admproductos on planea_produccion.idprodu01=admproductos.cidproducto", sCondision & " and padre='0' order by orden").Tables("Tabla")
                 End If
 
                 If validaAnexo = True Then
 
-                    dtsRegistros = iCLSdevuelveDts.reporteAnexo20(dtsRegistros, "CodigosSAT", "ccodigoproducto", "cclavesat")
+                    dtsRegistros = iclsFuncionesTK.reporteAnexo20(dtsRegistros, "CodigosSAT", "ccodigoproducto", "cclavesat")
                 End If
 
             Else 'BD DEL SISTEMA
@@ -75,14 +75,14 @@ Partial Public Class FrmRpCos01
                 'CODIGOS DE LAS O.P.'
                 Dim dtsInsumos, dtsProds As DataTable
                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                    dtsInsumos = iCLSdevuelveDts.DevuelveDTS("ccodigop01,mgw10005.cnombrep01,codigo,cidprodu01,proceso,procesos.nombre," & cclavesat & ", ident, serie,subgrupo", "planea_produccion inner join mgw10005 on planea_produccion.idprodu01=mgw10005.cidprodu01 left JOIN procesos on planea_produccion.proceso=procesos.clave", "WHERE seccion<=2 and orden=" & dtsRegistros.Rows(i)("orden") & " AND tipodoc='" & dtsRegistros.Rows(i)("tipodoc") & "' AND folio='" & dtsRegistros.Rows(i)("folio").ToString.Trim & "' and seriedoc='" & dtsRegistros.Rows(i)("seriedoc").ToString.Trim & "'").Tables("DatosPI")
+                    dtsInsumos = iCLSdevuelveDts.DevuelveDTS("ccodigop01,mgw10005.cnombrep01,codigo,cidprodu01,proceso,procesos.nombre," & cclavesat & ", ident, serie,subgrupo", "planea_produccion inner join mgw10005 on planea_produccion.idprodu01=mgw10005.cidprodu01 left JOIN procesos on planea_produccion.proceso=procesos.clave", "WHERE seccion<=2 and orden=" & dtsRegistros.Rows(i)("orden") & " AND tipodoc='" & dtsRegistros.Rows(i)("tipodoc") & "' AND folio='" & dtsRegistros.Rows(i)("folio").ToString.Trim & "' and seriedoc='" & dtsRegistros.Rows(i)("seriedoc").ToString.Trim & "'").Tables("Tabla")
                     If validaAnexo = True Then
-                        dtsInsumos = iCLSdevuelveDts.reporteAnexo20(dtsInsumos, "CodigosSAT", "ccodigop01", "cclavesat")
+                        dtsInsumos = iclsFuncionesTK.reporteAnexo20(dtsInsumos, "CodigosSAT", "ccodigop01", "cclavesat")
                     End If
                 Else
-                    dtsInsumos = iCLSdevuelveDts.DevuelveDTS("CCODIGOPRODUCTO,CNOMBREPRODUCTO,codigo,cidproducto,proceso,procesos.nombre," & cclavesat & ", ident, serie,subgrupo", "planea_produccion inner join admProductos on planea_produccion.idprodu01=admProductos.CIDPRODUCTO left JOIN procesos on planea_produccion.proceso=procesos.clave", "WHERE seccion<=2 and orden=" & dtsRegistros.Rows(i)("orden") & " AND tipodoc='" & dtsRegistros.Rows(i)("tipodoc") & "' AND folio='" & dtsRegistros.Rows(i)("folio").ToString.Trim & "' and seriedoc='" & dtsRegistros.Rows(i)("seriedoc").ToString.Trim & "'").Tables("DatosPI")
+                    dtsInsumos = iCLSdevuelveDts.DevuelveDTS("CCODIGOPRODUCTO,CNOMBREPRODUCTO,codigo,cidproducto,proceso,procesos.nombre," & cclavesat & ", ident, serie,subgrupo", "planea_produccion inner join admProductos on planea_produccion.idprodu01=admProductos.CIDPRODUCTO left JOIN procesos on planea_produccion.proceso=procesos.clave", "WHERE seccion<=2 and orden=" & dtsRegistros.Rows(i)("orden") & " AND tipodoc='" & dtsRegistros.Rows(i)("tipodoc") & "' AND folio='" & dtsRegistros.Rows(i)("folio").ToString.Trim & "' and seriedoc='" & dtsRegistros.Rows(i)("seriedoc").ToString.Trim & "'").Tables("Tabla")
                     If validaAnexo = True Then
-                        dtsInsumos = iCLSdevuelveDts.reporteAnexo20(dtsInsumos, "CodigosSAT", "ccodigoproducto", "cclavesat")
+                        dtsInsumos = iclsFuncionesTK.reporteAnexo20(dtsInsumos, "CodigosSAT", "ccodigoproducto", "cclavesat")
                     End If
                 End If
                 For e As Integer = CInt(0) To CInt(dtsInsumos.Rows.Count) - 1 'insumos
@@ -93,14 +93,14 @@ Partial Public Class FrmRpCos01
                                 "DISTINCT IIF(seriedoc='',RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)),RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc))) as folio," & _
                                 "ccodigop01,mgw10005.cnombrep01,mgw10005.cidprodu01,'' as CFECHA,IIF(mgw10026.cdesplie01 = '', mgw10026.cabrevia01, mgw10026.cdesplie01) as cdesplie01,ccodigop01," & cclavesat & ",mgw10026.cclaveint,mgw10005.ccontrol01,mgw10005.cidunixml,seriedoc,'' as cobservamov, serie", _
                                 "planea_produccion inner join mgw10005 on planea_produccion.idprodu01=mgw10005.cidprodu01 INNER JOIN mgw10026 ON mgw10005.cidunida01=mgw10026.cidunidad left join mgw10010 ON (IIF(seriedoc='',RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)),RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)))=mgw10010.ctextoex01)", _
-                                "WHERE padre='" & dtsInsumos.Rows(e)("ident") & "' and mgw10010.CIMPORTE03 = " & dtsInsumos.Rows(e)("serie") & " AND orden=" & dtsRegistros.Rows(i)("orden") & " AND tipodoc='" & dtsRegistros.Rows(i)("tipodoc") & "' AND folio='" & dtsRegistros.Rows(i)("folio").ToString.Trim & "' and seccion<7 and Ciddocum02=33 and planea_produccion.SERIEDOC='" & dtsRegistros.Rows(i)("seriedoc").ToString.Trim & "'").Tables("DatosPP")
+                                "WHERE padre='" & dtsInsumos.Rows(e)("ident") & "' and mgw10010.CIMPORTE03 = " & dtsInsumos.Rows(e)("serie") & " AND orden=" & dtsRegistros.Rows(i)("orden") & " AND tipodoc='" & dtsRegistros.Rows(i)("tipodoc") & "' AND folio='" & dtsRegistros.Rows(i)("folio").ToString.Trim & "' and seccion<7 and Ciddocum02=33 and planea_produccion.SERIEDOC='" & dtsRegistros.Rows(i)("seriedoc").ToString.Trim & "'").Tables("Tabla")
                         Else
                             dtsProds = iCLSdevuelveDts.DevuelveDTS( _
                                 "distinct IIF(seriedoc='',RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)),RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc))) as folio, " & _
                                 "CCODIGOP01, CNOMBREP01, CIDPRODU01, '' as CFECHA, IIF(mgw10026.cdesplie01 = '', mgw10026.cabrevia01, mgw10026.cdesplie01) as CDESPLIE01, CCODIGOP01, " & cclavesat & ", CCLAVEINT, CCONTROL01, CIDUNIXML, SERIEDOC, '' as cobservamov, serie", _
                                 "planea_produccion inner join planeaseries on planea_produccion.ident = planeaseries.identpp INNER JOIN mgw10005 ON planeaseries.idprodu01 = mgw10005.CIDPRODU01 inner join mgw10026 on mgw10005.CIDUNIDADBASE=mgw10026.CIDUNIDAD left JOIN mgw10010 ON " & _
                                 "(IIF(seriedoc='',RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)),RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)))=mgw10010.CTEXTOEX01)", _
-                                "where identpp = " & dtsInsumos.Rows(e)("ident") & " and mgw10010.CIMPORTE03 = " & dtsInsumos.Rows(e)("serie") & " and planeaseries.padre = '" & dtsInsumos.Rows(e)("ident").ToString.Trim & "'").Tables("DatosPP")
+                                "where identpp = " & dtsInsumos.Rows(e)("ident") & " and mgw10010.CIMPORTE03 = " & dtsInsumos.Rows(e)("serie") & " and planeaseries.padre = '" & dtsInsumos.Rows(e)("ident").ToString.Trim & "'").Tables("Tabla")
                         End If
                         If validaAnexo = True Then
                             If dtsProds.Rows.Count > 1 Then
@@ -110,8 +110,8 @@ Partial Public Class FrmRpCos01
                                     End If
                                 Next
                             End If
-                            dtsProds = iCLSdevuelveDts.reporteAnexo20(dtsProds, "CodigosSAT", "ccodigop01", "serie", "cclavesat")
-                            dtsProds = iCLSdevuelveDts.reporteAnexo20(dtsProds, "UMSAT", "cclavesat", "cclaveint", "ccontrol01")
+                            dtsProds = iclsFuncionesTK.reporteAnexo20(dtsProds, "CodigosSAT", "ccodigop01", "serie", "cclavesat")
+                            dtsProds = iclsFuncionesTK.reporteAnexo20(dtsProds, "UMSAT", "cclavesat", "cclaveint", "ccontrol01")
                         End If
                     ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
                         If CDbl(dtsInsumos.Rows(e)("subgrupo").ToString.Trim) = 1 Then
@@ -119,12 +119,12 @@ Partial Public Class FrmRpCos01
                                 "DISTINCT CASE WHEN (seriedoc='' or seriedoc=NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END as folio,ccodigoproducto,admProductos.cnombreproducto,admProductos.cidproducto,'' as CFECHA,case when admUnidadesMedidaPeso.CDESPLIEGUE = '' then admUnidadesMedidaPeso.CABREVIATURA else admUnidadesMedidaPeso.CDESPLIEGUE end as cdespliegue,ccodigoproducto," & cclavesat & ",admUnidadesMedidaPeso.cclaveint,admProductos.ccontrolexistencia,admProductos.cidunixml,seriedoc,'' as cobservamov, serie", _
                                 "planea_produccion inner join admproductos on planea_produccion.idprodu01=admproductos.cidproducto INNER JOIN admUnidadesMedidaPeso ON admProductos.cidunidadbase=admUnidadesMedidaPeso.cidunidad left JOIN admMovimientos ON (/*planea_produccion.idprodu01=admMovimientos.cidproducto AND*/ CASE WHEN (seriedoc='' or seriedoc=NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END=admMovimientos.ctextoextra1)", _
                                 "WHERE padre='" & dtsInsumos.Rows(e)("ident") & "' and admMovimientos.CIMPORTEEXTRA3 = " & dtsInsumos.Rows(e)("serie") & " AND orden=" & dtsRegistros.Rows(i)("orden") & " AND tipodoc='" & dtsRegistros.Rows(i)("tipodoc") & "' AND folio='" & dtsRegistros.Rows(i)("folio").ToString.Trim & "' and seccion<7 and Ciddocumentode=33 and admMovimientos.CIMPORTEEXTRA4 = " & dtsInsumos.Rows(e)("serie") & " and planea_produccion.SERIEDOC='" & dtsRegistros.Rows(i)("seriedoc").ToString.Trim & _
-                                "' and ident=SUBSTRING( admMovimientos.CTEXTOEXTRA2,PATINDEX('%-%',admMovimientos.CTEXTOEXTRA2)+1,LEN(admMovimientos.CTEXTOEXTRA2))").Tables("DatosPP")
+                                "' and ident=SUBSTRING( admMovimientos.CTEXTOEXTRA2,PATINDEX('%-%',admMovimientos.CTEXTOEXTRA2)+1,LEN(admMovimientos.CTEXTOEXTRA2))").Tables("Tabla")
                         Else
                             dtsProds = iCLSdevuelveDts.DevuelveDTS( _
                                 "distinct CASE WHEN (seriedoc='' or seriedoc=NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END as folio, CCODIGOPRODUCTO, CNOMBREPRODUCTO, admProductos.CIDPRODUCTO, '' as CFECHA, case when admUnidadesMedidaPeso.CDESPLIEGUE = '' then admUnidadesMedidaPeso.CABREVIATURA else admUnidadesMedidaPeso.CDESPLIEGUE end as CDESPLIEGUE, CCODIGOPRODUCTO, " & cclavesat & ", CCLAVEINT, CCONTROLEXISTENCIA, CIDUNIXML, SERIEDOC, '' as cobservamov, serie", _
                                 "planea_produccion inner join planeaseries on planea_produccion.ident = planeaseries.identpp INNER JOIN admProductos ON planeaseries.idprodu01 = admProductos.cidProducto inner join admUnidadesMedidaPeso on admProductos.CIDUNIDADBASE=admUnidadesMedidaPeso.CIDUNIDAD left JOIN admMovimientos ON (CASE WHEN (seriedoc='' or seriedoc=NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END=admMovimientos.ctextoextra1)", _
-                                "where identpp = " & dtsInsumos.Rows(e)("ident") & " and admMovimientos.CIMPORTEEXTRA3 = " & dtsInsumos.Rows(e)("serie") & " and planeaseries.padre = '" & dtsInsumos.Rows(e)("ident").ToString.Trim & "'").Tables("DatosPP")
+                                "where identpp = " & dtsInsumos.Rows(e)("ident") & " and admMovimientos.CIMPORTEEXTRA3 = " & dtsInsumos.Rows(e)("serie") & " and planeaseries.padre = '" & dtsInsumos.Rows(e)("ident").ToString.Trim & "'").Tables("Tabla")
                         End If
                         If validaAnexo = True Then
                             If dtsProds.Rows.Count > 1 Then
@@ -134,8 +134,8 @@ Partial Public Class FrmRpCos01
                                     End If
                                 Next
                             End If
-                            dtsProds = iCLSdevuelveDts.reporteAnexo20(dtsProds, "CodigosSAT", "ccodigoproducto", "serie", "cclavesat")
-                            dtsProds = iCLSdevuelveDts.reporteAnexo20(dtsProds, "UMSAT", "cclavesat", "cclaveint", "cobservamov")
+                            dtsProds = iclsFuncionesTK.reporteAnexo20(dtsProds, "CodigosSAT", "ccodigoproducto", "serie", "cclavesat")
+                            dtsProds = iclsFuncionesTK.reporteAnexo20(dtsProds, "UMSAT", "cclavesat", "cclaveint", "cobservamov")
                         End If
                     Else
                         dtsProds = iCLSdevuelveDts.DevuelveDTS("", "", "").Tables("ConsultaR")
@@ -156,9 +156,9 @@ Partial Public Class FrmRpCos01
 
 
                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                            dtsUnidades = iCLSdevuelveDts.DevuelveDTS("p.CCODIGOP01, p.CNOMBREP01, p.CIDPRODU01, m.CUNIDADE02, IIF(um.cdesplie01 = '', um.cabrevia01, um.cdesplie01) as CDESPLIEGUE", "sustitucionmulti sm inner join MGW10005 p on sm.idprodh = p.CIDPRODU01 inner join MGW10010 m on m.CIDPRODU01 = p.CIDPRODU01 inner join MGW10026 um on p.cidunida01=um.cidunidad", "where m.CTEXTOEX01 = '" & dtsProds.Rows(f)("folio").ToString.Trim & "' and sm.idprodp = " & dtsProds.Rows(f)("cidprodu01") & " and m.ciddocum02=33 and m.cimporte04=" & dtsInsumos.Rows(e)("serie")).Tables("CantIdMP")
+                            dtsUnidades = iCLSdevuelveDts.DevuelveDTS("p.CCODIGOP01, p.CNOMBREP01, p.CIDPRODU01, m.CUNIDADE02, IIF(um.cdesplie01 = '', um.cabrevia01, um.cdesplie01) as CDESPLIEGUE", "sustitucionmulti sm inner join MGW10005 p on sm.idprodh = p.CIDPRODU01 inner join MGW10010 m on m.CIDPRODU01 = p.CIDPRODU01 inner join MGW10026 um on p.cidunida01=um.cidunidad", "where m.CTEXTOEX01 = '" & dtsProds.Rows(f)("folio").ToString.Trim & "' and sm.idprodp = " & dtsProds.Rows(f)("cidprodu01") & " and m.ciddocum02=33 and m.cimporte04=" & dtsInsumos.Rows(e)("serie")).Tables("Tabla")
                         Else
-                            dtsUnidades = iCLSdevuelveDts.DevuelveDTS("p.CCODIGOPRODUCTO, p.CNOMBREPRODUCTO, p.CIDPRODUCTO, m.CUNIDADESCAPTURADAS, case when um.CDESPLIEGUE = '' then um.CABREVIATURA else um.CDESPLIEGUE end as CDESPLIEGUE", "sustitucionmulti sm inner join admProductos p on sm.idprodh = p.CIDPRODUCTO inner join admMovimientos m on m.CIDPRODUCTO = p.CIDPRODUCTO inner join admUnidadesMedidaPeso um on p.CIDUNIDADBASE = um.CIDUNIDAD", "where m.CTEXTOEXTRA1 = '" & dtsProds.Rows(f)("folio").ToString.Trim & "' and sm.idprodp = " & dtsProds.Rows(f)("cidprodu01") & " and m.Ciddocumentode=33 and m.CIMPORTEEXTRA4=" & dtsInsumos.Rows(e)("serie")).Tables("CantIdMP")
+                            dtsUnidades = iCLSdevuelveDts.DevuelveDTS("p.CCODIGOPRODUCTO, p.CNOMBREPRODUCTO, p.CIDPRODUCTO, m.CUNIDADESCAPTURADAS, case when um.CDESPLIEGUE = '' then um.CABREVIATURA else um.CDESPLIEGUE end as CDESPLIEGUE", "sustitucionmulti sm inner join admProductos p on sm.idprodh = p.CIDPRODUCTO inner join admMovimientos m on m.CIDPRODUCTO = p.CIDPRODUCTO inner join admUnidadesMedidaPeso um on p.CIDUNIDADBASE = um.CIDUNIDAD", "where m.CTEXTOEXTRA1 = '" & dtsProds.Rows(f)("folio").ToString.Trim & "' and sm.idprodp = " & dtsProds.Rows(f)("cidprodu01") & " and m.Ciddocumentode=33 and m.CIMPORTEEXTRA4=" & dtsInsumos.Rows(e)("serie")).Tables("Tabla")
                         End If
 
                         If dtsUnidades.Rows.Count > 0 Then

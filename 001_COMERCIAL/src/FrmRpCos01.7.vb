@@ -94,8 +94,8 @@ Partial Public Class FrmRpCos01
                             End If
                         Next
                     End If
-                    dt = iCLSdevuelveDts.reporteAnexo20(dt, "CodigosSAT", "cidproducto")
-                    dt = iCLSdevuelveDts.reporteAnexo20(dt, "UMSAT", "cidunidad")
+                    dt = iclsFuncionesTK.reporteAnexo20(dt, "CodigosSAT", "cidproducto")
+                    dt = iclsFuncionesTK.reporteAnexo20(dt, "UMSAT", "cidunidad")
                 End If
 
             Else
@@ -116,8 +116,8 @@ Partial Public Class FrmRpCos01
                                 End If
                             Next
                         End If
-                        dt = iCLSdevuelveDts.reporteAnexo20(dt, "CodigosSAT", "cidproducto")
-                        dt = iCLSdevuelveDts.reporteAnexo20(dt, "UMSAT", "cidunidad")
+                        dt = iclsFuncionesTK.reporteAnexo20(dt, "CodigosSAT", "cidproducto")
+                        dt = iclsFuncionesTK.reporteAnexo20(dt, "UMSAT", "cidunidad")
                     End If
 
                 Else

@@ -47,7 +47,7 @@ Partial Public Class FrmRpCos01
                     prodmovs = "tblmovcostos inner join mgw10008 on tblmovcostos.iddocto=mgw10008.ciddocum01 INNER JOIN mgw10010 ON tblmovcostos.idmovim=mgw10010.cidmovim01 inner join planea_produccion ON (planea_produccion.idprodu01=mgw10010.cidprodu01 AND IIF(seriedoc='',RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)),RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)))=mgw10010.ctextoex01)"
                     dtsMovimientos = iCLSdevuelveDts.DevuelveDTS(producto, prodmovs, "where ordprod='" & dtsServ.Rows(i).Item("ordprod").ToString.Trim & "' group by costo,tblmovcostos.idprodu01,tblmovcostos.cantidad,tipo,concepto,cfolio,seriedoc,iddocto,fecha,idmovim order by idmovim,tipo", 0).Tables(0)
                 Else
-                    producto = "costo,tblmovcostos.idprodu01,tblmovcostos.cantidad,tipo,concepto,cfolio,seriedoc,'' as cobservamov,iddocto, format(CONVERT(date, fecha, 101), 'dd/MM/yyyy') as fecha,CIDMOVIMIENTO"
+                    producto = "costo,tblmovcostos.idprodu01,tblmovcostos.cantidad,tipo,concepto,cfolio,seriedoc,'' as cobserva01,iddocto, format(CONVERT(date, fecha, 101), 'dd/MM/yyyy') as fecha,CIDMOVIMIENTO"
                     prodmovs = "tblmovcostos inner join admDocumentos on tblmovcostos.iddocto=admDocumentos.ciddocumento inner join admMovimientos on tblmovcostos.idmovim=admMovimientos.CIDMOVIMIENTO " &
                         "inner join planea_produccion ON (planea_produccion.idprodu01=admMovimientos.cidproducto AND CASE WHEN (seriedoc='' or seriedoc=NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END=admMovimientos.ctextoextra1)"
                     dtsMovimientos = iCLSdevuelveDts.DevuelveDTS(producto, prodmovs, "where ordprod='" & dtsServ.Rows(i).Item("ordprod") & "' group by costo,tblmovcostos.idprodu01,tblmovcostos.cantidad,tipo,concepto,cfolio,seriedoc,iddocto,fecha,CIDMOVIMIENTO order by CIDMOVIMIENTO,TIPO", 0).Tables(0)
@@ -86,7 +86,7 @@ Partial Public Class FrmRpCos01
                     If dtsMovimientos.Rows(k).Item("tipo") <> "DV" Then
                         dgvReporte.Rows.Add(dtsMovimientos.Rows(k).Item("concepto"), dtsServ.Rows(i).Item("ordprod"), padre, numero,
                         FormatNumber(dtsMovimientos.Rows(k).Item("costo"), OdbConnection.iDecimalesUnidades),
-                        FormatNumber(dtsMovimientos.Rows(k).Item("idprodu01"), OdbConnection.iDecimalesUnidades),
+                        FormatNumber(dtsMovimientos.Rows(k).Item("cantidad"), OdbConnection.iDecimalesUnidades),
                         FormatNumber(dtsMovimientos.Rows(k).Item("cantidad") * dtsMovimientos.Rows(k).Item("costo"), OdbConnection.iDecimalesUnidades),
                         tipomova, dtsServ.Rows(i).Item("estatus"), dtsMovimientos.Rows(k).Item("fecha"),
                                                                                        "", "", "", "", "", "", "", "", "", dtsMovimientos.Rows(k).Item("cfolio").ToString.Trim,

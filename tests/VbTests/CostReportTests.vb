@@ -1,0 +1,173 @@
+''' <summary>
+''' 001's cost reports (FrmRpCos01, menu Reportes › Costos), each opened through FrmPrincipal's menu
+''' handler against the SQL Server stand-in (SQLSERVER_INSTANCE), on a company database of the host
+''' system made with the program's own table scripts and the data each report reads. Runs under Xvfb.
+''' </summary>
+Public Class CostReportTests
+    Private Shared ReadOnly Instancia As String = If(Environment.GetEnvironmentVariable("SQLSERVER_INSTANCE"), "127.0.0.1,14330")
+    Private Shared ReadOnly Programa As System.Reflection.Assembly = System.Reflection.Assembly.Load("COMERCIAL")
+    Private Shared ReadOnly Odb As Type = Programa.GetType("COMERCIAL.OdbConnection")
+    Private Const Privado As System.Reflection.BindingFlags = System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance
+
+    Private ReadOnly empresa As String = "RpCos_" & Guid.NewGuid().ToString("N").Substring(0, 8)
+
+    Private Sub Ejecuta(ByVal sql As String)
+        Using con As New System.Data.SqlClient.SqlConnection("Data Source=" & Instancia & ";Initial Catalog=" & empresa & ";User Id=sa;Password=Prueba.01")
+            con.Open()
+            Using cmd As New System.Data.SqlClient.SqlCommand(sql, con)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The company database with the program's table scripts, the settings the report reads
+    ''' (no SAT annex, planned quantity from cantidad), the order concept 2 and one production
+    ''' order 12A->OP of product 1001, planned as ident 1.
+    ''' </summary>
+    Private Sub PreparaEmpresa()
+        Using con As New System.Data.SqlClient.SqlConnection("Data Source=" & Instancia & ";Initial Catalog=CompacWAdmin;User Id=sa;Password=Prueba.01")
+            con.Open()
+            Using cmd As New System.Data.SqlClient.SqlCommand("CREATE DATABASE [" & empresa & "]", con)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+        Dim recursos As New System.Resources.ResourceManager("COMERCIAL.Resources", Programa)
+        For Each tabla In {"planea_produccion", "procesos", "tblconfiguraciontk", "tblconceptostk", "tblmovcostos", "subproducto", "sustitucionmulti", "unidad_conversion", "tblgextras", "planeaseries", "tblplaneamov"}
+            Ejecuta(recursos.GetString(tabla & "C"))
+        Next
+        Odb.GetField("sInstancia").SetValue(Nothing, Instancia)
+        Odb.GetField("sUsuario").SetValue(Nothing, "sa")
+        Odb.GetField("sPassword").SetValue(Nothing, "Prueba.01")
+        Odb.GetField("sTipoSistema").SetValue(Nothing, "LORLEREL I COMERCIAL")
+        Odb.GetField("iDecimalesUnidades").SetValue(Nothing, 2)
+        Odb.GetField("iDecimalesCostos").SetValue(Nothing, 2)
+        Odb.GetMethod("CreaConnection").Invoke(Nothing, {empresa, "LORLEREL I COMERCIAL"})
+        Ejecuta("INSERT INTO tblconfiguraciontk (ident, valor, descrip, Validar, ctipodoc) VALUES (49, 0, 'Anexo 20', 0, 101)")
+        Ejecuta("INSERT INTO tblconfiguraciontk (ident, valor, descrip, Validar, ctipodoc) VALUES (44, 0, 'Planeación', 0, 102)")
+        Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE) VALUES (2, 'PED', 'Pedido', 2)")
+        Ejecuta("INSERT INTO admUnidadesMedidaPeso (CIDUNIDAD, CABREVIATURA, CDESPLIEGUE, CNOMBREUNIDAD, CCLAVEINT) VALUES (1, 'PZA', 'pza', 'Pieza', '1')")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE, CCOSTOESTANDAR) VALUES (1, '1001', 'Playera', 1, 7.5)")
+        Ejecuta("INSERT INTO procesos (clave, nombre, merma) VALUES ('ENS', 'Ensamble', 0)")
+        Ejecuta("INSERT INTO planea_produccion (codigo, orden, folio, tipodoc, padre, idprodu01, proceso, seriedoc, seccion, subgrupo, grupo, CANTIDAD, RESERVADO, producir, serie, bcierrecos) VALUES ('1', 12, 'A', 'OP', '0', 1, 'ENS', '', 1, '1', 0, 10, 0, 10, 1, 0)")
+    End Sub
+
+    Private Shared Function Busca(ByVal padre As Control, ByVal nombre As String) As Control
+        Dim hallados = padre.Controls.Find(nombre, True)
+        Return If(hallados.Length > 0, hallados(0), Nothing)
+    End Function
+
+    ''' <summary>Closes the open message boxes and error dialogs, keeping their texts.</summary>
+    Private Shared Function CierraMensajes(ByVal mensajes As List(Of String)) As Boolean
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If f.GetType().Name = "MessageBoxForm" OrElse f.GetType().Name = "ThreadExceptionDialog" Then
+                Dim campo = f.GetType().GetField("msgbox_text", Privado)
+                mensajes.Add(If(campo IsNot Nothing, CStr(campo.GetValue(f)), f.Text))
+                f.Close()
+                Return True
+            End If
+        Next
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' Runs the report's menu handler of FrmPrincipal (which shows the shared FrmRpCos01
+    ''' modally); once the form is up, elige sets the filter and cost option, Aceptar runs the
+    ''' report, and the report grid's rows (cells as text) come back. Message boxes are closed and
+    ''' their texts kept in mensajes. The form is disposed, so the next menu makes a new one.
+    ''' </summary>
+    Private Shared Function Reporte(ByVal manejador As String, ByVal elige As Action(Of Form), ByVal mensajes As List(Of String)) As List(Of String())
+        Dim filas As New List(Of String())
+        Dim principal = CType(Activator.CreateInstance(Programa.GetType("COMERCIAL.FrmPrincipal")), Form)
+        Dim forma As Form = Nothing
+        Dim ancla As New Control
+        ancla.CreateControl()
+        Dim reloj As New Timer With {.Interval = 300}
+        Dim pendiente = False
+        Dim hecho = False
+        Dim limite = DateTime.Now.AddSeconds(60)
+        AddHandler reloj.Tick,
+            Sub()
+                If CierraMensajes(mensajes) OrElse pendiente OrElse hecho Then Return
+                pendiente = True
+                ancla.BeginInvoke(New Action(
+                    Sub()
+                        forma = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Name = "FrmRpCos01" AndAlso f.Visible)
+                        If forma Is Nothing AndAlso DateTime.Now < limite Then pendiente = False : Return
+                        hecho = True
+                        pendiente = False
+                        ' The report's own message boxes are closed by the timer while Aceptar runs.
+                        If forma IsNot Nothing Then
+                            elige(forma)
+                            CType(Busca(forma, "ToolStrip6"), ToolStrip).Items("tsbAceptarMovEnl").PerformClick()
+                            For Each fila As DataGridViewRow In CType(Busca(forma, "dgvReporte"), DataGridView).Rows
+                                filas.Add(fila.Cells.Cast(Of DataGridViewCell).Select(Function(c) Convert.ToString(c.Value)).ToArray())
+                            Next
+                        End If
+                        For Each f As Form In Application.OpenForms.Cast(Of Form).Reverse().ToList()
+                            If f.Modal AndAlso f.Name = "FrmRpCos01" Then f.Close()
+                        Next
+                    End Sub))
+            End Sub
+        reloj.Start()
+        principal.GetType().GetMethod(manejador, Privado).Invoke(principal, {principal, EventArgs.Empty})
+        reloj.Stop()
+        ancla.Dispose()
+        If forma IsNot Nothing Then forma.Dispose()
+        Return filas
+    End Function
+
+    ''' <summary>
+    ''' Free selection: every order of the list moved to the chosen side. The form opens with the
+    ''' three filters ticked and its controls off, so the user picks another filter first.
+    ''' </summary>
+    Private Shared Sub TodasLasOrdenes(ByVal forma As Form)
+        CType(Busca(forma, "rdbFecha"), RadioButton).PerformClick()
+        CType(Busca(forma, "rdbLibre"), RadioButton).PerformClick()
+        CType(Busca(forma, "btnAgregaTodo"), Button).PerformClick()
+    End Sub
+
+    ' M50175 "Resumen elementos de costos": each cost movement of the order, valued at its cost.
+    <Fact>
+    Public Sub ResumenElementosDeCostos_ListaLosMovimientosDeCostoDeLaOrden()
+        PreparaEmpresa()
+        Ejecuta("INSERT INTO admDocumentos (CIDDOCUMENTO, CFOLIO, CIDDOCUMENTODE, CFECHA) VALUES (10, 55, 33, '2026-12-07')")
+        Ejecuta("INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTO, CIDDOCUMENTODE, CIDPRODUCTO, CUNIDADES, CTEXTOEXTRA1) VALUES (100, 10, 33, 1, 4, '12A->OP')")
+        Ejecuta("INSERT INTO tblmovcostos (idmovim, tipo, ordprod, costo, idprodu01, iddocto, cantidad, fecha, concepto) VALUES (100, 'MP', '12A->OP', 5, 1, 10, 4, '2026-12-07', '1')")
+        Dim mensajes As New List(Of String)
+        Dim filas = Reporte("M50175_Click", AddressOf TodasLasOrdenes, mensajes)
+        Assert.Empty(mensajes)
+        Assert.Equal(1, filas.Count)
+        Assert.Equal("12A->OP", filas(0)(1))
+        Assert.Equal("Materia Prima", filas(0)(3))
+        Assert.Equal(5.0, CDbl(filas(0)(4)))
+        Assert.Equal(4.0, CDbl(filas(0)(5)))
+        Assert.Equal(20.0, CDbl(filas(0)(6)))
+        Assert.Equal("Abierta", filas(0)(8))
+        Assert.Equal("07/12/2026", filas(0)(9))
+    End Sub
+
+    ' M50173 "Entregas por orden de producción": the units delivered against the order, valued at
+    ' the chosen cost (standard cost).
+    <Fact>
+    Public Sub EntregasPorOrden_ValuaLoEntregadoAlCostoElegido()
+        PreparaEmpresa()
+        Ejecuta("INSERT INTO admDocumentos (CIDDOCUMENTO, CFOLIO, CIDDOCUMENTODE, CFECHA) VALUES (20, 7, 32, '2026-12-08')")
+        Ejecuta("INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTO, CIDDOCUMENTODE, CIDPRODUCTO, CUNIDADES, CTEXTOEXTRA1, CTEXTOEXTRA2, CIMPORTEEXTRA3) VALUES (200, 20, 32, 1, 8, '12A->OP', '', 1001)")
+        Ejecuta("INSERT INTO tblmovcostos (idmovim, tipo, ordprod, costo, idprodu01, iddocto, cantidad, fecha, concepto) VALUES (200, 'PT', '12A->OP', 7, 1, 20, 8, '2026-12-08', '1')")
+        Dim mensajes As New List(Of String)
+        Dim filas = Reporte("Costo3ToolStripMenuItem_Click",
+            Sub(forma)
+                TodasLasOrdenes(forma)
+                CType(Busca(forma, "rdbEstandar"), RadioButton).Checked = True
+            End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Assert.Equal(1, filas.Count)
+        Assert.Equal("12A->OP", filas(0)(0))
+        Assert.Equal("1001", filas(0)(1))
+        Assert.Equal("Estándar", filas(0)(3))
+        Assert.Equal(8.0, CDbl(filas(0)(6)))
+        Assert.Equal(7.5, CDbl(filas(0)(8)))
+        Assert.Equal(60.0, CDbl(filas(0)(9)))
+    End Sub
+End Class
