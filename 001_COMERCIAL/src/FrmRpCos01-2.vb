@@ -55,10 +55,10 @@ Partial Public Class FrmRpCos01
             End If
 
             If rdbFolio.Checked Then
-                If cmbFolioInicio.SelectedItem.Value = cmbFolioFin.SelectedItem.Value Then
-                    posConceptos = "WHERE seccion<=2 AND ident=" & cmbFolioInicio.SelectedItem.Value
+                If cmbFolioInicio.SelectedValue = cmbFolioFin.SelectedValue Then
+                    posConceptos = "WHERE seccion<=2 AND ident=" & cmbFolioInicio.SelectedValue
                 Else
-                    posConceptos = "WHERE seccion<=2 AND (ident>=" & cmbFolioInicio.SelectedItem.Value & " and ident<=" & cmbFolioFin.SelectedItem.Value & ")"
+                    posConceptos = "WHERE seccion<=2 AND (ident>=" & cmbFolioInicio.SelectedValue & " and ident<=" & cmbFolioFin.SelectedValue & ")"
                 End If
             ElseIf rdbFecha.Checked Then
                 ' FormatDateTime drops the time of day, so both bounds are at midnight.

@@ -156,9 +156,11 @@ Public Class CostReportTests
         Ejecuta("INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTO, CIDDOCUMENTODE, CIDPRODUCTO, CUNIDADES, CTEXTOEXTRA1, CTEXTOEXTRA2, CIMPORTEEXTRA3) VALUES (200, 20, 32, 1, 8, '12A->OP', '', 1001)")
         Ejecuta("INSERT INTO tblmovcostos (idmovim, tipo, ordprod, costo, idprodu01, iddocto, cantidad, fecha, concepto) VALUES (200, 'PT', '12A->OP', 7, 1, 20, 8, '2026-12-08', '1')")
         Dim mensajes As New List(Of String)
+        ' The range of folios, from the order to itself.
         Dim filas = Reporte("Costo3ToolStripMenuItem_Click",
             Sub(forma)
-                TodasLasOrdenes(forma)
+                CType(Busca(forma, "rdbFolio"), RadioButton).PerformClick()
+                CType(Busca(forma, "cmbFolioInicio"), ComboBox).SelectedIndex = 0
                 CType(Busca(forma, "rdbEstandar"), RadioButton).Checked = True
             End Sub, mensajes)
         Assert.Empty(mensajes)
