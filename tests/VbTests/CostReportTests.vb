@@ -172,4 +172,26 @@ Public Class CostReportTests
         Assert.Equal(7.5, CDbl(filas(0)(8)))
         Assert.Equal(60.0, CDbl(filas(0)(9)))
     End Sub
+
+    ' The structure explosion (ClsFuncionesTK.EstructuraProductoRecursiva, which the order's
+    ' material list runs) on the table the program's script makes, with a structure as the
+    ' structure editor writes it: 100 caps take 2.5 of resin each.
+    <Fact>
+    Public Sub ExplosionDeEstructura_IncluyeLosComponentesDelProducto()
+        PreparaEmpresa()
+        Ejecuta(New System.Resources.ResourceManager("COMERCIAL.Resources", Programa).GetString("estruc_productoC"))
+        Ejecuta("INSERT INTO Estruc_Producto (padre,codigo,producto,idprodu01,id_molde,nombre,lineas,rh,comp_mt,unidad,cantidad,proceso,n_optimo,peso_u,peso_c,rango,RetirarMP) VALUES ('0', '1', '1001', 1, 0, 'Playera', 1, 2, '1', 1, 1, 'ENS', 1, 0, 0, 0, 0)")
+        Ejecuta("INSERT INTO Estruc_Producto (padre,codigo,producto,idprodu01,id_molde,nombre,lineas,rh,comp_mt,unidad,cantidad,proceso,n_optimo,peso_u,peso_c,rango,RetirarMP) VALUES ('1', '2', '1001', 2, 0, 'Resina', 1, 0, '3', 1, 2.5, 'ENS', 1, 0, 0, 0, 0)")
+        Dim funciones = Activator.CreateInstance(Programa.GetType("COMERCIAL.ClsFuncionesTK"))
+        Dim mensajes As New List(Of String)
+        Dim reloj As New Timer With {.Interval = 300}
+        AddHandler reloj.Tick, Sub() CierraMensajes(mensajes)
+        reloj.Start()
+        Dim estructura = CType(funciones.GetType().GetMethod("EstructuraProductoRecursiva").Invoke(funciones, {1, 100.0}), DataTable)
+        reloj.Stop()
+        Assert.Empty(mensajes)
+        Assert.Equal(2, estructura.Rows.Count)
+        Assert.Equal(2, CInt(estructura.Rows(1)("idprodu01")))
+        Assert.Equal(250.0, CDbl(estructura.Rows(1)("cantidad")))
+    End Sub
 End Class
