@@ -147,6 +147,30 @@ Public Class CostReportTests
         Assert.Equal("07/12/2026", filas(0)(9))
     End Sub
 
+    ' The date range picks the orders whose document falls in it: the cost summary of December
+    ' lists the order of 7 December.
+    <Fact>
+    Public Sub RangoDeFechas_TomaLasOrdenesDelPeriodo()
+        PreparaEmpresa()
+        Ejecuta(New System.Resources.ResourceManager("COMERCIAL.Resources", Programa).GetString("transacciodoctoC"))
+        Ejecuta("INSERT INTO transacciodocto (folio, serie, concep, fecha) VALUES (12, '', 'OP', '2026-12-07')")
+        Ejecuta("INSERT INTO admDocumentos (CIDDOCUMENTO, CFOLIO, CIDDOCUMENTODE, CFECHA) VALUES (10, 55, 33, '2026-12-07')")
+        Ejecuta("INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTO, CIDDOCUMENTODE, CIDPRODUCTO, CUNIDADES, CTEXTOEXTRA1) VALUES (100, 10, 33, 1, 4, '12A->OP')")
+        Ejecuta("INSERT INTO tblmovcostos (idmovim, tipo, ordprod, costo, idprodu01, iddocto, cantidad, fecha, concepto) VALUES (100, 'MP', '12A->OP', 5, 1, 10, 4, '2026-12-07', '1')")
+        Dim mensajes As New List(Of String)
+        Dim filas = Reporte("M50175_Click",
+            Sub(forma)
+                CType(Busca(forma, "rdbFolio"), RadioButton).PerformClick()
+                CType(Busca(forma, "rdbFecha"), RadioButton).PerformClick()
+                CType(Busca(forma, "dtpFechaI"), DateTimePicker).Value = New Date(2026, 12, 1)
+                CType(Busca(forma, "dtpFechaF"), DateTimePicker).Value = New Date(2026, 12, 31)
+            End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Assert.Equal(1, filas.Count)
+        Assert.Equal("12A->OP", filas(0)(1))
+        Assert.Equal(20.0, CDbl(filas(0)(6)))
+    End Sub
+
     ' M50173 "Entregas por orden de producción": the units delivered against the order, valued at
     ' the chosen cost (standard cost).
     <Fact>
