@@ -246,6 +246,29 @@ Public Class CostReportTests
         Assert.Equal(75.0, CDbl(filas(0)(13)))
     End Sub
 
+    ' M50174 "Insumos faltantes": what is still to be consumed of each planned material, valued at
+    ' standard cost: 25 planned, 20 consumed.
+    <Fact>
+    Public Sub InsumosFaltantes_ValuaLoQueFaltaPorConsumir()
+        PreparaEmpresa()
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE, CCOSTOESTANDAR) VALUES (2, '2002', 'Resina', 1, 3)")
+        Ejecuta("INSERT INTO planea_produccion (codigo, orden, folio, tipodoc, padre, idprodu01, proceso, seriedoc, seccion, subgrupo, grupo, CANTIDAD, RESERVADO, producir, serie, bcierrecos) VALUES ('2', 12, 'A', 'OP', '1', 2, '1', '', 3, '0', 1, 25, 0, 25, 1, 0)")
+        Ejecuta("INSERT INTO admDocumentos (CIDDOCUMENTO, CFOLIO, CIDDOCUMENTODE, CFECHA) VALUES (30, 9, 33, '2026-12-08')")
+        Ejecuta("INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTO, CIDDOCUMENTODE, CIDPRODUCTO, CUNIDADES, CCOSTOCAPTURADO, CTEXTOEXTRA1, CTEXTOEXTRA2, CIMPORTEEXTRA3, CIMPORTEEXTRA4) VALUES (300, 30, 33, 2, 20, 3, '12A->OP', 'S-2', 1, 1)")
+        Dim mensajes As New List(Of String)
+        Dim filas = Reporte("InsumosFToolStripMenuItem_Click",
+            Sub(forma)
+                TodasLasOrdenes(forma)
+                CType(Busca(forma, "rdbEstandar"), RadioButton).Checked = True
+            End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Assert.Equal(1, filas.Count)
+        Assert.Equal("2002", filas(0)(3))
+        Assert.Equal(25.0, CDbl(filas(0)(7)))
+        Assert.Equal(5.0, CDbl(filas(0)(9)))
+        Assert.Equal(15.0, CDbl(filas(0)(13)))
+    End Sub
+
     ' The structure explosion (ClsFuncionesTK.EstructuraProductoRecursiva, which the order's
     ' material list runs) on the table the program's script makes, with a structure as the
     ' structure editor writes it: 100 caps take 2.5 of resin each.
