@@ -14,6 +14,8 @@ sealed class Catalog
     public readonly string Folder;
     // The one SQL login, when the stand-in is started with --user and --password; else any login is taken.
     public string User, Password;
+    // The login's date order (its default language's): mdy as us_english, dmy as Español.
+    public string DateFormat = "mdy";
     readonly object _lock = new();
 
     public Catalog(string folder) { Folder = folder; }
@@ -80,14 +82,14 @@ sealed class Engine : IDisposable
     public SqliteConnection Connection { get; private set; }
     public readonly HashSet<string> Attached = new(StringComparer.OrdinalIgnoreCase);
     bool _noCount;
-    string _dateFormat = "mdy";
+    string _dateFormat;
     Dictionary<string, (object Value, string Type)> _vars;
     TokenWriter _t;
     bool _inProc;
 
     public Engine(Catalog catalog, string database)
     {
-        _catalog = catalog; _loginDatabase = database;
+        _catalog = catalog; _loginDatabase = database; _dateFormat = catalog.DateFormat;
         Open(database);
     }
 
@@ -107,7 +109,7 @@ sealed class Engine : IDisposable
     public void Reset()
     {
         if (!Database.Equals(_loginDatabase, StringComparison.OrdinalIgnoreCase)) Open(_loginDatabase);
-        _noCount = false; _dateFormat = "mdy";
+        _noCount = false; _dateFormat = _catalog.DateFormat;
     }
 
     public void Dispose() => Connection?.Dispose();

@@ -2,7 +2,8 @@
 // connections. Each database is one SQLite file in the data folder; each T-SQL statement is parsed
 // with ScriptDom and run on SQLite. Start: dotnet SqlServerStandIn.dll --host 127.0.0.1 --port 14330
 // --data <folder> [--user sa --password secret: only that SQL login is taken; without them any is]
-// [--script file: T-SQL run once in CompacWAdmin when the data folder is new, e.g. Prueba.sql].
+// [--script file: T-SQL run once in CompacWAdmin when the data folder is new, e.g. Prueba.sql]
+// [--dateformat dmy: the login's date order, as a server whose default language is Español; mdy else].
 using System.Net;
 using System.Net.Sockets;
 using System.Text;
@@ -13,7 +14,7 @@ static class Program
 {
     static int Main(string[] args)
     {
-        string host = "127.0.0.1", data = "SqlServerData", user = null, password = null, script = null; int port = 1433;
+        string host = "127.0.0.1", data = "SqlServerData", user = null, password = null, script = null, dateFormat = "mdy"; int port = 1433;
         for (int i = 0; i + 1 < args.Length; i += 2)
         {
             switch (args[i])
@@ -24,10 +25,11 @@ static class Program
                 case "--user": user = args[i + 1]; break;
                 case "--password": password = args[i + 1]; break;
                 case "--script": script = args[i + 1]; break;
-                default: Console.Error.WriteLine("usage: SqlServerStandIn [--host 127.0.0.1] [--port 1433] [--data folder] [--user name --password secret] [--script file]"); return 2;
+                case "--dateformat": dateFormat = args[i + 1].ToLowerInvariant(); break;
+                default: Console.Error.WriteLine("usage: SqlServerStandIn [--host 127.0.0.1] [--port 1433] [--data folder] [--user name --password secret] [--script file] [--dateformat mdy|dmy]"); return 2;
             }
         }
-        var catalog = new Catalog(Path.GetFullPath(data)) { User = user, Password = password };
+        var catalog = new Catalog(Path.GetFullPath(data)) { User = user, Password = password, DateFormat = dateFormat };
         if (catalog.Prepare() && script != null)
         {
             using var e = new Engine(catalog, Catalog.AdminDatabase);
