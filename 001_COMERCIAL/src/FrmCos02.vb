@@ -222,7 +222,7 @@ Public Class FrmCos02
             Dim vDtsReportes As New DtsReportes
             Dim FilaDT As DataTable
             Dim vReporte As FrmReportes02
-            FilaDT = ICLSdevuelveDts.DevuelveDTS("Fechacos,Costo,Idmoneda", "tblsegcostoetks", "WHERE Cidprodu01=" & idProd, 3).Tables(1)
+            FilaDT = ICLSdevuelveDts.DevuelveDTS("Fechacos,Costo,Idmoneda", "tblsegcostoetks", "WHERE Cidprodu01=" & idProd, 3).Tables(0)
             For X As Integer = 0 To FilaDT.Rows.Count - 1
 
                 Dim vRow9 As DtsReportes.dttReportesRow = vDtsReportes.dttReportes.NewdttReportesRow

@@ -125,8 +125,7 @@ Public Class CostJobsTests
                         Dim forma = Abierta(nombreForma)
                         Dim fin = DateTime.Now > limite
                         If Not fin AndAlso forma IsNot Nothing Then
-                            pasos(indice)(forma)
-                            indice += 1
+                            If pasos(indice)(forma) Then indice += 1
                             fin = indice >= pasos.Length
                         End If
                         If fin Then
@@ -589,5 +588,44 @@ Public Class CostJobsTests
         Assert.Empty(mensajes)
         Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM tblcostosgraltk WHERE Codcosto='REN'")))
         Assert.Equal(19200.0, CDbl(Valor("SELECT Montocosto FROM tblcostosgraltk WHERE Codcosto='REN'")))
+    End Sub
+
+    <Fact>
+    Public Sub HistorialDeCostoEstandarImpreso()
+        DatosCostoEstandar(True)
+        Ejecuta("INSERT INTO tblsegcostoetks (Cidprodu01, Fechacos, costo, idmoneda) VALUES (1, '2026-11-02', 150, 1)")
+        Ejecuta("INSERT INTO tblsegcostoetks (Cidprodu01, Fechacos, costo, idmoneda) VALUES (1, '2026-12-01', 10, 2)")
+        Dim filas As New List(Of String)
+        Dim impreso = False
+        Dim mensajes = Menu("M44002_Click_1", "FrmCos02",
+            Function(f)
+                Texto(f, "txtCodigoP", "P1")
+                Busca(f, "txtCodigoP").Focus()
+                Return True
+            End Function,
+            Function(f)
+                Busca(f, "txtCantidad").Focus()
+                Return True
+            End Function,
+            Function(f)
+                ' The print opens the report window modally: the ticks inside it come back here and
+                ' read what the window was given.
+                If Not impreso Then
+                    impreso = True
+                    Boton(f, "ToolStripButton1")
+                    Return True
+                End If
+                Dim reporte = Abierta("FrmReportes02")
+                If reporte Is Nothing Then Return False
+                Dim datos = CType(CType(reporte.GetType().GetField("dtts").GetValue(reporte), IDictionary)("dtsReportes_dttReportes"), DataTable)
+                For Each r As DataRow In datos.Rows
+                    filas.Add(r("Col1").ToString() & "|" & r("Col4").ToString() & "|" & r("Col5").ToString() & "|" & r("Col6").ToString())
+                Next
+                reporte.Close()
+                Return False
+            End Function)
+
+        Assert.Empty(mensajes)
+        Assert.Equal({"P1|150|Peso|1.00", "P1|10|Dólar|20"}, filas)
     End Sub
 End Class
