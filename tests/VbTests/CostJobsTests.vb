@@ -628,4 +628,25 @@ Public Class CostJobsTests
         Assert.Empty(mensajes)
         Assert.Equal({"P1|150|Peso|1.00", "P1|10|Dólar|20"}, filas)
     End Sub
+
+    <Fact>
+    Public Sub NominaSinFiltroNoSeEjecuta()
+        DatosNomina()
+        Dim aviso = ""
+        Dim filas = -1
+        Dim mensajes = Menu("M50231_Click", "FrmRptDsj01",
+            Function(f)
+                For Each nombre In {"chkFecha", "chkOperario", "chkActividad", "chkProceso", "chkOP"}
+                    CType(Busca(f, nombre), CheckBox).Checked = False
+                Next
+                Boton(f, "tsbAceptarMovEnl")
+                aviso = Busca(f, "LblInfo").Text
+                filas = CType(Busca(f, "DgvReporte"), DataGridView).RowCount
+                Return True
+            End Function)
+
+        Assert.Empty(mensajes)
+        Assert.Equal("Elije por lo menos un filtro para completar la operación", aviso)
+        Assert.Equal(0, filas)
+    End Sub
 End Class
