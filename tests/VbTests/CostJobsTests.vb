@@ -150,7 +150,7 @@ Public Class CostJobsTests
     <Fact>
     Public Sub CatalogoDeIndirectosAlta()
         PreparaEmpresa("tbldetallecostostk")
-        Ejecuta("CREATE TABLE tblConcepGastosPrinovio (idconcepto int IDENTITY(1,1) NOT NULL, Codconcep varchar(255) NULL, Nomconcep varchar(255) NULL, tipogasto int NULL, estado int NULL)")
+        Ejecuta(TablaConceptos)
         Dim filas = -1
         Dim mensajes = Menu("M44003_Click_1", "FrmCos05",
             Function(f)
@@ -648,5 +648,27 @@ Public Class CostJobsTests
         Assert.Empty(mensajes)
         Assert.Equal("Elije por lo menos un filtro para completar la operación", aviso)
         Assert.Equal(0, filas)
+    End Sub
+
+    <Fact>
+    Public Sub CatalogoDeIndirectosReactiva()
+        PreparaEmpresa("tbldetallecostostk")
+        Ejecuta(TablaConceptos)
+        Ejecuta("INSERT INTO tblConcepGastosPrinovio (Codconcep, Nomconcep, tipogasto, estado) VALUES ('LUZ', 'Energía eléctrica', 0, 1)")
+        Dim filas = -1
+        Dim mensajes = Menu("M44003_Click_1", "FrmCos05",
+            Function(f)
+                Boton(f, "tsbActiva")
+                Dim activa = CType(Busca(f, "dgvActiva"), DataGridView)
+                activa.Item(2, 0).Value = True
+                Boton(f, "tsbAceptar")
+                filas = CType(Busca(f, "dgvConcepto"), DataGridView).RowCount
+                Return True
+            End Function)
+
+        Assert.Empty(mensajes)
+        Assert.Equal(0, CInt(Valor("SELECT estado FROM tblConcepGastosPrinovio WHERE Codconcep='LUZ'")))
+        ' The concept is back in the catalogue's list.
+        Assert.Equal(1, filas)
     End Sub
 End Class
