@@ -23,7 +23,7 @@ Public Class FrmAmp04
         If OdbConnection.sTipoSistema = "AdminPAQ" Then
             rutatemp = Mid(rutactual, 1, rutactual.LastIndexOf("\"))
         Else
-            If OdbConnection.sTipoSistema = "CONTPAQ I COMERCIAL" Then
+            If OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
                 rutatemp = "CompacWAdmin"
             Else
                 rutatemp = OdbConnection.sBaseDatos
@@ -69,7 +69,7 @@ Public Class FrmAmp04
                 ' the format here and in CargarOrdenesProd must agree.
                 dsDatos = ICLSDevuelveDts.DevuelveDTS("M5.CCODIGOP01 AS codigo, M5.CNOMBREP01 AS nombre, PP.totalprod as totalprod, PP.producir as producir, PP.bautor, PP.seccion,  PP.serie, IIF(PP.seriedoc='',ALLTRIM(STR(PP.ORDEN))+ALLTRIM(PP.FOLIO)+'->'+PP.Tipodoc,ALLTRIM(STR(PP.ORDEN))+ALLTRIM(PP.FOLIO+'->'+PP.Tipodoc+'_'+PP.seriedoc)) AS orden_prod, PP.ident, PP.FINICIAL, PP.FFINAL, PP.MAQUINA, PP.MOLDE, PP.padre, PP.codigo AS codPad, PP.cancel_vir, ALLTRIM(M5.CCODIGOP01)+'  |  '+ALLTRIM(M5.CNOMBREP01)  + ' | ' + ALLTRIM(STR(PP.serie)) AS cmb_producto, Seg.ESTADO,  1 as tabla, PP.totalprod - PP.salida_Act as saldo,PP.tipodoc", "PLANEA_PRODUCCION PP LEFT JOIN SEGUIMIENTO Seg ON (PP.ORDEN = Seg.CFOLIO and PP.tipodoc=Seg.tipodoc and PP.SERIEDOC=Seg.SERIE and VAL(SUBSTR(PP.folio,2,2))=Seg.partida) LEFT JOIN MGW10005 M5 ON M5.CIDPRODU01 = PP.IDPRODU01", "WHERE PP.cancel_vir != .T. AND seccion <= 6 ORDER BY cfolio", 0)
             Else
-                If OdbConnection.sTipoSistema = "CONTPAQ I COMERCIAL" Then
+                If OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
                     dsDatos = ICLSDevuelveDts.DevuelveDTS("M5.CCODIGOPRODUCTO AS codigo, M5.CNOMBREPRODUCTO AS nombre,PP.totalprod as totalprod, PP.producir as producir, PP.bautor, PP.seccion,  PP.serie,CASE WHEN (PP.seriedoc='' or PP.seriedoc=NULL) THEN RTRIM(LTRIM(STR(PP.ORDEN)))+RTRIM(LTRIM(PP.FOLIO)+'->'+PP.Tipodoc) ELSE RTRIM(LTRIM(STR(PP.ORDEN)))+RTRIM(LTRIM(PP.FOLIO)+'->'+PP.Tipodoc+'_'+PP.seriedoc) END AS orden_prod, PP.ident,PP.FINICIAL, PP.FFINAL, PP.MAQUINA, PP.MOLDE, PP.padre, PP.codigo AS codPad, PP.cancel_vir, RTRIM(LTRIM(M5.CCODIGOPRODUCTO))+'  |  '+RTRIM(LTRIM(M5.CNOMBREPRODUCTO))  + ' | ' + RTRIM(LTRIM(STR(PP.serie))) AS cmb_producto, Seg.ESTADO,  1 as tabla, PP.totalprod - PP.salida_Act as saldo,PP.tipodoc", "PLANEA_PRODUCCION PP LEFT JOIN SEGUIMIENTO Seg ON (PP.ORDEN = Seg.CFOLIO and PP.tipodoc=Seg.tipodoc and PP.SERIEDOC=Seg.SERIE and cast(SUBSTRING(pp.folio,2,2) as int)=Seg.PARTIDA) LEFT JOIN admProductos M5 ON M5.CIDPRODUCTO = PP.IDPRODU01", "WHERE PP.cancel_vir!=1 AND seccion<=6 ORDER BY cfolio", 0)
                 Else
                     dsDatos = ICLSDevuelveDts.DevuelveDTS("M5.ProductKey AS codigo, M5.ProductName AS nombre,PP.totalprod as totalprod, PP.producir as producir, PP.bautor, PP.seccion,  PP.serie, RTRIM(LTRIM(STR(PP.ORDEN)))+RTRIM(LTRIM(PP.FOLIO)+'->'+PP.Tipodoc) AS orden_prod, PP.ident,PP.FINICIAL, PP.FFINAL, PP.MAQUINA, PP.MOLDE, PP.padre, PP.codigo AS codPad, PP.cancel_vir, RTRIM(LTRIM(M5.ProductKey))+'  |  '+RTRIM(LTRIM(M5.ProductName))  + ' | ' + RTRIM(LTRIM(STR(PP.serie))) AS cmb_producto, Seg.ESTADO,  1 as tabla, PP.totalprod - PP.salida_Act as saldo,PP.tipodoc", "PLANEA_PRODUCCION PP LEFT JOIN SEGUIMIENTO Seg ON (PP.ORDEN = Seg.CFOLIO and PP.tipodoc=Seg.tipodoc) LEFT JOIN orgProduct M5 ON M5.ProductID = PP.IDPRODU01", "WHERE PP.cancel_vir!=1 AND seccion<=6 ORDER BY cfolio", 0)
@@ -95,7 +95,7 @@ Public Class FrmAmp04
                                                             "PLANEA_PRODUCCION PP LEFT JOIN SEGUIMIENTO Seg ON (PP.ORDEN = Seg.CFOLIO and PP.tipodoc=Seg.tipodoc and PP.SERIEDOC=Seg.SERIE and VAL(SUBSTR(PP.folio,2,2))=Seg.partida) LEFT JOIN mgw10005 M5 ON M5.CIDPRODU01 = PP.IDPRODU01",
                                                             "WHERE (seg.estado=21 or seg.estado=22) and PP.cancel_vir!=.T. AND seccion<=6 group by folio,ORDEN,pp.Tipodoc,PP.seriedoc order by folio", 0).Tables(0)
             Else
-                If OdbConnection.sTipoSistema = "CONTPAQ I COMERCIAL" Then
+                If OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
                     dtOrdenesProd = ICLSDevuelveDts.DevuelveDTS("CASE WHEN (seriedoc='' or seriedoc=NULL) THEN RTRIM(LTRIM(STR(PP.ORDEN)))+RTRIM(LTRIM(PP.FOLIO)+'->'+PP.Tipodoc) ELSE RTRIM(LTRIM(STR(PP.ORDEN)))+RTRIM(LTRIM(PP.FOLIO)+'->'+PP.Tipodoc+'_'+PP.seriedoc) END AS orden_prod," &
                                                             "folio," &
                                                             "ORDEN,pp.Tipodoc",
@@ -250,11 +250,11 @@ Public Class FrmAmp04
             dgvAutoMP.Columns("orden_prod").Visible = 0
             dgvAutoMP.Columns("ident").Visible = 0
             dgvAutoMP.Columns("padre").Visible = 0
-            dgvAutoMP.Columns("codpad").Visible = 0
+            dgvAutoMP.Columns("codPad").Visible = 0
             dgvAutoMP.Columns("cancel_vir").Visible = 0
             dgvAutoMP.Columns("cmb_producto").Visible = 0
-            dgvAutoMP.Columns("estado").Visible = 1
-            dgvAutoMP.Columns("molde").Visible = 0
+            dgvAutoMP.Columns("ESTADO").Visible = 1
+            dgvAutoMP.Columns("MOLDE").Visible = 0
             datCargados = 1
         Catch ex As Exception
             MessageBox.Show(ex.Message)
@@ -337,11 +337,11 @@ Public Class FrmAmp04
             dgvAutoMP.Columns("orden_prod").Visible = 0
             dgvAutoMP.Columns("ident").Visible = 0
             dgvAutoMP.Columns("padre").Visible = 0
-            dgvAutoMP.Columns("codpad").Visible = 0
+            dgvAutoMP.Columns("codPad").Visible = 0
             dgvAutoMP.Columns("cancel_vir").Visible = 0
             dgvAutoMP.Columns("cmb_producto").Visible = 0
-            dgvAutoMP.Columns("estado").Visible = 0
-            dgvAutoMP.Columns("molde").Visible = 0
+            dgvAutoMP.Columns("ESTADO").Visible = 0
+            dgvAutoMP.Columns("MOLDE").Visible = 0
             datCargados = 3
         Catch ex As Exception
             MessageBox.Show(ex.Message)
@@ -542,7 +542,7 @@ Public Class FrmAmp04
         Try
             Dim bfirst As Integer = 0
             For Each row As DataGridViewRow In dgvAutoMP.Rows
-                If row.Cells("bautor").Value = True Then
+                If CBool(row.Cells("bautor").Value) Then
                     bfirst = bfirst + 1
                 End If
             Next
@@ -560,11 +560,11 @@ Public Class FrmAmp04
                 ' Throws IndexOutOfRange if identProducto is not in dtDatosProduccion. The Catch
                 ' below reports it.
                 Dim dr() As DataRow = dtDatosProduccion.Select("ident = " & identProducto)
-                dr(0)("bautor") = "True"
+                dr(0)("bautor") = True
                 ICLSManttoTablas.operacion("UPDATE PLANEA_PRODUCCION SET bautor =" & dato & " WHERE ident = " & identProducto)
             Else
                 Dim dr2() As DataRow = dtDatosProduccion.Select("ident = " & identProducto)
-                dr2(0)("bautor") = "False"
+                dr2(0)("bautor") = False
                 ICLSManttoTablas.operacion("UPDATE PLANEA_PRODUCCION SET bautor = " & dato & " WHERE ident = " & identProducto)
             End If
 

@@ -49,6 +49,12 @@ Partial Class FrmAptMovimientos
         Me.cObserv1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.idalmacen = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.idalmacenD = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.idProd1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.idAlm1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.idUnidad1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.lote2 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.DocExt = New System.Windows.Forms.DataGridViewTextBoxColumn()
         CType(Me.DgvEntradas, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.picMsg, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.tstMenu.SuspendLayout()
@@ -127,7 +133,7 @@ Partial Class FrmAptMovimientos
         'DgvEntradas
         '
         Me.DgvEntradas.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.DgvEntradas.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.codigo, Me.descrip, Me.cant, Me.Column4, Me.Column5, Me.Column6, Me.Column18, Me.almacen, Me.Column23, Me.ctipo, Me.cseries, Me.cReserv2, Me.cObserv1, Me.idalmacen, Me.idalmacenD})
+        Me.DgvEntradas.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.codigo, Me.descrip, Me.cant, Me.Column4, Me.Column5, Me.Column6, Me.Column18, Me.almacen, Me.Column23, Me.ctipo, Me.cseries, Me.cReserv2, Me.cObserv1, Me.idalmacen, Me.idalmacenD, Me.Column1, Me.idProd1, Me.idAlm1, Me.idUnidad1, Me.lote2, Me.DocExt})
         Me.DgvEntradas.Location = New System.Drawing.Point(12, 62)
         Me.DgvEntradas.Name = "DgvEntradas"
         Me.DgvEntradas.Size = New System.Drawing.Size(760, 340)
@@ -203,7 +209,7 @@ Partial Class FrmAptMovimientos
         'cObserv1
         '
         Me.cObserv1.HeaderText = "Observaciones"
-        Me.cObserv1.Name = "cObserv1"
+        Me.cObserv1.Name = "cobserv1"
         '
         'idalmacen
         '
@@ -216,6 +222,36 @@ Partial Class FrmAptMovimientos
         Me.idalmacenD.HeaderText = "Destino"
         Me.idalmacenD.Name = "idalmacenD"
         Me.idalmacenD.Visible = False
+        '
+        'Column1
+        '
+        Me.Column1.Name = "Column1"
+        Me.Column1.Visible = False
+        '
+        'idProd1
+        '
+        Me.idProd1.Name = "idProd1"
+        Me.idProd1.Visible = False
+        '
+        'idAlm1
+        '
+        Me.idAlm1.Name = "idAlm1"
+        Me.idAlm1.Visible = False
+        '
+        'idUnidad1
+        '
+        Me.idUnidad1.Name = "idUnidad1"
+        Me.idUnidad1.Visible = False
+        '
+        'lote2
+        '
+        Me.lote2.Name = "lote2"
+        Me.lote2.Visible = False
+        '
+        'DocExt
+        '
+        Me.DocExt.Name = "DocExt"
+        Me.DocExt.Visible = False
         '
         'picMsg
         '
@@ -283,5 +319,11 @@ Partial Class FrmAptMovimientos
     Friend WithEvents cObserv1 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents idalmacen As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents idalmacenD As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents idProd1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents idAlm1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents idUnidad1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents lote2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DocExt As System.Windows.Forms.DataGridViewTextBoxColumn
 End Class
 End Namespace

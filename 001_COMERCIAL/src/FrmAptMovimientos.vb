@@ -4,7 +4,8 @@ Namespace COMERCIAL
 ''' entries) and FrmApt06 (by-products) open from the menu: a concept of the movement's document
 ''' type, the lines typed in DgvEntradas (product, quantity, warehouse, order), saved the way
 ''' FrmAlm05.Entradas saves finished goods: the pending transaction, then the host document.
-''' The grid's column names are the ones ClsFuncionesSDK reads.
+''' The grid's column names are the ones ClsFuncionesSDK reads (the hidden ids, lot and
+''' external document of a finished-goods line among them).
 ''' </summary>
 Public Class FrmAptMovimientos
 
@@ -74,9 +75,9 @@ Public Class FrmAptMovimientos
             If e.ColumnIndex = codigo.Index Then
                 Dim drProducto As DataRow
                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                    drProducto = primerRenglon("SELECT p.Cnombrep01, u.Cabrevia01, p.Cidprodu01 FROM Mgw10005 p INNER JOIN Mgw10026 u ON p.Cidunida01 = u.Cidunidad WHERE p.Ccodigop01 = @valor", sValor)
+                    drProducto = primerRenglon("SELECT p.Cnombrep01, u.Cabrevia01, p.Cidprodu01, p.Cidunida01 FROM Mgw10005 p INNER JOIN Mgw10026 u ON p.Cidunida01 = u.Cidunidad WHERE p.Ccodigop01 = @valor", sValor)
                 Else
-                    drProducto = primerRenglon("SELECT p.CNOMBREPRODUCTO, u.CABREVIATURA, p.CIDPRODUCTO FROM admProductos p INNER JOIN admUnidadesMedidaPeso u ON p.CIDUNIDADBASE = u.CIDUNIDAD WHERE p.CCODIGOPRODUCTO = @valor", sValor)
+                    drProducto = primerRenglon("SELECT p.CNOMBREPRODUCTO, u.CABREVIATURA, p.CIDPRODUCTO, p.CIDUNIDADBASE FROM admProductos p INNER JOIN admUnidadesMedidaPeso u ON p.CIDUNIDADBASE = u.CIDUNIDAD WHERE p.CCODIGOPRODUCTO = @valor", sValor)
                 End If
                 If drProducto Is Nothing Then
                     DgvEntradas.Item(codigo.Index, e.RowIndex).Value = ""
@@ -87,6 +88,8 @@ Public Class FrmAptMovimientos
                     DgvEntradas.Item(Column6.Index, e.RowIndex).Value = drProducto(2).ToString.Trim
                     DgvEntradas.Item(Column23.Index, e.RowIndex).Value = "N/A"
                     DgvEntradas.Item(ctipo.Index, e.RowIndex).Value = "1"
+                    DgvEntradas.Item(idProd1.Index, e.RowIndex).Value = drProducto(2).ToString.Trim
+                    DgvEntradas.Item(idUnidad1.Index, e.RowIndex).Value = drProducto(3).ToString.Trim
                 End If
             ElseIf e.ColumnIndex = almacen.Index Then
                 Dim drAlmacen As DataRow
@@ -100,6 +103,7 @@ Public Class FrmAptMovimientos
                     ICLSLlenaControl.Mensaje(lblInfo, picMsg, "El almacén no existe", 2)
                 Else
                     DgvEntradas.Item(idalmacen.Index, e.RowIndex).Value = drAlmacen(0).ToString.Trim
+                    DgvEntradas.Item(idAlm1.Index, e.RowIndex).Value = drAlmacen(0).ToString.Trim
                 End If
             End If
         Catch ex As Exception
@@ -160,7 +164,7 @@ Public Class FrmAptMovimientos
             iclsFuncionesSDK.guardarTransaccion(fecha.ToString("dd/MM/yyyy"), txtConcepto.Text, DgvEntradas, "Produccion", 3, "(Ninguno)", "", 1, 0, iTraspaso, "", 0, 1, OdbConnection.tipoMovimiento, "PT", 1, "")
             Dim iId As Integer = CInt(iclsDevuelveDts.DevuelveValor("TOP 1 iddocto", "transacciodocto", "ORDER BY iddocto desc", "S").Trim)
             iclsFuncionesSDK.iniciaSDK()
-            Dim iResultado As Long = iclsFuncionesSDK.documentoAltonivel(fecha.ToString("MM/dd/yyyy"), txtConcepto.Text, DgvEntradas, "Produccion", 2, "(Ninguno)", "", 1, 1, iTraspaso, "", 0, 1, iId, 1, "", 1)
+            Dim iResultado As Long = iclsFuncionesSDK.documentoAltonivel(fecha.ToString("MM/dd/yyyy"), txtConcepto.Text, DgvEntradas, "Produccion", 2, "(Ninguno)", "", 1, 1, iTraspaso, "", 0, 1, iId, 0, "", 1)
             iclsFuncionesSDK.terminaSDK()
             If iResultado = 0 Then
                 ICLSLlenaControl.Mensaje(lblInfo, picMsg, "Movimiento guardado", 0)
