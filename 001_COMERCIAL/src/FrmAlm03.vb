@@ -335,7 +335,7 @@ Public Class FrmAlm03
             DgvMovAlmacen.Item(10, conta).Value = serieP
             ' Keep a copy of the loaded quantity so tsbAceptar can tell edited rows apart.
             DgvMovAlmacen.Item(9, conta).Value = Trim(regs.Item(5))
-            DgvMovAlmacen.Item("idMov", conta).Value = Trim(regs.Item(7))
+            DgvMovAlmacen.Item("idmov", conta).Value = Trim(regs.Item(7))
             DgvMovAlmacen.Item("idAlm1", conta).Value = Trim(regs.Item(2))
             DgvMovAlmacen.Item("idProd1", conta).Value = Trim(regs.Item(8))
 
@@ -654,9 +654,9 @@ Public Class FrmAlm03
                 ' directly.
                 ajustePrinovio(strPosRen, 0)
                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                    iclsManttoTablas.operacion("DELETE FROM MGW10010 WHERE Cidmovim01=" & NumeroSql(DgvMovAlmacen.Item("idMov", DgvMovAlmacen.CurrentRow.Index).Value))
+                    iclsManttoTablas.operacion("DELETE FROM MGW10010 WHERE Cidmovim01=" & NumeroSql(DgvMovAlmacen.Item("idmov", DgvMovAlmacen.CurrentRow.Index).Value))
                 Else
-                    iclsManttoTablas.operacion("DELETE FROM admMovimientos WHERE CIDMOVIMIENTO=" & NumeroSql(DgvMovAlmacen.Item("idMov", DgvMovAlmacen.CurrentRow.Index).Value))
+                    iclsManttoTablas.operacion("DELETE FROM admMovimientos WHERE CIDMOVIMIENTO=" & NumeroSql(DgvMovAlmacen.Item("idmov", DgvMovAlmacen.CurrentRow.Index).Value))
                 End If
                 DgvMovAlmacen.Rows.RemoveAt(DgvMovAlmacen.CurrentRow.Index)
             End If

@@ -213,6 +213,76 @@ Public Class WarehouseJobsTests
         Assert.False(CBool(ing.Consulta("SELECT bautor FROM planea_produccion WHERE ident = 2").Rows(0)(0)))
     End Sub
 
+    ''' <summary>
+    ''' An entry of 10 caps of order 12 into warehouse 2 this month (document 5, folio 7, movement
+    ''' 9), with the lot, the warehouse's stock and the order's delivered total that it left.
+    ''' </summary>
+    Private Sub EntradaDelMes()
+        ing.Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE) VALUES (60, '32', 'Entrada de produccion', 32)")
+        ing.Ejecuta("INSERT INTO admDocumentos (CIDDOCUMENTO, CIDCONCEPTODOCUMENTO, CIDDOCUMENTODE, CFOLIO, CFECHA) VALUES (5, 60, 32, 7, '" & Date.Today.ToString("yyyyMMdd") & "')")
+        ing.Ejecuta("INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTO, CIDDOCUMENTODE, CIDPRODUCTO, CIDALMACEN, CUNIDADES, CTEXTOEXTRA1, CTEXTOEXTRA2, CIMPORTEEXTRA3) VALUES (9, 5, 32, 1, 2, 10, '12A01->P', '1', 1)")
+        ing.Ejecuta("INSERT INTO admEjercicios (CIDEJERCICIO, CFECINIPERIODO1) VALUES (1, '" & Date.Today.Year & "0101')")
+        ing.Ejecuta("INSERT INTO admExistenciaCosto (CIDEJERCICIO, CIDPRODUCTO, CIDALMACEN, CENTRADASPERIODO" & Date.Today.Month & ") VALUES (1, 1, 2, 10)")
+        ing.Ejecuta("INSERT INTO acumuladolotestk (cidprodu01, lote, cidalmacen, cunidades) VALUES (1, '12A01->P', 2, 10)")
+        ing.Ejecuta("UPDATE planea_produccion SET ent_prod = 10 WHERE codigo = '1'")
+    End Sub
+
+    ''' <summary>
+    ''' Opens finished-goods entry folio 7 as the user does once the concept search has given the
+    ''' movement type and its concept.
+    ''' </summary>
+    Private Shared Sub AbreEntrada(ByVal forma As Form)
+        Busca(Of ComboBox)(forma, "cmbTipo").SelectedIndex = 0
+        Odb.GetField("tipoMovimiento").SetValue(Nothing, "EntradaPT")
+        Campo(forma, "idMov1", "60")
+        Busca(Of TextBox)(forma, "txtOrdP").Text = "7"
+        Llama(forma, "txtOrdP_LostFocus", forma, EventArgs.Empty)
+    End Sub
+
+    ' M30002 "Modifica movimientos": a finished-goods entry of this month is opened by its folio;
+    ' the quantity changed is saved on the host's movement and on the order's delivered total.
+    <Fact>
+    Public Sub ModificaLaCantidadDeUnaEntradaDeProductoTerminado()
+        EmpresaElegida()
+        EntradaDelMes()
+        Dim forma = EngineeringFormsTests.NuevaForma("FrmAlm03")
+        Dim renglones As Integer
+        Dim aviso As String = Nothing
+        Muestra(forma,
+            Sub()
+                Espera(Function() Busca(Of TextBox)(forma, "txtOrdP").Enabled)
+                AbreEntrada(forma)
+                Dim grid = Busca(Of DataGridView)(forma, "DgvMovAlmacen")
+                renglones = grid.Rows.Count
+                grid.Item(3, 0).Value = "7"
+                Boton(forma, "tsbAceptar")
+                aviso = Busca(Of Label)(forma, "LblInfo").Text
+            End Sub)
+        Assert.Empty(mensajes)
+        Assert.Equal(1, renglones)
+        Assert.Equal("la operación se realizó de forma exitosa", aviso)
+        Assert.Equal(7.0, CDbl(ing.Consulta("SELECT CUNIDADES FROM admMovimientos WHERE CIDMOVIMIENTO = 9").Rows(0)(0)))
+        Assert.Equal(7.0, CDbl(ing.Consulta("SELECT ent_prod FROM planea_produccion WHERE codigo = '1'").Rows(0)(0)))
+    End Sub
+
+    ' A change that would leave the lot below zero is refused, and nothing is written.
+    <Fact>
+    Public Sub NoModificaUnaEntradaSiElLoteQuedaNegativo()
+        EmpresaElegida()
+        EntradaDelMes()
+        ing.Ejecuta("UPDATE acumuladolotestk SET cunidades = 2")
+        Dim forma = EngineeringFormsTests.NuevaForma("FrmAlm03")
+        Muestra(forma,
+            Sub()
+                Espera(Function() Busca(Of TextBox)(forma, "txtOrdP").Enabled)
+                AbreEntrada(forma)
+                Busca(Of DataGridView)(forma, "DgvMovAlmacen").Item(3, 0).Value = "7"
+                Boton(forma, "tsbAceptar")
+            End Sub)
+        Assert.Equal(10.0, CDbl(ing.Consulta("SELECT CUNIDADES FROM admMovimientos WHERE CIDMOVIMIENTO = 9").Rows(0)(0)))
+        Assert.Equal(10.0, CDbl(ing.Consulta("SELECT ent_prod FROM planea_produccion WHERE codigo = '1'").Rows(0)(0)))
+    End Sub
+
     ' Without a key nothing is saved, and the user is told so.
     <Fact>
     Public Sub AutorizacionDeExcedentesPideLaClave()
