@@ -168,7 +168,9 @@ Partial Public Class FrmAlm05
         MyBase.Dispose()
     End Sub
 
-    Private Sub FrmAlm05_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmAlm05_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
+        ' Disposing destroys the handle too: the form is already going.
+        If Disposing Then Return
         Me.Close()
     End Sub
 

@@ -43,10 +43,10 @@ Public Class FrmApt02
         Dim registro As Byte = False
         Try
             If TxtCod.Text <> "" Then
-                For i = 0 To DgvMaquila.Rows.Count - 2
+                For i = 0 To DgvMaquila.Rows.Count - 1
                     ' The match is on the shipment movement id, so the same line cannot be added
                     ' to the batch twice.
-                    If (DgvMaquila.Item("idmov", i).Value = dgvDocumento.Item("IdMovimiento", dgvDocumento.CurrentRow.Index).Value) Then
+                    If (DgvMaquila.Item("Idmov", i).Value = dgvDocumento.Item("IdMovimiento", dgvDocumento.CurrentRow.Index).Value) Then
                         registro = True
                         Exit For
                     End If
@@ -68,7 +68,7 @@ Public Class FrmApt02
                     DgvMaquila.Item("idAlm1", fila).Value = dgvDocumento.Item("idAlm", dgvDocumento.CurrentRow.Index).Value
                     DgvMaquila.Item("idProd1", fila).Value = dgvDocumento.Item("idProd", dgvDocumento.CurrentRow.Index).Value
                     DgvMaquila.Item("idUnida1", fila).Value = dgvDocumento.Item("idUnida", dgvDocumento.CurrentRow.Index).Value
-                    DgvMaquila.Item("idmov", fila).Value = dgvDocumento.Item("IdMovimiento", dgvDocumento.CurrentRow.Index).Value
+                    DgvMaquila.Item("Idmov", fila).Value = dgvDocumento.Item("IdMovimiento", dgvDocumento.CurrentRow.Index).Value
 
                     ' Clearing TxtCod means the next Agregar reports no data until another source
                     ' row is clicked.

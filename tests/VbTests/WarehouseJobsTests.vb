@@ -283,6 +283,65 @@ Public Class WarehouseJobsTests
         Assert.Equal(10.0, CDbl(ing.Consulta("SELECT ent_prod FROM planea_produccion WHERE codigo = '1'").Rows(0)(0)))
     End Sub
 
+    ''' <summary>
+    ''' Shipment 1 holds 30 caps marked for outsourcing, 5 not marked and 8 marked but already sent.
+    ''' </summary>
+    Private Sub EmbarqueAMaquila()
+        ing.Ejecuta("INSERT INTO doc_embarque (folio, elaboro) VALUES (1, 'ANA')")
+        ing.Ejecuta("INSERT INTO mov_embarque (folio, cidprodu01, cnombrep01, lote, cantidad, cidalmacen, smaquila, movfinal) VALUES " &
+                    "(1, 1, 'Tapa 38 mm', '12A01->P', 30, 2, 1, 0), (1, 1, 'Tapa 38 mm', '12A01->P', 5, 2, 0, 0), (1, 1, 'Tapa 38 mm', '12A01->P', 8, 2, 1, 4)")
+    End Sub
+
+    ''' <summary>Lets the form list the shipment lines, then clicks the first one and Agregar.</summary>
+    Private Shared Sub AgregaPrimeraLinea(ByVal forma As Form)
+        Dim lineas = Busca(Of DataGridView)(forma, "dgvDocumento")
+        Espera(Function() lineas.Rows.Count > 0)
+        Dim columna = lineas.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.Visible).Index
+        lineas.CurrentCell = lineas.Item(columna, 0)
+        Llama(forma, "dgvDocumento_CellClick", lineas, New DataGridViewCellEventArgs(columna, 0))
+        Boton(forma, "tstAgregar")
+    End Sub
+
+    ' M34004 "Salidas a Maquilas": the shipment lines marked for outsourcing and not yet sent are
+    ' listed; the one clicked goes into the batch to send.
+    <Fact>
+    Public Sub SalidasAMaquilaListaLasLineasPendientesYLasAgrega()
+        EmpresaElegida()
+        EmbarqueAMaquila()
+        Dim forma = EngineeringFormsTests.NuevaForma("FrmApt02")
+        Dim listadas As Integer
+        Dim lote As New List(Of String)
+        Muestra(forma,
+            Sub()
+                AgregaPrimeraLinea(forma)
+                listadas = Busca(Of DataGridView)(forma, "dgvDocumento").Rows.Count
+                Dim envio = Busca(Of DataGridView)(forma, "DgvMaquila")
+                For c = 0 To 3 : lote.Add(CStr(envio.Item(c, 0).Value)) : Next
+            End Sub)
+        Assert.Empty(mensajes)
+        Assert.Equal(1, listadas)
+        Assert.Equal({"TAPA", "Tapa 38 mm", "2", "30"}, lote.ToArray)
+    End Sub
+
+    ' The same shipment line is not added to the batch twice.
+    <Fact>
+    Public Sub SalidasAMaquilaNoAgregaDosVecesLaMismaLinea()
+        EmpresaElegida()
+        EmbarqueAMaquila()
+        Dim forma = EngineeringFormsTests.NuevaForma("FrmApt02")
+        Dim renglones As Integer
+        Dim aviso As String = Nothing
+        Muestra(forma,
+            Sub()
+                AgregaPrimeraLinea(forma)
+                AgregaPrimeraLinea(forma)
+                renglones = Busca(Of DataGridView)(forma, "DgvMaquila").Rows.Count
+                aviso = Busca(Of Label)(forma, "LblInfo").Text
+            End Sub)
+        Assert.Equal(1, renglones)
+        Assert.Equal("El registro seleccionado ya esta agregado", aviso)
+    End Sub
+
     ' Without a key nothing is saved, and the user is told so.
     <Fact>
     Public Sub AutorizacionDeExcedentesPideLaClave()
