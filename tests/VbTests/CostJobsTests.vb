@@ -1,0 +1,674 @@
+''' <summary>
+''' 001's cost forms and the cost, piecework and process reports, each opened through FrmPrincipal's
+''' menu handler, against the SQL Server stand-in (SQLSERVER_INSTANCE). Each test makes its own company
+''' database with the program's table scripts, or the columns the job reads where the program ships no
+''' script, and enters the data the job reads. Runs under Xvfb.
+''' </summary>
+Public Class CostJobsTests
+    Private Shared ReadOnly Instancia As String = If(Environment.GetEnvironmentVariable("SQLSERVER_INSTANCE"), "127.0.0.1,14330")
+    Private Shared ReadOnly Programa As System.Reflection.Assembly = System.Reflection.Assembly.Load("COMERCIAL")
+    Private Shared ReadOnly Odb As Type = Programa.GetType("COMERCIAL.OdbConnection")
+    Private Const Privado As System.Reflection.BindingFlags = System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance
+
+    Private ReadOnly empresa As String = "Cj_" & Guid.NewGuid().ToString("N").Substring(0, 8)
+
+    Private Function Conexion() As System.Data.SqlClient.SqlConnection
+        Dim con As New System.Data.SqlClient.SqlConnection("Data Source=" & Instancia & ";Initial Catalog=" & empresa & ";User Id=sa;Password=Prueba.01")
+        con.Open()
+        Return con
+    End Function
+
+    Private Sub Ejecuta(ByVal sql As String)
+        Using con = Conexion(), cmd As New System.Data.SqlClient.SqlCommand(sql, con)
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    Private Function Valor(ByVal sql As String) As Object
+        Using con = Conexion(), cmd As New System.Data.SqlClient.SqlCommand(sql, con)
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    ''' <summary>The company database with the program's scripts (My.Resources.&lt;tabla&gt;C), connected as the company list leaves it.</summary>
+    Private Sub PreparaEmpresa(ByVal ParamArray tablas() As String)
+        Using con As New System.Data.SqlClient.SqlConnection("Data Source=" & Instancia & ";Initial Catalog=CompacWAdmin;User Id=sa;Password=Prueba.01")
+            con.Open()
+            Using cmd As New System.Data.SqlClient.SqlCommand("CREATE DATABASE [" & empresa & "]", con)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+        Dim recursos As New System.Resources.ResourceManager("COMERCIAL.Resources", Programa)
+        For Each tabla In tablas
+            Ejecuta(recursos.GetString(tabla & "C"))
+        Next
+        Odb.GetField("sInstancia").SetValue(Nothing, Instancia)
+        Odb.GetField("sUsuario").SetValue(Nothing, "sa")
+        Odb.GetField("sPassword").SetValue(Nothing, "Prueba.01")
+        Odb.GetField("sTipoSistema").SetValue(Nothing, "LORLEREL I COMERCIAL")
+        Odb.GetField("iDecimalesUnidades").SetValue(Nothing, 2)
+        Odb.GetField("iDecimalesCostos").SetValue(Nothing, 2)
+        Odb.GetMethod("CreaConnection").Invoke(Nothing, {empresa, "LORLEREL I COMERCIAL"})
+        Principal().PRutaEmpresa = empresa
+    End Sub
+
+    ''' <summary>The main window the program runs: the default instance (My.Forms) that the screens read the company from.</summary>
+    Private Shared Function Principal() As COMERCIAL.FrmPrincipal
+        Dim todas = System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Static Or System.Reflection.BindingFlags.Instance
+        Dim formas As Object = Programa.GetType("My.MyProject").GetProperty("Forms", todas).GetValue(Nothing)
+        Return CType(formas.GetType.GetProperty("FrmPrincipal", todas).GetValue(formas), COMERCIAL.FrmPrincipal)
+    End Function
+
+    Private Shared Function Busca(ByVal padre As Control, ByVal nombre As String) As Control
+        Dim hallados = padre.Controls.Find(nombre, True)
+        If hallados.Length = 0 Then Throw New InvalidOperationException(nombre & " is not on " & padre.Name)
+        Return hallados(0)
+    End Function
+
+    Private Shared Sub Texto(ByVal forma As Form, ByVal nombre As String, ByVal valor As String)
+        Busca(forma, nombre).Text = valor
+    End Sub
+
+    Private Shared Sub Boton(ByVal forma As Form, ByVal nombre As String)
+        For Each barra In forma.Controls.Find("*", True).Concat(forma.Controls.Cast(Of Control)()).Concat(Todos(forma)).OfType(Of ToolStrip)()
+            For Each item As ToolStripItem In barra.Items
+                If item.Name = nombre Then item.PerformClick() : Return
+            Next
+        Next
+        CType(Busca(forma, nombre), Button).PerformClick()
+    End Sub
+
+    Private Shared Iterator Function Todos(ByVal padre As Control) As IEnumerable(Of Control)
+        For Each c As Control In padre.Controls
+            Yield c
+            For Each h In Todos(c)
+                Yield h
+            Next
+        Next
+    End Function
+
+    Private Shared Function Abierta(ByVal nombre As String) As Form
+        Return Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) String.Equals(f.Name, nombre, StringComparison.OrdinalIgnoreCase) AndAlso f.Visible)
+    End Function
+
+    Private Shared Function CierraMensajes(ByVal mensajes As List(Of String)) As Boolean
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If f.GetType().Name = "MessageBoxForm" OrElse f.GetType().Name = "ThreadExceptionDialog" Then
+                Dim campo = f.GetType().GetField("msgbox_text", Privado)
+                mensajes.Add(If(campo IsNot Nothing, CStr(campo.GetValue(f)), f.Text))
+                f.Close()
+                Return True
+            End If
+        Next
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' Runs a menu handler of FrmPrincipal (which opens its form modally); once the form named shows,
+    ''' the steps run one a tick until one returns True. Message boxes are closed and their texts returned.
+    ''' </summary>
+    Private Shared Function Menu(ByVal manejador As String, ByVal nombreForma As String, ByVal ParamArray pasos() As Func(Of Form, Boolean)) As List(Of String)
+        Dim mensajes As New List(Of String)
+        Dim principal As Form = CostJobsTests.Principal()
+        Dim ancla As New Control
+        ancla.CreateControl()
+        Dim reloj As New Timer With {.Interval = 300}
+        Dim pendiente = False, indice = 0
+        Dim limite = DateTime.Now.AddSeconds(60)
+        AddHandler reloj.Tick,
+            Sub()
+                If CierraMensajes(mensajes) OrElse pendiente Then Return
+                pendiente = True
+                ancla.BeginInvoke(New Action(
+                    Sub()
+                        pendiente = False
+                        Dim forma = Abierta(nombreForma)
+                        Dim fin = DateTime.Now > limite
+                        If Not fin AndAlso forma IsNot Nothing Then
+                            If pasos(indice)(forma) Then indice += 1
+                            fin = indice >= pasos.Length
+                        End If
+                        If fin Then
+                            reloj.Stop()
+                            For Each f As Form In Application.OpenForms.Cast(Of Form).Reverse().ToList()
+                                If f.Modal Then f.Close()
+                            Next
+                        End If
+                    End Sub))
+            End Sub
+        reloj.Start()
+        principal.GetType().GetMethod(manejador, Privado).Invoke(principal, {principal, EventArgs.Empty})
+        reloj.Stop()
+        ancla.Dispose()
+        Return mensajes
+    End Function
+
+    Private Shared Function Celda(ByVal grid As DataGridView, ByVal fila As Integer, ByVal columna As Object) As String
+        Return Convert.ToString(grid.Rows(fila).Cells(columna).Value)
+    End Function
+
+    <Fact>
+    Public Sub CatalogoDeIndirectosAlta()
+        PreparaEmpresa("tbldetallecostostk")
+        Ejecuta(TablaConceptos)
+        Dim filas = -1
+        Dim mensajes = Menu("M44003_Click_1", "FrmCos05",
+            Function(f)
+                Texto(f, "txtCodConcep", "LUZ")
+                Texto(f, "txtNombreConcep", "Energía eléctrica")
+                Texto(f, "cmbConcepto", "Gastos Indirectos")
+                Boton(f, "tstAnalizar")
+                filas = CType(Busca(f, "dgvConcepto"), DataGridView).RowCount
+                Return True
+            End Function)
+
+        Assert.Empty(mensajes)
+        Assert.Equal(1, filas)
+        Assert.Equal(0, CInt(Valor("SELECT tipogasto FROM tblConcepGastosPrinovio WHERE Codconcep='LUZ' AND estado=0")))
+    End Sub
+
+    <Fact>
+    Public Sub GastoExtraAltaConMonto()
+        PreparaEmpresa("tblgextras", "tblmonext")
+        Dim mensajes = Menu("M44006_Click", "FrmCos07",
+            Function(f)
+                Texto(f, "TxtCodigo", "FLE")
+                Texto(f, "TxtDescrip", "Fletes")
+                Texto(f, "txtMonto", "125.50")
+                Boton(f, "tsbGuardar")
+                Return True
+            End Function)
+
+        Assert.Empty(mensajes)
+        Dim id = CInt(Valor("SELECT idgtoext FROM tblgextras WHERE codgtoext='FLE'"))
+        Assert.Equal(125.5, CDbl(Valor("SELECT monto FROM tblmonext WHERE idgtoext=" & id)))
+    End Sub
+
+    ''' <summary>Product P1 and a second currency with its exchange rate of 1 Dec 2026.</summary>
+    Private Sub DatosCostoEstandar(ByVal tipoCambio As Boolean)
+        PreparaEmpresa("tblcostosetks", "tblsegcostoetks", "tblconceptostk")
+        Ejecuta("INSERT INTO admMonedas (CIDMONEDA, CNOMBREMONEDA) VALUES (1, 'Peso')")
+        Ejecuta("INSERT INTO admMonedas (CIDMONEDA, CNOMBREMONEDA) VALUES (2, 'Dólar')")
+        If tipoCambio Then Ejecuta("INSERT INTO admTiposCambio (CFECHA, CIDMONEDA, CIMPORTE) VALUES ('2026-12-01', 2, 20)")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO) VALUES (1, 'P1', 'Playera')")
+    End Sub
+
+    ''' <summary>M44002's save: the standard cost typed for P1 on 1 Dec 2026 in the second currency.</summary>
+    Private Function GuardaCostoEstandar() As List(Of String)
+        Return Menu("M44002_Click_1", "FrmCos02",
+            Function(f)
+                CType(Busca(f, "dtpFecha"), DateTimePicker).Value = New Date(2026, 12, 1)
+                CType(Busca(f, "cmbmonedas"), ComboBox).SelectedValue = 2
+                Texto(f, "txtCodigoP", "P1")
+                Busca(f, "txtCodigoP").Focus()
+                Return True
+            End Function,
+            Function(f)
+                Busca(f, "txtCantidad").Focus()
+                Return True
+            End Function,
+            Function(f)
+                Texto(f, "txtCantidad", "200")
+                Boton(f, "tstAnalizar")
+                Return True
+            End Function)
+    End Function
+
+    <Fact>
+    Public Sub CostoEstandarEnMonedaExtranjera()
+        DatosCostoEstandar(True)
+        Dim mensajes = GuardaCostoEstandar()
+
+        Assert.Equal({"Transacción exitosa"}, mensajes)
+        ' 200 at 20 to the peso is kept as 10, in the current table and in its history.
+        Assert.Equal(10.0, CDbl(Valor("SELECT costo FROM tblcostosetks WHERE Cidprodu01=1 AND idmoneda=2")))
+        Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM tblsegcostoetks WHERE Cidprodu01=1 AND costo=10")))
+    End Sub
+
+    <Fact>
+    Public Sub CostoEstandarSinTipoDeCambioNoSeGuarda()
+        DatosCostoEstandar(False)
+        Dim mensajes = GuardaCostoEstandar()
+
+        Assert.Empty(mensajes)
+        Assert.Equal(0, CInt(Valor("SELECT COUNT(*) FROM tblcostosetks")))
+    End Sub
+
+    Private Const TablaConceptos As String = "CREATE TABLE tblConcepGastosPrinovio (idconcepto int IDENTITY(1,1) NOT NULL, Codconcep varchar(255) NULL, Nomconcep varchar(255) NULL, tipogasto int NULL, estado int NULL)"
+
+    <Fact>
+    Public Sub MontoAIndirectoAlta()
+        PreparaEmpresa("tblcostosgraltk", "tblcostunidmtks", "procesos")
+        Dim filas As DataGridView = Nothing
+        Dim mensajes = Menu("M44004_Click_1", "FrmCos03",
+            Function(f)
+                Texto(f, "txtCodigoP", "REN")
+                Texto(f, "txtNombreP", "Renta")
+                Texto(f, "txtMonto", "19200")
+                ' The units are made on the first opening: Diario, Semanal, Quincenal, Mensual.
+                CType(Busca(f, "cmbunidad"), ComboBox).SelectedIndex = 3
+                Boton(f, "tstAnalizar")
+                filas = CType(Busca(f, "DgvCostos"), DataGridView)
+                Return True
+            End Function)
+
+        Assert.Empty(mensajes)
+        Assert.Equal(1, filas.RowCount)
+        Assert.Equal("Mensual", Celda(filas, 0, 2).Trim())
+        Assert.Equal(19200.0, CDbl(Valor("SELECT Montocosto FROM tblcostosgraltk WHERE Codcosto='REN' AND Tipo='M' AND Estado=0")))
+    End Sub
+
+    ''' <summary>A monthly machine cost of 19200 (192 hours), a process with two machines and a cost centre.</summary>
+    Private Sub DatosProrrateo()
+        PreparaEmpresa("tblcostosgraltk", "tblcostunidmtks", "procesos", "tbldetallecostostk", "grupos")
+        Ejecuta(TablaConceptos)
+        Ejecuta("INSERT INTO tblcostunidmtks (codi, nombre, cantidadhr) VALUES ('U004', 'Mensual', 192)")
+        Ejecuta("INSERT INTO tblcostosgraltk (Codcosto, Nomcosto, Montocosto, Tipo, Estado, idunidad) VALUES ('REN', 'Renta', 19200, 'M', 0, 1)")
+        Ejecuta("INSERT INTO procesos (nombre, clave) VALUES ('Costura', 'CST')")
+        Ejecuta("INSERT INTO procesos (nombre, clave) VALUES ('Corte', 'COR')")
+        Ejecuta("INSERT INTO grupos (Idturno, Proceso, Maquina) VALUES (1, 'CST', 'M1')")
+        Ejecuta("INSERT INTO grupos (Idturno, Proceso, Maquina) VALUES (1, 'CST', 'M2')")
+        Ejecuta("INSERT INTO tblConcepGastosPrinovio (Codconcep, Nomconcep, tipogasto, estado) VALUES ('IND', 'Indirectos', 0, 0)")
+    End Sub
+
+    <Fact>
+    Public Sub ProrrateoDeIndirectoPorProceso()
+        DatosProrrateo()
+        Dim grid As DataGridView = Nothing
+        Dim mensajes = Menu("M44005_Click_1", "FrmCos04",
+            Function(f)
+                CType(Busca(f, "cmbproceso"), ComboBox).SelectedIndex = 0
+                Texto(f, "txtPorcent", "50")
+                Boton(f, "tstAnalizar")
+                grid = CType(Busca(f, "DgvdetalleCostos"), DataGridView)
+                Return True
+            End Function)
+
+        Assert.Empty(mensajes)
+        Assert.Equal(1, grid.RowCount)
+        ' Half of 19200 over the process's two machines, per hour of the 192 a month.
+        Assert.Equal(25.0, CDbl(Celda(grid, 0, "Cfactor")))
+        Assert.Equal(2.0, CDbl(Valor("SELECT Cantidad FROM tbldetallecostostk WHERE idcosto=1 AND idproceso=1 AND porcentaje=50")))
+    End Sub
+
+    <Fact>
+    Public Sub ProrrateoNoPasaDelCienPorCiento()
+        DatosProrrateo()
+        Ejecuta("INSERT INTO tbldetallecostostk (idcosto, idproceso, porcentaje, idconcepto, Cantidad, Factor) VALUES (1, 1, 70, 1, 2, 0)")
+        Dim aviso = ""
+        Menu("M44005_Click_1", "FrmCos04",
+            Function(f)
+                CType(Busca(f, "cmbproceso"), ComboBox).SelectedIndex = 1
+                Texto(f, "txtPorcent", "40")
+                Boton(f, "tstAnalizar")
+                aviso = Busca(f, "txtPorcent").Text
+                Return True
+            End Function)
+
+        ' 70 + 40 passes 100: nothing is saved and the percentage stays to be corrected.
+        Assert.Equal("40", aviso)
+        Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM tbldetallecostostk")))
+    End Sub
+
+    ''' <summary>The rows (texts of columns A to T) of the first sheet of the workbook the Excel stand-in wrote last since the given moment.</summary>
+    Private Shared Function LibroEscrito(ByVal desde As DateTime) As List(Of String)
+        Dim libro = IO.Directory.GetFiles(IO.Path.GetTempPath(), "Libro*.xlsx").Where(Function(a) IO.File.GetLastWriteTime(a) >= desde).OrderByDescending(Function(a) IO.File.GetLastWriteTime(a)).First()
+        Dim hoja = CType(New Microsoft.Office.Interop.Excel.Application().Workbooks.Open(libro).Worksheets(1), Microsoft.Office.Interop.Excel.Worksheet)
+        Return Enumerable.Range(1, 40).Select(Function(r) String.Join("|", Enumerable.Range(1, 20).Select(Function(c) Convert.ToString(hoja.Cells(r, c).Value)))).ToList()
+    End Function
+
+    <Fact>
+    Public Sub TiemposImproductivosAExcel()
+        PreparaEmpresa("tblCupones", "planea_produccion", "tblActividades", "procesos", "tblConceptos_Improductivos", "tblDepartamentos", "tblcapturaoper", "tbloperarios", "tblcalendario")
+        Ejecuta("INSERT INTO planea_produccion (orden, folio, tipodoc, padre, seccion, seriedoc) VALUES (12, 'A', 'OP', '0', 1, '')")
+        Ejecuta("INSERT INTO tblActividades (codactiv, nomactiv, COSTACTIV) VALUES ('COS', 'Costura', 2)")
+        Ejecuta("INSERT INTO procesos (nombre, clave) VALUES ('Confección', 'CNF')")
+        Ejecuta("INSERT INTO tblDepartamentos (codigo, nombre) VALUES ('MAN', 'Mantenimiento')")
+        Ejecuta("INSERT INTO tblConceptos_Improductivos (codigo, nombre, id_depto) VALUES ('FLZ', 'Falta de luz', 1)")
+        Ejecuta("INSERT INTO tbloperarios (codoper, nomoper) VALUES ('OP1', 'Ana')")
+        Ejecuta("INSERT INTO tblCupones (id, Id_act, Id_docto, Tipo_cupon, Estatus, Id_ConImp, Id_proceso, Min_CI, Cod_barra) VALUES (1, 1, 1, '2', 1, 1, 1, '30', 'CB1')")
+        ' A coupon still open (estatus 0) is left out.
+        Ejecuta("INSERT INTO tblCupones (id, Id_act, Id_docto, Tipo_cupon, Estatus, Id_ConImp, Id_proceso, Min_CI, Cod_barra) VALUES (2, 1, 1, '2', 0, 1, 1, '15', 'CB2')")
+        Ejecuta("INSERT INTO tblcapturaoper (idoperador, cupones, fecha) VALUES (1, 1, '2026-12-08')")
+        Dim antes = DateTime.Now.AddSeconds(-1)
+        Dim filas As New List(Of String)
+        Dim mensajes = Menu("M50235_Click", "FrmRptDsj06",
+            Function(f)
+                CType(Busca(f, "chkOP"), CheckBox).Checked = True
+                Boton(f, "tsbAceptarMovEnl")
+                Dim grid = CType(Busca(f, "DgvReporte"), DataGridView)
+                For i = 0 To grid.RowCount - 1
+                    filas.Add(Celda(grid, i, "folio") & "|" & CDbl(Celda(grid, i, "costo")))
+                Next
+                Return True
+            End Function)
+
+        Assert.Empty(mensajes)
+        ' 30 minutes at 2 a minute.
+        Assert.Equal({"12A->OP|60"}, filas)
+        Assert.Contains(LibroEscrito(antes), Function(r) r.Contains("Falta de luz") AndAlso r.Contains("CB1"))
+    End Sub
+
+    ''' <summary>A user of the program in CompacWAdmin.tbl00001tk; returns its iduser.</summary>
+    Private Function Usuario(ByVal nombre As String) As Integer
+        Using con As New System.Data.SqlClient.SqlConnection("Data Source=" & Instancia & ";Initial Catalog=CompacWAdmin;User Id=sa;Password=Prueba.01")
+            con.Open()
+            Try
+                Using cmd As New System.Data.SqlClient.SqlCommand(New System.Resources.ResourceManager("COMERCIAL.Resources", Programa).GetString("tbl00001tkC"), con)
+                    cmd.ExecuteNonQuery()
+                End Using
+            Catch ex As System.Data.SqlClient.SqlException
+                ' made by an earlier test
+            End Try
+            Using cmd As New System.Data.SqlClient.SqlCommand("INSERT INTO tbl00001tk (nombre, paterno, clave, acceso) VALUES ('" & nombre & "', 'Ruiz', 'x', 0); SELECT MAX(iduser) FROM tbl00001tk WHERE nombre='" & nombre & "'", con)
+                Return CInt(cmd.ExecuteScalar())
+            End Using
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub BitacoraDeCuponesPorOrdenAExcel()
+        PreparaEmpresa("tblBitacora_Cupones", "tblActividades", "procesos", "tblEtiqueta", "tblcalendario")
+        Dim nombre = "U" & empresa
+        Dim idUsuario = Usuario(nombre)
+        Ejecuta("INSERT INTO tblActividades (codactiv, nomactiv) VALUES ('COS', 'Costura')")
+        Ejecuta("INSERT INTO procesos (nombre, clave) VALUES ('Confección', 'CNF')")
+        Ejecuta("INSERT INTO tblEtiqueta (tipo, Abrevia, Descrip) VALUES ('1', 'D', 'Destajo')")
+        Ejecuta("INSERT INTO tblBitacora_Cupones (id_doc, folio_doc, id, id_usuario, cod_barra, concepto, fecha, id_activ, id_proceso, tipo_cupon) VALUES (1, 12, 1, " & idUsuario & ", 'CB1', 'Captura', '2026-12-08', 1, 1, '1')")
+        Ejecuta("INSERT INTO tblBitacora_Cupones (id_doc, folio_doc, id, id_usuario, cod_barra, concepto, fecha, id_activ, id_proceso, tipo_cupon) VALUES (2, 13, 2, " & idUsuario & ", 'CB2', 'Captura', '2026-12-09', 1, 1, '1')")
+        Dim antes = DateTime.Now.AddSeconds(-1)
+        Dim filas As New List(Of String)
+        Dim mensajes = Menu("M50025_Click", "FrmRptDsj04",
+            Function(f)
+                CType(Busca(f, "chkOP"), CheckBox).Checked = True
+                ' The range loaded runs from the first order to the last; the report asks for the first.
+                Texto(f, "txtFolioFinId", Busca(f, "txtFolioIniId").Text)
+                Boton(f, "tsbAceptarMovEnl")
+                Dim grid = CType(Busca(f, "DgvReporte"), DataGridView)
+                For i = 0 To grid.RowCount - 1
+                    filas.Add(Celda(grid, i, "nombre") & "|" & Celda(grid, i, "ticket") & "|" & Celda(grid, i, "abreviacion"))
+                Next
+                Return True
+            End Function)
+
+        Assert.Empty(mensajes)
+        Assert.Equal({nombre & " Ruiz|CB1|D"}, filas)
+        Assert.Contains(LibroEscrito(antes), Function(r) r.Contains("CB1") AndAlso r.Contains("Costura"))
+    End Sub
+
+    ''' <summary>Order 12A open with a cost line of 5; the product's latest historic cost is 7.25.</summary>
+    Private Sub DatosCierre(ByVal cerrada As Integer)
+        PreparaEmpresa("planea_produccion", "tblmovcostos")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO) VALUES (1, 'P1', 'Playera')")
+        Ejecuta("INSERT INTO admCostosHistoricos (CCOSTOH, CFECHACOSTOH, CIDALMACEN, CIDPRODUCTO) VALUES (7.25, '2026-12-05', 0, 1)")
+        Ejecuta("INSERT INTO planea_produccion (orden, folio, tipodoc, padre, seccion, idprodu01, seriedoc, bcierrecos, ent_prod) VALUES (12, 'A', 'OP', '0', 1, 1, '', " & cerrada & ", 10)")
+        Ejecuta("INSERT INTO tblmovcostos (ordprod, costo, idprodu01, cantidad, fecha, tipo) VALUES ('12A->OP', 5, 1, 4, '2026-12-07', 'MP')")
+    End Sub
+
+    <Fact>
+    Public Sub TerminarOrdenSinRecosteo()
+        DatosCierre(0)
+        Dim hecho = False
+        Dim mensajes = Menu("M44008_Click", "frmCos09",
+            Function(f)
+                Busca(f, "cmbFolioInicio").Text = "12A->OP"
+                Busca(f, "cmbFolioFin").Text = "12A->OP"
+                CType(Busca(f, "btnTerminar"), Button).PerformClick()
+                hecho = True
+                Return True
+            End Function)
+
+        Assert.True(hecho)
+        Assert.Contains(mensajes, Function(m) m.Contains("satisfactoria"))
+        Assert.Equal(1.0, CDbl(Valor("SELECT bcierrecos FROM planea_produccion WHERE orden=12")))
+        ' Terminating does not recost: the line keeps its cost.
+        Assert.Equal(5.0, CDbl(Valor("SELECT costo FROM tblmovcostos WHERE ordprod='12A->OP'")))
+    End Sub
+
+    <Fact>
+    Public Sub ReabrirOrdenCerrada()
+        DatosCierre(1)
+        Dim abiertas = -1
+        Dim mensajes = Menu("M44008_Click", "frmCos09",
+            Function(f)
+                CType(Busca(f, "btnActivar"), Button).PerformClick()
+                Return True
+            End Function,
+            Function(f)
+                CType(Busca(f, "Button1"), Button).PerformClick()
+                abiertas = CType(Busca(f, "cmbFolioInicio"), ComboBox).Items.Count
+                Return True
+            End Function)
+
+        Assert.Empty(mensajes)
+        Assert.Equal(0.0, CDbl(Valor("SELECT bcierrecos FROM planea_produccion WHERE orden=12")))
+        ' The reopened order is offered again for closing.
+        Assert.Equal(1, abiertas)
+    End Sub
+
+    ''' <summary>Two operators: Ana with coupons of 10 and 5 pieces of order 12A, Beto with one of 8; the activity pays 2.50 a piece.</summary>
+    Private Sub DatosNomina()
+        PreparaEmpresa("tbloperarios", "tblcapturaoper", "tblCupones", "tblActividades", "tblasignacion", "moldes", "procesos", "planea_produccion")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO) VALUES (1, 'P1', 'Playera')")
+        Ejecuta("INSERT INTO planea_produccion (orden, folio, tipodoc, padre, seccion, idprodu01, seriedoc) VALUES (12, 'A', 'OP', '0', 1, 1, '')")
+        Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO) VALUES (2, 'PED', 'Pedido')")
+        Ejecuta("INSERT INTO tbloperarios (codoper, nomoper) VALUES ('OP1', 'Ana')")
+        Ejecuta("INSERT INTO tbloperarios (codoper, nomoper) VALUES ('OP2', 'Beto')")
+        Ejecuta("INSERT INTO tblActividades (codactiv, nomactiv, COSTACTIV) VALUES ('COS', 'Costura', 2.5)")
+        Ejecuta("INSERT INTO procesos (nombre, clave) VALUES ('Confección', 'CST')")
+        Ejecuta("INSERT INTO moldes (Codigo_M, nombre, proceso) VALUES ('M1', 'Molde', 'CST')")
+        Ejecuta("INSERT INTO tblasignacion (idmolde, idactivida, IDPRODU01) VALUES (1, 1, 1)")
+        Ejecuta("INSERT INTO tblCupones (id, Id_prod, Id_act, Id_docto, Num_piezas, Tipo_cupon) VALUES (1, 1, 1, 1, 10, '1')")
+        Ejecuta("INSERT INTO tblCupones (id, Id_prod, Id_act, Id_docto, Num_piezas, Tipo_cupon) VALUES (2, 1, 1, 1, 5, '1')")
+        Ejecuta("INSERT INTO tblCupones (id, Id_prod, Id_act, Id_docto, Num_piezas, Tipo_cupon) VALUES (3, 1, 1, 1, 8, '1')")
+        Ejecuta("INSERT INTO tblcapturaoper (idoperador, cupones, fecha) VALUES (1, 1, '2026-12-08')")
+        Ejecuta("INSERT INTO tblcapturaoper (idoperador, cupones, fecha) VALUES (1, 2, '2026-12-09')")
+        Ejecuta("INSERT INTO tblcapturaoper (idoperador, cupones, fecha) VALUES (2, 3, '2026-12-09')")
+    End Sub
+
+    <Fact>
+    Public Sub NominaGeneralDeDestajoAExcel()
+        DatosNomina()
+        Dim antes = DateTime.Now.AddSeconds(-1)
+        Dim filas As New List(Of String)
+        Dim mensajes = Menu("M50231_Click", "FrmRptDsj01",
+            Function(f)
+                CType(Busca(f, "chkOperario"), CheckBox).Checked = True
+                Boton(f, "tsbAceptarMovEnl")
+                Dim grid = CType(Busca(f, "DgvReporte"), DataGridView)
+                For i = 0 To grid.RowCount - 1
+                    filas.Add(Celda(grid, i, "codoper") & "|" & CDbl(Celda(grid, i, "unidades")) & "|" & CDbl(Celda(grid, i, "Pago")))
+                Next
+                Return True
+            End Function)
+
+        Assert.Empty(mensajes)
+        ' Pieces times the activity's 2.50, summed per operator.
+        Assert.Equal({"OP1|15|37.5", "OP2|8|20"}, filas)
+        Dim libro = LibroEscrito(antes)
+        Assert.Contains(libro, Function(r) r.Contains("Código del Operario|Nombre del Operario|Unidades"))
+        Assert.Contains(libro, Function(r) r.Contains("OP1|Ana|15"))
+    End Sub
+
+    <Fact>
+    Public Sub NominaPorOperarioAExcel()
+        DatosNomina()
+        Dim antes = DateTime.Now.AddSeconds(-1)
+        Dim filas As New List(Of String)
+        Dim mensajes = Menu("M50232_Click", "FrmRptDsj01",
+            Function(f)
+                CType(Busca(f, "chkOperario"), CheckBox).Checked = True
+                ' Only Ana: the range ends at the first operator.
+                Texto(f, "txtOperarioFinId", Busca(f, "txtOperarioIniId").Text)
+                Boton(f, "tsbAceptarMovEnl")
+                Dim grid = CType(Busca(f, "DgvReporte"), DataGridView)
+                For i = 0 To grid.RowCount - 1
+                    filas.Add(Celda(grid, i, "codoper") & "|" & Celda(grid, i, "OP") & "|" & CDbl(Celda(grid, i, "unidades")) & "|" & CDbl(Celda(grid, i, "Pago")))
+                Next
+                Return True
+            End Function)
+
+        Assert.Empty(mensajes)
+        ' One line per capture day.
+        Assert.Equal({"OP1|12A->OP|10|25", "OP1|12A->OP|5|12.5"}, filas.OrderBy(Function(r) r))
+        Assert.Contains(LibroEscrito(antes), Function(r) r.Contains("Costura|OP1|Ana|12A->OP|10"))
+    End Sub
+
+    ''' <summary>A cap made of 2.5 of resin, the resin at a standard cost of 4.</summary>
+    Private Sub DatosSimulador()
+        PreparaEmpresa("tblconceptostk", "procesos", "planea_produccion", "tblcostosgraltk", "tbldetallecostostk", "tblcostunidmtks", "moldes", "moldes_maquina", "grupos", "tblturnos", "tblcostosetks", "tblsegcostoetks", "unidad_conversion")
+        Ejecuta(TablaConceptos)
+        Ejecuta("CREATE TABLE estruc_producto (padre varchar(255), codigo varchar(255), producto varchar(255), idprodu01 int, id_molde int, nombre varchar(255), lineas int, rh float, comp_mt varchar(255), unidad float, cantidad float, proceso varchar(255), n_optimo float, peso_u float, peso_c float, rango float, RetirarMP float, formula varchar(255), clasifi_presi bit)")
+        Ejecuta("INSERT INTO tblconceptostk (clave, descrip, ident, ctipodoc) VALUES ('K', 'Empresa', 3, 1000)")
+        Ejecuta("INSERT INTO procesos (clave, nombre, merma) VALUES ('INY', 'Inyección', 0)")
+        Ejecuta("INSERT INTO admUnidadesMedidaPeso (CIDUNIDAD, CNOMBREUNIDAD, CDESPLIEGUE) VALUES (1, 'Pieza', 'pz')")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CIDUNIDADBASE, CCOSTOESTANDAR) VALUES (1, 'TAPA', 'Tapa 38 mm', 1, 1, 0), (2, 'RESINA', 'Resina PP', 1, 1, 4)")
+        ' 2.5 of resin a cap.
+        Ejecuta("INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, id_molde, lineas, rh, proceso, comp_mt, cantidad, n_optimo, unidad, peso_u, peso_c, rango, RetirarMP, clasifi_presi) VALUES ('0', '1', '11', 1, 0, 1, 0, 'INY', '1', 1, 1, 1, 0, 0, 0, 0, 0), ('1', '2', '11', 2, 0, 1, 0, 'INY', '3', 2.5, 1, 1, 0, 0, 0, 0, 1)")
+        ' The resin's standard cost as M44002 keeps it.
+        Ejecuta("INSERT INTO tblcostosetks (Cidprodu01, Fechacos, costo, idmoneda) VALUES (2, '2026-12-01', 4, 1)")
+    End Sub
+
+    ''' <summary>M44001's steps: the cap's code, 100 to make, Calcular.</summary>
+    Private Shared Function Simula(ByVal despues As Func(Of Form, Boolean)) As Func(Of Form, Boolean)()
+        Return {
+            Function(f)
+                Texto(f, "txtCodigoP", "TAPA")
+                Busca(f, "txtCodigoP").Focus()
+                Return True
+            End Function,
+            Function(f)
+                Busca(f, "txtCantidad").Focus()
+                Return True
+            End Function,
+            Function(f)
+                Texto(f, "txtCantidad", "100")
+                Boton(f, "TsbCalcular")
+                Return despues(f)
+            End Function}
+    End Function
+
+    <Fact>
+    Public Sub SimuladorDeCostoPorEstructura()
+        DatosSimulador()
+        Dim materias As New List(Of String)
+        Dim directo = ""
+        Dim mensajes = Menu("M44001_Click_1", "FrmCos01", Simula(
+            Function(f)
+                Dim grid = CType(Busca(f, "dgvMateriaPrima"), DataGridView)
+                For i = 0 To grid.RowCount - 1
+                    materias.Add(String.Join("|", grid.Rows(i).Cells.Cast(Of DataGridViewCell).Select(Function(c) Convert.ToString(c.Value))))
+                Next
+                directo = Busca(f, "txtCostoDir").Text
+                Return True
+            End Function))
+
+        Assert.Empty(mensajes)
+        ' 2.5 of resin a cap for 100 caps, at the resin's standard cost of 4.
+        Assert.Equal({"RESINA|Resina PP|250.00|pz|4.00|1000.00"}, materias)
+        Assert.Equal("1,000.00", directo)
+    End Sub
+
+    <Fact>
+    Public Sub MontoAIndirectoNoRepiteElCodigo()
+        PreparaEmpresa("tblcostosgraltk", "tblcostunidmtks", "procesos")
+        Ejecuta("INSERT INTO tblcostunidmtks (codi, nombre, cantidadhr) VALUES ('U004', 'Mensual', 192)")
+        Ejecuta("INSERT INTO tblcostosgraltk (Codcosto, Nomcosto, Montocosto, Tipo, Estado, idunidad) VALUES ('REN', 'Renta', 19200, 'M', 0, 1)")
+        Dim mensajes = Menu("M44004_Click_1", "FrmCos03",
+            Function(f)
+                ' Nuevo, then a second cost under the code already in use.
+                Boton(f, "tstFormula")
+                Texto(f, "txtCodigoP", "REN")
+                Texto(f, "txtNombreP", "Renta de bodega")
+                Texto(f, "txtMonto", "500")
+                Boton(f, "tstAnalizar")
+                Return True
+            End Function)
+
+        Assert.Empty(mensajes)
+        Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM tblcostosgraltk WHERE Codcosto='REN'")))
+        Assert.Equal(19200.0, CDbl(Valor("SELECT Montocosto FROM tblcostosgraltk WHERE Codcosto='REN'")))
+    End Sub
+
+    <Fact>
+    Public Sub HistorialDeCostoEstandarImpreso()
+        DatosCostoEstandar(True)
+        Ejecuta("INSERT INTO tblsegcostoetks (Cidprodu01, Fechacos, costo, idmoneda) VALUES (1, '2026-11-02', 150, 1)")
+        Ejecuta("INSERT INTO tblsegcostoetks (Cidprodu01, Fechacos, costo, idmoneda) VALUES (1, '2026-12-01', 10, 2)")
+        Dim filas As New List(Of String)
+        Dim impreso = False
+        Dim mensajes = Menu("M44002_Click_1", "FrmCos02",
+            Function(f)
+                Texto(f, "txtCodigoP", "P1")
+                Busca(f, "txtCodigoP").Focus()
+                Return True
+            End Function,
+            Function(f)
+                Busca(f, "txtCantidad").Focus()
+                Return True
+            End Function,
+            Function(f)
+                ' The print opens the report window modally: the ticks inside it come back here and
+                ' read what the window was given.
+                If Not impreso Then
+                    impreso = True
+                    Boton(f, "ToolStripButton1")
+                    Return True
+                End If
+                Dim reporte = Abierta("FrmReportes02")
+                If reporte Is Nothing Then Return False
+                Dim datos = CType(CType(reporte.GetType().GetField("dtts").GetValue(reporte), IDictionary)("dtsReportes_dttReportes"), DataTable)
+                For Each r As DataRow In datos.Rows
+                    filas.Add(r("Col1").ToString() & "|" & r("Col4").ToString() & "|" & r("Col5").ToString() & "|" & r("Col6").ToString())
+                Next
+                reporte.Close()
+                Return False
+            End Function)
+
+        Assert.Empty(mensajes)
+        Assert.Equal({"P1|150|Peso|1.00", "P1|10|Dólar|20"}, filas)
+    End Sub
+
+    <Fact>
+    Public Sub NominaSinFiltroNoSeEjecuta()
+        DatosNomina()
+        Dim aviso = ""
+        Dim filas = -1
+        Dim mensajes = Menu("M50231_Click", "FrmRptDsj01",
+            Function(f)
+                For Each nombre In {"chkFecha", "chkOperario", "chkActividad", "chkProceso", "chkOP"}
+                    CType(Busca(f, nombre), CheckBox).Checked = False
+                Next
+                Boton(f, "tsbAceptarMovEnl")
+                aviso = Busca(f, "LblInfo").Text
+                filas = CType(Busca(f, "DgvReporte"), DataGridView).RowCount
+                Return True
+            End Function)
+
+        Assert.Empty(mensajes)
+        Assert.Equal("Elije por lo menos un filtro para completar la operación", aviso)
+        Assert.Equal(0, filas)
+    End Sub
+
+    <Fact>
+    Public Sub CatalogoDeIndirectosReactiva()
+        PreparaEmpresa("tbldetallecostostk")
+        Ejecuta(TablaConceptos)
+        Ejecuta("INSERT INTO tblConcepGastosPrinovio (Codconcep, Nomconcep, tipogasto, estado) VALUES ('LUZ', 'Energía eléctrica', 0, 1)")
+        Dim filas = -1
+        Dim mensajes = Menu("M44003_Click_1", "FrmCos05",
+            Function(f)
+                Boton(f, "tsbActiva")
+                Dim activa = CType(Busca(f, "dgvActiva"), DataGridView)
+                activa.Item(2, 0).Value = True
+                Boton(f, "tsbAceptar")
+                filas = CType(Busca(f, "dgvConcepto"), DataGridView).RowCount
+                Return True
+            End Function)
+
+        Assert.Empty(mensajes)
+        Assert.Equal(0, CInt(Valor("SELECT estado FROM tblConcepGastosPrinovio WHERE Codconcep='LUZ'")))
+        ' The concept is back in the catalogue's list.
+        Assert.Equal(1, filas)
+    End Sub
+End Class
