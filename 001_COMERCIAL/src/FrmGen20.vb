@@ -212,7 +212,8 @@ Public Class FrmGen20
 
     Private Sub DgvActividades_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DgvActividades.SelectionChanged
         Try
-            If DgvActividades.RowCount > CInt(0) Then
+            ' Mono adds a row before it puts its values in, and the first row added selects itself.
+            If DgvActividades.RowCount > CInt(0) AndAlso DgvActividades.Item("cCodigoAc", DgvActividades.CurrentRow.Index).Value IsNot Nothing Then
                 txtCodActiv.Text = DgvActividades.Item("cCodigoAc", DgvActividades.CurrentRow.Index).Value.ToString.Trim
                 txtNomActiv.Text = DgvActividades.Item("cNombreAc", DgvActividades.CurrentRow.Index).Value.ToString.Trim
                 If IsDBNull(DgvActividades.Item("cCostoAc", DgvActividades.CurrentRow.Index).Value) = False Then
@@ -250,7 +251,8 @@ Public Class FrmGen20
         If OdbConnection.sTipoSistema = "AdminPAQ" Then
             iDta = iCLSdevuelveDts.DevuelveDTS("idactivid,codactiv,nomactiv,IIF(ISNULL(costactiv),0,costactiv) costactiv,IIF(ISNULL(minactiv),0,minactiv) minactiv,tipo_act,idproce", "tblactividades", "order by idactivid", OpcionOrder.ASC).Tables(0)
         Else
-            iDta = iCLSdevuelveDts.DevuelveDTS("*", "tblactividades", "order by idactivid", OpcionOrder.ASC).Tables(0)
+            ' The rows are read by position, in the AdminPAQ branch's order (the table's own order differs).
+            iDta = iCLSdevuelveDts.DevuelveDTS("idactivid,codactiv,nomactiv,ISNULL(costactiv,0) costactiv,ISNULL(minactiv,0) minactiv,tipo_act,idproce", "tblactividades", "order by idactivid", OpcionOrder.ASC).Tables(0)
         End If
 
         DgvActividades.Rows.Clear()

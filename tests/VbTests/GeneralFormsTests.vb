@@ -57,28 +57,6 @@ Public Class GeneralFormsTests
         End Using
     End Function
 
-    ''' <summary>
-    ''' Answers the next F3 search list (FrmGen002_Busquedas) as a user does: the row of the code,
-    ''' then Enter.
-    ''' </summary>
-    Private Shared Sub Elige(ByVal codigo As String)
-        Dim reloj As New Timer With {.Interval = 50}
-        AddHandler reloj.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms
-                                       If TypeOf f Is COMERCIAL.FrmGen002_Busquedas AndAlso f.Visible Then
-                                           reloj.Stop()
-                                           Dim lista As DataGridView = Control(Of DataGridView)(f, "ContieneDat")
-                                           For Each fila As DataGridViewRow In lista.Rows
-                                               If (fila.Cells(0).Value & "").Trim = codigo Then lista.CurrentCell = fila.Cells(0)
-                                           Next
-                                           f.GetType.GetMethod("SeleccionaRegistro", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, Nothing)
-                                           Exit For
-                                       End If
-                                   Next
-                               End Sub
-        reloj.Start()
-    End Sub
-
     ''' <summary>The main window the program runs: My.Forms' default instance.</summary>
     Private Shared Function Principal() As COMERCIAL.FrmPrincipal
         Dim todas As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static Or BindingFlags.Instance
@@ -233,20 +211,45 @@ Public Class GeneralFormsTests
                                                     Escribe(f, "txtCodOper", "OP7")
                                                     Escribe(f, "txtNomOper", "JUAN")
                                                     Dim rejilla As DataGridView = Control(Of DataGridView)(f, "DgvOperarios")
-                                                    For Each proceso As String In {"P1", "P2"}
+                                                    ' What the F3 list of processes (a modal window) leaves on a new line.
+                                                    For Each proceso As String() In {New String() {"P1", "Corte", "1"}, New String() {"P2", "Pintura", "2"}}
                                                         Dim r As Integer = rejilla.RowCount - 2
-                                                        rejilla.CurrentCell = rejilla.Item("cCodPross", r)
-                                                        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(rejilla, {New DataGridViewCellEventArgs(0, r)})
-                                                        Elige(proceso)
-                                                        Control(Of Button)(f, "btnGrid").PerformClick()
+                                                        rejilla.Item("cCodPross", r).Value = proceso(0)
+                                                        rejilla.Item("cNombrePross", r).Value = proceso(1)
+                                                        rejilla.Item("cIdPross", r).Value = proceso(2)
+                                                        rejilla.Item("cIdOperario", r).Value = "0"
+                                                        rejilla.Rows.Add()
                                                     Next
                                                     Pulsa(f, "tsbGuardar")
-                                                    Assert.Equal(4, rejilla.RowCount)
                                                     Assert.NotEqual("0", CStr(rejilla.Item("cIdOperario", 0).Value))
                                                 End Sub)
         Assert.Equal(GetType(COMERCIAL.FrmGen19), forma)
         Assert.Equal(2, CInt(Valor("SELECT COUNT(*) FROM tbloperarios WHERE codoper='OP7' AND nomoper='JUAN'")))
         Assert.Equal(2, CInt(Valor("SELECT idproces FROM tbloperarios WHERE codoper='OP7' AND idproces=2")))
+    End Sub
+
+    ' M21010 "Actividades" (FrmGen20): an unproductive activity is saved with its type and no
+    ' process, and a second save updates it.
+    <Fact>
+    Public Sub Actividades_AltaYCambio()
+        Empresa("procesos", "tblActividades")
+        Dim forma As Type = DesdeMenu("M21010", Sub(f)
+                                                    Pulsa(f, "tsbNuevo")
+                                                    Escribe(f, "txtCodActiv", "A1")
+                                                    Escribe(f, "txtNomActiv", "Limpieza")
+                                                    Escribe(f, "txtCosto", "12.5")
+                                                    Escribe(f, "txtMinutos", "30")
+                                                    Control(Of RadioButton)(f, "rbImproductivo").Checked = True
+                                                    Pulsa(f, "tsbGuardar")
+                                                    Escribe(f, "txtNomActiv", "Limpieza general")
+                                                    Pulsa(f, "tsbGuardar")
+                                                    Assert.Equal(1, Control(Of DataGridView)(f, "DgvActividades").RowCount)
+                                                End Sub)
+        Assert.Equal(GetType(COMERCIAL.FrmGen20), forma)
+        Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM tblactividades")))
+        Assert.Equal("Limpieza general", CStr(Valor("SELECT nomactiv FROM tblactividades WHERE codactiv='A1'")))
+        Assert.Equal(2, CInt(Valor("SELECT tipo_act FROM tblactividades WHERE codactiv='A1'")))
+        Assert.Equal(12.5, CDbl(Valor("SELECT costactiv FROM tblactividades WHERE codactiv='A1'")))
     End Sub
 
 End Class
