@@ -223,9 +223,8 @@ Public Class FrmCng00
             If Me.txtNCliente.Text > "" Then
                 opciones = ""
                 ICLSConfiguraControl.obtenerOpciones(TreeView1, opciones, band)
-                ' band 0 from obtenerOpciones means nothing is saved and only the message is
-                ' shown.
-                If band = 0 Then
+                ' obtenerOpciones sets band to 1 when no option is checked: nothing is saved then.
+                If band = 1 Then
                     ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Selecciona una de las opciones", 4)
                 Else
                     GuardaPermisos(opciones, 2)
@@ -241,8 +240,8 @@ Public Class FrmCng00
 
     Private Sub GuardaPermisos(ByVal opciones As String, ByVal opr As Integer)
         Try
-            ' Each "|"-separated piece becomes one row.
-            array = opciones.Split("|"c)
+            ' Each piece of the list obtenerOpciones joins with commas becomes one row.
+            array = opciones.Split(","c)
 
             ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Espere un momento... Proceso activo", 11)
             ICLSLlenaControl.BloqueaControl(Me, True)

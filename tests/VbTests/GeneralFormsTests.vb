@@ -252,4 +252,27 @@ Public Class GeneralFormsTests
         Assert.Equal(12.5, CDbl(Valor("SELECT costactiv FROM tblactividades WHERE codactiv='A1'")))
     End Sub
 
+    ' M60002 "Permisos" (FrmCng00): for the user the F3 list gives, the menu tree is built; the
+    ' options checked are saved one row each and replace the user's earlier rows.
+    <Fact>
+    Public Sub Permisos_GuardaLasOpcionesMarcadas()
+        Empresa("tblaccesostks")
+        Ejecuta("INSERT INTO tblaccesostks (iduser, idacceso, operacion, edoitem) VALUES (7, 'M70000', 2, 1)")
+        Dim forma As Type = DesdeMenu("M60002", Sub(f)
+                                                    ' What the F3 list of users (a modal window) leaves.
+                                                    f.GetType.GetField("IDuser", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, 7)
+                                                    Escribe(f, "txtNCliente", "ANA RUIZ")
+                                                    f.GetType.GetMethod("CargarPermisosUsuario", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, Nothing)
+                                                    Dim arbol As TreeView = Control(Of TreeView)(f, "TreeView1")
+                                                    Assert.True(arbol.Nodes.Find("M70000", True)(0).Checked)
+                                                    arbol.Nodes.Find("M70000", True)(0).Checked = False
+                                                    arbol.Nodes.Find("M60001", True)(0).Checked = True
+                                                    arbol.Nodes.Find("M60002", True)(0).Checked = True
+                                                    Pulsa(f, "tstGuardar")
+                                                End Sub)
+        Assert.Equal(GetType(COMERCIAL.FrmCng00), forma)
+        Assert.Equal(2, CInt(Valor("SELECT COUNT(*) FROM tblaccesostks WHERE iduser=7")))
+        Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM tblaccesostks WHERE iduser=7 AND idacceso='M60002'")))
+    End Sub
+
 End Class
