@@ -59,7 +59,7 @@ Public Class FrmGen07
     Private Sub dgvUsusarios_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvUsuarios.CellEndEdit
         Try
             ren11 = dgvUsuarios.CurrentRow.Index
-            acceso1 = dgvUsuarios.Item("Acceso", ren11).Value
+            acceso1 = dgvUsuarios.Item("acceso", ren11).Value
             If acceso1 = "True" Then
                 acceso1 = ".T."
             ElseIf acceso1 = "False" Then
@@ -74,7 +74,7 @@ Public Class FrmGen07
                     dgvUsuarios.Item("clave", ren11).Value = anterior
                 End If
             Else
-                IClsManttoTablas.operacion("UPDATE tbl00001tk SET Paterno='" & Funciones_Globales.ValidarSQL(dgvUsuarios.Item("paterno", ren11).Value) & "',Materno='" & Funciones_Globales.ValidarSQL(dgvUsuarios.Item("materno", ren11).Value) & "',Nombre='" & Funciones_Globales.ValidarSQL(dgvUsuarios.Item("nombre", ren11).Value) & "',Acceso=" & acceso1 & ",email='" & Funciones_Globales.ValidarSQL(dgvUsuarios.Item("correo", ren11).Value) & "' WHERE clave='" & Funciones_Globales.ValidarSQL(dgvUsuarios.Item("clave", ren11).Value) & "'")
+                IClsManttoTablas.operacion("UPDATE tbl00001tk SET Paterno='" & Funciones_Globales.ValidarSQL(dgvUsuarios.Item("Paterno", ren11).Value) & "',Materno='" & Funciones_Globales.ValidarSQL(dgvUsuarios.Item("Materno", ren11).Value) & "',Nombre='" & Funciones_Globales.ValidarSQL(dgvUsuarios.Item("Nombre", ren11).Value) & "',Acceso=" & acceso1 & ",email='" & Funciones_Globales.ValidarSQL(dgvUsuarios.Item("correo", ren11).Value) & "' WHERE clave='" & Funciones_Globales.ValidarSQL(dgvUsuarios.Item("clave", ren11).Value) & "'")
             End If
 
         Catch ex As Exception
@@ -108,19 +108,19 @@ Public Class FrmGen07
 
             txtPaterno.Text = dgvUsuarios.Item("Paterno", dgvUsuarios.CurrentRow.Index).Value.ToString.Trim
             txtMaterno.Text = dgvUsuarios.Item("Materno", dgvUsuarios.CurrentRow.Index).Value.ToString.Trim
-            txtNombre.Text = dgvUsuarios.Item("nombre", dgvUsuarios.CurrentRow.Index).Value.ToString.Trim
+            txtNombre.Text = dgvUsuarios.Item("Nombre", dgvUsuarios.CurrentRow.Index).Value.ToString.Trim
             txtClave.Text = dgvUsuarios.Item("cClave2", dgvUsuarios.CurrentRow.Index).Value.ToString.Trim
             txtCorreo.Text = dgvUsuarios.Item("correo", dgvUsuarios.CurrentRow.Index).Value.ToString.Trim
             txtSMTP.Text = dgvUsuarios.Item("SMTP", dgvUsuarios.CurrentRow.Index).Value.ToString.Trim
             txtpassword.Text = dgvUsuarios.Item("Clavec", dgvUsuarios.CurrentRow.Index).Value.ToString.Trim
             txtPuerto.Text = dgvUsuarios.Item("Puerto", dgvUsuarios.CurrentRow.Index).Value.ToString.Trim
-            If dgvUsuarios.Item("SSL", dgvUsuarios.CurrentRow.Index).Value = "True" Then
+            If CBool(dgvUsuarios.Item("SSL", dgvUsuarios.CurrentRow.Index).Value) Then
                 chkSSL.Checked = True
             Else
                 chkSSL.Checked = False
             End If
             idUser = dgvUsuarios.Item("ident", dgvUsuarios.CurrentRow.Index).Value.ToString.Trim
-            acceso1 = dgvUsuarios.Item("Acceso", dgvUsuarios.CurrentRow.Index).Value
+            acceso1 = dgvUsuarios.Item("acceso", dgvUsuarios.CurrentRow.Index).Value
             If acceso1 = "True" Then
                 acceso1 = ".T."
                 chkDesac.Checked = True

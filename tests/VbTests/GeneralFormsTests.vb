@@ -275,4 +275,35 @@ Public Class GeneralFormsTests
         Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM tblaccesostks WHERE iduser=7 AND idacceso='M60002'")))
     End Sub
 
+    ' M60001 "Usuarios" (FrmGen07): the users of CompacWAdmin are listed; the one picked is edited
+    ' and saved by its id.
+    <Fact>
+    Public Sub Usuarios_CambiaElUsuarioElegido()
+        Empresa()
+        Dim clave As String = "k" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Try
+            EjecutaEn("CompacWAdmin", Script("tbl00001tkC"))
+        Catch ex As SqlException
+            ' made by an earlier test
+        End Try
+        EjecutaEn("CompacWAdmin", "INSERT INTO tbl00001tk (nombre, paterno, materno, clave, acceso, Totalopc, email, Clavec, Servsmtp, Puerto, Seguridad) VALUES ('ANA', 'RUIZ', 'SOTO', '" & clave & "', 0, 0, 'ana@x.mx', '', '', 25, 0)")
+        Dim forma As Type = DesdeMenu("M60001", Sub(f)
+                                                    Dim lista As DataGridView = Control(Of DataGridView)(f, "dgvUsuarios")
+                                                    For Each fila As DataGridViewRow In lista.Rows
+                                                        If (fila.Cells("cClave2").Value & "").Trim = clave Then lista.CurrentCell = fila.Cells("Paterno")
+                                                    Next
+                                                    GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(lista, {EventArgs.Empty})
+                                                    Assert.Equal("RUIZ", Control(Of TextBox)(f, "txtPaterno").Text)
+                                                    Escribe(f, "txtMaterno", "SOTO MAYOR")
+                                                    Pulsa(f, "TstEmbarque")
+                                                End Sub)
+        Assert.Equal(GetType(COMERCIAL.FrmGen07), forma)
+        Using cn As New SqlConnection("Data Source=" & Instancia & ";Initial Catalog=CompacWAdmin;User Id=sa;Password=Prueba.01")
+            cn.Open()
+            Assert.Equal("SOTO MAYOR", CStr(New SqlCommand("SELECT materno FROM tbl00001tk WHERE clave='" & clave & "'", cn).ExecuteScalar()).Trim)
+        End Using
+        ' Closing the form goes back to the company's database.
+        Assert.Equal(baseEmpresa, CStr(Odb.GetField("ruta").GetValue(Nothing)))
+    End Sub
+
 End Class
