@@ -306,4 +306,31 @@ Public Class GeneralFormsTests
         Assert.Equal(baseEmpresa, CStr(Odb.GetField("ruta").GetValue(Nothing)))
     End Sub
 
+    ' M60006 "Fecha del Servidor" (FrmCng02): the server's address row is made on opening, and the
+    ' address typed is saved in it.
+    <Fact>
+    Public Sub FechaDelServidor_GuardaLaDireccion()
+        Empresa("tblconceptostk")
+        Dim forma As Type = DesdeMenu("M60006", Sub(f)
+                                                    Espera(Function() Control(Of TextBox)(f, "txtIPServidor").Enabled)
+                                                    Escribe(f, "txtIPServidor", "127.0.0.1")
+                                                    Pulsa(f, "tstGuardar")
+                                                    Espera(Function() Control(Of TextBox)(f, "txtIPServidor").Enabled)
+                                                End Sub)
+        Assert.Equal(GetType(COMERCIAL.FrmCng02), forma)
+        Assert.Equal("127.0.0.1", CStr(Valor("SELECT clave FROM tblconceptostk WHERE ident=2 AND ctipodoc=5001")).Trim)
+        Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM tblconceptostk WHERE ident=3 AND ctipodoc=5002")))
+    End Sub
+
+    ' Lets the form's background workers finish.
+    Private Shared Sub Espera(ByVal listo As Func(Of Boolean))
+        Dim limite As Date = Now.AddSeconds(20)
+        Threading.Thread.Sleep(100)
+        Do Until listo() OrElse Now > limite
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+        Application.DoEvents()
+    End Sub
+
 End Class
