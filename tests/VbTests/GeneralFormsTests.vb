@@ -333,4 +333,25 @@ Public Class GeneralFormsTests
         Application.DoEvents()
     End Sub
 
+    ' M60008 "Calendario destajo" (FrmGen24): Generar splits the period into weeks that end the day
+    ' before the chosen start day; the first and last weeks are cut to the period.
+    <Fact>
+    Public Sub CalendarioDestajo_GeneraLasSemanas()
+        Empresa("tblcalendario")
+        Dim forma As Type = DesdeMenu("M60008", Sub(f)
+                                                    Control(Of DateTimePicker)(f, "dtInicio").Value = New Date(2026, 1, 1)
+                                                    Control(Of DateTimePicker)(f, "dtfinal").Value = New Date(2026, 1, 31)
+                                                    Control(Of ComboBox)(f, "cmbDiaSem").SelectedIndex = 1
+                                                    Control(Of Button)(f, "btnGenerar").PerformClick()
+                                                    Dim semanas As DataGridView = Control(Of DataGridView)(f, "dgvSemanas")
+                                                    Dim filas = semanas.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Cells(3).Value IsNot Nothing).ToList
+                                                    Assert.Equal(5, filas.Count)
+                                                    Assert.Equal(New Date(2026, 1, 4), CDate(filas(0).Cells(2).Value))
+                                                    Assert.Equal(New Date(2026, 1, 26), CDate(filas(4).Cells(1).Value))
+                                                    Assert.Equal(New Date(2026, 1, 31), CDate(filas(4).Cells(2).Value))
+                                                    Assert.True(Control(Of Button)(f, "btnGuardarSemanas").Enabled)
+                                                End Sub)
+        Assert.Equal(GetType(COMERCIAL.FrmGen24), forma)
+    End Sub
+
 End Class
