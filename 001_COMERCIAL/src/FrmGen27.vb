@@ -73,7 +73,7 @@ Public Class FrmGen27
             dgvFactor.Item(1, i).Value = iDtsFactor(i)(1)
             ' The factor is shown with iDecimalesUnidades decimals and no digit grouping. With 3
             ' decimals, 1234.5 shows as "1234.500".
-            dgvFactor.Item(2, i).Value = FormatNumber(iDtsFactor(i)(2), iDecimalesUnidades, TriState.UseDefault, 2, TriState.False)
+            dgvFactor.Item(2, i).Value = FormatNumber(iDtsFactor(i)(2), iDecimalesUnidades, TriState.UseDefault, TriState.UseDefault, TriState.False)
             dgvFactor.Item(3, i).Value = iDtsFactor(i)(3)
             dgvFactor.Rows.Add()
         Next i
@@ -113,7 +113,7 @@ Public Class FrmGen27
                 dgvFactor.Item(0, dgvFactor.CurrentRow.Index).Value = prod
                 dgvFactor.Item(1, dgvFactor.CurrentRow.Index).Value = FrmGen002_Busquedas.GDescripcion.Trim
                 ' A new product starts with a factor of 0.
-                dgvFactor.Item(2, dgvFactor.CurrentRow.Index).Value = FormatNumber(0, iDecimalesUnidades, TriState.True, 2, TriState.True)
+                dgvFactor.Item(2, dgvFactor.CurrentRow.Index).Value = FormatNumber(0, iDecimalesUnidades, TriState.True, TriState.UseDefault, TriState.True)
                 ' When the blank last row gets filled, a new blank row is added, so one is always
                 ' left for the next addition.
                 If dgvFactor.CurrentRow.Index = dgvFactor.RowCount - 1 Then
@@ -218,7 +218,7 @@ Public Class FrmGen27
 
     Private Sub dgvFactor_CellEndEdit(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvFactor.CellEndEdit
         If e.ColumnIndex = 2 Then
-            dgvFactor.Item(2, e.RowIndex).Value = FormatNumber(dgvFactor.Item(2, e.RowIndex).Value, iDecimalesUnidades, TriState.False, 2, TriState.True)
+            dgvFactor.Item(2, e.RowIndex).Value = FormatNumber(dgvFactor.Item(2, e.RowIndex).Value, iDecimalesUnidades, TriState.False, TriState.UseDefault, TriState.True)
             dgvFactor.CurrentCell = dgvFactor.Rows(dgvFactor.CurrentRow.Index).Cells(0)
         ElseIf e.ColumnIndex = 0 Then
             dgvFactor.CurrentCell = dgvFactor.Rows(dgvFactor.CurrentRow.Index).Cells(0)
