@@ -158,8 +158,8 @@ Public Class ClsAEM
         llena.Mensaje(l1, p1, "", 1)
         ODBConexion = OdbConnection.CreaConnection(StrRutaDatos, OdbConnection.sTipoSistema)
         dtsEnlaza = consulta.DevuelveDTS(" idmenu, nombrem, edom, image ", "tksmenu ", " ", 0)
-        llena.llenarGrid(dgv_aux, bdsDatos)
         bdsDatos.DataSource = dtsEnlaza.Tables(0)
+        llena.llenarGrid(dgv_aux, bdsDatos)
         llena.TrimDataGridView(dgv_aux)
         Me.llenaListBox(dgv_aux, dgv_dispo, dgv_usados, bol)
         Return bol
