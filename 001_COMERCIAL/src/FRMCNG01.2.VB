@@ -5,6 +5,7 @@ Partial Public Class FrmCng01
     Inherits System.Windows.Forms.Form
 
     Private Sub FRMCNG01_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
+        If Disposing Then Return
         Me.BackgroundWorker1.Dispose()
         Me.BackgroundWorker2.Dispose()
         Me.Dispose()

@@ -11,9 +11,9 @@ Partial Public Class FrmCng01
         ' Both branches build the same usuario column, each in its backend's SQL dialect. The
         ' three flags start as the text 'false'.
         If OdbConnection.sTipoSistema = "AdminPAQ" Then
-            dttUsuarios = ICLSDevuelveDts.DevuelveDTS("iduser,autoproces,ALLTRIM(paterno) +' '+ ALLTRIM(materno) + ' ' + ALLTRIM(nombre) + ' ' as usuario, 'false' as para_to, 'false' as para_cc, 'false' as para_bcc", "tbl00001tk").Tables("dtb")
+            dttUsuarios = ICLSDevuelveDts.DevuelveDTS("iduser,autoproces,ALLTRIM(paterno) +' '+ ALLTRIM(materno) + ' ' + ALLTRIM(nombre) + ' ' as usuario, 'false' as para_to, 'false' as para_cc, 'false' as para_bcc", "tbl00001tk").Tables(0)
         Else
-            dttUsuarios = ICLSDevuelveDts.DevuelveDTS("iduser, autoproces, RTRIM(LTRIM(ISNULL(paterno, ''))) + ' ' + RTRIM(LTRIM(ISNULL(materno, ''))) + ' ' + RTRIM(LTRIM(ISNULL(nombre, ''))) as usuario, 'false' as para_to, 'false' as para_cc, 'false' as para_bcc", "tbl00001tk").Tables("dtb")
+            dttUsuarios = ICLSDevuelveDts.DevuelveDTS("iduser, autoproces, RTRIM(LTRIM(ISNULL(paterno, ''))) + ' ' + RTRIM(LTRIM(ISNULL(materno, ''))) + ' ' + RTRIM(LTRIM(ISNULL(nombre, ''))) as usuario, 'false' as para_to, 'false' as para_cc, 'false' as para_bcc", "tbl00001tk").Tables(0)
         End If
 
         Call CreaConnection(rutactual, OdbConnection.sTipoSistema)
@@ -34,7 +34,7 @@ ErrHandler:
         On Error GoTo ErrHandler
 
         ' autoproces starts as 'false' for every process.
-        dttAutorProcesos = ICLSDevuelveDts.DevuelveDTS("valor, descrip, 'false' as autoproces,ident", "tblconfiguraciontk", "WHERE ctipodoc = 110 and ident not in(23,30,32,36)").Tables("dtb")
+        dttAutorProcesos = ICLSDevuelveDts.DevuelveDTS("valor, descrip, 'false' as autoproces,ident", "tblconfiguraciontk", "WHERE ctipodoc = 110 and ident not in(23,30,32,36)").Tables(0)
         Exit Sub
 ErrHandler:
         MessageBox.Show(Err.Description)

@@ -250,4 +250,33 @@ Public Class ConfigurationJobsTests
         Assert.Equal({"Clientes", "Pedidos"}, botones.Select(Function(b) b.Text).OrderBy(Function(t) t).ToArray)
     End Sub
 
+    ' M60005 "Configuraciones especiales" (FrmCng01): the settings are loaded in the background,
+    ' and with Outlook chosen, the production-message option unticked is saved on its row.
+    <Fact>
+    Public Sub ConfiguracionesEspeciales_GuardaLaOpcionDeMensajes()
+        Empresa("tbl00002tk", "tbl00003tk", "tblconceptostk", "tblconfiguraciontk")
+        Try
+            EjecutaEn("master", "CREATE DATABASE VelrilorWAdmin")
+            EjecutaEn("VelrilorWAdmin", Script("tbl00001tkC"))
+        Catch ex As SqlException
+            ' made by an earlier test
+        End Try
+        Ejecuta("INSERT INTO tbl00002tk (ident, para_to, operacion, subopera, para_cc, para_bcc, descrip) VALUES (1, 'false', '1', '1', 'false', 'false', 'Pedido capturado')",
+                "INSERT INTO tblconceptostk (ident, clave, descrip, ctipodoc, valida) VALUES (1, '', 'Outlook', 5000, 1), (1, 'smtp.local', 'SMTP', 5000, 0), (1, '1', 'Administrador', 5000, 0), (4, '', 'Mensajes', 5003, 1)",
+                "INSERT INTO tblconfiguraciontk (ident, valor, descrip, validar, ctipodoc) VALUES (1, 2, 'Corte', 0, 110)")
+        Dim forma As Type = DesdeMenu("M60005", Sub(f)
+                                                    Dim cargados As FieldInfo = f.GetType.GetField("datCargados", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                                    Espera(Function() CByte(cargados.GetValue(f)) = 2)
+                                                    Assert.True(Control(Of CheckBox)(f, "chkSrvOutlook").Checked)
+                                                    Assert.Equal("smtp.local", Control(Of TextBox)(f, "txtSrvSMTP").Text)
+                                                    Assert.Equal(1, Control(Of DataGridView)(f, "dgvAutorProcesos").RowCount)
+                                                    Control(Of CheckBox)(f, "chkVisualizaMSN").Checked = False
+                                                    Pulsa(f, "tstGuardar")
+                                                    Espera(Function() CByte(cargados.GetValue(f)) = 2)
+                                                End Sub)
+        Assert.Equal(GetType(COMERCIAL.FrmCng01), forma)
+        Assert.Equal(0, CInt(Valor("SELECT valida FROM tblconceptostk WHERE ident=4 AND ctipodoc=5003")))
+        Assert.Equal(3, CInt(Valor("SELECT COUNT(*) FROM tblconceptostk WHERE ident=1 AND ctipodoc=5000 AND valida=1")))
+    End Sub
+
 End Class
