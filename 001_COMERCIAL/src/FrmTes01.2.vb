@@ -5,8 +5,8 @@ Namespace COMERCIAL
 Partial Public Class FrmTes01
     Inherits System.Windows.Forms.Form
 
-    Dim IClsDevuelveDts As CLSdevuelveDts
-    Dim IClsLlenaControl As CLSLlenaControl
+    Dim IClsDevuelveDts As New CLSdevuelveDts
+    Dim IClsLlenaControl As New CLSLlenaControl
     Dim idDetalle, idCli As Integer
     Dim dtDocumento As DataTable
     Dim dtProducto As DataTable

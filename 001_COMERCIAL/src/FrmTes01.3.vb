@@ -2,8 +2,8 @@ Namespace COMERCIAL
 Partial Public Class FrmTes01
     Inherits System.Windows.Forms.Form
 
-    Dim IClsManttoTablas As ClsManttoTablas
-    Dim IClsAutomatizacionOffice As ClsAutomatizacionOffice
+    Dim IClsManttoTablas As New ClsManttoTablas
+    Dim IClsAutomatizacionOffice As New ClsAutomatizacionOffice
 
     Private Sub TstEmbarque_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TstEmbarque.Click
         Try

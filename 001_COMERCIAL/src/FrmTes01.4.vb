@@ -9,7 +9,7 @@ Partial Public Class FrmTes01
     Inherits System.Windows.Forms.Form
 
 #Region "Declaracion de Clases"
-    Dim IClsConfiguraControl As CLSConfiguraControl
+    Dim IClsConfiguraControl As New CLSConfiguraControl
 #End Region
 
 
