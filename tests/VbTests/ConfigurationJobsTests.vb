@@ -178,10 +178,13 @@ Public Class ConfigurationJobsTests
     Public Sub DiasNoLaborales_GuardaLosCiclosDelDia()
         Empresa("dias_no_laborales", "tblturnos", "tblconceptostk", "maquinas", "grupos")
         ' The form's date picker gives dates as the program's users write them (day first).
+        Dim cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-MX")
         Ejecuta("INSERT INTO tblconceptostk (ident, ctipodoc, descrip) VALUES (0, 80, 'X'), (1, 80, 'CICLO COMPLETO'), (2, 80, 'MANTENIMIENTO')",
                 "INSERT INTO tblturnos (nombregrup, turnodiari) VALUES ('MATUTINO', 2)")
-        Dim forma As Type = DesdeMenu("M20001", Sub(f)
+        Dim forma As Type
+        Try
+            forma = DesdeMenu("M20001", Sub(f)
                                                     Espera(Function() Control(Of ToolStrip)(f, "tstMenu").Enabled AndAlso Control(Of ComboBox)(f, "cmbConcepto").Items.Count > 0)
                                                     Control(Of ComboBox)(f, "cmbConcepto").SelectedValue = 1
                                                     Dim turnos As DataGridView = Control(Of DataGridView)(f, "dgvTurnosNoLab")
@@ -190,6 +193,9 @@ Public Class ConfigurationJobsTests
                                                     Espera(Function() Control(Of ToolStrip)(f, "tstMenu").Enabled)
                                                     Assert.Equal(2, Control(Of DataGridView)(f, "dgvDiasNoLab").RowCount)
                                                 End Sub)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = cultura
+        End Try
         Assert.Equal(GetType(COMERCIAL.FrmRh01), forma)
         Assert.Equal(2, CInt(Valor("SELECT COUNT(*) FROM dias_no_laborales WHERE idtblconce=1 AND idtblturno=1")))
     End Sub
