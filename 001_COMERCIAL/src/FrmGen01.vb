@@ -249,20 +249,20 @@ Public Class FrmGen01
             For iqw = 0 To dgvLotesD.Rows.Count - 1 Step 1
                 ' A row counts as a duplicate only when the product code, lot and warehouse id all
                 ' match. The same product and lot in another warehouse is accepted.
-                If Trim(CType(dgvLotesD.Rows(iqw).Cells("PRODUCTO").Value, String)) = Trim(txtCodigoP.Text) And dgvLotesD.Rows(iqw).Cells("LOTE").Value = txtLote.Text And dgvLotesD.Rows(iqw).Cells("CIDALMACEN").Value = idAlmacen Then
+                If Trim(CType(dgvLotesD.Rows(iqw).Cells("Producto").Value, String)) = Trim(txtCodigoP.Text) And dgvLotesD.Rows(iqw).Cells("Lote").Value = txtLote.Text And dgvLotesD.Rows(iqw).Cells("CIDALMACEN").Value = idAlmacen Then
                     ICLSLlenaControl.Mensaje(Mensajes, mensaje, "Error... El Producto " & Trim(txtCodigoP.Text) & " ya existe con el lote ...", 21)
                     Exit Sub
                 End If
             Next
             dgvLotesD.Rows.Add()
-            dgvLotesD.Rows(Columns).Cells("CODIGO").Value = Trim(Me.TxtAlm.Text)
-            dgvLotesD.Rows(Columns).Cells("DESCRIPCION").Value = Trim(Me.txtNombreAlm.Text)
-            dgvLotesD.Rows(Columns).Cells("PRODUCTO").Value = Trim(Me.txtCodigoP.Text)
-            dgvLotesD.Rows(Columns).Cells("LOTE").Value = Trim(Me.txtLote.Text)
-            dgvLotesD.Rows(Columns).Cells("CANTIDAD").Value = Trim(Me.txtcantidad.Text)
+            dgvLotesD.Rows(Columns).Cells("Codigo").Value = Trim(Me.TxtAlm.Text)
+            dgvLotesD.Rows(Columns).Cells("Descripcion").Value = Trim(Me.txtNombreAlm.Text)
+            dgvLotesD.Rows(Columns).Cells("Producto").Value = Trim(Me.txtCodigoP.Text)
+            dgvLotesD.Rows(Columns).Cells("Lote").Value = Trim(Me.txtLote.Text)
+            dgvLotesD.Rows(Columns).Cells("Cantidad").Value = Trim(Me.txtcantidad.Text)
             ' 1 matches the Disp column's TrueValue, so the check box shows as checked.
-            dgvLotesD.Rows(Columns).Cells("DISP").Value = 1
-            dgvLotesD.Rows(Columns).Cells("Cidprodu01").Value = Me.idProd
+            dgvLotesD.Rows(Columns).Cells("Disp").Value = 1
+            dgvLotesD.Rows(Columns).Cells("CIDPRODU01").Value = Me.idProd
             dgvLotesD.Rows(Columns).Cells("CIDALMACEN").Value = Me.idAlmacen
 
         Catch ex As Exception
@@ -299,9 +299,9 @@ Public Class FrmGen01
                     ' stops the loop with the earlier rows already sent, and the grid is then not
                     ' cleared.
                     For y = 0 To (Me.dgvLotesD.Rows.Count - 1)
-                        producto = CType(Me.dgvLotesD.Rows(y).Cells("Cidprodu01").Value, Integer)
+                        producto = CType(Me.dgvLotesD.Rows(y).Cells("CIDPRODU01").Value, Integer)
                         Existencia = Me.dgvLotesD.Rows(y).Cells("Cantidad").Value
-                        Lote = CType(Me.dgvLotesD.Rows(y).Cells("lote").Value, String)
+                        Lote = CType(Me.dgvLotesD.Rows(y).Cells("Lote").Value, String)
                         ' The server time is read again for each row, so rows saved together can
                         ' differ in their timestamps.
                         Fecha = ICLSLlenaControl.FechaServer

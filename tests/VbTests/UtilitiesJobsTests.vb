@@ -64,23 +64,20 @@ Public Class UtilitiesJobsTests
         Return CType(formas.GetType.GetProperty("FrmPrincipal", todas).GetValue(formas), COMERCIAL.FrmPrincipal)
     End Function
 
+    ''' <summary>The form's control of that name, read from its designer field.</summary>
     Private Shared Function Control(Of T As Control)(ByVal f As Form, ByVal nombre As String) As T
-        Return CType(f.Controls.Find(nombre, True)(0), T)
+        Dim todos As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance
+        Return CType(f.GetType.GetProperty(nombre, todos).GetValue(f), T)
     End Function
 
     Private Shared Sub Escribe(ByVal f As Form, ByVal nombre As String, ByVal texto As String)
-        f.Controls.Find(nombre, True)(0).Text = texto
+        Control(Of Control)(f, nombre).Text = texto
     End Sub
 
     Private Shared Sub Pulsa(ByVal f As Form, ByVal boton As String)
-        For Each barra As ToolStrip In Todos(Of ToolStrip)(f)
-            If barra.Items.ContainsKey(boton) Then
-                barra.Items(boton).PerformClick()
-                Application.DoEvents()
-                Return
-            End If
-        Next
-        Throw New ArgumentException(boton)
+        Dim todos As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance
+        CType(f.GetType.GetProperty(boton, todos).GetValue(f), ToolStripItem).PerformClick()
+        Application.DoEvents()
     End Sub
 
     Private Shared Function Todos(Of T As Control)(ByVal padre As Control) As List(Of T)
@@ -259,3 +256,4 @@ Public Class UtilitiesJobsTests
     End Sub
 
 End Class
+
