@@ -256,4 +256,3 @@ Public Class UtilitiesJobsTests
     End Sub
 
 End Class
-
