@@ -77,9 +77,9 @@ Public Class FrmIng11
                         Dim mermaCalc As Double = FormatNumber(CDbl(txtmerma.Text) / 100, 4, TriState.True, TriState.True, TriState.True)
                         If operacion = "alta" Then
 
-                            ' DevuelveBand is true when no row matches. The else branch reports a
+                            ' DevuelveBand is 0 when no row matches. The else branch reports a
                             ' duplicate key.
-                            If ICLSdevuelveDts.DevuelveBand("clave", "procesos", "WHERE clave='" & SqlTexto(txtClave.Text) & "'") Then
+                            If ICLSdevuelveDts.DevuelveBand("clave", "procesos", "WHERE clave='" & SqlTexto(txtClave.Text) & "'") = 0 Then
 
                                 IClsManttoTablas.operacion("INSERT INTO procesos(clave,Nombre,V_inef,Merma,Cost_mo,Cost_gi,Ccosto,Tipo_proc,Gop, Secuencia)" & "values('" & SqlTexto(txtClave.Text) & "','" & SqlTexto(txtDescrip.Text) & "'," & vInefCalc & "," & mermaCalc & ",0,0,0,0," & gop & "," & txtSecuencia.Text & ")")
 
@@ -199,12 +199,12 @@ Public Class FrmIng11
                 ' The current row index is still valid for the next statement because llenar runs
                 ' only after both deletes.
                 IClsManttoTablas.operacion("DELETE FROM procesos WHERE clave='" & SqlTexto(Trim(DgvProceso.Item("clave", DgvProceso.CurrentRow.Index).Value)) & "'")
-                IClsManttoTablas.operacion("DELETE FROM moldes WHERE proceso='" & SqlTexto(DgvProceso.Item("Clave", DgvProceso.CurrentRow.Index).Value) & "'")
+                IClsManttoTablas.operacion("DELETE FROM moldes WHERE proceso='" & SqlTexto(DgvProceso.Item("clave", DgvProceso.CurrentRow.Index).Value) & "'")
                 llenar()
             Else
 
-                ' True means no moldes row references this process, so the delete may go ahead.
-                If ICLSdevuelveDts.DevuelveBand("Proceso", "moldes", "WHERE Proceso='" & SqlTexto(DgvProceso.Item("Clave", DgvProceso.CurrentRow.Index).Value) & "'") Then
+                ' 0 means no moldes row references this process, so the delete may go ahead.
+                If ICLSdevuelveDts.DevuelveBand("Proceso", "moldes", "WHERE Proceso='" & SqlTexto(DgvProceso.Item("clave", DgvProceso.CurrentRow.Index).Value) & "'") = 0 Then
                     IClsManttoTablas.operacion("DELETE FROM procesos WHERE clave='" & SqlTexto(Trim(DgvProceso.Item("clave", DgvProceso.CurrentRow.Index).Value)) & "'")
                     llenar()
                 Else : ICLSLlenaControl.Mensaje(LblInfo, PictureBox2, "El proceso no se puede eliminar, ya que esta asignado a un centro de trabajo")
