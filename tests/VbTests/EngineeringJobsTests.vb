@@ -68,6 +68,11 @@ Public Class EngineeringJobsTests
         Assert.True(hecho, "the form did not open")
     End Sub
 
+    ''' <summary>The user picks the row in the grid.</summary>
+    Private Shared Sub Elige(ByVal grid As DataGridView, ByVal fila As Integer)
+        grid.CurrentCell = grid.Rows(fila).Cells(1)
+    End Sub
+
     ' M21001 "Procesos" (FrmIng11): a new process is saved at its stored scale, then deleted.
     <Fact>
     Public Sub ProcesosDaDeAltaYEliminaUnProceso()
@@ -88,5 +93,70 @@ Public Class EngineeringJobsTests
             End Sub)
         Assert.Equal(3060.0, CDbl(tras))
         Assert.Equal(0, bd.Consulta("SELECT clave FROM procesos").Rows.Count)
+    End Sub
+    ' M21003 "Centros de trabajo" (FrmIng02): a machine is added, renamed, given its leave and deleted.
+    <Fact>
+    Public Sub CentrosDeTrabajoAltaModificaBajaYElimina()
+        bd.CreaEmpresa("maquinas", "planea_produccion", "grupos")
+        Dim forma = Nueva("FrmIng02")
+        Dim nombre As Object = Nothing, estado As Object = Nothing
+        Muestra(forma,
+            Sub()
+                Pulsa(forma, "tstNuevo")
+                Busca(Of TextBox)(forma, "TxtClave").Text = "M1"
+                Busca(Of TextBox)(forma, "TxtNombre").Text = "Inyectora"
+                Pulsa(forma, "tstAgregar")
+                Elige(Busca(Of DataGridView)(forma, "DgvMaquinas"), 0)
+                Busca(Of TextBox)(forma, "TxtNombre").Text = "Inyectora 250 t"
+                Pulsa(forma, "tstAgregar")
+                nombre = Valor("SELECT nombre FROM maquinas WHERE clave='M1'")
+                Elige(Busca(Of DataGridView)(forma, "DgvMaquinas"), 0)
+                Pulsa(forma, "tsbBaja")
+                estado = Valor("SELECT estado FROM maquinas WHERE clave='M1'")
+                Elige(Busca(Of DataGridView)(forma, "DgvMaquinas"), 0)
+                Pulsa(forma, "tstElimina")
+            End Sub)
+        Assert.Equal("Inyectora 250 t", CStr(nombre).Trim())
+        Assert.Equal(1, CInt(estado))
+        Assert.Equal(0, bd.Consulta("SELECT clave FROM maquinas").Rows.Count)
+    End Sub
+
+    ' FrmIng02: a machine with cycles in a group is not deleted.
+    <Fact>
+    Public Sub CentroDeTrabajoDeUnGrupoNoSeElimina()
+        bd.CreaEmpresa("maquinas", "planea_produccion", "grupos")
+        bd.Ejecuta("INSERT INTO maquinas (clave, nombre, consumo_kw, precio_kw, linea, estado) VALUES ('M1', 'Inyectora', 0, 0, 0, 0)")
+        bd.Ejecuta("INSERT INTO grupos (Idturno, Proceso, Maquina) VALUES (1, 'INY', 'M1')")
+        Dim forma = Nueva("FrmIng02")
+        Muestra(forma,
+            Sub()
+                Elige(Busca(Of DataGridView)(forma, "DgvMaquinas"), 0)
+                Pulsa(forma, "tstElimina")
+            End Sub)
+        Assert.Contains(mensajes, Function(m) m.Contains("tiene ciclos asignados"))
+        Assert.Equal(1, bd.Consulta("SELECT clave FROM maquinas").Rows.Count)
+    End Sub
+
+    ' M21005 "Grupos" (FrmIng04): the ticked machine joins the shift and process chosen; then it leaves.
+    <Fact>
+    Public Sub GruposAsignaLaMaquinaMarcadaYLaQuita()
+        bd.CreaEmpresa("procesos", "tblturnos", "maquinas", "grupos", "moldes_maquina")
+        bd.Ejecuta("INSERT INTO procesos (clave, nombre) VALUES ('INY', 'Inyección')")
+        bd.Ejecuta("INSERT INTO tblturnos (Nombregrup, Diacomplet, TurnoDiari) VALUES ('5x2', 5, 2)")
+        bd.Ejecuta("INSERT INTO maquinas (clave, nombre, estado) VALUES ('M1', 'Inyectora 1', 0), ('M2', 'Inyectora 2', 0)")
+        Dim forma = Nueva("FrmIng04")
+        Dim asignada As System.Data.DataTable = Nothing
+        Muestra(forma,
+            Sub()
+                Busca(Of DataGridView)(forma, "dgvMaquinas").Rows(1).Cells("seleccionar").Value = True
+                Pulsa(forma, "ToolStripButton6")
+                asignada = bd.Consulta("SELECT Maquina, Proceso FROM grupos")
+                Elige(Busca(Of DataGridView)(forma, "DgvGrupo"), 0)
+                Pulsa(forma, "ToolStripButton7")
+            End Sub)
+        Assert.Equal(1, asignada.Rows.Count)
+        Assert.Equal("M2", CStr(asignada.Rows(0)("Maquina")).Trim())
+        Assert.Equal("INY", CStr(asignada.Rows(0)("Proceso")).Trim())
+        Assert.Equal(0, bd.Consulta("SELECT Maquina FROM grupos").Rows.Count)
     End Sub
 End Class
