@@ -159,4 +159,61 @@ Public Class EngineeringJobsTests
         Assert.Equal("INY", CStr(asignada.Rows(0)("Proceso")).Trim())
         Assert.Equal(0, bd.Consulta("SELECT Maquina FROM grupos").Rows.Count)
     End Sub
+
+    ''' <summary>Lets the form's background work end.</summary>
+    Private Shared Sub Espera(ByVal condicion As Func(Of Boolean))
+        Dim limite = DateTime.Now.AddSeconds(30)
+        Do Until condicion() OrElse DateTime.Now > limite
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+    End Sub
+
+    ''' <summary>Two products: the cap with its one-level structure on an operation of the injection process, the glass without one.</summary>
+    Private Sub ProductoConEstructura()
+        bd.CreaEmpresa("estruc_producto", "moldes", "procesos", "moldes_maquina", "maquinas", "tblconfiguraciontk")
+        bd.Ejecuta("INSERT INTO tblconfiguraciontk (ident, ctipodoc, validar) VALUES (44, 102, 0)")
+        bd.Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO) VALUES (1, 'TAPA', 'Tapa 38 mm'), (2, 'VASO', 'Vaso')")
+        bd.Ejecuta("INSERT INTO procesos (clave, nombre, V_inef, Merma) VALUES ('INY', 'Inyección', 3060, 0.05)")
+        bd.Ejecuta("INSERT INTO moldes (cve_molde, codigo_m, nombre, proceso, n_cav, tcambiom, estado) VALUES ('OP1', 'OP1', 'Tapa', 'INY', 4, 0, 1)")
+        Dim molde = CInt(Valor("SELECT id_molde FROM moldes"))
+        bd.Ejecuta("INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, id_molde, proceso, cantidad, n_optimo) VALUES ('0', '1', '1" & molde & "', 1, " & molde & ", 'INY', 1, 1)")
+    End Sub
+
+    ''' <summary>The rows of the form's grid once its background load has ended, as text.</summary>
+    Private Function Listado(ByVal nombre As String) As List(Of String())
+        Dim forma = Nueva(nombre)
+        Dim filas As New List(Of String())
+        Muestra(forma,
+            Sub()
+                Dim grid = Busca(Of DataGridView)(forma, "dgvMolMaq")
+                Espera(Function() Busca(Of TextBox)(forma, "txtDatBuscar").Enabled AndAlso grid.RowCount > 0)
+                For Each fila As DataGridViewRow In grid.Rows
+                    filas.Add(fila.Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.Value)).ToArray())
+                Next
+            End Sub)
+        Assert.Empty(mensajes)
+        Return filas
+    End Function
+
+    ' M50010 "Productos con estructuras" (FrmIng19): only the product with a structure, with its operation.
+    <Fact>
+    Public Sub ProductosConEstructurasListaSoloLosQueLaTienen()
+        ProductoConEstructura()
+        Dim filas = Listado("FrmIng19")
+        Assert.Equal(1, filas.Count)
+        Assert.Equal("TAPA", filas(0)(0))
+        Assert.Equal("OP1", filas(0)(2))
+    End Sub
+
+    ' M50011 "Productos con y sin estructura" (FrmIng20): both products, the one without a structure with no operation.
+    <Fact>
+    Public Sub ProductosConYSinEstructuraListaAmbos()
+        ProductoConEstructura()
+        Dim filas = Listado("FrmIng20")
+        Assert.Equal(2, filas.Count)
+        Assert.Equal("OP1", filas(0)(2))
+        Assert.Equal("VASO", filas(1)(0))
+        Assert.Equal("", filas(1)(2))
+    End Sub
 End Class
