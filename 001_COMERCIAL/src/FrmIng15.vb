@@ -147,7 +147,7 @@ Public Class FrmIng15
                 Select cmb_producto = Trim(cmb_producto_x), IDPRODU01 = IDPRODU01_x
 
             Dim bsComboBoxSource As New BindingSource
-            bsComboBoxSource.DataSource = query
+            bsComboBoxSource.DataSource = query.ToList()
             cmbProdYComp.DataSource = bsComboBoxSource
             ' No item matches an empty value, so the list starts with nothing selected and the
             ' user must pick.
@@ -169,7 +169,7 @@ Public Class FrmIng15
                     Group c By cmb_producto_x = c.Field(Of String)("cmb_producto"), IDPRODU01_x = c.Field(Of Object)("IDPRODU01") Into g = Group _
                     Select cmb_producto = Trim(cmb_producto_x), IDPRODU01 = IDPRODU01_x
             Dim bsComboBoxSource1 As New BindingSource
-            bsComboBoxSource1.DataSource = query
+            bsComboBoxSource1.DataSource = query.ToList()
             cmbEstructuras.DataSource = bsComboBoxSource1
             cmbEstructuras.SelectedValue = ""
 

@@ -216,4 +216,36 @@ Public Class EngineeringJobsTests
         Assert.Equal("VASO", filas(1)(0))
         Assert.Equal("", filas(1)(2))
     End Sub
+
+    ''' <summary>The main window the program runs (My.Forms), told the company the test works on, as the company choice tells it.</summary>
+    Private Shared Sub EmpresaAbierta()
+        Dim todas = System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Static Or System.Reflection.BindingFlags.Instance
+        Dim programa = GetType(COMERCIAL.FrmPrincipal).Assembly
+        Dim formas As Object = programa.GetType("My.MyProject").GetProperty("Forms", todas).GetValue(Nothing)
+        Dim principal = CType(formas.GetType.GetProperty("FrmPrincipal", todas).GetValue(formas), COMERCIAL.FrmPrincipal)
+        principal.PRutaEmpresa = CStr(programa.GetType("COMERCIAL.OdbConnection").GetField("ruta").GetValue(Nothing))
+    End Sub
+
+    ' M42003 "Materia prima por estructura" (FrmIng15): the resin chosen shows the product whose structure holds it.
+    <Fact>
+    Public Sub MateriaPrimaPorEstructuraMuestraLosProductosQueLaUsan()
+        bd.CreaEmpresa("estruc_producto", "planea_produccion", "seguimiento", "tblconceptostk")
+        bd.Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO) VALUES (1, 'TAPA', 'Tapa 38 mm'), (2, 'RESINA', 'Resina PP'), (3, 'VASO', 'Vaso')")
+        bd.Ejecuta("INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, cantidad, n_optimo) VALUES ('0', '1', '1', 1, 1, 1), ('1', '2', '1', 2, 2.5, 1), ('0', '3', '3', 3, 1, 1)")
+        EmpresaAbierta()
+        Dim forma = Nueva("FrmIng15")
+        Dim productos As New List(Of String)
+        Muestra(forma,
+            Sub()
+                Dim combo = Busca(Of ComboBox)(forma, "cmbEstructura")
+                Espera(Function() combo.Enabled AndAlso combo.Items.Count > 0)
+                combo.SelectedIndex = combo.FindStringExact("RESINA  |  Resina PP")
+                GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance).Invoke(combo, {EventArgs.Empty})
+                For Each fila As DataGridViewRow In Busca(Of DataGridView)(forma, "dgvProdPadres").Rows
+                    productos.Add(CStr(fila.Cells("codigo").Value).Trim())
+                Next
+            End Sub)
+        Assert.Empty(mensajes)
+        Assert.Equal({"TAPA"}, productos)
+    End Sub
 End Class
