@@ -145,7 +145,7 @@ Public Class FrmIng21
                 If sTipoSistema = "AdminPAQ" = True Then
                     ' The total to produce falls back to cantidad when producir is 0.
                     Tbl = iClsDevuelveDts.DevuelveDTS("ap.CIDPRODU01, ap.CCODIGOP01, ap.CNOMBREP01, IIF(pp.producir = 0, pp.cantidad, pp.producir) as producir", "planea_produccion pp inner join MGW10005 ap on pp.idprodu01 = ap.CIDPRODU01", "where ident =" & CLng(mkey), 13).Tables(0)
-                ElseIf sTipoSistema = "CONTPAQ I COMERCIAL" = True Then
+                ElseIf sTipoSistema = "LORLEREL I COMERCIAL" = True Then
                     Tbl = iClsDevuelveDts.DevuelveDTS("ap.CIDPRODUCTO, ap.CCODIGOPRODUCTO, ap.CNOMBREPRODUCTO, case when pp.producir = 0 then pp.cantidad else pp.producir end as producir", "planea_produccion pp inner join admProductos ap on pp.idprodu01 = ap.CIDPRODUCTO", "where ident =" & CLng(mkey), 22).Tables(0)
                 Else
                     Tbl = iClsDevuelveDts.DevuelveDTS("", "", "", 0).Tables(22)
@@ -319,7 +319,7 @@ Public Class FrmIng21
                     ' sorted by range id.
                     DgvPedidos.DataSource = iClsDevuelveDts.DevuelveDTS("m.id as Id_marbete, pp.ident as ciddocumento, IIF(pp.seriedoc='', RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc)), RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc))+'_'+RTRIM(LTRIM(pp.seriedoc))) as ccodigodocumento, p.ccodigop01 as ccodigoproducto, p.cnombrep01 as cnombreproducto, IIF(pp.producir = 0, pp.cantidad, pp.producir) as ctotalproducir, m.marb_ini as cmarbeteinicio, m.marb_fin as cmarbetefin, m.marb_total as ctotalmarbete, m.observac as cobservaciones", "planea_produccion pp inner join MGW10005 p on pp.idprodu01 = p.cidprodu01 inner join tblMarbetes m on pp.ident = m.Id_docto", "where pp.ident = " & CLng(TxtIdDocto.Text.Trim) & " order by m.id", 50).Tables(0)
                     Dim FolioMkey = iClsDevuelveDts.DevuelveValor("observac ", "tblmarbetes", "", "S")
-                ElseIf sTipoSistema = "CONTPAQ I COMERCIAL" = True Then
+                ElseIf sTipoSistema = "LORLEREL I COMERCIAL" = True Then
                     DgvPedidos.DataSource = iClsDevuelveDts.DevuelveDTS("m.id as Id_marbete, pp.ident as ciddocumento, CASE WHEN (pp.seriedoc='' or pp.seriedoc=NULL) THEN RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc)) ELSE RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc))+'_'+RTRIM(LTRIM(pp.seriedoc)) END as ccodigodocumento, p.CCODIGOPRODUCTO as ccodigoproducto, p.CNOMBREPRODUCTO as cnombreproducto, case when pp.producir = 0 then pp.cantidad else pp.producir end as ctotalproducir, m.marb_ini as cmarbeteinicio, m.marb_fin as cmarbetefin, m.marb_total as ctotalmarbete, m.observac as cobservaciones", "planea_produccion pp inner join admProductos p on pp.idprodu01 = p.CIDPRODUCTO inner join tblMarbetes m on pp.ident = m.Id_docto", "where pp.ident = " & CLng(TxtIdDocto.Text.Trim) & "  order by m.id", 23).Tables(0)
                 Else
                     DgvPedidos.DataSource = iClsDevuelveDts.DevuelveDTS("", "", "", 0).Tables(21)

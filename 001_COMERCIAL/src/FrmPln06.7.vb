@@ -112,7 +112,7 @@ Partial Public Class FrmPln06
                         iidproducto = iClsDevuelveDts.DevuelveValor("cidprodu01", "mgw10005", "WHERE ccodigop01='" & DgvPedidos.Item(0, i).Value & "'", "S").Trim()
                         iidalmacen = iClsDevuelveDts.DevuelveValor("cidalmacen", "mgw10003", "WHERE ccodigoa01='" & DgvPedidos.Item(11, i).Value & "'", "S").Trim()
                         iidunidad = iClsDevuelveDts.DevuelveValor("cidunidad", "mgw10026", "WHERE cnombreu01='" & DgvPedidos.Item(8, i).Value & "'", "S").Trim()
-                    ElseIf OdbConnection.sTipoSistema = "CONTPAQ I COMERCIAL" Then
+                    ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
                         iidproducto = iClsDevuelveDts.DevuelveValor("cidproducto", "admproductos", "WHERE CCODIGOPRODUCTO='" & DgvPedidos.Item(0, i).Value & "'", "S").Trim()
                         iidalmacen = iClsDevuelveDts.DevuelveValor("CIDALMACEN", "admAlmacenes", "WHERE CCODIGOALMACEN='" & DgvPedidos.Item(10, i).Value & "'", "S").Trim()
                         iidunidad = iClsDevuelveDts.DevuelveValor("CIDUNIDAD", "admUnidadesMedidaPeso", "WHERE CNOMBREUNIDAD='" & DgvPedidos.Item(7, i).Value & "'", "S").Trim()
