@@ -198,7 +198,7 @@ Public Class FrmIng08
         'ACTUALIZACION DE LOS DATOS
         '*************************************************************************************************
         Try
-            If Me.dgvProductos.RowCount > 1 Then
+            If Me.dgvProductos.RowCount > 0 Then
 
                 Dim factorc As Decimal = 0
 

@@ -248,4 +248,33 @@ Public Class EngineeringJobsTests
         Assert.Empty(mensajes)
         Assert.Equal({"TAPA"}, productos)
     End Sub
+
+    ' M21007 "Factor de conversión" (FrmIng08): the resin, used in a structure in sacks and kept in kilograms, gets its factor; a second save changes it.
+    <Fact>
+    Public Sub FactorDeConversionGuardaYCambiaElFactorDelProducto()
+        bd.CreaEmpresa("estruc_producto", "unidad_conversion", "tblconfiguraciontk")
+        bd.Ejecuta("INSERT INTO admUnidadesMedidaPeso (CIDUNIDAD, CNOMBREUNIDAD) VALUES (1, 'KILOGRAMO'), (2, 'BULTO')")
+        bd.Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE) VALUES (2, 'RESINA', 'Resina PP', 1)")
+        bd.Ejecuta("INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, cantidad, n_optimo, Comp_mt, unidad) VALUES ('1', '2', '1', 2, 1, 1, '1', 2)")
+        Dim forma = Nueva("FrmIng08")
+        Dim primero As Object = Nothing
+        Muestra(forma,
+            Sub()
+                Dim productos = Busca(Of DataGridView)(forma, "dgvProductos")
+                Espera(Function() productos.RowCount > 0 AndAlso Busca(Of TextBox)(forma, "txtFacConv").Enabled)
+                Busca(Of TextBox)(forma, "txtFacConv").Text = "25"
+                Pulsa(forma, "tstAgregar")
+                primero = Valor("SELECT FACTCONV FROM UNIDAD_CONVERSION WHERE CIDPRODU01 = 2")
+                Busca(Of TextBox)(forma, "txtFacConv").Text = "20"
+                Pulsa(forma, "tstAgregar")
+            End Sub)
+        Assert.Empty(mensajes)
+        Assert.Equal(25.0, CDbl(primero))
+        Dim fila = bd.Consulta("SELECT CODIGOP, UENOM, UANOM, FACTCONV FROM UNIDAD_CONVERSION").Rows
+        Assert.Equal(1, fila.Count)
+        Assert.Equal("RESINA", CStr(fila(0)("CODIGOP")).Trim())
+        Assert.Equal("BULTO", CStr(fila(0)("UENOM")).Trim())
+        Assert.Equal("KILOGRAMO", CStr(fila(0)("UANOM")).Trim())
+        Assert.Equal(20.0, CDbl(fila(0)("FACTCONV")))
+    End Sub
 End Class
