@@ -412,11 +412,11 @@ Partial Class FrmVts03
         '
         'FechaD
         '
-        Me.FechaD.DataPropertyName = "FechaD"
+        Me.FechaD.DataPropertyName = "fechaD"
         DataGridViewCellStyle5.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
         Me.FechaD.DefaultCellStyle = DataGridViewCellStyle5
         Me.FechaD.HeaderText = "Fecha de Entrega"
-        Me.FechaD.Name = "FechaD"
+        Me.FechaD.Name = "fechaD"
         Me.FechaD.ReadOnly = True
         Me.FechaD.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Programmatic
         '

@@ -1,0 +1,149 @@
+Imports System.Data.SqlClient
+Imports COMERCIAL
+
+' Sales jobs of 001 not covered by SalesFormsTests/SalesDocumentsTests (partial deliveries saved,
+' the order release, the customer price list) against the SQL Server stand-in (SQLSERVER_INSTANCE),
+' on a company database of the host system, each form opened as FrmPrincipal's menu handler opens it.
+Public Class SalesJobsTests
+    Private Shared ReadOnly Instancia As String = If(Environment.GetEnvironmentVariable("SQLSERVER_INSTANCE"), "127.0.0.1,14330")
+    Private Shared ReadOnly Odb As Type = GetType(FrmVts03).Assembly.GetType("COMERCIAL.OdbConnection")
+
+    Private Shared Sub Empresa(ByVal prefijo As String, ParamArray tablas As String())
+        Dim nombre As String = prefijo & "_" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Using cn As New SqlConnection("Data Source=" & Instancia & ";Initial Catalog=master;User Id=sa;Password=Prueba.01")
+            cn.Open()
+            Using cmd As New SqlCommand("CREATE DATABASE " & nombre, cn)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+        Odb.GetField("sInstancia").SetValue(Nothing, Instancia)
+        Odb.GetField("sUsuario").SetValue(Nothing, "sa")
+        Odb.GetField("sPassword").SetValue(Nothing, "Prueba.01")
+        Odb.GetField("sTipoSistema").SetValue(Nothing, "LORLEREL I COMERCIAL")
+        Odb.GetMethod("CreaConnection").Invoke(Nothing, {nombre, "LORLEREL I COMERCIAL"})
+        For Each tabla As String In tablas
+            Ejecuta(New System.Resources.ResourceManager("COMERCIAL.Resources", Odb.Assembly).GetString(tabla))
+        Next
+        Principal().PRutaEmpresa = nombre
+        Ejecuta("INSERT INTO admParametros (CDECIMALESUNIDADES, CDECIMALESPRECIOVENTA, CDECIMALESTIPOSCAMBIO, CDECIMALESCOSTOS) VALUES (2, 2, 4, 2)")
+    End Sub
+
+    ' The main window the program runs (My.Forms' default instance): the forms read the company from it.
+    Private Shared Function Principal() As FrmPrincipal
+        Dim todas As Reflection.BindingFlags = Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static Or Reflection.BindingFlags.Instance
+        Dim formas As Object = Odb.Assembly.GetType("My.MyProject").GetProperty("Forms", todas).GetValue(Nothing)
+        Return CType(formas.GetType.GetProperty("FrmPrincipal", todas).GetValue(formas), FrmPrincipal)
+    End Function
+
+    Private Shared Function Conexion() As String
+        Return "Data Source=" & Instancia & ";Initial Catalog=" & CStr(Odb.GetField("ruta").GetValue(Nothing)) & ";User Id=sa;Password=Prueba.01"
+    End Function
+
+    Private Shared Sub Ejecuta(ByVal sql As String)
+        Using cn As New SqlConnection(Conexion())
+            cn.Open()
+            Using cmd As New SqlCommand(sql, cn)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
+    Private Shared Function Valor(ByVal sql As String) As Object
+        Using cn As New SqlConnection(Conexion())
+            cn.Open()
+            Using cmd As New SqlCommand(sql, cn)
+                Return cmd.ExecuteScalar()
+            End Using
+        End Using
+    End Function
+
+    ' Lets the form's background workers finish: their completion runs on this thread.
+    Private Shared Sub Espera(ByVal listo As Func(Of Boolean))
+        Dim limite As Date = Now.AddSeconds(30)
+        Do Until listo() OrElse Now > limite
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Function Control(Of T As Control)(ByVal f As Form, ByVal nombre As String) As T
+        Return CType(f.Controls.Find(nombre, True)(0), T)
+    End Function
+
+    Private Shared Function Boton(ByVal f As Form, ByVal nombre As String) As ToolStripItem
+        For Each barra As ToolStrip In AllControls(f).OfType(Of ToolStrip)()
+            Dim hallado As ToolStripItem = Boton(barra.Items, nombre)
+            If hallado IsNot Nothing Then Return hallado
+        Next
+        Return Nothing
+    End Function
+
+    ' An item of the bar or of one of its drop-down menus.
+    Private Shared Function Boton(ByVal items As ToolStripItemCollection, ByVal nombre As String) As ToolStripItem
+        For Each item As ToolStripItem In items
+            If item.Name = nombre Then Return item
+            If TypeOf item Is ToolStripDropDownItem Then
+                Dim hallado As ToolStripItem = Boton(CType(item, ToolStripDropDownItem).DropDownItems, nombre)
+                If hallado IsNot Nothing Then Return hallado
+            End If
+        Next
+        Return Nothing
+    End Function
+
+    Private Shared Function AllControls(ByVal c As Control) As IEnumerable(Of Control)
+        Dim todos As New List(Of Control)
+        For Each hijo As Control In c.Controls
+            todos.Add(hijo)
+            todos.AddRange(AllControls(hijo))
+        Next
+        Return todos
+    End Function
+
+    ' An open order (concept 2, state 10) of client C001 with two lines still to ship, each with the
+    ' client's date.
+    Private Shared Sub PedidoAbierto()
+        Ejecuta("INSERT INTO admClientes (CIDCLIENTEPROVEEDOR, CCODIGOCLIENTE, CRAZONSOCIAL, CESTATUS) VALUES (1, 'C001', 'Cliente A', 1)")
+        Ejecuta("INSERT INTO admUnidadesMedidaPeso (CIDUNIDAD, CNOMBREUNIDAD) VALUES (1, 'PIEZA')")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE) VALUES (1, 'P01', 'Producto 1', 1)")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE) VALUES (2, 'P02', 'Producto 2', 1)")
+        Ejecuta("INSERT INTO admDocumentos (CIDDOCUMENTO, CFOLIO, CIDCONCEPTODOCUMENTO, CIDDOCUMENTODE, CCANCELADO, CUNIDADESPENDIENTES, CIDCLIENTEPROVEEDOR, CRAZONSOCIAL, CFECHA) VALUES (1, 501, 2, 2, 0, 14, 1, 'Cliente A', '20261201')")
+        Ejecuta("INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTO, CIDPRODUCTO, CUNIDADES, CUNIDADESPENDIENTES, CFECHAEXTRA, CPRECIO) VALUES (1, 1, 1, 10, 10, '20261220', 5)")
+        Ejecuta("INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTO, CIDPRODUCTO, CUNIDADES, CUNIDADESPENDIENTES, CFECHAEXTRA, CPRECIO) VALUES (2, 1, 2, 4, 4, '20261220', 5)")
+        Ejecuta("INSERT INTO fecha_cliente (CFECHAEX01, CIDMOVIM01) VALUES ('20261218', 1)")
+        Ejecuta("INSERT INTO fecha_cliente (CFECHAEX01, CIDMOVIM01) VALUES ('20261218', 2)")
+        Ejecuta("INSERT INTO seguimiento (cfolio, ESTADO, tipodoc, serie, Observacio) VALUES (501, 10, 'P', '', 0)")
+        Ejecuta("INSERT INTO tblconfiguraciontk (ident, ctipodoc, Validar) VALUES (15, 101, 0)")
+    End Sub
+
+    ' FrmVts03 with the open order listed and the line of row 'partida' selected as a user clicks it.
+    Private Shared Function EnviosParciales(ByVal partida As Integer) As FrmVts03
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-MX")
+        Dim f As New FrmVts03()
+        f.Show()
+        Dim pedidos As DataGridView = Control(Of DataGridView)(f, "dgvPedidos")
+        Dim partidas As DataGridView = Control(Of DataGridView)(f, "dgvDetallesP")
+        Espera(Function() pedidos.RowCount > 0 AndAlso partidas.Enabled)
+        ' Mono's grid raises SelectionChanged while it still sets the clicked cell as current (its
+        ' binding position changes first, with no current row yet); the grid's binding position is
+        ' moved instead, which selects the line with its row current, as a click does under .NET.
+        CType(partidas.BindingContext(partidas.DataSource), CurrencyManager).Position = partida
+        Espera(Function() Control(Of TextBox)(f, "txtDCantSur").Text <> "" AndAlso partidas.Enabled)
+        Return f
+    End Function
+
+    ' M31002 "Envios Parciales de Productos": a partial delivery of the selected line, created and
+    ' saved, is logged for the order with its quantity and date.
+    <Fact>
+    Public Sub EnviosParciales_GuardaLaEntregaParcial()
+        Empresa("VtsEntrega", "seguimientoC", "seguimientologC", "mov_embarqueC", "tblconceptostkC", "listaC", "fecha_clienteC", "log_entregas_parcialesC", "tblconfiguraciontkC", "tbl00002tkC")
+        PedidoAbierto()
+        Dim f As FrmVts03 = EnviosParciales(1)
+        Assert.Equal("4.000", Control(Of TextBox)(f, "txtDCantSur").Text)
+        Control(Of TextBox)(f, "txtDCantPar").Text = "4"
+        Boton(f, "tstCrearEP").PerformClick()
+        Boton(f, "tstGuardarCambiosEP").PerformClick()
+        Espera(Function() CInt(Valor("SELECT COUNT(*) FROM log_entregas_parciales")) > 0)
+        Assert.Equal(4.0, CDbl(Valor("SELECT CANTIDAD FROM log_entregas_parciales WHERE FPEDIDO = '501' AND IDMOV = 2")))
+    End Sub
+End Class
