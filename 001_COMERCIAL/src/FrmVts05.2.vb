@@ -5,12 +5,10 @@ Partial Public Class FrmVts05
     Private Sub FRMVTS05_v2_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         rutactual = FrmPrincipal.PRutaEmpresa
 
-        If OdbConnection.sTipoSistema <> "AdminPAQ" Then
+        If OdbConnection.sTipoSistema = "AdminPAQ" Then
             rutatemp = Mid(rutactual, 28, rutactual.LastIndexOf("\"))
 
         ElseIf OdbConnection.sTipoSistema <> "LORLEREL I COMERCIAL" Then
-            ' This branch is only reached when sTipoSistema is "AdminPAQ", because the first If
-            ' takes every other value.
             rutatemp = "VelrilorWAdmin"
         Else
             rutatemp = rutactual

@@ -91,7 +91,7 @@ Partial Public Class FrmVts05 ' Listas de precio * Comercialización
                     datCargados = 1
 
                     ' CDbl throws on non-numeric idClien, which is then reported by the Catch.
-                    If CDbl(idClien) = 0 Then
+                    If CDbl(idClien) <> 0 Then
                         ICLSLlenaControl.BloqueaControl(Me, True)
                         ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Espere un momento... Proceso activo", 2)
 

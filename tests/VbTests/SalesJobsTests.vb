@@ -100,6 +100,30 @@ Public Class SalesJobsTests
         Return todos
     End Function
 
+    ' Picks the row of the given code in the F3 search (FrmGen002_Busquedas, shown modally by the
+    ' form), as Enter does; a search that never lists it (or Nothing) is closed, as Esc
+    ' does.
+    Private Shared Function EligeEnBusqueda(ByVal codigo As String) As Timer
+        Dim reloj As New Timer With {.Interval = 100}
+        Dim limite As Date = Now.AddSeconds(10)
+        AddHandler reloj.Tick,
+            Sub()
+                Dim busqueda As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Name = "FrmGen002_Busquedas" AndAlso f.Visible)
+                If busqueda Is Nothing Then Return
+                Dim lista As DataGridView = Control(Of DataGridView)(busqueda, "ContieneDat")
+                Dim hallada As DataGridViewRow = lista.Rows.Cast(Of DataGridViewRow).FirstOrDefault(Function(fila) codigo IsNot Nothing AndAlso Trim(CStr(fila.Cells(0).Value)) = codigo)
+                If hallada Is Nothing Then
+                    If Now > limite OrElse (codigo Is Nothing AndAlso Now > limite.AddSeconds(-9)) Then reloj.Stop() : busqueda.Close()
+                    Return
+                End If
+                reloj.Stop()
+                lista.CurrentCell = hallada.Cells(0)
+                busqueda.GetType().GetMethod("SeleccionaRegistro", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(busqueda, Nothing)
+            End Sub
+        reloj.Start()
+        Return reloj
+    End Function
+
     ' An open order (concept 2, state 10) of client C001 with two lines still to ship, each with the
     ' client's date.
     Private Shared Sub PedidoAbierto()
@@ -145,5 +169,34 @@ Public Class SalesJobsTests
         Boton(f, "tstGuardarCambiosEP").PerformClick()
         Espera(Function() CInt(Valor("SELECT COUNT(*) FROM log_entregas_parciales")) > 0)
         Assert.Equal(4.0, CDbl(Valor("SELECT CANTIDAD FROM log_entregas_parciales WHERE FPEDIDO = '501' AND IDMOV = 2")))
+    End Sub
+
+    ' M20002 "Lista de Precios Cliente/Producto": a product added to the customer's list with its %
+    ' of adjustment is saved in the list.
+    <Fact>
+    Public Sub ListaDePrecios_GuardaElProductoAgregadoAlCliente()
+        Empresa("VtsLista", "lista_v2C", "log_precios_v2C", "tbl00002tkC", "tblconceptostkC")
+        Ejecuta("INSERT INTO admClientes (CIDCLIENTEPROVEEDOR, CCODIGOCLIENTE, CRAZONSOCIAL, CTIPOCLIENTE, CESTATUS) VALUES (1, 'C001', 'Cliente A', 1, 1)")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CTIPOPRODUCTO, CPRECIO1, CIMPORTEEXTRA1) VALUES (1, 'P01', 'Producto 1', 1, 1, 50, 12)")
+        Dim f As New FrmVts05()
+        f.Show()
+        ' Under Mono the search's grid shows its rows blank the first time it is opened: that first
+        ' search is left with Esc.
+        Using reloj As Timer = EligeEnBusqueda(Nothing)
+            Control(Of Button)(f, "cmdF3Productos").PerformClick()
+        End Using
+        Using reloj As Timer = EligeEnBusqueda("P01")
+            Control(Of Button)(f, "cmdF3Productos").PerformClick()
+        End Using
+        Using reloj As Timer = EligeEnBusqueda("C001")
+            Control(Of Button)(f, "cmdF3Clientes").PerformClick()
+        End Using
+        Assert.Equal("50.00", Control(Of TextBox)(f, "txtPrecioL").Text)
+        Control(Of TextBox)(f, "txtDescuento").Text = "80"
+        Boton(f, "tstAgregar").PerformClick()
+        Assert.Equal(1, Control(Of DataGridView)(f, "dgvListaClien").RowCount)
+        Boton(f, "tstGuardarCambios").PerformClick()
+        Assert.Equal(80.0, CDbl(Valor("SELECT descuento FROM lista_v2 WHERE CIDCLIEN01 = 1 AND CIDPRODU01 = 1")))
+        Assert.Equal(1, Control(Of DataGridView)(f, "dgvListaClien").RowCount)
     End Sub
 End Class
