@@ -4,6 +4,10 @@ Partial Public Class FrmPrincipal
 
     Private WithEvents btnExpan As System.Windows.Forms.PictureBox
 
+    ' The ident of the entry concepts' list (document 32: tblconceptostk, ctipodoc 1000, ident 11)
+    ' that FrmAlm07 filters its concept search by.
+    Friend ReadOnly VSsTipoConexion As New System.Windows.Forms.Label With {.Text = "11"}
+
     'Empresa
     Public Property GObtEmpresa() As String
         Get
