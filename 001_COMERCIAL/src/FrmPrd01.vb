@@ -28,6 +28,46 @@ Public Class FrmPrd01
 #End Region
 
 #Region " Ordenes de producción "
+    ''' <summary>
+    ''' The process of the order control (closing and cancelling orders) among those a key's user is
+    ''' granted in autoproces, and its one option. The file names them without a number; they are
+    ''' numbered apart from the numbers the other screens pass to AutorizaProceso.
+    ''' </summary>
+    Private Const Modulo_Prd01 As Integer = 64
+    Private Function Opcion() As Integer
+        Return 1
+    End Function
+
+    ''' <summary>
+    ''' Checks the access key against the users (tbl00001tk) with AutorizaProceso, for the option
+    ''' iOpcion of the process iModulo: 0 the key's user holds it, 1 the user lacks it (or holds no
+    ''' process at all), 2 no user has that key.
+    ''' </summary>
+    Private Function fbValidaClaveAcceso(ByVal sClave As String, ByVal iModulo As Integer, ByVal iOpcion As Integer) As Byte
+        Select Case Me.ICLSLlenaControl.AutorizaProceso(sClave, iModulo * iOpcion)
+            Case 0
+                Return 0
+            Case -1, 2
+                Return 1
+            Case Else
+                Return 2
+        End Select
+    End Function
+
+    ''' <summary>
+    ''' Message numbers (tbl00002tk) of the notices of a closed and of a cancelled order.
+    ''' </summary>
+    Private Const EN_OP_CERRADA As Integer = 380
+    Private Const EN_OP_CANCELADA As Integer = 381
+
+    ''' <summary>
+    ''' Sends the notice idMensaje with the date, movement and product of the order. The answers are
+    ''' EnvioCorreoElectronico's: 0 sent, 1 failed, 2 no Outlook, 3 the notice has no recipient.
+    ''' </summary>
+    Private Function fbEnviaMensajeOutlook(ByVal idMensaje As Integer, ByVal fecha As Date, ByVal sMovimiento As String, ByVal sProducto As String) As Short
+        Return Me.IClsAutomatizacionOffice.EnvioCorreoElectronico(idMensaje, "Fecha: " & fecha.ToShortDateString() & vbCrLf & "Movimiento: " & sMovimiento.Trim() & vbCrLf & "Producto: " & sProducto.Trim(), sMovimiento.Trim())
+    End Function
+
     Private Sub FRMPRD01_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
         Me.BackgroundWorker1.Dispose()
         MyBase.Dispose()
