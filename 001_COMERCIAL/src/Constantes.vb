@@ -51,6 +51,26 @@ Public Enum WS_SERVICIO
 End Enum
 
 ''' <summary>
+''' Flags that FrmVts11 hands to ClsFuncionesSDK.documentoAltonivel for a postdated invoice: a charge
+''' to the customer, still to be received, with no reception document and no date prompt.
+''' </summary>
+Public Enum IDMA_C_Cargos_Abonos As Byte
+    CARGO = 1
+End Enum
+
+Public Enum IDMA_C_PorRecibir As Byte
+    SI_POR_RECIBIR = 1
+End Enum
+
+Public Enum DOC_GenerarRecepcion As Byte
+    NO = 0
+End Enum
+
+Public Enum IDMA_C_PreguntarFechaMovimientos As Byte
+    NO = 0
+End Enum
+
+''' <summary>
 ''' The estatus argument of DevuelveDTS under the names some callers use.
 ''' </summary>
 Public Enum OpcionOrder As Byte
@@ -76,5 +96,17 @@ Public NotInheritable Class UTILIDADES
         Public Const _POSEXPORTADOS As Byte = 0
         Public Const _POSFRMGEN09FICHADATOS As Short = 0
     End Class
+End Class
+
+''' <summary>
+''' Starting values of FrmCmp01's fields, read from CTE0 by the key that names each: the grid
+''' column last visited (none yet) and the stock-customer switch (off).
+''' </summary>
+Public NotInheritable Class cte
+    Public Enum ACTUALIZAPRECIOS
+        columna = 0
+    End Enum
+    Public Const ChkCliStk As Integer = 1
+    Public Shared ReadOnly CTE0() As Byte = {0, 0}
 End Class
 End Namespace
