@@ -217,9 +217,9 @@ Partial Public Class FrmIng13
                     If tgvListaMat.Item("cProce", idd).Value <> "" Then
                         sw = idd
                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                            tabla = ICLSDevuelveDts.DevuelveDTS("CCODIGOP01", "estruc_producto EP1 inner join estruc_producto EP2 on EP1.codigo=EP2.padre inner join MGW10005 M05 on ep2.idprodu01=M05.CIDPRODU01", "where EP1.idprodu01=" & tgvListaMat.Item("cPadre", idd).Value & " and EP1.padre='0' and EP2.comp_mt<3", 3).Tables(0)
+                            tabla = ICLSDevuelveDts.DevuelveDTS("M05.CCODIGOP01", "estruc_producto EP1 inner join estruc_producto EP2 on EP1.codigo=EP2.padre inner join MGW10005 M05 on ep2.idprodu01=M05.CIDPRODU01", "where EP1.idprodu01=" & tgvListaMat.Item("cPadre", idd).Value & " and EP1.padre='0' and EP2.comp_mt<3", 3).Tables(0)
                         Else
-                            tabla = ICLSDevuelveDts.DevuelveDTS("CCODIGOPRODUCTO", "estruc_producto EP1 inner join estruc_producto EP2 on EP1.codigo=EP2.padre inner join admProductos M05 on ep2.idprodu01=M05.CIDPRODUCTO", "where EP1.idprodu01=" & tgvListaMat.Item("cCodigo", idd).Value & " and EP1.padre='0' and EP2.comp_mt<3", 1).Tables(0)
+                            tabla = ICLSDevuelveDts.DevuelveDTS("M05.CCODIGOPRODUCTO", "estruc_producto EP1 inner join estruc_producto EP2 on EP1.codigo=EP2.padre inner join admProductos M05 on ep2.idprodu01=M05.CIDPRODUCTO", "where EP1.idprodu01=" & tgvListaMat.Item("cCodigo", idd).Value & " and EP1.padre='0' and EP2.comp_mt<3", 1).Tables(0)
                         End If
 
                         If tabla.Rows.Count > 0 Then
@@ -229,7 +229,7 @@ Partial Public Class FrmIng13
                                 ' The scan starts one row above the last row, so the bottom row is
                                 ' never matched.
                                 hd = tgvListaMat.Rows.Count - 2
-                                For iuni = hd To If(iuni = sw, -1, 0) Step -1
+                                For iuni = hd To 0 Step -1
                                     If tabla(ctd)(0) = tgvListaMat.Item("cCodProd", iuni).Value Then
                                         d2 = d2 + tgvListaMat.Item("cCostoUni", iuni).Value
                                         ' Only the first match scanning upward is used, so a

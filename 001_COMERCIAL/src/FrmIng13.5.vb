@@ -22,15 +22,15 @@ Partial Public Class FrmIng13
                 ' three branches differ only in the product table and the eTipoBase.
                 dtsEstruct = ICLSDevuelveDts.DevuelveDTS("EP.padre as padre, EP.codigo as codigo, EP.producto as producto, EP.idprodu01 as cidproducto, M5.Ccodigop01 as ccodigoprod, M5.Cnombrep01 as cnombreprod, EP.Comp_mt as comp_mt, EP.Cantidad as cantidad, EP.Id_Molde as id_molde, EP.Rh as rh, comp_mt as comp_mt, EP.Proceso as proceso, EP.nombre as nombreproc",
                                                                     "ESTRUC_PRODUCTO as EP INNER JOIN Mgw10005 as M5 ON EP.idprodu01=M5.Cidprodu01",
-                                                                    "WHERE idprodu01=" & idProdu & "  AND Padre='0' AND N_optimo=1", eTipoBase.Erp).Tables("DtsEstructura")
+                                                                    "WHERE idprodu01=" & idProdu & "  AND Padre='0' AND N_optimo=1", eTipoBase.Erp).Tables(0)
             ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
                 dtsEstruct = ICLSDevuelveDts.DevuelveDTS("EP.padre as padre, EP.codigo as codigo, EP.producto as producto, EP.idprodu01 as cidproducto, M5.CCODIGOPRODUCTO as ccodigoprod, M5.CNOMBREPRODUCTO as cnombreprod, EP.Comp_mt as comp_mt, EP.Cantidad as cantidad, EP.Id_Molde as id_molde, EP.Rh as rh, comp_mt as comp_mt, EP.Proceso as proceso, EP.nombre as nombreproc",
                                                                    "ESTRUC_PRODUCTO as EP INNER JOIN admProductos as M5 ON EP.idprodu01=M5.CIDPRODUCTO",
-                                                                   "WHERE idprodu01=" & idProdu & "  AND Padre='0' AND N_optimo=1", eTipoBase.Comercial).Tables("DtsEstructura")
+                                                                   "WHERE idprodu01=" & idProdu & "  AND Padre='0' AND N_optimo=1", eTipoBase.Comercial).Tables(0)
             Else
                 dtsEstruct = ICLSDevuelveDts.DevuelveDTS("EP.padre as padre, EP.codigo as codigo, EP.producto as producto, EP.idprodu01 as cidproducto, M5.ProductKey as ccodigoprod, M5.ProductName as cnombreprod, EP.Comp_mt as comp_mt, EP.Cantidad as cantidad, EP.Id_Molde as id_molde, EP.Rh as rh, comp_mt as comp_mt, EP.Proceso as proceso, EP.nombre as nombreproc",
                                                                  "ESTRUC_PRODUCTO as EP INNER JOIN orgProduct as M5 ON EP.idprodu01=M5.ProductID",
-                                                                 "WHERE idprodu01=" & idProdu & "  AND Padre='0' AND N_optimo=1", eTipoBase.CntVB).Tables("DtsEstructura")
+                                                                 "WHERE idprodu01=" & idProdu & "  AND Padre='0' AND N_optimo=1", eTipoBase.CntVB).Tables(0)
             End If
 
             ' Only the tree is cleared. resultado keeps rows from earlier calls unless the caller
