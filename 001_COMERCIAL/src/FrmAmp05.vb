@@ -243,7 +243,7 @@ Public Class FrmAmp05
         bBuscar = 0
 
         For i = 0 To DgvPedidos.Rows.Count - 1 Step 1
-            If sCodProd = DgvPedidos.Item(0, i).Value Then
+            If i <> DgvPedidos.CurrentRow.Index AndAlso sCodProd = DgvPedidos.Item(0, i).Value Then
                 bBuscar = 1
 
                 Dim renglon As String = DgvPedidos.Item(0, i).Value
@@ -269,6 +269,7 @@ Public Class FrmAmp05
     Private Sub DgvPedidos_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DgvPedidos.CellEndEdit
         Try
             If columna = Ccodigo.Index Then
+                sCodProd = Convert.ToString(DgvPedidos.Item(Ccodigo.Index, e.RowIndex).Value).Trim
                 Call obtenerPrd()
 
                 If bExisProd = 1 Then
