@@ -9,12 +9,14 @@ Public Class FrmRpAlm03
     Private ICLSConfiguraControl As New CLSConfiguraControl
 
     ''' <summary>
-    ''' The report's query; @orden takes the order filter as a parameter (any order when empty).
+    ''' Set by each report that takes this layout (FrmRpAlm04, FrmRpAlm05): its title and its
+    ''' query; @orden takes the order filter as a parameter (any order when empty).
     ''' </summary>
-    Private Const sConsulta As String = "SELECT RTRIM(LTRIM(STR(pp.orden)))+RTRIM(LTRIM(pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc)) AS orden, pp.codigo, pp.cantidad AS requerido, pp.ent_prod AS producido, pp.cantidad - pp.ent_prod AS diferencia FROM planea_produccion pp WHERE pp.padre = '0' AND RTRIM(LTRIM(STR(pp.orden)))+RTRIM(LTRIM(pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc)) LIKE @orden ORDER BY pp.orden, pp.folio"
+    Protected sTitulo As String = "Producción requerida contra real"
+    Protected sConsulta As String = "SELECT RTRIM(LTRIM(STR(pp.orden)))+RTRIM(LTRIM(pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc)) AS orden, pp.codigo, pp.cantidad AS requerido, pp.ent_prod AS producido, pp.cantidad - pp.ent_prod AS diferencia FROM planea_produccion pp WHERE pp.padre = '0' AND RTRIM(LTRIM(STR(pp.orden)))+RTRIM(LTRIM(pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc)) LIKE @orden ORDER BY pp.orden, pp.folio"
 
     Private Sub FrmRpAlm03_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ICLSConfiguraControl.InicializaForm(Me, "Producción requerida contra real")
+        ICLSConfiguraControl.InicializaForm(Me, sTitulo)
     End Sub
 
     Private Sub btnConsultar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConsultar.Click

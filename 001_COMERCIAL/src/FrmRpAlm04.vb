@@ -4,47 +4,12 @@ Namespace COMERCIAL
 ''' order's finished products, with what was planned and what was delivered.
 ''' </summary>
 Public Class FrmRpAlm04
+    Inherits FrmRpAlm03
 
-    Private ICLSConfiguraControl As New CLSConfiguraControl
-
-    ''' <summary>
-    ''' The report's query; @orden takes the order filter as a parameter (any order when empty).
-    ''' </summary>
-    Private Const sConsulta As String = "SELECT RTRIM(LTRIM(STR(pp.orden)))+RTRIM(LTRIM(pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc)) AS orden, pp.codigo, pp.cantidad, pp.ent_prod AS producido, s.estado FROM planea_produccion pp INNER JOIN seguimiento s ON pp.orden = s.cfolio AND pp.tipodoc = s.tipodoc AND pp.seriedoc = s.serie WHERE pp.padre = '0' AND RTRIM(LTRIM(STR(pp.orden)))+RTRIM(LTRIM(pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc)) LIKE @orden ORDER BY pp.orden, pp.folio"
-
-    Private Sub FrmRpAlm04_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ICLSConfiguraControl.InicializaForm(Me, "Seguimiento de producción")
-    End Sub
-
-    Private Sub btnConsultar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConsultar.Click
-        Try
-            dgvReporte.DataSource = consulta("%" & txtOrden.Text.Trim & "%")
-        Catch ex As Exception
-            MessageBox.Show(ex.Message)
-        End Try
-    End Sub
-
-    ''' <summary>
-    ''' Runs the report's query on the company's connection, the order filter as a parameter.
-    ''' </summary>
-    Public Function consulta(ByVal sOrden As String) As DataTable
-        Dim dtReporte As New DataTable
-        If OdbConnection.sTipoSistema = "AdminPAQ" Then
-            Dim cmd As New OleDb.OleDbCommand(sConsulta.Replace("@orden", "?"), OdbConnection.getConnection)
-            cmd.Parameters.AddWithValue("orden", sOrden)
-            Dim da As New OleDb.OleDbDataAdapter(cmd)
-            da.Fill(dtReporte)
-        Else
-            Dim cmd As New SqlClient.SqlCommand(sConsulta, OdbConnection.getConnectionSQL)
-            cmd.Parameters.AddWithValue("@orden", sOrden)
-            Dim da As New SqlClient.SqlDataAdapter(cmd)
-            da.Fill(dtReporte)
-        End If
-        Return dtReporte
-    End Function
-
-    Private Sub btnSalir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSalir.Click
-        Me.Close()
+    Public Sub New()
+        MyBase.New()
+        sTitulo = "Seguimiento de producción"
+        sConsulta = "SELECT RTRIM(LTRIM(STR(pp.orden)))+RTRIM(LTRIM(pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc)) AS orden, pp.codigo, pp.cantidad, pp.ent_prod AS producido, s.estado FROM planea_produccion pp INNER JOIN seguimiento s ON pp.orden = s.cfolio AND pp.tipodoc = s.tipodoc AND pp.seriedoc = s.serie WHERE pp.padre = '0' AND RTRIM(LTRIM(STR(pp.orden)))+RTRIM(LTRIM(pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc)) LIKE @orden ORDER BY pp.orden, pp.folio"
     End Sub
 
 End Class
