@@ -136,11 +136,11 @@ Partial Public Class ClsFuncionesSDK
                 If bBanAuto = 1 Then
                     serieProducto = Trim(DgvMovimiento.Item("cseries", i).Value)
                     unidades = DgvMovimiento.Item("cant", i).Value
-                    observaciones = DgvMovimiento.Item("cobserv1", i).Value
+                    observaciones = DgvMovimiento.Item("cObserv1", i).Value
                 Else
                     serieProducto = Trim(DgvMovimiento.Item("CseriesAuto", i).Value)
                     unidades = DgvMovimiento.Item("CantAuto", i).Value
-                    observaciones = DgvMovimiento.Item("cobserv1Auto", i).Value
+                    observaciones = DgvMovimiento.Item("cObserv1Auto", i).Value
                 End If
 
                 'Lote de Cemento
