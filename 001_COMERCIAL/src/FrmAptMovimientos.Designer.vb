@@ -209,7 +209,7 @@ Partial Class FrmAptMovimientos
         'cObserv1
         '
         Me.cObserv1.HeaderText = "Observaciones"
-        Me.cObserv1.Name = "cobserv1"
+        Me.cObserv1.Name = "cObserv1"
         '
         'idalmacen
         '
