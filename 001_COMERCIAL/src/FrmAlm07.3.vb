@@ -20,9 +20,8 @@ Partial Public Class FrmAlm07
 
                     Me.dgvTotales.Rows.Clear()
 
-                    ' The loop stops one row before the last, the same bound totalDistribucion
-                    ' uses, so both read the same set of rows.
-                    For i As Integer = 0 To Me.dgvMateriaPrima.RowCount - 2 Step 1
+                    ' The same rows as totalDistribucion reads: every material of the grid.
+                    For i As Integer = 0 To Me.dgvMateriaPrima.RowCount - 1 Step 1
                         ' Rows with zero or negative quantity get no total row and are left out of
                         ' the material filter.
                         If CDbl(dgvMateriaPrima.Item("cantidadMP", i).Value) > 0 Then
@@ -130,7 +129,7 @@ Partial Public Class FrmAlm07
             Dim dPorcentaje As Double = 0
             Dim sAlmacenTot As String = Nothing
             For y As Integer = 0 To Me.dgvTotales.RowCount - 1 Step 1
-                If Me.dgvTotales.Item("codigoTotMP", y).Value.ToString.Trim = dgvDistribucion.Item("codigoProMP", k).Value.ToString.Trim Then
+                If Me.dgvTotales.Item("codigoTotMp", y).Value.ToString.Trim = dgvDistribucion.Item("codigoProMP", k).Value.ToString.Trim Then
                     ' Ratio = entered quantity / summed planned input. For example, a quantity of
                     ' 30 with inputs of 15 and 45 gives 30/60 = 0.5, so the allocations are 7.5
                     ' and 22.5.
@@ -157,7 +156,7 @@ Partial Public Class FrmAlm07
     End Function
     Private Function totalDistribucion() As Double
         Dim dTotal As Double = 0
-        For k As Integer = 0 To Me.dgvMateriaPrima.RowCount - 2 Step 1
+        For k As Integer = 0 To Me.dgvMateriaPrima.RowCount - 1 Step 1
             ' An empty cell counts as 0, and non-numeric text throws.
             dTotal += CDbl(dgvMateriaPrima.Item("cantidadMP", k).Value)
         Next

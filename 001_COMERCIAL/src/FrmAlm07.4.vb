@@ -32,7 +32,7 @@ Partial Public Class FrmAlm07
                         DgvEntradas.Rows.Add(dgvDistribucion("codigoProMP", i).Value.ToString.Trim, dgvDistribucion("productoProMP", i).Value.ToString.Trim, dgvDistribucion("almacenProMP", i).Value.ToString.Trim, dgvDistribucion("cantidadProMP", i).Value.ToString.Trim, dgvDistribucion("opPro", i).Value.ToString.Trim, dgvDistribucion("idProdProMP", i).Value.ToString.Trim, dgvDistribucion("almacenProMP", i).Value.ToString.Trim, dgvDistribucion("idUMProMP", i).Value.ToString.Trim, dgvDistribucion("identProMP", i).Value.ToString.Trim, "", "1", "", costoVirtual, "", "", "", "DEV")
                     Next
                     Dim fecha As Date = dtpFecha.Value
-                    iclsFuncionesSDK.guardarTransaccion(fecha.ToString("dd/MM/yyyy"), txtCodConcep.Text, DgvEntradas, "PRODUCCION", 1, "(Ninguno)", "", 1, 1, 0, "", 0, 0, OdbConnection.tipoMovimiento, "PT", 0, "")
+                    iclsFuncionesSDK.guardarTransaccion(fecha.ToString("dd/MM/yyyy"), txtCodConcep.Text, DgvEntradas, "PRODUCCION", 1, "(Ninguno)", "", 1, 1, 0, "", 0, 0, OdbConnection.tipoMovimiento, "PT", 1, "")
                     Dim lidDocumento3 As Integer = iclsDevuelveDts.DevuelveValor("TOP 1 iddocto", "transacciodocto", "ORDER BY iddocto desc", "S").Trim()
                     If OdbConnection.sTipoSistema = "AdminPAQ" Or OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
                         iclsFuncionesSDK.iniciaSDK()
