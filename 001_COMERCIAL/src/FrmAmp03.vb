@@ -231,7 +231,7 @@ Public Class FrmAmp03
                                                               .FINICIAL = c.Field(Of Object)("FINICIAL"),
                                                               .FFINAL = c.Field(Of Object)("FFINAL"),
                                                               .MRP = c.Field(Of Object)("MRP"),
-                                                              .SALIDA_ACT = c.Field(Of Object)("SALIDA_ACT")})
+                                                              .SALIDA_ACT = c.Field(Of Object)("SALIDA_ACT")}).ToList()
             dgvMezclas.DataSource = bsMezclas
 
             If dgvMezclas.Rows.Count > 0 Then
@@ -292,7 +292,7 @@ Public Class FrmAmp03
                                                               .IDPRODU01B = c.Field(Of Object)("IDPRODU01B"),
                                                               .CANTIDAD = c.Field(Of Object)("CANTIDAD"),
                                                               .UNIDAD = c.Field(Of Object)("UNIDAD"),
-                                                              .PROCESO = c.Field(Of Object)("PROCESO")})
+                                                              .PROCESO = c.Field(Of Object)("PROCESO")}).ToList()
             dgvComponentes.DataSource = bsComponentes
             If dgvComponentes.Rows.Count > 0 Then
                 dgvComponentes.Columns.Item("ORDEN").Visible = False
@@ -372,13 +372,13 @@ Public Class FrmAmp03
                         Dim qCNOMBREP01 As String = Nothing
                         Dim quien As String = Nothing
                         Dim Ident As String = ICLSDevuelveDts.DevuelveValor("clave", "tblconceptostk", "where ctipodoc=1000 and ident=3", "S").Trim
-                        qCCODIGOP01 = Mid(txtCProduccion.Text, 3, txtCProduccion.Text.IndexOf(Ident))
+                        qCCODIGOP01 = Mid(txtCProduccion.Text, 1, txtCProduccion.Text.IndexOf(Ident))
                         qCNOMBREP01 = txtCProduccion.Text.Substring(txtCProduccion.Text.IndexOf(">") + 1)
                         If qCNOMBREP01.Contains("_") Then
                             qCNOMBREP01 = qCNOMBREP01.Substring(0, qCNOMBREP01.IndexOf("_"))
                             quien = txtCProduccion.Text.Substring(txtCProduccion.Text.IndexOf("_") + 2)
                         Else
-                            quien = "''"
+                            quien = ""
                         End If
 
                         lblEstado.Text = Trim(ICLSDevuelveDts.DevuelveValor("TC.Clave", "tblconceptostk TC inner join seguimiento S on TC.ident = S.estado", " where S.cFolio = " & qCCODIGOP01 & " and TC.ctipodoc = 10 and S.tipodoc='" & qCNOMBREP01 & "' and S.serie='" & quien & "'", "S"))
