@@ -328,7 +328,7 @@ Public Class FrmAmp05
             Dim bTrans As Byte = 0
 
             For i As Integer = 0 To DgvPedidos.RowCount - 1 Step 1
-                If DgvPedidos.Item(0, i).Value <> "" Then
+                If DgvPedidos.Item(idprod.Index, i).Value <> "" Then
                     If DgvPedidos.Item(3, i).Value = "" Then
                         iClsManttoTablas.operacion("INSERT INTO sustitucionmulti(idprodp,idprodh)VALUES(" & sIdProd & "," & DgvPedidos.Item(2, i).Value & ")")
                         bTrans = 1
