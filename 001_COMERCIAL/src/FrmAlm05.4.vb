@@ -25,7 +25,7 @@ Partial Public Class FrmAlm05
             Dim sCodC As String = sCodConS
             Dim dtFecha As Date = dtpfechaMov.Value
             tipoMovimiento = "Salida"
-            iclsFuncionesSDK.guardarTransaccion(dtFecha.ToString("dd/MM/yyyy"), sCodC, DgvSalidas, "PRODUCCION", 0, "(Ninguno)", "", 1, 0, 8, "", 0, 1, tipoMovimiento, "MP", 0, "")
+            iclsFuncionesSDK.guardarTransaccion(dtFecha.ToString("dd/MM/yyyy"), sCodC, DgvSalidas, "PRODUCCION", 0, "(Ninguno)", "", 1, 0, 8, "", 0, 1, tipoMovimiento, "MP", 1, "")
             iCodDoct = CInt(iclsDevuelveDts.DevuelveValor("TOP 1 iddocto", "transacciodocto", "ORDER BY iddocto desc", "S").Trim)
             iclsFuncionesSDK.iniciaSDK()
             iResult = CLng(iclsFuncionesSDK.documentoAltonivel(dtFecha.ToString("MM/dd/yyyy"), sCodC, DgvSalidas, "PRODUCCION", 0, "(Ninguno)", "", 1, 1, 0, "", 0, 0, iCodDoct, 0, "", 1))

@@ -21,7 +21,7 @@ Partial Public Class FrmAlm05
             iclsFuncionesSDK.guardarTransaccion(fecha.ToString("dd/MM/yyyy"), sCodConSalidas, Me.DgvEntradas, "Produccion", _
                                                 3, "(Ninguno)", "", _
                                                 1, 0, 0, "", 0, 1, _
-                                                tipoMovimiento, "PT", 1, "")
+                                                tipoMovimiento, "PT", 0, "")
 
             iId = CInt(iclsDevuelveDts.DevuelveValor("TOP 1 iddocto", "transacciodocto", "ORDER BY iddocto desc", "S").Trim)
             iclsFuncionesSDK.iniciaSDK()

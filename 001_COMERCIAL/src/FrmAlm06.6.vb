@@ -44,7 +44,7 @@ Partial Public Class FrmAlm06
                     Next
 
                     Dim dFecha As Date = dtpFecha.Value
-                    iclsFuncionesSDK.guardarTransaccion(dFecha.ToString("dd/MM/yyyy"), txtCodConcep.Text, DgvEntradas, "PRODUCCION", 3, "(Ninguno)", "", 1, 15, 19, "", 0, 10, "Salida", "MP", 0, "")
+                    iclsFuncionesSDK.guardarTransaccion(dFecha.ToString("dd/MM/yyyy"), txtCodConcep.Text, DgvEntradas, "PRODUCCION", 3, "(Ninguno)", "", 1, 15, 19, "", 0, 10, "Salida", "MP", 1, "")
                     Dim ultimoFolio As Integer = iclsDevuelveDts.DevuelveValor("TOP 1 iddocto", "transacciodocto", "ORDER BY iddocto desc", "S").Trim
                     If sTipoSistema = "AdminPAQ" Or sTipoSistema = "LORLEREL I COMERCIAL" Then
                         iclsFuncionesSDK.iniciaSDK()
