@@ -434,8 +434,10 @@ Public Class FrmAmp03
                 textoMSG = "1"
                 Dim C_ORDEN As String = ""
                 Dim C_FOLIO As String = ""
-                C_ORDEN = Mid(txtCProduccion.Text, 2, txtCProduccion.Text.Length - 6)
-                C_FOLIO = Mid(txtCProduccion.Text, txtCProduccion.Text.Length - 1, 2)
+                ' The order and folio read as CargarComponentes reads them, around the folio key.
+                Dim sClave As String = ICLSDevuelveDts.DevuelveValor("clave", "tblconceptostk", "where ctipodoc=1000 and ident=3", "S").Trim
+                C_ORDEN = txtCProduccion.Text.Substring(0, txtCProduccion.Text.IndexOf(sClave))
+                C_FOLIO = txtCProduccion.Text.Substring(txtCProduccion.Text.IndexOf(sClave), 3)
 
                 'Datos a copiar de ESTRUCTURAS OPTIMAS PADRE V1 
                 Dim CANTIDAD As String = ""
@@ -597,8 +599,8 @@ Public Class FrmAmp03
                                      & C_ORDEN & ", '" & C_FOLIO & "','" & CFECHAEX01.ToString("yyyyMMdd") & "'" & ", " & serie & ", " & GRUPO & ", '" _
                                      & FINICIAL.ToString("yyyyMMdd") & "'" & ", " & BAUTOR & ",NULL, " & TURNOS & ", " & F & ", " & C & ", '" _
                                      & dtr("NOMBRE") & "', 0, 0, 0, 0, NULL, ' ', ' '" _
-                                     & ", .F., .F., .F., 0, 0, 0, 0, 0, 0" _
-                                     & ", .F., 0, 0, NULL, .F., 0,0,0)")
+                                     & ", 0, 0, 0, 0, 0, 0, 0, 0, 0" _
+                                     & ", 0, 0, 0, NULL, 0, 0,0,0)")
                         End If
 
                     Next
@@ -626,7 +628,7 @@ Public Class FrmAmp03
             Dim row As Integer
             dtt = New DataTable
             dts = ICLSDevuelveDts.DevuelveDTS("PRODUCTO, CODIGO, PROCESO, N_OPTIMO", "ESTRUC_PRODUCTO", "WHERE IDPRODU01 = " + IDPRODU01_R + " AND N_OPTIMO = 1", 2)
-            dtt = dts.Tables(1)
+            dtt = dts.Tables(0)
 
             If dtt.Rows.Count = 0 Then
                 textoMSG = "El producto no cuenta con una estructura predefinida"
@@ -663,7 +665,7 @@ Public Class FrmAmp03
                     Dim claveIdprodu As String = Trim(fila("IDPRODU01")) & 1 & " "
 
                     Dim dsOptima As New DataSet
-                    dsOptima = ICLSDevuelveDts.DevuelveDTS("*", "ESTRUC_PRODUCTO", "WHERE IDPRODU01 = " & Trim(fila("IDPRODU01")) & " AND N_OPTIMO = 1 AND ALLTRIM(PADRE) = '0'", 7)
+                    dsOptima = ICLSDevuelveDts.DevuelveDTS("*", "ESTRUC_PRODUCTO", "WHERE IDPRODU01 = " & Trim(fila("IDPRODU01")) & " AND N_OPTIMO = 1 AND LTRIM(RTRIM(PADRE)) = '0'", 7)
                     If dsOptima.Tables(0).Rows.Count > 0 Then
                         Dim dsPMezcla As String = dsOptima.Tables(0).Rows(0)("PRODUCTO").ToString
                         Dim dsPNOM As String = dsOptima.Tables(0).Rows(0)("NOMBRE").ToString
