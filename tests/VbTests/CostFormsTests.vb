@@ -6,127 +6,14 @@
 ''' build. Runs under Xvfb.
 ''' </summary>
 Public Class CostFormsTests
-    Private Shared ReadOnly Instancia As String = If(Environment.GetEnvironmentVariable("SQLSERVER_INSTANCE"), "127.0.0.1,14330")
-    Private Shared ReadOnly Programa As System.Reflection.Assembly = System.Reflection.Assembly.Load("COMERCIAL")
-    Private Shared ReadOnly Odb As Type = Programa.GetType("COMERCIAL.OdbConnection")
-    Private Const Privado As System.Reflection.BindingFlags = System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance
-
-    Private ReadOnly empresa As String = "Cos_" & Guid.NewGuid().ToString("N").Substring(0, 8)
-
-    Private Sub Ejecuta(ByVal sql As String)
-        Using con As New System.Data.SqlClient.SqlConnection("Data Source=" & Instancia & ";Initial Catalog=" & empresa & ";User Id=sa;Password=Prueba.01")
-            con.Open()
-            Using cmd As New System.Data.SqlClient.SqlCommand(sql, con)
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
+    ' The company's quantities and costs take two decimals.
+    Public Sub New()
+        Decimales(2, 2)
     End Sub
-
-    Private Function Valor(ByVal sql As String) As Object
-        Using con As New System.Data.SqlClient.SqlConnection("Data Source=" & Instancia & ";Initial Catalog=" & empresa & ";User Id=sa;Password=Prueba.01")
-            con.Open()
-            Using cmd As New System.Data.SqlClient.SqlCommand(sql, con)
-                Return cmd.ExecuteScalar()
-            End Using
-        End Using
-    End Function
-
-    ''' <summary>
-    ''' The company database with the program's scripts (My.Resources.&lt;tabla&gt;C) for the given
-    ''' tables, and the program connected to it as the company list leaves it.
-    ''' </summary>
-    Private Sub PreparaEmpresa(ByVal ParamArray tablas() As String)
-        Using con As New System.Data.SqlClient.SqlConnection("Data Source=" & Instancia & ";Initial Catalog=CompacWAdmin;User Id=sa;Password=Prueba.01")
-            con.Open()
-            Using cmd As New System.Data.SqlClient.SqlCommand("CREATE DATABASE [" & empresa & "]", con)
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
-        Dim recursos As New System.Resources.ResourceManager("COMERCIAL.Resources", Programa)
-        For Each tabla In tablas
-            Ejecuta(recursos.GetString(tabla & "C"))
-        Next
-        Odb.GetField("sInstancia").SetValue(Nothing, Instancia)
-        Odb.GetField("sUsuario").SetValue(Nothing, "sa")
-        Odb.GetField("sPassword").SetValue(Nothing, "Prueba.01")
-        Odb.GetField("sTipoSistema").SetValue(Nothing, "LORLEREL I COMERCIAL")
-        Odb.GetField("iDecimalesUnidades").SetValue(Nothing, 2)
-        Odb.GetField("iDecimalesCostos").SetValue(Nothing, 2)
-        Odb.GetMethod("CreaConnection").Invoke(Nothing, {empresa, "LORLEREL I COMERCIAL"})
-    End Sub
-
-    Private Shared Function Busca(ByVal padre As Control, ByVal nombre As String) As Control
-        Dim hallados = padre.Controls.Find(nombre, True)
-        Return If(hallados.Length > 0, hallados(0), Nothing)
-    End Function
-
-    Private Shared Sub Boton(ByVal forma As Form, ByVal nombre As String)
-        For Each barra In forma.Controls.Find("tsMenu", True).Concat(forma.Controls.OfType(Of ToolStrip)())
-            For Each item As ToolStripItem In CType(barra, ToolStrip).Items
-                If item.Name = nombre Then item.PerformClick() : Return
-            Next
-        Next
-        Throw New InvalidOperationException(nombre & " is not on the toolbar")
-    End Sub
-
-    Private Shared Function Abierta(ByVal nombre As String) As Form
-        Return Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Name = nombre AndAlso f.Visible)
-    End Function
-
-    ''' <summary>Closes the open message boxes and error dialogs, keeping their texts.</summary>
-    Private Shared Function CierraMensajes(ByVal mensajes As List(Of String)) As Boolean
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If f.GetType().Name = "MessageBoxForm" OrElse f.GetType().Name = "ThreadExceptionDialog" Then
-                Dim campo = f.GetType().GetField("msgbox_text", Privado)
-                mensajes.Add(If(campo IsNot Nothing, CStr(campo.GetValue(f)), f.Text))
-                f.Close()
-                Return True
-            End If
-        Next
-        Return False
-    End Function
-
-    ''' <summary>
-    ''' Runs a menu handler of FrmPrincipal (which opens its form modally) while a timer drives the
-    ''' user's steps, within a time limit; message boxes are closed and their texts returned.
-    ''' </summary>
-    Private Shared Function Menu(ByVal manejador As String, ByVal paso As Func(Of Boolean)) As List(Of String)
-        Dim mensajes As New List(Of String)
-        Dim principal = CType(Activator.CreateInstance(Programa.GetType("COMERCIAL.FrmPrincipal")), Form)
-        Dim ancla As New Control
-        ancla.CreateControl()
-        Dim reloj As New Timer With {.Interval = 300}
-        Dim pendiente = False
-        Dim limite = DateTime.Now.AddSeconds(60)
-        AddHandler reloj.Tick,
-            Sub()
-                If CierraMensajes(mensajes) OrElse pendiente Then Return
-                pendiente = True
-                ancla.BeginInvoke(New Action(
-                    Sub()
-                        pendiente = False
-                        If DateTime.Now > limite OrElse paso() Then
-                            reloj.Stop()
-                            For Each f As Form In Application.OpenForms.Cast(Of Form).Reverse().ToList()
-                                If f.Modal Then f.Close()
-                            Next
-                        End If
-                    End Sub))
-            End Sub
-        reloj.Start()
-        principal.GetType().GetMethod(manejador, Privado).Invoke(principal, {principal, EventArgs.Empty})
-        reloj.Stop()
-        ancla.Dispose()
-        Return mensajes
-    End Function
-
-    Private Shared Function Celda(ByVal grid As DataGridView, ByVal fila As Integer, ByVal columna As String) As String
-        Return Convert.ToString(grid.Rows(fila).Cells(columna).Value)
-    End Function
 
     ''' <summary>Piecework data: two operators, one order with two coupons of one activity, two days captured.</summary>
     Private Sub DatosDestajo()
-        PreparaEmpresa("tbloperarios", "tblActividades", "planea_produccion", "tblCupones", "tblcapturaoper")
+        Empresa("Cos", "tbloperarios", "tblActividades", "planea_produccion", "tblCupones", "tblcapturaoper")
         Ejecuta("INSERT INTO tbloperarios (codoper, nomoper) VALUES ('OP1', 'Ana')")
         Ejecuta("INSERT INTO tbloperarios (codoper, nomoper) VALUES ('OP2', 'Beto')")
         Ejecuta("INSERT INTO tblActividades (codactiv, nomactiv, minactiv) VALUES ('COS', 'Costura', 2)")
@@ -148,7 +35,7 @@ Public Class CostFormsTests
                 If forma Is Nothing Then Return False
                 CType(Busca(forma, "dtpFechaI"), DateTimePicker).Value = New Date(2026, 12, 1)
                 CType(Busca(forma, "dtpFechaF"), DateTimePicker).Value = New Date(2026, 12, 31)
-                Boton(forma, "tsbGenerar")
+                Clic(forma, "tsbGenerar")
                 grid = CType(Busca(forma, "dgvReporte"), DataGridView)
                 Return True
             End Function)
@@ -173,7 +60,7 @@ Public Class CostFormsTests
                 If forma Is Nothing Then Return False
                 CType(Busca(forma, "dtpFechaI"), DateTimePicker).Value = New Date(2026, 12, 1)
                 CType(Busca(forma, "dtpFechaF"), DateTimePicker).Value = New Date(2026, 12, 7)
-                Boton(forma, "tsbGenerar")
+                Clic(forma, "tsbGenerar")
                 grid = CType(Busca(forma, "dgvReporte"), DataGridView)
                 Return True
             End Function)
@@ -189,7 +76,7 @@ Public Class CostFormsTests
 
     ''' <summary>An order with one cost line, its product classified and with two historic costs.</summary>
     Private Sub DatosCostos()
-        PreparaEmpresa("planea_produccion", "tblmovcostos")
+        Empresa("Cos", "planea_produccion", "tblmovcostos")
         Ejecuta("INSERT INTO admClasificacionesValores (CIDVALORCLASIFICACION, CCODIGOVALORCLASIFICACION, CIDCLASIFICACION, CVALORCLASIFICACION) VALUES (7, 'PLA', 28, 'Playeras')")
         Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDVALORCLASIFICACION4) VALUES (1, 'P1', 'Playera', 7)")
         Ejecuta("INSERT INTO admCostosHistoricos (CCOSTOH, CFECHACOSTOH, CIDALMACEN, CIDPRODUCTO) VALUES (6.5, '2026-12-01', 0, 1)")
@@ -209,7 +96,7 @@ Public Class CostFormsTests
                 If forma Is Nothing Then Return False
                 CType(Busca(forma, "dtpMes"), DateTimePicker).Value = New Date(2026, 12, 15)
                 CType(Busca(forma, "cmbClasificacion"), ComboBox).SelectedIndex = 3
-                Boton(forma, "tsbCalcular")
+                Clic(forma, "tsbCalcular")
                 grid = CType(Busca(forma, "dgvCostos"), DataGridView)
                 Return True
             End Function)

@@ -5,159 +5,22 @@
 ''' script, and enters the data the job reads. Runs under Xvfb.
 ''' </summary>
 Public Class CostJobsTests
-    Private Shared ReadOnly Instancia As String = If(Environment.GetEnvironmentVariable("SQLSERVER_INSTANCE"), "127.0.0.1,14330")
-    Private Shared ReadOnly Programa As System.Reflection.Assembly = System.Reflection.Assembly.Load("COMERCIAL")
-    Private Shared ReadOnly Odb As Type = Programa.GetType("COMERCIAL.OdbConnection")
-    Private Const Privado As System.Reflection.BindingFlags = System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance
-
-    Private ReadOnly empresa As String = "Cj_" & Guid.NewGuid().ToString("N").Substring(0, 8)
-
-    Private Function Conexion() As System.Data.SqlClient.SqlConnection
-        Dim con As New System.Data.SqlClient.SqlConnection("Data Source=" & Instancia & ";Initial Catalog=" & empresa & ";User Id=sa;Password=Prueba.01")
-        con.Open()
-        Return con
-    End Function
-
-    Private Sub Ejecuta(ByVal sql As String)
-        Using con = Conexion(), cmd As New System.Data.SqlClient.SqlCommand(sql, con)
-            cmd.ExecuteNonQuery()
-        End Using
+    ' The company's quantities and costs take two decimals.
+    Public Sub New()
+        Decimales(2, 2)
     End Sub
-
-    Private Function Valor(ByVal sql As String) As Object
-        Using con = Conexion(), cmd As New System.Data.SqlClient.SqlCommand(sql, con)
-            Return cmd.ExecuteScalar()
-        End Using
-    End Function
-
-    ''' <summary>The company database with the program's scripts (My.Resources.&lt;tabla&gt;C), connected as the company list leaves it.</summary>
-    Private Sub PreparaEmpresa(ByVal ParamArray tablas() As String)
-        Using con As New System.Data.SqlClient.SqlConnection("Data Source=" & Instancia & ";Initial Catalog=CompacWAdmin;User Id=sa;Password=Prueba.01")
-            con.Open()
-            Using cmd As New System.Data.SqlClient.SqlCommand("CREATE DATABASE [" & empresa & "]", con)
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
-        Dim recursos As New System.Resources.ResourceManager("COMERCIAL.Resources", Programa)
-        For Each tabla In tablas
-            Ejecuta(recursos.GetString(tabla & "C"))
-        Next
-        Odb.GetField("sInstancia").SetValue(Nothing, Instancia)
-        Odb.GetField("sUsuario").SetValue(Nothing, "sa")
-        Odb.GetField("sPassword").SetValue(Nothing, "Prueba.01")
-        Odb.GetField("sTipoSistema").SetValue(Nothing, "LORLEREL I COMERCIAL")
-        Odb.GetField("iDecimalesUnidades").SetValue(Nothing, 2)
-        Odb.GetField("iDecimalesCostos").SetValue(Nothing, 2)
-        Odb.GetMethod("CreaConnection").Invoke(Nothing, {empresa, "LORLEREL I COMERCIAL"})
-        Principal().PRutaEmpresa = empresa
-    End Sub
-
-    ''' <summary>The main window the program runs: the default instance (My.Forms) that the screens read the company from.</summary>
-    Private Shared Function Principal() As COMERCIAL.FrmPrincipal
-        Dim todas = System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Static Or System.Reflection.BindingFlags.Instance
-        Dim formas As Object = Programa.GetType("My.MyProject").GetProperty("Forms", todas).GetValue(Nothing)
-        Return CType(formas.GetType.GetProperty("FrmPrincipal", todas).GetValue(formas), COMERCIAL.FrmPrincipal)
-    End Function
-
-    Private Shared Function Busca(ByVal padre As Control, ByVal nombre As String) As Control
-        Dim hallados = padre.Controls.Find(nombre, True)
-        If hallados.Length = 0 Then Throw New InvalidOperationException(nombre & " is not on " & padre.Name)
-        Return hallados(0)
-    End Function
-
-    Private Shared Sub Texto(ByVal forma As Form, ByVal nombre As String, ByVal valor As String)
-        Busca(forma, nombre).Text = valor
-    End Sub
-
-    Private Shared Sub Boton(ByVal forma As Form, ByVal nombre As String)
-        For Each barra In forma.Controls.Find("*", True).Concat(forma.Controls.Cast(Of Control)()).Concat(Todos(forma)).OfType(Of ToolStrip)()
-            For Each item As ToolStripItem In barra.Items
-                If item.Name = nombre Then item.PerformClick() : Return
-            Next
-        Next
-        CType(Busca(forma, nombre), Button).PerformClick()
-    End Sub
-
-    Private Shared Iterator Function Todos(ByVal padre As Control) As IEnumerable(Of Control)
-        For Each c As Control In padre.Controls
-            Yield c
-            For Each h In Todos(c)
-                Yield h
-            Next
-        Next
-    End Function
-
-    Private Shared Function Abierta(ByVal nombre As String) As Form
-        Return Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) String.Equals(f.Name, nombre, StringComparison.OrdinalIgnoreCase) AndAlso f.Visible)
-    End Function
-
-    Private Shared Function CierraMensajes(ByVal mensajes As List(Of String)) As Boolean
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If f.GetType().Name = "MessageBoxForm" OrElse f.GetType().Name = "ThreadExceptionDialog" Then
-                Dim campo = f.GetType().GetField("msgbox_text", Privado)
-                mensajes.Add(If(campo IsNot Nothing, CStr(campo.GetValue(f)), f.Text))
-                f.Close()
-                Return True
-            End If
-        Next
-        Return False
-    End Function
-
-    ''' <summary>
-    ''' Runs a menu handler of FrmPrincipal (which opens its form modally); once the form named shows,
-    ''' the steps run one a tick until one returns True. Message boxes are closed and their texts returned.
-    ''' </summary>
-    Private Shared Function Menu(ByVal manejador As String, ByVal nombreForma As String, ByVal ParamArray pasos() As Func(Of Form, Boolean)) As List(Of String)
-        Dim mensajes As New List(Of String)
-        Dim principal As Form = CostJobsTests.Principal()
-        Dim ancla As New Control
-        ancla.CreateControl()
-        Dim reloj As New Timer With {.Interval = 300}
-        Dim pendiente = False, indice = 0
-        Dim limite = DateTime.Now.AddSeconds(60)
-        AddHandler reloj.Tick,
-            Sub()
-                If CierraMensajes(mensajes) OrElse pendiente Then Return
-                pendiente = True
-                ancla.BeginInvoke(New Action(
-                    Sub()
-                        pendiente = False
-                        Dim forma = Abierta(nombreForma)
-                        Dim fin = DateTime.Now > limite
-                        If Not fin AndAlso forma IsNot Nothing Then
-                            If pasos(indice)(forma) Then indice += 1
-                            fin = indice >= pasos.Length
-                        End If
-                        If fin Then
-                            reloj.Stop()
-                            For Each f As Form In Application.OpenForms.Cast(Of Form).Reverse().ToList()
-                                If f.Modal Then f.Close()
-                            Next
-                        End If
-                    End Sub))
-            End Sub
-        reloj.Start()
-        principal.GetType().GetMethod(manejador, Privado).Invoke(principal, {principal, EventArgs.Empty})
-        reloj.Stop()
-        ancla.Dispose()
-        Return mensajes
-    End Function
-
-    Private Shared Function Celda(ByVal grid As DataGridView, ByVal fila As Integer, ByVal columna As Object) As String
-        Return Convert.ToString(grid.Rows(fila).Cells(columna).Value)
-    End Function
 
     <Fact>
     Public Sub CatalogoDeIndirectosAlta()
-        PreparaEmpresa("tbldetallecostostk")
+        Empresa("Cj", "tbldetallecostostk")
         Ejecuta(TablaConceptos)
         Dim filas = -1
         Dim mensajes = Menu("M44003_Click_1", "FrmCos05",
             Function(f)
-                Texto(f, "txtCodConcep", "LUZ")
-                Texto(f, "txtNombreConcep", "Energía eléctrica")
-                Texto(f, "cmbConcepto", "Gastos Indirectos")
-                Boton(f, "tstAnalizar")
+                Escribe(f, "txtCodConcep", "LUZ")
+                Escribe(f, "txtNombreConcep", "Energía eléctrica")
+                Escribe(f, "cmbConcepto", "Gastos Indirectos")
+                Clic(f, "tstAnalizar")
                 filas = CType(Busca(f, "dgvConcepto"), DataGridView).RowCount
                 Return True
             End Function)
@@ -169,13 +32,13 @@ Public Class CostJobsTests
 
     <Fact>
     Public Sub GastoExtraAltaConMonto()
-        PreparaEmpresa("tblgextras", "tblmonext")
+        Empresa("Cj", "tblgextras", "tblmonext")
         Dim mensajes = Menu("M44006_Click", "FrmCos07",
             Function(f)
-                Texto(f, "TxtCodigo", "FLE")
-                Texto(f, "TxtDescrip", "Fletes")
-                Texto(f, "txtMonto", "125.50")
-                Boton(f, "tsbGuardar")
+                Escribe(f, "TxtCodigo", "FLE")
+                Escribe(f, "TxtDescrip", "Fletes")
+                Escribe(f, "txtMonto", "125.50")
+                Clic(f, "tsbGuardar")
                 Return True
             End Function)
 
@@ -186,7 +49,7 @@ Public Class CostJobsTests
 
     ''' <summary>Product P1 and a second currency with its exchange rate of 1 Dec 2026.</summary>
     Private Sub DatosCostoEstandar(ByVal tipoCambio As Boolean)
-        PreparaEmpresa("tblcostosetks", "tblsegcostoetks", "tblconceptostk")
+        Empresa("Cj", "tblcostosetks", "tblsegcostoetks", "tblconceptostk")
         Ejecuta("INSERT INTO admMonedas (CIDMONEDA, CNOMBREMONEDA) VALUES (1, 'Peso')")
         Ejecuta("INSERT INTO admMonedas (CIDMONEDA, CNOMBREMONEDA) VALUES (2, 'Dólar')")
         If tipoCambio Then Ejecuta("INSERT INTO admTiposCambio (CFECHA, CIDMONEDA, CIMPORTE) VALUES ('2026-12-01', 2, 20)")
@@ -199,7 +62,7 @@ Public Class CostJobsTests
             Function(f)
                 CType(Busca(f, "dtpFecha"), DateTimePicker).Value = New Date(2026, 12, 1)
                 CType(Busca(f, "cmbmonedas"), ComboBox).SelectedValue = 2
-                Texto(f, "txtCodigoP", "P1")
+                Escribe(f, "txtCodigoP", "P1")
                 Busca(f, "txtCodigoP").Focus()
                 Return True
             End Function,
@@ -208,8 +71,8 @@ Public Class CostJobsTests
                 Return True
             End Function,
             Function(f)
-                Texto(f, "txtCantidad", "200")
-                Boton(f, "tstAnalizar")
+                Escribe(f, "txtCantidad", "200")
+                Clic(f, "tstAnalizar")
                 Return True
             End Function)
     End Function
@@ -238,16 +101,16 @@ Public Class CostJobsTests
 
     <Fact>
     Public Sub MontoAIndirectoAlta()
-        PreparaEmpresa("tblcostosgraltk", "tblcostunidmtks", "procesos")
+        Empresa("Cj", "tblcostosgraltk", "tblcostunidmtks", "procesos")
         Dim filas As DataGridView = Nothing
         Dim mensajes = Menu("M44004_Click_1", "FrmCos03",
             Function(f)
-                Texto(f, "txtCodigoP", "REN")
-                Texto(f, "txtNombreP", "Renta")
-                Texto(f, "txtMonto", "19200")
+                Escribe(f, "txtCodigoP", "REN")
+                Escribe(f, "txtNombreP", "Renta")
+                Escribe(f, "txtMonto", "19200")
                 ' The units are made on the first opening: Diario, Semanal, Quincenal, Mensual.
                 CType(Busca(f, "cmbunidad"), ComboBox).SelectedIndex = 3
-                Boton(f, "tstAnalizar")
+                Clic(f, "tstAnalizar")
                 filas = CType(Busca(f, "DgvCostos"), DataGridView)
                 Return True
             End Function)
@@ -260,7 +123,7 @@ Public Class CostJobsTests
 
     ''' <summary>A monthly machine cost of 19200 (192 hours), a process with two machines and a cost centre.</summary>
     Private Sub DatosProrrateo()
-        PreparaEmpresa("tblcostosgraltk", "tblcostunidmtks", "procesos", "tbldetallecostostk", "grupos")
+        Empresa("Cj", "tblcostosgraltk", "tblcostunidmtks", "procesos", "tbldetallecostostk", "grupos")
         Ejecuta(TablaConceptos)
         Ejecuta("INSERT INTO tblcostunidmtks (codi, nombre, cantidadhr) VALUES ('U004', 'Mensual', 192)")
         Ejecuta("INSERT INTO tblcostosgraltk (Codcosto, Nomcosto, Montocosto, Tipo, Estado, idunidad) VALUES ('REN', 'Renta', 19200, 'M', 0, 1)")
@@ -278,8 +141,8 @@ Public Class CostJobsTests
         Dim mensajes = Menu("M44005_Click_1", "FrmCos04",
             Function(f)
                 CType(Busca(f, "cmbproceso"), ComboBox).SelectedIndex = 0
-                Texto(f, "txtPorcent", "50")
-                Boton(f, "tstAnalizar")
+                Escribe(f, "txtPorcent", "50")
+                Clic(f, "tstAnalizar")
                 grid = CType(Busca(f, "DgvdetalleCostos"), DataGridView)
                 Return True
             End Function)
@@ -299,8 +162,8 @@ Public Class CostJobsTests
         Menu("M44005_Click_1", "FrmCos04",
             Function(f)
                 CType(Busca(f, "cmbproceso"), ComboBox).SelectedIndex = 1
-                Texto(f, "txtPorcent", "40")
-                Boton(f, "tstAnalizar")
+                Escribe(f, "txtPorcent", "40")
+                Clic(f, "tstAnalizar")
                 aviso = Busca(f, "txtPorcent").Text
                 Return True
             End Function)
@@ -311,15 +174,15 @@ Public Class CostJobsTests
     End Sub
 
     ''' <summary>The rows (texts of columns A to T) of the first sheet of the workbook the Excel stand-in wrote last since the given moment.</summary>
-    Private Shared Function LibroEscrito(ByVal desde As DateTime) As List(Of String)
-        Dim libro = IO.Directory.GetFiles(IO.Path.GetTempPath(), "Libro*.xlsx").Where(Function(a) IO.File.GetLastWriteTime(a) >= desde).OrderByDescending(Function(a) IO.File.GetLastWriteTime(a)).First()
-        Dim hoja = CType(New Microsoft.Office.Interop.Excel.Application().Workbooks.Open(libro).Worksheets(1), Microsoft.Office.Interop.Excel.Worksheet)
+    ' The first 40 rows of the workbook written since desde, each row's first 20 cells joined by |.
+    Private Shared Function Renglones(ByVal desde As DateTime) As List(Of String)
+        Dim hoja = LibroEscrito(desde)
         Return Enumerable.Range(1, 40).Select(Function(r) String.Join("|", Enumerable.Range(1, 20).Select(Function(c) Convert.ToString(hoja.Cells(r, c).Value)))).ToList()
     End Function
 
     <Fact>
     Public Sub TiemposImproductivosAExcel()
-        PreparaEmpresa("tblCupones", "planea_produccion", "tblActividades", "procesos", "tblConceptos_Improductivos", "tblDepartamentos", "tblcapturaoper", "tbloperarios", "tblcalendario")
+        Empresa("Cj", "tblCupones", "planea_produccion", "tblActividades", "procesos", "tblConceptos_Improductivos", "tblDepartamentos", "tblcapturaoper", "tbloperarios", "tblcalendario")
         Ejecuta("INSERT INTO planea_produccion (orden, folio, tipodoc, padre, seccion, seriedoc) VALUES (12, 'A', 'OP', '0', 1, '')")
         Ejecuta("INSERT INTO tblActividades (codactiv, nomactiv, COSTACTIV) VALUES ('COS', 'Costura', 2)")
         Ejecuta("INSERT INTO procesos (nombre, clave) VALUES ('Confección', 'CNF')")
@@ -335,7 +198,7 @@ Public Class CostJobsTests
         Dim mensajes = Menu("M50235_Click", "FrmRptDsj06",
             Function(f)
                 CType(Busca(f, "chkOP"), CheckBox).Checked = True
-                Boton(f, "tsbAceptarMovEnl")
+                Clic(f, "tsbAceptarMovEnl")
                 Dim grid = CType(Busca(f, "DgvReporte"), DataGridView)
                 For i = 0 To grid.RowCount - 1
                     filas.Add(Celda(grid, i, "folio") & "|" & CDbl(Celda(grid, i, "costo")))
@@ -346,7 +209,7 @@ Public Class CostJobsTests
         Assert.Empty(mensajes)
         ' 30 minutes at 2 a minute.
         Assert.Equal({"12A->OP|60"}, filas)
-        Assert.Contains(LibroEscrito(antes), Function(r) r.Contains("Falta de luz") AndAlso r.Contains("CB1"))
+        Assert.Contains(Renglones(antes), Function(r) r.Contains("Falta de luz") AndAlso r.Contains("CB1"))
     End Sub
 
     ''' <summary>A user of the program in CompacWAdmin.tbl00001tk; returns its iduser.</summary>
@@ -354,7 +217,7 @@ Public Class CostJobsTests
         Using con As New System.Data.SqlClient.SqlConnection("Data Source=" & Instancia & ";Initial Catalog=CompacWAdmin;User Id=sa;Password=Prueba.01")
             con.Open()
             Try
-                Using cmd As New System.Data.SqlClient.SqlCommand(New System.Resources.ResourceManager("COMERCIAL.Resources", Programa).GetString("tbl00001tkC"), con)
+                Using cmd As New System.Data.SqlClient.SqlCommand(Script("tbl00001tkC"), con)
                     cmd.ExecuteNonQuery()
                 End Using
             Catch ex As System.Data.SqlClient.SqlException
@@ -368,8 +231,8 @@ Public Class CostJobsTests
 
     <Fact>
     Public Sub BitacoraDeCuponesPorOrdenAExcel()
-        PreparaEmpresa("tblBitacora_Cupones", "tblActividades", "procesos", "tblEtiqueta", "tblcalendario")
-        Dim nombre = "U" & empresa
+        Empresa("Cj", "tblBitacora_Cupones", "tblActividades", "procesos", "tblEtiqueta", "tblcalendario")
+        Dim nombre = "U" & Base
         Dim idUsuario = Usuario(nombre)
         Ejecuta("INSERT INTO tblActividades (codactiv, nomactiv) VALUES ('COS', 'Costura')")
         Ejecuta("INSERT INTO procesos (nombre, clave) VALUES ('Confección', 'CNF')")
@@ -382,8 +245,8 @@ Public Class CostJobsTests
             Function(f)
                 CType(Busca(f, "chkOP"), CheckBox).Checked = True
                 ' The range loaded runs from the first order to the last; the report asks for the first.
-                Texto(f, "txtFolioFinId", Busca(f, "txtFolioIniId").Text)
-                Boton(f, "tsbAceptarMovEnl")
+                Escribe(f, "txtFolioFinId", Busca(f, "txtFolioIniId").Text)
+                Clic(f, "tsbAceptarMovEnl")
                 Dim grid = CType(Busca(f, "DgvReporte"), DataGridView)
                 For i = 0 To grid.RowCount - 1
                     filas.Add(Celda(grid, i, "nombre") & "|" & Celda(grid, i, "ticket") & "|" & Celda(grid, i, "abreviacion"))
@@ -393,12 +256,12 @@ Public Class CostJobsTests
 
         Assert.Empty(mensajes)
         Assert.Equal({nombre & " Ruiz|CB1|D"}, filas)
-        Assert.Contains(LibroEscrito(antes), Function(r) r.Contains("CB1") AndAlso r.Contains("Costura"))
+        Assert.Contains(Renglones(antes), Function(r) r.Contains("CB1") AndAlso r.Contains("Costura"))
     End Sub
 
     ''' <summary>Order 12A open with a cost line of 5; the product's latest historic cost is 7.25.</summary>
     Private Sub DatosCierre(ByVal cerrada As Integer)
-        PreparaEmpresa("planea_produccion", "tblmovcostos")
+        Empresa("Cj", "planea_produccion", "tblmovcostos")
         Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO) VALUES (1, 'P1', 'Playera')")
         Ejecuta("INSERT INTO admCostosHistoricos (CCOSTOH, CFECHACOSTOH, CIDALMACEN, CIDPRODUCTO) VALUES (7.25, '2026-12-05', 0, 1)")
         Ejecuta("INSERT INTO planea_produccion (orden, folio, tipodoc, padre, seccion, idprodu01, seriedoc, bcierrecos, ent_prod) VALUES (12, 'A', 'OP', '0', 1, 1, '', " & cerrada & ", 10)")
@@ -448,7 +311,7 @@ Public Class CostJobsTests
 
     ''' <summary>Two operators: Ana with coupons of 10 and 5 pieces of order 12A, Beto with one of 8; the activity pays 2.50 a piece.</summary>
     Private Sub DatosNomina()
-        PreparaEmpresa("tbloperarios", "tblcapturaoper", "tblCupones", "tblActividades", "tblasignacion", "moldes", "procesos", "planea_produccion")
+        Empresa("Cj", "tbloperarios", "tblcapturaoper", "tblCupones", "tblActividades", "tblasignacion", "moldes", "procesos", "planea_produccion")
         Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO) VALUES (1, 'P1', 'Playera')")
         Ejecuta("INSERT INTO planea_produccion (orden, folio, tipodoc, padre, seccion, idprodu01, seriedoc) VALUES (12, 'A', 'OP', '0', 1, 1, '')")
         Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO) VALUES (2, 'PED', 'Pedido')")
@@ -474,7 +337,7 @@ Public Class CostJobsTests
         Dim mensajes = Menu("M50231_Click", "FrmRptDsj01",
             Function(f)
                 CType(Busca(f, "chkOperario"), CheckBox).Checked = True
-                Boton(f, "tsbAceptarMovEnl")
+                Clic(f, "tsbAceptarMovEnl")
                 Dim grid = CType(Busca(f, "DgvReporte"), DataGridView)
                 For i = 0 To grid.RowCount - 1
                     filas.Add(Celda(grid, i, "codoper") & "|" & CDbl(Celda(grid, i, "unidades")) & "|" & CDbl(Celda(grid, i, "Pago")))
@@ -485,7 +348,7 @@ Public Class CostJobsTests
         Assert.Empty(mensajes)
         ' Pieces times the activity's 2.50, summed per operator.
         Assert.Equal({"OP1|15|37.5", "OP2|8|20"}, filas)
-        Dim libro = LibroEscrito(antes)
+        Dim libro = Renglones(antes)
         Assert.Contains(libro, Function(r) r.Contains("Código del Operario|Nombre del Operario|Unidades"))
         Assert.Contains(libro, Function(r) r.Contains("OP1|Ana|15"))
     End Sub
@@ -499,8 +362,8 @@ Public Class CostJobsTests
             Function(f)
                 CType(Busca(f, "chkOperario"), CheckBox).Checked = True
                 ' Only Ana: the range ends at the first operator.
-                Texto(f, "txtOperarioFinId", Busca(f, "txtOperarioIniId").Text)
-                Boton(f, "tsbAceptarMovEnl")
+                Escribe(f, "txtOperarioFinId", Busca(f, "txtOperarioIniId").Text)
+                Clic(f, "tsbAceptarMovEnl")
                 Dim grid = CType(Busca(f, "DgvReporte"), DataGridView)
                 For i = 0 To grid.RowCount - 1
                     filas.Add(Celda(grid, i, "codoper") & "|" & Celda(grid, i, "OP") & "|" & CDbl(Celda(grid, i, "unidades")) & "|" & CDbl(Celda(grid, i, "Pago")))
@@ -511,12 +374,12 @@ Public Class CostJobsTests
         Assert.Empty(mensajes)
         ' One line per capture day.
         Assert.Equal({"OP1|12A->OP|10|25", "OP1|12A->OP|5|12.5"}, filas.OrderBy(Function(r) r))
-        Assert.Contains(LibroEscrito(antes), Function(r) r.Contains("Costura|OP1|Ana|12A->OP|10"))
+        Assert.Contains(Renglones(antes), Function(r) r.Contains("Costura|OP1|Ana|12A->OP|10"))
     End Sub
 
     ''' <summary>A cap made of 2.5 of resin, the resin at a standard cost of 4.</summary>
     Private Sub DatosSimulador()
-        PreparaEmpresa("tblconceptostk", "procesos", "planea_produccion", "tblcostosgraltk", "tbldetallecostostk", "tblcostunidmtks", "moldes", "moldes_maquina", "grupos", "tblturnos", "tblcostosetks", "tblsegcostoetks", "unidad_conversion")
+        Empresa("Cj", "tblconceptostk", "procesos", "planea_produccion", "tblcostosgraltk", "tbldetallecostostk", "tblcostunidmtks", "moldes", "moldes_maquina", "grupos", "tblturnos", "tblcostosetks", "tblsegcostoetks", "unidad_conversion")
         Ejecuta(TablaConceptos)
         Ejecuta("CREATE TABLE estruc_producto (padre varchar(255), codigo varchar(255), producto varchar(255), idprodu01 int, id_molde int, nombre varchar(255), lineas int, rh float, comp_mt varchar(255), unidad float, cantidad float, proceso varchar(255), n_optimo float, peso_u float, peso_c float, rango float, RetirarMP float, formula varchar(255), clasifi_presi bit)")
         Ejecuta("INSERT INTO tblconceptostk (clave, descrip, ident, ctipodoc) VALUES ('K', 'Empresa', 3, 1000)")
@@ -533,7 +396,7 @@ Public Class CostJobsTests
     Private Shared Function Simula(ByVal despues As Func(Of Form, Boolean)) As Func(Of Form, Boolean)()
         Return {
             Function(f)
-                Texto(f, "txtCodigoP", "TAPA")
+                Escribe(f, "txtCodigoP", "TAPA")
                 Busca(f, "txtCodigoP").Focus()
                 Return True
             End Function,
@@ -542,8 +405,8 @@ Public Class CostJobsTests
                 Return True
             End Function,
             Function(f)
-                Texto(f, "txtCantidad", "100")
-                Boton(f, "TsbCalcular")
+                Escribe(f, "txtCantidad", "100")
+                Clic(f, "TsbCalcular")
                 Return despues(f)
             End Function}
     End Function
@@ -571,17 +434,17 @@ Public Class CostJobsTests
 
     <Fact>
     Public Sub MontoAIndirectoNoRepiteElCodigo()
-        PreparaEmpresa("tblcostosgraltk", "tblcostunidmtks", "procesos")
+        Empresa("Cj", "tblcostosgraltk", "tblcostunidmtks", "procesos")
         Ejecuta("INSERT INTO tblcostunidmtks (codi, nombre, cantidadhr) VALUES ('U004', 'Mensual', 192)")
         Ejecuta("INSERT INTO tblcostosgraltk (Codcosto, Nomcosto, Montocosto, Tipo, Estado, idunidad) VALUES ('REN', 'Renta', 19200, 'M', 0, 1)")
         Dim mensajes = Menu("M44004_Click_1", "FrmCos03",
             Function(f)
                 ' Nuevo, then a second cost under the code already in use.
-                Boton(f, "tstFormula")
-                Texto(f, "txtCodigoP", "REN")
-                Texto(f, "txtNombreP", "Renta de bodega")
-                Texto(f, "txtMonto", "500")
-                Boton(f, "tstAnalizar")
+                Clic(f, "tstFormula")
+                Escribe(f, "txtCodigoP", "REN")
+                Escribe(f, "txtNombreP", "Renta de bodega")
+                Escribe(f, "txtMonto", "500")
+                Clic(f, "tstAnalizar")
                 Return True
             End Function)
 
@@ -599,7 +462,7 @@ Public Class CostJobsTests
         Dim impreso = False
         Dim mensajes = Menu("M44002_Click_1", "FrmCos02",
             Function(f)
-                Texto(f, "txtCodigoP", "P1")
+                Escribe(f, "txtCodigoP", "P1")
                 Busca(f, "txtCodigoP").Focus()
                 Return True
             End Function,
@@ -612,7 +475,7 @@ Public Class CostJobsTests
                 ' read what the window was given.
                 If Not impreso Then
                     impreso = True
-                    Boton(f, "ToolStripButton1")
+                    Clic(f, "ToolStripButton1")
                     Return True
                 End If
                 Dim reporte = Abierta("FrmReportes02")
@@ -639,7 +502,7 @@ Public Class CostJobsTests
                 For Each nombre In {"chkFecha", "chkOperario", "chkActividad", "chkProceso", "chkOP"}
                     CType(Busca(f, nombre), CheckBox).Checked = False
                 Next
-                Boton(f, "tsbAceptarMovEnl")
+                Clic(f, "tsbAceptarMovEnl")
                 aviso = Busca(f, "LblInfo").Text
                 filas = CType(Busca(f, "DgvReporte"), DataGridView).RowCount
                 Return True
@@ -652,16 +515,16 @@ Public Class CostJobsTests
 
     <Fact>
     Public Sub CatalogoDeIndirectosReactiva()
-        PreparaEmpresa("tbldetallecostostk")
+        Empresa("Cj", "tbldetallecostostk")
         Ejecuta(TablaConceptos)
         Ejecuta("INSERT INTO tblConcepGastosPrinovio (Codconcep, Nomconcep, tipogasto, estado) VALUES ('LUZ', 'Energía eléctrica', 0, 1)")
         Dim filas = -1
         Dim mensajes = Menu("M44003_Click_1", "FrmCos05",
             Function(f)
-                Boton(f, "tsbActiva")
+                Clic(f, "tsbActiva")
                 Dim activa = CType(Busca(f, "dgvActiva"), DataGridView)
                 activa.Item(2, 0).Value = True
-                Boton(f, "tsbAceptar")
+                Clic(f, "tsbAceptar")
                 filas = CType(Busca(f, "dgvConcepto"), DataGridView).RowCount
                 Return True
             End Function)

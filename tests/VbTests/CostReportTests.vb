@@ -4,45 +4,14 @@
 ''' system made with the program's own table scripts and the data each report reads. Runs under Xvfb.
 ''' </summary>
 Public Class CostReportTests
-    Private Shared ReadOnly Instancia As String = If(Environment.GetEnvironmentVariable("SQLSERVER_INSTANCE"), "127.0.0.1,14330")
-    Private Shared ReadOnly Programa As System.Reflection.Assembly = System.Reflection.Assembly.Load("COMERCIAL")
-    Private Shared ReadOnly Odb As Type = Programa.GetType("COMERCIAL.OdbConnection")
-    Private Const Privado As System.Reflection.BindingFlags = System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance
-
-    Private ReadOnly empresa As String = "RpCos_" & Guid.NewGuid().ToString("N").Substring(0, 8)
-
-    Private Sub Ejecuta(ByVal sql As String)
-        Using con As New System.Data.SqlClient.SqlConnection("Data Source=" & Instancia & ";Initial Catalog=" & empresa & ";User Id=sa;Password=Prueba.01")
-            con.Open()
-            Using cmd As New System.Data.SqlClient.SqlCommand(sql, con)
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
-    End Sub
-
     ''' <summary>
     ''' The company database with the program's table scripts, the settings the report reads
     ''' (no SAT annex, planned quantity from cantidad), the order concept 2 and one production
     ''' order 12A->OP of product 1001, planned as ident 1.
     ''' </summary>
     Private Sub PreparaEmpresa()
-        Using con As New System.Data.SqlClient.SqlConnection("Data Source=" & Instancia & ";Initial Catalog=CompacWAdmin;User Id=sa;Password=Prueba.01")
-            con.Open()
-            Using cmd As New System.Data.SqlClient.SqlCommand("CREATE DATABASE [" & empresa & "]", con)
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
-        Dim recursos As New System.Resources.ResourceManager("COMERCIAL.Resources", Programa)
-        For Each tabla In {"planea_produccion", "procesos", "tblconfiguraciontk", "tblconceptostk", "tblmovcostos", "subproducto", "sustitucionmulti", "unidad_conversion", "tblgextras", "planeaseries", "tblplaneamov"}
-            Ejecuta(recursos.GetString(tabla & "C"))
-        Next
-        Odb.GetField("sInstancia").SetValue(Nothing, Instancia)
-        Odb.GetField("sUsuario").SetValue(Nothing, "sa")
-        Odb.GetField("sPassword").SetValue(Nothing, "Prueba.01")
-        Odb.GetField("sTipoSistema").SetValue(Nothing, "LORLEREL I COMERCIAL")
-        Odb.GetField("iDecimalesUnidades").SetValue(Nothing, 2)
-        Odb.GetField("iDecimalesCostos").SetValue(Nothing, 2)
-        Odb.GetMethod("CreaConnection").Invoke(Nothing, {empresa, "LORLEREL I COMERCIAL"})
+        Empresa("RpCos", "planea_produccion", "procesos", "tblconfiguraciontk", "tblconceptostk", "tblmovcostos", "subproducto", "sustitucionmulti", "unidad_conversion", "tblgextras", "planeaseries", "tblplaneamov")
+        Decimales(2, 2)
         Ejecuta("INSERT INTO tblconfiguraciontk (ident, valor, descrip, Validar, ctipodoc) VALUES (49, 0, 'Anexo 20', 0, 101)")
         Ejecuta("INSERT INTO tblconfiguraciontk (ident, valor, descrip, Validar, ctipodoc) VALUES (44, 0, 'Planeación', 0, 102)")
         Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE) VALUES (2, 'PED', 'Pedido', 2)")
@@ -51,24 +20,6 @@ Public Class CostReportTests
         Ejecuta("INSERT INTO procesos (clave, nombre, merma) VALUES ('ENS', 'Ensamble', 0)")
         Ejecuta("INSERT INTO planea_produccion (codigo, orden, folio, tipodoc, padre, idprodu01, proceso, seriedoc, seccion, subgrupo, grupo, CANTIDAD, RESERVADO, producir, serie, bcierrecos) VALUES ('1', 12, 'A', 'OP', '0', 1, 'ENS', '', 1, '1', 0, 10, 0, 10, 1, 0)")
     End Sub
-
-    Private Shared Function Busca(ByVal padre As Control, ByVal nombre As String) As Control
-        Dim hallados = padre.Controls.Find(nombre, True)
-        Return If(hallados.Length > 0, hallados(0), Nothing)
-    End Function
-
-    ''' <summary>Closes the open message boxes and error dialogs, keeping their texts.</summary>
-    Private Shared Function CierraMensajes(ByVal mensajes As List(Of String)) As Boolean
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If f.GetType().Name = "MessageBoxForm" OrElse f.GetType().Name = "ThreadExceptionDialog" Then
-                Dim campo = f.GetType().GetField("msgbox_text", Privado)
-                mensajes.Add(If(campo IsNot Nothing, CStr(campo.GetValue(f)), f.Text))
-                f.Close()
-                Return True
-            End If
-        Next
-        Return False
-    End Function
 
     ''' <summary>
     ''' Runs the report's menu handler of FrmPrincipal (which shows the shared FrmRpCos01
@@ -152,7 +103,7 @@ Public Class CostReportTests
     <Fact>
     Public Sub RangoDeFechas_TomaLasOrdenesDelPeriodo()
         PreparaEmpresa()
-        Ejecuta(New System.Resources.ResourceManager("COMERCIAL.Resources", Programa).GetString("transacciodoctoC"))
+        Ejecuta(Script("transacciodoctoC"))
         Ejecuta("INSERT INTO transacciodocto (folio, serie, concep, fecha) VALUES (12, '', 'OP', '2026-12-07')")
         Ejecuta("INSERT INTO admDocumentos (CIDDOCUMENTO, CFOLIO, CIDDOCUMENTODE, CFECHA) VALUES (10, 55, 33, '2026-12-07')")
         Ejecuta("INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTO, CIDDOCUMENTODE, CIDPRODUCTO, CUNIDADES, CTEXTOEXTRA1) VALUES (100, 10, 33, 1, 4, '12A->OP')")
@@ -275,7 +226,7 @@ Public Class CostReportTests
     <Fact>
     Public Sub ExplosionDeEstructura_IncluyeLosComponentesDelProducto()
         PreparaEmpresa()
-        Ejecuta(New System.Resources.ResourceManager("COMERCIAL.Resources", Programa).GetString("estruc_productoC"))
+        Ejecuta(Script("estruc_productoC"))
         Ejecuta("INSERT INTO Estruc_Producto (padre,codigo,producto,idprodu01,id_molde,nombre,lineas,rh,comp_mt,unidad,cantidad,proceso,n_optimo,peso_u,peso_c,rango,RetirarMP) VALUES ('0', '1', '1001', 1, 0, 'Playera', 1, 2, '1', 1, 1, 'ENS', 1, 0, 0, 0, 0)")
         Ejecuta("INSERT INTO Estruc_Producto (padre,codigo,producto,idprodu01,id_molde,nombre,lineas,rh,comp_mt,unidad,cantidad,proceso,n_optimo,peso_u,peso_c,rango,RetirarMP) VALUES ('1', '2', '1001', 2, 0, 'Resina', 1, 0, '3', 1, 2.5, 'ENS', 1, 0, 0, 0, 0)")
         Dim funciones = Activator.CreateInstance(Programa.GetType("COMERCIAL.ClsFuncionesTK"))

@@ -7,164 +7,11 @@ Imports System.Reflection
 ''' Server stand-in (SQLSERVER_INSTANCE) for each test.
 ''' </summary>
 Public Class GeneralFormsTests
-    Private Shared ReadOnly Instancia As String = If(Environment.GetEnvironmentVariable("SQLSERVER_INSTANCE"), "127.0.0.1,14330")
-    Private Shared ReadOnly Programa As Assembly = GetType(COMERCIAL.FrmPrincipal).Assembly
-    Private Shared ReadOnly Odb As Type = Programa.GetType("COMERCIAL.OdbConnection")
-    Private ReadOnly baseEmpresa As String = "Gen_" & Guid.NewGuid().ToString("N").Substring(0, 8)
-
-    ''' <summary>
-    ''' Makes the company database with the given tables (the program's own scripts) and opens it
-    ''' the way the company choice does.
-    ''' </summary>
-    Private Sub Empresa(ByVal ParamArray tablas() As String)
-        EjecutaEn("master", "CREATE DATABASE " & baseEmpresa)
-        Odb.GetField("sInstancia").SetValue(Nothing, Instancia)
-        Odb.GetField("sUsuario").SetValue(Nothing, "sa")
-        Odb.GetField("sPassword").SetValue(Nothing, "Prueba.01")
-        Odb.GetField("sTipoSistema").SetValue(Nothing, "LORLEREL I COMERCIAL")
-        Odb.GetMethod("CreaConnection").Invoke(Nothing, {baseEmpresa, "LORLEREL I COMERCIAL"})
-        Principal().PRutaEmpresa = baseEmpresa
-        For Each tabla As String In tablas
-            EjecutaEn(baseEmpresa, Script(tabla & "C"))
-        Next
-    End Sub
-
-    Private Shared Function Script(ByVal nombre As String) As String
-        Return New Resources.ResourceManager("COMERCIAL.Resources", Programa) With {.IgnoreCase = True}.GetString(nombre)
-    End Function
-
-    Private Shared Sub EjecutaEn(ByVal base As String, ByVal ParamArray sql() As String)
-        Using cn As New SqlConnection("Data Source=" & Instancia & ";Initial Catalog=" & base & ";User Id=sa;Password=Prueba.01")
-            cn.Open()
-            For Each s As String In sql
-                Using cmd As New SqlCommand(s, cn)
-                    cmd.ExecuteNonQuery()
-                End Using
-            Next
-        End Using
-    End Sub
-
-    Private Sub Ejecuta(ByVal ParamArray sql() As String)
-        EjecutaEn(baseEmpresa, sql)
-    End Sub
-
-    Private Function Valor(ByVal sql As String) As Object
-        Using cn As New SqlConnection("Data Source=" & Instancia & ";Initial Catalog=" & baseEmpresa & ";User Id=sa;Password=Prueba.01")
-            cn.Open()
-            Using cmd As New SqlCommand(sql, cn)
-                Return cmd.ExecuteScalar()
-            End Using
-        End Using
-    End Function
-
-    ''' <summary>The main window the program runs: My.Forms' default instance.</summary>
-    Private Shared Function Principal() As COMERCIAL.FrmPrincipal
-        Dim todas As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static Or BindingFlags.Instance
-        Dim formas As Object = Programa.GetType("My.MyProject").GetProperty("Forms", todas).GetValue(Nothing)
-        Return CType(formas.GetType.GetProperty("FrmPrincipal", todas).GetValue(formas), COMERCIAL.FrmPrincipal)
-    End Function
-
-    Private Shared Function Control(Of T As Control)(ByVal f As Form, ByVal nombre As String) As T
-        Return CType(f.Controls.Find(nombre, True)(0), T)
-    End Function
-
-    Private Shared Sub Escribe(ByVal f As Form, ByVal nombre As String, ByVal texto As String)
-        f.Controls.Find(nombre, True)(0).Text = texto
-    End Sub
-
-    Private Shared Sub Pulsa(ByVal f As Form, ByVal boton As String)
-        For Each barra As ToolStrip In Todos(Of ToolStrip)(f)
-            If barra.Items.ContainsKey(boton) Then
-                barra.Items(boton).PerformClick()
-                Application.DoEvents()
-                Return
-            End If
-        Next
-        Throw New ArgumentException(boton)
-    End Sub
-
-    Private Shared Function Todos(Of T As Control)(ByVal padre As Control) As List(Of T)
-        Dim lista As New List(Of T)
-        For Each c As Control In padre.Controls
-            If TypeOf c Is T Then lista.Add(CType(c, T))
-            lista.AddRange(Todos(Of T)(c))
-        Next
-        Return lista
-    End Function
-
-    Private Shared Function Opcion(ByVal items As ToolStripItemCollection, ByVal nombre As String) As ToolStripItem
-        For Each it As ToolStripItem In items
-            If it.Name = nombre Then Return it
-            Dim menu As ToolStripMenuItem = TryCast(it, ToolStripMenuItem)
-            If menu IsNot Nothing Then
-                Dim hallado As ToolStripItem = Opcion(menu.DropDownItems, nombre)
-                If hallado IsNot Nothing Then Return hallado
-            End If
-        Next
-        Return Nothing
-    End Function
-
-    ''' <summary>
-    ''' Clicks the main window's menu item and runs accion on the form its handler opens, then
-    ''' closes that form. Returns the form's type.
-    ''' </summary>
-    Private Shared Function DesdeMenu(ByVal item As String, ByVal accion As Action(Of Form)) As Type
-        Dim abierto As Type = Nothing
-        Dim fallo As Exception = Nothing
-        Dim menu As ToolStripItem = Opcion(Control(Of MenuStrip)(Principal(), "tsmPrincipal").Items, item)
-        Dim padre As ToolStripItem = menu
-        While padre IsNot Nothing
-            padre.Visible = True
-            padre.Enabled = True
-            padre = padre.OwnerItem
-        End While
-        Dim antes As New List(Of Form)(Application.OpenForms.Cast(Of Form))
-        Dim mensajes As New List(Of String)
-        ' A message box holds the run under Xvfb: each one is read and closed, and fails the test.
-        Using vigia As New Timer With {.Interval = 200}
-            AddHandler vigia.Tick, Sub()
-                                       For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
-                                           If f.GetType.Name = "MessageBoxForm" Then
-                                               Dim texto As FieldInfo = f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                                               mensajes.Add(If(texto Is Nothing, f.Text, CStr(texto.GetValue(f))))
-                                               f.DialogResult = DialogResult.OK
-                                               f.Close()
-                                           End If
-                                       Next
-                                   End Sub
-            vigia.Start()
-        Using reloj As New Timer With {.Interval = 50}
-            AddHandler reloj.Tick, Sub()
-                                       For Each f As Form In Application.OpenForms
-                                           If Not antes.Contains(f) AndAlso f.Visible Then
-                                               reloj.Stop()
-                                               abierto = f.GetType
-                                               Try
-                                                   accion(f)
-                                               Catch ex As Exception
-                                                   fallo = ex
-                                               End Try
-                                               f.Close()
-                                               Exit For
-                                           End If
-                                       Next
-                                   End Sub
-            reloj.Start()
-            menu.PerformClick()
-            reloj.Stop()
-        End Using
-            vigia.Stop()
-        End Using
-        If mensajes.Count > 0 Then Throw New Exception("Mensaje: " & String.Join(" | ", mensajes))
-        If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
-        Return abierto
-    End Function
-
     ' M21013 "Departamentos" (FrmGen25): a new department saved from the form is in the catalogue,
     ' and saving again updates that row.
     <Fact>
     Public Sub Departamentos_AltaYCambio()
-        Empresa("tblDepartamentos", "tblConceptos_Improductivos")
+        Empresa("Gen", "tblDepartamentos", "tblConceptos_Improductivos")
         Dim forma As Type = DesdeMenu("M21013", Sub(f)
                                                     Pulsa(f, "tsbNuevo")
                                                     Escribe(f, "txtCodDepto", "D01")
@@ -183,7 +30,7 @@ Public Class GeneralFormsTests
     ' code box looks up is stored against that department's id.
     <Fact>
     Public Sub ConceptosImproductivos_AltaConSuDepartamento()
-        Empresa("tblDepartamentos", "tblConceptos_Improductivos")
+        Empresa("Gen", "tblDepartamentos", "tblConceptos_Improductivos")
         Ejecuta("INSERT INTO tbldepartamentos (codigo, nombre, responsab) VALUES ('X', 'Otro', ''), ('D02', 'Pintura', 'Luis')")
         Dim forma As Type = DesdeMenu("M21014", Sub(f)
                                                     Pulsa(f, "tsbNuevo")
@@ -205,7 +52,7 @@ Public Class GeneralFormsTests
     ' puts them) is saved once per process, and the grid shows them back with their ids.
     <Fact>
     Public Sub Operarios_AltaConSusProcesos()
-        Empresa("procesos", "tbloperarios")
+        Empresa("Gen", "procesos", "tbloperarios")
         Ejecuta("INSERT INTO procesos (nombre, clave) VALUES ('Corte', 'P1'), ('Pintura', 'P2')")
         Dim forma As Type = DesdeMenu("M21009", Sub(f)
                                                     Escribe(f, "txtCodOper", "OP7")
@@ -232,7 +79,7 @@ Public Class GeneralFormsTests
     ' process, and a second save updates it.
     <Fact>
     Public Sub Actividades_AltaYCambio()
-        Empresa("procesos", "tblActividades")
+        Empresa("Gen", "procesos", "tblActividades")
         Dim forma As Type = DesdeMenu("M21010", Sub(f)
                                                     Pulsa(f, "tsbNuevo")
                                                     Escribe(f, "txtCodActiv", "A1")
@@ -256,7 +103,7 @@ Public Class GeneralFormsTests
     ' options checked are saved one row each and replace the user's earlier rows.
     <Fact>
     Public Sub Permisos_GuardaLasOpcionesMarcadas()
-        Empresa("tblaccesostks")
+        Empresa("Gen", "tblaccesostks")
         Ejecuta("INSERT INTO tblaccesostks (iduser, idacceso, operacion, edoitem) VALUES (7, 'M70000', 2, 1)")
         Dim forma As Type = DesdeMenu("M60002", Sub(f)
                                                     ' What the F3 list of users (a modal window) leaves.
@@ -279,7 +126,7 @@ Public Class GeneralFormsTests
     ' and saved by its id.
     <Fact>
     Public Sub Usuarios_CambiaElUsuarioElegido()
-        Empresa()
+        Empresa("Gen")
         Dim clave As String = "k" & Guid.NewGuid().ToString("N").Substring(0, 8)
         Try
             EjecutaEn("CompacWAdmin", Script("tbl00001tkC"))
@@ -303,14 +150,14 @@ Public Class GeneralFormsTests
             Assert.Equal("SOTO MAYOR", CStr(New SqlCommand("SELECT materno FROM tbl00001tk WHERE clave='" & clave & "'", cn).ExecuteScalar()).Trim)
         End Using
         ' Closing the form goes back to the company's database.
-        Assert.Equal(baseEmpresa, CStr(Odb.GetField("ruta").GetValue(Nothing)))
+        Assert.Equal(Base, CStr(Odb.GetField("ruta").GetValue(Nothing)))
     End Sub
 
     ' M60006 "Fecha del Servidor" (FrmCng02): the server's address row is made on opening, and the
     ' address typed is saved in it.
     <Fact>
     Public Sub FechaDelServidor_GuardaLaDireccion()
-        Empresa("tblconceptostk")
+        Empresa("Gen", "tblconceptostk")
         Dim forma As Type = DesdeMenu("M60006", Sub(f)
                                                     Espera(Function() Control(Of TextBox)(f, "txtIPServidor").Enabled)
                                                     Escribe(f, "txtIPServidor", "127.0.0.1")
@@ -322,22 +169,11 @@ Public Class GeneralFormsTests
         Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM tblconceptostk WHERE ident=3 AND ctipodoc=5002")))
     End Sub
 
-    ' Lets the form's background workers finish.
-    Private Shared Sub Espera(ByVal listo As Func(Of Boolean))
-        Dim limite As Date = Now.AddSeconds(20)
-        Threading.Thread.Sleep(100)
-        Do Until listo() OrElse Now > limite
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Loop
-        Application.DoEvents()
-    End Sub
-
     ' M60008 "Calendario destajo" (FrmGen24): Generar splits the period into weeks that end the day
     ' before the chosen start day; the first and last weeks are cut to the period.
     <Fact>
     Public Sub CalendarioDestajo_GeneraLasSemanas()
-        Empresa("tblcalendario")
+        Empresa("Gen", "tblcalendario")
         Dim forma As Type = DesdeMenu("M60008", Sub(f)
                                                     Control(Of DateTimePicker)(f, "dtInicio").Value = New Date(2026, 1, 1)
                                                     Control(Of DateTimePicker)(f, "dtfinal").Value = New Date(2026, 1, 31)

@@ -35,29 +35,6 @@ Public Class MainWindowFormsTests
         Return cn
     End Function
 
-    ''' <summary>
-    ''' The main window the program runs: the default instance (My.Forms) that the screens read the
-    ''' company from.
-    ''' </summary>
-    Private Shared Function Principal() As COMERCIAL.FrmPrincipal
-        Dim todas As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static Or BindingFlags.Instance
-        Dim proyecto As Type = GetType(COMERCIAL.FrmPrincipal).Assembly.GetType("My.MyProject")
-        Dim formas As Object = proyecto.GetProperty("Forms", todas).GetValue(Nothing)
-        Return CType(formas.GetType.GetProperty("FrmPrincipal", todas).GetValue(formas), COMERCIAL.FrmPrincipal)
-    End Function
-
-    ''' <summary>
-    ''' Lets the form's background workers finish, as the user waits for the message to change.
-    ''' </summary>
-    Private Shared Sub Espera(ByVal listo As Func(Of Boolean))
-        Dim limite As Date = Now.AddSeconds(20)
-        Do Until listo() OrElse Now > limite
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Loop
-        Application.DoEvents()
-    End Sub
-
     Private Shared Sub Ejecuta(ByVal cn As SqlConnection, ByVal ParamArray sql() As String)
         For Each s As String In sql
             Using cmd As New SqlCommand(s, cn)
@@ -79,74 +56,8 @@ Public Class MainWindowFormsTests
         If CInt(Valor(cn, "SELECT COUNT(*) FROM INFORMATION_SCHEMA.TABLES WHERE TABLE_NAME = '" & nombre & "'")) > 0 Then
             Ejecuta(cn, "DROP TABLE dbo." & nombre)
         End If
-        Dim scripts As New Resources.ResourceManager("COMERCIAL.Resources", GetType(COMERCIAL.FRMGEN14).Assembly) With {.IgnoreCase = True}
-        Ejecuta(cn, scripts.GetString(nombre & "C"))
+        Ejecuta(cn, Script(nombre & "C"))
     End Sub
-
-    Private Shared Function Control(Of T As Control)(ByVal f As Form, ByVal nombre As String) As T
-        Return CType(f.Controls.Find(nombre, True)(0), T)
-    End Function
-
-    Private Shared Sub Pulsa(ByVal f As Form, ByVal barra As String, ByVal boton As String)
-        Control(Of ToolStrip)(f, barra).Items(boton).PerformClick()
-        Application.DoEvents()
-    End Sub
-
-    Private Shared Function Opcion(ByVal items As ToolStripItemCollection, ByVal nombre As String) As ToolStripItem
-        For Each it As ToolStripItem In items
-            If it.Name = nombre Then Return it
-            Dim menu As ToolStripMenuItem = TryCast(it, ToolStripMenuItem)
-            If menu IsNot Nothing Then
-                Dim hallado As ToolStripItem = Opcion(menu.DropDownItems, nombre)
-                If hallado IsNot Nothing Then Return hallado
-            End If
-        Next
-        Return Nothing
-    End Function
-
-    ''' <summary>
-    ''' Clicks a menu item of the main window, as a user does once the company's settings have
-    ''' shown it, and runs accion on the dialog its handler opens before closing that dialog.
-    ''' Returns the dialog's type.
-    ''' </summary>
-    Private Shared Function DesdeMenu(ByVal item As String, ByVal accion As Action(Of Form)) As Type
-        Dim abierto As Type = Nothing
-        Dim fallo As Exception = Nothing
-        Dim ventana As COMERCIAL.FrmPrincipal = Principal()
-        If ventana IsNot Nothing Then
-            Dim menu As ToolStripItem = Opcion(Control(Of MenuStrip)(ventana, "tsmPrincipal").Items, item)
-            Dim padre As ToolStripItem = menu
-            While padre IsNot Nothing
-                padre.Visible = True
-                padre.Enabled = True
-                padre = padre.OwnerItem
-            End While
-            ' Forms left open by earlier tests are not the dialog: only one that the click opens is.
-            Dim antes As New List(Of Form)(Application.OpenForms.Cast(Of Form))
-            Using reloj As New Timer With {.Interval = 50}
-                AddHandler reloj.Tick, Sub()
-                                           For Each f As Form In Application.OpenForms
-                                               If Not antes.Contains(f) AndAlso f.Visible Then
-                                                   reloj.Stop()
-                                                   abierto = f.GetType
-                                                   Try
-                                                       accion(f)
-                                                   Catch ex As Exception
-                                                       fallo = ex
-                                                   End Try
-                                                   f.Close()
-                                                   Exit For
-                                               End If
-                                           Next
-                                       End Sub
-                reloj.Start()
-                menu.PerformClick()
-                reloj.Stop()
-            End Using
-        End If
-        If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
-        Return abierto
-    End Function
 
     <Fact>
     Public Sub TiemposMuertosListsTheDowntimeOfThePeriodWithItsTotal()
@@ -167,7 +78,7 @@ Public Class MainWindowFormsTests
             Dim abierto As Type = DesdeMenu("M50009", Sub(f)
                                                           Control(Of DateTimePicker)(f, "dtpDel").Value = New Date(2026, 12, 1)
                                                           Control(Of DateTimePicker)(f, "dtpAl").Value = New Date(2026, 12, 31)
-                                                          Pulsa(f, "tstMenu", "tstConsultar")
+                                                          Pulsa(f, "tstConsultar")
                                                           Dim grid As DataGridView = Control(Of DataGridView)(f, "dgvTiempos")
                                                           filas = grid.Rows.Count
                                                           descrip = grid.Rows(0).Cells("descrip").Value.ToString.Trim
@@ -194,7 +105,7 @@ Public Class MainWindowFormsTests
                                                           Dim grid As DataGridView = Control(Of DataGridView)(f, "dgvEtiquetas")
                                                           filas = grid.Rows.Count
                                                           grid.Rows(1).Cells("Ancho").Value = "420"
-                                                          Pulsa(f, "tstMenu", "tstGuardar")
+                                                          Pulsa(f, "tstGuardar")
                                                       End Sub)
             Assert.Equal(GetType(COMERCIAL.FrmEti01), abierto)
             Assert.Equal(2, filas)
@@ -217,7 +128,7 @@ Public Class MainWindowFormsTests
             Dim abierto As Type = DesdeMenu("M50022", Sub(f)
                                                           Control(Of TextBox)(f, "TxtProd").Text = "PT-100"
                                                           Control(Of TextBox)(f, "txtCant").Text = "12"
-                                                          Pulsa(f, "tstMenu", "tstImprimir")
+                                                          Pulsa(f, "tstImprimir")
                                                           nombre = Control(Of Label)(f, "lblNombre").Text
                                                           Dim pagina As MethodInfo = f.GetType.GetMethod("pdEtiquetas_PrintPage", BindingFlags.NonPublic Or BindingFlags.Instance)
                                                           Using hoja As New Bitmap(850, 1100), g As Graphics = Graphics.FromImage(hoja)
@@ -230,7 +141,7 @@ Public Class MainWindowFormsTests
                                                           End Using
 
                                                           Control(Of TextBox)(f, "TxtProd").Text = "NO-EXISTE"
-                                                          Pulsa(f, "tstMenu", "tstImprimir")
+                                                          Pulsa(f, "tstImprimir")
                                                           nombreSinProducto = Control(Of Label)(f, "lblNombre").Text
                                                           mensaje = Control(Of Label)(f, "lblMensajes").Text
                                                       End Sub)

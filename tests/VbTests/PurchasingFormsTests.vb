@@ -4,29 +4,12 @@ Imports COMERCIAL
 ' Purchasing jobs of 001 against the SQL Server stand-in (SQLSERVER_INSTANCE), on a company database
 ' of the host system ("LORLEREL I COMERCIAL"), each form opened as the program opens it.
 Public Class PurchasingFormsTests
-    Private Shared ReadOnly Instancia As String = If(Environment.GetEnvironmentVariable("SQLSERVER_INSTANCE"), "127.0.0.1,14330")
-    Private Shared ReadOnly Odb As Type = GetType(FrmCmp01).Assembly.GetType("COMERCIAL.OdbConnection")
-    Private Const Privado As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-
+    ' The company with a supplier, two raw materials and the purchase concepts.
     Private Shared Function Empresa(ByVal prefijo As String) As String
-        Dim nombre As String = prefijo & "_" & Guid.NewGuid().ToString("N").Substring(0, 8)
-        Using cn As New SqlConnection("Data Source=" & Instancia & ";Initial Catalog=master;User Id=sa;Password=Prueba.01")
-            cn.Open()
-            Using cmd As New SqlCommand("CREATE DATABASE " & nombre, cn)
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
-        Odb.GetField("sInstancia").SetValue(Nothing, Instancia)
-        Odb.GetField("sUsuario").SetValue(Nothing, "sa")
-        Odb.GetField("sPassword").SetValue(Nothing, "Prueba.01")
-        Odb.GetField("sTipoSistema").SetValue(Nothing, "LORLEREL I COMERCIAL")
-        Odb.GetMethod("CreaConnection").Invoke(Nothing, {nombre, "LORLEREL I COMERCIAL"})
+        Dim nombre As String = Prueba.Empresa(prefijo, "seguimiento", "tblconceptostk", "tblconfiguraciontk")
         ' The company's data path, as the company list sets it; the SDK opens the database named by
         ' its last folder.
         Odb.GetField("StrRutaDatos2").SetValue(Nothing, "C:\Compac\Empresas\" & nombre)
-        For Each tabla As String In {"seguimientoC", "tblconceptostkC", "tblconfiguraciontkC"}
-            Ejecuta(New System.Resources.ResourceManager("COMERCIAL.Resources", Odb.Assembly).GetString(tabla))
-        Next
         Ejecuta("INSERT INTO admParametros (CDECIMALESUNIDADES, CDECIMALESPRECIOVENTA, CDECIMALESTIPOSCAMBIO, CIMPUESTO1) VALUES (2, 2, 4, 16)")
         Ejecuta("INSERT INTO admMonedas (CIDMONEDA, CNOMBREMONEDA) VALUES (1, 'Peso Mexicano')")
         Ejecuta("INSERT INTO admAlmacenes (CIDALMACEN, CCODIGOALMACEN, CNOMBREALMACEN) VALUES (1, 'MP', 'Materia prima')")
@@ -41,19 +24,6 @@ Public Class PurchasingFormsTests
         Return nombre
     End Function
 
-    Private Shared Function Conexion() As String
-        Return "Data Source=" & Instancia & ";Initial Catalog=" & CStr(Odb.GetField("ruta").GetValue(Nothing)) & ";User Id=sa;Password=Prueba.01"
-    End Function
-
-    Private Shared Sub Ejecuta(ByVal sql As String)
-        Using cn As New SqlConnection(Conexion())
-            cn.Open()
-            Using cmd As New SqlCommand(sql, cn)
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
-    End Sub
-
     ''' <summary>A purchase order of the supplier PRV01 with one line per product given.</summary>
     Private Shared Sub Orden(ByVal id As Integer, ByVal folio As Integer, ByVal fecha As String, ParamArray lineas() As Object)
         Ejecuta("INSERT INTO admDocumentos (CIDDOCUMENTO, CFOLIO, CIDDOCUMENTODE, CIDCONCEPTODOCUMENTO, CIDCLIENTEPROVEEDOR, CRAZONSOCIAL, CIDMONEDA, CTIPOCAMBIO, CFECHA, CFECHAVENCIMIENTO, CFECHAENTREGARECEPCION, CREFERENCIA, CNETO, CIMPUESTO1, CTOTAL, CTOTALUNIDADES, CUNIDADESPENDIENTES) VALUES (" &
@@ -64,44 +34,16 @@ Public Class PurchasingFormsTests
         Next
     End Sub
 
-    Private Shared Function Control(ByVal f As Form, ByVal nombre As String) As Control
-        Return f.Controls.Find(nombre, True)(0)
-    End Function
-
     Private Shared Sub Dispara(ByVal ctl As Control, ByVal evento As String)
         GetType(Control).GetMethod("On" & evento, Privado).Invoke(ctl, {EventArgs.Empty})
     End Sub
-
-    ''' <summary>Lets the form's background work and its completion run, up to a time limit.</summary>
-    Private Shared Sub Espera(ByVal listo As Func(Of Boolean))
-        Dim limite = DateTime.Now.AddSeconds(30)
-        While Not listo() AndAlso DateTime.Now < limite
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        End While
-    End Sub
-
-    ''' <summary>
-    ''' The first sheet of the workbook the Excel stand-in wrote last (when the program made Excel
-    ''' visible) since the given moment.
-    ''' </summary>
-    Private Shared Function LibroEscrito(ByVal desde As DateTime) As Microsoft.Office.Interop.Excel.Worksheet
-        Dim libro = IO.Directory.GetFiles(IO.Path.GetTempPath(), "Libro*.xlsx").Where(Function(a) IO.File.GetLastWriteTime(a) >= desde).OrderByDescending(Function(a) IO.File.GetLastWriteTime(a)).First()
-        Return CType(New Microsoft.Office.Interop.Excel.Application().Workbooks.Open(libro).Worksheets(1), Microsoft.Office.Interop.Excel.Worksheet)
-    End Function
-
-    Private Shared Function Boton(ByVal f As Form, ByVal nombre As String) As ToolStripItem
-        Return CType(f.Controls.Find("tstMenu", True)(0), ToolStrip).Items(nombre)
-    End Function
 
     ''' <summary>
     ''' A production order 10 released to production (seguimiento estado 21) for product PT-1, with
     ''' the raw materials MP-01 (50 required) and MP-02 (8 required), nothing issued yet.
     ''' </summary>
     Private Shared Sub OrdenDeProduccion()
-        For Each tabla As String In {"planea_produccionC", "procesosC"}
-            Ejecuta(New System.Resources.ResourceManager("COMERCIAL.Resources", Odb.Assembly).GetString(tabla))
-        Next
+        Ejecuta(Script("planea_produccionC"), Script("procesosC"))
         Ejecuta("INSERT INTO procesos (nombre, clave) VALUES ('Corte', 'COR')")
         Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE) VALUES (3, 'PT-1', 'Mesa', 1)")
         Ejecuta("INSERT INTO planea_produccion (codigo, orden, folio, tipodoc, padre, idprodu01, proceso, seriedoc, seccion, CANTIDAD, UNIDAD, SALIDA_ACT, bcierrecos, cidmovim01, finicial) VALUES ('PT-1', 10, 'A01', 'P', '0', 3, 'COR', '', 1, 5, 1, 0, 0, 1, '2026-12-01')")
@@ -118,17 +60,17 @@ Public Class PurchasingFormsTests
         Orden(1, 5, "2026-12-01", 1, 10, 20, 2, 5, 10)
         Dim f As New FrmCmp01()
         f.Show()
-        Assert.Equal("6", Control(f, "txtFolio").Text)
-        Control(f, "txtFolio").Text = "5"
-        Dispara(Control(f, "txtFolio"), "LostFocus")
-        Dim lineas = CType(Control(f, "DgvCompras"), DataGridView)
-        Espera(Function() Control(f, "TxtCodigo").Text <> "")
-        Assert.Equal("PRV01", Control(f, "TxtCodigo").Text)
-        Assert.Equal("Aceros del Norte", Control(f, "TxtNombre").Text)
-        Assert.Equal("REF-5", Control(f, "txtRef").Text)
+        Assert.Equal("6", Busca(f, "txtFolio").Text)
+        Busca(f, "txtFolio").Text = "5"
+        Dispara(Busca(f, "txtFolio"), "LostFocus")
+        Dim lineas = CType(Busca(f, "DgvCompras"), DataGridView)
+        Espera(Function() Busca(f, "TxtCodigo").Text <> "")
+        Assert.Equal("PRV01", Busca(f, "TxtCodigo").Text)
+        Assert.Equal("Aceros del Norte", Busca(f, "TxtNombre").Text)
+        Assert.Equal("REF-5", Busca(f, "txtRef").Text)
         Assert.Equal("MP-01", CStr(lineas.Rows(0).Cells("Ccodigo").Value))
         Assert.Equal("Tornillo", CStr(lineas.Rows(1).Cells("Cnombre").Value))
-        Assert.Equal("Sin liberar", Control(f, "LblEdo").Text)
+        Assert.Equal("Sin liberar", Busca(f, "LblEdo").Text)
         f.Close()
     End Sub
 
@@ -140,13 +82,13 @@ Public Class PurchasingFormsTests
         Orden(1, 5, "2026-12-01", 1, 10, 20, 2, 5, 10)
         Dim f As New FrmCmp01()
         f.Show()
-        Control(f, "txtFolio").Text = "5"
-        Dispara(Control(f, "txtFolio"), "LostFocus")
-        Espera(Function() Control(f, "TxtCodigo").Text <> "")
-        CType(Control(f, "ToolStrip1"), ToolStrip).Items("TsbNuevo").PerformClick()
-        Assert.Equal("6", Control(f, "txtFolio").Text)
-        Assert.Equal("", Control(f, "TxtCodigo").Text)
-        Dim lineas = CType(Control(f, "DgvCompras"), DataGridView)
+        Busca(f, "txtFolio").Text = "5"
+        Dispara(Busca(f, "txtFolio"), "LostFocus")
+        Espera(Function() Busca(f, "TxtCodigo").Text <> "")
+        CType(Busca(f, "ToolStrip1"), ToolStrip).Items("TsbNuevo").PerformClick()
+        Assert.Equal("6", Busca(f, "txtFolio").Text)
+        Assert.Equal("", Busca(f, "TxtCodigo").Text)
+        Dim lineas = CType(Busca(f, "DgvCompras"), DataGridView)
         Assert.Equal(1, lineas.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
         Assert.Null(lineas.Rows(0).Cells("Ccodigo").Value)
         f.Close()
@@ -159,11 +101,11 @@ Public Class PurchasingFormsTests
         Empresa("CmpSinProv")
         Dim f As New FrmCmp01()
         f.Show()
-        Control(f, "TxtCodigo").Text = "NOEXISTE"
-        Dispara(Control(f, "TxtCodigo"), "LostFocus")
-        Assert.Equal("El código de proveedor no existe", Control(f, "LblInfo").Text)
-        Control(f, "TxtCodigo").Text = ""
-        CType(Control(f, "ToolStrip1"), ToolStrip).Items("tsbGuardar").PerformClick()
+        Busca(f, "TxtCodigo").Text = "NOEXISTE"
+        Dispara(Busca(f, "TxtCodigo"), "LostFocus")
+        Assert.Equal("El código de proveedor no existe", Busca(f, "LblInfo").Text)
+        Busca(f, "TxtCodigo").Text = ""
+        CType(Busca(f, "ToolStrip1"), ToolStrip).Items("tsbGuardar").PerformClick()
         Using cn As New SqlConnection(Conexion())
             cn.Open()
             Assert.Equal(0, CInt(New SqlCommand("SELECT COUNT(*) FROM admDocumentos", cn).ExecuteScalar()))
@@ -181,12 +123,12 @@ Public Class PurchasingFormsTests
         Ejecuta("INSERT INTO seguimiento (cfolio, ESTADO, tipodoc, serie) VALUES (5, 5, 'P', '')")
         Dim f As New FrmCmp01()
         f.Show()
-        Control(f, "txtFolio").Text = "5"
-        Dispara(Control(f, "txtFolio"), "LostFocus")
-        Espera(Function() Control(f, "LblEdo").Text <> "")
-        Assert.Equal("Liberado", Control(f, "LblEdo").Text)
-        CType(Control(f, "ToolStrip1"), ToolStrip).Items("tsbEliminar").PerformClick()
-        Assert.Equal("El pedido no se puede eliminar", Control(f, "LblInfo").Text)
+        Busca(f, "txtFolio").Text = "5"
+        Dispara(Busca(f, "txtFolio"), "LostFocus")
+        Espera(Function() Busca(f, "LblEdo").Text <> "")
+        Assert.Equal("Liberado", Busca(f, "LblEdo").Text)
+        CType(Busca(f, "ToolStrip1"), ToolStrip).Items("tsbEliminar").PerformClick()
+        Assert.Equal("El pedido no se puede eliminar", Busca(f, "LblInfo").Text)
         Using cn As New SqlConnection(Conexion())
             cn.Open()
             Assert.Equal(1, CInt(New SqlCommand("SELECT COUNT(*) FROM admDocumentos WHERE CFOLIO = 5", cn).ExecuteScalar()))
@@ -206,13 +148,13 @@ Public Class PurchasingFormsTests
         Dim antes = DateTime.Now
         Dim f As New FrmRpCmp01()
         f.Show()
-        Dim folio = CType(Control(f, "rdbFolio"), RadioButton)
+        Dim folio = CType(Busca(f, "rdbFolio"), RadioButton)
         folio.Checked = True
         Dispara(folio, "Click")
-        Dim fin = CType(Control(f, "cmbFolioFin"), ComboBox)
+        Dim fin = CType(Busca(f, "cmbFolioFin"), ComboBox)
         fin.SelectedIndex = 1
-        CType(Control(f, "ToolStrip6"), ToolStrip).Items("tsbAceptarMovEnl").PerformClick()
-        Dim reporte = CType(Control(f, "DgvReporte"), DataGridView)
+        CType(Busca(f, "ToolStrip6"), ToolStrip).Items("tsbAceptarMovEnl").PerformClick()
+        Dim reporte = CType(Busca(f, "DgvReporte"), DataGridView)
         Assert.Equal(2, reporte.RowCount)
         Dim hoja = LibroEscrito(antes)
         Assert.StartsWith("5 -> PRV01", CStr(hoja.Cells(2, 1).Value))
@@ -236,13 +178,13 @@ Public Class PurchasingFormsTests
         proveedores.Clear()
         Dim f As New FrmCmp02()
         f.Show()
-        CType(Control(f, "rdbFolio"), RadioButton).Checked = True
+        CType(Busca(f, "rdbFolio"), RadioButton).Checked = True
         Boton(f, "ToolStripButton3").PerformClick()
-        Dim materias = CType(Control(f, "dgvMateriasPrimas"), DataGridView)
+        Dim materias = CType(Busca(f, "dgvMateriasPrimas"), DataGridView)
         Espera(Function() materias.RowCount > 0)
         Assert.Equal(2, materias.RowCount)
-        CType(Control(f, "cbSelectTodos"), CheckBox).Checked = True
-        Dim resumen = CType(Control(f, "dgvResumen"), DataGridView)
+        CType(Busca(f, "cbSelectTodos"), CheckBox).Checked = True
+        Dim resumen = CType(Busca(f, "dgvResumen"), DataGridView)
         Assert.Equal(2, resumen.RowCount)
         Dim pedir = resumen.Rows.Cast(Of DataGridViewRow).ToDictionary(Function(r) CStr(r.Cells("Codigo").Value), Function(r) CDbl(r.Cells("Solicitados").Value))
         Assert.Equal(50, pedir("MP-01"))
@@ -267,11 +209,11 @@ Public Class PurchasingFormsTests
         Dim antes = DateTime.Now
         Dim f As New FrmCmp02()
         f.Show()
-        CType(Control(f, "rdbFolio"), RadioButton).Checked = True
+        CType(Busca(f, "rdbFolio"), RadioButton).Checked = True
         Boton(f, "ToolStripButton3").PerformClick()
-        Dim materias = CType(Control(f, "dgvMateriasPrimas"), DataGridView)
+        Dim materias = CType(Busca(f, "dgvMateriasPrimas"), DataGridView)
         Espera(Function() materias.RowCount > 0)
-        CType(Control(f, "cbSelectTodos"), CheckBox).Checked = True
+        CType(Busca(f, "cbSelectTodos"), CheckBox).Checked = True
         Boton(f, "tstExcel").PerformClick()
         Dim hoja = LibroEscrito(antes)
         Dim textos As New List(Of String)
@@ -282,7 +224,7 @@ Public Class PurchasingFormsTests
         Next
         Assert.Contains("MP-01", textos)
         Assert.Contains("Tornillo", textos)
-        Assert.Equal("", Control(f, "lblMensajes").Text)
+        Assert.Equal("", Busca(f, "lblMensajes").Text)
         f.Close()
     End Sub
 

@@ -5,69 +5,12 @@ Imports COMERCIAL
 ' on a company database of the host system ("LORLEREL I COMERCIAL"), each form opened as
 ' FrmPrincipal's menu handler opens it.
 Public Class SalesDocumentsTests
-    Private Shared ReadOnly Instancia As String = If(Environment.GetEnvironmentVariable("SQLSERVER_INSTANCE"), "127.0.0.1,14330")
-    Private Shared ReadOnly Odb As Type = GetType(FrmVts07).Assembly.GetType("COMERCIAL.OdbConnection")
-
+    ' The company with the tables given and the host's settings of decimals for quantities, prices,
+    ' exchange rates and costs.
     Private Shared Sub Empresa(ByVal prefijo As String, ParamArray tablas As String())
-        Dim nombre As String = prefijo & "_" & Guid.NewGuid().ToString("N").Substring(0, 8)
-        Using cn As New SqlConnection("Data Source=" & Instancia & ";Initial Catalog=master;User Id=sa;Password=Prueba.01")
-            cn.Open()
-            Using cmd As New SqlCommand("CREATE DATABASE " & nombre, cn)
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
-        Odb.GetField("sInstancia").SetValue(Nothing, Instancia)
-        Odb.GetField("sUsuario").SetValue(Nothing, "sa")
-        Odb.GetField("sPassword").SetValue(Nothing, "Prueba.01")
-        Odb.GetField("sTipoSistema").SetValue(Nothing, "LORLEREL I COMERCIAL")
-        Odb.GetMethod("CreaConnection").Invoke(Nothing, {nombre, "LORLEREL I COMERCIAL"})
-        For Each tabla As String In tablas
-            Ejecuta(New System.Resources.ResourceManager("COMERCIAL.Resources", Odb.Assembly).GetString(tabla))
-        Next
-        Principal().PRutaEmpresa = nombre
+        Prueba.Empresa(prefijo, tablas)
         Ejecuta("INSERT INTO admParametros (CDECIMALESUNIDADES, CDECIMALESPRECIOVENTA, CDECIMALESTIPOSCAMBIO, CDECIMALESCOSTOS) VALUES (2, 2, 4, 2)")
     End Sub
-
-    ' The main window the program runs (My.Forms' default instance): the forms read the company from it.
-    Private Shared Function Principal() As FrmPrincipal
-        Dim todas As Reflection.BindingFlags = Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static Or Reflection.BindingFlags.Instance
-        Dim formas As Object = Odb.Assembly.GetType("My.MyProject").GetProperty("Forms", todas).GetValue(Nothing)
-        Return CType(formas.GetType.GetProperty("FrmPrincipal", todas).GetValue(formas), FrmPrincipal)
-    End Function
-
-    Private Shared Function Conexion() As String
-        Return "Data Source=" & Instancia & ";Initial Catalog=" & CStr(Odb.GetField("ruta").GetValue(Nothing)) & ";User Id=sa;Password=Prueba.01"
-    End Function
-
-    Private Shared Sub Ejecuta(ByVal sql As String)
-        Using cn As New SqlConnection(Conexion())
-            cn.Open()
-            Using cmd As New SqlCommand(sql, cn)
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
-    End Sub
-
-    ' Lets the form's background workers finish: their completion runs on this thread.
-    Private Shared Sub Espera(ByVal listo As Func(Of Boolean))
-        Dim limite As Date = Now.AddSeconds(30)
-        Do Until listo() OrElse Now > limite
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Loop
-        Application.DoEvents()
-    End Sub
-
-    Private Shared Function Control(Of T As Control)(ByVal f As Form, ByVal nombre As String) As T
-        Return CType(f.Controls.Find(nombre, True)(0), T)
-    End Function
-
-    Private Shared Function Boton(ByVal f As Form, ByVal nombre As String) As ToolStripItem
-        For Each barra As ToolStrip In f.Controls.Find("ToolStrip1", True).OfType(Of ToolStrip)()
-            If barra.Items.ContainsKey(nombre) Then Return barra.Items(nombre)
-        Next
-        Return Nothing
-    End Function
 
     Private Shared Sub Embarque(ByVal folio As Integer, ByVal estatus As Integer, ByVal pedido As Integer)
         Ejecuta("INSERT INTO doc_embarque (folio, elaboro, unidad, estatus) VALUES (" & folio & ", 'ANA', 1, " & estatus & ")")
@@ -77,7 +20,7 @@ Public Class SalesDocumentsTests
     ' M31005 "Factura": FrmVts07 lists the closed shipments (estatus 1) not yet invoiced.
     <Fact>
     Public Sub Factura_ListaLosEmbarquesPorFacturar()
-        Empresa("VtsFactura", "doc_embarqueC", "mov_embarqueC", "cat_unidadesC")
+        Empresa("VtsFactura", "doc_embarque", "mov_embarque", "cat_unidades")
         Ejecuta("INSERT INTO cat_unidades (Nombre, unidad, Estado) VALUES ('TORTON', 1, 1)")
         Embarque(7, 1, 301)
         Embarque(8, 0, 302)
@@ -91,11 +34,12 @@ Public Class SalesDocumentsTests
         Assert.Equal("TORTON", CStr(lista.Rows(0).Cells(1).Value))
         Assert.Equal("Facturar", Boton(f, "tsbFactura").Text)
     End Sub
+
     ' M31002 "Envios Parciales de Productos": FrmVts03 lists the open orders (concept 2, state 10) with
     ' the lines that still have units to ship.
     <Fact>
     Public Sub EnviosParciales_ListaPedidosYPartidasPorSurtir()
-        Empresa("VtsParcial", "seguimientoC", "mov_embarqueC", "tblconceptostkC", "listaC", "fecha_clienteC", "log_entregas_parcialesC")
+        Empresa("VtsParcial", "seguimiento", "mov_embarque", "tblconceptostk", "lista", "fecha_cliente", "log_entregas_parciales")
         Ejecuta("INSERT INTO admClientes (CIDCLIENTEPROVEEDOR, CCODIGOCLIENTE, CRAZONSOCIAL, CESTATUS) VALUES (1, 'C001', 'Cliente A', 1)")
         Ejecuta("INSERT INTO admUnidadesMedidaPeso (CIDUNIDAD, CNOMBREUNIDAD) VALUES (1, 'PIEZA')")
         Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE) VALUES (1, 'P01', 'Producto 1', 1)")
@@ -116,10 +60,11 @@ Public Class SalesDocumentsTests
         Assert.Equal(1, partidas.RowCount)
         Assert.Equal("P01", CStr(partidas.Rows(0).Cells("codigoD").Value))
     End Sub
+
     ' M31004 "Remisión": with no closed shipment waiting, FrmVts07 opens for remissions and says so.
     <Fact>
     Public Sub Remision_SinEmbarquesLoAvisa()
-        Empresa("VtsRemision", "doc_embarqueC", "mov_embarqueC", "cat_unidadesC")
+        Empresa("VtsRemision", "doc_embarque", "mov_embarque", "cat_unidades")
         Embarque(9, 0, 303)
         Odb.GetField("tipoMovimiento").SetValue(Nothing, "Remisiones")
         Dim f As New FrmVts07()

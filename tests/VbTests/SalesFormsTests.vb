@@ -4,56 +4,13 @@ Imports COMERCIAL
 ' Sales jobs of 001 against the SQL Server stand-in (SQLSERVER_INSTANCE), on a company database of
 ' the host system ("LORLEREL I COMERCIAL"), each form opened as the program opens it.
 Public Class SalesFormsTests
-    Private Shared ReadOnly Instancia As String = If(Environment.GetEnvironmentVariable("SQLSERVER_INSTANCE"), "127.0.0.1,14330")
-    Private Shared ReadOnly Odb As Type = GetType(FrmVts02).Assembly.GetType("COMERCIAL.OdbConnection")
-
+    ' The company with the tables of orders, shipments and units.
     Private Shared Function Empresa(ByVal prefijo As String) As String
-        Dim nombre As String = prefijo & "_" & Guid.NewGuid().ToString("N").Substring(0, 8)
-        Using cn As New SqlConnection("Data Source=" & Instancia & ";Initial Catalog=master;User Id=sa;Password=Prueba.01")
-            cn.Open()
-            Using cmd As New SqlCommand("CREATE DATABASE " & nombre, cn)
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
-        Odb.GetField("sInstancia").SetValue(Nothing, Instancia)
-        Odb.GetField("sUsuario").SetValue(Nothing, "sa")
-        Odb.GetField("sPassword").SetValue(Nothing, "Prueba.01")
-        Odb.GetField("sTipoSistema").SetValue(Nothing, "LORLEREL I COMERCIAL")
-        Odb.GetMethod("CreaConnection").Invoke(Nothing, {nombre, "LORLEREL I COMERCIAL"})
-        For Each tabla As String In {"seguimientoC", "mov_embarqueC", "cat_unidadesC", "tblconceptostkC"}
-            Ejecuta(New System.Resources.ResourceManager("COMERCIAL.Resources", Odb.Assembly).GetString(tabla))
-        Next
-        Return nombre
-    End Function
-
-    Private Shared Function Conexion() As String
-        Return "Data Source=" & Instancia & ";Initial Catalog=" & CStr(Odb.GetField("ruta").GetValue(Nothing)) & ";User Id=sa;Password=Prueba.01"
-    End Function
-
-    Private Shared Sub Ejecuta(ByVal sql As String)
-        Using cn As New SqlConnection(Conexion())
-            cn.Open()
-            Using cmd As New SqlCommand(sql, cn)
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
-    End Sub
-
-    Private Shared Function Valor(ByVal sql As String) As Object
-        Using cn As New SqlConnection(Conexion())
-            cn.Open()
-            Using cmd As New SqlCommand(sql, cn)
-                Return cmd.ExecuteScalar()
-            End Using
-        End Using
+        Return Prueba.Empresa(prefijo, "seguimiento", "mov_embarque", "cat_unidades", "tblconceptostk")
     End Function
 
     Private Shared Function Rejilla(ByVal f As Form) As DataGridView
         Return CType(f.Controls.Find("dgvPedidos", True)(0), DataGridView)
-    End Function
-
-    Private Shared Function Boton(ByVal f As Form, ByVal nombre As String) As ToolStripItem
-        Return CType(f.Controls.Find("ToolStrip1", True)(0), ToolStrip).Items(nombre)
     End Function
 
     Private Shared Sub Pedido(ByVal id As Integer, ByVal folio As Integer, ByVal cliente As String)

@@ -5,100 +5,12 @@ Imports COMERCIAL
 ' the order release, the customer price list) against the SQL Server stand-in (SQLSERVER_INSTANCE),
 ' on a company database of the host system, each form opened as FrmPrincipal's menu handler opens it.
 Public Class SalesJobsTests
-    Private Shared ReadOnly Instancia As String = If(Environment.GetEnvironmentVariable("SQLSERVER_INSTANCE"), "127.0.0.1,14330")
-    Private Shared ReadOnly Odb As Type = GetType(FrmVts03).Assembly.GetType("COMERCIAL.OdbConnection")
-
+    ' The company with the tables given and the host's settings of decimals for quantities, prices,
+    ' exchange rates and costs.
     Private Shared Sub Empresa(ByVal prefijo As String, ParamArray tablas As String())
-        Dim nombre As String = prefijo & "_" & Guid.NewGuid().ToString("N").Substring(0, 8)
-        Using cn As New SqlConnection("Data Source=" & Instancia & ";Initial Catalog=master;User Id=sa;Password=Prueba.01")
-            cn.Open()
-            Using cmd As New SqlCommand("CREATE DATABASE " & nombre, cn)
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
-        Odb.GetField("sInstancia").SetValue(Nothing, Instancia)
-        Odb.GetField("sUsuario").SetValue(Nothing, "sa")
-        Odb.GetField("sPassword").SetValue(Nothing, "Prueba.01")
-        Odb.GetField("sTipoSistema").SetValue(Nothing, "LORLEREL I COMERCIAL")
-        Odb.GetMethod("CreaConnection").Invoke(Nothing, {nombre, "LORLEREL I COMERCIAL"})
-        For Each tabla As String In tablas
-            Ejecuta(New System.Resources.ResourceManager("COMERCIAL.Resources", Odb.Assembly).GetString(tabla))
-        Next
-        Principal().PRutaEmpresa = nombre
+        Prueba.Empresa(prefijo, tablas)
         Ejecuta("INSERT INTO admParametros (CDECIMALESUNIDADES, CDECIMALESPRECIOVENTA, CDECIMALESTIPOSCAMBIO, CDECIMALESCOSTOS) VALUES (2, 2, 4, 2)")
     End Sub
-
-    ' The main window the program runs (My.Forms' default instance): the forms read the company from it.
-    Private Shared Function Principal() As FrmPrincipal
-        Dim todas As Reflection.BindingFlags = Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static Or Reflection.BindingFlags.Instance
-        Dim formas As Object = Odb.Assembly.GetType("My.MyProject").GetProperty("Forms", todas).GetValue(Nothing)
-        Return CType(formas.GetType.GetProperty("FrmPrincipal", todas).GetValue(formas), FrmPrincipal)
-    End Function
-
-    Private Shared Function Conexion() As String
-        Return "Data Source=" & Instancia & ";Initial Catalog=" & CStr(Odb.GetField("ruta").GetValue(Nothing)) & ";User Id=sa;Password=Prueba.01"
-    End Function
-
-    Private Shared Sub Ejecuta(ByVal sql As String)
-        Using cn As New SqlConnection(Conexion())
-            cn.Open()
-            Using cmd As New SqlCommand(sql, cn)
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
-    End Sub
-
-    Private Shared Function Valor(ByVal sql As String) As Object
-        Using cn As New SqlConnection(Conexion())
-            cn.Open()
-            Using cmd As New SqlCommand(sql, cn)
-                Return cmd.ExecuteScalar()
-            End Using
-        End Using
-    End Function
-
-    ' Lets the form's background workers finish: their completion runs on this thread.
-    Private Shared Sub Espera(ByVal listo As Func(Of Boolean))
-        Dim limite As Date = Now.AddSeconds(30)
-        Do Until listo() OrElse Now > limite
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Loop
-        Application.DoEvents()
-    End Sub
-
-    Private Shared Function Control(Of T As Control)(ByVal f As Form, ByVal nombre As String) As T
-        Return CType(f.Controls.Find(nombre, True)(0), T)
-    End Function
-
-    Private Shared Function Boton(ByVal f As Form, ByVal nombre As String) As ToolStripItem
-        For Each barra As ToolStrip In AllControls(f).OfType(Of ToolStrip)()
-            Dim hallado As ToolStripItem = Boton(barra.Items, nombre)
-            If hallado IsNot Nothing Then Return hallado
-        Next
-        Return Nothing
-    End Function
-
-    ' An item of the bar or of one of its drop-down menus.
-    Private Shared Function Boton(ByVal items As ToolStripItemCollection, ByVal nombre As String) As ToolStripItem
-        For Each item As ToolStripItem In items
-            If item.Name = nombre Then Return item
-            If TypeOf item Is ToolStripDropDownItem Then
-                Dim hallado As ToolStripItem = Boton(CType(item, ToolStripDropDownItem).DropDownItems, nombre)
-                If hallado IsNot Nothing Then Return hallado
-            End If
-        Next
-        Return Nothing
-    End Function
-
-    Private Shared Function AllControls(ByVal c As Control) As IEnumerable(Of Control)
-        Dim todos As New List(Of Control)
-        For Each hijo As Control In c.Controls
-            todos.Add(hijo)
-            todos.AddRange(AllControls(hijo))
-        Next
-        Return todos
-    End Function
 
     ' Picks the row of the given code in the F3 search (FrmGen002_Busquedas, shown modally by the
     ' form), as Enter does; a search that never lists it (or Nothing) is closed, as Esc
@@ -160,7 +72,7 @@ Public Class SalesJobsTests
     ' saved, is logged for the order with its quantity and date.
     <Fact>
     Public Sub EnviosParciales_GuardaLaEntregaParcial()
-        Empresa("VtsEntrega", "seguimientoC", "seguimientologC", "mov_embarqueC", "tblconceptostkC", "listaC", "fecha_clienteC", "log_entregas_parcialesC", "tblconfiguraciontkC", "tbl00002tkC")
+        Empresa("VtsEntrega", "seguimiento", "seguimientolog", "mov_embarque", "tblconceptostk", "lista", "fecha_cliente", "log_entregas_parciales", "tblconfiguraciontk", "tbl00002tk")
         PedidoAbierto()
         Dim f As FrmVts03 = EnviosParciales(1)
         Assert.Equal("4.000", Control(Of TextBox)(f, "txtDCantSur").Text)
@@ -175,7 +87,7 @@ Public Class SalesJobsTests
     ' of adjustment is saved in the list.
     <Fact>
     Public Sub ListaDePrecios_GuardaElProductoAgregadoAlCliente()
-        Empresa("VtsLista", "lista_v2C", "log_precios_v2C", "tbl00002tkC", "tblconceptostkC")
+        Empresa("VtsLista", "lista_v2", "log_precios_v2", "tbl00002tk", "tblconceptostk")
         Ejecuta("INSERT INTO admClientes (CIDCLIENTEPROVEEDOR, CCODIGOCLIENTE, CRAZONSOCIAL, CTIPOCLIENTE, CESTATUS) VALUES (1, 'C001', 'Cliente A', 1, 1)")
         Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CTIPOPRODUCTO, CPRECIO1, CIMPORTEEXTRA1) VALUES (1, 'P01', 'Producto 1', 1, 1, 50, 12)")
         Dim f As New FrmVts05()

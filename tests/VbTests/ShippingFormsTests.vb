@@ -6,56 +6,10 @@ Imports COMERCIAL
 ' Server stand-in (SQLSERVER_INSTANCE), on a company database of the host system, each form opened as
 ' the program opens it.
 Public Class ShippingFormsTests
-    Private Shared ReadOnly Instancia As String = If(Environment.GetEnvironmentVariable("SQLSERVER_INSTANCE"), "127.0.0.1,14330")
-    Private Shared ReadOnly Odb As Type = GetType(FrmEmb01).Assembly.GetType("COMERCIAL.OdbConnection")
-
+    ' The company with the tables of orders, shipments, units, settings and lots.
     Private Shared Sub Empresa(ByVal prefijo As String)
-        Dim nombre As String = prefijo & "_" & Guid.NewGuid().ToString("N").Substring(0, 8)
-        Using cn As New SqlConnection("Data Source=" & Instancia & ";Initial Catalog=master;User Id=sa;Password=Prueba.01")
-            cn.Open()
-            Using cmd As New SqlCommand("CREATE DATABASE " & nombre, cn)
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
-        Odb.GetField("sInstancia").SetValue(Nothing, Instancia)
-        Odb.GetField("sUsuario").SetValue(Nothing, "sa")
-        Odb.GetField("sPassword").SetValue(Nothing, "Prueba.01")
-        Odb.GetField("sTipoSistema").SetValue(Nothing, "LORLEREL I COMERCIAL")
-        Odb.GetMethod("CreaConnection").Invoke(Nothing, {nombre, "LORLEREL I COMERCIAL"})
-        For Each tabla As String In {"seguimientoC", "mov_embarqueC", "doc_embarqueC", "cat_unidadesC", "tblconceptostkC", "tblconfiguraciontkC", "acumuladolotestkC"}
-            Ejecuta(New System.Resources.ResourceManager("COMERCIAL.Resources", Odb.Assembly).GetString(tabla))
-        Next
+        Prueba.Empresa(prefijo, "seguimiento", "mov_embarque", "doc_embarque", "cat_unidades", "tblconceptostk", "tblconfiguraciontk", "acumuladolotestk")
     End Sub
-
-    Private Shared Function Conexion() As String
-        Return "Data Source=" & Instancia & ";Initial Catalog=" & CStr(Odb.GetField("ruta").GetValue(Nothing)) & ";User Id=sa;Password=Prueba.01"
-    End Function
-
-    Private Shared Sub Ejecuta(ByVal sql As String)
-        Using cn As New SqlConnection(Conexion())
-            cn.Open()
-            Using cmd As New SqlCommand(sql, cn)
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
-    End Sub
-
-    Private Shared Function Valor(ByVal sql As String) As Object
-        Using cn As New SqlConnection(Conexion())
-            cn.Open()
-            Using cmd As New SqlCommand(sql, cn)
-                Return cmd.ExecuteScalar()
-            End Using
-        End Using
-    End Function
-
-    Private Shared Function Campo(Of T As Control)(ByVal f As Form, ByVal nombre As String) As T
-        Return CType(f.Controls.Find(nombre, True)(0), T)
-    End Function
-
-    Private Shared Function Boton(ByVal f As Form, ByVal nombre As String) As ToolStripItem
-        Return Campo(Of ToolStrip)(f, "ToolStrip1").Items(nombre)
-    End Function
 
     ' The settings the shipping sheet reads when it opens: unit decimals, the order filter (row 44) and
     ' the last shipping folio (row 19), here 41.
@@ -76,7 +30,7 @@ Public Class ShippingFormsTests
         Dim f As New FrmEmb01()
         f.Show()
         Dim limite As Date = Date.Now.AddSeconds(30)
-        Do While Campo(Of TextBox)(f, "txtFolio").Text = "" AndAlso Date.Now < limite
+        Do While Control(Of TextBox)(f, "txtFolio").Text = "" AndAlso Date.Now < limite
             Application.DoEvents()
             Threading.Thread.Sleep(20)
         Loop
@@ -92,10 +46,10 @@ Public Class ShippingFormsTests
         Pedido(1, 301, "Cliente A", 5)
         Pedido(2, 302, "Cliente B", 0)
         Dim f As FrmEmb01 = HojaAbierta()
-        Dim pedidos As DataGridView = Campo(Of DataGridView)(f, "dgvDocumento")
+        Dim pedidos As DataGridView = Control(Of DataGridView)(f, "dgvDocumento")
         Assert.Equal(1, pedidos.RowCount)
         Assert.Equal(301, CInt(pedidos.Rows(0).Cells("Column1").Value))
-        Assert.Equal("42", Campo(Of TextBox)(f, "txtFolio").Text)
+        Assert.Equal("42", Control(Of TextBox)(f, "txtFolio").Text)
         Assert.Equal(42, CInt(Valor("SELECT valor FROM tblconfiguraciontk WHERE ident=19 AND ctipodoc=1000")))
         f.Close()
         Assert.Equal(41, CInt(Valor("SELECT valor FROM tblconfiguraciontk WHERE ident=19 AND ctipodoc=1000")))
@@ -108,7 +62,7 @@ Public Class ShippingFormsTests
         Configuracion()
         Dim primera As FrmEmb01 = HojaAbierta()
         Dim segunda As FrmEmb01 = HojaAbierta()
-        Assert.Equal("43", Campo(Of TextBox)(segunda, "txtFolio").Text)
+        Assert.Equal("43", Control(Of TextBox)(segunda, "txtFolio").Text)
         primera.Close()
         Assert.Equal(43, CInt(Valor("SELECT valor FROM tblconfiguraciontk WHERE ident=19 AND ctipodoc=1000")))
         segunda.Close()
@@ -126,9 +80,9 @@ Public Class ShippingFormsTests
         Boton(f, "tstNuevo").PerformClick()
         Dim agregar As ToolStripItem = Boton(f, "tstAgregar")
         Assert.True(agregar.Enabled)
-        Campo(Of TextBox)(f, "txtCantidad").Text = "5"
+        Control(Of TextBox)(f, "txtCantidad").Text = "5"
         Assert.Throws(Of UnauthorizedAccessException)(Sub() agregar.PerformClick())
-        Assert.Equal(0, Campo(Of DataGridView)(f, "dgvEmbarques").RowCount)
+        Assert.Equal(0, Control(Of DataGridView)(f, "dgvEmbarques").RowCount)
         f.Close()
     End Sub
 
@@ -139,9 +93,9 @@ Public Class ShippingFormsTests
         Configuracion()
         Dim f As FrmEmb01 = HojaAbierta()
         Boton(f, "tstNuevo").PerformClick()
-        Campo(Of TextBox)(f, "TxtElabora").Text = "JUAN"
+        Control(Of TextBox)(f, "TxtElabora").Text = "JUAN"
         Boton(f, "tstaceptar").PerformClick()
-        Assert.Equal("Faltan datos obligatorios", Campo(Of Label)(f, "LblInfo").Text)
+        Assert.Equal("Faltan datos obligatorios", Control(Of Label)(f, "LblInfo").Text)
         Assert.Equal(0, CInt(Valor("SELECT COUNT(*) FROM doc_embarque")))
         f.Close()
     End Sub
@@ -155,14 +109,14 @@ Public Class ShippingFormsTests
         Ejecuta("INSERT INTO cat_unidades (unidad, Nombre, Placas, Nocircula, Estado) VALUES (7, 'TORTON', 'ABC123', 3, 1)")
         Ejecuta("INSERT INTO cat_unidades (unidad, Nombre, Placas, Nocircula, Estado) VALUES (8, 'RABON', 'XYZ789', 2, 2)")
         Dim f As FrmEmb01 = HojaAbierta()
-        Dim codigo As TextBox = Campo(Of TextBox)(f, "TxtCodUni")
+        Dim codigo As TextBox = Control(Of TextBox)(f, "TxtCodUni")
         Dim teclaArriba As MethodInfo = GetType(Control).GetMethod("OnKeyUp", BindingFlags.Instance Or BindingFlags.NonPublic)
         codigo.Text = "7"
         teclaArriba.Invoke(codigo, {New KeyEventArgs(Keys.Enter)})
-        Assert.Equal("TORTON", Campo(Of TextBox)(f, "txtNomUni").Text)
+        Assert.Equal("TORTON", Control(Of TextBox)(f, "txtNomUni").Text)
         codigo.Text = "8"
         teclaArriba.Invoke(codigo, {New KeyEventArgs(Keys.Enter)})
-        Assert.Equal("", Campo(Of TextBox)(f, "txtNomUni").Text)
+        Assert.Equal("", Control(Of TextBox)(f, "txtNomUni").Text)
         f.Close()
     End Sub
 
@@ -175,10 +129,10 @@ Public Class ShippingFormsTests
         Ejecuta("INSERT INTO cat_unidades (unidad, Nombre, Placas, Nocircula, Estado) VALUES (9, 'PIPA', 'JKL456', 5, 1)")
         Using f As New FrmEmb03()
             f.Show()
-            Dim lista As DataGridView = Campo(Of DataGridView)(f, "dgvTransportes")
+            Dim lista As DataGridView = Control(Of DataGridView)(f, "dgvTransportes")
             lista.CurrentCell = lista.Rows(1).Cells("nombre")
-            Assert.Equal("PIPA", Campo(Of TextBox)(f, "txtTrans").Text)
-            Campo(Of TextBox)(f, "txtTrans").Text = "RABON"
+            Assert.Equal("PIPA", Control(Of TextBox)(f, "txtTrans").Text)
+            Control(Of TextBox)(f, "txtTrans").Text = "RABON"
             Boton(f, "TstEmbarque").PerformClick()
             Assert.Equal("RABON", CStr(Valor("SELECT Nombre FROM cat_unidades WHERE unidad=9")))
             Assert.Equal("TORTON", CStr(Valor("SELECT Nombre FROM cat_unidades WHERE unidad=7")))

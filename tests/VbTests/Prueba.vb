@@ -1,0 +1,340 @@
+Imports System.Data.SqlClient
+Imports System.Reflection
+
+''' <summary>
+''' What the test classes share: a fresh company database on the SQL Server stand-in
+''' (SQLSERVER_INSTANCE) with the program pointed at it, its rows, the main window and its menu,
+''' and the controls, toolbars and message boxes of the forms the program opens. The tests run one
+''' at a time (-parallel none), so the company of the running test is kept here.
+''' </summary>
+Friend Module Prueba
+    ' The SQL Server stand-in of the run.
+    Friend ReadOnly Instancia As String = If(Environment.GetEnvironmentVariable("SQLSERVER_INSTANCE"), "127.0.0.1,14330")
+    ' The program under test.
+    Friend ReadOnly Programa As Assembly = GetType(COMERCIAL.FrmPrincipal).Assembly
+    ' The program's connection module (OdbConnection, a Friend module): server, user, company, decimals.
+    Friend ReadOnly Odb As Type = Programa.GetType("COMERCIAL.OdbConnection")
+    ' The members a form keeps to itself.
+    Friend Const Privado As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+    ' The company database that the last Empresa made.
+    Friend Base As String
+
+    ' Makes the company database prefijo_xxxxxxxx with the program's own tables (My.Resources.<tabla>C),
+    ' points the program's connection and FrmPrincipal at it as the company choice does; returns its name.
+    Friend Function Empresa(ByVal prefijo As String, ByVal ParamArray tablas() As String) As String
+        Base = prefijo & "_" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        EjecutaEn("master", "CREATE DATABASE [" & Base & "]")
+        Odb.GetField("sInstancia").SetValue(Nothing, Instancia)
+        Odb.GetField("sUsuario").SetValue(Nothing, "sa")
+        Odb.GetField("sPassword").SetValue(Nothing, "Prueba.01")
+        Odb.GetField("sTipoSistema").SetValue(Nothing, "LORLEREL I COMERCIAL")
+        Odb.GetMethod("CreaConnection").Invoke(Nothing, {Base, "LORLEREL I COMERCIAL"})
+        Principal().PRutaEmpresa = Base
+        For Each tabla As String In tablas
+            Ejecuta(Script(tabla & "C"))
+        Next
+        Return Base
+    End Function
+
+    ' The company's decimals for quantities (and for costs when given), as FrmGen08 keeps them.
+    Friend Sub Decimales(ByVal unidades As Integer, Optional ByVal costos As Integer = -1)
+        Odb.GetField("iDecimalesUnidades").SetValue(Nothing, unidades)
+        If costos >= 0 Then Odb.GetField("iDecimalesCostos").SetValue(Nothing, costos)
+    End Sub
+
+    ' The program's own SQL script of that name (My.Resources).
+    Friend Function Script(ByVal nombre As String) As String
+        Return New Resources.ResourceManager("COMERCIAL.Resources", Programa) With {.IgnoreCase = True}.GetString(nombre)
+    End Function
+
+    ' The connection string of the database (the company by default).
+    Friend Function Conexion(Optional ByVal bd As String = Nothing) As String
+        Return "Data Source=" & Instancia & ";Initial Catalog=" & If(bd, Base) & ";User Id=sa;Password=Prueba.01"
+    End Function
+
+    ' Runs the statements on that database.
+    Friend Sub EjecutaEn(ByVal bd As String, ByVal ParamArray sql() As String)
+        Using cn As New SqlConnection(Conexion(bd))
+            cn.Open()
+            For Each s As String In sql
+                Using cmd As New SqlCommand(s, cn)
+                    cmd.ExecuteNonQuery()
+                End Using
+            Next
+        End Using
+    End Sub
+
+    ' Runs the statements on the company.
+    Friend Sub Ejecuta(ByVal ParamArray sql() As String)
+        EjecutaEn(Base, sql)
+    End Sub
+
+    ' The first column of the first row of the query on the company (Nothing when there is none).
+    Friend Function Valor(ByVal sql As String) As Object
+        Using cn As New SqlConnection(Conexion())
+            cn.Open()
+            Using cmd As New SqlCommand(sql, cn)
+                Return cmd.ExecuteScalar()
+            End Using
+        End Using
+    End Function
+
+    ' The rows of the query on the company.
+    Friend Function Consulta(ByVal sql As String) As System.Data.DataTable
+        Dim tabla As New System.Data.DataTable
+        Using da As New SqlDataAdapter(sql, Conexion())
+            da.Fill(tabla)
+        End Using
+        Return tabla
+    End Function
+
+    ' The main window the program runs: My.Forms' default instance, that the forms read the company from.
+    Friend Function Principal() As COMERCIAL.FrmPrincipal
+        Dim todas As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static Or BindingFlags.Instance
+        Dim formas As Object = Programa.GetType("My.MyProject").GetProperty("Forms", todas).GetValue(Nothing)
+        Return CType(formas.GetType.GetProperty("FrmPrincipal", todas).GetValue(formas), COMERCIAL.FrmPrincipal)
+    End Function
+
+    ' A new form of the program of that name (COMERCIAL.<nombre>).
+    Friend Function NuevaForma(ByVal nombre As String) As Form
+        Return CType(Activator.CreateInstance(Programa.GetType("COMERCIAL." & nombre)), Form)
+    End Function
+
+    ' The control of that name on the form or inside it, else its designer field; Nothing when it has none.
+    Friend Function Busca(ByVal padre As Control, ByVal nombre As String) As Control
+        Dim hallados As Control() = padre.Controls.Find(nombre, True)
+        If hallados.Length > 0 Then Return hallados(0)
+        Dim campo As PropertyInfo = padre.GetType.GetProperty(nombre, BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance)
+        Return If(campo Is Nothing, Nothing, TryCast(campo.GetValue(padre), Control))
+    End Function
+
+    ' The control of that name, as its type.
+    Friend Function Busca(Of T As Control)(ByVal padre As Control, ByVal nombre As String) As T
+        Return CType(Busca(padre, nombre), T)
+    End Function
+
+    ' The form's control of that name, as its type.
+    Friend Function Control(Of T As Control)(ByVal f As Control, ByVal nombre As String) As T
+        Return Busca(Of T)(f, nombre)
+    End Function
+
+    ' Types the text into the control of that name.
+    Friend Sub Escribe(ByVal f As Control, ByVal nombre As String, ByVal texto As String)
+        Busca(f, nombre).Text = texto
+    End Sub
+
+    ' Every control of that type inside padre, at any depth.
+    Friend Function Todos(Of T As Control)(ByVal padre As Control) As List(Of T)
+        Dim lista As New List(Of T)
+        For Each c As Control In padre.Controls
+            If TypeOf c Is T Then lista.Add(CType(c, T))
+            lista.AddRange(Todos(Of T)(c))
+        Next
+        Return lista
+    End Function
+
+    ' The menu item of that name among the items or their drop-downs, at any depth; Nothing when none.
+    Friend Function Opcion(ByVal items As ToolStripItemCollection, ByVal nombre As String) As ToolStripItem
+        For Each it As ToolStripItem In items
+            If it.Name = nombre Then Return it
+            Dim menu As ToolStripDropDownItem = TryCast(it, ToolStripDropDownItem)
+            If menu IsNot Nothing Then
+                Dim hallado As ToolStripItem = Opcion(menu.DropDownItems, nombre)
+                If hallado IsNot Nothing Then Return hallado
+            End If
+        Next
+        Return Nothing
+    End Function
+
+    ' The item of that name on any tool strip of the form (or its drop-downs), else its designer field; Nothing when none.
+    Friend Function Boton(ByVal f As Control, ByVal nombre As String) As ToolStripItem
+        For Each barra As ToolStrip In Todos(Of ToolStrip)(f)
+            Dim hallado As ToolStripItem = Opcion(barra.Items, nombre)
+            If hallado IsNot Nothing Then Return hallado
+        Next
+        Dim campo As PropertyInfo = f.GetType.GetProperty(nombre, BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.IgnoreCase)
+        Return If(campo Is Nothing, Nothing, TryCast(campo.GetValue(f), ToolStripItem))
+    End Function
+
+    ' Clicks the toolbar item, else the button, of that name; fails when the form has neither.
+    Friend Sub Clic(ByVal f As Control, ByVal nombre As String)
+        Dim item As ToolStripItem = Boton(f, nombre)
+        If item IsNot Nothing Then
+            item.PerformClick()
+        ElseIf TypeOf Busca(f, nombre) Is Button Then
+            Busca(Of Button)(f, nombre).PerformClick()
+        Else
+            Throw New ArgumentException(nombre & " is not on " & f.Name)
+        End If
+    End Sub
+
+    ' Clicks it as Clic does, then lets the form handle what the click started.
+    Friend Sub Pulsa(ByVal f As Control, ByVal nombre As String)
+        Clic(f, nombre)
+        Application.DoEvents()
+    End Sub
+
+    ' Calls the form's own method of that name (public or not, of its class or a base class).
+    Friend Function Llama(ByVal f As Form, ByVal metodo As String, ByVal ParamArray args() As Object) As Object
+        Dim tipo As Type = f.GetType()
+        While tipo.GetMethod(metodo, BindingFlags.Public Or Privado) Is Nothing
+            tipo = tipo.BaseType
+        End While
+        Return tipo.GetMethod(metodo, BindingFlags.Public Or Privado).Invoke(f, args)
+    End Function
+
+    ' The first sheet of the workbook that the Excel stand-in wrote last (when the program made Excel visible) since desde.
+    Friend Function LibroEscrito(ByVal desde As DateTime) As Microsoft.Office.Interop.Excel.Worksheet
+        Dim libro = IO.Directory.GetFiles(IO.Path.GetTempPath(), "Libro*.xlsx").Where(Function(a) IO.File.GetLastWriteTime(a) >= desde).OrderByDescending(Function(a) IO.File.GetLastWriteTime(a)).First()
+        Return CType(New Microsoft.Office.Interop.Excel.Application().Workbooks.Open(libro).Worksheets(1), Microsoft.Office.Interop.Excel.Worksheet)
+    End Function
+
+    ' The cell's value as text.
+    Friend Function Celda(ByVal grid As DataGridView, ByVal fila As Integer, ByVal columna As Object) As String
+        Return Convert.ToString(grid.Rows(fila).Cells(columna).Value)
+    End Function
+
+    ' Runs the message loop until listo holds or the time limit passes, as the user waits for the form's workers.
+    Friend Sub Espera(ByVal listo As Func(Of Boolean), Optional ByVal segundos As Integer = 30)
+        Dim limite As Date = Now.AddSeconds(segundos)
+        Threading.Thread.Sleep(100)
+        Do Until listo() OrElse Now > limite
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+        Application.DoEvents()
+    End Sub
+
+    ' The visible open form of that name (any case); Nothing when none.
+    Friend Function Abierta(ByVal nombre As String) As Form
+        Return Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) String.Equals(f.Name, nombre, StringComparison.OrdinalIgnoreCase) AndAlso f.Visible)
+    End Function
+
+    ' The text of a message box or error dialog.
+    Friend Function TextoDe(ByVal caja As Form) As String
+        Dim campo As FieldInfo = caja.GetType.GetField("msgbox_text", Privado)
+        Return If(campo IsNot Nothing, CStr(campo.GetValue(caja)), caja.Text)
+    End Function
+
+    ' Whether the form is a message box or the error dialog of an unhandled exception.
+    Friend Function EsMensaje(ByVal f As Form) As Boolean
+        Return f.GetType.Name = "MessageBoxForm" OrElse f.GetType.Name = "ThreadExceptionDialog"
+    End Function
+
+    ' Closes the first open message box or error dialog with the answer given, keeping its text; whether there was one.
+    Friend Function CierraMensajes(ByVal mensajes As List(Of String), Optional ByVal respuesta As DialogResult = DialogResult.None) As Boolean
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If EsMensaje(f) Then
+                mensajes.Add(TextoDe(f))
+                If respuesta <> DialogResult.None Then f.DialogResult = respuesta
+                f.Close()
+                Return True
+            End If
+        Next
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' Clicks the main window's menu item (shown and enabled, as the company's settings show it) and
+    ''' runs accion on the form its handler opens, then closes that form; returns the form's type.
+    ''' A message box is closed with respuesta; unless the test passes mensajes to keep them, it fails it.
+    ''' </summary>
+    Friend Function DesdeMenu(ByVal item As String, ByVal accion As Action(Of Form), Optional ByVal mensajes As List(Of String) = Nothing, Optional ByVal respuesta As DialogResult = DialogResult.OK) As Type
+        Dim abierto As Type = Nothing
+        Dim fallo As Exception = Nothing
+        Dim menu As ToolStripItem = Opcion(Control(Of MenuStrip)(Principal(), "tsmPrincipal").Items, item)
+        Dim padre As ToolStripItem = menu
+        While padre IsNot Nothing
+            padre.Visible = True
+            padre.Enabled = True
+            padre = padre.OwnerItem
+        End While
+        ' Forms left open by earlier tests are not the form: only one that the click opens is.
+        Dim antes As New List(Of Form)(Application.OpenForms.Cast(Of Form))
+        Dim esperados As Boolean = mensajes IsNot Nothing
+        If mensajes Is Nothing Then mensajes = New List(Of String)
+        ' A message box holds the run under Xvfb: each one is read and closed with the answer given.
+        Using vigia As New Timer With {.Interval = 200}
+            AddHandler vigia.Tick, Sub()
+                                       For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+                                           If f.GetType.Name = "MessageBoxForm" Then
+                                               mensajes.Add(TextoDe(f))
+                                               f.DialogResult = respuesta
+                                               f.Close()
+                                           End If
+                                       Next
+                                   End Sub
+            vigia.Start()
+            Using reloj As New Timer With {.Interval = 50}
+                AddHandler reloj.Tick, Sub()
+                                           For Each f As Form In Application.OpenForms
+                                               If Not antes.Contains(f) AndAlso f.Visible Then
+                                                   reloj.Stop()
+                                                   abierto = f.GetType
+                                                   Try
+                                                       accion(f)
+                                                   Catch ex As Exception
+                                                       fallo = ex
+                                                   End Try
+                                                   f.Close()
+                                                   Exit For
+                                               End If
+                                           Next
+                                       End Sub
+                reloj.Start()
+                menu.PerformClick()
+                reloj.Stop()
+            End Using
+            vigia.Stop()
+        End Using
+        If Not esperados AndAlso mensajes.Count > 0 Then Throw New Exception("Mensaje: " & String.Join(" | ", mensajes))
+        If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
+        Return abierto
+    End Function
+
+    ''' <summary>
+    ''' Runs a menu handler of FrmPrincipal (which opens its form modally); once the form named shows
+    ''' (at once when no name is given), the steps run one a tick until each returns True, within a
+    ''' time limit, and the modal forms are closed. Message boxes are closed and their texts returned.
+    ''' </summary>
+    Friend Function Menu(ByVal manejador As String, ByVal nombreForma As String, ByVal ParamArray pasos() As Func(Of Form, Boolean)) As List(Of String)
+        Dim mensajes As New List(Of String)
+        Dim ventana As Form = Principal()
+        Dim ancla As New Control
+        ancla.CreateControl()
+        Dim reloj As New Timer With {.Interval = 300}
+        Dim pendiente = False, indice = 0
+        Dim limite = DateTime.Now.AddSeconds(60)
+        AddHandler reloj.Tick,
+            Sub()
+                If CierraMensajes(mensajes) OrElse pendiente Then Return
+                pendiente = True
+                ancla.BeginInvoke(New Action(
+                    Sub()
+                        pendiente = False
+                        Dim forma = If(nombreForma Is Nothing, Nothing, Abierta(nombreForma))
+                        Dim fin = DateTime.Now > limite
+                        If Not fin AndAlso (forma IsNot Nothing OrElse nombreForma Is Nothing) Then
+                            If pasos(indice)(forma) Then indice += 1
+                            fin = indice >= pasos.Length
+                        End If
+                        If fin Then
+                            reloj.Stop()
+                            For Each f As Form In Application.OpenForms.Cast(Of Form).Reverse().ToList()
+                                If f.Modal Then f.Close()
+                            Next
+                        End If
+                    End Sub))
+            End Sub
+        reloj.Start()
+        ventana.GetType().GetMethod(manejador, Privado).Invoke(ventana, {ventana, EventArgs.Empty})
+        reloj.Stop()
+        ancla.Dispose()
+        Return mensajes
+    End Function
+
+    ' Menu with one step that finds its form itself.
+    Friend Function Menu(ByVal manejador As String, ByVal paso As Func(Of Boolean)) As List(Of String)
+        Return Menu(manejador, Nothing, Function(f) paso())
+    End Function
+End Module
