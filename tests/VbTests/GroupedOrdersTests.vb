@@ -7,51 +7,11 @@
 ''' in the company database. Runs under Xvfb.
 ''' </summary>
 Public Class GroupedOrdersTests
-    Private ReadOnly ing As New EngineeringFormsTests
-
-    Private Shared Function Campo(ByVal forma As Form, ByVal nombre As String) As Object
-        Dim tipo = forma.GetType()
-        Dim banderas = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance
-        Dim f = tipo.GetField(nombre, banderas)
-        If f IsNot Nothing Then Return f.GetValue(forma)
-        Return tipo.GetProperty(nombre, banderas).GetValue(forma)
-    End Function
-
-    ''' <summary>
-    ''' Closes the message boxes shown while the user's steps run, and keeps their text.
-    ''' </summary>
-    Private Function Cierra() As Timer
-        Dim reloj As New Timer With {.Interval = 200}
-        AddHandler reloj.Tick,
-            Sub()
-                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                    If f.GetType().Name = "MessageBoxForm" Then
-                        Dim c = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                        ing.mensajes.Add(If(c IsNot Nothing, CStr(c.GetValue(f)), f.Text))
-                        f.Close()
-                    End If
-                Next
-            End Sub
-        reloj.Start()
-        Return reloj
-    End Function
-
-    ''' <summary>Runs the message loop until the condition holds or ten seconds pass.</summary>
-    Private Shared Sub Espera(ByVal condicion As Func(Of Boolean))
-        Dim limite = DateTime.Now.AddSeconds(10)
-        While Not condicion() AndAlso DateTime.Now < limite
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        End While
-    End Sub
-
-    Private Sub Pulsa(ByVal forma As Form, ByVal nombre As String)
-        CType(EngineeringFormsTests.Busca(Of ToolStrip)(forma, "tstMenu").Items(nombre), ToolStripButton).PerformClick()
-    End Sub
+    Private ReadOnly mensajes As New List(Of String)
 
     ''' <summary>FRMPLN04's worker has ended its last task (the load ends on Operacion 99).</summary>
     Private Shared Function Cargado(ByVal forma As Form) As Boolean
-        Return CInt(Campo(forma, "Operacion")) = 99
+        Return CInt(Campo(Of Object)(forma, "Operacion")) = 99
     End Function
 
     ''' <summary>
@@ -59,29 +19,29 @@ Public Class GroupedOrdersTests
     ''' Cliente B (30 TAPA), and the settings FRMPLN04 reads when it opens.
     ''' </summary>
     Private Sub DosPedidos()
-        ing.CreaEmpresa("tblconfiguraciontk", "seguimiento", "tbl00005tk", "planea_produccion")
-        ing.Ejecuta("CREATE TABLE MGW10002 (CIDCLIEN01 int, CCODIGOC01 varchar(30))")
-        ing.Ejecuta("CREATE TABLE MGW10005 (CIDPRODU01 int, CCODIGOP01 varchar(30), CNOMBREP01 varchar(60))")
-        ing.Ejecuta("CREATE TABLE MGW10006 (CIDCONCE01 int, CCODIGOC01 varchar(30), CSERIEPO01 varchar(11))")
-        ing.Ejecuta("CREATE TABLE MGW10008 (CIDDOCUM01 int, CIDDOCUM02 int, CFOLIO float, CFECHA datetime, CRAZONSO01 varchar(60))")
-        ing.Ejecuta("CREATE TABLE MGW10010 (CIDMOVIM01 numeric(18,0), CIDDOCUM01 int, CIDDOCUM02 int, CIDPRODU01 int, CUNIDADES float, CFECHAEX01 datetime)")
-        ing.Ejecuta("INSERT INTO MGW10002 VALUES (9, 'STOCK')")
-        ing.Ejecuta("INSERT INTO MGW10005 VALUES (1, 'TAPA', 'Tapa 38 mm'), (2, 'FRASCO', 'Frasco 1 l')")
-        ing.Ejecuta("INSERT INTO MGW10008 VALUES (1, 2, 101, '2026-12-01', 'Cliente A'), (2, 2, 102, '2026-12-02', 'Cliente B')")
-        ing.Ejecuta("INSERT INTO MGW10010 VALUES (11, 1, 2, 1, 100, '2026-12-20'), (12, 1, 2, 2, 50, '2026-12-20'), (21, 2, 2, 1, 30, '2026-12-21')")
-        ing.Ejecuta("INSERT INTO seguimiento (cfolio, ESTADO, tipodoc, serie, partida) VALUES (101, 20, 'P', '', 1), (102, 20, 'P', '', 1)")
+        Empresa("Agr", "tblconfiguraciontk", "seguimiento", "tbl00005tk", "planea_produccion")
+        Ejecuta("CREATE TABLE MGW10002 (CIDCLIEN01 int, CCODIGOC01 varchar(30))")
+        Ejecuta("CREATE TABLE MGW10005 (CIDPRODU01 int, CCODIGOP01 varchar(30), CNOMBREP01 varchar(60))")
+        Ejecuta("CREATE TABLE MGW10006 (CIDCONCE01 int, CCODIGOC01 varchar(30), CSERIEPO01 varchar(11))")
+        Ejecuta("CREATE TABLE MGW10008 (CIDDOCUM01 int, CIDDOCUM02 int, CFOLIO float, CFECHA datetime, CRAZONSO01 varchar(60))")
+        Ejecuta("CREATE TABLE MGW10010 (CIDMOVIM01 numeric(18,0), CIDDOCUM01 int, CIDDOCUM02 int, CIDPRODU01 int, CUNIDADES float, CFECHAEX01 datetime)")
+        Ejecuta("INSERT INTO MGW10002 VALUES (9, 'STOCK')")
+        Ejecuta("INSERT INTO MGW10005 VALUES (1, 'TAPA', 'Tapa 38 mm'), (2, 'FRASCO', 'Frasco 1 l')")
+        Ejecuta("INSERT INTO MGW10008 VALUES (1, 2, 101, '2026-12-01', 'Cliente A'), (2, 2, 102, '2026-12-02', 'Cliente B')")
+        Ejecuta("INSERT INTO MGW10010 VALUES (11, 1, 2, 1, 100, '2026-12-20'), (12, 1, 2, 2, 50, '2026-12-20'), (21, 2, 2, 1, 30, '2026-12-21')")
+        Ejecuta("INSERT INTO seguimiento (cfolio, ESTADO, tipodoc, serie, partida) VALUES (101, 20, 'P', '', 1), (102, 20, 'P', '', 1)")
         ' the line range of the grouping (none), the days to the delivery date and the stock customer
-        ing.Ejecuta("INSERT INTO tblconfiguraciontk (ctipodoc, ident, valor) VALUES (101, 28, 0), (101, 29, 0), (101, 14, 3), (101, 25, 9)")
+        Ejecuta("INSERT INTO tblconfiguraciontk (ctipodoc, ident, valor) VALUES (101, 28, 0), (101, 29, 0), (101, 14, 3), (101, 25, 9)")
     End Sub
 
     ''' <summary>FRMPLN04 opened as M80008 opens it, loaded, with a new grouping of both orders.</summary>
     Private Sub AgrupaLosDosPedidos(ByVal forma As Form)
         Espera(Function() Cargado(forma))
-        Pulsa(forma, "tsbNuevo")
-        Dim pedidos = EngineeringFormsTests.Busca(Of DataGridView)(forma, "dgvPedidos")
+        Clic(forma, "tsbNuevo")
+        Dim pedidos = Busca(Of DataGridView)(forma, "dgvPedidos")
         Assert.Equal(2, pedidos.RowCount)
-        EngineeringFormsTests.Busca(Of CheckBox)(forma, "cbSelectTodos").Checked = True
-        Pulsa(forma, "tsbAgrupar")
+        Busca(Of CheckBox)(forma, "cbSelectTodos").Checked = True
+        Clic(forma, "tsbAgrupar")
     End Sub
 
     ' M80008 "Agrupación de Pedidos Pedido": the lines of the chosen orders become one line a
@@ -90,20 +50,18 @@ Public Class GroupedOrdersTests
     <Fact>
     Public Sub AgrupacionDePedidosJuntaLasPartidasPorProducto()
         DosPedidos()
-        Dim forma = EngineeringFormsTests.NuevaForma("FRMPLN04")
+        Dim forma = NuevaForma("FRMPLN04")
         Dim filas As New List(Of String)
-        ing.Muestra(forma,
+        Muestra(forma,
             Sub()
-                Dim cierre = Cierra()
                 AgrupaLosDosPedidos(forma)
-                For Each fila As DataGridViewRow In EngineeringFormsTests.Busca(Of DataGridView)(forma, "dgvDetallesNP").Rows
+                For Each fila As DataGridViewRow In Busca(Of DataGridView)(forma, "dgvDetallesNP").Rows
                     filas.Add(fila.Cells(2).Value & "|" & fila.Cells(4).Value & "|" & fila.Cells(5).Value)
                 Next
-                cierre.Stop()
-            End Sub)
-        Assert.Empty(ing.mensajes)
+            End Sub, mensajes)
+        Assert.Empty(mensajes)
         Assert.Equal({"FRASCO|50|Cliente A(50)", "TAPA|130|Cliente A(100) / Cliente B(30)"}, filas.ToArray())
-        Dim lineas = CType(Campo(forma, "PedidosAgrupados"), IEnumerable).Cast(Of COMERCIAL.agrupaPedido)().ToList()
+        Dim lineas = CType(Campo(Of Object)(forma, "PedidosAgrupados"), IEnumerable).Cast(Of COMERCIAL.agrupaPedido)().ToList()
         Assert.Equal({"12>0", "11>1", "21>1"}, lineas.Select(Function(l) l.idMovimientoOrigen & ">" & l.idMovimientoDestino).ToArray())
     End Sub
 
@@ -112,24 +70,22 @@ Public Class GroupedOrdersTests
     <Fact>
     Public Sub AgrupacionDePedidosDeUnaLineaTomaSoloSusProductos()
         DosPedidos()
-        ing.Ejecuta("UPDATE tblconfiguraciontk SET valor=3 WHERE ident=28")
-        ing.Ejecuta("UPDATE tblconfiguraciontk SET valor=4 WHERE ident=29")
-        Dim forma = EngineeringFormsTests.NuevaForma("FRMPLN04")
+        Ejecuta("UPDATE tblconfiguraciontk SET valor=3 WHERE ident=28")
+        Ejecuta("UPDATE tblconfiguraciontk SET valor=4 WHERE ident=29")
+        Dim forma = NuevaForma("FRMPLN04")
         Dim filas As New List(Of String)
-        ing.Muestra(forma,
+        Muestra(forma,
             Sub()
-                Dim cierre = Cierra()
                 Espera(Function() Cargado(forma))
-                Pulsa(forma, "tsbNuevo")
-                EngineeringFormsTests.Busca(Of TextBox)(forma, "txtLinea").Text = "PA"
-                EngineeringFormsTests.Busca(Of CheckBox)(forma, "cbSelectTodos").Checked = True
-                Pulsa(forma, "tsbAgrupar")
-                For Each fila As DataGridViewRow In EngineeringFormsTests.Busca(Of DataGridView)(forma, "dgvDetallesNP").Rows
+                Clic(forma, "tsbNuevo")
+                Busca(Of TextBox)(forma, "txtLinea").Text = "PA"
+                Busca(Of CheckBox)(forma, "cbSelectTodos").Checked = True
+                Clic(forma, "tsbAgrupar")
+                For Each fila As DataGridViewRow In Busca(Of DataGridView)(forma, "dgvDetallesNP").Rows
                     filas.Add(fila.Cells(2).Value & "|" & fila.Cells(4).Value)
                 Next
-                cierre.Stop()
-            End Sub)
-        Assert.Empty(ing.mensajes)
+            End Sub, mensajes)
+        Assert.Empty(mensajes)
         Assert.Equal({"TAPA|130"}, filas.ToArray())
     End Sub
 
@@ -138,31 +94,29 @@ Public Class GroupedOrdersTests
     <Fact>
     Public Sub AgrupacionDePedidosRechazaSinSeleccionYFechasPosteriores()
         DosPedidos()
-        Dim forma = EngineeringFormsTests.NuevaForma("FRMPLN04")
+        Dim forma = NuevaForma("FRMPLN04")
         Dim avisos As New List(Of String)
-        ing.Muestra(forma,
+        Muestra(forma,
             Sub()
-                Dim cierre = Cierra()
                 Espera(Function() Cargado(forma))
-                Dim aviso = EngineeringFormsTests.Busca(Of Label)(forma, "lblMensajes")
-                Pulsa(forma, "tsbNuevo")
-                Pulsa(forma, "tsbAgrupar")
+                Dim aviso = Busca(Of Label)(forma, "lblMensajes")
+                Clic(forma, "tsbNuevo")
+                Clic(forma, "tsbAgrupar")
                 avisos.Add(aviso.Text)
-                Pulsa(forma, "tsbAceptar")
+                Clic(forma, "tsbAceptar")
                 avisos.Add(aviso.Text)
-                EngineeringFormsTests.Busca(Of CheckBox)(forma, "cbSelectTodos").Checked = True
-                Pulsa(forma, "tsbAgrupar")
-                Dim agrupado = EngineeringFormsTests.Busca(Of DataGridView)(forma, "dgvDetallesNP")
-                agrupado.Rows(1).Cells(6).Value = EngineeringFormsTests.Busca(Of DateTimePicker)(forma, "dtpFechaEnt").Value.AddDays(5)
-                Pulsa(forma, "tsbAceptar")
+                Busca(Of CheckBox)(forma, "cbSelectTodos").Checked = True
+                Clic(forma, "tsbAgrupar")
+                Dim agrupado = Busca(Of DataGridView)(forma, "dgvDetallesNP")
+                agrupado.Rows(1).Cells(6).Value = Busca(Of DateTimePicker)(forma, "dtpFechaEnt").Value.AddDays(5)
+                Clic(forma, "tsbAceptar")
                 avisos.Add(aviso.Text)
                 Assert.True(Cargado(forma))
-                cierre.Stop()
-            End Sub)
-        Assert.Empty(ing.mensajes)
+            End Sub, mensajes)
+        Assert.Empty(mensajes)
         Assert.Equal({"No ha seleccionado pedidos para procesar", "Debe de definir una agrupación.",
                       "Ningún Movimiento puede tener una fecha mayor a la de la fecha de entrega del pedido."}, avisos.ToArray())
-        Assert.Equal(0, ing.Consulta("SELECT * FROM tbl00005tk").Rows.Count)
+        Assert.Equal(0, Consulta("SELECT * FROM tbl00005tk").Rows.Count)
     End Sub
 
     ' M80011 "Agrupación de Pedidos OP": the order lines with planning of no grouping are listed;
@@ -170,28 +124,26 @@ Public Class GroupedOrdersTests
     <Fact>
     Public Sub AgrupacionDePedidosOPMuestraLosProductosAgrupados()
         DosPedidos()
-        ing.Ejecuta("INSERT INTO planea_produccion (orden, folio, tipodoc, padre, codigo, cidmovim01, movdestino, seccion, idprodu01, sufijo) VALUES (101, '01K01', 'P', '0', '1', 11, 0, 1, 1, 0), (102, '01K01', 'P', '0', '1', 21, 0, 1, 1, 0)")
-        Dim forma = EngineeringFormsTests.NuevaForma("FRMPLN05")
+        Ejecuta("INSERT INTO planea_produccion (orden, folio, tipodoc, padre, codigo, cidmovim01, movdestino, seccion, idprodu01, sufijo) VALUES (101, '01K01', 'P', '0', '1', 11, 0, 1, 1, 0), (102, '01K01', 'P', '0', '1', 21, 0, 1, 1, 0)")
+        Dim forma = NuevaForma("FRMPLN05")
         Dim agrupado As DataGridView = Nothing
         Dim pedidos As Integer
-        ing.Muestra(forma,
+        Muestra(forma,
             Sub()
-                Dim cierre = Cierra()
-                Dim lista = EngineeringFormsTests.Busca(Of DataGridView)(forma, "dgvPedidos")
+                Dim lista = Busca(Of DataGridView)(forma, "dgvPedidos")
                 Espera(Function() lista.RowCount > 0)
-                Dim detalles = EngineeringFormsTests.Busca(Of DataGridView)(forma, "dgvDetalles")
+                Dim detalles = Busca(Of DataGridView)(forma, "dgvDetalles")
                 pedidos = lista.RowCount
                 For i As Integer = 0 To lista.RowCount - 1
                     lista.CurrentCell = lista.Rows(i).Cells(0)
                     Assert.Equal(1, detalles.RowCount)
                     detalles.Rows(0).Cells("Agregar").Value = True
                 Next
-                agrupado = EngineeringFormsTests.Busca(Of DataGridView)(forma, "dgvAgrupado")
-                cierre.Stop()
-            End Sub)
+                agrupado = Busca(Of DataGridView)(forma, "dgvAgrupado")
+            End Sub, mensajes)
         ' the components of the grouping are read with the older host's empty-date literal ({ / / }),
         ' which SQL Server refuses: the message of that query is the only one
-        Assert.All(ing.mensajes, Sub(m) Assert.StartsWith("Incorrect syntax near '/'", m))
+        Assert.All(mensajes, Sub(m) Assert.StartsWith("Incorrect syntax near '/'", m))
         Assert.Equal(2, pedidos)
         Assert.Equal(1, agrupado.RowCount)
         Assert.Equal("101, 102", CStr(agrupado.Rows(0).Cells(0).Value))
@@ -203,35 +155,33 @@ Public Class GroupedOrdersTests
     ' M32001 "Lista de materiales", Excel: the material list of the analysed line goes to a workbook.
     <Fact>
     Public Sub ListaDeMaterialesSeExportaAExcel()
-        ing.CreaEmpresa("tblconfiguraciontk", "tblconceptostk", "seguimiento", "transacciodocto", "transacciomovi", "procesos", "unidad_conversion", "planea_produccion", "estruc_producto")
-        ing.Ejecuta("INSERT INTO tblconceptostk (clave, descrip, ident, ctipodoc) VALUES ('K', 'Empresa', 3, 1000)")
-        ing.Ejecuta("INSERT INTO procesos (clave, nombre, merma) VALUES ('INY', 'Inyección', 0)")
-        ing.Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CIDUNIDADBASE) VALUES (1, 'TAPA', 'Tapa 38 mm', 1, 1)")
-        ing.Ejecuta("INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, proceso, comp_mt, cantidad, n_optimo, unidad) VALUES ('0', '1', '11', 1, 'INY', '1', 1, 1, 1)")
-        Dim forma = EngineeringFormsTests.NuevaForma("FrmPln01")
+        Empresa("Agr", "tblconfiguraciontk", "tblconceptostk", "seguimiento", "transacciodocto", "transacciomovi", "procesos", "unidad_conversion", "planea_produccion", "estruc_producto")
+        Ejecuta("INSERT INTO tblconceptostk (clave, descrip, ident, ctipodoc) VALUES ('K', 'Empresa', 3, 1000)")
+        Ejecuta("INSERT INTO procesos (clave, nombre, merma) VALUES ('INY', 'Inyección', 0)")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CIDUNIDADBASE) VALUES (1, 'TAPA', 'Tapa 38 mm', 1, 1)")
+        Ejecuta("INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, proceso, comp_mt, cantidad, n_optimo, unidad) VALUES ('0', '1', '11', 1, 'INY', '1', 1, 1, 1)")
+        Dim forma = NuevaForma("FrmPln01")
         Dim inicio = DateTime.Now.AddSeconds(-1)
         Dim antes, despues As String
         antes = Nothing : despues = Nothing
-        ing.Muestra(forma,
+        Muestra(forma,
             Sub()
-                Dim cierre = Cierra()
-                Dim explosion = EngineeringFormsTests.Busca(Of DataGridView)(forma, "grdExplosion")
-                Dim bgw = CType(Campo(forma, "BackgroundWorker1"), ComponentModel.BackgroundWorker)
-                Espera(Function() Not bgw.IsBusy AndAlso EngineeringFormsTests.Busca(Of ToolStrip)(forma, "ToolStrip1").Enabled)
+                Dim explosion = Busca(Of DataGridView)(forma, "grdExplosion")
+                Dim bgw = CType(Campo(Of Object)(forma, "BackgroundWorker1"), ComponentModel.BackgroundWorker)
+                Espera(Function() Not bgw.IsBusy AndAlso Busca(Of ToolStrip)(forma, "ToolStrip1").Enabled)
                 ' with nothing analysed there is nothing to export
-                EngineeringFormsTests.Boton(forma, "tstExcel")
-                antes = EngineeringFormsTests.Busca(Of Label)(forma, "Mensajes").Text
-                Dim partidas = EngineeringFormsTests.Busca(Of DataGridView)(forma, "grdPartidas")
+                Clic(forma, "tstExcel")
+                antes = Busca(Of Label)(forma, "Mensajes").Text
+                Dim partidas = Busca(Of DataGridView)(forma, "grdPartidas")
                 partidas.Rows.Add("00010K01", "TAPA", "Tapa 38 mm", 100, Nothing, 1, 1, 0, 1, "", 1)
                 partidas.CurrentCell = partidas.Rows(0).Cells(1)
                 forma.GetType().GetField("IestadoPedido", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(forma, CShort(9))
-                EngineeringFormsTests.Boton(forma, "tstAnalizar")
-                Espera(Function() explosion.RowCount >= 1 AndAlso EngineeringFormsTests.Busca(Of ToolStrip)(forma, "ToolStrip1").Enabled)
-                EngineeringFormsTests.Boton(forma, "tstExcel")
-                despues = EngineeringFormsTests.Busca(Of Label)(forma, "Mensajes").Text
-                cierre.Stop()
-            End Sub)
-        Assert.Empty(ing.mensajes)
+                Clic(forma, "tstAnalizar")
+                Espera(Function() explosion.RowCount >= 1 AndAlso Busca(Of ToolStrip)(forma, "ToolStrip1").Enabled)
+                Clic(forma, "tstExcel")
+                despues = Busca(Of Label)(forma, "Mensajes").Text
+            End Sub, mensajes)
+        Assert.Empty(mensajes)
         Assert.Equal("No hay datos para mostrar", antes)
         Assert.Equal("", despues)
         Assert.Contains(IO.Directory.GetFiles(IO.Path.GetTempPath(), "Libro*.xlsx"), Function(f) IO.File.GetLastWriteTime(f) >= inicio)

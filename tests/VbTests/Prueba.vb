@@ -79,13 +79,18 @@ Friend Module Prueba
         End Using
     End Function
 
-    ' The rows of the query on the company.
-    Friend Function Consulta(ByVal sql As String) As System.Data.DataTable
+    ' The rows of the query on that database.
+    Friend Function ConsultaEn(ByVal bd As String, ByVal sql As String) As System.Data.DataTable
         Dim tabla As New System.Data.DataTable
-        Using da As New SqlDataAdapter(sql, Conexion())
+        Using da As New SqlDataAdapter(sql, Conexion(bd))
             da.Fill(tabla)
         End Using
         Return tabla
+    End Function
+
+    ' The rows of the query on the company.
+    Friend Function Consulta(ByVal sql As String) As System.Data.DataTable
+        Return ConsultaEn(Base, sql)
     End Function
 
     ' The main window the program runs: My.Forms' default instance, that the forms read the company from.
@@ -183,6 +188,56 @@ Friend Module Prueba
         Return tipo.GetMethod(metodo, BindingFlags.Public Or Privado).Invoke(f, args)
     End Function
 
+    ' Whether the form's own load (its BackgroundWorkers) still runs.
+    Friend Function Cargando(ByVal forma As Form) As Boolean
+        Return forma.GetType().GetFields(Privado).
+            Where(Function(c) c.FieldType Is GetType(System.ComponentModel.BackgroundWorker)).
+            Any(Function(c) CType(c.GetValue(forma), System.ComponentModel.BackgroundWorker).IsBusy)
+    End Function
+
+    ''' <summary>
+    ''' Shows the form modally, as the menu does, and once it is up and loaded runs the user's steps
+    ''' and closes it, within a time limit. A timer of its own closes the message boxes and error
+    ''' dialogs meanwhile, also those the steps raise, with the answer given, and keeps their texts.
+    ''' </summary>
+    Friend Sub Muestra(ByVal forma As Form, ByVal pasos As Action, ByVal mensajes As List(Of String), Optional ByVal respuesta As DialogResult = DialogResult.None)
+        Dim vigia As Timer = Cierra(mensajes, respuesta)
+        Dim hecho = False
+        Dim limite = DateTime.Now.AddSeconds(60)
+        Dim inicia As New Timer With {.Interval = 200}
+        AddHandler inicia.Tick,
+            Sub()
+                If Not hecho AndAlso forma.Visible AndAlso Not Cargando(forma) Then
+                    hecho = True
+                    inicia.Stop()
+                    forma.BeginInvoke(New Action(Sub()
+                                                     pasos()
+                                                     forma.Close()
+                                                 End Sub))
+                ElseIf DateTime.Now > limite Then
+                    inicia.Stop()
+                    forma.Close()
+                End If
+            End Sub
+        inicia.Start()
+        forma.ShowDialog()
+        vigia.Dispose()
+        inicia.Stop()
+        Assert.True(hecho, "the form did not open")
+    End Sub
+
+    ' The form's own member of that name (a designer property or a field).
+    Friend Function Campo(Of T)(ByVal forma As Form, ByVal nombre As String) As T
+        Dim propiedad As PropertyInfo = forma.GetType().GetProperty(nombre, BindingFlags.Public Or Privado)
+        If propiedad IsNot Nothing Then Return CType(propiedad.GetValue(forma), T)
+        Return CType(forma.GetType().GetField(nombre, BindingFlags.Public Or Privado).GetValue(forma), T)
+    End Function
+
+    ' Sets the form's field of that name, as the code that opens the form sets it.
+    Friend Sub Campo(ByVal forma As Form, ByVal nombre As String, ByVal valor As Object)
+        forma.GetType().GetField(nombre, BindingFlags.Public Or Privado).SetValue(forma, valor)
+    End Sub
+
     ' The first sheet of the workbook that the Excel stand-in wrote last (when the program made Excel visible) since desde.
     Friend Function LibroEscrito(ByVal desde As DateTime) As Microsoft.Office.Interop.Excel.Worksheet
         Dim libro = IO.Directory.GetFiles(IO.Path.GetTempPath(), "Libro*.xlsx").Where(Function(a) IO.File.GetLastWriteTime(a) >= desde).OrderByDescending(Function(a) IO.File.GetLastWriteTime(a)).First()
@@ -221,17 +276,26 @@ Friend Module Prueba
         Return f.GetType.Name = "MessageBoxForm" OrElse f.GetType.Name = "ThreadExceptionDialog"
     End Function
 
-    ' Closes the first open message box or error dialog with the answer given, keeping its text; whether there was one.
-    Friend Function CierraMensajes(ByVal mensajes As List(Of String), Optional ByVal respuesta As DialogResult = DialogResult.None) As Boolean
+    ' Closes the first open message box or error dialog with the answer given, keeping its text (after its kind
+    ' when conTipo); whether there was one.
+    Friend Function CierraMensajes(ByVal mensajes As List(Of String), Optional ByVal respuesta As DialogResult = DialogResult.None, Optional ByVal conTipo As Boolean = False) As Boolean
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If EsMensaje(f) Then
-                mensajes.Add(TextoDe(f))
+                mensajes.Add(If(conTipo, f.GetType().Name & ": ", "") & TextoDe(f))
                 If respuesta <> DialogResult.None Then f.DialogResult = respuesta
                 f.Close()
                 Return True
             End If
         Next
         Return False
+    End Function
+
+    ' A started timer that closes each message box or error dialog with the answer given and keeps its text; Dispose stops it.
+    Friend Function Cierra(ByVal mensajes As List(Of String), Optional ByVal respuesta As DialogResult = DialogResult.None) As Timer
+        Dim reloj As New Timer With {.Interval = 150}
+        AddHandler reloj.Tick, Sub() CierraMensajes(mensajes, respuesta)
+        reloj.Start()
+        Return reloj
     End Function
 
     ''' <summary>
@@ -254,17 +318,7 @@ Friend Module Prueba
         Dim esperados As Boolean = mensajes IsNot Nothing
         If mensajes Is Nothing Then mensajes = New List(Of String)
         ' A message box holds the run under Xvfb: each one is read and closed with the answer given.
-        Using vigia As New Timer With {.Interval = 200}
-            AddHandler vigia.Tick, Sub()
-                                       For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
-                                           If f.GetType.Name = "MessageBoxForm" Then
-                                               mensajes.Add(TextoDe(f))
-                                               f.DialogResult = respuesta
-                                               f.Close()
-                                           End If
-                                       Next
-                                   End Sub
-            vigia.Start()
+        Using vigia As Timer = Cierra(mensajes, respuesta)
             Using reloj As New Timer With {.Interval = 50}
                 AddHandler reloj.Tick, Sub()
                                            For Each f As Form In Application.OpenForms
@@ -285,7 +339,6 @@ Friend Module Prueba
                 menu.PerformClick()
                 reloj.Stop()
             End Using
-            vigia.Stop()
         End Using
         If Not esperados AndAlso mensajes.Count > 0 Then Throw New Exception("Mensaje: " & String.Join(" | ", mensajes))
         If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
@@ -293,32 +346,24 @@ Friend Module Prueba
     End Function
 
     ''' <summary>
-    ''' Runs a menu handler of FrmPrincipal (which opens its form modally); once the form named shows
-    ''' (at once when no name is given), the steps run one a tick until each returns True, within a
-    ''' time limit, and the modal forms are closed. Message boxes are closed and their texts returned.
+    ''' Runs a modal window (abre) while a timer drives the user's steps: each tick, unless cierraMensaje closed
+    ''' a message box, paso is posted (so that it may open further modal windows) until it returns True
+    ''' or the time limit passes; then the modal forms are closed.
     ''' </summary>
-    Friend Function Menu(ByVal manejador As String, ByVal nombreForma As String, ByVal ParamArray pasos() As Func(Of Form, Boolean)) As List(Of String)
-        Dim mensajes As New List(Of String)
-        Dim ventana As Form = Principal()
+    Friend Sub Conduce(ByVal abre As Action, ByVal paso As Func(Of Boolean), ByVal cierraMensaje As Func(Of Boolean), Optional ByVal segundos As Integer = 60)
         Dim ancla As New Control
         ancla.CreateControl()
         Dim reloj As New Timer With {.Interval = 300}
-        Dim pendiente = False, indice = 0
-        Dim limite = DateTime.Now.AddSeconds(60)
+        Dim pendiente = False
+        Dim limite = DateTime.Now.AddSeconds(segundos)
         AddHandler reloj.Tick,
             Sub()
-                If CierraMensajes(mensajes) OrElse pendiente Then Return
+                If cierraMensaje() OrElse pendiente Then Return
                 pendiente = True
                 ancla.BeginInvoke(New Action(
                     Sub()
                         pendiente = False
-                        Dim forma = If(nombreForma Is Nothing, Nothing, Abierta(nombreForma))
-                        Dim fin = DateTime.Now > limite
-                        If Not fin AndAlso (forma IsNot Nothing OrElse nombreForma Is Nothing) Then
-                            If pasos(indice)(forma) Then indice += 1
-                            fin = indice >= pasos.Length
-                        End If
-                        If fin Then
+                        If DateTime.Now > limite OrElse paso() Then
                             reloj.Stop()
                             For Each f As Form In Application.OpenForms.Cast(Of Form).Reverse().ToList()
                                 If f.Modal Then f.Close()
@@ -327,9 +372,28 @@ Friend Module Prueba
                     End Sub))
             End Sub
         reloj.Start()
-        ventana.GetType().GetMethod(manejador, Privado).Invoke(ventana, {ventana, EventArgs.Empty})
+        abre()
         reloj.Stop()
         ancla.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Runs a menu handler of FrmPrincipal (which opens its form modally), driven by Conduce: once the
+    ''' form named shows (at once when no name is given), the steps run one a tick until each returns
+    ''' True. Message boxes are closed and their texts returned.
+    ''' </summary>
+    Friend Function Menu(ByVal manejador As String, ByVal nombreForma As String, ByVal ParamArray pasos() As Func(Of Form, Boolean)) As List(Of String)
+        Dim mensajes As New List(Of String)
+        Dim ventana As Form = Principal()
+        Dim indice = 0
+        Conduce(Sub() ventana.GetType().GetMethod(manejador, Privado).Invoke(ventana, {ventana, EventArgs.Empty}),
+                Function()
+                    Dim forma = If(nombreForma Is Nothing, Nothing, Abierta(nombreForma))
+                    If forma Is Nothing AndAlso nombreForma IsNot Nothing Then Return False
+                    If pasos(indice)(forma) Then indice += 1
+                    Return indice >= pasos.Length
+                End Function,
+                Function() CierraMensajes(mensajes))
         Return mensajes
     End Function
 

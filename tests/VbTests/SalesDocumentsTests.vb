@@ -5,8 +5,7 @@ Imports COMERCIAL
 ' on a company database of the host system ("LORLEREL I COMERCIAL"), each form opened as
 ' FrmPrincipal's menu handler opens it.
 Public Class SalesDocumentsTests
-    ' The company with the tables given and the host's settings of decimals for quantities, prices,
-    ' exchange rates and costs.
+    ' The company with the tables given and the host's decimals for quantities, prices, rates and costs.
     Private Shared Sub Empresa(ByVal prefijo As String, ParamArray tablas As String())
         Prueba.Empresa(prefijo, tablas)
         Ejecuta("INSERT INTO admParametros (CDECIMALESUNIDADES, CDECIMALESPRECIOVENTA, CDECIMALESTIPOSCAMBIO, CDECIMALESCOSTOS) VALUES (2, 2, 4, 2)")

@@ -88,35 +88,12 @@ End Class
 
 ' The characteristic catalogue (FrmIng16) on a company database of the SQL Server stand-in.
 Public Class CaracteristicasTests
-    Private Shared ReadOnly Instancia As String = If(Environment.GetEnvironmentVariable("SQLSERVER_INSTANCE"), "127.0.0.1,14330")
-    Private ReadOnly empresa As String = "Caract_" & Guid.NewGuid().ToString("N").Substring(0, 8)
-
-    Private Shared Function Ejecuta(ByVal baseDatos As String, ByVal sql As String) As Object
-        Using con As New System.Data.SqlClient.SqlConnection("Data Source=" & Instancia & ";Initial Catalog=" & baseDatos & ";User Id=sa;Password=Prueba.01")
-            con.Open()
-            Using cmd As New System.Data.SqlClient.SqlCommand(sql, con)
-                Return cmd.ExecuteScalar()
-            End Using
-        End Using
-    End Function
-
-    ''' <summary>The program's connection (OdbConnection, a module of its own) set to the test company.</summary>
-    Private Sub Conecta()
-        Dim odb As Type = GetType(CLSdevuelveDts).Assembly.GetType("COMERCIAL.OdbConnection")
-        odb.GetField("sTipoSistema").SetValue(Nothing, "LORLEREL I COMERCIAL")
-        odb.GetField("sInstancia").SetValue(Nothing, Instancia)
-        odb.GetField("sUsuario").SetValue(Nothing, "sa")
-        odb.GetField("sPassword").SetValue(Nothing, "Prueba.01")
-        odb.GetMethod("CreaConnection").Invoke(Nothing, {empresa, "LORLEREL I COMERCIAL"})
-    End Sub
-
     <Fact>
     Public Sub Actualiza_SavesTheCharacteristicAndItsNewValues()
-        Ejecuta("CompacWAdmin", "CREATE DATABASE [" & empresa & "]")
-        Ejecuta(empresa, "CREATE TABLE tkscaracteristicas (Idcaract int NOT NULL, Codigo varchar(20) NULL, Descrip varchar(100) NULL, Orden int NULL)")
-        Ejecuta(empresa, "CREATE TABLE tksvalorcaracteristicas (Idvalor int IDENTITY(1,1) NOT NULL, Idcaract int NULL, Descripcor varchar(20) NULL, Descriplar varchar(100) NULL)")
-        Ejecuta(empresa, "INSERT INTO tkscaracteristicas (Idcaract, Codigo, Descrip, Orden) VALUES (7, 'COL', 'Colour', 1)")
-        Conecta()
+        Empresa("Caract")
+        Ejecuta("CREATE TABLE tkscaracteristicas (Idcaract int NOT NULL, Codigo varchar(20) NULL, Descrip varchar(100) NULL, Orden int NULL)")
+        Ejecuta("CREATE TABLE tksvalorcaracteristicas (Idvalor int IDENTITY(1,1) NOT NULL, Idcaract int NULL, Descripcor varchar(20) NULL, Descriplar varchar(100) NULL)")
+        Ejecuta("INSERT INTO tkscaracteristicas (Idcaract, Codigo, Descrip, Orden) VALUES (7, 'COL', 'Colour', 1)")
         Dim caracteristica As New ClsEnt_Caracteristicas
         caracteristica.IdCaract_Caracteristica = 7
         caracteristica.Codigo_caracteristicas = "COL"
@@ -130,19 +107,18 @@ Public Class CaracteristicasTests
         logica.actualiza(caracteristica, mensaje, New List(Of ClsEnt_ValorCaracteristicas) From {valor})
 
         Assert.Equal("", mensaje)
-        Assert.Equal("Color", CStr(Ejecuta(empresa, "SELECT Descrip FROM tkscaracteristicas WHERE Idcaract = 7")))
-        Assert.Equal("Rojo", CStr(Ejecuta(empresa, "SELECT Descriplar FROM tksvalorcaracteristicas WHERE Idcaract = 7")))
+        Assert.Equal("Color", CStr(Prueba.Valor("SELECT Descrip FROM tkscaracteristicas WHERE Idcaract = 7")))
+        Assert.Equal("Rojo", CStr(Prueba.Valor("SELECT Descriplar FROM tksvalorcaracteristicas WHERE Idcaract = 7")))
     End Sub
 
     <Fact>
     Public Sub Eliminar_DeletesTheCharacteristicWithTheValuesOfItsGrid()
-        Ejecuta("CompacWAdmin", "CREATE DATABASE [" & empresa & "]")
-        Ejecuta(empresa, "CREATE TABLE tkscaracteristicas (Idcaract int NOT NULL, Codigo varchar(20) NULL, Descrip varchar(100) NULL, Orden int NULL)")
-        Ejecuta(empresa, "CREATE TABLE tksvalorcaracteristicas (Idvalor int NOT NULL, Idcaract int NULL, Descripcor varchar(20) NULL, Descriplar varchar(100) NULL)")
-        Ejecuta(empresa, "CREATE TABLE prinovioCaract_valor (Cidmodel01 int NULL, Cidprodu01 int NULL, valorcarac varchar(255) NULL)")
-        Ejecuta(empresa, "INSERT INTO tkscaracteristicas (Idcaract, Codigo, Descrip, Orden) VALUES (7, 'COL', 'Color', 1)")
-        Ejecuta(empresa, "INSERT INTO tksvalorcaracteristicas (Idvalor, Idcaract, Descripcor, Descriplar) VALUES (31, 7, 'R', 'Rojo')")
-        Conecta()
+        Empresa("Caract")
+        Ejecuta("CREATE TABLE tkscaracteristicas (Idcaract int NOT NULL, Codigo varchar(20) NULL, Descrip varchar(100) NULL, Orden int NULL)")
+        Ejecuta("CREATE TABLE tksvalorcaracteristicas (Idvalor int NOT NULL, Idcaract int NULL, Descripcor varchar(20) NULL, Descriplar varchar(100) NULL)")
+        Ejecuta("CREATE TABLE prinovioCaract_valor (Cidmodel01 int NULL, Cidprodu01 int NULL, valorcarac varchar(255) NULL)")
+        Ejecuta("INSERT INTO tkscaracteristicas (Idcaract, Codigo, Descrip, Orden) VALUES (7, 'COL', 'Color', 1)")
+        Ejecuta("INSERT INTO tksvalorcaracteristicas (Idvalor, Idcaract, Descripcor, Descriplar) VALUES (31, 7, 'R', 'Rojo')")
         ' FrmIng16's values grid: short and long text, value id, state; then the blank row for a new value.
         Dim grid As New DataGridView With {.AllowUserToAddRows = False}
         For i As Integer = 1 To 4
@@ -160,7 +136,7 @@ Public Class CaracteristicasTests
         logica.eliminar(caracteristica, mensaje, grid)
 
         Assert.Equal("", mensaje)
-        Assert.Equal(0, CInt(Ejecuta(empresa, "SELECT COUNT(*) FROM tksvalorcaracteristicas")))
-        Assert.Equal(0, CInt(Ejecuta(empresa, "SELECT COUNT(*) FROM tkscaracteristicas")))
+        Assert.Equal(0, CInt(Valor("SELECT COUNT(*) FROM tksvalorcaracteristicas")))
+        Assert.Equal(0, CInt(Valor("SELECT COUNT(*) FROM tkscaracteristicas")))
     End Sub
 End Class

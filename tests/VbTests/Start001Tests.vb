@@ -6,50 +6,25 @@
 ''' and HKCR in a file store) under Xvfb.
 ''' </summary>
 Public Class Start001Tests
-    Private Shared ReadOnly Instancia As String = If(Environment.GetEnvironmentVariable("SQLSERVER_INSTANCE"), "127.0.0.1,14330")
     Private Const RutaRegistro As String = "SOFTWARE\Computación en Acción, SA CV\LORLEREL I PRODUCCION"
-    Private Shared ReadOnly Programa As System.Reflection.Assembly = GetType(COMERCIAL.CLSdevuelveDts).Assembly
-    Private Shared ReadOnly Odb As Type = Programa.GetType("COMERCIAL.OdbConnection")
 
     Private ReadOnly mensajes As New System.Collections.Generic.List(Of String)
     Private ReadOnly empresa As String = "Start001_" & Guid.NewGuid().ToString("N").Substring(0, 8)
     Private ReadOnly usuario As String = "u" & Guid.NewGuid().ToString("N").Substring(0, 8)
-
-    Private Shared Sub Ejecuta(ByVal baseDatos As String, ByVal sql As String)
-        Using con As New System.Data.SqlClient.SqlConnection("Data Source=" & Instancia & ";Initial Catalog=" & baseDatos & ";User Id=sa;Password=Prueba.01")
-            con.Open()
-            Using cmd As New System.Data.SqlClient.SqlCommand(sql, con)
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
-    End Sub
-
-    Private Shared Function Consulta(ByVal baseDatos As String, ByVal sql As String) As System.Data.DataTable
-        Dim tabla As New System.Data.DataTable
-        Using da As New System.Data.SqlClient.SqlDataAdapter(sql, "Data Source=" & Instancia & ";Initial Catalog=" & baseDatos & ";User Id=sa;Password=Prueba.01")
-            da.Fill(tabla)
-        End Using
-        Return tabla
-    End Function
-
-    ''' <summary>The program's own CREATE TABLE script for a table (My.Resources.&lt;tabla&gt;C).</summary>
-    Private Shared Function Script(ByVal nombre As String) As String
-        Return New System.Resources.ResourceManager("COMERCIAL.Resources", Programa).GetString(nombre)
-    End Function
 
     ''' <summary>
     ''' Data for the tries: a company database listed in CompacWAdmin.Empresas, and a user in
     ''' CompacWAdmin.tbl00001tk (the table made by the program's own script).
     ''' </summary>
     Private Sub PreparaServidor()
-        Ejecuta("CompacWAdmin", "CREATE DATABASE [" & empresa & "]")
+        EjecutaEn("CompacWAdmin", "CREATE DATABASE [" & empresa & "]")
         Try
-            Ejecuta("CompacWAdmin", Script("tbl00001tkC"))
+            EjecutaEn("CompacWAdmin", Script("tbl00001tkC"))
         Catch ex As System.Data.SqlClient.SqlException
             ' made by an earlier test
         End Try
-        Ejecuta("CompacWAdmin", "INSERT INTO tbl00001tk (nombre, paterno, materno, clave, acceso) VALUES ('" & usuario & "', 'Prueba', 'Uno', 'buena', 0)")
-        Ejecuta("CompacWAdmin", "INSERT INTO Empresas (CidEmpresa, Cnombree01, CrutaDatos, CrutaRes01) VALUES (" &
+        EjecutaEn("CompacWAdmin", "INSERT INTO tbl00001tk (nombre, paterno, materno, clave, acceso) VALUES ('" & usuario & "', 'Prueba', 'Uno', 'buena', 0)")
+        EjecutaEn("CompacWAdmin", "INSERT INTO Empresas (CidEmpresa, Cnombree01, CrutaDatos, CrutaRes01) VALUES (" &
                 (New Random).Next(1000, 1000000000) & ", 'Empresa " & empresa & "', 'C:\Compac\Empresas\" & empresa & "', '')")
     End Sub
 
@@ -70,30 +45,13 @@ Public Class Start001Tests
         End Using
     End Sub
 
-    Private Shared Function Forma(ByVal nombre As String) As Form
-        Return CType(Activator.CreateInstance(Programa.GetType(nombre)), Form)
-    End Function
-
-    Private Shared Function Busca(ByVal padre As Control, ByVal nombre As String) As Control
-        Dim hallados = padre.Controls.Find(nombre, True)
-        Return If(hallados.Length > 0, hallados(0), Nothing)
-    End Function
-
     Private Shared Sub Clic(ByVal ctl As Control)
         GetType(Control).GetMethod("OnClick", System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance).Invoke(ctl, {EventArgs.Empty})
     End Sub
 
-    ''' <summary>Closes any message box (or error dialog) that is open and keeps its text.</summary>
+    ''' <summary>Closes any message box (or error dialog) that is open and keeps its kind and text.</summary>
     Private Function CierraMensajes() As Boolean
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If f.GetType().Name = "MessageBoxForm" OrElse f.GetType().Name = "ThreadExceptionDialog" Then
-                Dim campo = f.GetType().GetField("msgbox_text", System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Instance)
-                mensajes.Add(f.GetType().Name & ": " & If(campo IsNot Nothing, CStr(campo.GetValue(f)), f.Text))
-                f.Close()
-                Return True
-            End If
-        Next
-        Return False
+        Return Prueba.CierraMensajes(mensajes, conTipo:=True)
     End Function
 
     ''' <summary>Opens the company of this test in the open company list (FrmGen001_Empresas).</summary>
@@ -111,41 +69,10 @@ Public Class Start001Tests
         Return False
     End Function
 
-    ''' <summary>
-    ''' Runs a modal window while a timer drives the user's steps, within a time limit. Mono does not
-    ''' fire a timer again while its Tick runs, so each step is posted and may open further modal
-    ''' windows; message boxes are closed from the Tick itself.
-    ''' </summary>
+    ' Conduce with this class's message boxes and two minutes for the whole start.
     Private Sub Conduce(ByVal abre As Action, ByVal paso As Func(Of Boolean))
-        Dim ancla As New Control
-        ancla.CreateControl()
-        Dim reloj As New Timer With {.Interval = 300}
-        Dim pendiente = False
-        Dim limite = DateTime.Now.AddSeconds(120)
-        AddHandler reloj.Tick,
-            Sub()
-                If CierraMensajes() OrElse pendiente Then Return
-                pendiente = True
-                ancla.BeginInvoke(New Action(
-                    Sub()
-                        pendiente = False
-                        If DateTime.Now > limite OrElse paso() Then
-                            reloj.Stop()
-                            For Each f As Form In Application.OpenForms.Cast(Of Form).Reverse().ToList()
-                                If f.Modal Then f.Close()
-                            Next
-                        End If
-                    End Sub))
-            End Sub
-        reloj.Start()
-        abre()
-        reloj.Stop()
-        ancla.Dispose()
+        Prueba.Conduce(abre, paso, AddressOf CierraMensajes, 120)
     End Sub
-
-    Private Function Abierta(ByVal nombre As String) As Form
-        Return Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Name = nombre AndAlso f.Visible)
-    End Function
 
     <Fact>
     Public Sub LaCadenaDeInicioLeeElRegistroRechazaYAceptaElAccesoYMuestraLaEmpresa()
@@ -153,15 +80,15 @@ Public Class Start001Tests
         EscribeRegistro()
         Microsoft.Win32.Registry.ClassesRoot.DeleteSubKeyTree(".xlns\xl360sys", False)
         ' tblconfiguraciontk rows that the main window's Load reads, in the program's own table.
-        Ejecuta(empresa, Script("tblconfiguraciontkC"))
+        EjecutaEn(empresa, Script("tblconfiguraciontkC"))
         For Each fila In {"44, 0, 'Planeación', 1, 102", "40, 0, 'Orden de producción', 1, 102", "42, 1, 'Sustitución', 0, 102", "26, 2, 'Decimales', 1, 120"}
-            Ejecuta(empresa, "INSERT INTO tblconfiguraciontk (ident, valor, descrip, validar, ctipodoc) VALUES (" & fila & ")")
+            EjecutaEn(empresa, "INSERT INTO tblconfiguraciontk (ident, valor, descrip, validar, ctipodoc) VALUES (" & fila & ")")
         Next
 
         Dim intentos = 0
         Dim elegida = False
         Dim titulo As String = Nothing
-        Dim login = Forma("COMERCIAL.FrmGen06")
+        Dim login = NuevaForma("FrmGen06")
         Conduce(Sub() login.ShowDialog(),
             Function()
                 Dim sistema = Abierta("FrmGen18")
@@ -208,7 +135,7 @@ Public Class Start001Tests
         Odb.GetField("sTipoSistema").SetValue(Nothing, "LORLEREL I COMERCIAL")
         Odb.GetMethod("CreaConnection").Invoke(Nothing, {"CompacWAdmin", "LORLEREL I COMERCIAL"})
 
-        Dim lista = Forma("COMERCIAL.FrmGen001_Empresas")
+        Dim lista = NuevaForma("FrmGen001_Empresas")
         Dim abierta = False
         Conduce(Sub() lista.ShowDialog(),
             Function()
@@ -220,25 +147,19 @@ Public Class Start001Tests
             End Function)
 
         Assert.True(abierta, "the company list does not show the company")
-        Dim tablas = Consulta(empresa, "SELECT TABLE_NAME FROM INFORMATION_SCHEMA.TABLES").Rows.Cast(Of System.Data.DataRow).Select(Function(r) CStr(r(0)).ToLower()).ToList()
+        Dim tablas = ConsultaEn(empresa, "SELECT TABLE_NAME FROM INFORMATION_SCHEMA.TABLES").Rows.Cast(Of System.Data.DataRow).Select(Function(r) CStr(r(0)).ToLower()).ToList()
         For Each tabla In {"tbl00001tk", "tblconfiguraciontk", "tblaccesostks", "tksmenu", "seguimiento", "planea_produccion", "tblactualiza", "documentos_planea_produccion", "tblplaneamov"}
             Assert.Contains(tabla, tablas)
         Next
         ' verifica_datos ran: the version row exists.
-        Assert.Equal(1, Consulta(empresa, "SELECT ident FROM tblconfiguraciontk WHERE ctipodoc = 666").Rows.Count)
+        Assert.Equal(1, ConsultaEn(empresa, "SELECT ident FROM tblconfiguraciontk WHERE ctipodoc = 666").Rows.Count)
         Assert.Contains(mensajes, Function(m) m.Contains("tblActualiza"))
     End Sub
 
     <Fact>
     Public Sub DevuelveValorDevuelveLaPrimeraColumna()
-        Ejecuta("CompacWAdmin", "CREATE DATABASE [" & empresa & "]")
-        Ejecuta(empresa, Script("tbl00001tkC"))
-        Ejecuta(empresa, "INSERT INTO tbl00001tk (nombre, paterno, materno, clave) VALUES ('Ana', 'Ruiz', 'Paz', 'x')")
-        Odb.GetField("sInstancia").SetValue(Nothing, Instancia)
-        Odb.GetField("sUsuario").SetValue(Nothing, "sa")
-        Odb.GetField("sPassword").SetValue(Nothing, "Prueba.01")
-        Odb.GetField("sTipoSistema").SetValue(Nothing, "LORLEREL I COMERCIAL")
-        Odb.GetMethod("CreaConnection").Invoke(Nothing, {empresa, "LORLEREL I COMERCIAL"})
+        Prueba.Empresa("Start001", "tbl00001tk")
+        Ejecuta("INSERT INTO tbl00001tk (nombre, paterno, materno, clave) VALUES ('Ana', 'Ruiz', 'Paz', 'x')")
 
         Dim dts As New COMERCIAL.CLSdevuelveDts
         Assert.Equal("Ruiz", dts.DevuelveValor("paterno, materno, nombre", "tbl00001tk", "WHERE clave='x'", "S"))

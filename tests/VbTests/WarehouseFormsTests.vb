@@ -4,10 +4,6 @@
 ''' forms are made by name, so this file builds while their code is outside the build.
 ''' </summary>
 Public Class WarehouseFormsTests
-    Private Shared ReadOnly Instancia As String = If(Environment.GetEnvironmentVariable("SQLSERVER_INSTANCE"), "127.0.0.1,14330")
-    Private Shared ReadOnly Programa As System.Reflection.Assembly = GetType(COMERCIAL.CLSdevuelveDts).Assembly
-    Private ReadOnly empresa As String = "Almacen_" & Guid.NewGuid().ToString("N").Substring(0, 8)
-
     Private Shared Function Forma(ByVal nombre As String) As Object
         Return Activator.CreateInstance(Programa.GetType("COMERCIAL." & nombre))
     End Function
@@ -17,26 +13,12 @@ Public Class WarehouseFormsTests
     ''' (OdbConnection, a Friend module) the way SeleccionaEmpresa opens it.
     ''' </summary>
     Private Sub PreparaEmpresa(ByVal ParamArray sentencias() As String)
-        Using con As New System.Data.SqlClient.SqlConnection("Data Source=" & Instancia & ";Initial Catalog=CompacWAdmin;User Id=sa;Password=Prueba.01")
-            con.Open()
-            Using cmd As New System.Data.SqlClient.SqlCommand("CREATE DATABASE [" & empresa & "]", con) : cmd.ExecuteNonQuery() : End Using
-        End Using
-        Dim esquema() As String = {
+        Empresa("Almacen")
+        Ejecuta(
             "CREATE TABLE planea_produccion (ident INT, orden INT, folio NVARCHAR(10), tipodoc NVARCHAR(5), seriedoc NVARCHAR(10), codigo NVARCHAR(30), padre NVARCHAR(30), seccion INT, cantidad FLOAT, ent_prod FLOAT, salida_act FLOAT, idprodu01 INT)",
             "CREATE TABLE seguimiento (cfolio INT, tipodoc NVARCHAR(5), serie NVARCHAR(10), partida INT, estado INT)",
-            "CREATE TABLE sustitucionmulti (idmulti INT, idprodp INT, idprodh INT)"}
-        Using con As New System.Data.SqlClient.SqlConnection("Data Source=" & Instancia & ";Initial Catalog=" & empresa & ";User Id=sa;Password=Prueba.01")
-            con.Open()
-            For Each s As String In esquema.Concat(sentencias)
-                Using cmd As New System.Data.SqlClient.SqlCommand(s, con) : cmd.ExecuteNonQuery() : End Using
-            Next
-        End Using
-        Dim odb As Type = Programa.GetType("COMERCIAL.OdbConnection")
-        odb.GetField("sInstancia").SetValue(Nothing, Instancia)
-        odb.GetField("sUsuario").SetValue(Nothing, "sa")
-        odb.GetField("sPassword").SetValue(Nothing, "Prueba.01")
-        odb.GetField("sTipoSistema").SetValue(Nothing, "LORLEREL I COMERCIAL")
-        odb.GetMethod("CreaConnection").Invoke(Nothing, New Object() {empresa, "LORLEREL I COMERCIAL"})
+            "CREATE TABLE sustitucionmulti (idmulti INT, idprodp INT, idprodh INT)")
+        Ejecuta(sentencias)
     End Sub
 
     <Fact>
