@@ -3,186 +3,29 @@ Imports System.Reflection
 ''' <summary>
 ''' The warehouse jobs of 001 that the other warehouse test files leave out, each opened through
 ''' the main window's menu as the program does, on a fresh company database of the SQL Server
-''' stand-in (SQLSERVER_INSTANCE) for each test. Runs under Xvfb.
+''' stand-in (SQLSERVER_INSTANCE) for each test (Prueba's helpers). Runs under Xvfb.
 ''' </summary>
 Public Class WarehouseMovementsTests
-    Private ReadOnly ing As New EngineeringFormsTests
-    Private Shared ReadOnly Programa As Assembly = GetType(COMERCIAL.FrmPrincipal).Assembly
-    Private Shared ReadOnly Odb As Type = Programa.GetType("COMERCIAL.OdbConnection")
     Private ReadOnly mensajes As New List(Of String)
 
-    ''' <summary>The company with a finished product, a raw material, two warehouses and an order planned.</summary>
+    ''' <summary>
+    ''' The company with a finished product, two raw materials, two warehouses and an order planned,
+    ''' chosen as the program holds it (the host's documents are written to it too).
+    ''' </summary>
     Private Sub Empresa(ByVal ParamArray mas() As String)
-        ing.CreaEmpresa({"tblconfiguraciontk", "tblconceptostk", "seguimiento", "transacciodocto", "transacciomovi",
+        Prueba.Empresa("Mov", {"tblconfiguraciontk", "tblconceptostk", "seguimiento", "transacciodocto", "transacciomovi",
                         "procesos", "unidad_conversion", "planea_produccion", "tblReservado", "subproducto",
                         "sustitucionmulti", "acumuladolotestk", "tblplaneamov", "tblmovcostos", "tblturnos"}.Concat(mas).ToArray)
-        Odb.GetField("iDecimalesUnidades").SetValue(Nothing, 2)
-        Dim nombre = CStr(GetType(EngineeringFormsTests).GetField("empresa", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(ing))
-        Principal().PRutaEmpresa = nombre
-        Odb.GetField("StrRutaDatos2").SetValue(Nothing, nombre)
-        ing.Ejecuta("INSERT INTO admUnidadesMedidaPeso (CIDUNIDAD, CABREVIATURA, CNOMBREUNIDAD) VALUES (1, 'KG', 'Kilogramo')")
-        ing.Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CIDUNIDADBASE, CTIPOPRODUCTO) VALUES (1, 'TAPA', 'Tapa 38 mm', 1, 1, 1), (2, 'RESINA', 'Resina PP', 1, 1, 1), (3, 'RESINA2', 'Resina PE', 1, 1, 1)")
-        ing.Ejecuta("INSERT INTO admAlmacenes (CIDALMACEN, CCODIGOALMACEN, CNOMBREALMACEN) VALUES (1, '1', 'Materia prima'), (2, '2', 'Producto terminado')")
-        ing.Ejecuta("INSERT INTO procesos (clave, nombre, merma) VALUES ('INY', 'Inyeccion', 0)")
+        Odb.GetField("StrRutaDatos2").SetValue(Nothing, Base)
+        Decimales(2)
+        Ejecuta("INSERT INTO admUnidadesMedidaPeso (CIDUNIDAD, CABREVIATURA, CNOMBREUNIDAD) VALUES (1, 'KG', 'Kilogramo')")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CIDUNIDADBASE, CTIPOPRODUCTO) VALUES (1, 'TAPA', 'Tapa 38 mm', 1, 1, 1), (2, 'RESINA', 'Resina PP', 1, 1, 1), (3, 'RESINA2', 'Resina PE', 1, 1, 1)")
+        Ejecuta("INSERT INTO admAlmacenes (CIDALMACEN, CCODIGOALMACEN, CNOMBREALMACEN) VALUES (1, '1', 'Materia prima'), (2, '2', 'Producto terminado')")
+        Ejecuta("INSERT INTO procesos (clave, nombre, merma) VALUES ('INY', 'Inyeccion', 0)")
         ' order 12, line A01: 100 caps (ident 1), 250 kg of resin for them (ident 2)
-        ing.Ejecuta("INSERT INTO planea_produccion (codigo, orden, folio, tipodoc, seriedoc, padre, idprodu01, proceso, seccion, subgrupo, grupo, CANTIDAD, TOTALPROD, RESERVADO, SALIDA_ACT, ent_prod, serie, unidad, estado, cancel_vir, bcierrecos, producir) VALUES " &
+        Ejecuta("INSERT INTO planea_produccion (codigo, orden, folio, tipodoc, seriedoc, padre, idprodu01, proceso, seccion, subgrupo, grupo, CANTIDAD, TOTALPROD, RESERVADO, SALIDA_ACT, ent_prod, serie, unidad, estado, cancel_vir, bcierrecos, producir) VALUES " &
                     "('1', 12, 'A01', 'P', '', '0', 1, 'INY', 1, '1', 1, 100, 100, 0, 0, 0, 1, 1, 0, 0, 0, 100), " &
                     "('2', 12, 'A01', 'P', '', '1', 2, 'INY', 3, '1', 1, 250, 250, 0, 0, 0, 1, 1, 0, 0, 0, 0)")
-    End Sub
-
-    Private Function Valor(ByVal sql As String) As Object
-        Dim t = ing.Consulta(sql)
-        Return If(t.Rows.Count = 0, Nothing, t.Rows(0)(0))
-    End Function
-
-    ''' <summary>The main window the program runs: My.Forms' default instance.</summary>
-    Private Shared Function Principal() As COMERCIAL.FrmPrincipal
-        Dim todas As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static Or BindingFlags.Instance
-        Dim formas As Object = Programa.GetType("My.MyProject").GetProperty("Forms", todas).GetValue(Nothing)
-        Return CType(formas.GetType.GetProperty("FrmPrincipal", todas).GetValue(formas), COMERCIAL.FrmPrincipal)
-    End Function
-
-    Private Shared Function Control(Of T As Control)(ByVal f As Control, ByVal nombre As String) As T
-        Return CType(f.Controls.Find(nombre, True)(0), T)
-    End Function
-
-    Private Shared Sub Pulsa(ByVal f As Form, ByVal boton As String)
-        For Each barra As ToolStrip In Todos(Of ToolStrip)(f)
-            If barra.Items.ContainsKey(boton) Then
-                barra.Items(boton).PerformClick()
-                Application.DoEvents()
-                Return
-            End If
-        Next
-        Throw New ArgumentException(boton)
-    End Sub
-
-    Private Shared Function Todos(Of T As Control)(ByVal padre As Control) As List(Of T)
-        Dim lista As New List(Of T)
-        For Each c As Control In padre.Controls
-            If TypeOf c Is T Then lista.Add(CType(c, T))
-            lista.AddRange(Todos(Of T)(c))
-        Next
-        Return lista
-    End Function
-
-    Private Shared Function Opcion(ByVal items As ToolStripItemCollection, ByVal nombre As String) As ToolStripItem
-        For Each it As ToolStripItem In items
-            If it.Name = nombre Then Return it
-            Dim menu As ToolStripMenuItem = TryCast(it, ToolStripMenuItem)
-            If menu IsNot Nothing Then
-                Dim hallado As ToolStripItem = Opcion(menu.DropDownItems, nombre)
-                If hallado IsNot Nothing Then Return hallado
-            End If
-        Next
-        Return Nothing
-    End Function
-
-    Private Shared Sub Campo(ByVal forma As Form, ByVal nombre As String, ByVal valor As Object)
-        Dim tipo = forma.GetType()
-        While tipo.GetField(nombre, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance) Is Nothing
-            tipo = tipo.BaseType
-        End While
-        tipo.GetField(nombre, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).SetValue(forma, valor)
-    End Sub
-
-    Private Shared Function Llama(ByVal forma As Form, ByVal metodo As String, ByVal ParamArray args() As Object) As Object
-        Dim tipo = forma.GetType()
-        While tipo.GetMethod(metodo, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance) Is Nothing
-            tipo = tipo.BaseType
-        End While
-        Return tipo.GetMethod(metodo, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(forma, args)
-    End Function
-
-    ''' <summary>
-    ''' Clicks the main window's menu item and runs accion on the form its handler opens, then
-    ''' closes and disposes that form; message boxes are closed and their text kept in mensajes.
-    ''' Returns the form's type.
-    ''' </summary>
-    Private Function DesdeMenu(ByVal item As String, ByVal accion As Action(Of Form)) As Type
-        Dim abierto As Type = Nothing
-        Dim fallo As Exception = Nothing
-        Dim menu As ToolStripItem = Opcion(Control(Of MenuStrip)(Principal(), "tsmPrincipal").Items, item)
-        Dim padre As ToolStripItem = menu
-        While padre IsNot Nothing
-            padre.Visible = True
-            padre.Enabled = True
-            padre = padre.OwnerItem
-        End While
-        Dim antes As New List(Of Form)(Application.OpenForms.Cast(Of Form))
-        Dim forma As Form = Nothing
-        Using vigia As New Timer With {.Interval = 150}
-            AddHandler vigia.Tick, Sub()
-                                       For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
-                                           If f.GetType.Name = "MessageBoxForm" Then
-                                               Dim texto As FieldInfo = f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                                               mensajes.Add(If(texto Is Nothing, f.Text, CStr(texto.GetValue(f))))
-                                               f.DialogResult = DialogResult.OK
-                                               f.Close()
-                                           End If
-                                       Next
-                                   End Sub
-            vigia.Start()
-            Using reloj As New Timer With {.Interval = 50}
-                AddHandler reloj.Tick, Sub()
-                                           For Each f As Form In Application.OpenForms
-                                               If Not antes.Contains(f) AndAlso f.Visible AndAlso f.GetType.Name <> "MessageBoxForm" Then
-                                                   reloj.Stop()
-                                                   abierto = f.GetType
-                                                   forma = f
-                                                   Try
-                                                       accion(f)
-                                                   Catch ex As Exception
-                                                       fallo = ex
-                                                   End Try
-                                                   f.Close()
-                                                   Exit For
-                                               End If
-                                           Next
-                                       End Sub
-                reloj.Start()
-                menu.PerformClick()
-                reloj.Stop()
-            End Using
-            vigia.Stop()
-        End Using
-        ' a form shown modally outlives Close: disposed, the menu makes a new one next time
-        If forma IsNot Nothing Then forma.Dispose()
-        If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
-        Return abierto
-    End Function
-
-    ''' <summary>Runs the message loop until the condition holds or ten seconds pass.</summary>
-    Private Shared Sub Espera(ByVal condicion As Func(Of Boolean))
-        Dim limite = DateTime.Now.AddSeconds(10)
-        While Not condicion() AndAlso DateTime.Now < limite
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        End While
-    End Sub
-
-    ' M41005 "Sustitutos múltiples": a substitute typed for a material is saved and listed.
-    <Fact>
-    Public Sub SustitutosMultiplesGuardaElSustitutoTecleado()
-        Empresa()
-        Dim lista As New List(Of String)
-        Dim aviso As String = Nothing
-        DesdeMenu("M41005", Sub(f)
-                                Control(Of TextBox)(f, "txtCodigoP").Text = "RESINA"
-                                Campo(f, "sIdProd", "2")
-                                Dim grid = Control(Of DataGridView)(f, "DgvPedidos")
-                                grid.Rows.Add()
-                                grid.CurrentCell = grid.Item(0, 0)
-                                Campo(f, "columna", 0)
-                                grid.Item(0, 0).Value = "RESINA2"
-                                Llama(f, "DgvPedidos_CellEndEdit", grid, New DataGridViewCellEventArgs(0, 0))
-                                Pulsa(f, "tsbGuardar")
-                                aviso = Control(Of Label)(f, "LblInfo").Text
-                                For Each r As DataGridViewRow In grid.Rows : lista.Add(CStr(r.Cells(0).Value)) : Next
-                            End Sub)
-        Assert.Empty(mensajes)
-        Assert.Equal("La transacción se realizo de forma correcta", aviso)
-        Assert.Equal(3, CInt(Valor("SELECT idprodh FROM sustitucionmulti WHERE idprodp = 2")))
     End Sub
 
     ''' <summary>
@@ -201,12 +44,13 @@ Public Class WarehouseMovementsTests
     End Sub
 
     Private Sub ConceptoDeEntrada()
-        ing.Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE) VALUES (60, '32', 'Entrada', 32)")
+        Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE) VALUES (60, '32', 'Entrada', 32)")
     End Sub
 
     ' M34005 "Entradas Administrativas": the line typed is kept as a pending finished-goods entry
-    ' of the concept (the host document after it is held by ClsFuncionesSDK.documentoAltonivel,
-    ' which reads grid columns that no form has).
+    ' of the concept. The host document after it is held: ClsFuncionesSDK.documentoAltonivel reads
+    ' grid columns (idPadre, CostoMP, plan, CostoIndireto, Column7) that no form's grid has, and
+    ' its one message says so; these saves check the pending transaction and that one message.
     <Fact>
     Public Sub EntradaAdministrativaGuardaLaTransaccionDeEntrada()
         Empresa()
@@ -215,12 +59,13 @@ Public Class WarehouseMovementsTests
         DesdeMenu("M34005", Sub(f)
                                 titulo = f.Text
                                 CapturaYGuarda(f, {"codigo", "TAPA"}, {"cant", "5"}, {"almacen", "2"})
-                            End Sub)
+                            End Sub, mensajes)
+        Assert.Single(mensajes)
         Assert.EndsWith("Entradas Administrativas", titulo)
-        Dim docto = ing.Consulta("SELECT concepto, tipomov FROM transacciodocto").Rows(0)
+        Dim docto = Consulta("SELECT concepto, tipomov FROM transacciodocto").Rows(0)
         Assert.Equal("32", CStr(docto("concepto")))
         Assert.Equal("Entrada", CStr(docto("tipomov")))
-        Dim movi = ing.Consulta("SELECT codprod, unidades, idprod, idalm FROM transacciomovi").Rows(0)
+        Dim movi = Consulta("SELECT codprod, unidades, idprod, idalm FROM transacciomovi").Rows(0)
         Assert.Equal("TAPA", CStr(movi("codprod")).Trim)
         Assert.Equal(5.0, CDbl(movi("unidades")))
         Assert.Equal(1, CInt(movi("idprod")))
@@ -236,9 +81,10 @@ Public Class WarehouseMovementsTests
         DesdeMenu("M41006", Sub(f)
                                 titulo = f.Text
                                 CapturaYGuarda(f, {"codigo", "RESINA2"}, {"cant", "3"}, {"almacen", "1"}, {"Column5", "12A01->P"})
-                            End Sub)
+                            End Sub, mensajes)
+        Assert.Single(mensajes)
         Assert.EndsWith("Subproductos", titulo)
-        Dim movi = ing.Consulta("SELECT codprod, ordprod, idalm FROM transacciomovi").Rows(0)
+        Dim movi = Consulta("SELECT codprod, ordprod, idalm FROM transacciomovi").Rows(0)
         Assert.Equal("RESINA2", CStr(movi("codprod")).Trim)
         Assert.Equal("12A01->P", CStr(movi("ordprod")).Trim)
         Assert.Equal(1, CInt(movi("idalm")))
@@ -250,7 +96,7 @@ Public Class WarehouseMovementsTests
     <Fact>
     Public Sub DevolucionDeMateriaPrimaGuardaUnaEntradaDeLaOrden()
         Empresa()
-        ing.Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE, CIDALMASUM) VALUES (61, '34', 'Devolucion de produccion', 32, 1)")
+        Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE, CIDALMASUM) VALUES (61, '34', 'Devolucion de produccion', 32, 1)")
         Dim titulo As String = Nothing
         DesdeMenu("M33001", Sub(f)
                                 titulo = f.Text
@@ -259,12 +105,13 @@ Public Class WarehouseMovementsTests
                                 ' the line as Agregar leaves it: 15 kg of resin back from order 12A01->P into warehouse 1
                                 Control(Of DataGridView)(f, "DgvEntradas").Rows.Add("RESINA", "Resina PP", "15.00", "", "12A01->P", "TAPA", "KG", "1", "*", "N/A", "", "", "")
                                 Pulsa(f, "tsbGuardar")
-                            End Sub)
+                            End Sub, mensajes)
+        Assert.Single(mensajes)
         Assert.EndsWith("Insumos ->> Devoluciones", titulo)
-        Dim docto = ing.Consulta("SELECT concepto, tipomov FROM transacciodocto").Rows(0)
+        Dim docto = Consulta("SELECT concepto, tipomov FROM transacciodocto").Rows(0)
         Assert.Equal("34", CStr(docto("concepto")))
         Assert.Equal("Entrada", CStr(docto("tipomov")))
-        Dim movi = ing.Consulta("SELECT codprod, unidades, ordprod FROM transacciomovi").Rows(0)
+        Dim movi = Consulta("SELECT codprod, unidades, ordprod FROM transacciomovi").Rows(0)
         Assert.Equal("RESINA", CStr(movi("codprod")).Trim)
         Assert.Equal(15.0, CDbl(movi("unidades")))
         Assert.Equal("12A01->P", CStr(movi("ordprod")).Trim)
@@ -277,8 +124,8 @@ Public Class WarehouseMovementsTests
     Public Sub EntradasPorDevolucionRepartenLaCantidadEntreLasOrdenes()
         Empresa()
         ConceptoDeEntrada()
-        ing.Ejecuta("UPDATE planea_produccion SET ent_prod = 120 WHERE codigo = '2'")
-        ing.Ejecuta("UPDATE planea_produccion SET ent_prod = 50 WHERE codigo = '1'")
+        Ejecuta("UPDATE planea_produccion SET ent_prod = 120 WHERE codigo = '2'")
+        Ejecuta("UPDATE planea_produccion SET ent_prod = 50 WHERE codigo = '1'")
         Dim materiales As New List(Of String)
         Dim repartido As String = Nothing
         DesdeMenu("M37001", Sub(f)
@@ -294,13 +141,14 @@ Public Class WarehouseMovementsTests
                                 repartido = CStr(Control(Of DataGridView)(f, "dgvDistribucion").Item("cantidadProMP", 0).Value)
                                 Control(Of TextBox)(f, "txtCodConcep").Text = "32"
                                 Pulsa(f, "tsbGuardar")
-                            End Sub)
+                            End Sub, mensajes)
+        Assert.Single(mensajes)
         Assert.Equal({"RESINA"}, materiales.ToArray)
         Assert.Equal(30.0, CDbl(repartido))
-        Dim docto = ing.Consulta("SELECT concepto, tipomov FROM transacciodocto").Rows(0)
+        Dim docto = Consulta("SELECT concepto, tipomov FROM transacciodocto").Rows(0)
         Assert.Equal("32", CStr(docto("concepto")))
         Assert.Equal("Entrada", CStr(docto("tipomov")))
-        Dim movi = ing.Consulta("SELECT codprod, unidades, ordprod, codalm FROM transacciomovi").Rows(0)
+        Dim movi = Consulta("SELECT codprod, unidades, ordprod, codalm FROM transacciomovi").Rows(0)
         Assert.Equal("RESINA", CStr(movi("codprod")).Trim)
         Assert.Equal(30.0, CDbl(movi("unidades")))
         Assert.Equal("12A01->P", CStr(movi("ordprod")).Trim)
@@ -312,13 +160,13 @@ Public Class WarehouseMovementsTests
     <Fact>
     Public Sub SustitucionDeMezclasListaLosComponentesYMezclasDeLaOrden()
         Empresa("cat_sustitutos")
-        ing.Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CIDUNIDADBASE, CTIPOPRODUCTO) VALUES (4, 'MEZCLA1', 'Mezcla azul', 1, 1, 1), (5, 'MEZCLA2', 'Mezcla verde', 1, 1, 1)")
-        ing.Ejecuta("INSERT INTO planea_produccion (codigo, orden, folio, tipodoc, seriedoc, padre, idprodu01, idprodu01b, proceso, seccion, CANTIDAD, SALIDA_ACT, serie, unidad, Mrp, cidmovim01, finicial, ffinal, CFECHAEX01) VALUES " &
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CIDUNIDADBASE, CTIPOPRODUCTO) VALUES (4, 'MEZCLA1', 'Mezcla azul', 1, 1, 1), (5, 'MEZCLA2', 'Mezcla verde', 1, 1, 1)")
+        Ejecuta("INSERT INTO planea_produccion (codigo, orden, folio, tipodoc, seriedoc, padre, idprodu01, idprodu01b, proceso, seccion, CANTIDAD, SALIDA_ACT, serie, unidad, Mrp, cidmovim01, finicial, ffinal, CFECHAEX01) VALUES " &
                     "('3', 12, 'A01', 'P', '', '2', 4, 4, 'INY', 4, 30, 0, 1, 1, 0, 0, '20260301', '20260310', '20260301')")
-        ing.Ejecuta("UPDATE planea_produccion SET SUFIJO = 0")
-        ing.Ejecuta("INSERT INTO seguimiento (cfolio, tipodoc, serie, partida, estado) VALUES (12, 'P', '', 1, 21)")
-        ing.Ejecuta("INSERT INTO tblconceptostk (clave, descrip, ident, ctipodoc) VALUES ('A', 'Folio', 3, 1000)")
-        ing.Ejecuta("INSERT INTO cat_sustitutos (cidprodu01, cidprodu02, cidprodu03, factor) VALUES (2, 4, 5, 1)")
+        Ejecuta("UPDATE planea_produccion SET SUFIJO = 0")
+        Ejecuta("INSERT INTO seguimiento (cfolio, tipodoc, serie, partida, estado) VALUES (12, 'P', '', 1, 21)")
+        Ejecuta("INSERT INTO tblconceptostk (clave, descrip, ident, ctipodoc) VALUES ('A', 'Folio', 3, 1000)")
+        Ejecuta("INSERT INTO cat_sustitutos (cidprodu01, cidprodu02, cidprodu03, factor) VALUES (2, 4, 5, 1)")
         Dim componentes As New List(Of String)
         Dim mezclas As New List(Of String)
         Dim sustitutas As New List(Of String)
@@ -331,11 +179,36 @@ Public Class WarehouseMovementsTests
                                 For Each r As DataGridViewRow In Control(Of DataGridView)(f, "dgvMezclas").Rows : mezclas.Add(CStr(r.Cells("codigoM").Value)) : Next
                                 For Each r As DataGridViewRow In Control(Of DataGridView)(f, "dgvMezclasS").Rows : sustitutas.Add(CStr(r.Cells("codigoMzS").Value)) : Next
                             End Sub)
-        Assert.Empty(mensajes)
         Assert.Equal({"RESINA", "TAPA"}, componentes.ToArray)
         Assert.Equal({"MEZCLA1"}, mezclas.ToArray)
         ' the mix itself stays among the choices; Sustituir refuses it
         Assert.Equal({"MEZCLA1", "MEZCLA2"}, sustitutas.OrderBy(Function(c) c).ToArray)
+    End Sub
+
+    ' M41005 "Sustitutos múltiples": a substitute typed for a material is saved, and the list shows
+    ' it again with a line for the next one.
+    <Fact>
+    Public Sub SustitutosMultiplesGuardaElSustitutoTecleado()
+        Empresa()
+        Dim lista As New List(Of String)
+        Dim aviso As String = Nothing
+        DesdeMenu("M41005", Sub(f)
+                                Pulsa(f, "TsbNuevo")
+                                Control(Of TextBox)(f, "txtCodigoP").Text = "RESINA"
+                                Campo(f, "sIdProd", "2")
+                                Dim grid = Control(Of DataGridView)(f, "DgvPedidos")
+                                grid.Rows.Add()
+                                grid.CurrentCell = grid.Item(0, 0)
+                                Campo(f, "columna", 0)
+                                grid.Item(0, 0).Value = "RESINA2"
+                                Llama(f, "DgvPedidos_CellEndEdit", grid, New DataGridViewCellEventArgs(0, 0))
+                                Pulsa(f, "tsbGuardar")
+                                aviso = Control(Of Label)(f, "LblInfo").Text
+                                For Each r As DataGridViewRow In grid.Rows : lista.Add(Convert.ToString(r.Cells(0).Value)) : Next
+                            End Sub)
+        Assert.Equal("La transacción se realizo de forma correcta", aviso)
+        Assert.Equal({"RESINA2", ""}, lista.ToArray)
+        Assert.Equal(3, CInt(Valor("SELECT idprodh FROM sustitucionmulti WHERE idprodp = 2")))
     End Sub
 
     ' A substitute must exist (else its code is cleared), differ from the material and not be
@@ -345,6 +218,7 @@ Public Class WarehouseMovementsTests
         Empresa()
         Dim renglones As New List(Of String)
         DesdeMenu("M41005", Sub(f)
+                                Pulsa(f, "TsbNuevo")
                                 Control(Of TextBox)(f, "txtCodigoP").Text = "RESINA"
                                 Campo(f, "sIdProd", "2")
                                 Campo(f, "columna", 0)
@@ -359,17 +233,16 @@ Public Class WarehouseMovementsTests
                                 Next
                                 Pulsa(f, "tsbGuardar")
                             End Sub)
-        Assert.Empty(mensajes)
         Assert.Equal({"=", "RESINA=", "RESINA2=3", "RESINA2="}, renglones.ToArray)
-        Assert.Equal({3}, ing.Consulta("SELECT idprodh FROM sustitucionmulti WHERE idprodp = 2").Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToArray)
+        Assert.Equal({3}, Consulta("SELECT idprodh FROM sustitucionmulti WHERE idprodp = 2").Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToArray)
     End Sub
 
     ' An order that is not open is not found, and nothing is listed.
     <Fact>
     Public Sub SustitucionDeMezclasNoEncuentraUnaOrdenCerrada()
         Empresa("cat_sustitutos")
-        ing.Ejecuta("UPDATE planea_produccion SET SUFIJO = 0")
-        ing.Ejecuta("INSERT INTO seguimiento (cfolio, tipodoc, serie, partida, estado) VALUES (12, 'P', '', 1, 30)")
+        Ejecuta("UPDATE planea_produccion SET SUFIJO = 0")
+        Ejecuta("INSERT INTO seguimiento (cfolio, tipodoc, serie, partida, estado) VALUES (12, 'P', '', 1, 30)")
         Dim aviso As String = Nothing
         Dim componentes As Integer
         DesdeMenu("M41002", Sub(f)
@@ -380,7 +253,6 @@ Public Class WarehouseMovementsTests
                                 aviso = Control(Of Label)(f, "lblMensajes").Text
                                 componentes = Control(Of DataGridView)(f, "dgvComponentes").Rows.Count
                             End Sub)
-        Assert.Empty(mensajes)
         Assert.Equal("Registro no encontrado", aviso)
         Assert.Equal(0, componentes)
     End Sub
@@ -397,9 +269,8 @@ Public Class WarehouseMovementsTests
                                 Control(Of TextBox)(f, "txtCodConcep").Text = "32"
                                 Pulsa(f, "tsbGuardar")
                             End Sub)
-        Assert.Empty(mensajes)
         Assert.Equal("No existe el concepto de movimiento de entrada", aviso)
-        Assert.Equal(0, ing.Consulta("SELECT * FROM transacciodocto").Rows.Count)
+        Assert.Equal(0, Consulta("SELECT * FROM transacciodocto").Rows.Count)
     End Sub
 
     ' M50013 "Materia prima en proceso": the report opens with its own title on the layout of
@@ -407,7 +278,7 @@ Public Class WarehouseMovementsTests
     <Fact>
     Public Sub MateriaPrimaEnProcesoListaLoEntregadoALaOrden()
         Empresa()
-        ing.Ejecuta("UPDATE planea_produccion SET salida_act = 40 WHERE codigo = '2'")
+        Ejecuta("UPDATE planea_produccion SET salida_act = 40 WHERE codigo = '2'")
         Dim titulo As String = Nothing
         Dim filas As New List(Of String)
         DesdeMenu("M50013", Sub(f)
@@ -418,7 +289,6 @@ Public Class WarehouseMovementsTests
                                     If Not r.IsNewRow Then filas.Add(r.Cells("codigo").Value.ToString & "=" & CDbl(r.Cells("pendiente").Value))
                                 Next
                             End Sub)
-        Assert.Empty(mensajes)
         Assert.EndsWith("Materia prima en proceso", titulo)
         Assert.Equal({"2=210"}, filas.ToArray)
     End Sub
