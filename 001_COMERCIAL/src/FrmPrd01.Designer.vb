@@ -88,7 +88,7 @@ Partial Class FrmPrd01
         Me.mskAcceso.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.mskAcceso.Location = New System.Drawing.Point(700, 8)
         Me.mskAcceso.Name = "mskAcceso"
-        Me.mskAcceso.PasswordChar = Global.Microsoft.VisualBasic.ChrW(9)
+        Me.mskAcceso.PasswordChar = Global.Microsoft.VisualBasic.ChrW(9679)
         Me.mskAcceso.Size = New System.Drawing.Size(109, 14)
         Me.mskAcceso.TabIndex = 6
         Me.mskAcceso.UseSystemPasswordChar = True

@@ -1,4 +1,4 @@
-Namespace COMERCIAL
+﻿Namespace COMERCIAL
 ''' <summary>
 ''' Lists production orders loaded on a background thread, filters them with two check boxes and
 ''' colours each row by its statord. Closing or cancelling the selected order needs an access key
@@ -101,6 +101,15 @@ Public Class FrmPrd01
     End Function
 
     ''' <summary>
+    ''' The date as a literal of the company's database: FoxPro's strict date {^yyyy/MM/dd} for AdminPAQ,
+    ''' 'yyyyMMdd' text, read alike under any language, for the other system.
+    ''' </summary>
+    Private Function FechaSQL(ByVal fecha As Date) As String
+        If OdbConnection.sTipoSistema = "AdminPAQ" Then Return "{^" & fecha.ToString("yyyy/MM/dd") & "}"
+        Return "'" & fecha.ToString("yyyyMMdd") & "'"
+    End Function
+
+    ''' <summary>
     ''' Runs on the worker thread. The query builds oproduccion from the trimmed order number plus
     ''' folio. It skips rows with an empty start date ({}), zero quantity to produce, or that one
     ''' product name. If it fails, dttOProduccion stays Nothing, and the later Clone in
@@ -108,7 +117,11 @@ Public Class FrmPrd01
     ''' </summary>
     Private Sub CargarDatos()
         Try
-            Me.dttOProduccion = Me.ICLSDevuelveDts.DevuelveDTS("ALLTRIM(STR(PP.ORDEN))+ALLTRIM(PP.FOLIO) AS oproduccion, PP.*, M5.CCODIGOP01, M5.CNOMBREP01, M5.CIMPORTE01", "PLANEA_PRODUCCION PP, MGW10005 M5", "WHERE M5.CIDPRODU01 = PP.IDPRODU01 AND PP.FINICIAL != {} AND PP.PRODUCIR != 0 AND ALLTRIM(M5.CNOMBREP01) != 'Muestras de Ingenieria'", 0).Tables(0)
+            If OdbConnection.sTipoSistema = "AdminPAQ" Then
+                Me.dttOProduccion = Me.ICLSDevuelveDts.DevuelveDTS("ALLTRIM(STR(PP.ORDEN))+ALLTRIM(PP.FOLIO) AS oproduccion, PP.*, M5.CCODIGOP01, M5.CNOMBREP01, M5.CIMPORTE01", "PLANEA_PRODUCCION PP, MGW10005 M5", "WHERE M5.CIDPRODU01 = PP.IDPRODU01 AND PP.FINICIAL != {} AND PP.PRODUCIR != 0 AND ALLTRIM(M5.CNOMBREP01) != 'Muestras de Ingenieria'", 0).Tables(0)
+            Else
+                Me.dttOProduccion = Me.ICLSDevuelveDts.DevuelveDTS("LTRIM(RTRIM(STR(PP.ORDEN)))+LTRIM(RTRIM(PP.FOLIO)) AS oproduccion, PP.*, M5.CCODIGOPRODUCTO AS ccodigop01, M5.CNOMBREPRODUCTO AS cnombrep01, M5.CIMPORTEEXTRA1 AS cimporte01", "PLANEA_PRODUCCION PP, admProductos M5", "WHERE M5.CIDPRODUCTO = PP.IDPRODU01 AND PP.FINICIAL IS NOT NULL AND PP.PRODUCIR != 0 AND LTRIM(RTRIM(M5.CNOMBREPRODUCTO)) != 'Muestras de Ingenieria'", 0).Tables(0)
+            End If
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
@@ -171,15 +184,15 @@ Public Class FrmPrd01
             ' refresh must go through this loop. statord 1 is green, 2 khaki and 3 orange-red; any
             ' other value keeps the default colour.
             For f As Integer = 0 To Me.dgvOProduccion.Rows.Count - 1 Step 1
-                If Me.dgvOProduccion("statord", f).Value = 1 Then
+                If Me.dgvOProduccion("STATORD", f).Value = 1 Then
                     Me.dgvOProduccion.Rows(f).DefaultCellStyle.BackColor = Color.PaleGreen
                 End If
 
-                If Me.dgvOProduccion("statord", f).Value = 2 Then
+                If Me.dgvOProduccion("STATORD", f).Value = 2 Then
                     Me.dgvOProduccion.Rows(f).DefaultCellStyle.BackColor = Color.Khaki
                 End If
 
-                If Me.dgvOProduccion("statord", f).Value = 3 Then
+                If Me.dgvOProduccion("STATORD", f).Value = 3 Then
                     Me.dgvOProduccion.Rows(f).DefaultCellStyle.BackColor = Color.OrangeRed
                 End If
             Next
@@ -251,11 +264,11 @@ Public Class FrmPrd01
                                 Select Case fbEnviaMensajeOutlook(EN_OP_CERRADA, fecha, Me.dgvOProduccion.CurrentRow.Cells("cidmovim01").Value & "     ", Me.dgvOProduccion.CurrentRow.Cells("idprodu01").Value & "   ")
 
                                     Case 0, 3
-                                        ' FCIERRE uses the FoxPro strict date literal
-                                        ' {^yyyy/MM/dd}. Key values go through ValorNumerico so
+                                        ' FCIERRE is written as the company's database reads a
+                                        ' date (FechaSQL). Key values go through ValorNumerico so
                                         ' their decimal separator does not depend on the user's
                                         ' culture.
-                                        Me.ICLSManttoTablas.operacion("UPDATE PLANEA_PRODUCCION SET STATORD = 1, FCIERRE = {^" & fecha.ToString("yyyy/MM/dd") & "} WHERE cidmovim01 = " & Me.ValorNumerico(Me.dgvOProduccion.CurrentRow.Cells("cidmovim01").Value) & " AND idprodu01 = " & Me.ValorNumerico(Me.dgvOProduccion.CurrentRow.Cells("idprodu01").Value) & " AND serie = " & Me.ValorNumerico(Me.dgvOProduccion.CurrentRow.Cells("serie").Value))
+                                        Me.ICLSManttoTablas.operacion("UPDATE PLANEA_PRODUCCION SET STATORD = 1, FCIERRE = " & Me.FechaSQL(fecha) & " WHERE cidmovim01 = " & Me.ValorNumerico(Me.dgvOProduccion.CurrentRow.Cells("cidmovim01").Value) & " AND idprodu01 = " & Me.ValorNumerico(Me.dgvOProduccion.CurrentRow.Cells("idprodu01").Value) & " AND serie = " & Me.ValorNumerico(Me.dgvOProduccion.CurrentRow.Cells("serie").Value))
 
                                         ' The filter is built from trimmed cell text, and (0)
                                         ' takes the first match. If no row matches, the index
@@ -335,7 +348,7 @@ Public Class FrmPrd01
                                         ' The WHERE clause has only cidmovim01 and idprodu01, so
                                         ' every serie row with that pair is updated in the
                                         ' database.
-                                        Me.ICLSManttoTablas.operacion("UPDATE PLANEA_PRODUCCION SET STATORD = 2, FCIERRE = {^" & fecha.ToString("yyyy/MM/dd") & "} WHERE cidmovim01 = " & Me.ValorNumerico(Me.dgvOProduccion.CurrentRow.Cells("cidmovim01").Value) & " AND idprodu01 = " & Me.ValorNumerico(Me.dgvOProduccion.CurrentRow.Cells("idprodu01").Value))
+                                        Me.ICLSManttoTablas.operacion("UPDATE PLANEA_PRODUCCION SET STATORD = 2, FCIERRE = " & Me.FechaSQL(fecha) & " WHERE cidmovim01 = " & Me.ValorNumerico(Me.dgvOProduccion.CurrentRow.Cells("cidmovim01").Value) & " AND idprodu01 = " & Me.ValorNumerico(Me.dgvOProduccion.CurrentRow.Cells("idprodu01").Value))
 
                                         ' Like the database update, this lookup matches on
                                         ' cidmovim01 and idprodu01 only. (0) edits just the first

@@ -29,11 +29,12 @@ Public Class FrmRpIng01
                 Dim dtsPd As DataTable
 
                 cadena = "MA.nombre,MO.nombre,PP.PROCESO,ALLTRIM(STR(PP.ORDEN))+ALLTRIM(PP.FOLIO),PP.FINICIAL,PP.FFINAL,PP.TINICIAL,PP.TFINAL,PP.BMANTO,PP.Producir"
+                If OdbConnection.sTipoSistema <> "AdminPAQ" Then cadena = cadena.Replace("ALLTRIM(STR(PP.ORDEN))+ALLTRIM(PP.FOLIO)", "LTRIM(RTRIM(STR(PP.ORDEN)))+LTRIM(RTRIM(PP.FOLIO))")
                 union = "planea_produccion as PP INNER JOIN maquinas as MA ON PP.maquina = MA.clave INNER JOIN moldes as MO ON PP.molde = MO.codigo_m"
 
                 ' A job is listed only when its start date or its end date falls inside the range;
                 ' both ends are inclusive.
-                where = "WHERE (seccion=1 OR seccion=2)" & "and ((Finicial >= " & FechaI.ToString("{^yyyy/MM/dd}") & " AND finicial <= " & FechaF.ToString("{^yyyy/MM/dd}") & ") OR (ffinal >= " & FechaI.ToString("{^yyyy/MM/dd}") & " AND ffinal <= " & FechaF.ToString("{^yyyy/MM/dd}") & "))"
+                where = "WHERE (seccion=1 OR seccion=2)" & "and ((Finicial >= " & FechaSQL(FechaI) & " AND finicial <= " & FechaSQL(FechaF) & ") OR (ffinal >= " & FechaSQL(FechaI) & " AND ffinal <= " & FechaSQL(FechaF) & "))"
 
 
                 dtsPd = ICLSdevuelveDts.DevuelveDTS(cadena, union, where, 26).Tables(0)
@@ -68,7 +69,7 @@ Public Class FrmRpIng01
                 For j = 0 To dtsMq.Rows.Count - 1
                     ' A machine counts as free only when this lookup returns the text "NULL" for
                     ' jobs ending after Fecha.
-                    If ICLSdevuelveDts.DevuelveValor("ident", "planea_produccion", "WHERE maquina= '" & dtsMq(j)(0).ToString.Trim & "' AND ffinal >" & Fecha.ToString("{^yyyy/MM/dd}"), "S").Trim = "NULL" Then
+                    If ICLSdevuelveDts.DevuelveValor("ident", "planea_produccion", "WHERE maquina= '" & dtsMq(j)(0).ToString.Trim & "' AND ffinal >" & FechaSQL(Fecha), "S").Trim = "NULL" Then
                         Dim dttReportes As DtsReportes.dttReportesRow = DtsReportes.dttReportes.NewdttReportesRow
                         dttReportes.Col1 = Convert.ToString(dtsMq(j)(0).ToString.Trim)   'Maquina
                         dttReportes.Col2 = Convert.ToString(dtsMq(j)(1).ToString.Trim)
@@ -100,6 +101,15 @@ Public Class FrmRpIng01
         End Try
 
     End Sub
+
+    ''' <summary>
+    ''' The date as a literal of the company's database: FoxPro's strict date {^yyyy/MM/dd} for AdminPAQ,
+    ''' 'yyyyMMdd' text, read alike under any language, for the other system.
+    ''' </summary>
+    Private Function FechaSQL(ByVal fecha As Date) As String
+        If OdbConnection.sTipoSistema = "AdminPAQ" Then Return fecha.ToString("{^yyyy/MM/dd}")
+        Return "'" & fecha.ToString("yyyyMMdd") & "'"
+    End Function
 
     Private Sub FrmRpIng01_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         iclsConfiguraControl.InicializaForm(Me, "Reporte de capacidad de planta")
