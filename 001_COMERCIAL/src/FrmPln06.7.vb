@@ -51,7 +51,7 @@ Partial Public Class FrmPln06
                 'Recuperar el plazo de entrega
                 iPlazoEntrega = comboTurnos.SelectedIndex
 
-                iPlazoEntrega = CInt(tablaTurnos.Rows(iPlazoEntrega).Item(5).ToString)
+                iPlazoEntrega = CInt(tablaTurnos.Rows(iPlazoEntrega).Item("diacomplet").ToString)
                 Dim iCont As Integer = 0
                 Dim fcont As Date = Fecha
 
@@ -110,22 +110,22 @@ Partial Public Class FrmPln06
                     Dim iidproducto, iidalmacen, iidunidad As String
                     If OdbConnection.sTipoSistema = "AdminPAQ" Then
                         iidproducto = iClsDevuelveDts.DevuelveValor("cidprodu01", "mgw10005", "WHERE ccodigop01='" & DgvPedidos.Item(0, i).Value & "'", "S").Trim()
-                        iidalmacen = iClsDevuelveDts.DevuelveValor("cidalmacen", "mgw10003", "WHERE ccodigoa01='" & DgvPedidos.Item(11, i).Value & "'", "S").Trim()
-                        iidunidad = iClsDevuelveDts.DevuelveValor("cidunidad", "mgw10026", "WHERE cnombreu01='" & DgvPedidos.Item(8, i).Value & "'", "S").Trim()
+                        iidalmacen = iClsDevuelveDts.DevuelveValor("cidalmacen", "mgw10003", "WHERE ccodigoa01='" & DgvPedidos.Item(Calmacen.Index, i).Value & "'", "S").Trim()
+                        iidunidad = iClsDevuelveDts.DevuelveValor("cidunidad", "mgw10026", "WHERE cnombreu01='" & DgvPedidos.Item(Cunidad.Index, i).Value & "'", "S").Trim()
                     ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
                         iidproducto = iClsDevuelveDts.DevuelveValor("cidproducto", "admproductos", "WHERE CCODIGOPRODUCTO='" & DgvPedidos.Item(0, i).Value & "'", "S").Trim()
-                        iidalmacen = iClsDevuelveDts.DevuelveValor("CIDALMACEN", "admAlmacenes", "WHERE CCODIGOALMACEN='" & DgvPedidos.Item(10, i).Value & "'", "S").Trim()
-                        iidunidad = iClsDevuelveDts.DevuelveValor("CIDUNIDAD", "admUnidadesMedidaPeso", "WHERE CNOMBREUNIDAD='" & DgvPedidos.Item(7, i).Value & "'", "S").Trim()
+                        iidalmacen = iClsDevuelveDts.DevuelveValor("CIDALMACEN", "admAlmacenes", "WHERE CCODIGOALMACEN='" & DgvPedidos.Item(Calmacen.Index, i).Value & "'", "S").Trim()
+                        iidunidad = iClsDevuelveDts.DevuelveValor("CIDUNIDAD", "admUnidadesMedidaPeso", "WHERE CNOMBREUNIDAD='" & DgvPedidos.Item(Cunidad.Index, i).Value & "'", "S").Trim()
                     Else
-                        iidproducto = iClsDevuelveDts.DevuelveValor("ProductID", "orgProduct", "WHERE ProductKey='" & DgvPedidos.Item(3, i).Value & "'", "S").Trim()
-                        iidalmacen = iClsDevuelveDts.DevuelveValor("DepotID", "orgDepot", "WHERE DepotID=" & DgvPedidos.Item(14, i).Value, "S").Trim()
-                        iidunidad = iClsDevuelveDts.DevuelveValor("ComboID", "engRefCombo", "WHERE ItemValue='" & DgvPedidos.Item(7, i).Value & "' and CboGroupName='ProductUnits'", "S").Trim()
+                        iidproducto = iClsDevuelveDts.DevuelveValor("ProductID", "orgProduct", "WHERE ProductKey='" & DgvPedidos.Item(Ccodigo.Index, i).Value & "'", "S").Trim()
+                        iidalmacen = iClsDevuelveDts.DevuelveValor("DepotID", "orgDepot", "WHERE DepotID=" & DgvPedidos.Item(Calmacen.Index, i).Value, "S").Trim()
+                        iidunidad = iClsDevuelveDts.DevuelveValor("ComboID", "engRefCombo", "WHERE ItemValue='" & DgvPedidos.Item(Cunidad.Index, i).Value & "' and CboGroupName='ProductUnits'", "S").Trim()
                     End If
-                    If DgvPedidos.Item(12, i).Value = "" Then
+                    If DgvPedidos.Item(CidMov.Index, i).Value = "" Then
                         iClsManttoTablas.operacion("INSERT INTO transacciomovi(iddocto,consec,unidades,precio,costo,codprod,codalm,referen,codclasif,ordprod,idprod,idalm,idunidad,lote,doctoext,series,fechaprod,observmov)" & _
-                                                   "VALUES(" & iDoctoTran & "," & ((i + 1) * 2048) & "," & CDbl(DgvPedidos.Item(3, i).Value) & ",0,0,'" & DgvPedidos.Item(0, i).Value & "','" & DgvPedidos.Item(2, i).Value & "','','',''," & iidproducto & "," & iidalmacen & "," & iidunidad & ",'','','1','" & FechaProg.ToString("dd/MM/yyyy") & "','" & DgvPedidos.Item(13, i).Value & "')")
+                                                   "VALUES(" & iDoctoTran & "," & ((i + 1) * 2048) & "," & CDbl(DgvPedidos.Item(3, i).Value) & ",0,0,'" & DgvPedidos.Item(0, i).Value & "','" & DgvPedidos.Item(2, i).Value & "','','',''," & iidproducto & "," & iidalmacen & "," & iidunidad & ",'','','1','" & FechaProg.ToString("dd/MM/yyyy") & "','" & DgvPedidos.Item(cObserv1.Index, i).Value & "')")
                     Else
-                        iClsManttoTablas.operacion("UPDATE transacciomovi SET codprod='" & DgvPedidos.Item(0, i).Value & "',codalm='" & DgvPedidos.Item(10, i).Value & "',unidades=" & DgvPedidos.Item(3, i).Value & ",observmov='" & DgvPedidos.Item(2, i).Value & "' WHERE idmovi=" & DgvPedidos.Item(15, i).Value)
+                        iClsManttoTablas.operacion("UPDATE transacciomovi SET codprod='" & DgvPedidos.Item(0, i).Value & "',codalm='" & DgvPedidos.Item(Calmacen.Index, i).Value & "',unidades=" & DgvPedidos.Item(3, i).Value & ",observmov='" & DgvPedidos.Item(cObserv1.Index, i).Value & "' WHERE idmovi=" & DgvPedidos.Item(CidMov.Index, i).Value)
                     End If
 
                 End If
@@ -136,7 +136,7 @@ Partial Public Class FrmPln06
 
             'Guardamos el seguimiento
             For i As Integer = 0 To DgvPedidos.RowCount - 1
-                If DgvPedidos.Item(17, i).Value <> "" Then
+                If DgvPedidos.Item(Ccodigo.Index, i).Value <> "" Then
                     Dim idProceso As String
                     idProceso = iClsDevuelveDts.DevuelveValor("clave", "tblconceptostk", "WHERE ctipodoc=10 and ident=20", "S").Trim
                     If OdbConnection.sTipoSistema = "AdminPAQ" Then
