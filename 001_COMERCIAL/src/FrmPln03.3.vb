@@ -44,15 +44,15 @@ Namespace COMERCIAL
                         ' Sorting by machine, mould, start date and start shift keeps each
                         ' machine/mould's orders together and in time order for the row reuse
                         ' below.
-                        rowMapasOrd1 = (From mapa In dtPlanea Where mapa.Field(Of Integer)("Folio") >= foliOIni1 And
-                                        mapa.Field(Of Integer)("Folio") <= folFin1
+                        rowMapasOrd1 = (From mapa In dtPlanea Where mapa.Field(Of Integer)("ident") >= foliOIni1 And
+                                        mapa.Field(Of Integer)("ident") <= folFin1
                                           Order By mapa("Maquina") _
                                         , mapa("Molde") _
                                         , mapa("Finicial") _
                                         , mapa("Tinicial"))
                     Else
-                        rowMapasOrd1 = (From mapa In dtPlanea Where mapa.Field(Of String)("Proceso") = Proceso And mapa.Field(Of Integer)("Folio") >= foliOIni1 And
-                                        mapa.Field(Of Integer)("Folio") <= folFin1
+                        rowMapasOrd1 = (From mapa In dtPlanea Where mapa.Field(Of String)("Proceso") = Proceso And mapa.Field(Of Integer)("ident") >= foliOIni1 And
+                                        mapa.Field(Of Integer)("ident") <= folFin1
                                           Order By mapa("Maquina") _
                                         , mapa("Molde") _
                                         , mapa("Finicial") _
