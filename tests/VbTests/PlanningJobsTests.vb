@@ -1,0 +1,192 @@
+''' <summary>
+''' The planning jobs of 001 opened from FrmPrincipal's menu on a company database of the SQL Server
+''' stand-in (Prueba): Cierre de Ordenes (FrmPrd01), Orden de producción (FrmPln06), Pizarrón
+''' electrónico (FrmPln03), Marbetes (FrmRptIng21) and Capacidad de planta (FrmRpIng01). Runs under Xvfb.
+''' </summary>
+Public Class PlanningJobsTests
+    Private ReadOnly mensajes As New List(Of String)
+
+    ' The server-address row FechaServer reads, so that it adds none of its own.
+    Private Shared Sub Servidor()
+        Ejecuta("INSERT INTO tblconceptostk (clave, descrip, ident, ctipodoc) VALUES ('', 'Dirección del Servidor SQL Server', 2, 5001)")
+    End Sub
+
+    ' M80005: the list opens on the orders closed or in process (statord >= 1), coloured by state;
+    ' with "cerradas" ticked too it lists every order.
+    <Fact>
+    Public Sub CierreDeOrdenesListaLasOrdenesPorEstado()
+        Empresa("PlnCierre", "planea_produccion", "tblconceptostk")
+        Servidor()
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO) VALUES (1, 'TAPA', 'Tapa 38 mm')",
+                "INSERT INTO planea_produccion (orden, folio, idprodu01, proceso, maquina, seccion, producir, finicial, statord, cidmovim01, serie) VALUES (10, 'K01', 1, 'INY', 'M1', 1, 100, '20200101', 1, 5, 1), (11, 'K01', 1, 'INY', 'M2', 1, 100, '20200101', 0, 6, 1)")
+        Dim primeras, todas As New List(Of String)
+        Dim color As Color
+        DesdeMenu("M80005",
+            Sub(f)
+                Dim grid = Control(Of DataGridView)(f, "dgvOProduccion")
+                Espera(Function() f.ControlBox)
+                For Each r As DataGridViewRow In grid.Rows
+                    primeras.Add(CStr(r.Cells("oproduccion").Value))
+                Next
+                color = grid.Rows(0).DefaultCellStyle.BackColor
+                Control(Of CheckBox)(f, "chkOCerradas").Checked = True
+                For Each r As DataGridViewRow In grid.Rows
+                    todas.Add(CStr(r.Cells("oproduccion").Value))
+                Next
+            End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Assert.Equal({"10K01"}, primeras)
+        Assert.Equal(Color.PaleGreen, color)
+        Assert.Equal({"10K01", "11K01"}, todas)
+    End Sub
+
+    ' The stock customer's production order with one line, its warehouse, unit and 3 days to deliver.
+    Private Shared Sub DatosOrden(ByVal planeacion As Boolean)
+        Empresa("PlnOrden", "transacciodocto", "transacciomovi", "seguimiento", "seguimientolog", "tblturnos", "tblconceptostk", "tblconfiguraciontk", "estruc_producto")
+        Servidor()
+        Ejecuta("INSERT INTO tblconceptostk (clave, descrip, ident, ctipodoc) VALUES ('PLN', 'Planeación', 20, 10)",
+                "INSERT INTO tblconfiguraciontk (ident, valor, descrip, validar, ctipodoc) VALUES (44, 0, 'Planeación', " & If(planeacion, 1, 0) & ", 102), (25, 1, 'Cliente stock', 0, 101), (14, 3, 'Días de entrega', 0, 101)",
+                "INSERT INTO admParametros (CDECIMALESUNIDADES, CDECIMALESPRECIOVENTA, CDECIMALESTIPOSCAMBIO) VALUES (2, 2, 4)",
+                "INSERT INTO tblturnos (Nombregrup, Diacomplet) VALUES ('Lunes a sábado', 6)",
+                "INSERT INTO admClientes (CIDCLIENTEPROVEEDOR, CCODIGOCLIENTE, CRAZONSOCIAL, CRFC) VALUES (1, 'STOCK', 'Almacén propio', 'XAXX010101000')",
+                "INSERT INTO admAlmacenes (CIDALMACEN, CCODIGOALMACEN, CNOMBREALMACEN) VALUES (1, 'PT', 'Producto terminado')",
+                "INSERT INTO admUnidadesMedidaPeso (CIDUNIDAD, CNOMBREUNIDAD, CABREVIATURA) VALUES (1, 'Pieza', 'PZA')",
+                "INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CTIPOPRODUCTO, CIDUNIDADBASE) VALUES (1, 'TAPA', 'Tapa 38 mm', 1, 1, 1)",
+                "INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, cantidad, n_optimo) VALUES ('0', '1', '1', 1, 1, 1)")
+    End Sub
+
+    ' Saves the order of 100 caps asked on Friday 6 March 2026; the line's production date.
+    Private Function GuardaOrden() As Date
+        DesdeMenu("M32004",
+            Sub(f)
+                Control(Of DateTimePicker)(f, "dtpFechaPed").Value = New Date(2026, 3, 6)
+                Dim grid = Control(Of DataGridView)(f, "DgvPedidos")
+                grid.Item("Ccodigo", 0).Value = "TAPA"
+                grid.Item("Cnombre", 0).Value = "Tapa 38 mm"
+                grid.Item("Calmacen", 0).Value = "PT"
+                grid.Item("Ccantidad", 0).Value = "100"
+                grid.Item("Cunidad", 0).Value = "Pieza"
+                Clic(f, "tsbGuardar")
+            End Sub, mensajes)
+        Assert.Equal({"Transacción realizada con éxito"}, mensajes)
+        Return CDate(Valor("SELECT fechaprod FROM transacciomovi"))
+    End Function
+
+    ' M32004: the order is saved for the stock customer with its line, warehouse and unit, and starts
+    ' its tracking in planning; a six-day shift leaves Sunday out of the 3 days to deliver.
+    <Fact>
+    Public Sub OrdenDeProduccionGuardaLaOrdenYSuSeguimiento()
+        DatosOrden(True)
+        Dim fecha = GuardaOrden()
+        Dim linea = Consulta("SELECT d.folio, d.codcteprov, m.codprod, m.codalm, m.unidades, m.idalm, m.idunidad FROM transacciodocto d JOIN transacciomovi m ON m.iddocto = d.iddocto WHERE d.concep = 'OP'").Rows
+        Assert.Equal(1, linea.Count)
+        Assert.Equal({"1", "STOCK", "TAPA", "PT", "100", "1", "1"}, linea(0).ItemArray.Select(Function(x) Convert.ToString(x).Trim()).ToArray())
+        Assert.Equal(New Date(2026, 3, 10), fecha)
+        Assert.Equal("PLN", CStr(Valor("SELECT depto FROM seguimiento WHERE cfolio = 1 AND tipodoc = 'OP' AND partida = 1 AND estado = 20")).Trim())
+    End Sub
+
+    ' Without planning the days to deliver are counted on the calendar.
+    <Fact>
+    Public Sub OrdenDeProduccionSinPlaneacionCuentaDiasNaturales()
+        DatosOrden(False)
+        Assert.Equal(New Date(2026, 3, 9), GuardaOrden())
+    End Sub
+
+    ' M50005: the board puts the planned order on the row of its machine and mould.
+    <Fact>
+    Public Sub PizarronMuestraLaOrdenEnSuMaquina()
+        Empresa("PlnPizarron", "planea_produccion", "tblconceptostk", "seguimiento", "tblturnos", "procesos", "moldes", "moldes_maquina", "transacciodocto", "dias_no_laborales")
+        Servidor()
+        Ejecuta("INSERT INTO tblconceptostk (clave, descrip, ident, ctipodoc) VALUES ('PRD', 'Producción', 21, 10)",
+                "INSERT INTO tblturnos (Nombregrup, Diacomplet, TurnoDiari, Diaadi) VALUES ('Semana', 6, 1, 0)",
+                "INSERT INTO procesos (clave, nombre) VALUES ('INY', 'Inyección')",
+                "INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO) VALUES (1, 'TAPA', 'Tapa 38 mm')",
+                "INSERT INTO moldes (codigo_m, nombre, proceso) VALUES ('OP1', 'Tapa', 'INY')",
+                "INSERT INTO moldes_maquina (idprodu01, cve_molde, cve_maq, l_ensamble) VALUES (1, '1', 'M1', 0)",
+                "INSERT INTO transacciodocto (folio, concep, serie) VALUES (10, 'OP', '')",
+                "INSERT INTO seguimiento (cfolio, tipodoc, serie, ESTADO, partida) VALUES (10, 'OP', '', 21, 1)",
+                "INSERT INTO planea_produccion (orden, folio, tipodoc, seriedoc, padre, idprodu01, cnombrep01, maquina, molde, proceso, seccion, producir, finicial, ffinal, tinicial, tfinal, dias, turnos, turno_ex, bnolaboral, bmanto, serie, idturno, ent_prod, cancel_vir, bcierrecos) VALUES (10, '', 'OP', '', '0', 1, 'Tapa 38 mm', 'M1', 'OP1', 'INY', 1, 100, '" & Date.Today.ToString("yyyyMMdd") & "', '" & Date.Today.AddDays(2).ToString("yyyyMMdd") & "', 1, 1, 2, 1, 0, 0, 0, 1, 1, 0, 0, 0)")
+        Dim fila As String() = Nothing
+        DesdeMenu("M50005",
+            Sub(f)
+                Espera(Function() f.ControlBox AndAlso Not Cargando(f))
+                Dim grid = Control(Of DataGridView)(f, "DgvMapa")
+                fila = {Celda(grid, 0, 1), Celda(grid, 0, 2), Celda(grid, 0, 3)}
+            End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Assert.Equal({"M1", "OP1", "10-1"}, fila)
+    End Sub
+
+    ' M50020: the labels of the orders in the folio range, listed and written to a workbook.
+    <Fact>
+    Public Sub MarbetesDelRangoDeFolios()
+        Empresa("PlnMarbetes", "planea_produccion", "tblconceptostk", "seguimiento", "tblMarbetes")
+        Servidor()
+        Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE) VALUES (2, 'PED', 'Pedido', 2)",
+                "INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO) VALUES (1, 'TAPA', 'Tapa 38 mm')",
+                "INSERT INTO tblconceptostk (clave, descrip, ident, ctipodoc) VALUES ('T', 'Terminado', 22, 1)",
+                "INSERT INTO seguimiento (cfolio, serie, ESTADO) VALUES (10, '', 22), (11, '', 22), (12, '', 22)",
+                "INSERT INTO planea_produccion (orden, folio, tipodoc, seriedoc, padre, idprodu01, seccion, producir, cantidad) VALUES (10, 'K01', 'OP', '', '0', 1, 1, 100, 100), (11, 'K01', 'OP', '', '0', 1, 1, 100, 100), (12, 'K01', 'OP', '', '0', 1, 1, 70, 70)",
+                "INSERT INTO tblMarbetes (marb_ini, marb_fin, marb_total, observac, Id_docto) VALUES (1, 4, 4, 'a', 1), (5, 6, 2, 'b', 2), (7, 9, 3, 'c', 3)")
+        Dim inicio = DateTime.Now.AddSeconds(-1)
+        Dim ordenes As New List(Of String)
+        Dim consolidado As String = Nothing
+        DesdeMenu("M50020",
+            Sub(f)
+                Dim fin = Control(Of ComboBox)(f, "cmbFolioFin")
+                Control(Of RadioButton)(f, "rdbFolio").PerformClick()
+                fin.SelectedIndex = 1
+                Clic(f, "tsbNuevo")
+                For Each r As DataGridViewRow In Control(Of DataGridView)(f, "DgvReporte").Rows
+                    ordenes.Add(Celda(Control(Of DataGridView)(f, "DgvReporte"), r.Index, 2) & "|" & Celda(Control(Of DataGridView)(f, "DgvReporte"), r.Index, 8))
+                Next
+                consolidado = Celda(Control(Of DataGridView)(f, "dgvConsolidado"), 0, 3)
+            End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Assert.Equal({"10K01->OP|4", "11K01->OP|2"}, ordenes)
+        Assert.Equal("6", consolidado)
+        Assert.NotNull(LibroEscrito(inicio))
+    End Sub
+
+    ' M50014: what the capacity report hands its viewer, read while the viewer is up.
+    Private Function Capacidad(ByVal ocupado As Boolean) As List(Of String)
+        Dim filas As New List(Of String)
+        Dim lector As New Timer With {.Interval = 250}
+        AddHandler lector.Tick,
+            Sub()
+                Dim reporte = Abierta("FrmReportes02")
+                If reporte Is Nothing Then Return
+                lector.Stop()
+                Dim datos = CType(CType(reporte.GetType().GetField("dtts").GetValue(reporte), IDictionary)("DtsReportes_dttReportes"), DataTable)
+                For Each r As DataRow In datos.Rows
+                    filas.Add(r("Col1").ToString() & "|" & r("Col2").ToString() & "|" & r("Col4").ToString())
+                Next
+                reporte.Close()
+            End Sub
+        DesdeMenu("M50014",
+            Sub(f)
+                Control(Of RadioButton)(f, If(ocupado, "rdbOcupado", "rdbDisponible")).Checked = True
+                Control(Of DateTimePicker)(f, "dtpInicial").Value = New Date(2026, 3, 1)
+                Control(Of DateTimePicker)(f, "dtpFinal").Value = New Date(2026, 3, 31)
+                Control(Of DateTimePicker)(f, "dtpFecha").Value = New Date(2026, 3, 10)
+                lector.Start()
+                Clic(f, "tsbAceptar")
+                lector.Dispose()
+            End Sub, mensajes)
+        Return filas
+    End Function
+
+    ' M50014: in March machine M1 is busy with order 10K01 (M2's order is in January), and on 10 March
+    ' only M2 is free.
+    <Fact>
+    Public Sub CapacidadDePlantaOcupadasYDisponibles()
+        Empresa("PlnCapacidad", "planea_produccion", "tblconceptostk", "maquinas", "moldes")
+        Servidor()
+        Ejecuta("INSERT INTO maquinas (clave, nombre, estado) VALUES ('M1', 'Inyectora 1', 0), ('M2', 'Inyectora 2', 0)",
+                "INSERT INTO moldes (codigo_m, nombre) VALUES ('OP1', 'Tapa')",
+                "INSERT INTO planea_produccion (orden, folio, maquina, molde, proceso, seccion, producir, finicial, ffinal) VALUES (10, 'K01', 'M1', 'OP1', 'INY', 1, 100, '20260305', '20260320'), (11, 'K01', 'M2', 'OP1', 'INY', 1, 100, '20260105', '20260120')")
+        Assert.Equal({"Inyectora 1|Tapa|10K01"}, Capacidad(True))
+        Assert.Equal({"M2|Inyectora 2|"}, Capacidad(False))
+        Assert.Empty(mensajes)
+    End Sub
+End Class
