@@ -117,35 +117,81 @@ Public Class PlanningJobsTests
         Assert.Equal({"M1", "OP1", "10-1"}, fila)
     End Sub
 
-    ' M50020: the labels of the orders in the folio range, listed and written to a workbook.
-    <Fact>
-    Public Sub MarbetesDelRangoDeFolios()
-        Empresa("PlnMarbetes", "planea_produccion", "tblconceptostk", "seguimiento", "tblMarbetes")
+    ' Three finished orders (idents 1 to 3) of the caps, with labels, the orders' documents dated 2, 5 and 9 March 2026.
+    Private Shared Sub DatosMarbetes()
+        Empresa("PlnMarbetes", "planea_produccion", "tblconceptostk", "seguimiento", "tblMarbetes", "transacciodocto")
         Servidor()
         Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE) VALUES (2, 'PED', 'Pedido', 2)",
                 "INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO) VALUES (1, 'TAPA', 'Tapa 38 mm')",
                 "INSERT INTO tblconceptostk (clave, descrip, ident, ctipodoc) VALUES ('T', 'Terminado', 22, 1)",
                 "INSERT INTO seguimiento (cfolio, serie, ESTADO) VALUES (10, '', 22), (11, '', 22), (12, '', 22)",
+                "INSERT INTO transacciodocto (folio, concep, fecha) VALUES (10, 'OP', '20260302'), (11, 'OP', '20260305'), (12, 'OP', '20260309')",
                 "INSERT INTO planea_produccion (orden, folio, tipodoc, seriedoc, padre, idprodu01, seccion, producir, cantidad) VALUES (10, 'K01', 'OP', '', '0', 1, 1, 100, 100), (11, 'K01', 'OP', '', '0', 1, 1, 100, 100), (12, 'K01', 'OP', '', '0', 1, 1, 70, 70)",
                 "INSERT INTO tblMarbetes (marb_ini, marb_fin, marb_total, observac, Id_docto) VALUES (1, 4, 4, 'a', 1), (5, 6, 2, 'b', 2), (7, 9, 3, 'c', 3)")
-        Dim inicio = DateTime.Now.AddSeconds(-1)
+    End Sub
+
+    ' M50020 with the user's choice made in pasos: the orders reported with their labels.
+    Private Function Marbetes(ByVal pasos As Action(Of Form)) As List(Of String)
         Dim ordenes As New List(Of String)
-        Dim consolidado As String = Nothing
         DesdeMenu("M50020",
             Sub(f)
-                Dim fin = Control(Of ComboBox)(f, "cmbFolioFin")
-                Control(Of RadioButton)(f, "rdbFolio").PerformClick()
-                fin.SelectedIndex = 1
+                pasos(f)
                 Clic(f, "tsbNuevo")
-                For Each r As DataGridViewRow In Control(Of DataGridView)(f, "DgvReporte").Rows
-                    ordenes.Add(Celda(Control(Of DataGridView)(f, "DgvReporte"), r.Index, 2) & "|" & Celda(Control(Of DataGridView)(f, "DgvReporte"), r.Index, 8))
+                Dim grid = Control(Of DataGridView)(f, "DgvReporte")
+                For Each r As DataGridViewRow In grid.Rows
+                    ordenes.Add(Celda(grid, r.Index, 2) & "|" & Celda(grid, r.Index, 8))
                 Next
-                consolidado = Celda(Control(Of DataGridView)(f, "dgvConsolidado"), 0, 3)
+                Dim totales = Control(Of DataGridView)(f, "dgvConsolidado")
+                If grid.RowCount > 0 Then ordenes.Add("totales " & String.Join(" ", totales.Rows.Cast(Of DataGridViewRow).Select(Function(r) Celda(totales, r.Index, 3)).OrderBy(Function(t) t)))
             End Sub, mensajes)
+        Return ordenes
+    End Function
+
+    ' M50020: the labels of the orders in the folio range, listed, totalled by product and quantity, and written to a workbook.
+    <Fact>
+    Public Sub MarbetesDelRangoDeFolios()
+        DatosMarbetes()
+        Dim inicio = DateTime.Now.AddSeconds(-1)
+        Dim ordenes = Marbetes(Sub(f)
+                                   Control(Of RadioButton)(f, "rdbFolio").PerformClick()
+                                   Control(Of ComboBox)(f, "cmbFolioFin").SelectedIndex = 1
+                               End Sub)
         Assert.Empty(mensajes)
-        Assert.Equal({"10K01->OP|4", "11K01->OP|2"}, ordenes)
-        Assert.Equal("6", consolidado)
+        Assert.Equal({"10K01->OP|4", "11K01->OP|2", "totales 6"}, ordenes)
         Assert.NotNull(LibroEscrito(inicio))
+    End Sub
+
+    ' M50020 by date: the orders whose documents fall in the range.
+    <Fact>
+    Public Sub MarbetesDelRangoDeFechas()
+        DatosMarbetes()
+        Dim ordenes = Marbetes(Sub(f)
+                                   Control(Of RadioButton)(f, "rdbFecha").PerformClick()
+                                   Control(Of DateTimePicker)(f, "dtpFechaI").Value = New Date(2026, 3, 4)
+                                   Control(Of DateTimePicker)(f, "dtpFechaF").Value = New Date(2026, 3, 10)
+                               End Sub)
+        Assert.Empty(mensajes)
+        Assert.Equal({"11K01->OP|2", "12K01->OP|3", "totales 2 3"}, ordenes)
+    End Sub
+
+    ' M50020 by free choice: only the order moved to the chosen list; with none chosen, nothing is reported.
+    <Fact>
+    Public Sub MarbetesDeLaSeleccionLibre()
+        DatosMarbetes()
+        Dim ordenes = Marbetes(Sub(f)
+                                   Control(Of RadioButton)(f, "rdbLibre").PerformClick()
+                                   Clic(f, "btnRegresaTodo")
+                                   Dim fuente = Control(Of DataGridView)(f, "dgvFuente")
+                                   fuente.CurrentCell = fuente.Rows.Cast(Of DataGridViewRow).First(Function(r) Celda(fuente, r.Index, 0) = "12K01->OP").Cells(0)
+                                   Clic(f, "btnAgregaUno")
+                               End Sub)
+        Assert.Empty(mensajes)
+        Assert.Equal({"12K01->OP|3", "totales 3"}, ordenes)
+        Marbetes(Sub(f)
+                     Control(Of RadioButton)(f, "rdbLibre").PerformClick()
+                     Clic(f, "btnRegresaTodo")
+                 End Sub)
+        Assert.Equal({"No existe ningún elemento seleccionado"}, mensajes)
     End Sub
 
     ' M50014: what the capacity report hands its viewer, read while the viewer is up.
@@ -188,5 +234,56 @@ Public Class PlanningJobsTests
         Assert.Equal({"Inyectora 1|Tapa|10K01"}, Capacidad(True))
         Assert.Equal({"M2|Inyectora 2|"}, Capacidad(False))
         Assert.Empty(mensajes)
+    End Sub
+    ' M32004, an order already saved: typing its folio loads it; the changed quantity is saved on its line.
+    <Fact>
+    Public Sub OrdenDeProduccionAbiertaPorFolioGuardaElCambio()
+        DatosOrden(True)
+        Ejecuta("INSERT INTO transacciodocto (folio, serie, concep, fecha, codcteprov, observdoc, muestra) VALUES (1, '', 'OP', '20260306', 'STOCK', '', 0)",
+                "INSERT INTO transacciomovi (iddocto, consec, unidades, codprod, codalm, idprod, idalm, idunidad, observmov) VALUES (1, 2048, 100, 'TAPA', 'PT', 1, 1, 1, '')",
+                "INSERT INTO seguimiento (cfolio, ESTADO, depto, tipodoc, serie, partida) VALUES (1, 20, 'PLN', 'OP', '', 1)")
+        Dim cargada As String = Nothing
+        DesdeMenu("M32004",
+            Sub(f)
+                Dim folio = Control(Of TextBox)(f, "txtFolio")
+                folio.Focus()
+                folio.Text = "1"
+                Control(Of TextBox)(f, "txtObservOp").Focus()
+                Application.DoEvents()
+                Dim grid = Control(Of DataGridView)(f, "DgvPedidos")
+                cargada = Celda(grid, 0, "Ccodigo") & "|" & Celda(grid, 0, "Ccantidad") & "|" & Celda(grid, 0, "CidMov")
+                grid.Item("Ccantidad", 0).Value = "150"
+                Clic(f, "tsbGuardar")
+            End Sub, mensajes)
+        Assert.Equal({"Transacción realizada con éxito"}, mensajes)
+        Assert.Equal("TAPA|100|1", cargada)
+        Assert.Equal(150.0, CDbl(Valor("SELECT unidades FROM transacciomovi WHERE idmovi = 1")))
+        Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM transacciomovi")))
+    End Sub
+
+    ' M32004, División por capacidad: 10 pieces in lots of 4 become lines of 4, 4 and 2.
+    <Fact>
+    Public Sub OrdenDeProduccionDivideLaPartidaPorCapacidad()
+        DatosOrden(True)
+        Decimales(2)
+        Dim cantidades As New List(Of String)
+        DesdeMenu("M32004",
+            Sub(f)
+                Dim grid = Control(Of DataGridView)(f, "DgvPedidos")
+                grid.Item("Ccodigo", 0).Value = "TAPA"
+                grid.Item("Calmacen", 0).Value = "PT"
+                grid.Item("Ccantidad", 0).Value = "10.00"
+                grid.Item("Cunidad", 0).Value = "Pieza"
+                Clic(f, "btnDivProd")
+                Control(Of RadioButton)(f, "rdbPzaOrd").Checked = True
+                Escribe(f, "txtDivPart", "4")
+                Clic(f, "btnAcepDiv")
+                Clic(f, "ToolStripButton9")
+                For Each r As DataGridViewRow In grid.Rows
+                    cantidades.Add(Celda(grid, r.Index, "Ccodigo") & " " & Celda(grid, r.Index, "Ccantidad"))
+                Next
+            End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Assert.Equal({"TAPA 4.00", "TAPA 4.00", "TAPA 2.00"}, cantidades)
     End Sub
 End Class
