@@ -92,7 +92,8 @@ Public Class PlanningJobsTests
         Assert.Equal(New Date(2026, 3, 9), GuardaOrden())
     End Sub
 
-    ' M50005: the board puts the planned order on the row of its machine and mould.
+    ' M50005: the board puts the planned order on the row of its machine and mould; another range is
+    ' reported only once picked.
     <Fact>
     Public Sub PizarronMuestraLaOrdenEnSuMaquina()
         Empresa("PlnPizarron", "planea_produccion", "tblconceptostk", "seguimiento", "tblturnos", "procesos", "moldes", "moldes_maquina", "transacciodocto", "dias_no_laborales")
@@ -107,14 +108,19 @@ Public Class PlanningJobsTests
                 "INSERT INTO seguimiento (cfolio, tipodoc, serie, ESTADO, partida) VALUES (10, 'OP', '', 21, 1)",
                 "INSERT INTO planea_produccion (orden, folio, tipodoc, seriedoc, padre, idprodu01, cnombrep01, maquina, molde, proceso, seccion, producir, finicial, ffinal, tinicial, tfinal, dias, turnos, turno_ex, bnolaboral, bmanto, serie, idturno, ent_prod, cancel_vir, bcierrecos) VALUES (10, '', 'OP', '', '0', 1, 'Tapa 38 mm', 'M1', 'OP1', 'INY', 1, 100, '" & Date.Today.ToString("yyyyMMdd") & "', '" & Date.Today.AddDays(2).ToString("yyyyMMdd") & "', 1, 1, 2, 1, 0, 0, 0, 1, 1, 0, 0, 0)")
         Dim fila As String() = Nothing
+        Dim aviso As String = Nothing
         DesdeMenu("M50005",
             Sub(f)
                 Espera(Function() f.ControlBox AndAlso Not Cargando(f))
                 Dim grid = Control(Of DataGridView)(f, "DgvMapa")
                 fila = {Celda(grid, 0, 1), Celda(grid, 0, 2), Celda(grid, 0, 3)}
+                ' the report of another range runs only once the range was picked and accepted
+                Clic(f, "TstEmbarque")
+                aviso = Control(Of Label)(f, "LblInfo").Text
             End Sub, mensajes)
         Assert.Empty(mensajes)
         Assert.Equal({"M1", "OP1", "10-1"}, fila)
+        Assert.Equal("No se puede ejecutar el reporte, corrija los parámetros", aviso)
     End Sub
 
     ' Three finished orders (idents 1 to 3) of the caps, with labels, the orders' documents dated 2, 5 and 9 March 2026.
