@@ -25,9 +25,9 @@ Partial Public Class FrmPln03
                     If DgvMapa.Rows(e.RowIndex).Cells(e.ColumnIndex).Style.BackColor = Panel6.BackColor Or DgvMapa.Rows(e.RowIndex).Cells(e.ColumnIndex).Style.BackColor = Panel10.BackColor Or DgvMapa.Rows(e.RowIndex).Cells(e.ColumnIndex).Style.BackColor = Panel11.BackColor Then
                         'tiene algo
                         Dim ordP As String = Trim(DgvMapa.CurrentCell.Value)
-                        ' The detail path matches on the "orden" column, while the menu path
-                        ' matches on "OrdenP". The query runs when the For Each enumerates it.
-                        Dim dtDetalle = (From dtWork In dtPlanea Where dtWork("orden") = ordP)
+                        ' The cell holds the order's OP text, and its rows are matched on that
+                        ' column. The query runs when the For Each enumerates it.
+                        Dim dtDetalle = (From dtWork In dtPlanea Where dtWork("op") = ordP)
                         For Each RsTRow In dtDetalle
                             cHead = "Orden P: " & Trim(RsTRow("orden").ToString) & Trim(RsTRow("Folio").ToString) & "->" & RsTRow("tipodoc").ToString.Trim & IIf(RsTRow("seriedoc").ToString.Trim = "", "", "_" + RsTRow("seriedoc")) & "   Serie: " & Trim(RsTRow("Serie"))
                             cUno = "Clave:    " & Trim(RsTRow("Ccodigop01").ToString) & vbCr &
