@@ -92,11 +92,12 @@ Public Class PlanningJobsTests
         Assert.Equal(New Date(2026, 3, 9), GuardaOrden())
     End Sub
 
-    ' M50005: the board puts the planned order on the row of its machine and mould; another range is
-    ' reported only once picked.
+    ' M50005: the board puts the planned order on the row of its machine and mould, and a click on its
+    ' cell finds the order for the detail (a balloon, read by no test) without an error; another range
+    ' is reported only once picked.
     <Fact>
     Public Sub PizarronMuestraLaOrdenEnSuMaquina()
-        Empresa("PlnPizarron", "planea_produccion", "tblconceptostk", "seguimiento", "tblturnos", "procesos", "moldes", "moldes_maquina", "transacciodocto", "dias_no_laborales")
+        Empresa("PlnPizarron", "planea_produccion", "tblconceptostk", "seguimiento", "tblturnos", "procesos", "moldes", "moldes_maquina", "transacciodocto", "dias_no_laborales", "tiempome")
         Servidor()
         Ejecuta("INSERT INTO tblconceptostk (clave, descrip, ident, ctipodoc) VALUES ('PRD', 'Producción', 21, 10)",
                 "INSERT INTO tblturnos (Nombregrup, Diacomplet, TurnoDiari, Diaadi) VALUES ('Semana', 6, 1, 0)",
@@ -114,6 +115,9 @@ Public Class PlanningJobsTests
                 Espera(Function() f.ControlBox AndAlso Not Cargando(f))
                 Dim grid = Control(Of DataGridView)(f, "DgvMapa")
                 fila = {Celda(grid, 0, 1), Celda(grid, 0, 2), Celda(grid, 0, 3)}
+                grid.CurrentCell = grid.Rows(0).Cells(3)
+                GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(3, 0)})
+                Application.DoEvents()
                 ' the report of another range runs only once the range was picked and accepted
                 Clic(f, "TstEmbarque")
                 aviso = Control(Of Label)(f, "LblInfo").Text
