@@ -92,6 +92,45 @@ Public Class PlanningJobsTests
         Assert.Equal(New Date(2026, 3, 9), GuardaOrden())
     End Sub
 
+    ' M32004 with no line captured: nothing to save, and no order is written.
+    <Fact>
+    Public Sub OrdenDeProduccionSinPartidasNoSeGuarda()
+        DatosOrden(False)
+        Dim aviso As String = Nothing
+        DesdeMenu("M32004",
+            Sub(f)
+                Clic(f, "tsbGuardar")
+                aviso = Control(Of Label)(f, "LblInfo").Text
+            End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Assert.Equal("No existe movimientos para guardar!!!", aviso)
+        Assert.Equal(0, CInt(Valor("SELECT COUNT(*) FROM transacciodocto")))
+    End Sub
+
+    ' M32004, División por capacidad: an order of two products is not divided, nor a line into 0 lots.
+    <Fact>
+    Public Sub OrdenDeProduccionNoDivideDosProductosNiEnCero()
+        DatosOrden(False)
+        Dim lineas As Integer
+        DesdeMenu("M32004",
+            Sub(f)
+                Dim grid = Control(Of DataGridView)(f, "DgvPedidos")
+                grid.Item("Ccodigo", 0).Value = "TAPA"
+                grid.Item("Ccantidad", 0).Value = "10.00"
+                grid.Rows.Add("VASO", "Vaso", "PT", "5.00")
+                grid.Rows.Add()
+                Clic(f, "btnDivProd")
+                grid.Rows.RemoveAt(1)
+                Clic(f, "btnDivProd")
+                Control(Of RadioButton)(f, "rdbDivOrd").Checked = True
+                Escribe(f, "txtDivPart", "0")
+                Clic(f, "btnAcepDiv")
+                lineas = Control(Of DataGridView)(f, "dgvDivPart").RowCount
+            End Sub, mensajes)
+        Assert.Equal({"Solo se puede dividir un solo producto por pedido", "Por favor introduce un valor diferente de 0"}, mensajes)
+        Assert.Equal(0, lineas)
+    End Sub
+
     ' M50005: the board puts the planned order on the row of its machine and mould, and a click on its
     ' cell finds the order for the detail (a balloon, read by no test) without an error; another range
     ' is reported only once picked.
