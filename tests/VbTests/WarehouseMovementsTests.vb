@@ -29,6 +29,20 @@ Public Class WarehouseMovementsTests
     End Sub
 
     ''' <summary>
+    ''' Opens the menu item's form and runs the steps on it as Prueba.DesdeMenu does, then disposes the
+    ''' form: shown modally it outlives Close, and left to the finalizer its layout fails under Mono
+    ''' and ends the run; the menu makes a new one next time.
+    ''' </summary>
+    Private Shared Sub Abre(ByVal item As String, ByVal accion As Action(Of Form), Optional ByVal mensajes As List(Of String) = Nothing)
+        Dim forma As Form = Nothing
+        DesdeMenu(item, Sub(f)
+                            forma = f
+                            accion(f)
+                        End Sub, mensajes)
+        forma?.Dispose()
+    End Sub
+
+    ''' <summary>
     ''' Types a line in a FrmAptMovimientos screen as the user does, cell by cell, with the entry
     ''' concept 32, then Guardar.
     ''' </summary>
@@ -56,7 +70,7 @@ Public Class WarehouseMovementsTests
         Empresa()
         ConceptoDeEntrada()
         Dim titulo As String = Nothing
-        DesdeMenu("M34005", Sub(f)
+        Abre("M34005", Sub(f)
                                 titulo = f.Text
                                 CapturaYGuarda(f, {"codigo", "TAPA"}, {"cant", "5"}, {"almacen", "2"})
                             End Sub, mensajes)
@@ -78,7 +92,7 @@ Public Class WarehouseMovementsTests
         Empresa()
         ConceptoDeEntrada()
         Dim titulo As String = Nothing
-        DesdeMenu("M41006", Sub(f)
+        Abre("M41006", Sub(f)
                                 titulo = f.Text
                                 CapturaYGuarda(f, {"codigo", "RESINA2"}, {"cant", "3"}, {"almacen", "1"}, {"Column5", "12A01->P"})
                             End Sub, mensajes)
@@ -98,7 +112,7 @@ Public Class WarehouseMovementsTests
         Empresa()
         Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE, CIDALMASUM) VALUES (61, '34', 'Devolucion de produccion', 32, 1)")
         Dim titulo As String = Nothing
-        DesdeMenu("M33001", Sub(f)
+        Abre("M33001", Sub(f)
                                 titulo = f.Text
                                 Campo(f, "serie", "34")
                                 Control(Of DateTimePicker)(f, "dtpfechaMov").Value = New Date(2026, 3, 5)
@@ -128,7 +142,7 @@ Public Class WarehouseMovementsTests
         Ejecuta("UPDATE planea_produccion SET ent_prod = 50 WHERE codigo = '1'")
         Dim materiales As New List(Of String)
         Dim repartido As String = Nothing
-        DesdeMenu("M37001", Sub(f)
+        Abre("M37001", Sub(f)
                                 Pulsa(f, "tsbBuscar")
                                 Pulsa(f, "tsbAnalizar")
                                 Dim mp = Control(Of DataGridView)(f, "dgvMateriaPrima")
@@ -170,7 +184,7 @@ Public Class WarehouseMovementsTests
         Dim componentes As New List(Of String)
         Dim mezclas As New List(Of String)
         Dim sustitutas As New List(Of String)
-        DesdeMenu("M41002", Sub(f)
+        Abre("M41002", Sub(f)
                                 Espera(Function() Control(Of TextBox)(f, "txtCProduccion").Enabled)
                                 Dim orden = Control(Of TextBox)(f, "txtCProduccion")
                                 orden.Text = "12A01->P"
@@ -192,7 +206,7 @@ Public Class WarehouseMovementsTests
         Empresa()
         Dim lista As New List(Of String)
         Dim aviso As String = Nothing
-        DesdeMenu("M41005", Sub(f)
+        Abre("M41005", Sub(f)
                                 Pulsa(f, "TsbNuevo")
                                 Control(Of TextBox)(f, "txtCodigoP").Text = "RESINA"
                                 Campo(f, "sIdProd", "2")
@@ -217,7 +231,7 @@ Public Class WarehouseMovementsTests
     Public Sub SustitutosMultiplesRechazaCodigosNoValidos()
         Empresa()
         Dim renglones As New List(Of String)
-        DesdeMenu("M41005", Sub(f)
+        Abre("M41005", Sub(f)
                                 Pulsa(f, "TsbNuevo")
                                 Control(Of TextBox)(f, "txtCodigoP").Text = "RESINA"
                                 Campo(f, "sIdProd", "2")
@@ -245,7 +259,7 @@ Public Class WarehouseMovementsTests
         Ejecuta("INSERT INTO seguimiento (cfolio, tipodoc, serie, partida, estado) VALUES (12, 'P', '', 1, 30)")
         Dim aviso As String = Nothing
         Dim componentes As Integer
-        DesdeMenu("M41002", Sub(f)
+        Abre("M41002", Sub(f)
                                 Espera(Function() Control(Of TextBox)(f, "txtCProduccion").Enabled)
                                 Dim orden = Control(Of TextBox)(f, "txtCProduccion")
                                 orden.Text = "12A01->P"
@@ -263,7 +277,7 @@ Public Class WarehouseMovementsTests
     Public Sub EntradasPorDevolucionPidenConceptoYMovimientos()
         Empresa()
         Dim aviso As String = Nothing
-        DesdeMenu("M37001", Sub(f)
+        Abre("M37001", Sub(f)
                                 Pulsa(f, "tsbGuardar")
                                 aviso = Control(Of Label)(f, "LblInfo").Text
                                 Control(Of TextBox)(f, "txtCodConcep").Text = "32"
@@ -281,7 +295,7 @@ Public Class WarehouseMovementsTests
         Ejecuta("UPDATE planea_produccion SET salida_act = 40 WHERE codigo = '2'")
         Dim titulo As String = Nothing
         Dim filas As New List(Of String)
-        DesdeMenu("M50013", Sub(f)
+        Abre("M50013", Sub(f)
                                 titulo = f.Text
                                 Control(Of TextBox)(f, "txtOrden").Text = "12A01"
                                 Control(Of Button)(f, "btnConsultar").PerformClick()
