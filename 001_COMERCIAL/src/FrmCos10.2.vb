@@ -76,13 +76,13 @@ Partial Public Class FrmCos10
         ' Only column index 2 toggles a service. Unticking also zeroes its amount so a deselected
         ' service carries no expense.
         If iCol = 2 Then
-            If dgvServicios.Item("Column4", dgvServicios.CurrentRow.Index).Value = "1" Then
+            If dgvServicios.Item("cSelecion", dgvServicios.CurrentRow.Index).Value = "1" Then
                 dgvServicios.Item("cExist", dgvServicios.CurrentRow.Index).Value = My.Resources.nada 'Cargar imagen 
-                dgvServicios.Item("cIdProd", dgvServicios.CurrentRow.Index).Value = "0"
-                dgvServicios.Item("cImporte", dgvServicios.CurrentRow.Index).Value = FormatNumber(Valores.Zero, OdbConnection.iDecimalesUnidades)
+                dgvServicios.Item("cSelecion", dgvServicios.CurrentRow.Index).Value = "0"
+                dgvServicios.Item("CImporte", dgvServicios.CurrentRow.Index).Value = FormatNumber(Valores.Zero, OdbConnection.iDecimalesUnidades)
             Else
                 dgvServicios.Item("cExist", dgvServicios.CurrentRow.Index).Value = My.Resources.tick  'Cargar imagen 
-                dgvServicios.Item("cIdProd", dgvServicios.CurrentRow.Index).Value = "1"
+                dgvServicios.Item("cSelecion", dgvServicios.CurrentRow.Index).Value = "1"
             End If
         End If
     End Sub
@@ -103,11 +103,11 @@ Partial Public Class FrmCos10
             For x = 0 To dgvServicios.RowCount - 1
                 ' Flags are "0" or "1", so this sum is the number of ticked services, e.g. three
                 ' ticked rows give 3.
-                iContador += CInt(dgvServicios.Item("Column4", x).Value)
+                iContador += CInt(dgvServicios.Item("cSelecion", x).Value)
                 ' The first ticked service with a zero amount stops the load before any order
                 ' query runs.
-                If dgvServicios.Item("Column3", x).Value = "1" And CDbl(dgvServicios.Item("CImporte", x).Value) = 0 Then
-                    MsgBox("No se ha asignado importe al servicio: " & dgvServicios.Item("cNomProd", x).Value)
+                If dgvServicios.Item("cSelecion", x).Value = "1" And CDbl(dgvServicios.Item("CImporte", x).Value) = 0 Then
+                    MsgBox("No se ha asignado importe al servicio: " & dgvServicios.Item("cSelec", x).Value)
                     Exit Sub
                 End If
             Next
@@ -136,11 +136,11 @@ Partial Public Class FrmCos10
                 If (dtMovimientos.Rows.Count > 0) Then
                     For x = 0 To dtMovimientos.Rows.Count - 1
                         cmbFolioInicio.Items.Add(dtMovimientos(x)(0).ToString.Trim())
-                        ' Both cells of a source row hold ident, the order's identifier.
-                        dgvFuente.Rows.Add(dtMovimientos(x)(1).ToString.Trim(), dtMovimientos(x)(1).ToString.Trim())
+                        ' A source row holds the order's label and its ident.
+                        dgvFuente.Rows.Add(dtMovimientos(x)(0).ToString.Trim(), dtMovimientos(x)(1).ToString.Trim())
                     Next
                     dgvFuente.PerformLayout()
-                    cmbFolioInicio.Text = dtMovimientos(0)(2).ToString.Trim()
+                    cmbFolioInicio.Text = dtMovimientos(0)(0).ToString.Trim()
 
                     If OdbConnection.sTipoSistema = "AdminPAQ" Then
                         cmbFolioFin.DataSource = iCLSdevuelveDts.DevuelveDTS("IIF(seriedoc='',RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)),RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc+'_'+seriedoc))) as folio",

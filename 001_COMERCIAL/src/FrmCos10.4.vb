@@ -25,24 +25,24 @@ Partial Public Class FrmCos10
                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
                             vl_ordpro = iCLSdevuelveDts.DevuelveValor("cidprodu01", "mgw10005", "where ccodigop01='" & dgvProrrateo.Item(1, X).Value & "'", "I").Trim
                         Else
-                            vl_ordpro = iCLSdevuelveDts.DevuelveValor("cidproducto", "admproductos", "where ccodigoproducto='" & dgvProrrateo.Item(1, X).Value & "'", "I").Trim
+                            vl_ordpro = iCLSdevuelveDts.DevuelveValor("cidproducto", "admproductos", "where ccodigoproducto='" & dgvProrrateo.Item(0, X).Value & "'", "I").Trim
                         End If
                     Else
                         If OdbConnection.sTipoSistema = "AdmiPAQ" Then
                             vl_prodo1 = iCLSdevuelveDts.DevuelveValor("cidprodu01", "mgw10005", "where ccodigop01='" & dgvProrrateo.Item(5, X).Value & "'", "S").Trim
                         Else
-                            vl_prodo1 = iCLSdevuelveDts.DevuelveValor("cidproducto", "admproductos", "where ccodigoproducto='" & dgvProrrateo.Item(11, X).Value & "'", "S").Trim
+                            vl_prodo1 = iCLSdevuelveDts.DevuelveValor("cidproducto", "admproductos", "where ccodigoproducto='" & dgvProrrateo.Item(1, X).Value & "'", "S").Trim
                         End If
-                        Dim vl_nuecos As String = CDbl(dgvProrrateo.Item(6, X).Value / CDbl(dgvProrrateo.Item(2, X).Value)) + CDbl(dgvProrrateo.Item(4, X).Value)
+                        Dim vl_nuecos As String = CDbl(dgvProrrateo.Item(9, X).Value / CDbl(dgvProrrateo.Item(4, X).Value)) + CDbl(dgvProrrateo.Item(3, X).Value)
                         With iClsManttoTablas
                             .operacion("INSERT INTO tblDistribucion(folio,fecha,Ordenpro,idprodu01,idservic,cantidad,costouni,costoord,factor,resultad,composic,distribu,costonue) values(" _
                                        + txtFolio.Text + "," + vl_cadsql + ",'" & dgvProrrateo.Item(0, X).Value & "'," & vl_prodo1 & "," & vl_ordpro & "," _
-                                       & CDbl(dgvProrrateo.Item(3, X).Value) & "," & CDbl(dgvProrrateo.Item(4, X).Value) & "," & CDbl(dgvProrrateo.Item(5, X).Value) & "," & CDbl(dgvProrrateo.Item(6, X).Value) & "," & CDbl(dgvProrrateo.Item(7, X).Value) & "," & CDbl(dgvProrrateo.Item(8, X).Value) & "," & CDbl(dgvProrrateo.Item(9, X).Value) & "," & CDbl(FormatNumber(vl_nuecos, OdbConnection.iDecimalesUnidades, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)) & ")")
+                                       & CDbl(dgvProrrateo.Item(4, X).Value) & "," & CDbl(dgvProrrateo.Item(3, X).Value) & "," & CDbl(dgvProrrateo.Item(5, X).Value) & "," & CDbl(dgvProrrateo.Item(6, X).Value) & "," & CDbl(dgvProrrateo.Item(7, X).Value) & "," & CDbl(dgvProrrateo.Item(8, X).Value) & "," & CDbl(dgvProrrateo.Item(9, X).Value) & "," & CDbl(FormatNumber(vl_nuecos, OdbConnection.iDecimalesUnidades, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)) & ")")
                             Dim ds As DataTable
                             If OdbConnection.sTipoSistema = "AdminPAQ" Then
                                 ds = iCLSdevuelveDts.DevuelveDTS("CIDMOVIM01,ciddocum01", "mgw10010", "where CIDDOCUM02=32 and CTEXTOEX01='" & dgvProrrateo.Item(12, X).Value & "' and CIDPRODU01=" & vl_prodo1, 0).Tables(0)
                             Else
-                                ds = iCLSdevuelveDts.DevuelveDTS("CIDMOVIMIENTO,ciddocumento", "admMovimientos", "where CIDDOCUMENTODE=32 and CTEXTOEXTRA1='" & dgvProrrateo.Item(9, X).Value & "' and CIDPRODUCTO=" & vl_prodo1, 0).Tables(0)
+                                ds = iCLSdevuelveDts.DevuelveDTS("CIDMOVIMIENTO,ciddocumento", "admMovimientos", "where CIDDOCUMENTODE=32 and CTEXTOEXTRA1='" & dgvProrrateo.Item(0, X).Value & "' and CIDPRODUCTO=" & vl_prodo1, 0).Tables(0)
                             End If
                             If OdbConnection.sTipoSistema = "AdminPAQ" Then
                                 iClsManttoTablas.operacion("UPDATE mgw10008 SET cimpreso=0 WHERE ciddocum01=" & ds(0).Item(1))
@@ -69,10 +69,9 @@ Partial Public Class FrmCos10
                                         vl_cadsql = "{^" + dtpFecha.Value.ToString("MM/dd/yyyy") + "}"
                                     Else
                                         vl_cadsql = "convert(date,'" + dtpFecha.Value.ToString("MM/dd/yyyy") + "',101)"
-                                        vl_cadsql = "'" + dtpFecha.Value.ToString("MM/dd/yyyy") + "'"
                                     End If
                                     Dim vl_newcost As Double
-                                    vl_newcost = CDbl(vl_nuecos) - CDbl(dgvProrrateo.Item(13, X).Value)
+                                    vl_newcost = CDbl(vl_nuecos) - CDbl(dgvProrrateo.Item(3, X).Value)
 
                                     iClsManttoTablas.operacion("INSERT INTO tblmovcostos(ordprod,costo,idprodu01,iddocto,cantidad,idmovim,fecha,concepto,tipo)VALUES('" & _
                                                                dgvProrrateo.Item(0, X).Value & "'," & vl_newcost & "," & vl_ordpro & "," & _

@@ -129,11 +129,11 @@ Namespace COMERCIAL
                         If UnidVendidas > 0 And PrecioV > 0 And TotalV > 0 Then
                             PrecioV = TotalV / UnidVendidas
 
-                            If RowPedido <> CInt(dtPedido(x1).Item(5)) Then
+                            If RowPedido <> CInt(dtPedido(x1).Item(6)) Then
                                 If sTipoSistema = "AdminPAQ" Then
                                     dgvProrrateo.Rows.Add(iCLSdevuelveDts.DevuelveValor("CCODIGOP01", "mgw10005", "where CIDPRODU01=" & dtPedido(x1).Item(3), "S").Trim, iCLSdevuelveDts.DevuelveValor("CNOMBREP01", "mgw10005", "where CIDPRODU01=" & dtPedido(x1).Item(2), "S").Trim)
                                 Else
-                                    dgvProrrateo.Rows.Add(iCLSdevuelveDts.DevuelveValor("CCODIGOPRODUCTO", "admProductos", "where CIDPRODUCTO=" & dtPedido(x1).Item(4), "S").Trim, iCLSdevuelveDts.DevuelveValor("CNOMBREPRODUCTO", "admProductos", "where CIDPRODUCTO=" & dtPedido(x1).Item(2), "S").Trim)
+                                    dgvProrrateo.Rows.Add(iCLSdevuelveDts.DevuelveValor("CCODIGOPRODUCTO", "admProductos", "where CIDPRODUCTO=" & dtPedido(x1).Item(6), "S").Trim, iCLSdevuelveDts.DevuelveValor("CNOMBREPRODUCTO", "admProductos", "where CIDPRODUCTO=" & dtPedido(x1).Item(6), "S").Trim)
                                 End If
 
                                 RowPedido = dtPedido(x1).Item(6)
@@ -155,7 +155,7 @@ Namespace COMERCIAL
                     Dim SumaProrCostos As Double = 0
                     Dim cPedido As Double = 0
 
-                    For x1 As Integer = 0 To dgvServicios.RowCount - 2
+                    For x1 As Integer = 0 To dgvServicios.RowCount - 1
                         If dgvProrrateo.Item(cDestino, 0).Value.ToString.Trim = dgvServicios.Item(0, x1).Value.ToString.Trim Then
                             cPedido = dgvServicios.Item(ColSPedido, x1).Value
                             Exit For
@@ -200,7 +200,7 @@ Namespace COMERCIAL
 
                                 '''' Agrega el costo del servicio por pedido
 
-                                For x2 As Integer = 0 To dgvServicios.RowCount - 2
+                                For x2 As Integer = 0 To dgvServicios.RowCount - 1
                                     If dgvProrrateo.Item(ColPed, x1).Value IsNot Nothing Then
                                         If dgvProrrateo.Item(ColPed, x1).Value.ToString.Trim = dgvServicios.Item(ColPedId, x2).Value.ToString.Trim Then
                                             cPedido = dgvServicios.Item(ColPedCosto, x2).Value
