@@ -71,16 +71,16 @@ Partial Public Class FrmCos01
         End If
         formula = "=SUMA(C" & inicioRen & ":C" & renExcel - 1 & ")"
         Hoja.Cells(renExcel, "C") = formula
-        pintaCell(renExcel, Excel.XlBorderWeight.xlThick, Hoja, Excel.XlColorIndex.xlColorIndexAutomatic, Excel.XlColorIndex.xlColorIndexAutomatic, 3)
+        pintaCell(renExcel, 3, Hoja, 1, 3, 1)
         ' colunid 1 totals column F and any other value totals column E.
         If colunid = 1 Then
             formula = "=SUMA(F" & inicioRen & ":F" & renExcel - 1 & ")"
             Hoja.Cells(renExcel, "F") = formula
-            pintaCell(renExcel, 4, Hoja, Excel.XlColorIndex.xlColorIndexAutomatic, Excel.XlColorIndex.xlColorIndexAutomatic, Excel.XlBorderWeight.xlThick)
+            pintaCell(renExcel, 6, Hoja, 1, 6, 1)
         Else
             formula = "=SUMA(E" & inicioRen & ":E" & renExcel - 1 & ")"
             Hoja.Cells(renExcel, "E") = formula
-            pintaCell(renExcel, Excel.XlBorderWeight.xlThick, Hoja, Excel.XlColorIndex.xlColorIndexAutomatic, Excel.XlColorIndex.xlColorIndexAutomatic, 3)
+            pintaCell(renExcel, 5, Hoja, 1, 5, 1)
         End If
     End Sub
 
