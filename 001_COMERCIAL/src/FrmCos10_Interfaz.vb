@@ -84,7 +84,7 @@ Namespace COMERCIAL
 
                 ElseIf rdbLibre.Checked = True Then
                     sDestinosLibre = Nothing
-                    For i1 As Integer = 0 To dgvDestino.RowCount - 2
+                    For i1 As Integer = 0 To dgvDestino.RowCount - 1
                         sDestinosLibre = sDestinosLibre & "'" & dgvDestino.Item(0, i1).Value.ToString.Trim.Replace("'", "''") & "',"
                     Next
                     sDestinosLibre = sDestinosLibre.Substring(0, sDestinosLibre.Length - 1)
