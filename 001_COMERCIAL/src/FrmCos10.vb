@@ -44,9 +44,9 @@ Partial Public Class FrmCos10
 
     ' The first row of a grid, and the zero amount of a service.
     Private Const IniciaCero As Integer = 0
-    Private Enum Valores
-        Zero = 0
-    End Enum
+    Private Class Valores
+        Public Const Zero As Integer = 0
+    End Class
     ' The base that DevuelveDTS reads: the other system's branch passes 0 for the same query.
     Private Enum eMtoTabla As Byte
         Zero = 0
