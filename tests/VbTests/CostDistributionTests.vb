@@ -1,0 +1,191 @@
+''' <summary>
+''' 001's distribution of expenses by factor (M44009, FrmCos10) and the unit-cost simulator's export
+''' to Excel (M80007, FrmCos01), each opened through FrmPrincipal's menu handler against the SQL
+''' Server stand-in (SQLSERVER_INSTANCE), on data each test enters. Runs under Xvfb.
+''' </summary>
+Public Class CostDistributionTests
+    ' The company's quantities and costs take two decimals.
+    Public Sub New()
+        Decimales(2, 2)
+    End Sub
+
+    ' The cells of each row of the grid, joined by "|".
+    Private Shared Function Filas(ByVal grid As DataGridView) As List(Of String)
+        Return grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join("|", r.Cells.Cast(Of DataGridViewCell).Select(Function(c) Convert.ToString(c.Value)))).ToList()
+    End Function
+
+    ' A click on the grid's cell, as the user gives it.
+    Private Shared Sub ClicEnCelda(ByVal grid As DataGridView, ByVal fila As Integer, ByVal columna As Integer)
+        grid.CurrentCell = grid.Rows(fila).Cells(columna)
+        grid.GetType().GetMethod("OnCellClick", Privado).Invoke(grid, {New DataGridViewCellEventArgs(columna, fila)})
+    End Sub
+
+    ''' <summary>
+    ''' The service FLE (Flete) with factor 3 on the T-shirt P1 and 1 on the cap P2; open orders 12A
+    ''' (P1) and 13A (P2), each with an entry of 10 units into stock (worth 50 and 20) against it.
+    ''' </summary>
+    Private Sub DatosDistribucion()
+        Empresa("Cd", "tblconceptostk", "tblfactorserv", "planea_produccion", "tblDistribucion", "tblmovcostos")
+        ' The SDK opens the company the program's data path names.
+        Odb.GetField("StrRutaDatos2").SetValue(Nothing, Base)
+        Ejecuta("INSERT INTO tblconceptostk (ident, ctipodoc, clave) VALUES (3, 1000, 'A')",
+                "INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO) VALUES (1, 'FLE', 'Flete'), (2, 'P1', 'Playera'), (3, 'P2', 'Gorra')",
+                "INSERT INTO tblfactorserv (idprodu01, idservicio, factor) VALUES (2, 1, 3), (3, 1, 1)",
+                "INSERT INTO planea_produccion (orden, folio, tipodoc, padre, seccion, idprodu01, seriedoc, bcierrecos, ent_prod) VALUES (12, 'A', 'OP', '0', 1, 2, '', 0, 10), (13, 'A', 'OP', '0', 1, 3, '', 0, 10)",
+                "INSERT INTO admDocumentos (CIDDOCUMENTO, CFOLIO, CIDDOCUMENTODE, CIMPRESO) VALUES (1, 1, 32, 1), (2, 2, 32, 1)",
+                "INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTO, CIDDOCUMENTODE, CIDPRODUCTO, CUNIDADES, CCOSTOCAPTURADO, CNETO, CTEXTOEXTRA1) VALUES (1, 1, 32, 2, 10, 5, 50, '12A->OP'), (2, 2, 32, 3, 10, 2, 20, '13A->OP')")
+    End Sub
+
+    ' The prorate of 100 of freight: 10 units x factor 3 against 10 x 1, so 75 and 25.
+    Private Shared ReadOnly Prorrateo As String() = {
+        "FLE|Flete||||||||",
+        "12A->OP|P1|Playera|5.00|10.00|50.00|3.00|30.00|0.75|75.00",
+        "13A->OP|P2|Gorra|2.00|10.00|20.00|1.00|10.00|0.25|25.00",
+        "|||||||20.00|1.00|100.00"}
+
+    <Fact>
+    Public Sub DistribucionDeGastosPorFactor()
+        DatosDistribucion()
+        Dim grid As New List(Of String)
+        Dim paso = 0
+        Dim mensajes = Menu("M44009_Click", "FrmCos10",
+            Function(f)
+                Select Case paso
+                    Case 0
+                        paso = 1
+                        Busca(Of DataGridView)(f, "dgvServicios").Rows(0).Cells("CImporte").Value = "100"
+                        Clic(f, "ToolStripButton1")
+                    Case 1
+                        paso = 2
+                        Busca(Of RadioButton)(f, "rdbFolio").Checked = True
+                        Escribe(f, "cmbFolioInicio", "12A->OP")
+                        Escribe(f, "cmbFolioFin", "13A->OP")
+                        Clic(f, "tsbAceptarMovEnl")
+                        grid = Filas(Busca(Of DataGridView)(f, "dgvProrrateo"))
+                        Clic(f, "tsbGuardar")
+                    Case 2
+                        ' The same folio saved twice.
+                        paso = 3
+                        Clic(f, "tsbGuardar")
+                    Case Else
+                        Return True
+                End Select
+                Return False
+            End Function)
+
+        Assert.Equal({"El proceso termino de forma exitosa", "El folio ya fue procesado"}, mensajes)
+        Assert.Equal(Prorrateo, grid)
+        Assert.Equal({"1|12A->OP|2|1|10|5|75|12.5", "1|13A->OP|3|1|10|2|25|4.5"},
+                     Consulta("SELECT folio, Ordenpro, idprodu01, idservic, cantidad, costouni, distribu, costonue FROM tblDistribucion ORDER BY Ordenpro").Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)))
+        ' Each entry takes its new unit cost; the cost line keeps what the freight added to it.
+        Assert.Equal(12.5, CDbl(Valor("SELECT CCOSTOCAPTURADO FROM admMovimientos WHERE CIDMOVIMIENTO=1")))
+        Assert.Equal(4.5, CDbl(Valor("SELECT CCOSTOCAPTURADO FROM admMovimientos WHERE CIDMOVIMIENTO=2")))
+        Assert.Equal({"12A->OP|7.5|SA", "13A->OP|2.5|SA"},
+                     Consulta("SELECT ordprod, costo, tipo FROM tblmovcostos ORDER BY ordprod").Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)))
+    End Sub
+
+    <Fact>
+    Public Sub DistribucionPorSeleccionLibre()
+        DatosDistribucion()
+        Dim grid As New List(Of String)
+        Dim mensajes = Menu("M44009_Click", "FrmCos10",
+            Function(f)
+                Busca(Of DataGridView)(f, "dgvServicios").Rows(0).Cells("CImporte").Value = "100"
+                Clic(f, "ToolStripButton1")
+                Return True
+            End Function,
+            Function(f)
+                ' Both orders moved to the target list, the selection the form starts with.
+                Clic(f, "btnAgregaTodo")
+                Clic(f, "tsbAceptarMovEnl")
+                grid = Filas(Busca(Of DataGridView)(f, "dgvProrrateo"))
+                Return True
+            End Function)
+
+        Assert.Empty(mensajes)
+        Assert.Equal(Prorrateo, grid)
+    End Sub
+
+    <Fact>
+    Public Sub BuscarPideImporteServicioYOrdenesAbiertas()
+        DatosDistribucion()
+        Ejecuta("UPDATE planea_produccion SET bcierrecos=1")
+        Dim estados As New List(Of String)
+        ' 1 while the steps run (a message box lets the timer in again), 2 once they are done.
+        Dim estado = 0
+        Dim mensajes = Menu("M44009_Click", "FrmCos10",
+            Function(f)
+                If estado > 0 Then Return estado = 2
+                estado = 1
+                Dim grid = Busca(Of DataGridView)(f, "dgvServicios")
+                ' The service unticked: none left to distribute.
+                ClicEnCelda(grid, 0, 2)
+                estados.Add(Celda(grid, 0, "cSelecion") & "|" & Celda(grid, 0, "CImporte"))
+                Clic(f, "ToolStripButton1")
+                estados.Add(Busca(f, "LblInfo").Text)
+                ' Ticked again with an amount: every order is closed.
+                ClicEnCelda(grid, 0, 2)
+                grid.Rows(0).Cells("CImporte").Value = "100"
+                Clic(f, "ToolStripButton1")
+                estados.Add(Busca(f, "LblInfo").Text & "|" & Busca(f, "PnlRango").Visible)
+                ' Ticked without an amount.
+                grid.Rows(0).Cells("CImporte").Value = "0"
+                Clic(f, "ToolStripButton1")
+                estado = 2
+                Return False
+            End Function)
+
+        Assert.Equal({"No se ha asignado importe al servicio: Flete"}, mensajes)
+        Assert.Equal({"0|0.00", "No ha seleccionado ningun servicio para su distribución", "No existen ordenes de producciones abiertas|False"}, estados)
+    End Sub
+
+    ''' <summary>A cap made of 2.5 of resin, the resin at a standard cost of 4.</summary>
+    Private Sub DatosSimulador()
+        Empresa("Cd", "tblconceptostk", "procesos", "planea_produccion", "tblcostosgraltk", "tbldetallecostostk", "tblcostunidmtks", "moldes", "moldes_maquina", "grupos", "tblturnos", "tblcostosetks", "tblsegcostoetks", "unidad_conversion")
+        Ejecuta("CREATE TABLE tblConcepGastosPrinovio (idconcepto int IDENTITY(1,1) NOT NULL, Codconcep varchar(255) NULL, Nomconcep varchar(255) NULL, tipogasto int NULL, estado int NULL)",
+                "CREATE TABLE estruc_producto (padre varchar(255), codigo varchar(255), producto varchar(255), idprodu01 int, id_molde int, nombre varchar(255), lineas int, rh float, comp_mt varchar(255), unidad float, cantidad float, proceso varchar(255), n_optimo float, peso_u float, peso_c float, rango float, RetirarMP float, formula varchar(255), clasifi_presi bit)",
+                "INSERT INTO tblconceptostk (clave, descrip, ident, ctipodoc) VALUES ('K', 'Empresa', 3, 1000)",
+                "INSERT INTO procesos (clave, nombre, merma) VALUES ('INY', 'Inyección', 0)",
+                "INSERT INTO admUnidadesMedidaPeso (CIDUNIDAD, CNOMBREUNIDAD, CDESPLIEGUE) VALUES (1, 'Pieza', 'pz')",
+                "INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CIDUNIDADBASE, CCOSTOESTANDAR) VALUES (1, 'TAPA', 'Tapa 38 mm', 1, 1, 0), (2, 'RESINA', 'Resina PP', 1, 1, 4)",
+                "INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, id_molde, lineas, rh, proceso, comp_mt, cantidad, n_optimo, unidad, peso_u, peso_c, rango, RetirarMP, clasifi_presi) VALUES ('0', '1', '11', 1, 0, 1, 0, 'INY', '1', 1, 1, 1, 0, 0, 0, 0, 0), ('1', '2', '11', 2, 0, 1, 0, 'INY', '3', 2.5, 1, 1, 0, 0, 0, 0, 1)",
+                "INSERT INTO tblcostosetks (Cidprodu01, Fechacos, costo, idmoneda) VALUES (2, '2026-12-01', 4, 1)")
+    End Sub
+
+    <Fact>
+    Public Sub ApartadoDeCostosAExcel()
+        DatosSimulador()
+        Dim desde = DateTime.Now.AddSeconds(-1)
+        Dim paso = 0
+        Dim mensajes = Menu("ApartadoDeCostosToolStripMenuItem_Click", "FrmCos01",
+            Function(f)
+                Select Case paso
+                    Case 0
+                        ' Nothing calculated yet.
+                        paso = 1
+                        Clic(f, "tsbExporta")
+                        Return False
+                    Case 1
+                        Escribe(f, "txtCodigoP", "TAPA")
+                        Busca(f, "txtCodigoP").Focus()
+                    Case 2
+                        Busca(f, "txtCantidad").Focus()
+                    Case 3
+                        Escribe(f, "txtCantidad", "100")
+                        Clic(f, "TsbCalcular")
+                        Clic(f, "tsbExporta")
+                    Case Else
+                        Return True
+                End Select
+                paso += 1
+                Return False
+            End Function)
+
+        Assert.Equal({"No se ha cargado ningún producto para calcular"}, mensajes)
+        Dim hoja = LibroEscrito(desde)
+        Dim filas = Enumerable.Range(1, 20).Select(Function(r) String.Join("|", Enumerable.Range(1, 6).Select(Function(c) Convert.ToString(hoja.Cells(r, c).Value)))).ToList()
+        Assert.Contains("TAPA --> Tapa 38 mm|||Código|Nombre|Peso grs.", filas)
+        ' 2.5 of resin a cap for 100 caps, at the resin's standard cost.
+        Assert.Contains("RESINA|Resina PP|250.00|pz|4.00|=C8*D8*250.00", filas)
+    End Sub
+End Class
