@@ -178,10 +178,10 @@ Namespace COMERCIAL
                                 Next
 
                                 If SumaProrUnidades < 1 Then
-                                    dgvProrrateo.Item(ProrProRaUni, x1 - 1).Value = FormatNumber(CDbl(dgvProrrateo.Item(ProrUnidades, x1 - 1).Value) + (1 - SumaProrUnidades), iDecimalesUnidades)
+                                    dgvProrrateo.Item(ProrProRaUni, x1 - 1).Value = FormatNumber(CDbl(dgvProrrateo.Item(ProrProRaUni, x1 - 1).Value) + (1 - SumaProrUnidades), iDecimalesUnidades)
                                     SumaProrUnidades = SumaProrUnidades + (1 - SumaProrUnidades)
                                 ElseIf SumaProrUnidades > 1 Then
-                                    dgvProrrateo.Item(ProrProRaCosto, x1 - 1).Value = FormatNumber(CDbl(dgvProrrateo.Item(ProrCostos, x1 - 1).Value) - (1 - SumaProrUnidades), iDecimalesUnidades)
+                                    dgvProrrateo.Item(ProrProRaCosto, x1 - 1).Value = FormatNumber(CDbl(dgvProrrateo.Item(ProrProRaUni, x1 - 1).Value) - (SumaProrUnidades - 1), iDecimalesUnidades)
                                     SumaProrUnidades = SumaProrUnidades - (SumaProrUnidades - 1)
                                 End If
 
