@@ -139,6 +139,42 @@ Public Class CostDistributionTests
         Assert.Equal({"0|0.00", "No ha seleccionado ningun servicio para su distribución", "No existen ordenes de producciones abiertas|False"}, estados)
     End Sub
 
+    <Fact>
+    Public Sub ElRedondeoDelProrrateoVaALaUltimaOrden()
+        DatosDistribucion()
+        ' Orders 20A-22A share the freight in thirds; 30A-32A at factors 4, 1 and 1.
+        For i = 0 To 5
+            Dim orden = If(i < 3, 20 + i, 27 + i)
+            Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO) VALUES (" & (10 + i) & ", 'Q" & i & "', 'Producto " & i & "')",
+                    "INSERT INTO tblfactorserv (idprodu01, idservicio, factor) VALUES (" & (10 + i) & ", 1, " & If(i = 3, 4, 1) & ")",
+                    "INSERT INTO planea_produccion (orden, folio, tipodoc, padre, seccion, idprodu01, seriedoc, bcierrecos, ent_prod) VALUES (" & orden & ", 'A', 'OP', '0', 1, " & (10 + i) & ", '', 0, 10)",
+                    "INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTO, CIDDOCUMENTODE, CIDPRODUCTO, CUNIDADES, CCOSTOCAPTURADO, CNETO, CTEXTOEXTRA1) VALUES (" & (10 + i) & ", 1, 32, " & (10 + i) & ", 10, 1, 10, '" & orden & "A->OP')")
+        Next
+        Dim repartos As New List(Of String)
+        Dim mensajes = Menu("M44009_Click", "FrmCos10",
+            Function(f)
+                Busca(Of DataGridView)(f, "dgvServicios").Rows(0).Cells("CImporte").Value = "100"
+                Clic(f, "ToolStripButton1")
+                Return True
+            End Function,
+            Function(f)
+                Busca(Of RadioButton)(f, "rdbFolio").Checked = True
+                For Each rango In {({"20A->OP", "22A->OP"}), ({"30A->OP", "32A->OP"})}
+                    Escribe(f, "cmbFolioInicio", rango(0))
+                    Escribe(f, "cmbFolioFin", rango(1))
+                    Clic(f, "tsbAceptarMovEnl")
+                    Dim grid = Busca(Of DataGridView)(f, "dgvProrrateo")
+                    repartos.Add(String.Join(" ", grid.Rows.Cast(Of DataGridViewRow).Skip(1).Select(Function(r) Celda(grid, r.Index, 8) & "/" & Celda(grid, r.Index, 9))))
+                    Clic(f, "ToolStripButton1")
+                Next
+                Return True
+            End Function)
+
+        Assert.Empty(mensajes)
+        ' The composition and the amount the rounding leaves over or short go to the range's last order.
+        Assert.Equal({"0.33/33.00 0.33/33.00 0.34/34.00 1.00/100.00", "0.67/67.00 0.17/17.00 0.16/16.00 1.00/100.00"}, repartos)
+    End Sub
+
     ''' <summary>A cap made of 2.5 of resin, the resin at a standard cost of 4.</summary>
     Private Sub DatosSimulador()
         Empresa("Cd", "tblconceptostk", "procesos", "planea_produccion", "tblcostosgraltk", "tbldetallecostostk", "tblcostunidmtks", "moldes", "moldes_maquina", "grupos", "tblturnos", "tblcostosetks", "tblsegcostoetks", "unidad_conversion")
