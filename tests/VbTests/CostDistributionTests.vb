@@ -175,6 +175,31 @@ Public Class CostDistributionTests
         Assert.Equal({"0.33/33.00 0.33/33.00 0.34/34.00 1.00/100.00", "0.67/67.00 0.17/17.00 0.16/16.00 1.00/100.00"}, repartos)
     End Sub
 
+    <Fact>
+    Public Sub DistribucionPorFecha()
+        DatosDistribucion()
+        ' Order 12A was made in December, 13A in November.
+        Ejecuta(Script("transacciodoctoC"), "INSERT INTO transacciodocto (folio, concep, fecha) VALUES (12, 'OP', '2026-12-05'), (13, 'OP', '2026-11-05')")
+        Dim lineas As New List(Of String)
+        Dim mensajes = Menu("M44009_Click", "FrmCos10",
+            Function(f)
+                Busca(Of DataGridView)(f, "dgvServicios").Rows(0).Cells("CImporte").Value = "100"
+                Clic(f, "ToolStripButton1")
+                Return True
+            End Function,
+            Function(f)
+                Busca(Of RadioButton)(f, "rdbFecha").Checked = True
+                Busca(Of DateTimePicker)(f, "dtpFechaI").Value = New Date(2026, 12, 1)
+                Busca(Of DateTimePicker)(f, "dtpFechaF").Value = New Date(2026, 12, 31)
+                Clic(f, "tsbAceptarMovEnl")
+                lineas = Filas(Busca(Of DataGridView)(f, "dgvProrrateo"))
+                Return True
+            End Function)
+
+        Assert.Empty(mensajes)
+        Assert.Equal({"FLE|Flete||||||||", "12A->OP|P1|Playera|5.00|10.00|50.00|3.00|30.00|1.00|100.00", "|||||||10.00|1.00|100.00"}, lineas)
+    End Sub
+
     ''' <summary>A cap made of 2.5 of resin, the resin at a standard cost of 4.</summary>
     Private Sub DatosSimulador()
         Empresa("Cd", "tblconceptostk", "procesos", "planea_produccion", "tblcostosgraltk", "tbldetallecostostk", "tblcostunidmtks", "moldes", "moldes_maquina", "grupos", "tblturnos", "tblcostosetks", "tblsegcostoetks", "unidad_conversion")
