@@ -103,8 +103,8 @@ Public Class FrmGen002_Busquedas
             dt = mDT.Tables(0)
             Dim TtlRegistros As Integer = dt.Rows.Count
             
-            clsMiControl.llenarGrid(ContieneDat, bsDatos)
             bsDatos.DataSource = mDT.Tables(0)
+            clsMiControl.llenarGrid(ContieneDat, bsDatos)
 
             clsMiControl.TrimDataGridView(ContieneDat)
             ContieneDat.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.AllCells
@@ -113,8 +113,8 @@ Public Class FrmGen002_Busquedas
         End Try
     End Sub
     Private Sub CargarMiDataTable()
-        clsMiControl.llenarGrid(ContieneDat, bsDatos)
         bsDatos.DataSource = dt
+        clsMiControl.llenarGrid(ContieneDat, bsDatos)
         clsMiControl.TrimDataGridView(ContieneDat)
         ContieneDat.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.AllCells
     End Sub
@@ -127,7 +127,7 @@ Public Class FrmGen002_Busquedas
             Dim filteredRows = From catalog In dt _
                               Where UCase(catalog.Item("Codigo")) Like dteurekamigo Or UCase(catalog.Item("Descripcion")) Like dteurekamigo
 
-            ContieneDat.DataSource = filteredRows.AsDataView
+            ContieneDat.DataSource = If(filteredRows.Any, filteredRows.CopyToDataTable, dt.Clone)
         Catch ex As Exception
 
             MessageBox.Show(ex.Message)
