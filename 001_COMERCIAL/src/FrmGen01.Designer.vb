@@ -265,6 +265,7 @@ Partial Class FrmGen01
         Me.EncProducto.Name = "EncProducto"
         Me.EncProducto.Size = New System.Drawing.Size(30737, 34)
         Me.EncProducto.TabIndex = 514
+        Me.EncProducto.Visible = False
         '
         'Label1
         '

@@ -128,7 +128,7 @@ Public Class FrmGen01
                 ' These shared fields configure the search dialog opened by BuscaF3. Each
                 ' condition is left open ("and" or "Where") so further criteria can follow it.
                 OdbConnection.GCondicion = "Where CSTATUSP01=1 AND CTIPOPRO01=1 and "
-            ElseIf OdbConnection.sTipoSistema = "CONTPAQ I COMERCIAL" Then
+            ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
                 OdbConnection.GCampo1 = "CCODIGOPRODUCTO"
                 OdbConnection.GCampo2 = "CNOMBREPRODUCTO"
                 OdbConnection.GCampo3 = "CIDPRODUCTO"
@@ -159,7 +159,11 @@ Public Class FrmGen01
     Private Sub DevuelveIdProducto()
         Dim ds As DataSet
         Dim dt As New DataTable
-        ds = ICLSDevuelveDts.DevuelveDTS("Cnombrep01, Cidprodu01", "MGW10005", "WHERE Ccodigop01 ='" & TextoLiteralVfp(Me.txtCodigoP.Text) & "' and CSTATUSP01=1 AND CTIPOPRO01=1", 2)
+        If OdbConnection.sTipoSistema = "AdminPAQ" Then
+            ds = ICLSDevuelveDts.DevuelveDTS("Cnombrep01, Cidprodu01", "MGW10005", "WHERE Ccodigop01 ='" & TextoLiteralVfp(Me.txtCodigoP.Text) & "' and CSTATUSP01=1 AND CTIPOPRO01=1", 2)
+        Else
+            ds = ICLSDevuelveDts.DevuelveDTS("CNOMBREPRODUCTO as Cnombrep01, CIDPRODUCTO as Cidprodu01", "admProductos", "WHERE CCODIGOPRODUCTO ='" & Me.txtCodigoP.Text.Replace("'", "''") & "' and CSTATUSPRODUCTO=1 AND CTIPOPRODUCTO=1", 2)
+        End If
         dt = ds.Tables(0)
 
         If Not dt.Rows.Count < 1 Then
@@ -180,7 +184,7 @@ Public Class FrmGen01
                 OdbConnection.GCampo3 = "CIDALMACEN"
                 OdbConnection.Gtabla = "Mgw10003"
                 OdbConnection.GCondicion = " Where"
-            ElseIf OdbConnection.sTipoSistema = "CONTPAQ I COMERCIAL" Then
+            ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
                 OdbConnection.GCampo1 = "CCODIGOALMACEN"
                 OdbConnection.GCampo2 = "CNOMBREALMACEN"
                 OdbConnection.GCampo3 = "CIDALMACEN"
