@@ -39,7 +39,7 @@ Partial Public Class FrmTes01
             ' are neither shown nor counted.
             Dim PaqDocumento = From pedido In dtDocumento
                                Join producto In dtProducto On pedido("CIDPRODU01") Equals producto("CIDPRODU01")
-                               Where pedido("Cfolio") = TxtNoPedido.Text And pedido("Ctipodoc") = 10
+                               Where pedido("Cfolio") = TxtNoPedido.Text
 
             iCont = 0
             DgvPedidos.Rows.Clear()
@@ -55,8 +55,8 @@ Partial Public Class FrmTes01
                     TxtNombre.Text = pedido.pedido("Crazonso01").ToString
                     TxtRfc.Text = pedido.pedido("crfc").ToString
                     TxtFechaVen.Text = Date.Parse(pedido.pedido("Cfechave01").ToString)
-                    TxtNeto.Text = FormatNumber(pedido.pedido("cnetou01").ToString, decPrecio, , , )
-                    TxtImpuesto.Text = FormatNumber(pedido.pedido("ctotalimpuesto1").ToString, decPrecio, , , )
+                    TxtNeto.Text = FormatNumber(pedido.pedido("cneto").ToString, decPrecio, , , )
+                    TxtImpuesto.Text = FormatNumber(pedido.pedido("CIMPUESTO1").ToString, decPrecio, , , )
                     TxtTotal.Text = FormatNumber(pedido.pedido("ctotal").ToString, decPrecio, , , )
                     idDetalle = pedido.pedido("CIDDOCUM01").ToString
 
@@ -147,7 +147,7 @@ Partial Public Class FrmTes01
 
 
             'True or False -1 or 0
-            bSurtido = CInt(dtEstadoDocumento.Rows(2)(1))
+            bSurtido = CInt(dtEstadoDocumento.Rows(0)(1))
 
 
 
@@ -242,7 +242,7 @@ Partial Public Class FrmTes01
                 ' This existence check does not join products, so it can pass while the fill finds
                 ' no lines.
                 Dim DtReg = From pedido In dtDocumento
-                            Where pedido("Cfolio") = TxtNoPedido.Text And pedido("Ctipodoc") = 10
+                            Where pedido("Cfolio") = TxtNoPedido.Text
                 If DtReg.Count = 0 Then
                     IClsLlenaControl.Mensaje(LblInfo, PictureBox2, "El número de pedido no existe", 2)
                     limpia()

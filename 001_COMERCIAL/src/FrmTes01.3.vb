@@ -57,7 +57,7 @@ Partial Public Class FrmTes01
 
                     If sLiberado = 1 Then
 
-                        Dim iElementos As Integer = (DgvPedidos.RowCount - 1)
+                        Dim iElementos As Integer = DgvPedidos.RowCount
                         Dim iP As Integer = 0
 
                         Do While iP < iElementos
@@ -162,7 +162,7 @@ Partial Public Class FrmTes01
                         End If
                     End If
 
-                    Dim iElementos As Integer = (DgvPedidos.RowCount - 3)
+                    Dim iElementos As Integer = DgvPedidos.RowCount
                     Dim iP As Integer = 0
 
                     ' para el row rechazado
