@@ -7,7 +7,7 @@ Partial Public Class FrmGen21
             iclsConfiguraControl.InicializaForm(Me, "Asignación de Actividades a un Operacion")
             Me.BackColor = System.Drawing.SystemColors.Control
 
-            iCLSLlenaControl.Mensaje(Me.LblInfo, Me.PicMsg, "", "satisfactorio")
+            iCLSLlenaControl.Mensaje(Me.LblInfo, Me.PicMsg, "")
             textGrid = ""
 
             ' Starts the grid with one row whose sequence is the row count, e.g. 1 after the first Add,
