@@ -1,4 +1,5 @@
 Namespace COMERCIAL
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class FrmTes01
     Inherits System.Windows.Forms.Form
 

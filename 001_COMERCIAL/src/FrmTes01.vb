@@ -35,7 +35,8 @@ Partial Public Class FrmTes01
     Dim iIdConcep As Integer
     Dim tipoDocto As Integer         'Determina el tipo de Documento
     Private Sub FrmTes01_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        If Disposing Then Return
+        ' A handle recreated (ControlBox changed by BloqueaControl) is not the form going away.
+        If Disposing OrElse RecreatingHandle Then Return
         '----------------------------
         'Referenciadas al final
         '----------------------------
@@ -86,7 +87,7 @@ Partial Public Class FrmTes01
             '************************* BACKGRPOUND STRING*********************
             Call IClsLlenaControl.Mensaje(LblInfo, PictureBox2, "Espere un momento... proceso activo", 1)
             ' The controls stay locked until RunWorkerCompleted unlocks them.
-            Call IClsLlenaControl.BloqueaControl(Me, False)
+            Call IClsLlenaControl.BloqueaControl(Me, True)
 
             ' This must be set before RunWorkerAsync, because LlenarTablas reads tipoDocto on the
             ' worker thread.
@@ -114,7 +115,7 @@ Partial Public Class FrmTes01
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
 
         Call IClsLlenaControl.Mensaje(LblInfo, PictureBox2, "", 0)
-        Call IClsLlenaControl.BloqueaControl(Me, True)
+        Call IClsLlenaControl.BloqueaControl(Me, False)
         TxtNoPedido.Focus()
 
     End Sub
