@@ -65,7 +65,7 @@ Partial Public Class FrmGen21
                     Me.txtCodOpe.Text = tabla(0)(0)
                     Me.txtNomOpe.Text = tabla(0)(1)
                     idOperacion = tabla(0)(2)
-                    molde01 = tabla(0)(3)
+                    molde01 = tabla(0)(2)
 
                     Me.txtCodOpe.Enabled = True
                     Me.btnOperacion.Enabled = True
