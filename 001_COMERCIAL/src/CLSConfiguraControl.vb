@@ -28,7 +28,7 @@ Public Class CLSConfiguraControl
                 .BringToFront()
             End With
         End If
-        If cargaMiDT = 1 Then
+        If cargaMiDT = 1 AndAlso miDT IsNot Nothing Then
             FrmGen002_Busquedas.cargaMiDT = 1
             FrmGen002_Busquedas.dt = miDT
         Else
