@@ -38,8 +38,8 @@ Partial Public Class FrmGen21
                 OdbConnection.Gtabla = "estruc_producto INNER JOIN mgw10005 ON estruc_producto.idprodu01=mgw10005.cidprodu01"
                 OdbConnection.GCondicion = "where padre='0' and"
             Else
-                OdbConnection.GCampo1 = "CCODIGOPRODUCTO"
-                OdbConnection.GCampo2 = "CNOMBREPRODUCTO"
+                OdbConnection.GCampo1 = "admProductos.CCODIGOPRODUCTO"
+                OdbConnection.GCampo2 = "admProductos.CNOMBREPRODUCTO"
                 OdbConnection.GCampo3 = "CIDPRODUCTO"
                 OdbConnection.Gtabla = "estruc_producto inner join admProductos on estruc_producto.idprodu01=admProductos.CIDPRODUCTO"
                 OdbConnection.GCondicion = "where padre='0' and"
