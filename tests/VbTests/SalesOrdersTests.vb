@@ -1,0 +1,232 @@
+Imports System.Data.SqlClient
+Imports System.Reflection
+Imports COMERCIAL
+
+Public Class SalesOrdersTests
+    Private Shared ReadOnly Instancia As String = If(Environment.GetEnvironmentVariable("SQLSERVER_INSTANCE"), "127.0.0.1,14330")
+    Private Shared ReadOnly Programa As Assembly = GetType(FrmPrincipal).Assembly
+    Private Shared ReadOnly Odb As Type = Programa.GetType("COMERCIAL.OdbConnection")
+    Private ReadOnly baseEmpresa As String = "Ord_" & Guid.NewGuid().ToString("N").Substring(0, 8)
+
+    Private Sub Empresa(ByVal ParamArray tablas() As String)
+        EjecutaEn("master", "CREATE DATABASE " & baseEmpresa)
+        Odb.GetField("sInstancia").SetValue(Nothing, Instancia)
+        Odb.GetField("sUsuario").SetValue(Nothing, "sa")
+        Odb.GetField("sPassword").SetValue(Nothing, "Prueba.01")
+        Odb.GetField("sTipoSistema").SetValue(Nothing, "LORLEREL I COMERCIAL")
+        Odb.GetMethod("CreaConnection").Invoke(Nothing, {baseEmpresa, "LORLEREL I COMERCIAL"})
+        Principal().PRutaEmpresa = baseEmpresa
+        For Each tabla As String In tablas
+            EjecutaEn(baseEmpresa, New Resources.ResourceManager("COMERCIAL.Resources", Programa) With {.IgnoreCase = True}.GetString(tabla & "C"))
+        Next
+    End Sub
+
+    Private Shared Sub EjecutaEn(ByVal base As String, ByVal ParamArray sql() As String)
+        Using cn As New SqlConnection("Data Source=" & Instancia & ";Initial Catalog=" & base & ";User Id=sa;Password=Prueba.01")
+            cn.Open()
+            For Each s As String In sql
+                Using cmd As New SqlCommand(s, cn)
+                    cmd.ExecuteNonQuery()
+                End Using
+            Next
+        End Using
+    End Sub
+
+    Private Sub Ejecuta(ByVal ParamArray sql() As String)
+        EjecutaEn(baseEmpresa, sql)
+    End Sub
+
+    Private Function Valor(ByVal sql As String) As Object
+        Using cn As New SqlConnection("Data Source=" & Instancia & ";Initial Catalog=" & baseEmpresa & ";User Id=sa;Password=Prueba.01")
+            cn.Open()
+            Using cmd As New SqlCommand(sql, cn)
+                Return cmd.ExecuteScalar()
+            End Using
+        End Using
+    End Function
+
+    Private Shared Function Principal() As FrmPrincipal
+        Dim todas As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static Or BindingFlags.Instance
+        Dim formas As Object = Programa.GetType("My.MyProject").GetProperty("Forms", todas).GetValue(Nothing)
+        Return CType(formas.GetType.GetProperty("FrmPrincipal", todas).GetValue(formas), FrmPrincipal)
+    End Function
+
+    Private Shared Function Control(Of T As Control)(ByVal f As Form, ByVal nombre As String) As T
+        Return CType(f.Controls.Find(nombre, True)(0), T)
+    End Function
+
+    Private Shared Sub Pulsa(ByVal f As Form, ByVal boton As String)
+        For Each barra As ToolStrip In Todos(Of ToolStrip)(f)
+            Dim item As ToolStripItem = Opcion(barra.Items, boton)
+            If item IsNot Nothing Then
+                item.PerformClick()
+                Application.DoEvents()
+                Return
+            End If
+        Next
+        Throw New ArgumentException(boton)
+    End Sub
+
+    Private Shared Function Todos(Of T As Control)(ByVal padre As Control) As List(Of T)
+        Dim lista As New List(Of T)
+        For Each c As Control In padre.Controls
+            If TypeOf c Is T Then lista.Add(CType(c, T))
+            lista.AddRange(Todos(Of T)(c))
+        Next
+        Return lista
+    End Function
+
+    Private Shared Sub Espera(ByVal listo As Func(Of Boolean))
+        Dim limite As Date = Now.AddSeconds(30)
+        Do Until listo() OrElse Now > limite
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Function Opcion(ByVal items As ToolStripItemCollection, ByVal nombre As String) As ToolStripItem
+        For Each it As ToolStripItem In items
+            If it.Name = nombre Then Return it
+            Dim menu As ToolStripDropDownItem = TryCast(it, ToolStripDropDownItem)
+            If menu IsNot Nothing Then
+                Dim hallado As ToolStripItem = Opcion(menu.DropDownItems, nombre)
+                If hallado IsNot Nothing Then Return hallado
+            End If
+        Next
+        Return Nothing
+    End Function
+
+    Private Shared ReadOnly mensajes As New List(Of String)
+    Private Shared Function DesdeMenu(ByVal item As String, ByVal accion As Action(Of Form)) As Type
+        Dim abierto As Type = Nothing
+        Dim fallo As Exception = Nothing
+        Dim menu As ToolStripItem = Opcion(Control(Of MenuStrip)(Principal(), "tsmPrincipal").Items, item)
+        Dim padre As ToolStripItem = menu
+        While padre IsNot Nothing
+            padre.Visible = True
+            padre.Enabled = True
+            padre = padre.OwnerItem
+        End While
+        Dim antes As New List(Of Form)(Application.OpenForms.Cast(Of Form))
+        mensajes.Clear()
+        Using vigia As New Timer With {.Interval = 200}
+            AddHandler vigia.Tick, Sub()
+                                       For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+                                           If f.GetType.Name = "MessageBoxForm" Then
+                                               Dim texto As FieldInfo = f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                               mensajes.Add(If(texto Is Nothing, f.Text, CStr(texto.GetValue(f))))
+                                               f.DialogResult = DialogResult.OK
+                                               f.Close()
+                                           End If
+                                       Next
+                                   End Sub
+            vigia.Start()
+            Using reloj As New Timer With {.Interval = 50}
+                AddHandler reloj.Tick, Sub()
+                                           For Each f As Form In Application.OpenForms
+                                               If Not antes.Contains(f) AndAlso f.Visible AndAlso f.GetType.Name <> "MessageBoxForm" Then
+                                                   reloj.Stop()
+                                                   abierto = f.GetType
+                                                   Try
+                                                       accion(f)
+                                                   Catch ex As Exception
+                                                       fallo = ex
+                                                   End Try
+                                                   f.Close()
+                                                   Exit For
+                                               End If
+                                           Next
+                                       End Sub
+                reloj.Start()
+                menu.PerformClick()
+                reloj.Stop()
+            End Using
+            vigia.Stop()
+        End Using
+        If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
+        Return abierto
+    End Function
+
+    <Fact>
+    Public Sub Pedidos_M31001()
+        Empresa("seguimiento", "tblconceptostk")
+        Dim forma As Type = DesdeMenu("M31001", Sub(f)
+                                                   Espera(Function() Control(Of ToolStrip)(f, "ToolStrip1").Enabled)
+                                               End Sub)
+        Assert.Equal(GetType(FrmVts01), forma)
+    End Sub
+
+    <Fact>
+    Public Sub Compras_M80010()
+        Empresa("seguimiento", "tblconceptostk", "tblconfiguraciontk")
+        Odb.GetField("StrRutaDatos2").SetValue(Nothing, "C:\Compac\Empresas\" & baseEmpresa)
+        Ejecuta("INSERT INTO admParametros (CDECIMALESUNIDADES, CDECIMALESPRECIOVENTA, CDECIMALESTIPOSCAMBIO, CIMPUESTO1) VALUES (2, 2, 4, 16)")
+        Ejecuta("INSERT INTO admMonedas (CIDMONEDA, CNOMBREMONEDA) VALUES (1, 'Peso Mexicano')")
+        Ejecuta("INSERT INTO admAlmacenes (CIDALMACEN, CCODIGOALMACEN, CNOMBREALMACEN) VALUES (1, 'MP', 'Materia prima')")
+        Ejecuta("INSERT INTO admUnidadesMedidaPeso (CIDUNIDAD, CNOMBREUNIDAD) VALUES (1, 'KILO')")
+        Ejecuta("INSERT INTO admClientes (CIDCLIENTEPROVEEDOR, CCODIGOCLIENTE, CRAZONSOCIAL, CESTATUS, CTIPOCLIENTE, CIDMONEDA, CIDMONEDA2) VALUES (7, 'PRV01', 'Aceros del Norte', 1, 3, 1, 1)")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE) VALUES (1, 'MP-01', 'Lamina', 1)")
+        Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE) VALUES (17, '17', 'Orden de Compra', 17)")
+        Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE, CUSANOMBREPRODUCTO, CUSAALMACEN, CUSAPRECIO) VALUES (19, '19', 'Compra', 19, 1, 1, 2)")
+        Dim forma As Type = DesdeMenu("M80010", Sub(f)
+                                                   Assert.Equal("1", Control(Of TextBox)(f, "txtFolio").Text)
+                                                   Control(Of TextBox)(f, "TxtCodigo").Text = "PRV01"
+                                                   GetType(Control).GetMethod("OnLostFocus", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Control(Of TextBox)(f, "TxtCodigo"), {EventArgs.Empty})
+                                                   Dim lineas As DataGridView = Control(Of DataGridView)(f, "DgvCompras")
+                                                   lineas.Rows(0).Cells("Ccodigo").Value = "MP-01"
+                                                   lineas.Rows(0).Cells("Calmacen").Value = "MP"
+                                                   lineas.Rows(0).Cells("Ccantidad").Value = "10"
+                                                   lineas.Rows(0).Cells("Cprecio").Value = "20"
+                                                   lineas.Rows(0).Cells("Cdescuento1").Value = "0%"
+                                                   lineas.Rows(0).Cells("Cdescuento2").Value = "0"
+                                                   Pulsa(f, "tsbGuardar")
+                                               End Sub)
+        Assert.Equal(GetType(FrmCmp01), forma)
+        Assert.Equal({"El documento: 1 se cargo correctamente"}, mensajes.ToArray)
+        Assert.Equal(10.0, CDbl(Valor("SELECT CUNIDADES FROM admMovimientos")))
+        Assert.Equal(20.0, CDbl(Valor("SELECT CPRECIO FROM admMovimientos")))
+        Assert.Equal(7, CInt(Valor("SELECT CIDCLIENTEPROVEEDOR FROM admDocumentos WHERE CFOLIO = 1 AND CIDCONCEPTODOCUMENTO = 17")))
+    End Sub
+
+    Private Sub PedidoAbierto()
+        Ejecuta("INSERT INTO admClientes (CIDCLIENTEPROVEEDOR, CCODIGOCLIENTE, CRAZONSOCIAL, CESTATUS) VALUES (1, 'C001', 'Cliente A', 1)")
+        Ejecuta("INSERT INTO admUnidadesMedidaPeso (CIDUNIDAD, CNOMBREUNIDAD) VALUES (1, 'PIEZA')")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE) VALUES (1, 'P01', 'Producto 1', 1)")
+        Ejecuta("INSERT INTO admDocumentos (CIDDOCUMENTO, CFOLIO, CIDCONCEPTODOCUMENTO, CIDDOCUMENTODE, CCANCELADO, CUNIDADESPENDIENTES, CIDCLIENTEPROVEEDOR, CRAZONSOCIAL, CFECHA) VALUES (1, 501, 2, 2, 0, 14, 1, 'Cliente A', '20261201')")
+        Ejecuta("INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTO, CIDPRODUCTO, CUNIDADES, CUNIDADESPENDIENTES, CFECHAEXTRA, CPRECIO) VALUES (1, 1, 1, 10, 10, '20261220', 5)")
+        Ejecuta("INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTO, CIDPRODUCTO, CUNIDADES, CUNIDADESPENDIENTES, CFECHAEXTRA, CPRECIO) VALUES (2, 1, 1, 4, 4, '20261220', 5)")
+        Ejecuta("INSERT INTO fecha_cliente (CFECHAEX01, CIDMOVIM01) VALUES ('20261218', 1)")
+        Ejecuta("INSERT INTO fecha_cliente (CFECHAEX01, CIDMOVIM01) VALUES ('20261218', 2)")
+        Ejecuta("INSERT INTO seguimiento (cfolio, ESTADO, tipodoc, serie, Observacio) VALUES (501, 10, 'P', '', 0)")
+        Ejecuta("INSERT INTO tblconfiguraciontk (ident, ctipodoc, Validar) VALUES (15, 101, 0)")
+    End Sub
+
+    <Fact>
+    Public Sub EnviosParciales_Rechazos()
+        Empresa("seguimiento", "seguimientolog", "mov_embarque", "tblconceptostk", "lista", "fecha_cliente", "log_entregas_parciales", "tblconfiguraciontk", "tbl00002tk")
+        Ejecuta("INSERT INTO admParametros (CDECIMALESUNIDADES, CDECIMALESPRECIOVENTA, CDECIMALESTIPOSCAMBIO, CDECIMALESCOSTOS) VALUES (2, 2, 4, 2)")
+        PedidoAbierto()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-MX")
+        Dim f As New FrmVts03()
+        f.Show()
+        Dim pedidos As DataGridView = Control(Of DataGridView)(f, "dgvPedidos")
+        Dim partidas As DataGridView = Control(Of DataGridView)(f, "dgvDetallesP")
+        Espera(Function() pedidos.RowCount > 0 AndAlso partidas.Enabled)
+        CType(partidas.BindingContext(partidas.DataSource), CurrencyManager).Position = 1
+        Espera(Function() Control(Of TextBox)(f, "txtDCantSur").Text <> "" AndAlso partidas.Enabled)
+        Dim aviso As Label = Control(Of Label)(f, "lblMensajes")
+        Control(Of TextBox)(f, "txtDCantPar").Text = "0"
+        Pulsa(f, "tstCrearEP")
+        Assert.Equal("La cantidad parcial no puede ser cero", aviso.Text)
+        Control(Of TextBox)(f, "txtDCantPar").Text = "5"
+        Pulsa(f, "tstCrearEP")
+        Assert.Equal("La cantidad parcial no puede ser mayor a la cantidad pendiente por surtir", aviso.Text)
+        Control(Of TextBox)(f, "txtDCantPar").Text = "3"
+        Pulsa(f, "tstCrearEP")
+        Pulsa(f, "tstGuardarCambiosEP")
+        Espera(Function() aviso.Text.StartsWith("El total"))
+        Assert.Equal("El total de unidades parciales no puede ser menor que lo solicitado por el cliente", aviso.Text)
+        Assert.Equal(0, CInt(Valor("SELECT COUNT(*) FROM log_entregas_parciales")))
+    End Sub
+End Class
