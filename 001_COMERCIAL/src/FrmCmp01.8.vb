@@ -320,9 +320,9 @@ Partial Public Class FrmCmp01
         Else
             f.Left = paux.X + 6
             f.Top = paux.Y + 2
-            ' For windows other than the search window, GCampo1 carries the row's product code in
-            ' and, read back below, the quantity out. An empty code cell makes ToString throw, and
-            ' the caller's handler reports it.
+            ' For windows other than the search window, GCampo1 carries the row's product code in;
+            ' the quantity comes back in GCodigo, as Frmvts09 sets it. An empty code cell makes
+            ' ToString throw, and the caller's handler reports it.
             OdbConnection.GCampo1 = Me.DgvCompras(Ccodigo.Index, DgvCompras.CurrentRow.Index).Value.ToString().Trim()
         End If
 
@@ -335,7 +335,7 @@ Partial Public Class FrmCmp01
         ElseIf columna = Cnombre.Index Then
             sValor = FrmGen002_Busquedas.GDescripcion
         ElseIf columna = Ccantidad.Index Then
-            sValor = OdbConnection.GCampo1
+            sValor = FrmGen002_Busquedas.GCodigo
         End If
         Return sValor
     End Function
