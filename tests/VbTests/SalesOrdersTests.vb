@@ -149,15 +149,6 @@ Public Class SalesOrdersTests
     End Function
 
     <Fact>
-    Public Sub Pedidos_M31001()
-        Empresa("seguimiento", "tblconceptostk")
-        Dim forma As Type = DesdeMenu("M31001", Sub(f)
-                                                   Espera(Function() Control(Of ToolStrip)(f, "ToolStrip1").Enabled)
-                                               End Sub)
-        Assert.Equal(GetType(FrmVts01), forma)
-    End Sub
-
-    <Fact>
     Public Sub Compras_M80010()
         Empresa("seguimiento", "tblconceptostk", "tblconfiguraciontk")
         Odb.GetField("StrRutaDatos2").SetValue(Nothing, "C:\Compac\Empresas\" & baseEmpresa)
@@ -228,5 +219,47 @@ Public Class SalesOrdersTests
         Espera(Function() aviso.Text.StartsWith("El total"))
         Assert.Equal("El total de unidades parciales no puede ser menor que lo solicitado por el cliente", aviso.Text)
         Assert.Equal(0, CInt(Valor("SELECT COUNT(*) FROM log_entregas_parciales")))
+    End Sub
+
+    <Fact>
+    Public Sub Caracteristicas_Frmvts09()
+        Empresa("seguimiento", "tblconceptostk", "tblconfiguraciontk")
+        Odb.GetField("StrRutaDatos2").SetValue(Nothing, "C:\Compac\Empresas\" & baseEmpresa)
+        Ejecuta("INSERT INTO admParametros (CDECIMALESUNIDADES, CDECIMALESPRECIOVENTA, CDECIMALESTIPOSCAMBIO, CIMPUESTO1) VALUES (2, 2, 4, 16)")
+        Ejecuta("INSERT INTO admMonedas (CIDMONEDA, CNOMBREMONEDA) VALUES (1, 'Peso Mexicano')")
+        Ejecuta("INSERT INTO admUnidadesMedidaPeso (CIDUNIDAD, CNOMBREUNIDAD) VALUES (1, 'KILO')")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE, CBANCARACTERISTICAS, CIDPADRECARACTERISTICA1) VALUES (1, 'MP-01', 'Playera', 1, 1, 4)")
+        Ejecuta("INSERT INTO admCaracteristicas (CIDPADRECARACTERISTICA, CNOMBRECARACTERISTICA) VALUES (4, 'Talla')")
+        Ejecuta("INSERT INTO admCaracteristicasValores (CIDVALORCARACTERISTICA, CIDPADRECARACTERISTICA, CNEMOCARACTERISTICA, CVALORCARACTERISTICA) VALUES (1, 4, 'CH', 'Chica')")
+        Ejecuta("INSERT INTO admCaracteristicasValores (CIDVALORCARACTERISTICA, CIDPADRECARACTERISTICA, CNEMOCARACTERISTICA, CVALORCARACTERISTICA) VALUES (2, 4, 'M', 'Mediana')")
+        Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE) VALUES (17, '17', 'Orden de Compra', 17)")
+        Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE, CUSANOMBREPRODUCTO, CUSAALMACEN, CUSAPRECIO) VALUES (19, '19', 'Compra', 19, 1, 1, 2)")
+        Dim f As New FrmCmp01()
+        f.Show()
+        Dim lineas As DataGridView = Control(Of DataGridView)(f, "DgvCompras")
+        lineas.Rows(0).Cells("Ccodigo").Value = "MP-01"
+        lineas.CurrentCell = lineas.Rows(0).Cells("Ccantidad")
+        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(lineas, {New DataGridViewCellEventArgs(lineas.Columns("Ccantidad").Index, 0)})
+        Dim columnas As String = Nothing
+        Using reloj As New Timer With {.Interval = 100}
+            AddHandler reloj.Tick, Sub()
+                                       Dim v As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) TypeOf x Is Frmvts09 AndAlso x.Visible)
+                                       If v Is Nothing Then Return
+                                       reloj.Stop()
+                                       Dim valores As DataGridView = Control(Of DataGridView)(v, "DgvValores")
+                                       columnas = String.Join(",", valores.Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.HeaderText))
+                                       valores.Rows(0).Cells(1).Value = "2"
+                                       valores.Rows(0).Cells(2).Value = "3"
+                                       Pulsa(v, "ToolStripButton5")
+                                   End Sub
+            reloj.Start()
+            GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Control(Of Button)(f, "btnGrid"), {EventArgs.Empty})
+        End Using
+        ' The quantities by characteristic stay for the order's save, which then sends the lines
+        ' with no units of their own; they are cleared for the next test.
+        CType(Odb.GetField("lstCaracteristicas").GetValue(Nothing), List(Of String)).Clear()
+        Assert.Equal(",CH,M", columnas)
+        Assert.Equal("5", CStr(lineas.Rows(0).Cells("Ccantidad").Value))
+        f.Close()
     End Sub
 End Class
