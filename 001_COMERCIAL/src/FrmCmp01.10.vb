@@ -14,7 +14,7 @@ Partial Public Class FrmCmp01
         ' Tax is charged on net after the discount. With iva at 16, (250.00 - 25.00) * 0.16 gives
         ' 36.00.
         DgvCompras(CIva.Index, r1).Value = FormatNumber(((DgvCompras("Cneto", r1).Value - DgvCompras(Cdescuento2.Index, r1).Value) * (iva / 100)), OdbConnection.iDecimalesUnidades, TriState.True, TriState.False, TriState.True)
-        DgvCompras(Ctotal.Index, r1).Value = FormatNumber((DgvCompras("Cneto", r1).Value - DgvCompras(Cdescuento2.Index, r1).Value + DgvCompras("Civa", r1).Value), OdbConnection.iDecimalesUnidades, TriState.True, TriState.True, TriState.True)
+        DgvCompras(Ctotal.Index, r1).Value = FormatNumber((DgvCompras("Cneto", r1).Value - DgvCompras(Cdescuento2.Index, r1).Value + DgvCompras("CIva", r1).Value), OdbConnection.iDecimalesUnidades, TriState.True, TriState.True, TriState.True)
 
         ' The document totals are reset and then rebuilt from every row, so an edit to one row
         ' never adds to stale sums.
@@ -122,8 +122,8 @@ Partial Public Class FrmCmp01
                 ' the subtotal and tax boxes are summed; txtDesc is left as it is.
                 Dim row As Integer = DgvCompras.CurrentRow.Index
                 DgvCompras(Cneto.Index, row).Value = FormatNumber(DgvCompras("Ccantidad", row).Value * DgvCompras("Cprecio", row).Value, decPrecio, TriState.True, TriState.False, TriState.True)
-                DgvCompras(CIva.Index, row).Value = FormatNumber(DgvCompras("Civa", row).Value, decPrecio, True, , True)
-                DgvCompras(Ctotal.Index, row).Value = FormatNumber(DgvCompras("Cneto", row).Value + DgvCompras("Civa", row).Value, decPrecio, False, False, True)
+                DgvCompras(CIva.Index, row).Value = FormatNumber(DgvCompras("CIva", row).Value, decPrecio, True, , True)
+                DgvCompras(Ctotal.Index, row).Value = FormatNumber(DgvCompras("Cneto", row).Value + DgvCompras("CIva", row).Value, decPrecio, False, False, True)
                 txtSub.Text = 0
                 txtIva.Text = 0
                 For r As Integer = 0 To DgvCompras.RowCount - 2

@@ -230,13 +230,14 @@ Partial Public Class FrmCmp01
     End Sub
 
     ''' <summary>
-    ''' Returns 0 when sProd equals column 1 of any summary row, and 64 otherwise.
+    ''' Returns 64 when sProd equals column 1 of any summary row (its supplier is chosen there),
+    ''' and 0 otherwise.
     ''' </summary>
     Private Function bBuscaComp(ByRef sProd As Object) As Byte
-        bBuscaComp = 64
+        bBuscaComp = 0
         For i = 0 To dgvResumen.RowCount - 1
             If dgvResumen.Item(1, i).Value = sProd Then
-                bBuscaComp = 0
+                bBuscaComp = 64
                 Exit For
             End If
         Next
@@ -252,13 +253,13 @@ Partial Public Class FrmCmp01
     End Function
 
     ''' <summary>
-    ''' Returns column 18 of the last summary row whose column 0 matches the supplier and column 1
+    ''' Returns the selection column of the last summary row whose column 0 matches the supplier and column 1
     ''' matches the product. It returns 0 when no row matches.
     ''' </summary>
     Private Function eleccion(ByRef sProv As String, ByRef sProd As String) As Byte
         For i = 0 To dgvResumen.RowCount - 1
             If dgvResumen.Item(0, i).Value = sProv And dgvResumen.Item(1, i).Value = sProd Then
-                eleccion = CInt(dgvResumen.Item(18, i).Value)
+                eleccion = CInt(dgvResumen.Item(cSelec2.Index, i).Value)
             End If
         Next
     End Function
@@ -293,10 +294,10 @@ Partial Public Class FrmCmp01
 
         Dim dlist As New List(Of Integer)
         For i = 0 To dgvResumen.Rows.Count - 1
-            ' A summary row with "0" in column 13 marks its supplier (column 6) for removal. Every
-            ' matching position in sCodProv is collected before any removal.
-            If dgvResumen.Item(13, i).Value = "0" Then
-                Dim sProv As String = dgvResumen.Item(6, i).Value
+            ' A summary row with "0" in its selection column marks its supplier (code column) for
+            ' removal. Every matching position in sCodProv is collected before any removal.
+            If dgvResumen.Item(cSelec2.Index, i).Value = "0" Then
+                Dim sProv As String = dgvResumen.Item(cCodProv.Index, i).Value
                 For ii = 0 To sCodProv.Count - 1
                     If sProv = sCodProv(ii) Then
                         dlist.Add(ii)

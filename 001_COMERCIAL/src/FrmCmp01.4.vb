@@ -115,6 +115,9 @@ Partial Public Class FrmCmp01
 
                 Moneda = Me.ICLSdevuelveDts.DevuelveValor("CIDMONEDA2", "admClientes", "WHERE CCODIGOCLIENTE='" & TxtCodigo.Text.Replace("'", "''") & "'", "S")
             End If
+            ' The supplier's id, by which llenarDocto reads the supplier's discount.
+            Dim proveedor As DataTable = Consulta(If(sTipoSistema = "AdminPAQ", "SELECT Cidclien01 FROM Mgw10002 WHERE Ccodigoc01=?", "SELECT CIDCLIENTEPROVEEDOR FROM admClientes WHERE CCODIGOCLIENTE=?"), TxtCodigo.Text)
+            idcliente = If(proveedor.Rows.Count > 0, CInt(proveedor.Rows(0)(0)), 0)
 
             ' Any currency id above 1 counts as foreign and needs today's exchange rate; otherwise
             ' the rate is fixed at 1.00 and detail entry stays disabled.
