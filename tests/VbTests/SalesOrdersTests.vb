@@ -98,6 +98,22 @@ Public Class SalesOrdersTests
     End Function
 
     Private Shared ReadOnly mensajes As New List(Of String)
+    Private Shared Function CierraMensajes() As Timer
+        mensajes.Clear()
+        Dim vigia As New Timer With {.Interval = 200}
+        AddHandler vigia.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+                                       If f.GetType.Name = "MessageBoxForm" Then
+                                           Dim texto As FieldInfo = f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                           mensajes.Add(If(texto Is Nothing, f.Text, CStr(texto.GetValue(f))))
+                                           f.DialogResult = DialogResult.OK
+                                           f.Close()
+                                       End If
+                                   Next
+                               End Sub
+        vigia.Start()
+        Return vigia
+    End Function
     Private Shared Function DesdeMenu(ByVal item As String, ByVal accion As Action(Of Form)) As Type
         Dim abierto As Type = Nothing
         Dim fallo As Exception = Nothing
@@ -260,6 +276,67 @@ Public Class SalesOrdersTests
         CType(Odb.GetField("lstCaracteristicas").GetValue(Nothing), List(Of String)).Clear()
         Assert.Equal(",CH,M", columnas)
         Assert.Equal("5", CStr(lineas.Rows(0).Cells("Ccantidad").Value))
+        f.Close()
+    End Sub
+
+    ' FrmCmp01's "Requerimientos" (ToolStripButton1): the purchase lines that MRP (FrmCmp02, shown
+    ' by the button) queues for each supplier fill one order per supplier, and the navigator moves
+    ' to the next supplier's order with the next folio.
+    <Fact>
+    Public Sub OrdenDeCompra_DesdeRequerimientosUnaOrdenPorProveedor()
+        Empresa("seguimiento", "tblconceptostk", "tblconfiguraciontk", "planea_produccion", "procesos")
+        Odb.GetField("StrRutaDatos2").SetValue(Nothing, "C:\Compac\Empresas\" & baseEmpresa)
+        Ejecuta("INSERT INTO admParametros (CDECIMALESUNIDADES, CDECIMALESPRECIOVENTA, CDECIMALESTIPOSCAMBIO, CIMPUESTO1) VALUES (2, 2, 4, 16)")
+        Ejecuta("INSERT INTO admMonedas (CIDMONEDA, CNOMBREMONEDA) VALUES (1, 'Peso Mexicano')")
+        Ejecuta("INSERT INTO admAlmacenes (CIDALMACEN, CCODIGOALMACEN, CNOMBREALMACEN) VALUES (1, 'MP', 'Materia prima')")
+        Ejecuta("INSERT INTO admUnidadesMedidaPeso (CIDUNIDAD, CNOMBREUNIDAD) VALUES (1, 'KILO')")
+        Ejecuta("INSERT INTO admClientes (CIDCLIENTEPROVEEDOR, CCODIGOCLIENTE, CRAZONSOCIAL, CESTATUS, CTIPOCLIENTE, CIDMONEDA, CIDMONEDA2) VALUES (7, 'PRV01', 'Aceros del Norte', 1, 3, 1, 1)")
+        Ejecuta("INSERT INTO admClientes (CIDCLIENTEPROVEEDOR, CCODIGOCLIENTE, CRAZONSOCIAL, CESTATUS, CTIPOCLIENTE, CIDMONEDA, CIDMONEDA2) VALUES (8, 'PRV02', 'Tornillos Sur', 1, 3, 1, 1)")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE) VALUES (1, 'MP-01', 'Lamina', 1)")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE) VALUES (2, 'MP-02', 'Tornillo', 1)")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE) VALUES (3, 'PT-1', 'Mesa', 1)")
+        Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE) VALUES (17, '17', 'Orden de Compra', 17)")
+        Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE, CUSANOMBREPRODUCTO, CUSAALMACEN, CUSAPRECIO) VALUES (19, '19', 'Compra', 19, 1, 1, 2)")
+        Ejecuta("INSERT INTO admPreciosCompra (CIDPRODUCTO, CIDPROVEEDOR, CPRECIOCOMPRA) VALUES (1, 7, 12.5)")
+        Ejecuta("INSERT INTO admPreciosCompra (CIDPRODUCTO, CIDPROVEEDOR, CPRECIOCOMPRA) VALUES (2, 8, 3)")
+        Ejecuta("INSERT INTO procesos (nombre, clave) VALUES ('Corte', 'COR')")
+        Ejecuta("INSERT INTO planea_produccion (codigo, orden, folio, tipodoc, padre, idprodu01, proceso, seriedoc, seccion, CANTIDAD, UNIDAD, SALIDA_ACT, bcierrecos, cidmovim01, finicial) VALUES ('PT-1', 10, 'A01', 'P', '0', 3, 'COR', '', 1, 5, 1, 0, 0, 1, '2026-12-01')")
+        Ejecuta("INSERT INTO planea_produccion (codigo, orden, folio, tipodoc, padre, idprodu01, proceso, seriedoc, seccion, CANTIDAD, UNIDAD, SALIDA_ACT, bcierrecos, cidmovim01, finicial) VALUES ('PT-1-1', 10, 'A01', 'P', 'PT-1', 1, 'COR', '', 3, 50, 1, 0, 0, 1, '2026-12-01')")
+        Ejecuta("INSERT INTO planea_produccion (codigo, orden, folio, tipodoc, padre, idprodu01, proceso, seriedoc, seccion, CANTIDAD, UNIDAD, SALIDA_ACT, bcierrecos, cidmovim01, finicial) VALUES ('PT-1-2', 10, 'A01', 'P', 'PT-1', 2, 'COR', '', 3, 8, 1, 0, 0, 1, '2026-12-01')")
+        Ejecuta("INSERT INTO seguimiento (cfolio, ESTADO, tipodoc, serie, partida) VALUES (10, 21, 'P', '', 1)")
+        CType(Odb.GetField("sCodProv").GetValue(Nothing), List(Of String)).Clear()
+        ' The unit decimals, as the main window reads them when the company is opened.
+        Odb.GetField("iDecimalesUnidades").SetValue(Nothing, 2)
+        Dim f As New FrmCmp01()
+        f.Show()
+        Using vigia As Timer = CierraMensajes(), reloj As New Timer With {.Interval = 100}
+            AddHandler reloj.Tick, Sub()
+                                       Dim mrp As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) TypeOf x Is FrmCmp02 AndAlso x.Visible)
+                                       If mrp Is Nothing Then Return
+                                       reloj.Stop()
+                                       Control(Of RadioButton)(mrp, "rdbFolio").Checked = True
+                                       Pulsa(mrp, "ToolStripButton3")
+                                       Espera(Function() Control(Of DataGridView)(mrp, "dgvMateriasPrimas").RowCount > 0)
+                                       Control(Of CheckBox)(mrp, "cbSelectTodos").Checked = True
+                                       Pulsa(mrp, "tstCompras")
+                                   End Sub
+            reloj.Start()
+            Pulsa(f, "ToolStripButton1")
+        End Using
+        Assert.Equal("", String.Join("|", mensajes))
+        Dim lineas As DataGridView = Control(Of DataGridView)(f, "DgvCompras")
+        Dim folio As Integer = CInt(Control(Of TextBox)(f, "txtFolio").Text)
+        Assert.Equal("1", Control(Of Label)(f, "lblContDoctos").Text)
+        Assert.Equal("2", Control(Of Label)(f, "lblTotalDoctos").Text)
+        Assert.Equal("PRV01", Control(Of TextBox)(f, "TxtCodigo").Text)
+        Assert.Equal("MP-01", CStr(lineas.Rows(0).Cells("Ccodigo").Value))
+        Assert.Equal(50.0, CDbl(lineas.Rows(0).Cells("Ccantidad").Value))
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Control(Of PictureBox)(f, "ptbAdelante"), {EventArgs.Empty})
+        Assert.Equal("PRV02", Control(Of TextBox)(f, "TxtCodigo").Text)
+        Assert.Equal("Tornillos Sur", Control(Of TextBox)(f, "TxtNombre").Text)
+        Assert.Equal(folio + 1, CInt(Control(Of TextBox)(f, "txtFolio").Text))
+        Assert.Equal("MP-02", CStr(lineas.Rows(0).Cells("Ccodigo").Value))
+        Assert.Equal(8.0, CDbl(lineas.Rows(0).Cells("Ccantidad").Value))
         f.Close()
     End Sub
 End Class
