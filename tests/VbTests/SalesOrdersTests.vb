@@ -339,4 +339,57 @@ Public Class SalesOrdersTests
         Assert.Equal(8.0, CDbl(lineas.Rows(0).Cells("Ccantidad").Value))
         f.Close()
     End Sub
+
+    ' Picks the row of the given code in the F3 search (FrmGen002_Busquedas, shown modally by the
+    ' form), as Enter does; Nothing closes the search as Esc does.
+    Private Shared Function EligeEnBusqueda(ByVal codigo As String) As Timer
+        Dim reloj As New Timer With {.Interval = 100}
+        Dim limite As Date = Now.AddSeconds(10)
+        AddHandler reloj.Tick,
+            Sub()
+                Dim busqueda As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Name = "FrmGen002_Busquedas" AndAlso f.Visible)
+                If busqueda Is Nothing Then Return
+                Dim lista As DataGridView = Control(Of DataGridView)(busqueda, "ContieneDat")
+                Dim hallada As DataGridViewRow = lista.Rows.Cast(Of DataGridViewRow).FirstOrDefault(Function(fila) codigo IsNot Nothing AndAlso Trim(CStr(fila.Cells(0).Value)) = codigo)
+                If hallada Is Nothing Then
+                    If Now > limite OrElse (codigo Is Nothing AndAlso Now > limite.AddSeconds(-9)) Then reloj.Stop() : busqueda.Close()
+                    Return
+                End If
+                reloj.Stop()
+                lista.CurrentCell = hallada.Cells(0)
+                busqueda.GetType().GetMethod("SeleccionaRegistro", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(busqueda, Nothing)
+            End Sub
+        reloj.Start()
+        Return reloj
+    End Function
+
+    ' FrmVts05 (M20002): the chosen customer's list is shown, and a product already in it is
+    ' refused when added again.
+    <Fact>
+    Public Sub ListaDePrecios_MuestraLaListaDelClienteYRechazaUnProductoRepetido()
+        Empresa("lista_v2", "log_precios_v2", "tbl00002tk", "tblconceptostk")
+        Ejecuta("INSERT INTO admParametros (CDECIMALESUNIDADES, CDECIMALESPRECIOVENTA, CDECIMALESTIPOSCAMBIO, CDECIMALESCOSTOS) VALUES (2, 2, 4, 2)")
+        Ejecuta("INSERT INTO admClientes (CIDCLIENTEPROVEEDOR, CCODIGOCLIENTE, CRAZONSOCIAL, CTIPOCLIENTE, CESTATUS) VALUES (1, 'C001', 'Cliente A', 1, 1)")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CTIPOPRODUCTO, CPRECIO1, CIMPORTEEXTRA1) VALUES (1, 'P01', 'Producto 1', 1, 1, 50, 12)")
+        Ejecuta("INSERT INTO lista_v2 (CIDCLIEN01, CIDPRODU01, descuento, TIPOCAMBIO, FECHA_MOD, CLIENTEPRO) VALUES (1, 1, 80, 1, '20261201', 'CP-1')")
+        Dim f As New FrmVts05()
+        f.Show()
+        Using reloj As Timer = EligeEnBusqueda(Nothing)
+            Control(Of Button)(f, "cmdF3Clientes").PerformClick()
+        End Using
+        Using reloj As Timer = EligeEnBusqueda("C001")
+            Control(Of Button)(f, "cmdF3Clientes").PerformClick()
+        End Using
+        Dim lista As DataGridView = Control(Of DataGridView)(f, "dgvListaClien")
+        Assert.Equal(1, lista.RowCount)
+        Assert.Equal("P01", Trim(CStr(lista.Rows(0).Cells("CCODIGOP01").Value)))
+        Using reloj As Timer = EligeEnBusqueda("P01")
+            Control(Of Button)(f, "cmdF3Productos").PerformClick()
+        End Using
+        Control(Of TextBox)(f, "txtDescuento").Text = "90"
+        Pulsa(f, "tstAgregar")
+        Assert.Equal("El producto ya fue asignado a este cliente", Control(Of Label)(f, "lblMensajes").Text)
+        Assert.Equal(1, lista.RowCount)
+        Assert.Equal(80.0, CDbl(Valor("SELECT descuento FROM lista_v2 WHERE CIDCLIEN01 = 1 AND CIDPRODU01 = 1")))
+    End Sub
 End Class
