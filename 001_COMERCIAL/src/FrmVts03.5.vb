@@ -156,7 +156,9 @@ Partial Public Class FrmVts03
                 ' Only deliveries dated after tomorrow (server date + 1) can be removed. Rows with
                 ' embarque = 1 are ignored without a message.
                 If fechaNuev > DateAdd("d", 1, ICLSLlenaControl.FechaServer.Date) Then
-                    dgvEntregasP.Rows.RemoveAt(dgvEntregasP.CurrentCell.RowIndex)
+                    ' The bound row is deleted from the table (Mono's grid would only drop its own row),
+                    ' so the save finds it deleted.
+                    CType(dgvEntregasP.CurrentRow.DataBoundItem, DataRowView).Delete()
                 Else
                     ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "No se puede eliminar por que la fecha de entrega parcial es menor a la actual.", 2)
                 End If

@@ -43,7 +43,11 @@ Partial Public Class FrmVts03
                     Next
                 End If
 
-                ICLSManttoTablas.operacion("UPDATE MGW10010 SET cimporte02 = 0 WHERE CIDMOVIM01 = " & idMovimG)
+                If sTipoSistema = "AdminPAQ" Then
+                    ICLSManttoTablas.operacion("UPDATE MGW10010 SET cimporte02 = 0 WHERE CIDMOVIM01 = " & idMovimG)
+                Else
+                    ConsultaParametros.Ejecuta("UPDATE admMovimientos SET CIMPORTEEXTRA2 = 0 WHERE CIDMOVIMIENTO = ?", idMovimG)
+                End If
             Else
 
                 Dim cantidad As Decimal = 0
