@@ -209,11 +209,15 @@ Public Class SalesOrdersTests
         Ejecuta("INSERT INTO tblconfiguraciontk (ident, ctipodoc, Validar) VALUES (15, 101, 0)")
     End Sub
 
+    ' What FrmVts03's partial deliveries rest on: a delivery due by tomorrow is not removed, a
+    ' partial quantity of zero or above what is pending is not created, and deliveries that add up
+    ' to less than the line asks for are not saved.
     <Fact>
     Public Sub EnviosParciales_Rechazos()
         Empresa("seguimiento", "seguimientolog", "mov_embarque", "tblconceptostk", "lista", "fecha_cliente", "log_entregas_parciales", "tblconfiguraciontk", "tbl00002tk")
         Ejecuta("INSERT INTO admParametros (CDECIMALESUNIDADES, CDECIMALESPRECIOVENTA, CDECIMALESTIPOSCAMBIO, CDECIMALESCOSTOS) VALUES (2, 2, 4, 2)")
         PedidoAbierto()
+        Ejecuta("INSERT INTO log_entregas_parciales (ident, FPEDIDO, IDMOV, IDDOC, CANTIDAD, cantidadr, FECHANUE, fechar, FECHAANT, embarque) VALUES (1, '501', 2, 1, 1, 1, '" & Today.ToString("yyyyMMdd") & "', '" & Today.ToString("yyyyMMdd") & "', '20261218', 0)")
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-MX")
         Dim f As New FrmVts03()
         f.Show()
@@ -223,18 +227,21 @@ Public Class SalesOrdersTests
         CType(partidas.BindingContext(partidas.DataSource), CurrencyManager).Position = 1
         Espera(Function() Control(Of TextBox)(f, "txtDCantSur").Text <> "" AndAlso partidas.Enabled)
         Dim aviso As Label = Control(Of Label)(f, "lblMensajes")
+        Pulsa(f, "tstEliminarEP")
+        Assert.Equal("No se puede eliminar por que la fecha de entrega parcial es menor a la actual.", aviso.Text)
+        Assert.Equal(1, Control(Of DataGridView)(f, "dgvEntregasP").RowCount)
         Control(Of TextBox)(f, "txtDCantPar").Text = "0"
         Pulsa(f, "tstCrearEP")
         Assert.Equal("La cantidad parcial no puede ser cero", aviso.Text)
         Control(Of TextBox)(f, "txtDCantPar").Text = "5"
         Pulsa(f, "tstCrearEP")
         Assert.Equal("La cantidad parcial no puede ser mayor a la cantidad pendiente por surtir", aviso.Text)
-        Control(Of TextBox)(f, "txtDCantPar").Text = "3"
+        Control(Of TextBox)(f, "txtDCantPar").Text = "2"
         Pulsa(f, "tstCrearEP")
         Pulsa(f, "tstGuardarCambiosEP")
         Espera(Function() aviso.Text.StartsWith("El total"))
         Assert.Equal("El total de unidades parciales no puede ser menor que lo solicitado por el cliente", aviso.Text)
-        Assert.Equal(0, CInt(Valor("SELECT COUNT(*) FROM log_entregas_parciales")))
+        Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM log_entregas_parciales")))
     End Sub
 
     <Fact>
@@ -391,5 +398,38 @@ Public Class SalesOrdersTests
         Assert.Equal("El producto ya fue asignado a este cliente", Control(Of Label)(f, "lblMensajes").Text)
         Assert.Equal(1, lista.RowCount)
         Assert.Equal(80.0, CDbl(Valor("SELECT descuento FROM lista_v2 WHERE CIDCLIEN01 = 1 AND CIDPRODU01 = 1")))
+    End Sub
+
+    ' FrmVts03's partial deliveries removed: the one still to come leaves the line and the log when
+    ' saved, and the line is no longer marked as delivered in parts; the other line's stays.
+    <Fact>
+    Public Sub EnviosParciales_EliminaSoloLasEntregasPorVenir()
+        Empresa("seguimiento", "seguimientolog", "mov_embarque", "tblconceptostk", "lista", "fecha_cliente", "log_entregas_parciales", "tblconfiguraciontk", "tbl00002tk")
+        Ejecuta("INSERT INTO admParametros (CDECIMALESUNIDADES, CDECIMALESPRECIOVENTA, CDECIMALESTIPOSCAMBIO, CDECIMALESCOSTOS) VALUES (2, 2, 4, 2)")
+        PedidoAbierto()
+        Ejecuta("UPDATE admMovimientos SET CIMPORTEEXTRA2 = 1")
+        Ejecuta("INSERT INTO log_entregas_parciales (ident, FPEDIDO, IDMOV, IDDOC, CANTIDAD, cantidadr, FECHANUE, fechar, FECHAANT, embarque) VALUES (1, '501', 1, 1, 10, 10, '" & Today.ToString("yyyyMMdd") & "', '" & Today.ToString("yyyyMMdd") & "', '20261218', 0)")
+        Ejecuta("INSERT INTO log_entregas_parciales (ident, FPEDIDO, IDMOV, IDDOC, CANTIDAD, cantidadr, FECHANUE, fechar, FECHAANT, embarque) VALUES (2, '501', 2, 1, 4, 4, '" & Today.AddDays(5).ToString("yyyyMMdd") & "', '" & Today.AddDays(5).ToString("yyyyMMdd") & "', '20261218', 0)")
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-MX")
+        Dim f As New FrmVts03()
+        f.Show()
+        Dim pedidos As DataGridView = Control(Of DataGridView)(f, "dgvPedidos")
+        Dim partidas As DataGridView = Control(Of DataGridView)(f, "dgvDetallesP")
+        Dim entregas As DataGridView = Control(Of DataGridView)(f, "dgvEntregasP")
+        Dim aviso As Label = Control(Of Label)(f, "lblMensajes")
+        Espera(Function() pedidos.RowCount > 0 AndAlso partidas.Enabled)
+        CType(partidas.BindingContext(partidas.DataSource), CurrencyManager).Position = 1
+        Espera(Function() entregas.RowCount > 0 AndAlso partidas.Enabled)
+        Assert.Equal(1, entregas.RowCount)
+        Pulsa(f, "tstEliminarEP")
+        Assert.Equal(0, entregas.RowCount)
+        Using vigia As Timer = CierraMensajes()
+            Pulsa(f, "tstGuardarCambiosEP")
+            Espera(Function() aviso.Text.StartsWith("Proceso terminado") OrElse mensajes.Count > 0)
+        End Using
+        Assert.Equal("", String.Join("|", mensajes))
+        Assert.Equal(0, CInt(Valor("SELECT COUNT(*) FROM log_entregas_parciales WHERE ident = 2")))
+        Assert.Equal(0.0, CDbl(Valor("SELECT CIMPORTEEXTRA2 FROM admMovimientos WHERE CIDMOVIMIENTO = 2")))
+        Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM log_entregas_parciales")))
     End Sub
 End Class
