@@ -164,6 +164,8 @@ Public Class SalesOrdersTests
         Return abierto
     End Function
 
+    ' M80010 "Compras" (FrmCmp01 through the menu): a new purchase order with its line and its
+    ' observations and extra text is saved as the next order of the concept, and the program says so.
     <Fact>
     Public Sub Compras_M80010()
         Empresa("seguimiento", "tblconceptostk", "tblconfiguraciontk")
@@ -187,6 +189,13 @@ Public Class SalesOrdersTests
                                                    lineas.Rows(0).Cells("Cprecio").Value = "20"
                                                    lineas.Rows(0).Cells("Cdescuento1").Value = "0%"
                                                    lineas.Rows(0).Cells("Cdescuento2").Value = "0"
+                                                   Pulsa(f, "ToolStripButton3")
+                                                   Control(Of TextBox)(f, "txtobserv").Text = "Urgente"
+                                                   Control(Of TextBox)(f, "txtExt1").Text = "OC-77"
+                                                   For Each importe As String In {"txtImp1", "txtImp2", "txtImp3"}
+                                                       Control(Of TextBox)(f, importe).Text = "0"
+                                                   Next
+                                                   Pulsa(f, "tsbAceptarRef")
                                                    Pulsa(f, "tsbGuardar")
                                                End Sub)
         Assert.Equal(GetType(FrmCmp01), forma)
@@ -194,6 +203,8 @@ Public Class SalesOrdersTests
         Assert.Equal(10.0, CDbl(Valor("SELECT CUNIDADES FROM admMovimientos")))
         Assert.Equal(20.0, CDbl(Valor("SELECT CPRECIO FROM admMovimientos")))
         Assert.Equal(7, CInt(Valor("SELECT CIDCLIENTEPROVEEDOR FROM admDocumentos WHERE CFOLIO = 1 AND CIDCONCEPTODOCUMENTO = 17")))
+        Assert.Equal("Urgente", CStr(Valor("SELECT COBSERVACIONES FROM admDocumentos WHERE CFOLIO = 1")))
+        Assert.Equal("OC-77", CStr(Valor("SELECT CTEXTOEXTRA1 FROM admDocumentos WHERE CFOLIO = 1")))
     End Sub
 
     Private Sub PedidoAbierto()
