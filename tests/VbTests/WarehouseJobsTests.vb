@@ -28,7 +28,7 @@ Public Class WarehouseJobsTests
 
     ' M34003 "Traspasos": the lines typed are saved as one transfer document of the host, each
     ' line leaving the origin warehouse for the destination.
-    <Fact(Skip:="ClsFuncionesSDK stops the save: guardarTransaccion writes today's date as dd/MM text, which the SQL stand-in (month first) refuses after the 12th, and documentoAltonivel reads a grid column idPadre that no form's grid has")>
+    <Fact(Skip:="ClsFuncionesSDK stops the save: documentoAltonivel reads a grid column idPadre that no form's grid has")>
     Public Sub TraspasoGuardaElDocumentoDelAlmacenOrigenAlDestino()
         EmpresaElegida()
         Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE) VALUES (70, '34', 'Traspaso', 34)")
