@@ -231,7 +231,7 @@ Public Class FrmAmp03
                                                               .FINICIAL = c.Field(Of Object)("FINICIAL"),
                                                               .FFINAL = c.Field(Of Object)("FFINAL"),
                                                               .MRP = c.Field(Of Object)("MRP"),
-                                                              .SALIDA_ACT = c.Field(Of Object)("SALIDA_ACT")})
+                                                              .SALIDA_ACT = c.Field(Of Object)("SALIDA_ACT")}).ToList()
             dgvMezclas.DataSource = bsMezclas
 
             If dgvMezclas.Rows.Count > 0 Then
@@ -292,7 +292,7 @@ Public Class FrmAmp03
                                                               .IDPRODU01B = c.Field(Of Object)("IDPRODU01B"),
                                                               .CANTIDAD = c.Field(Of Object)("CANTIDAD"),
                                                               .UNIDAD = c.Field(Of Object)("UNIDAD"),
-                                                              .PROCESO = c.Field(Of Object)("PROCESO")})
+                                                              .PROCESO = c.Field(Of Object)("PROCESO")}).ToList()
             dgvComponentes.DataSource = bsComponentes
             If dgvComponentes.Rows.Count > 0 Then
                 dgvComponentes.Columns.Item("ORDEN").Visible = False
@@ -372,13 +372,13 @@ Public Class FrmAmp03
                         Dim qCNOMBREP01 As String = Nothing
                         Dim quien As String = Nothing
                         Dim Ident As String = ICLSDevuelveDts.DevuelveValor("clave", "tblconceptostk", "where ctipodoc=1000 and ident=3", "S").Trim
-                        qCCODIGOP01 = Mid(txtCProduccion.Text, 3, txtCProduccion.Text.IndexOf(Ident))
+                        qCCODIGOP01 = Mid(txtCProduccion.Text, 1, txtCProduccion.Text.IndexOf(Ident))
                         qCNOMBREP01 = txtCProduccion.Text.Substring(txtCProduccion.Text.IndexOf(">") + 1)
                         If qCNOMBREP01.Contains("_") Then
                             qCNOMBREP01 = qCNOMBREP01.Substring(0, qCNOMBREP01.IndexOf("_"))
                             quien = txtCProduccion.Text.Substring(txtCProduccion.Text.IndexOf("_") + 2)
                         Else
-                            quien = "''"
+                            quien = ""
                         End If
 
                         lblEstado.Text = Trim(ICLSDevuelveDts.DevuelveValor("TC.Clave", "tblconceptostk TC inner join seguimiento S on TC.ident = S.estado", " where S.cFolio = " & qCCODIGOP01 & " and TC.ctipodoc = 10 and S.tipodoc='" & qCNOMBREP01 & "' and S.serie='" & quien & "'", "S"))
@@ -434,8 +434,10 @@ Public Class FrmAmp03
                 textoMSG = "1"
                 Dim C_ORDEN As String = ""
                 Dim C_FOLIO As String = ""
-                C_ORDEN = Mid(txtCProduccion.Text, 2, txtCProduccion.Text.Length - 6)
-                C_FOLIO = Mid(txtCProduccion.Text, txtCProduccion.Text.Length - 1, 2)
+                ' The order and folio read as CargarComponentes reads them, around the folio key.
+                Dim sClave As String = ICLSDevuelveDts.DevuelveValor("clave", "tblconceptostk", "where ctipodoc=1000 and ident=3", "S").Trim
+                C_ORDEN = txtCProduccion.Text.Substring(0, txtCProduccion.Text.IndexOf(sClave))
+                C_FOLIO = txtCProduccion.Text.Substring(txtCProduccion.Text.IndexOf(sClave), 3)
 
                 'Datos a copiar de ESTRUCTURAS OPTIMAS PADRE V1 
                 Dim CANTIDAD As String = ""
@@ -597,8 +599,8 @@ Public Class FrmAmp03
                                      & C_ORDEN & ", '" & C_FOLIO & "','" & CFECHAEX01.ToString("yyyyMMdd") & "'" & ", " & serie & ", " & GRUPO & ", '" _
                                      & FINICIAL.ToString("yyyyMMdd") & "'" & ", " & BAUTOR & ",NULL, " & TURNOS & ", " & F & ", " & C & ", '" _
                                      & dtr("NOMBRE") & "', 0, 0, 0, 0, NULL, ' ', ' '" _
-                                     & ", .F., .F., .F., 0, 0, 0, 0, 0, 0" _
-                                     & ", .F., 0, 0, NULL, .F., 0,0,0)")
+                                     & ", 0, 0, 0, 0, 0, 0, 0, 0, 0" _
+                                     & ", 0, 0, 0, NULL, 0, 0,0,0)")
                         End If
 
                     Next
@@ -626,7 +628,7 @@ Public Class FrmAmp03
             Dim row As Integer
             dtt = New DataTable
             dts = ICLSDevuelveDts.DevuelveDTS("PRODUCTO, CODIGO, PROCESO, N_OPTIMO", "ESTRUC_PRODUCTO", "WHERE IDPRODU01 = " + IDPRODU01_R + " AND N_OPTIMO = 1", 2)
-            dtt = dts.Tables(1)
+            dtt = dts.Tables(0)
 
             If dtt.Rows.Count = 0 Then
                 textoMSG = "El producto no cuenta con una estructura predefinida"
@@ -663,7 +665,7 @@ Public Class FrmAmp03
                     Dim claveIdprodu As String = Trim(fila("IDPRODU01")) & 1 & " "
 
                     Dim dsOptima As New DataSet
-                    dsOptima = ICLSDevuelveDts.DevuelveDTS("*", "ESTRUC_PRODUCTO", "WHERE IDPRODU01 = " & Trim(fila("IDPRODU01")) & " AND N_OPTIMO = 1 AND ALLTRIM(PADRE) = '0'", 7)
+                    dsOptima = ICLSDevuelveDts.DevuelveDTS("*", "ESTRUC_PRODUCTO", "WHERE IDPRODU01 = " & Trim(fila("IDPRODU01")) & " AND N_OPTIMO = 1 AND LTRIM(RTRIM(PADRE)) = '0'", 7)
                     If dsOptima.Tables(0).Rows.Count > 0 Then
                         Dim dsPMezcla As String = dsOptima.Tables(0).Rows(0)("PRODUCTO").ToString
                         Dim dsPNOM As String = dsOptima.Tables(0).Rows(0)("NOMBRE").ToString
