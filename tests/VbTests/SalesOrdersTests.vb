@@ -1,187 +1,43 @@
-Imports System.Data.SqlClient
-Imports System.Reflection
 Imports COMERCIAL
 
+' Sales and purchasing jobs of 001 (issue 12) not covered by the other sales, shipping and
+' purchasing tests: partial deliveries removed and refused (FrmVts03), the customer's price list
+' (FrmVts05), purchase orders saved through M80010 and made from requirements (FrmCmp01), the
+' quantities by characteristic (Frmvts09). Each runs on a fresh company database of the SQL Server
+' stand-in (Prueba), the form opened as the program opens it.
 Public Class SalesOrdersTests
-    Private Shared ReadOnly Instancia As String = If(Environment.GetEnvironmentVariable("SQLSERVER_INSTANCE"), "127.0.0.1,14330")
-    Private Shared ReadOnly Programa As Assembly = GetType(FrmPrincipal).Assembly
-    Private Shared ReadOnly Odb As Type = Programa.GetType("COMERCIAL.OdbConnection")
-    Private ReadOnly baseEmpresa As String = "Ord_" & Guid.NewGuid().ToString("N").Substring(0, 8)
-
-    Private Sub Empresa(ByVal ParamArray tablas() As String)
-        EjecutaEn("master", "CREATE DATABASE " & baseEmpresa)
-        Odb.GetField("sInstancia").SetValue(Nothing, Instancia)
-        Odb.GetField("sUsuario").SetValue(Nothing, "sa")
-        Odb.GetField("sPassword").SetValue(Nothing, "Prueba.01")
-        Odb.GetField("sTipoSistema").SetValue(Nothing, "LORLEREL I COMERCIAL")
-        Odb.GetMethod("CreaConnection").Invoke(Nothing, {baseEmpresa, "LORLEREL I COMERCIAL"})
-        Principal().PRutaEmpresa = baseEmpresa
-        For Each tabla As String In tablas
-            EjecutaEn(baseEmpresa, New Resources.ResourceManager("COMERCIAL.Resources", Programa) With {.IgnoreCase = True}.GetString(tabla & "C"))
-        Next
-    End Sub
-
-    Private Shared Sub EjecutaEn(ByVal base As String, ByVal ParamArray sql() As String)
-        Using cn As New SqlConnection("Data Source=" & Instancia & ";Initial Catalog=" & base & ";User Id=sa;Password=Prueba.01")
-            cn.Open()
-            For Each s As String In sql
-                Using cmd As New SqlCommand(s, cn)
-                    cmd.ExecuteNonQuery()
-                End Using
-            Next
-        End Using
-    End Sub
-
-    Private Sub Ejecuta(ByVal ParamArray sql() As String)
-        EjecutaEn(baseEmpresa, sql)
-    End Sub
-
-    Private Function Valor(ByVal sql As String) As Object
-        Using cn As New SqlConnection("Data Source=" & Instancia & ";Initial Catalog=" & baseEmpresa & ";User Id=sa;Password=Prueba.01")
-            cn.Open()
-            Using cmd As New SqlCommand(sql, cn)
-                Return cmd.ExecuteScalar()
-            End Using
-        End Using
-    End Function
-
-    Private Shared Function Principal() As FrmPrincipal
-        Dim todas As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static Or BindingFlags.Instance
-        Dim formas As Object = Programa.GetType("My.MyProject").GetProperty("Forms", todas).GetValue(Nothing)
-        Return CType(formas.GetType.GetProperty("FrmPrincipal", todas).GetValue(formas), FrmPrincipal)
-    End Function
-
-    Private Shared Function Control(Of T As Control)(ByVal f As Form, ByVal nombre As String) As T
-        Return CType(f.Controls.Find(nombre, True)(0), T)
-    End Function
-
-    Private Shared Sub Pulsa(ByVal f As Form, ByVal boton As String)
-        For Each barra As ToolStrip In Todos(Of ToolStrip)(f)
-            Dim item As ToolStripItem = Opcion(barra.Items, boton)
-            If item IsNot Nothing Then
-                item.PerformClick()
-                Application.DoEvents()
-                Return
-            End If
-        Next
-        Throw New ArgumentException(boton)
-    End Sub
-
-    Private Shared Function Todos(Of T As Control)(ByVal padre As Control) As List(Of T)
-        Dim lista As New List(Of T)
-        For Each c As Control In padre.Controls
-            If TypeOf c Is T Then lista.Add(CType(c, T))
-            lista.AddRange(Todos(Of T)(c))
-        Next
-        Return lista
-    End Function
-
-    Private Shared Sub Espera(ByVal listo As Func(Of Boolean))
-        Dim limite As Date = Now.AddSeconds(30)
-        Do Until listo() OrElse Now > limite
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Loop
-        Application.DoEvents()
-    End Sub
-
-    Private Shared Function Opcion(ByVal items As ToolStripItemCollection, ByVal nombre As String) As ToolStripItem
-        For Each it As ToolStripItem In items
-            If it.Name = nombre Then Return it
-            Dim menu As ToolStripDropDownItem = TryCast(it, ToolStripDropDownItem)
-            If menu IsNot Nothing Then
-                Dim hallado As ToolStripItem = Opcion(menu.DropDownItems, nombre)
-                If hallado IsNot Nothing Then Return hallado
-            End If
-        Next
-        Return Nothing
-    End Function
-
-    Private Shared ReadOnly mensajes As New List(Of String)
-    Private Shared Function CierraMensajes() As Timer
-        mensajes.Clear()
-        Dim vigia As New Timer With {.Interval = 200}
-        AddHandler vigia.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
-                                       If f.GetType.Name = "MessageBoxForm" Then
-                                           Dim texto As FieldInfo = f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                                           mensajes.Add(If(texto Is Nothing, f.Text, CStr(texto.GetValue(f))))
-                                           f.DialogResult = DialogResult.OK
-                                           f.Close()
-                                       End If
-                                   Next
-                               End Sub
-        vigia.Start()
-        Return vigia
-    End Function
-    Private Shared Function DesdeMenu(ByVal item As String, ByVal accion As Action(Of Form)) As Type
-        Dim abierto As Type = Nothing
-        Dim fallo As Exception = Nothing
-        Dim menu As ToolStripItem = Opcion(Control(Of MenuStrip)(Principal(), "tsmPrincipal").Items, item)
-        Dim padre As ToolStripItem = menu
-        While padre IsNot Nothing
-            padre.Visible = True
-            padre.Enabled = True
-            padre = padre.OwnerItem
-        End While
-        Dim antes As New List(Of Form)(Application.OpenForms.Cast(Of Form))
-        mensajes.Clear()
-        Using vigia As New Timer With {.Interval = 200}
-            AddHandler vigia.Tick, Sub()
-                                       For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
-                                           If f.GetType.Name = "MessageBoxForm" Then
-                                               Dim texto As FieldInfo = f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                                               mensajes.Add(If(texto Is Nothing, f.Text, CStr(texto.GetValue(f))))
-                                               f.DialogResult = DialogResult.OK
-                                               f.Close()
-                                           End If
-                                       Next
-                                   End Sub
-            vigia.Start()
-            Using reloj As New Timer With {.Interval = 50}
-                AddHandler reloj.Tick, Sub()
-                                           For Each f As Form In Application.OpenForms
-                                               If Not antes.Contains(f) AndAlso f.Visible AndAlso f.GetType.Name <> "MessageBoxForm" Then
-                                                   reloj.Stop()
-                                                   abierto = f.GetType
-                                                   Try
-                                                       accion(f)
-                                                   Catch ex As Exception
-                                                       fallo = ex
-                                                   End Try
-                                                   f.Close()
-                                                   Exit For
-                                               End If
-                                           Next
-                                       End Sub
-                reloj.Start()
-                menu.PerformClick()
-                reloj.Stop()
-            End Using
-            vigia.Stop()
-        End Using
-        If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
-        Return abierto
-    End Function
-
-    ' M80010 "Compras" (FrmCmp01 through the menu): a new purchase order with its line and its
-    ' observations and extra text is saved as the next order of the concept, and the program says so.
-    <Fact>
-    Public Sub Compras_M80010()
-        Empresa("seguimiento", "tblconceptostk", "tblconfiguraciontk")
-        Odb.GetField("StrRutaDatos2").SetValue(Nothing, "C:\Compac\Empresas\" & baseEmpresa)
+    ' A company of the host system with the purchase-order concept (17), the purchases concept (19)
+    ' whose settings show the line columns, and the supplier PRV01; the SDK opens the database named
+    ' by the last folder of the company's data path.
+    Private Shared Sub Compras(ByVal prefijo As String, ParamArray tablas As String())
+        Empresa(prefijo, {"seguimiento", "tblconceptostk", "tblconfiguraciontk"}.Concat(tablas).ToArray())
+        Odb.GetField("StrRutaDatos2").SetValue(Nothing, "C:\Compac\Empresas\" & Base)
+        Decimales(2)
         Ejecuta("INSERT INTO admParametros (CDECIMALESUNIDADES, CDECIMALESPRECIOVENTA, CDECIMALESTIPOSCAMBIO, CIMPUESTO1) VALUES (2, 2, 4, 16)")
         Ejecuta("INSERT INTO admMonedas (CIDMONEDA, CNOMBREMONEDA) VALUES (1, 'Peso Mexicano')")
         Ejecuta("INSERT INTO admAlmacenes (CIDALMACEN, CCODIGOALMACEN, CNOMBREALMACEN) VALUES (1, 'MP', 'Materia prima')")
         Ejecuta("INSERT INTO admUnidadesMedidaPeso (CIDUNIDAD, CNOMBREUNIDAD) VALUES (1, 'KILO')")
         Ejecuta("INSERT INTO admClientes (CIDCLIENTEPROVEEDOR, CCODIGOCLIENTE, CRAZONSOCIAL, CESTATUS, CTIPOCLIENTE, CIDMONEDA, CIDMONEDA2) VALUES (7, 'PRV01', 'Aceros del Norte', 1, 3, 1, 1)")
-        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE) VALUES (1, 'MP-01', 'Lamina', 1)")
         Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE) VALUES (17, '17', 'Orden de Compra', 17)")
         Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE, CUSANOMBREPRODUCTO, CUSAALMACEN, CUSAPRECIO) VALUES (19, '19', 'Compra', 19, 1, 1, 2)")
+    End Sub
+
+    ' Raises the control's event as the user's action does.
+    Private Shared Sub Dispara(ByVal ctl As Control, ByVal evento As String, ByVal args As EventArgs)
+        ctl.GetType().GetMethod("On" & evento, Privado).Invoke(ctl, {args})
+    End Sub
+
+    ' M80010 "Compras" (FrmCmp01 through the menu): a new purchase order with its line and its
+    ' observations and extra text is saved as the next order of the concept, and the program says so.
+    <Fact>
+    Public Sub Compras_M80010()
+        Compras("CmpMenu")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE) VALUES (1, 'MP-01', 'Lamina', 1)")
+        Dim mensajes As New List(Of String)
         Dim forma As Type = DesdeMenu("M80010", Sub(f)
                                                    Assert.Equal("1", Control(Of TextBox)(f, "txtFolio").Text)
                                                    Control(Of TextBox)(f, "TxtCodigo").Text = "PRV01"
-                                                   GetType(Control).GetMethod("OnLostFocus", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Control(Of TextBox)(f, "TxtCodigo"), {EventArgs.Empty})
+                                                   Dispara(Control(Of TextBox)(f, "TxtCodigo"), "LostFocus", EventArgs.Empty)
                                                    Dim lineas As DataGridView = Control(Of DataGridView)(f, "DgvCompras")
                                                    lineas.Rows(0).Cells("Ccodigo").Value = "MP-01"
                                                    lineas.Rows(0).Cells("Calmacen").Value = "MP"
@@ -197,7 +53,7 @@ Public Class SalesOrdersTests
                                                    Next
                                                    Pulsa(f, "tsbAceptarRef")
                                                    Pulsa(f, "tsbGuardar")
-                                               End Sub)
+                                               End Sub, mensajes)
         Assert.Equal(GetType(FrmCmp01), forma)
         Assert.Equal({"El documento: 1 se cargo correctamente"}, mensajes.ToArray)
         Assert.Equal(10.0, CDbl(Valor("SELECT CUNIDADES FROM admMovimientos")))
@@ -207,7 +63,11 @@ Public Class SalesOrdersTests
         Assert.Equal("OC-77", CStr(Valor("SELECT CTEXTOEXTRA1 FROM admDocumentos WHERE CFOLIO = 1")))
     End Sub
 
-    Private Sub PedidoAbierto()
+    ' A company with an open order 501 (concept 2, state 10) of client C001: line 1 of 10 units and
+    ' line 2 of 4 still to ship, each with the client's date; no box multiple asked.
+    Private Shared Sub PedidoAbierto(ByVal prefijo As String)
+        Empresa(prefijo, "seguimiento", "seguimientolog", "mov_embarque", "tblconceptostk", "lista", "fecha_cliente", "log_entregas_parciales", "tblconfiguraciontk", "tbl00002tk")
+        Ejecuta("INSERT INTO admParametros (CDECIMALESUNIDADES, CDECIMALESPRECIOVENTA, CDECIMALESTIPOSCAMBIO, CDECIMALESCOSTOS) VALUES (2, 2, 4, 2)")
         Ejecuta("INSERT INTO admClientes (CIDCLIENTEPROVEEDOR, CCODIGOCLIENTE, CRAZONSOCIAL, CESTATUS) VALUES (1, 'C001', 'Cliente A', 1)")
         Ejecuta("INSERT INTO admUnidadesMedidaPeso (CIDUNIDAD, CNOMBREUNIDAD) VALUES (1, 'PIEZA')")
         Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE) VALUES (1, 'P01', 'Producto 1', 1)")
@@ -220,15 +80,9 @@ Public Class SalesOrdersTests
         Ejecuta("INSERT INTO tblconfiguraciontk (ident, ctipodoc, Validar) VALUES (15, 101, 0)")
     End Sub
 
-    ' What FrmVts03's partial deliveries rest on: a delivery due by tomorrow is not removed, a
-    ' partial quantity of zero or above what is pending is not created, and deliveries that add up
-    ' to less than the line asks for are not saved.
-    <Fact>
-    Public Sub EnviosParciales_Rechazos()
-        Empresa("seguimiento", "seguimientolog", "mov_embarque", "tblconceptostk", "lista", "fecha_cliente", "log_entregas_parciales", "tblconfiguraciontk", "tbl00002tk")
-        Ejecuta("INSERT INTO admParametros (CDECIMALESUNIDADES, CDECIMALESPRECIOVENTA, CDECIMALESTIPOSCAMBIO, CDECIMALESCOSTOS) VALUES (2, 2, 4, 2)")
-        PedidoAbierto()
-        Ejecuta("INSERT INTO log_entregas_parciales (ident, FPEDIDO, IDMOV, IDDOC, CANTIDAD, cantidadr, FECHANUE, fechar, FECHAANT, embarque) VALUES (1, '501', 2, 1, 1, 1, '" & Today.ToString("yyyyMMdd") & "', '" & Today.ToString("yyyyMMdd") & "', '20261218', 0)")
+    ' FrmVts03 (M31002) open on the order, with line 2 selected as a user clicks it (under Mono the
+    ' grid's binding position is moved, as SalesJobsTests does).
+    Private Shared Function EnviosParciales() As FrmVts03
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-MX")
         Dim f As New FrmVts03()
         f.Show()
@@ -236,7 +90,18 @@ Public Class SalesOrdersTests
         Dim partidas As DataGridView = Control(Of DataGridView)(f, "dgvDetallesP")
         Espera(Function() pedidos.RowCount > 0 AndAlso partidas.Enabled)
         CType(partidas.BindingContext(partidas.DataSource), CurrencyManager).Position = 1
-        Espera(Function() Control(Of TextBox)(f, "txtDCantSur").Text <> "" AndAlso partidas.Enabled)
+        Espera(Function() Control(Of TextBox)(f, "txtDCantSur").Text <> "" AndAlso partidas.Enabled AndAlso Not Cargando(f))
+        Return f
+    End Function
+
+    ' What FrmVts03's partial deliveries rest on: a delivery due by tomorrow is not removed, a
+    ' partial quantity of zero or above what is pending is not created, and deliveries that add up
+    ' to less than the line asks for are not saved.
+    <Fact>
+    Public Sub EnviosParciales_Rechazos()
+        PedidoAbierto("VtsRechazos")
+        Ejecuta("INSERT INTO log_entregas_parciales (ident, FPEDIDO, IDMOV, IDDOC, CANTIDAD, cantidadr, FECHANUE, fechar, FECHAANT, embarque) VALUES (1, '501', 2, 1, 1, 1, '" & Today.ToString("yyyyMMdd") & "', '" & Today.ToString("yyyyMMdd") & "', '20261218', 0)")
+        Dim f As FrmVts03 = EnviosParciales()
         Dim aviso As Label = Control(Of Label)(f, "lblMensajes")
         Pulsa(f, "tstEliminarEP")
         Assert.Equal("No se puede eliminar por que la fecha de entrega parcial es menor a la actual.", aviso.Text)
@@ -255,25 +120,22 @@ Public Class SalesOrdersTests
         Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM log_entregas_parciales")))
     End Sub
 
+    ' Frmvts09, the quantities by characteristic that FrmCmp01's quantity cell opens for a product
+    ' sold by size: the product's values are its columns, and the total of what is typed comes
+    ' back to the line.
     <Fact>
     Public Sub Caracteristicas_Frmvts09()
-        Empresa("seguimiento", "tblconceptostk", "tblconfiguraciontk")
-        Odb.GetField("StrRutaDatos2").SetValue(Nothing, "C:\Compac\Empresas\" & baseEmpresa)
-        Ejecuta("INSERT INTO admParametros (CDECIMALESUNIDADES, CDECIMALESPRECIOVENTA, CDECIMALESTIPOSCAMBIO, CIMPUESTO1) VALUES (2, 2, 4, 16)")
-        Ejecuta("INSERT INTO admMonedas (CIDMONEDA, CNOMBREMONEDA) VALUES (1, 'Peso Mexicano')")
-        Ejecuta("INSERT INTO admUnidadesMedidaPeso (CIDUNIDAD, CNOMBREUNIDAD) VALUES (1, 'KILO')")
+        Compras("CmpTallas")
         Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE, CBANCARACTERISTICAS, CIDPADRECARACTERISTICA1) VALUES (1, 'MP-01', 'Playera', 1, 1, 4)")
         Ejecuta("INSERT INTO admCaracteristicas (CIDPADRECARACTERISTICA, CNOMBRECARACTERISTICA) VALUES (4, 'Talla')")
         Ejecuta("INSERT INTO admCaracteristicasValores (CIDVALORCARACTERISTICA, CIDPADRECARACTERISTICA, CNEMOCARACTERISTICA, CVALORCARACTERISTICA) VALUES (1, 4, 'CH', 'Chica')")
         Ejecuta("INSERT INTO admCaracteristicasValores (CIDVALORCARACTERISTICA, CIDPADRECARACTERISTICA, CNEMOCARACTERISTICA, CVALORCARACTERISTICA) VALUES (2, 4, 'M', 'Mediana')")
-        Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE) VALUES (17, '17', 'Orden de Compra', 17)")
-        Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE, CUSANOMBREPRODUCTO, CUSAALMACEN, CUSAPRECIO) VALUES (19, '19', 'Compra', 19, 1, 1, 2)")
         Dim f As New FrmCmp01()
         f.Show()
         Dim lineas As DataGridView = Control(Of DataGridView)(f, "DgvCompras")
         lineas.Rows(0).Cells("Ccodigo").Value = "MP-01"
         lineas.CurrentCell = lineas.Rows(0).Cells("Ccantidad")
-        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(lineas, {New DataGridViewCellEventArgs(lineas.Columns("Ccantidad").Index, 0)})
+        Dispara(lineas, "CellClick", New DataGridViewCellEventArgs(lineas.Columns("Ccantidad").Index, 0))
         Dim columnas As String = Nothing
         Using reloj As New Timer With {.Interval = 100}
             AddHandler reloj.Tick, Sub()
@@ -287,7 +149,7 @@ Public Class SalesOrdersTests
                                        Pulsa(v, "ToolStripButton5")
                                    End Sub
             reloj.Start()
-            GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Control(Of Button)(f, "btnGrid"), {EventArgs.Empty})
+            Dispara(Control(Of Button)(f, "btnGrid"), "Click", EventArgs.Empty)
         End Using
         ' The quantities by characteristic stay for the order's save, which then sends the lines
         ' with no units of their own; they are cleared for the next test.
@@ -302,19 +164,11 @@ Public Class SalesOrdersTests
     ' to the next supplier's order with the next folio.
     <Fact>
     Public Sub OrdenDeCompra_DesdeRequerimientosUnaOrdenPorProveedor()
-        Empresa("seguimiento", "tblconceptostk", "tblconfiguraciontk", "planea_produccion", "procesos")
-        Odb.GetField("StrRutaDatos2").SetValue(Nothing, "C:\Compac\Empresas\" & baseEmpresa)
-        Ejecuta("INSERT INTO admParametros (CDECIMALESUNIDADES, CDECIMALESPRECIOVENTA, CDECIMALESTIPOSCAMBIO, CIMPUESTO1) VALUES (2, 2, 4, 16)")
-        Ejecuta("INSERT INTO admMonedas (CIDMONEDA, CNOMBREMONEDA) VALUES (1, 'Peso Mexicano')")
-        Ejecuta("INSERT INTO admAlmacenes (CIDALMACEN, CCODIGOALMACEN, CNOMBREALMACEN) VALUES (1, 'MP', 'Materia prima')")
-        Ejecuta("INSERT INTO admUnidadesMedidaPeso (CIDUNIDAD, CNOMBREUNIDAD) VALUES (1, 'KILO')")
-        Ejecuta("INSERT INTO admClientes (CIDCLIENTEPROVEEDOR, CCODIGOCLIENTE, CRAZONSOCIAL, CESTATUS, CTIPOCLIENTE, CIDMONEDA, CIDMONEDA2) VALUES (7, 'PRV01', 'Aceros del Norte', 1, 3, 1, 1)")
+        Compras("CmpRequerimientos", "planea_produccion", "procesos")
         Ejecuta("INSERT INTO admClientes (CIDCLIENTEPROVEEDOR, CCODIGOCLIENTE, CRAZONSOCIAL, CESTATUS, CTIPOCLIENTE, CIDMONEDA, CIDMONEDA2) VALUES (8, 'PRV02', 'Tornillos Sur', 1, 3, 1, 1)")
         Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE) VALUES (1, 'MP-01', 'Lamina', 1)")
         Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE) VALUES (2, 'MP-02', 'Tornillo', 1)")
         Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE) VALUES (3, 'PT-1', 'Mesa', 1)")
-        Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE) VALUES (17, '17', 'Orden de Compra', 17)")
-        Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE, CUSANOMBREPRODUCTO, CUSAALMACEN, CUSAPRECIO) VALUES (19, '19', 'Compra', 19, 1, 1, 2)")
         Ejecuta("INSERT INTO admPreciosCompra (CIDPRODUCTO, CIDPROVEEDOR, CPRECIOCOMPRA) VALUES (1, 7, 12.5)")
         Ejecuta("INSERT INTO admPreciosCompra (CIDPRODUCTO, CIDPROVEEDOR, CPRECIOCOMPRA) VALUES (2, 8, 3)")
         Ejecuta("INSERT INTO procesos (nombre, clave) VALUES ('Corte', 'COR')")
@@ -323,11 +177,10 @@ Public Class SalesOrdersTests
         Ejecuta("INSERT INTO planea_produccion (codigo, orden, folio, tipodoc, padre, idprodu01, proceso, seriedoc, seccion, CANTIDAD, UNIDAD, SALIDA_ACT, bcierrecos, cidmovim01, finicial) VALUES ('PT-1-2', 10, 'A01', 'P', 'PT-1', 2, 'COR', '', 3, 8, 1, 0, 0, 1, '2026-12-01')")
         Ejecuta("INSERT INTO seguimiento (cfolio, ESTADO, tipodoc, serie, partida) VALUES (10, 21, 'P', '', 1)")
         CType(Odb.GetField("sCodProv").GetValue(Nothing), List(Of String)).Clear()
-        ' The unit decimals, as the main window reads them when the company is opened.
-        Odb.GetField("iDecimalesUnidades").SetValue(Nothing, 2)
         Dim f As New FrmCmp01()
         f.Show()
-        Using vigia As Timer = CierraMensajes(), reloj As New Timer With {.Interval = 100}
+        Dim mensajes As New List(Of String)
+        Using vigia As Timer = Cierra(mensajes), reloj As New Timer With {.Interval = 100}
             AddHandler reloj.Tick, Sub()
                                        Dim mrp As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) TypeOf x Is FrmCmp02 AndAlso x.Visible)
                                        If mrp Is Nothing Then Return
@@ -349,7 +202,7 @@ Public Class SalesOrdersTests
         Assert.Equal("PRV01", Control(Of TextBox)(f, "TxtCodigo").Text)
         Assert.Equal("MP-01", CStr(lineas.Rows(0).Cells("Ccodigo").Value))
         Assert.Equal(50.0, CDbl(lineas.Rows(0).Cells("Ccantidad").Value))
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Control(Of PictureBox)(f, "ptbAdelante"), {EventArgs.Empty})
+        Dispara(Control(Of PictureBox)(f, "ptbAdelante"), "Click", EventArgs.Empty)
         Assert.Equal("PRV02", Control(Of TextBox)(f, "TxtCodigo").Text)
         Assert.Equal("Tornillos Sur", Control(Of TextBox)(f, "TxtNombre").Text)
         Assert.Equal(folio + 1, CInt(Control(Of TextBox)(f, "txtFolio").Text))
@@ -365,7 +218,7 @@ Public Class SalesOrdersTests
         Dim limite As Date = Now.AddSeconds(10)
         AddHandler reloj.Tick,
             Sub()
-                Dim busqueda As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Name = "FrmGen002_Busquedas" AndAlso f.Visible)
+                Dim busqueda As Form = Abierta("FrmGen002_Busquedas")
                 If busqueda Is Nothing Then Return
                 Dim lista As DataGridView = Control(Of DataGridView)(busqueda, "ContieneDat")
                 Dim hallada As DataGridViewRow = lista.Rows.Cast(Of DataGridViewRow).FirstOrDefault(Function(fila) codigo IsNot Nothing AndAlso Trim(CStr(fila.Cells(0).Value)) = codigo)
@@ -375,7 +228,7 @@ Public Class SalesOrdersTests
                 End If
                 reloj.Stop()
                 lista.CurrentCell = hallada.Cells(0)
-                busqueda.GetType().GetMethod("SeleccionaRegistro", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(busqueda, Nothing)
+                Llama(busqueda, "SeleccionaRegistro")
             End Sub
         reloj.Start()
         Return reloj
@@ -385,7 +238,7 @@ Public Class SalesOrdersTests
     ' refused when added again.
     <Fact>
     Public Sub ListaDePrecios_MuestraLaListaDelClienteYRechazaUnProductoRepetido()
-        Empresa("lista_v2", "log_precios_v2", "tbl00002tk", "tblconceptostk")
+        Empresa("VtsListaCliente", "lista_v2", "log_precios_v2", "tbl00002tk", "tblconceptostk")
         Ejecuta("INSERT INTO admParametros (CDECIMALESUNIDADES, CDECIMALESPRECIOVENTA, CDECIMALESTIPOSCAMBIO, CDECIMALESCOSTOS) VALUES (2, 2, 4, 2)")
         Ejecuta("INSERT INTO admClientes (CIDCLIENTEPROVEEDOR, CCODIGOCLIENTE, CRAZONSOCIAL, CTIPOCLIENTE, CESTATUS) VALUES (1, 'C001', 'Cliente A', 1, 1)")
         Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CTIPOPRODUCTO, CPRECIO1, CIMPORTEEXTRA1) VALUES (1, 'P01', 'Producto 1', 1, 1, 50, 12)")
@@ -415,26 +268,18 @@ Public Class SalesOrdersTests
     ' saved, and the line is no longer marked as delivered in parts; the other line's stays.
     <Fact>
     Public Sub EnviosParciales_EliminaSoloLasEntregasPorVenir()
-        Empresa("seguimiento", "seguimientolog", "mov_embarque", "tblconceptostk", "lista", "fecha_cliente", "log_entregas_parciales", "tblconfiguraciontk", "tbl00002tk")
-        Ejecuta("INSERT INTO admParametros (CDECIMALESUNIDADES, CDECIMALESPRECIOVENTA, CDECIMALESTIPOSCAMBIO, CDECIMALESCOSTOS) VALUES (2, 2, 4, 2)")
-        PedidoAbierto()
+        PedidoAbierto("VtsQuita")
         Ejecuta("UPDATE admMovimientos SET CIMPORTEEXTRA2 = 1")
         Ejecuta("INSERT INTO log_entregas_parciales (ident, FPEDIDO, IDMOV, IDDOC, CANTIDAD, cantidadr, FECHANUE, fechar, FECHAANT, embarque) VALUES (1, '501', 1, 1, 10, 10, '" & Today.ToString("yyyyMMdd") & "', '" & Today.ToString("yyyyMMdd") & "', '20261218', 0)")
         Ejecuta("INSERT INTO log_entregas_parciales (ident, FPEDIDO, IDMOV, IDDOC, CANTIDAD, cantidadr, FECHANUE, fechar, FECHAANT, embarque) VALUES (2, '501', 2, 1, 4, 4, '" & Today.AddDays(5).ToString("yyyyMMdd") & "', '" & Today.AddDays(5).ToString("yyyyMMdd") & "', '20261218', 0)")
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-MX")
-        Dim f As New FrmVts03()
-        f.Show()
-        Dim pedidos As DataGridView = Control(Of DataGridView)(f, "dgvPedidos")
-        Dim partidas As DataGridView = Control(Of DataGridView)(f, "dgvDetallesP")
+        Dim f As FrmVts03 = EnviosParciales()
         Dim entregas As DataGridView = Control(Of DataGridView)(f, "dgvEntregasP")
         Dim aviso As Label = Control(Of Label)(f, "lblMensajes")
-        Espera(Function() pedidos.RowCount > 0 AndAlso partidas.Enabled)
-        CType(partidas.BindingContext(partidas.DataSource), CurrencyManager).Position = 1
-        Espera(Function() entregas.RowCount > 0 AndAlso partidas.Enabled)
         Assert.Equal(1, entregas.RowCount)
         Pulsa(f, "tstEliminarEP")
         Assert.Equal(0, entregas.RowCount)
-        Using vigia As Timer = CierraMensajes()
+        Dim mensajes As New List(Of String)
+        Using vigia As Timer = Cierra(mensajes)
             Pulsa(f, "tstGuardarCambiosEP")
             Espera(Function() aviso.Text.StartsWith("Proceso terminado") OrElse mensajes.Count > 0)
         End Using
