@@ -7,29 +7,6 @@ Imports System.Reflection
 ''' </summary>
 Public Class GeneralUtilitiesTests
 
-    ' Picks the row of the given code in the F3 search (FrmGen002_Busquedas, shown modally by the
-    ' form), as Enter does; a search that never lists it (or Nothing) is closed, as Esc does.
-    Private Shared Function EligeEnBusqueda(ByVal codigo As String) As Timer
-        Dim reloj As New Timer With {.Interval = 100}
-        Dim limite As Date = Now.AddSeconds(10)
-        AddHandler reloj.Tick,
-            Sub()
-                Dim busqueda As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Name = "FrmGen002_Busquedas" AndAlso f.Visible)
-                If busqueda Is Nothing Then Return
-                Dim lista As DataGridView = Control(Of DataGridView)(busqueda, "ContieneDat")
-                Dim hallada As DataGridViewRow = lista.Rows.Cast(Of DataGridViewRow).FirstOrDefault(Function(fila) codigo IsNot Nothing AndAlso Trim(CStr(fila.Cells(0).Value)) = codigo)
-                If hallada Is Nothing Then
-                    If Now > limite OrElse (codigo Is Nothing AndAlso Now > limite.AddSeconds(-9)) Then reloj.Stop() : busqueda.Close()
-                    Return
-                End If
-                reloj.Stop()
-                lista.CurrentCell = hallada.Cells(0)
-                busqueda.GetType().GetMethod("SeleccionaRegistro", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(busqueda, Nothing)
-            End Sub
-        reloj.Start()
-        Return reloj
-    End Function
-
     ' Opens the search with the button and picks the code; under Mono the search's grid shows its
     ' rows blank the first time it is opened, so that first search is left with Esc.
     Private Shared Sub Elige(ByVal f As Form, ByVal boton As String, ByVal codigo As String)
@@ -112,17 +89,6 @@ Public Class GeneralUtilitiesTests
     End Sub
 
     ' ---------------------------------------------------------------- M30001 FrmTes01
-
-    ''' <summary>The user of CompacWAdmin with the given password, as the signed-in user.</summary>
-    Private Shared Sub Usuario(ByVal clave As String)
-        Try
-            EjecutaEn("CompacWAdmin", Script("tbl00001tkC"))
-        Catch ex As Exception
-            ' made by an earlier test
-        End Try
-        EjecutaEn("CompacWAdmin", "INSERT INTO tbl00001tk (nombre, paterno, materno, clave, acceso, Totalopc, email, Clavec, Servsmtp, Puerto, Seguridad) VALUES ('ANA', 'RUIZ', 'SOTO', '" & clave & "', 0, 0, '', '', '', 25, 0)")
-        Principal().Susuario = CStr(ConsultaEn("CompacWAdmin", "SELECT MAX(iduser) FROM tbl00001tk WHERE clave='" & clave & "'").Rows(0)(0))
-    End Sub
 
     ' An order of concept 2 (Pedido) of client C001 waiting for credit (state 15) with two lines, and
     ' the client's earlier charge (1500) and payment (700); the signed-in user's password.

@@ -401,4 +401,38 @@ Friend Module Prueba
     Friend Function Menu(ByVal manejador As String, ByVal paso As Func(Of Boolean)) As List(Of String)
         Return Menu(manejador, Nothing, Function(f) paso())
     End Function
+
+    ' Picks the row of the given code in the F3 search (FrmGen002_Busquedas, shown modally by the
+    ' form), as Enter does; Nothing closes the search as Esc does.
+    Friend Function EligeEnBusqueda(ByVal codigo As String) As Timer
+        Dim reloj As New Timer With {.Interval = 100}
+        Dim limite As Date = Now.AddSeconds(10)
+        AddHandler reloj.Tick,
+            Sub()
+                Dim busqueda As Form = Abierta("FrmGen002_Busquedas")
+                If busqueda Is Nothing Then Return
+                Dim lista As DataGridView = Control(Of DataGridView)(busqueda, "ContieneDat")
+                Dim hallada As DataGridViewRow = lista.Rows.Cast(Of DataGridViewRow).FirstOrDefault(Function(fila) codigo IsNot Nothing AndAlso Trim(CStr(fila.Cells(0).Value)) = codigo)
+                If hallada Is Nothing Then
+                    If Now > limite OrElse (codigo Is Nothing AndAlso Now > limite.AddSeconds(-9)) Then reloj.Stop() : busqueda.Close()
+                    Return
+                End If
+                reloj.Stop()
+                lista.CurrentCell = hallada.Cells(0)
+                Llama(busqueda, "SeleccionaRegistro")
+            End Sub
+        reloj.Start()
+        Return reloj
+    End Function
+
+    ' The user of CompacWAdmin with the given password, as the signed-in user.
+    Friend Sub Usuario(ByVal clave As String)
+        Try
+            EjecutaEn("CompacWAdmin", Script("tbl00001tkC"))
+        Catch ex As Exception
+            ' made by an earlier test
+        End Try
+        EjecutaEn("CompacWAdmin", "INSERT INTO tbl00001tk (nombre, paterno, materno, clave, acceso, Totalopc, email, Clavec, Servsmtp, Puerto, Seguridad) VALUES ('ANA', 'RUIZ', 'SOTO', '" & clave & "', 0, 0, '', '', '', 25, 0)")
+        Principal().Susuario = CStr(ConsultaEn("CompacWAdmin", "SELECT MAX(iduser) FROM tbl00001tk WHERE clave='" & clave & "'").Rows(0)(0))
+    End Sub
 End Module

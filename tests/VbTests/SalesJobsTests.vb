@@ -11,30 +11,6 @@ Public Class SalesJobsTests
         Ejecuta("INSERT INTO admParametros (CDECIMALESUNIDADES, CDECIMALESPRECIOVENTA, CDECIMALESTIPOSCAMBIO, CDECIMALESCOSTOS) VALUES (2, 2, 4, 2)")
     End Sub
 
-    ' Picks the row of the given code in the F3 search (FrmGen002_Busquedas, shown modally by the
-    ' form), as Enter does; a search that never lists it (or Nothing) is closed, as Esc
-    ' does.
-    Private Shared Function EligeEnBusqueda(ByVal codigo As String) As Timer
-        Dim reloj As New Timer With {.Interval = 100}
-        Dim limite As Date = Now.AddSeconds(10)
-        AddHandler reloj.Tick,
-            Sub()
-                Dim busqueda As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Name = "FrmGen002_Busquedas" AndAlso f.Visible)
-                If busqueda Is Nothing Then Return
-                Dim lista As DataGridView = Control(Of DataGridView)(busqueda, "ContieneDat")
-                Dim hallada As DataGridViewRow = lista.Rows.Cast(Of DataGridViewRow).FirstOrDefault(Function(fila) codigo IsNot Nothing AndAlso Trim(CStr(fila.Cells(0).Value)) = codigo)
-                If hallada Is Nothing Then
-                    If Now > limite OrElse (codigo Is Nothing AndAlso Now > limite.AddSeconds(-9)) Then reloj.Stop() : busqueda.Close()
-                    Return
-                End If
-                reloj.Stop()
-                lista.CurrentCell = hallada.Cells(0)
-                busqueda.GetType().GetMethod("SeleccionaRegistro", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(busqueda, Nothing)
-            End Sub
-        reloj.Start()
-        Return reloj
-    End Function
-
     ' An open order (concept 2, state 10) of client C001 with two lines still to ship, each with the
     ' client's date.
     Private Shared Sub PedidoAbierto()

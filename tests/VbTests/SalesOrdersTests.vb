@@ -211,29 +211,6 @@ Public Class SalesOrdersTests
         f.Close()
     End Sub
 
-    ' Picks the row of the given code in the F3 search (FrmGen002_Busquedas, shown modally by the
-    ' form), as Enter does; Nothing closes the search as Esc does.
-    Private Shared Function EligeEnBusqueda(ByVal codigo As String) As Timer
-        Dim reloj As New Timer With {.Interval = 100}
-        Dim limite As Date = Now.AddSeconds(10)
-        AddHandler reloj.Tick,
-            Sub()
-                Dim busqueda As Form = Abierta("FrmGen002_Busquedas")
-                If busqueda Is Nothing Then Return
-                Dim lista As DataGridView = Control(Of DataGridView)(busqueda, "ContieneDat")
-                Dim hallada As DataGridViewRow = lista.Rows.Cast(Of DataGridViewRow).FirstOrDefault(Function(fila) codigo IsNot Nothing AndAlso Trim(CStr(fila.Cells(0).Value)) = codigo)
-                If hallada Is Nothing Then
-                    If Now > limite OrElse (codigo Is Nothing AndAlso Now > limite.AddSeconds(-9)) Then reloj.Stop() : busqueda.Close()
-                    Return
-                End If
-                reloj.Stop()
-                lista.CurrentCell = hallada.Cells(0)
-                Llama(busqueda, "SeleccionaRegistro")
-            End Sub
-        reloj.Start()
-        Return reloj
-    End Function
-
     ' FrmVts05 (M20002): the chosen customer's list is shown, and a product already in it is
     ' refused when added again.
     <Fact>

@@ -28,20 +28,6 @@ Public Class UtilitiesJobsTests
         "tblgextras", "tblmaxmintk", "tblmonext", "tbloperarios", "tblprorrateoop", "tblsegcostoetks", "tiempos_de_liberacion",
         "unidad_conversion", "mails", "tblcalendario", "procesos", "maquinas", "moldes", "grupos", "moldes_maquina", "estruc_producto", "tblturnos"}
 
-    ''' <summary>The user of CompacWAdmin with the given password, as the signed-in user.</summary>
-    Private Sub Usuario(ByVal clave As String)
-        Try
-            EjecutaEn("CompacWAdmin", Script("tbl00001tkC"))
-        Catch ex As SqlException
-            ' made by an earlier test
-        End Try
-        EjecutaEn("CompacWAdmin", "INSERT INTO tbl00001tk (nombre, paterno, materno, clave, acceso, Totalopc, email, Clavec, Servsmtp, Puerto, Seguridad) VALUES ('ANA', 'RUIZ', 'SOTO', '" & clave & "', 0, 0, '', '', '', 25, 0)")
-        Using cn As New SqlConnection("Data Source=" & Instancia & ";Initial Catalog=CompacWAdmin;User Id=sa;Password=Prueba.01")
-            cn.Open()
-            Principal().Susuario = CStr(New SqlCommand("SELECT MAX(iduser) FROM tbl00001tk WHERE clave='" & clave & "'", cn).ExecuteScalar())
-        End Using
-    End Sub
-
     ' M10005 "Saldo cero" (FrmGen23): with the user's password and the deletion confirmed, the
     ' production tables are emptied; the company's host tables are left.
     <Fact>
