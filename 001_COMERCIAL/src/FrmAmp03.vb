@@ -658,7 +658,7 @@ Public Class FrmAmp03
             row = 0
             Dim idprodu01 As String = ""
             For Each fila As DataRow In dtR.Rows
-                If ((Trim(fila("COMP_MT")) = "1") Or (Trim(fila("COMP_MT")) = "2") Or (Trim(fila("COMP_MT")) = "4")) And Trim(CType(fila("EXPLOSION"), String)) <> ".T." Then
+                If ((Trim(fila("COMP_MT")) = "1") Or (Trim(fila("COMP_MT")) = "2") Or (Trim(fila("COMP_MT")) = "4")) And fila("EXPLOSION").ToString <> "True" Then
                     'para las mezclas de mezclas
                     CODIGO_P = Trim(fila("PADRE"))
                     idprodu01 = Trim(fila("CODIGO"))
@@ -695,7 +695,7 @@ Public Class FrmAmp03
                         fila("IDPRODU01B") = IDPRODU01_PB
                         fila("COMP_MT") = 4
                         fila("UNIDAD") = 1
-                        fila("EXPLOSION") = ".T."
+                        fila("EXPLOSION") = True
 
                         dt.Rows(row)("PRODUCTO") = dsPMezcla
                         dt.Rows(row)("NOMBRE") = dsPNOM
@@ -713,7 +713,7 @@ Public Class FrmAmp03
                         dt.Rows(row)("IDPRODU01B") = IDPRODU01_PB
                         dt.Rows(row)("COMP_MT") = 4
                         dt.Rows(row)("UNIDAD") = 1
-                        dt.Rows(row)("EXPLOSION") = ".T."
+                        dt.Rows(row)("EXPLOSION") = True
 
                         Dim dsMezcla As New DataSet
                         dsMezcla = ICLSDevuelveDts.DevuelveDTS("*, ' ' as CANTIDAD_U, ' ' as RESERVADO, ' ' as TOTALPROD, ' ' as IDPRODU01B, ' ' as PASA_EXP", "ESTRUC_PRODUCTO", "WHERE PADRE = '" + dsPCOD + "'", 0)
