@@ -5,7 +5,7 @@ Partial Public Class FrmAlm06
     Private Sub tsbAceptarMovEnl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbAceptarMovEnl.Click
         Call LimpiaMensajes()
         Try
-            If dgvMateriaPrima.RowCount > 1 Then
+            If dgvMateriaPrima.RowCount > 0 Then
                 Dim dTotal As Double = totalDistribucion()
                 If dTotal > 0 Then
                     Dim sCodigos As String = Nothing
@@ -18,14 +18,14 @@ Partial Public Class FrmAlm06
                     ' over.
                     dgvTotales.Rows.Clear()
                     For A As Integer = 0 To dgvMateriaPrima.RowCount - 1 Step 1
-                        If CDbl(dgvMateriaPrima.Item(1, A).Value) > 0 Then
-                            ' Only rows with a positive quantity in column 1 contribute their id
+                        If CDbl(dgvMateriaPrima.Item(DataGridViewTextBoxColumn3.Index, A).Value) > 0 Then
+                            ' Only rows with a positive quantity contribute their id
                             ' to the IN list and get a totals row.
-                            sCodigos = sCodigos & dgvMateriaPrima.Item(3, A).Value.ToString.Trim & ","
+                            sCodigos = sCodigos & dgvMateriaPrima.Item(cidProd.Index, A).Value.ToString.Trim & ","
                             ' Column 2 starts at 1, not 0, and sumatoria adds each order's
                             ' quantity to it. So the divisor in distribucion is never zero: orders
                             ' of 40 and 59 give 100.
-                            dgvTotales.Rows.Add(New Object() {dgvMateriaPrima.Item(2, A).Value.ToString.Trim, dgvMateriaPrima.Item(16, A).Value.ToString.Trim, 1, dgvMateriaPrima.Item(4, A).Value.ToString.Trim, dgvMateriaPrima.Item(2, A).Value.ToString.Trim})
+                            dgvTotales.Rows.Add(New Object() {dgvMateriaPrima.Item(DataGridViewTextBoxColumn1.Index, A).Value.ToString.Trim, dgvMateriaPrima.Item(DataGridViewTextBoxColumn2.Index, A).Value.ToString.Trim, 1, dgvMateriaPrima.Item(4, A).Value.ToString.Trim, dgvMateriaPrima.Item(2, A).Value.ToString.Trim})
                         End If
                     Next
                     ' Removes the trailing comma. If no row passed the filter, sCodigos is still
@@ -117,8 +117,8 @@ Partial Public Class FrmAlm06
                         If dCantidad > 0 Then
                             dgvDistribucion.Rows.Add(New Object() {dtbDatos(A).Item(0).ToString.Trim, dtbDatos(A).Item(1).ToString.Trim, dtbDatos(A).Item(2).ToString.Trim, FormatNumber(dCantidad, iDecimalesUnidades), "", "", dtbDatos(A).Item(3).ToString.Trim, dtbDatos(A).Item(4).ToString.Trim})
                         End If
-                        ' Totals are keyed by product code, so the code in column 2 of the
-                        ' raw-material grid must match ccodigop01.
+                        ' Totals are keyed by product code, so the code of the raw-material
+                        ' grid must match ccodigop01.
                         sumatoria(dtbDatos(A).Item(1).ToString.Trim, dCantidad)
                     Next
                     dgvDistribucion.PerformLayout()
@@ -148,9 +148,8 @@ Partial Public Class FrmAlm06
 
     Private Sub sumatoria(ByVal sCodigo As String, ByVal dCantidad As Double)
         Call LimpiaMensajes()
-        ' Stops before the last row. With duplicate codes, only the first matching row
-        ' accumulates.
-        For A As Integer = 0 To dgvTotales.RowCount - 2 Step 1
+        ' With duplicate codes, only the first matching row accumulates.
+        For A As Integer = 0 To dgvTotales.RowCount - 1 Step 1
             If dgvTotales.Item(0, A).Value.ToString.Trim = sCodigo Then
                 dgvTotales.Item(2, A).Value = FormatNumber(CDbl(dgvTotales.Item(2, A).Value) + dCantidad, iDecimalesUnidades)
                 Exit For
@@ -163,10 +162,10 @@ Partial Public Class FrmAlm06
         For A As Integer = 0 To dgvDistribucion.RowCount - 1 Step 1
             Dim dPorcentaje As Double = 0
             Dim sCodigo As String = Nothing
-            For B As Integer = 0 To dgvTotales.RowCount - 2 Step 1
+            For B As Integer = 0 To dgvTotales.RowCount - 1 Step 1
                 ' A row that matches no totals row keeps factor 0, so it gets a zero share and
                 ' column 5 stays Nothing.
-                If dgvTotales.Item(0, B).Value.ToString.Trim = dgvDistribucion.Item(2, A).Value.ToString.Trim Then
+                If dgvTotales.Item(0, B).Value.ToString.Trim = dgvDistribucion.Item(cMP05.Index, A).Value.ToString.Trim Then
                     ' Factor is the entered quantity over the accumulated total. With column 3 at
                     ' 250 and column 2 at 100, the factor is 2.5, so an order with 40 gets 100.
                     dPorcentaje = CDbl(dgvTotales.Item(3, B).Value) / CDbl(dgvTotales.Item(2, B).Value)

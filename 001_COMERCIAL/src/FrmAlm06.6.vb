@@ -17,7 +17,7 @@ Partial Public Class FrmAlm06
     Private Function totalDistribucion() As Double
         Dim total As Double = 0
         For i = 0 To dgvMateriaPrima.RowCount - 1
-            total = total + dgvMateriaPrima.Item(cMP02.Index, i).Value
+            total = total + dgvMateriaPrima.Item(DataGridViewTextBoxColumn3.Index, i).Value
         Next
         Return total
     End Function
@@ -40,7 +40,7 @@ Partial Public Class FrmAlm06
                             cve = iclsDevuelveDts.DevuelveValor("CCODIGOPRODUCTO", "planea_produccion inner join admProductos on planea_produccion.idprodu01=admProductos.CIDPRODUCTO", "where codigo=(select padre from planea_produccion PP where CASE WHEN (seriedoc='' or seriedoc=NULL) THEN RTRIM(LTRIM(STR(orden)+PP.folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+PP.folio))+'->'+RTRIM(LTRIM(tipodoc+'_'+seriedoc)) END = '" & dgvDistribucion.Item(codigo.Index, iAre).Value.ToString.Trim & "' and idprodu01=" & dgvDistribucion.Item(cId02.Index, iAre).Value.ToString.Trim & ") and CASE WHEN (seriedoc='' or seriedoc=NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc+'_'+seriedoc)) END = '" & dgvDistribucion.Item(codigo.Index, iAre).Value.ToString.Trim & "'", "S").Trim
                             cUnidad = iclsDevuelveDts.DevuelveValor("CABREVIATURA", "admProductos M05 inner join admUnidadesMedidaPeso M26 on M05.CIDUNIDADBASE=M26.CIDUNIDAD", "where CIDPRODUCTO=" & dgvDistribucion.Item(cId02.Index, iAre).Value.ToString.Trim, "S").Trim
                         End If
-                        DgvEntradas.Rows.Add(dgvDistribucion.Item(codigo.Index, iAre).Value.ToString.Trim, dgvDistribucion.Item(descrip.Index, iAre).Value.ToString.Trim, dgvDistribucion.Item(cMP03.Index, iAre).Value.ToString.Trim, "0-" & dgvDistribucion.Item(unidad.Index, iAre).Value.ToString.Trim, dgvDistribucion.Item(cConsumos.Index, iAre).Value.ToString.Trim, cve, cUnidad, dgvDistribucion.Item(cId02.Index, iAre).Value.ToString.Trim, dgvDistribucion.Item(cId03.Index, iAre).Value.ToString.Trim, "", "1", "", "")
+                        DgvEntradas.Rows.Add(dgvDistribucion.Item(cMP05.Index, iAre).Value.ToString.Trim, dgvDistribucion.Item(cMP06.Index, iAre).Value.ToString.Trim, dgvDistribucion.Item(cMP03.Index, iAre).Value.ToString.Trim, "0-" & dgvDistribucion.Item(unidad.Index, iAre).Value.ToString.Trim, dgvDistribucion.Item(cMP01.Index, iAre).Value.ToString.Trim, cve, cUnidad, dgvDistribucion.Item(cId02.Index, iAre).Value.ToString.Trim, dgvDistribucion.Item(cId03.Index, iAre).Value.ToString.Trim, "", "1", "", "")
                     Next
 
                     Dim dFecha As Date = dtpFecha.Value
