@@ -428,6 +428,13 @@ Public Class FrmGen04
                 BbanderaF3 = 4
                 ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Espere un momento... Proceso activo", MSG_PROVEEDOR_2)
                 ICLSLlenaControl.BloqueaControl(Me, True)
+                ' The grid's rows are added by value: each lot's availability is carried to its row
+                ' of dtLotes, which GuardarModificaciones writes.
+                For Each fila As DataGridViewRow In dgvLotesD.Rows
+                    For Each drFila As DataRow In dtLotes.Select("lote = '" & Trim(fila.Cells("Lote").Value).Replace("'", "''") & "' AND cidalmacen = " & fila.Cells("CIDALMACEN").Value)
+                        If Val(drFila("disponible").ToString) <> Val(fila.Cells("Disp").Value) Then drFila("disponible") = Val(fila.Cells("Disp").Value)
+                    Next
+                Next
                 BackgroundWorker2.RunWorkerAsync()
             End If
         Else

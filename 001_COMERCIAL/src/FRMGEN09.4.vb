@@ -22,10 +22,10 @@ Partial Public Class FrmGen09
 
         ' Both pickers take the server's date rather than the local clock, so the range is the
         ' same on every workstation whatever its own clock says.
-        dtpFechaIniProd.Text = ICLSLlenaControl.FechaServer.Date
+        dtpFechaIniProd.Value = ICLSLlenaControl.FechaServer.Date
         ' One calendar month after the start date. When the next month is shorter, DateAdd clamps
         ' to its last day, so 31 Jan gives 28 Feb (29 Feb in a leap year).
-        dtpFechaFinProd.Text = DateAdd("M", 1, ICLSLlenaControl.FechaServer.Date)
+        dtpFechaFinProd.Value = DateAdd("M", 1, ICLSLlenaControl.FechaServer.Date)
 
         ' The title, wait message and lock are applied before the combo query and the background
         ' start, so the user sees the busy state and cannot use the controls while data loads.

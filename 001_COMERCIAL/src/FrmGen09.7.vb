@@ -95,7 +95,7 @@ Partial Public Class FrmGen09
             datCargados = 2
             ' The plan end date defaults to one month after the server date. DateAdd clamps the
             ' day, so the 31st becomes the last day of a shorter next month.
-            dtpFechaFinProd.Text = DateAdd("M", 1, ICLSLlenaControl.FechaServer.Date)
+            dtpFechaFinProd.Value = DateAdd("M", 1, ICLSLlenaControl.FechaServer.Date)
             ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Espere un momento... Proceso activo")
             ' 1=1 evaluates to True, which locks the form's controls while processes load.
             ICLSLlenaControl.BloqueaControl(Me, 1=1)

@@ -153,8 +153,8 @@ Public Class FrmGen10
 
         ' The default range runs from 15 days before the server date to one month after it.
         ' Example: server date 10 March gives 24 February to 10 April.
-        Me.dtpFechaIni.Text = DateAdd("d", -15, d)
-        Me.dtpFechaFin.Text = DateAdd("M", 1, d)
+        Me.dtpFechaIni.Value = DateAdd("d", -15, d)
+        Me.dtpFechaFin.Value = DateAdd("M", 1, d)
 
         dgvTipEstatus.DataSource = dttTiposEstatus
         ' ident is hidden but still used for sorting and for the cvl_estado filter, so the query
@@ -266,7 +266,7 @@ Public Class FrmGen10
 
                     Dim parcConsec As Byte = CByte("0")
                     For j As Integer = 0 To rowsPedSurtirFiltro.Count - 1 Step 1
-                        If dttPartdidasSurtidas.AsEnumerable()(j)("CIDMOVTO02") <> 0 Then
+                        If rowsPedSurtirFiltro(j)("CIDMOVTO02") <> 0 Then
                             Dim unidadesPed As String = movl("CUNIDADES")
                             Dim unidadesSur As String = rowsPedSurtirFiltro(j)("UNIDADEST")
 

@@ -131,8 +131,8 @@ Public Class FrmGen13
 
             If dgvOrdenesP.RowCount > 0 Then
 
-                CIDENT = dgvOrdenesP.Item(8, dgvOrdenesP.CurrentRow.Index).Value.ToString().Trim
-                CPROD = dgvOrdenesP.Item(7, dgvOrdenesP.CurrentRow.Index).Value.ToString().Trim
+                CIDENT = dgvOrdenesP.Item(7, dgvOrdenesP.CurrentRow.Index).Value.ToString().Trim
+                CPROD = dgvOrdenesP.Item(8, dgvOrdenesP.CurrentRow.Index).Value.ToString().Trim
                 MoldeMaquina()
 
             End If

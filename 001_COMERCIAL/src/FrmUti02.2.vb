@@ -15,11 +15,11 @@ Partial Public Class FrmUti02
         ' result is a Double that is converted to the Integer counter. Only counter values 0 to 15
         ' reach a checkbox below; any higher value matches no Case and changes nothing.
         For iRec3 = 0 To (sTablas.Length - 3) / 2 - 2
-            ' Column 1 of each row is the table name passed to the count. A table counts as
+            ' Column 0 of each row is the table name passed to the count. A table counts as
             ' present whenever the returned count is zero or more, so an empty table still enables
             ' and ticks its option.
             bExiste = CInt(ICLSdevuelveDts.DevuelveValor("COUNT(*)", _
-                sTablas(iRec3, 1), "", "S")) > -1
+                sTablas(iRec3, 0), "", "S")) > -1
             If bExiste Then
                 bseleccionar = 1
             Else

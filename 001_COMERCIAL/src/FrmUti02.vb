@@ -57,7 +57,7 @@ Partial Public Class FrmUti02
     Private ICLSdevuelveDts As New CLSdevuelveDts
     Private iClsManttoTablas As New ClsManttoTablas
     Private iRegistroAdminPaq As New RegistroAdminPaq
-    Private ODBConnectionAdm As New System.Data.OleDb.OleDbConnection
+    Private ODBConnectionAdm As System.Data.OleDb.OleDbConnection
     ''' <summary>
     ''' BuscaF3's window position for the company search: 0, under the text box.
     ''' </summary>
