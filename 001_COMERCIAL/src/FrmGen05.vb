@@ -270,8 +270,8 @@ Public Class FrmGen05
                 dgvReporte.DataSource = bsDatosFiltrados
                 ' Binding adds columns for fields the designer doesn't declare, and they are
                 ' hidden here by name. These names must match the selected field aliases.
-                dgvReporte.Columns("estado").Visible = False
-                dgvReporte.Columns("cfecha").Visible = False
+                dgvReporte.Columns("ESTADO").Visible = False
+                dgvReporte.Columns("CFECHA").Visible = False
                 dgvReporte.Columns("CIDMOVIM01").Visible = False
                 dgvReporte.Columns("CIDCLIEN01").Visible = False
                 dgvReporte.Columns("CIDPRODU01").Visible = False
@@ -286,8 +286,8 @@ Public Class FrmGen05
                 strFiltro = "ESTADO = 15"
                 FiltrarDatos(strFiltro)
                 dgvReporte.DataSource = bsDatosFiltrados
-                dgvReporte.Columns("estado").Visible = False
-                dgvReporte.Columns("cfecha").Visible = False
+                dgvReporte.Columns("ESTADO").Visible = False
+                dgvReporte.Columns("CFECHA").Visible = False
                 dgvReporte.Columns("CIDMOVIM01").Visible = False
                 dgvReporte.Columns("CIDCLIEN01").Visible = False
                 dgvReporte.Columns("CIDPRODU01").Visible = False
@@ -303,8 +303,8 @@ Public Class FrmGen05
                 strFiltro = "(ESTADO = 20 OR ESTADO = 21 OR ESTADO = 22)"
                 FiltrarDatos(strFiltro)
                 dgvReporte.DataSource = bsDatosFiltrados
-                dgvReporte.Columns("estado").Visible = False
-                dgvReporte.Columns("cfecha").Visible = False
+                dgvReporte.Columns("ESTADO").Visible = False
+                dgvReporte.Columns("CFECHA").Visible = False
                 dgvReporte.Columns("CIDMOVIM01").Visible = False
                 dgvReporte.Columns("CIDCLIEN01").Visible = False
                 dgvReporte.Columns("CIDPRODU01").Visible = False
@@ -321,8 +321,8 @@ Public Class FrmGen05
                 ' partial deliveries can turn one order line into several rows.
                 strFiltro = "CFECHAEX01 <= '" & dtpFFecha.Text & "' AND CIDCLIEN01 <> " & valor & " AND (ESTADO = 10 OR ESTADO = 22)"
                 CargarDatosEmbarque(strFiltro, dtpFFecha.Text)
-                dgvReporte.Columns("estado").Visible = False
-                dgvReporte.Columns("cfecha").Visible = False
+                dgvReporte.Columns("ESTADO").Visible = False
+                dgvReporte.Columns("CFECHA").Visible = False
                 dgvReporte.Columns("CIDMOVIM01").Visible = False
                 dgvReporte.Columns("CIDCLIEN01").Visible = False
                 dgvReporte.Columns("CIDPRODU01").Visible = False

@@ -194,7 +194,7 @@ Partial Public Class FrmGen09
 
             '**********CREAMOS UN BINDINGSOURCE PARA GUARDAR ESE ALIAS***************
             Dim dtSource As New BindingSource
-            dtSource.DataSource = query
+            dtSource.DataSource = query.ToList()
             cmbOrdenesProd.DataSource = dtSource
             Me.cmbOrdenesProd.SelectedValue = ""
         Catch ex As Exception
