@@ -27,7 +27,7 @@ Partial Public Class FrmUti02
 
                     pgbTablas.Maximum = 2
                     pgbTablas.Minimum = 0
-                    Label1.Text = sTablas(c, 2)
+                    Label1.Text = sTablas(c, 0)
                     If bOpcChk(c) > 0 Then
 
                         If sTablas(c, 0) = "procesos" Then
@@ -82,7 +82,7 @@ Partial Public Class FrmUti02
 
                         For cont As Integer = 0 To Dtbdatos.Rows.Count - 1
 
-                            Dim sSQL As String = sTablas(c, 13)
+                            Dim sSQL As String = sTablas(c, 1)
                             Dim digito As Integer
                             Dim dato As String = sTablas(c, 0)
                             Select Case dato
