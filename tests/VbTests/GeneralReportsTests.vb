@@ -8,10 +8,16 @@ Imports System.Reflection
 ''' Server stand-in (SQLSERVER_INSTANCE) for each test, in the program's users' culture (day first).
 ''' </summary>
 Public Class GeneralReportsTests
+    Implements IDisposable
     Private Shared ReadOnly Instancia As String = If(Environment.GetEnvironmentVariable("SQLSERVER_INSTANCE"), "127.0.0.1,14330")
     Private Shared ReadOnly Programa As Assembly = GetType(COMERCIAL.FrmPrincipal).Assembly
     Private Shared ReadOnly Odb As Type = Programa.GetType("COMERCIAL.OdbConnection")
     Private ReadOnly baseEmpresa As String = "Rep_" & Guid.NewGuid().ToString("N").Substring(0, 8)
+    Private ReadOnly cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Threading.Thread.CurrentThread.CurrentCulture = cultura
+    End Sub
 
     ''' <summary>
     ''' Makes the company database with the given tables (the program's own scripts) and opens it
@@ -400,19 +406,14 @@ Public Class GeneralReportsTests
     Public Sub PedidosPendientes_CargaYPideUnEstado()
         Pedidos("seguimiento", "tblconceptostk", "planea_produccion", "lista", "fecha_cliente")
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
-        Try
-            DesdeMenu("M50002", Sub(f)
-                                    Termina(f, "BackgroundWorker1")
-                                    Application.DoEvents()
-                                    Assert.Equal("Proceso terminado... Puede continuar", Mensaje(f))
-                                    Assert.Equal(2, Control(Of DataGridView)(f, "dgvTipEstatus").RowCount)
-                                    Assert.Equal(Now.Date.AddDays(-15), Control(Of DateTimePicker)(f, "dtpFechaIni").Value.Date)
-                                    Pulsa(f, "tstConsulta")
-                                    Assert.Null(Campo(f, "rowsPedPenFiltro"))
-                                End Sub)
-        Finally
-            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-MX")
-        End Try
+        DesdeMenu("M50002", Sub(f)
+                                Termina(f, "BackgroundWorker1")
+                                Assert.Equal("Proceso terminado... Puede continuar", Mensaje(f))
+                                Assert.Equal(2, Control(Of DataGridView)(f, "dgvTipEstatus").RowCount)
+                                Assert.Equal(Now.Date.AddDays(-15), Control(Of DateTimePicker)(f, "dtpFechaIni").Value.Date)
+                                Pulsa(f, "tstConsulta")
+                                Assert.Null(Campo(f, "rowsPedPenFiltro"))
+                            End Sub)
     End Sub
 
     ''' <summary>
