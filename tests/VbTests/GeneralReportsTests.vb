@@ -1,222 +1,39 @@
 Imports System.Data.SqlClient
-Imports System.Reflection
 
 ''' <summary>
 ''' General queries and reports of 001 (issue 11): stock by lot, order status, pending orders,
 ''' production log, production calendar, catalogue migration, company change and about, each opened
 ''' through the main window's menu as the program does, on a fresh company database of the SQL
-''' Server stand-in (SQLSERVER_INSTANCE) for each test, in the program's users' culture (day first).
+''' Server stand-in for each test (Prueba), in the program's users' culture (day first).
 ''' </summary>
 Public Class GeneralReportsTests
     Implements IDisposable
-    Private Shared ReadOnly Instancia As String = If(Environment.GetEnvironmentVariable("SQLSERVER_INSTANCE"), "127.0.0.1,14330")
-    Private Shared ReadOnly Programa As Assembly = GetType(COMERCIAL.FrmPrincipal).Assembly
-    Private Shared ReadOnly Odb As Type = Programa.GetType("COMERCIAL.OdbConnection")
-    Private ReadOnly baseEmpresa As String = "Rep_" & Guid.NewGuid().ToString("N").Substring(0, 8)
+
     Private ReadOnly cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Threading.Thread.CurrentThread.CurrentCulture = cultura
     End Sub
 
-    ''' <summary>
-    ''' Makes the company database with the given tables (the program's own scripts) and opens it
-    ''' the way the company choice does.
-    ''' </summary>
-    Private Sub Empresa(ByVal ParamArray tablas() As String)
+    ''' <summary>The company (Prueba.Empresa) with the given tables and the settings table, in the users' culture.</summary>
+    Private Shared Sub Compania(ByVal ParamArray tablas() As String)
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-MX")
-        EjecutaEn("master", "CREATE DATABASE " & baseEmpresa)
-        Odb.GetField("sInstancia").SetValue(Nothing, Instancia)
-        Odb.GetField("sUsuario").SetValue(Nothing, "sa")
-        Odb.GetField("sPassword").SetValue(Nothing, "Prueba.01")
-        Odb.GetField("sTipoSistema").SetValue(Nothing, "LORLEREL I COMERCIAL")
-        Odb.GetMethod("CreaConnection").Invoke(Nothing, {baseEmpresa, "LORLEREL I COMERCIAL"})
-        Principal().PRutaEmpresa = baseEmpresa
+        Empresa("Rep", tablas.Concat({"tblconfiguraciontk"}).Distinct.ToArray)
         Odb.GetField("sBaseDatos").SetValue(Nothing, "CompacWAdmin")
-        For Each tabla As String In tablas.Concat({"tblconfiguraciontk"}).Distinct
-            EjecutaEn(baseEmpresa, Script(tabla & "C"))
-        Next
     End Sub
-
-    Private Shared Function Script(ByVal nombre As String) As String
-        Return New Resources.ResourceManager("COMERCIAL.Resources", Programa) With {.IgnoreCase = True}.GetString(nombre)
-    End Function
-
-    Private Shared Sub EjecutaEn(ByVal base As String, ByVal ParamArray sql() As String)
-        Using cn As New SqlConnection("Data Source=" & Instancia & ";Initial Catalog=" & base & ";User Id=sa;Password=Prueba.01")
-            cn.Open()
-            For Each s As String In sql
-                Using cmd As New SqlCommand(s, cn)
-                    cmd.ExecuteNonQuery()
-                End Using
-            Next
-        End Using
-    End Sub
-
-    Private Sub Ejecuta(ByVal ParamArray sql() As String)
-        EjecutaEn(baseEmpresa, sql)
-    End Sub
-
-    Private Function Valor(ByVal sql As String) As Object
-        Using cn As New SqlConnection("Data Source=" & Instancia & ";Initial Catalog=" & baseEmpresa & ";User Id=sa;Password=Prueba.01")
-            cn.Open()
-            Using cmd As New SqlCommand(sql, cn)
-                Return cmd.ExecuteScalar()
-            End Using
-        End Using
-    End Function
-
-    ''' <summary>The main window the program runs: My.Forms' default instance.</summary>
-    Private Shared Function Principal() As COMERCIAL.FrmPrincipal
-        Dim todas As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static Or BindingFlags.Instance
-        Dim formas As Object = Programa.GetType("My.MyProject").GetProperty("Forms", todas).GetValue(Nothing)
-        Return CType(formas.GetType.GetProperty("FrmPrincipal", todas).GetValue(formas), COMERCIAL.FrmPrincipal)
-    End Function
-
-    ''' <summary>The form's control of that name, read from its designer field.</summary>
-    Private Shared Function Control(Of T As Control)(ByVal f As Form, ByVal nombre As String) As T
-        Dim todos As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance
-        Return CType(f.GetType.GetProperty(nombre, todos).GetValue(f), T)
-    End Function
-
-    Private Shared Sub Escribe(ByVal f As Form, ByVal nombre As String, ByVal texto As String)
-        Control(Of Control)(f, nombre).Text = texto
-    End Sub
-
-    Private Shared Sub Pulsa(ByVal f As Form, ByVal boton As String)
-        Dim todos As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance
-        CType(f.GetType.GetProperty(boton, todos).GetValue(f), ToolStripItem).PerformClick()
-        Application.DoEvents()
-    End Sub
-
-    Private Shared Function Todos(Of T As Control)(ByVal padre As Control) As List(Of T)
-        Dim lista As New List(Of T)
-        For Each c As Control In padre.Controls
-            If TypeOf c Is T Then lista.Add(CType(c, T))
-            lista.AddRange(Todos(Of T)(c))
-        Next
-        Return lista
-    End Function
-
-    Private Shared Function Opcion(ByVal items As ToolStripItemCollection, ByVal nombre As String) As ToolStripItem
-        For Each it As ToolStripItem In items
-            If it.Name = nombre Then Return it
-            Dim menu As ToolStripMenuItem = TryCast(it, ToolStripMenuItem)
-            If menu IsNot Nothing Then
-                Dim hallado As ToolStripItem = Opcion(menu.DropDownItems, nombre)
-                If hallado IsNot Nothing Then Return hallado
-            End If
-        Next
-        Return Nothing
-    End Function
-
-    ''' <summary>
-    ''' Clicks the main window's menu item and runs accion on the form its handler opens, then
-    ''' closes that form. Returns the form's type.
-    ''' </summary>
-    Private Shared Function DesdeMenu(ByVal item As String, ByVal accion As Action(Of Form), Optional ByVal mensajes As List(Of String) = Nothing, Optional ByVal respuesta As DialogResult = DialogResult.OK) As Type
-        Dim abierto As Type = Nothing
-        Dim fallo As Exception = Nothing
-        Dim menu As ToolStripItem = Opcion(Control(Of MenuStrip)(Principal(), "tsmPrincipal").Items, item)
-        Dim padre As ToolStripItem = menu
-        While padre IsNot Nothing
-            padre.Visible = True
-            padre.Enabled = True
-            padre = padre.OwnerItem
-        End While
-        Dim antes As New List(Of Form)(Application.OpenForms.Cast(Of Form))
-        Dim esperados As Boolean = mensajes IsNot Nothing
-        If mensajes Is Nothing Then mensajes = New List(Of String)
-        ' A message box holds the run under Xvfb: each one is read and closed with the answer given;
-        ' unless the test asked for them, they fail it.
-        Using vigia As New Timer With {.Interval = 200}
-            AddHandler vigia.Tick, Sub()
-                                       For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
-                                           If f.GetType.Name = "MessageBoxForm" Then
-                                               Dim texto As FieldInfo = f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                                               mensajes.Add(If(texto Is Nothing, f.Text, CStr(texto.GetValue(f))))
-                                               f.DialogResult = respuesta
-                                               f.Close()
-                                           End If
-                                       Next
-                                   End Sub
-            vigia.Start()
-        Using reloj As New Timer With {.Interval = 50}
-            AddHandler reloj.Tick, Sub()
-                                       For Each f As Form In Application.OpenForms
-                                           If Not antes.Contains(f) AndAlso f.Visible Then
-                                               reloj.Stop()
-                                               abierto = f.GetType
-                                               Try
-                                                   accion(f)
-                                               Catch ex As Exception
-                                                   fallo = ex
-                                               End Try
-                                               f.Close()
-                                               Exit For
-                                           End If
-                                       Next
-                                   End Sub
-            reloj.Start()
-            menu.PerformClick()
-            reloj.Stop()
-        End Using
-            vigia.Stop()
-        End Using
-        If Not esperados AndAlso mensajes.Count > 0 Then Throw New Exception("Mensaje: " & String.Join(" | ", mensajes))
-        If fallo IsNot Nothing Then Throw New Exception(fallo.Message, fallo)
-        Return abierto
-    End Function
-
-    ' Lets the form's background workers finish.
-    Private Shared Sub Espera(ByVal listo As Func(Of Boolean))
-        Dim limite As Date = Now.AddSeconds(20)
-        Threading.Thread.Sleep(100)
-        Do Until listo() OrElse Now > limite
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Loop
-        Application.DoEvents()
-    End Sub
-
-    Private Shared Sub Llama(ByVal f As Form, ByVal metodo As String, ByVal ParamArray args() As Object)
-        f.GetType.GetMethod(metodo, BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, args)
-    End Sub
-
 
     ''' <summary>The user of CompacWAdmin with the given password and processes (autoproces), as the signed-in user.</summary>
-    Private Sub Usuario(ByVal clave As String, ByVal procesos As Integer)
+    Private Shared Sub Usuario(ByVal clave As String, ByVal procesos As Integer)
         Try
             EjecutaEn("CompacWAdmin", Script("tbl00001tkC"))
         Catch ex As SqlException
             ' made by an earlier test
         End Try
         EjecutaEn("CompacWAdmin", "INSERT INTO tbl00001tk (nombre, paterno, materno, clave, acceso, autoproces) VALUES ('ANA', 'RUIZ', 'SOTO', '" & clave & "', 0, " & procesos & ")")
-        Using cn As New SqlConnection("Data Source=" & Instancia & ";Initial Catalog=CompacWAdmin;User Id=sa;Password=Prueba.01")
+        Using cn As New SqlConnection(Conexion("CompacWAdmin"))
             cn.Open()
             Principal().Susuario = CStr(New SqlCommand("SELECT MAX(iduser) FROM tbl00001tk WHERE clave='" & clave & "'", cn).ExecuteScalar())
         End Using
-    End Sub
-
-    Private Shared Function Campo(ByVal f As Object, ByVal nombre As String) As Object
-        Dim todos As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance
-        Dim p As PropertyInfo = f.GetType.GetProperty(nombre, todos)
-        If p IsNot Nothing Then Return p.GetValue(f)
-        Return f.GetType.GetField(nombre, todos).GetValue(f)
-    End Function
-
-    Private Shared Function Libre(ByVal f As Form, ByVal trabajador As String) As Func(Of Boolean)
-        Return Function() Not CType(Campo(f, trabajador), System.ComponentModel.BackgroundWorker).IsBusy
-    End Function
-
-    ''' <summary>Waits for the form's worker and for its completion handler, which runs after the worker is free.</summary>
-    Private Shared Sub Termina(ByVal f As Form, ByVal trabajador As String)
-        Espera(Libre(f, trabajador))
-        Dim limite As Date = Now.AddMilliseconds(300)
-        Do While Now < limite
-            Application.DoEvents()
-            Threading.Thread.Sleep(10)
-        Loop
     End Sub
 
     Private Shared Function Mensaje(ByVal f As Form) As String
@@ -227,13 +44,13 @@ Public Class GeneralReportsTests
         Return g.Rows.Cast(Of DataGridViewRow).Select(Function(r) Convert.ToString(r.Cells(nombre).Value).Trim).ToList
     End Function
 
-    Private Sub Producto(ByVal id As Integer, ByVal codigo As String, ByVal nombre As String)
+    Private Shared Sub Producto(ByVal id As Integer, ByVal codigo As String, ByVal nombre As String)
         Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CTIPOPRODUCTO) VALUES (" & id & ", '" & codigo & "', '" & nombre & "', 1, 1)")
     End Sub
 
     ''' <summary>Product 7 with lots L1 (5 units) and L2 (none) in warehouse 1, and its total stock of the month.</summary>
-    Private Sub Lotes(ByVal existencia As Double)
-        Empresa("acumuladolotestk", "tblconceptostk")
+    Private Shared Sub Lotes(ByVal existencia As Double)
+        Compania("acumuladolotestk", "tblconceptostk")
         Producto(7, "P7", "Vaso")
         Ejecuta("INSERT INTO admAlmacenes (CIDALMACEN, CCODIGOALMACEN, CNOMBREALMACEN) VALUES (1, 'A1', 'General')",
                 "INSERT INTO acumuladolotestk (cidprodu01, lote, cunidades, disponible, cidalmacen) VALUES (7, 'L1', 5, 0, 1), (7, 'L2', 0, 0, 1)",
@@ -248,7 +65,7 @@ Public Class GeneralReportsTests
         codigo.Text = "P7"
         Llama(f, "txtCodigoP_KeyDown", codigo, New KeyEventArgs(Keys.P))
         Llama(f, "txtCodigoP_LostFocus", codigo, EventArgs.Empty)
-        Termina(f, "BackgroundWorker1")
+        Espera(Function() Not Cargando(f))
         Return Control(Of DataGridView)(f, "dgvLotesD")
     End Function
 
@@ -284,7 +101,7 @@ Public Class GeneralReportsTests
                                 Assert.False(lotes.Columns("Disp").ReadOnly)
                                 lotes.Rows(0).Cells("Disp").Value = "1"
                                 Pulsa(f, "tstGuardar")
-                                Termina(f, "BackgroundWorker2")
+                                Espera(Function() Not Cargando(f))
                                 Assert.Equal("Proceso terminado... Puede continuar", Mensaje(f))
                             End Sub)
         Assert.Equal(1.0, CDbl(Valor("SELECT disponible FROM acumuladolotestk WHERE lote='L1'")))
@@ -314,8 +131,8 @@ Public Class GeneralReportsTests
     End Sub
 
     ''' <summary>Order 101 (10 units of P7, 5 pending) in planning, order 102 (4 units) in sales.</summary>
-    Private Sub Pedidos(ByVal ParamArray tablas() As String)
-        Empresa(tablas)
+    Private Shared Sub Pedidos(ByVal ParamArray tablas() As String)
+        Compania(tablas)
         Producto(7, "P7", "Vaso")
         Ejecuta("INSERT INTO admClientes (CIDCLIENTEPROVEEDOR, CCODIGOCLIENTE, CRAZONSOCIAL, CTIPOCLIENTE) VALUES (3, 'C3', 'Cliente Tres', 1)",
                 "INSERT INTO admDocumentos (CIDDOCUMENTO, CFOLIO, CIDDOCUMENTODE, CIDCONCEPTODOCUMENTO, CIDCLIENTEPROVEEDOR, CRAZONSOCIAL, CFECHA, CUNIDADESPENDIENTES, CTOTALUNIDADES) VALUES (1, 101, 2, 2, 3, 'Cliente Tres', '20261201', 5, 10), (2, 102, 2, 2, 3, 'Cliente Tres', '20261201', 4, 4)",
@@ -355,11 +172,11 @@ Public Class GeneralReportsTests
                                 Control(Of RadioButton)(f, "rbNF").Checked = True
                                 Escribe(f, "txtFFolio", "101")
                                 Pulsa(f, "tstConsultar")
-                                Termina(f, "BackgroundWorker2")
+                                Espera(Function() Not Cargando(f))
                                 Assert.Equal({"CAPTURADO", "EN PLANEACION"}, historia.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(2).Value).Trim).ToArray)
                                 Escribe(f, "txtFFolio", "999")
                                 Pulsa(f, "tstConsultar")
-                                Termina(f, "BackgroundWorker2")
+                                Espera(Function() Not Cargando(f))
                                 Assert.Equal(0, historia.RowCount)
                                 Assert.False(Control(Of Panel)(f, "Panel3").Enabled)
                             End Sub)
@@ -376,7 +193,7 @@ Public Class GeneralReportsTests
                 "INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTO, CIDPRODUCTO, CUNIDADES, CIDMOVTOORIGEN) VALUES (3, 3, 7, 4, 2)")
         Dim reporte As System.Data.DataTable = Nothing
         Dim forma As Type = DesdeMenu("M50002", Sub(f)
-                                                    Termina(f, "BackgroundWorker1")
+                                                    Espera(Function() Not Cargando(f))
                                                     For Each r As DataGridViewRow In Control(Of DataGridView)(f, "dgvTipEstatus").Rows
                                                         If CInt(r.Cells("ident").Value) = 20 Then r.Cells("selec").Value = 1
                                                     Next
@@ -407,36 +224,20 @@ Public Class GeneralReportsTests
         Pedidos("seguimiento", "tblconceptostk", "planea_produccion", "lista", "fecha_cliente")
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
         DesdeMenu("M50002", Sub(f)
-                                Termina(f, "BackgroundWorker1")
+                                Espera(Function() Not Cargando(f))
                                 Assert.Equal("Proceso terminado... Puede continuar", Mensaje(f))
                                 Assert.Equal(2, Control(Of DataGridView)(f, "dgvTipEstatus").RowCount)
                                 Assert.Equal(Now.Date.AddDays(-15), Control(Of DateTimePicker)(f, "dtpFechaIni").Value.Date)
                                 Pulsa(f, "tstConsulta")
-                                Assert.Null(Campo(f, "rowsPedPenFiltro"))
+                                Assert.Null(Campo(Of System.Data.DataRow())(f, "rowsPedPenFiltro"))
                             End Sub)
     End Sub
-
-    ''' <summary>
-    ''' Whether a workbook the Excel stand-in wrote since the given moment has a row (texts of
-    ''' columns A to T of its first sheet) that holds all the texts.
-    ''' </summary>
-    Private Shared Function LibroConFila(ByVal desde As DateTime, ByVal ParamArray textos() As String) As Boolean
-        For Each libro As String In IO.Directory.GetFiles(IO.Path.GetTempPath(), "Libro*.xlsx").Where(Function(a) IO.File.GetLastWriteTime(a) >= desde)
-            Try
-                Dim hoja = CType(New Microsoft.Office.Interop.Excel.Application().Workbooks.Open(libro).Worksheets(1), Microsoft.Office.Interop.Excel.Worksheet)
-                If Enumerable.Range(1, 40).Any(Function(r) textos.All(Function(t) Enumerable.Range(1, 20).Any(Function(c) Convert.ToString(hoja.Cells(r, c).Value) = t))) Then Return True
-            Catch ex As IO.InvalidDataException
-                ' a workbook another run is still writing
-            End Try
-        Next
-        Return False
-    End Function
 
     ' M50004 "Bitácora de producción" (FrmGen09): the jobs planned for the coming month by machine,
     ' exported to Excel.
     <Fact>
     Public Sub BitacoraDeProduccion_ListaPorMaquinaYExporta()
-        Empresa("tblconceptostk", "planea_produccion", "maquinas", "moldes", "procesos", "fecha_cliente", "dias_no_laborales", "planeaseries", "log_reprograma", "motivo_rep")
+        Compania("tblconceptostk", "planea_produccion", "maquinas", "moldes", "procesos", "fecha_cliente", "dias_no_laborales", "planeaseries", "log_reprograma", "motivo_rep")
         Producto(7, "P7", "Vaso")
         Ejecuta("INSERT INTO procesos (clave, nombre) VALUES ('INY', 'Inyeccion')",
                 "INSERT INTO moldes (codigo_m, nombre, n_cav) VALUES ('MD1', 'Molde vaso', 4)",
@@ -445,23 +246,24 @@ Public Class GeneralReportsTests
                 "(6, 'A', 'OP', '', '0', 'P7', 1, 7, 'M1', 'MD1', 'INY', '" & Now.AddDays(60).ToString("yyyyMMdd") & "', '" & Now.AddDays(61).ToString("yyyyMMdd") & "', 1, 2, 0, 0, 1, 50)")
         Dim antes As DateTime = Now.AddSeconds(-1)
         Dim forma As Type = DesdeMenu("M50004", Sub(f)
-                                                    Espera(Function() CByte(Campo(f, "datCargados")) = 1 AndAlso Libre(f, "BackgroundWorker2")())
+                                                    Espera(Function() Campo(Of Byte)(f, "datCargados") = 1 AndAlso Not Cargando(f))
                                                     Dim bitacora As DataGridView = Control(Of DataGridView)(f, "dgvReporteProd")
                                                     Assert.Equal({"5A->OP"}, Columna(bitacora, "ordenprod").ToArray)
                                                     Assert.Equal("Molde vaso", CStr(bitacora.Rows(0).Cells("nombreMolde").Value).Trim)
                                                     Pulsa(f, "tstExportar")
-                                                    Termina(f, "BackgroundWorker3")
-                                                    Assert.Equal(0, CInt(Campo(f, "datExportados")))
+                                                    Espera(Function() Not Cargando(f))
+                                                    Assert.Equal(0, Campo(Of Byte)(f, "datExportados"))
                                                 End Sub)
         Assert.Equal(GetType(COMERCIAL.FrmGen09), forma)
-        Assert.True(LibroConFila(antes, "5A->OP", "M1", "Molde vaso"))
+        Dim hoja As Microsoft.Office.Interop.Excel.Worksheet = LibroEscrito(antes)
+        Assert.True(Enumerable.Range(1, 20).Any(Function(r) {"5A->OP", "M1", "Molde vaso"}.All(Function(t) Enumerable.Range(1, 20).Any(Function(c) Convert.ToString(hoja.Cells(r, c).Value) = t))))
     End Sub
 
     ' M50007 "Calendario de producción por pedidos" (FrmGen13): the order's products, then the
     ' chosen product's OPs with their machine and mould.
     <Fact>
     Public Sub CalendarioDeProduccion_MuestraLasOrdenesDelProducto()
-        Empresa("planea_produccion", "maquinas", "moldes")
+        Compania("planea_produccion", "maquinas", "moldes")
         Producto(7, "P7", "Vaso")
         Producto(8, "P8", "Tapa")
         ' The list shows code and folio together; the folio is read back from its last characters.
@@ -471,14 +273,14 @@ Public Class GeneralReportsTests
                 "(5, 'AB ', 'OP', '', '0', 1, 7, 'Vaso', 'M1', 'MD1', '20261210', '20261212', 1, 2, 1, '" & Now.AddDays(5).ToString("yyyyMMdd") & "'), (5, 'CD ', 'OP', '', '0', 1, 8, 'Tapa', 'M1', 'MD1', '20261213', '20261214', 1, 1, 1, '20261221')")
         Dim calendario As Form = Nothing
         Dim forma As Type = DesdeMenu("M50007", Sub(f)
-                                                    Termina(f, "BackgroundWorker3")
+                                                    Espera(Function() Not Cargando(f))
                                                     Escribe(f, "txtPedido", "5")
                                                     Llama(f, "txtPedido_KeyDown", f, New KeyEventArgs(Keys.Enter))
-                                                    Termina(f, "BackgroundWorker1")
+                                                    Espera(Function() Not Cargando(f))
                                                     Dim productos As ComboBox = Control(Of ComboBox)(f, "cbOrdenProd")
                                                     Assert.Equal(3, productos.Items.Count)
                                                     productos.SelectedIndex = 1
-                                                    Termina(f, "BackgroundWorker2")
+                                                    Espera(Function() Not Cargando(f))
                                                     Assert.Equal({"P7"}, Columna(Control(Of DataGridView)(f, "dgvOrdenesP"), "Codigo").ToArray)
                                                     Assert.Equal(Now.AddDays(5).Date, CDate(Control(Of Label)(f, "lblFE").Text).Date)
                                                     Assert.Equal("M1", Control(Of TextBox)(f, "txtcentrot").Text)
@@ -494,14 +296,14 @@ Public Class GeneralReportsTests
     ' FrmGen13: an order of one product only is taken as not found.
     <Fact>
     Public Sub CalendarioDeProduccion_OrdenDeUnSoloProducto()
-        Empresa("planea_produccion", "maquinas", "moldes")
+        Compania("planea_produccion", "maquinas", "moldes")
         Producto(7, "P7", "Vaso")
         Ejecuta("INSERT INTO planea_produccion (orden, folio, tipodoc, padre, seccion, idprodu01, sufijo) VALUES (6, 'AB ', 'OP', '0', 1, 7, 1)")
         DesdeMenu("M50007", Sub(f)
-                                Termina(f, "BackgroundWorker3")
+                                Espera(Function() Not Cargando(f))
                                 Escribe(f, "txtPedido", "6")
                                 Llama(f, "txtPedido_KeyDown", f, New KeyEventArgs(Keys.Enter))
-                                Termina(f, "BackgroundWorker1")
+                                Espera(Function() Not Cargando(f))
                                 Assert.Equal(2, Control(Of ComboBox)(f, "cbOrdenProd").Items.Count)
                                 Assert.Equal("", Control(Of TextBox)(f, "txtPedido").Text)
                             End Sub)
@@ -512,7 +314,7 @@ Public Class GeneralReportsTests
     ' company (F3) and the import itself read an AdminPAQ company through VFP's OLE DB provider.
     <Fact>
     Public Sub MigracionDeCatalogos_OfreceLasTablasDeLaEmpresa()
-        Empresa("procesos", "moldes", "maquinas", "tblturnos", "grupos", "cat_sustitutos", "unidad_conversion", "tbloperarios", "tblactividades", "tblasignacion", "dias_no_laborales", "lista_v2", "cat_unidades")
+        Compania("procesos", "moldes", "maquinas", "tblturnos", "grupos", "cat_sustitutos", "unidad_conversion", "tbloperarios", "tblactividades", "tblasignacion", "dias_no_laborales", "lista_v2", "cat_unidades")
         Dim forma As Type = DesdeMenu("M10004", Sub(f)
                                                     For i As Integer = 1 To 13
                                                         Assert.True(Control(Of CheckBox)(f, "chk" & i.ToString("00")).Checked, "chk" & i)
@@ -529,9 +331,9 @@ Public Class GeneralReportsTests
     ' window's company.
     <Fact>
     Public Sub Empresas_CambiaLaEmpresaAbierta()
-        Empresa()
-        Dim nombre As String = "Empresa " & baseEmpresa
-        EjecutaEn("CompacWAdmin", "INSERT INTO Empresas (CidEmpresa, Cnombree01, CrutaDatos, CrutaRes01) VALUES (" & (New Random).Next(1000, 1000000000) & ", '" & nombre & "', 'C:\Compac\Empresas\" & baseEmpresa & "', '')")
+        Compania()
+        Dim nombre As String = "Empresa " & Base
+        EjecutaEn("CompacWAdmin", "INSERT INTO Empresas (CidEmpresa, Cnombree01, CrutaDatos, CrutaRes01) VALUES (" & (New Random).Next(1000, 1000000000) & ", '" & nombre & "', 'C:\Compac\Empresas\" & Base & "', '')")
         Principal().PRutaEmpresa = ""
         Dim mensajes As New List(Of String)
         Dim forma As Type = DesdeMenu("M10002", Sub(f)
@@ -541,14 +343,14 @@ Public Class GeneralReportsTests
                                                 End Sub, mensajes)
         Assert.Equal(GetType(COMERCIAL.FrmGen001_Empresas), forma)
         Assert.Contains(nombre, Principal().Text)
-        Assert.Equal(baseEmpresa, Principal().PRutaEmpresa)
-        Assert.Equal(baseEmpresa, CStr(Odb.GetField("ruta").GetValue(Nothing)))
+        Assert.Equal(Base, Principal().PRutaEmpresa)
+        Assert.Equal(Base, CStr(Odb.GetField("ruta").GetValue(Nothing)))
     End Sub
 
     ' M70001 "Acerca de..." (FrmGen17): the program's version.
     <Fact>
     Public Sub AcercaDe_MuestraLaVersion()
-        Empresa()
+        Compania()
         Dim forma As Type = DesdeMenu("M70001", Sub(f) Assert.Equal(CStr(Odb.GetField("sVersion").GetValue(Nothing)), Control(Of Label)(f, "lblVersion").Text))
         Assert.Equal(GetType(COMERCIAL.FrmGen17), forma)
     End Sub
