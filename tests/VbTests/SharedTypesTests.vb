@@ -140,3 +140,24 @@ Public Class CaracteristicasTests
         Assert.Equal(0, CInt(Valor("SELECT COUNT(*) FROM tkscaracteristicas")))
     End Sub
 End Class
+
+' The lot stock of ClsFuncionesTK (what M10001 "Consulta de lotes de producción" lists) on a company
+' of the SQL Server stand-in: entries (document 33) add to their lot, exits (32) take from it.
+Public Class ExistenciasLoteTests
+    <Fact>
+    Public Sub ExistenciasLote_SumsEntriesAndTakesExitsPerLot()
+        Empresa("Lotes", "tblconceptostk", "mov_embarque")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CTIPOPRODUCTO) VALUES (1, 'P01', 'Producto 1', 1)",
+                "INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO) VALUES (34, '34', 'Entrada'), (35, '35', 'Salida')",
+                "INSERT INTO admDocumentos (CIDDOCUMENTO, CIDCONCEPTODOCUMENTO, CIDDOCUMENTODE, CFOLIO, CFECHA) VALUES (1, 34, 33, 1, '20261201'), (2, 35, 32, 1, '20261202')",
+                "INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTO, CIDPRODUCTO, CIDALMACEN, CUNIDADES, CAFECTAEXISTENCIA, CTEXTOEXTRA2) VALUES " &
+                "(1, 1, 1, 1, 10, 1, 'L1'), (2, 1, 1, 2, 5, 1, 'L1'), (3, 1, 1, 1, 3, 1, 'L2'), (4, 2, 1, 1, 4, 2, 'L1')")
+
+        Dim lotes As DataTable = New ClsFuncionesTK().ExistenciasLote(1, "1=1", 0, 0, "")
+
+        Dim unidades = lotes.Rows.Cast(Of DataRow).ToDictionary(Function(r) Trim(CStr(r("CTEXTOEX02"))), Function(r) CDbl(r("CUNIDADES")))
+        Assert.Equal(2, unidades.Count)
+        Assert.Equal(11.0, unidades("L1"))
+        Assert.Equal(3.0, unidades("L2"))
+    End Sub
+End Class
