@@ -60,20 +60,23 @@ Partial Public Class FrmRptDsj03
 
     End Sub
     ''' <summary>
-    ''' The report that tsbAceptarMovEnl starts on its own thread: the headers of dgvReporte, then,
-    ''' for each operator of the chosen range, one sheet row per coupon of the chosen dates
-    ''' (cupImp), in a new Excel book that is shown at the end.
+    ''' The report that tsbAceptarMovEnl starts on its own thread: the day columns of dgvReporte named
+    ''' from the start date (ponerEncabezado), then one row for each operator and activity of the chosen
+    ''' ranges with coupons of production orders in the chosen dates: its tickets, its SAM, the minutes
+    ''' earned each day and their total (ponerCantidad), the pieces, the value per piece and per minute
+    ''' and the amount. The rows go to the grid and to a new Excel book that is shown at the end.
     ''' </summary>
     Private Sub thrReporte()
         Try
-            Dim dtOper As DataTable = devuelveDts("codoper,nomoper,idoperario", "tbloperarios", "where idoperario between " & iIdOper1 & " and " & iIdOper2 & " group by codoper,nomoper,idoperario order by idoperario").Tables(sTabla)
+            sDia = {"MARTES", "MIERCOLES", "JUEVES", "VIERNES", "SABADO", "DOMINGO", "LUNES"}
+            Invoke(New MethodInvoker(AddressOf ponerEncabezado))
+            Invoke(New MethodInvoker(AddressOf dgvReporte.Rows.Clear))
+            Dim dtAct As DataTable = devuelveDts("O.idoperario,O.codoper,O.nomoper,ACT.idactivid,ACT.codactiv,ACT.nomactiv,count(CU.Id) tickets,max(CA.minu_act) SAM,sum(CU.Num_piezas) piezas,max(CA.cost_act) VPP", "tbloperarios O inner join tblcapturaoper CA on O.idoperario=CA.idoperador inner join tblCupones CU on CA.cupones=CU.Id inner join tblActividades ACT on CU.Id_act=ACT.idactivid inner join planea_produccion PP on CU.Id_docto=PP.ident inner join transacciodocto TD on PP.orden=TD.folio", "where O.idoperario between " & iIdOper1 & " and " & iIdOper2 & " and CU.Id_proceso between " & iIdProc1 & " and " & iIdProc2 & " and CA.fechatra between '" & dtpFechaI.Value.ToString("yyyy/MM/dd") & "' and '" & dtpFechaF.Value.ToString("yyyy/MM/dd") & "' and TD.MUESTRA=0 and TD.concep='OP' group by O.idoperario,O.codoper,O.nomoper,ACT.idactivid,ACT.codactiv,ACT.nomactiv order by O.idoperario,ACT.codactiv").Tables(sTabla)
             Dim objAplicEx As Excel.Application = New Excel.ApplicationClass
             Dim objLibroEx As Excel.Workbook = objAplicEx.Workbooks.Add
             Dim hojaExc As Excel.Worksheet = objLibroEx.Worksheets(1)
             Dim sFormato As String = "#,##0." & New String("0"c, Math.Max(iDecimalesUnidades, 1))
-            Dim rValores As DataGridViewRow = dgvReporte.RowTemplate.Clone()
-            rValores.CreateCells(dgvReporte)
-            ReDim sCol(41)
+            Dim rValores As DataGridViewRow = Nothing
             Dim iFila As Integer = 1
             Dim iCol As Integer = 1
             For Each oColumna As DataGridViewColumn In dgvReporte.Columns
@@ -82,9 +85,16 @@ Partial Public Class FrmRptDsj03
                     iCol += 1
                 End If
             Next
-            iFila += 1
-            For Each oOper As DataRow In dtOper.Rows
-                cupImp(CInt(oOper("idoperario")), dtpFechaI.Value, dtpFechaF.Value, oOper("codoper").ToString.Trim, oOper("nomoper").ToString.Trim, hojaExc, iFila, rValores, sFormato)
+            For Each oAct As DataRow In dtAct.Rows
+                iFila += 1
+                sCol = New String(dgvReporte.ColumnCount - 1) {}
+                sCol(0) = oAct("codoper").ToString.Trim : sCol(1) = oAct("nomoper").ToString.Trim : sCol(2) = oAct("codactiv").ToString.Trim : sCol(3) = oAct("nomactiv").ToString.Trim
+                sCol(4) = oAct("tickets").ToString : sCol(5) = FormatNumber(oAct("SAM"), iDecimalesUnidades) : sCol(13) = "0" : sCol(14) = FormatNumber(oAct("piezas"), iDecimalesUnidades)
+                sCol(15) = FormatNumber(oAct("VPP"), iDecimalesUnidades) : sCol(16) = FormatNumber(If(oAct("SAM") > 0, oAct("VPP") / oAct("SAM"), 0), iDecimalesUnidades) : sCol(18) = sCol(2)
+                ponerCantidad(iFila, oAct("idactivid"), dtpFechaI.Value, oAct("idoperario"), 0, dgvReporte)
+                sCol(17) = FormatNumber(CDbl(sCol(13)) * CDbl(sCol(16)), iDecimalesUnidades)
+                Invoke(New MethodInvoker(Sub() rValores = dgvReporte.Rows(dgvReporte.Rows.Add(sCol))))
+                enviaExcel(hojaExc, 1, iFila, rValores, sFormato)
             Next
             objAplicEx.Visible = True
         Catch ex As Exception

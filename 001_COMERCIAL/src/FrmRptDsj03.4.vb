@@ -5,20 +5,20 @@ Partial Public Class FrmRptDsj03
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Fills one grid row's day cells in sCol. Columns 7 through 40 are walked with the date moving
+    ''' Fills one grid row's day cells in sCol. The day columns 6 through 12 are walked with the date moving
     ''' ahead one day per column. Only a column whose header equals the weekday name of that date
     ''' gets a queried amount.
     ''' </summary>
     Private Sub ponerCantidad(ByVal iPos As Integer, ByVal idAct As Integer, ByVal dFecha As Date, ByVal iIdOper As Integer, ByVal iTipoMues As Byte, ByVal dgvRep2 As DataGridView)
-        Dim k As Integer = 7
+        Dim k As Integer = 6
         Dim cant1 As Double
         Dim iDia As Integer
-        Do While (k <= 40)
-            ' Weekday with Monday first gives 1..7. Folding 1 to 7 means sDia is only read at
-            ' indexes 0..5: Tuesday reads sDia(0) and Sunday reads sDia(5).
+        Do While (k <= 12)
+            ' Weekday with Monday first gives 1..7. Folding 1 to 8 means sDia is read at
+            ' indexes 0..6: Tuesday reads sDia(0), Sunday sDia(5) and Monday sDia(6).
             iDia = Weekday(dFecha, FirstDayOfWeek.Monday)
             If iDia = 1 Then
-                iDia = 7
+                iDia = 8
             End If
             If dgvRep2.Columns(k).HeaderText = sDia(iDia - 2) Then
                 ' The AdminPAQ source takes the date as a {^yyyy/MM/dd} literal, the other source
@@ -30,14 +30,15 @@ Partial Public Class FrmRptDsj03
                 Else
                     cant1 = devuelveValor("sum(CU.Num_piezas)+sum(CU.Min_CI)", "tblcapturaoper CA inner join tblCupones CU on CA.cupones=CU.Id inner join planea_produccion PP on CU.Id_docto=PP.ident inner join transacciodocto TD on PP.orden=TD.folio", "where CU.Id_act=" & idAct & " and fechatra='" & dFecha.ToString("yyyy/MM/dd") & "' and idoperador=" & iIdOper & " and TD.MUESTRA=" & iTipoMues & " and TD.concep='OP'", "I")
                 End If
-                ' When sCol(2) is positive, the day amount is multiplied by sCol(1) and formatted
-                ' with digit grouping. Otherwise it is taken as is, without grouping.
-                If CDbl(sCol(2)) > 0 Then
-                    sCol(k) = FormatNumber(cant1 * CDbl(sCol(1)), OdbConnection.iDecimalesUnidades, TriState.True, TriState.True, TriState.False)
+                ' When the row's SAM (sCol(5)) is positive, the day's pieces are multiplied by it
+                ' into minutes and formatted with digit grouping. Otherwise the amount is taken as
+                ' is, without grouping. The row's total (sCol(13)) adds up the days.
+                If CDbl(sCol(5)) > 0 Then
+                    sCol(k) = FormatNumber(cant1 * CDbl(sCol(5)), OdbConnection.iDecimalesUnidades, TriState.True, TriState.True, TriState.False)
                 Else
                     sCol(k) = FormatNumber(cant1 * 1, OdbConnection.iDecimalesUnidades, TriState.False, TriState.False, TriState.True)
                 End If
-                sCol(41) = FormatNumber(CDbl(sCol(40)) + CDbl(sCol(k)), OdbConnection.iDecimalesUnidades, TriState.True, TriState.False, TriState.True)
+                sCol(13) = FormatNumber(CDbl(sCol(13)) + CDbl(sCol(k)), OdbConnection.iDecimalesUnidades, TriState.True, TriState.False, TriState.True)
             Else
                 ' Cells already filled are kept. Only cells still empty become a formatted zero,
                 ' so an earlier pass over the same row is not overwritten.
@@ -79,7 +80,7 @@ Partial Public Class FrmRptDsj03
                 dFecha = DateAdd(DateInterval.Day, i, dtpFechaI.Value)
                 iDia = Weekday(dFecha, FirstDayOfWeek.Monday)
                 If iDia = 1 Then
-                    iDia = 7
+                    iDia = 8
                 End If
                 dgvReporte.Columns(i + 6).HeaderText = sDia(iDia - 2)
             Next i
