@@ -17,6 +17,38 @@ Partial Public Class FrmCos06
         dispose()
     End Sub
 
+    ''' <summary>
+    ''' Shows the expenses of the product that FrmCos01 simulates: one group for each active concept,
+    ''' the indirect ones (tipogasto 0) under "Gastos Indirectos" and the administrative ones (1)
+    ''' under "Gastos de Administración", each with its costs over the product's processes
+    ''' (llenarVariosGrid). Every group starts expanded at its designed size.
+    ''' </summary>
+    Private Sub FrmCos06_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        IClsConfiguraControl.InicializaForm(Me, "Gastos Indirectos")
+        lstGrpInd = crearLista(grbInd01, grbInd02, grbInd03, grbInd04, grbInd05, grbInd06, grbInd07, grbInd08, grbInd09, grbInd10)
+        lstlblInd = crearLista(lblInd01, lblInd02, lblInd03, lblInd04, lblInd05, lblInd06, lblInd07, lblInd08, lblInd09, lblInd10)
+        lstDgvInd = crearLista(DgvInd01, DgvInd02, DgvInd03, DgvInd04, DgvInd05, DgvInd06, DgvInd07, DgvInd08, DgvInd09, DgvInd10)
+        lstGrpAdm = crearLista(grbadm01, grbadm02, grbadm03, grbadm04, grbadm05, grbadm06, grbadm07, grbadm08, grbadm09, grbadm10)
+        lstLblAdm = crearLista(lblAdm01, lblAdm02, lblAdm03, lblAdm04, lblAdm05, lblAdm06, lblAdm07, lblAdm08, lblAdm09, lblAdm10)
+        lstDgvAdm = crearLista(dgvAdm01, dgvAdm02, dgvAdm03, dgvAdm04, dgvAdm05, dgvAdm06, dgvAdm07, dgvAdm08, dgvAdm09, dgvAdm10)
+        Dim cadena As String = FrmCos01.trataCad()
+        For tipo As Integer = 0 To 1
+            Dim lstGrp As List(Of GroupBox) = If(tipo = 0, lstGrpInd, lstGrpAdm)
+            Dim lstLbl As List(Of Label) = If(tipo = 0, lstlblInd, lstLblAdm)
+            Dim lstDgv As List(Of DataGridView) = If(tipo = 0, lstDgvInd, lstDgvAdm)
+            Dim dtConc As DataTable = ICLSdevuelveDts.DevuelveDTS("Codconcep,Nomconcep", "tblConcepGastosPrinovio", "WHERE estado=0 AND tipogasto=" & tipo, 0).Tables(0)
+            For i As Integer = 0 To Math.Min(dtConc.Rows.Count, lstGrp.Count) - 1
+                lstGrp(i).Visible = True
+                lstLbl(i).Text = dtConc(i)(0).ToString.Trim & " --> " & dtConc(i)(1).ToString.Trim
+                llenarVariosGrid(dtConc(i)(0).ToString.Trim, i, lstDgv, cadena)
+            Next
+        Next
+        For Each grupo As GroupBox In lstGrpInd.Concat(lstGrpAdm)
+            expanded.Add(True)
+            grSize.Add(grupo.Size)
+        Next
+    End Sub
+
     Private Sub llenarVariosGrid(ByRef concepto As String, ByRef pos As Integer, ByRef lstDgv As List(Of DataGridView), ByRef cadena As String)
 
         Dim dt As DataTable = ICLSdevuelveDts.DevuelveDTS(
@@ -25,13 +57,13 @@ Partial Public Class FrmCos06
     "INNER JOIN procesos ON procesos.id_pross =tbldetalleCostostk.idproceso INNER JOIN tblConcepGastosPrinovio " +
         "ON tbldetalleCostostk.idconcepto = tblConcepGastosPrinovio.idconcepto",
     "WHERE (" & cadena & ") AND tblcostosgraltk.estado=0 AND tblConcepGastosPrinovio.Codconcep ='" & concepto & "'", 0).Tables(0)
-        Dim posi As Integer = 2
+        Dim posi As Integer = 0
         Dim hr As Double, dif As Double
-        For is1 = 0 To FrmCos01._listaProc1.Count - 2
+        For is1 = 0 To FrmCos01._listaProc1.Count - 1
 
             Dim cantidadHr As Double = 0
             For I = 0 To dt.Rows.Count - 1
-                If dt(I)(1).ToString.Trim = FrmCos01._listaProc1(is1).DcveProceso Then
+                If dt(I)(2).ToString.Trim = FrmCos01._listaProc1(is1).DcveProceso Then
                     cantidadHr = FrmCos01._listaProc1(is1).Dprod_hr()
                     If cantidadHr > 0 Then
                         lstDgv.Item(pos).Rows.Add()
@@ -46,7 +78,7 @@ Partial Public Class FrmCos06
                             lstDgv.Item(pos).Item(1, posi).Value = dt(I)(2).ToString.Trim
                         End If
                         lstDgv.Item(pos).Item(3, posi).Value = FormatNumber((FrmCos01.txtCantidad.Text * 1) / cantidadHr, CInt(FrmCos01.txtDecimal.Text), TriState.False, TriState.UseDefault, TriState.UseDefault)
-                        lstDgv.Item(pos).Item(4, posi).Value = FormatNumber(lstDgv.Item(pos).Item(2, posi).Value * lstDgv.Item(pos).Item(3, posi).Value * dt(I)(9), CInt(FrmCos01.txtDecimal.Text), TriState.False, , TriState.True)
+                        lstDgv.Item(pos).Item(4, posi).Value = FormatNumber(lstDgv.Item(pos).Item(2, posi).Value * lstDgv.Item(pos).Item(3, posi).Value, CInt(FrmCos01.txtDecimal.Text), TriState.False, , TriState.True)
                         posi += 1
                         Exit For
                     End If
@@ -70,7 +102,7 @@ Partial Public Class FrmCos06
             If expanderPanel Is Nothing Then Return
             expanderGroup = TryCast(expanderPanel.Parent, GroupBox)
             If expanderGroup Is Nothing Then Return
-            Dim index As Integer = CInt(Microsoft.VisualBasic.Right(pic.Name, 1)) - 1
+            Dim index As Integer = CInt(Mid(pic.Name, 4)) - 1
             Dim isExpanded As Boolean = expanded(index)
             Dim expandedSize As Size = grSize(index)
             isExpanded = (isExpanded = False)

@@ -55,4 +55,74 @@ Public Class PieceworkPayrollTests
         ' The hidden value per piece stays out of the book.
         Assert.Equal("OP1|Ana|COS|Costura|2|2.00|20.00|0.00|10.00|0.00|0.00|0.00|0.00|30.00|15.00|1.50|45.00", renglones(1))
     End Sub
+    <Fact>
+    Public Sub GastosDelSimuladorPorConcepto()
+        Empresa("Pn", "tblconceptostk", "procesos", "planea_produccion", "tblcostosgraltk", "tbldetallecostostk", "tblcostunidmtks", "moldes", "moldes_maquina", "grupos", "tblturnos", "tblcostosetks", "tblsegcostoetks", "unidad_conversion", "tblaccesostks")
+        Ejecuta("CREATE TABLE tblConcepGastosPrinovio (idconcepto int IDENTITY(1,1) NOT NULL, Codconcep varchar(255) NULL, Nomconcep varchar(255) NULL, tipogasto int NULL, estado int NULL)")
+        Ejecuta("CREATE TABLE estruc_producto (padre varchar(255), codigo varchar(255), producto varchar(255), idprodu01 int, id_molde int, nombre varchar(255), lineas int, rh float, comp_mt varchar(255), unidad float, cantidad float, proceso varchar(255), n_optimo float, peso_u float, peso_c float, rango float, RetirarMP float, formula varchar(255), clasifi_presi bit)")
+        Ejecuta("INSERT INTO tblconceptostk (clave, descrip, ident, ctipodoc) VALUES ('K', 'Empresa', 3, 1000)")
+        Ejecuta("INSERT INTO procesos (clave, nombre, merma) VALUES ('INY', 'Inyección', 0)")
+        Ejecuta("INSERT INTO admUnidadesMedidaPeso (CIDUNIDAD, CNOMBREUNIDAD, CDESPLIEGUE) VALUES (1, 'Pieza', 'pz')")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CIDUNIDADBASE, CCOSTOESTANDAR) VALUES (1, 'TAPA', 'Tapa 38 mm', 1, 1, 0), (2, 'RESINA', 'Resina PP', 1, 1, 4)")
+        Ejecuta("INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, id_molde, lineas, rh, proceso, comp_mt, cantidad, n_optimo, unidad, peso_u, peso_c, rango, RetirarMP, clasifi_presi) VALUES ('0', '1', '11', 1, 0, 1, 0, 'INY', '1', 1, 1, 1, 0, 0, 0, 0, 0), ('1', '2', '11', 2, 1, 1, 0, 'INY', '3', 2.5, 1, 1, 0, 0, 0, 0, 1)")
+        ' The resin's mould makes 25 an hour.
+        Ejecuta("INSERT INTO moldes (Codigo_M, nombre, proceso) VALUES ('M1', 'Molde', 'INY')")
+        Ejecuta("INSERT INTO moldes_maquina (idprodu01, cve_molde, nivel_maq, p_hora) VALUES (2, '1', 1, 25)")
+        ' A monthly rent of 19200 (192 hours) of the indirect concept LUZ, half of it (50 of a factor of 100) on injection.
+        Ejecuta("INSERT INTO tblConcepGastosPrinovio (Codconcep, Nomconcep, tipogasto, estado) VALUES ('LUZ', 'Energía', 0, 0), ('ADM', 'Administración', 1, 0)")
+        Ejecuta("INSERT INTO tblcostunidmtks (codi, nombre, cantidadhr) VALUES ('U004', 'Mensual', 192)")
+        Ejecuta("INSERT INTO tblcostosgraltk (Codcosto, Nomcosto, Montocosto, Tipo, Estado, idunidad) VALUES ('REN', 'Renta', 19200, 'M', 0, 1)")
+        Ejecuta("INSERT INTO tbldetallecostostk (idcosto, porcentaje, idproceso, idconcepto, Cantidad, Factor) VALUES (1, 0, 1, 1, 50, 100)")
+        Dim abierto = False
+        Dim grupos As New List(Of String)
+        Dim filas As New List(Of String)
+        Dim plegados As New List(Of Boolean)
+        Dim mensajes = Menu("M44001_Click_1", "FrmCos01",
+            Function(f)
+                Escribe(f, "txtCodigoP", "TAPA")
+                Busca(f, "txtCodigoP").Focus()
+                Return True
+            End Function,
+            Function(f)
+                Busca(f, "txtCantidad").Focus()
+                Return True
+            End Function,
+            Function(f)
+                Escribe(f, "txtCantidad", "100")
+                Clic(f, "TsbCalcular")
+                Return True
+            End Function,
+            Function(f)
+                ' Gastos opens FrmCos06 modally: the ticks inside it come back here and read it.
+                If Not abierto Then
+                    abierto = True
+                    Clic(f, "TsbGastos")
+                    Return True
+                End If
+                Dim gastos = Abierta("FrmCos06")
+                If gastos Is Nothing Then Return False
+                For Each grupo In Todos(Of GroupBox)(gastos).Where(Function(g) g.Visible)
+                    grupos.Add(grupo.Name & ":" & Todos(Of Label)(grupo).First(Function(l) l.Name.StartsWith("lbl")).Text)
+                    Dim grid = Todos(Of DataGridView)(grupo).First()
+                    For i = 0 To grid.RowCount - 1
+                        filas.Add(String.Join("|", Enumerable.Range(0, 5).Select(Function(c) Celda(grid, i, c))))
+                    Next
+                Next
+                ' Each expander folds its own group: the administrative one first, then the first indirect one.
+                For Each nombre In {"Pic11", "pic1"}
+                    Dim grupo = Busca(gastos, nombre).Parent.Parent
+                    Dim alto = grupo.Height
+                    Llama(gastos, "pic1_Click", Busca(gastos, nombre), EventArgs.Empty)
+                    plegados.Add(grupo.Height < alto)
+                Next
+                gastos.Close()
+                Return False
+            End Function)
+
+        Assert.Empty(mensajes)
+        Assert.Equal({"grbadm01:ADM --> Administración", "grbInd01:LUZ --> Energía"}, grupos)
+        Assert.Equal({True, True}, plegados)
+        ' 0.5 an hour (19200 / 100 * 50 / 100 over 192 hours) for the 4 hours that 100 take at 25 an hour.
+        Assert.Equal({"REN|INY <<Inyección>>|0.50|4.00|2.00"}, filas)
+    End Sub
 End Class
