@@ -7,12 +7,8 @@ Imports System.Reflection
 ''' </summary>
 Public Class GeneralUtilitiesTests
 
-    ' Opens the search with the button and picks the code; under Mono the search's grid shows its
-    ' rows blank the first time it is opened, so that first search is left with Esc.
+    ' Opens the search with the button and picks the code.
     Private Shared Sub Elige(ByVal f As Form, ByVal boton As String, ByVal codigo As String)
-        Using EligeEnBusqueda(Nothing)
-            Control(Of Button)(f, boton).PerformClick()
-        End Using
         Using EligeEnBusqueda(codigo)
             Control(Of Button)(f, boton).PerformClick()
         End Using
@@ -184,9 +180,6 @@ Public Class GeneralUtilitiesTests
         Elige(f, "btnProducto", "P10")
         Assert.Equal("M5", Control(Of TextBox)(f, "txtCodOpe").Text)
         Dim actividad As TextBox = Control(Of TextBox)(f, "txtCodOpe")
-        Using EligeEnBusqueda(Nothing)
-            Llama(f, "txtCodAct_KeyUp", actividad, New KeyEventArgs(Keys.F1))
-        End Using
         Using EligeEnBusqueda("A3")
             Llama(f, "txtCodAct_KeyUp", actividad, New KeyEventArgs(Keys.F1))
         End Using

@@ -67,11 +67,6 @@ Public Class SalesJobsTests
         Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CTIPOPRODUCTO, CPRECIO1, CIMPORTEEXTRA1) VALUES (1, 'P01', 'Producto 1', 1, 1, 50, 12)")
         Dim f As New FrmVts05()
         f.Show()
-        ' Under Mono the search's grid shows its rows blank the first time it is opened: that first
-        ' search is left with Esc.
-        Using reloj As Timer = EligeEnBusqueda(Nothing)
-            Control(Of Button)(f, "cmdF3Productos").PerformClick()
-        End Using
         Using reloj As Timer = EligeEnBusqueda("P01")
             Control(Of Button)(f, "cmdF3Productos").PerformClick()
         End Using

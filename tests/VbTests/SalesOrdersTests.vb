@@ -222,9 +222,6 @@ Public Class SalesOrdersTests
         Ejecuta("INSERT INTO lista_v2 (CIDCLIEN01, CIDPRODU01, descuento, TIPOCAMBIO, FECHA_MOD, CLIENTEPRO) VALUES (1, 1, 80, 1, '20261201', 'CP-1')")
         Dim f As New FrmVts05()
         f.Show()
-        Using reloj As Timer = EligeEnBusqueda(Nothing)
-            Control(Of Button)(f, "cmdF3Clientes").PerformClick()
-        End Using
         Using reloj As Timer = EligeEnBusqueda("C001")
             Control(Of Button)(f, "cmdF3Clientes").PerformClick()
         End Using
