@@ -1,7 +1,7 @@
 Namespace COMERCIAL
 ''' <summary>
 ''' Runs the SQL of the forms written for the menus that had no screen (FRMGEN14, FrmGen11,
-''' FrmEti01) with its values as parameters, on the company connection that
+''' FrmEti01, FrmIng03, FrmIng10, FrmRpOp01, FrmRpEst01, FrmRptPnl01) with its values as parameters, on the company connection that
 ''' OdbConnection.CreaConnection opened. The SQL marks each value with ?: OLE DB (AdminPAQ) takes
 ''' them in order, SQL Server gets them renamed @p0, @p1 ...
 ''' </summary>

@@ -1,7 +1,3 @@
-Imports System.Data.OleDb
-Imports System.Data.SqlClient
-Imports System.Text.RegularExpressions
-
 Namespace COMERCIAL
 ''' <summary>
 ''' Catalog of operations (menu Ingeniería › Operaciones): the moldes table, each operation with its
@@ -77,16 +73,16 @@ Public Class FrmIng03
             End If
             Dim proceso As String = cboProceso.SelectedValue.ToString.Trim
             If idMolde = 0 Then
-                If CInt(Valor("SELECT COUNT(*) FROM moldes WHERE cve_molde=@p0", txtClave.Text.Trim)) > 0 Then
+                If CInt(Consulta("SELECT COUNT(*) FROM moldes WHERE cve_molde=?", txtClave.Text.Trim).Rows(0)(0)) > 0 Then
                     ICLSLlenaControl.Mensaje(LblInfo, PictureBox2, "La clave de la operación ya existe", 1)
                     Exit Sub
                 End If
                 ' The code doubles as codigo_m, the code shown in structures; state, ownership and
                 ' integrator flag take the values FrmIng11 gives a new operation.
-                Ejecuta("INSERT INTO moldes(Cve_molde,nombre,n_cav,Tcambiom,codigo_m,estado,proceso,observacio,propiedad,integrador) VALUES (@p0,@p1,@p2,@p3,@p0,1,@p4,@p5,1,0)",
-                        txtClave.Text.Trim, txtNombre.Text.Trim, CInt(txtCavidades.Text), CInt(txtTCambio.Text), proceso, txtObserv.Text.Trim)
+                Ejecuta("INSERT INTO moldes(Cve_molde,nombre,n_cav,Tcambiom,codigo_m,estado,proceso,observacio,propiedad,integrador) VALUES (?,?,?,?,?,1,?,?,1,0)",
+                        txtClave.Text.Trim, txtNombre.Text.Trim, CInt(txtCavidades.Text), CInt(txtTCambio.Text), txtClave.Text.Trim, proceso, txtObserv.Text.Trim)
             Else
-                Ejecuta("UPDATE moldes SET nombre=@p0,n_cav=@p1,Tcambiom=@p2,proceso=@p3,observacio=@p4 WHERE id_molde=@p5",
+                Ejecuta("UPDATE moldes SET nombre=?,n_cav=?,Tcambiom=?,proceso=?,observacio=? WHERE id_molde=?",
                         txtNombre.Text.Trim, CInt(txtCavidades.Text), CInt(txtTCambio.Text), proceso, txtObserv.Text.Trim, idMolde)
             End If
             llenar()
@@ -106,13 +102,13 @@ Public Class FrmIng03
                 ICLSLlenaControl.Mensaje(LblInfo, PictureBox2, "Seleccione la operación a eliminar", 1)
                 Exit Sub
             End If
-            If CInt(Valor("SELECT COUNT(*) FROM estruc_producto WHERE id_molde=@p0", idMolde)) > 0 Or
-               CInt(Valor("SELECT COUNT(*) FROM moldes_maquina WHERE cve_molde=@p0", idMolde.ToString)) > 0 Then
+            If CInt(Consulta("SELECT COUNT(*) FROM estruc_producto WHERE id_molde=?", idMolde).Rows(0)(0)) > 0 Or
+               CInt(Consulta("SELECT COUNT(*) FROM moldes_maquina WHERE cve_molde=?", idMolde.ToString).Rows(0)(0)) > 0 Then
                 ICLSLlenaControl.Mensaje(LblInfo, PictureBox2, "La operación no se puede eliminar, ya que esta asignada a una estructura o a un centro de trabajo", 2)
                 Exit Sub
             End If
             If MsgBox("Deseas eliminar el registro seleccionado", vbYesNo) = vbYes Then
-                Ejecuta("DELETE FROM moldes WHERE id_molde=@p0", idMolde)
+                Ejecuta("DELETE FROM moldes WHERE id_molde=?", idMolde)
                 llenar()
                 limpiar()
             End If
@@ -124,46 +120,5 @@ Public Class FrmIng03
     Private Sub tstSalir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tstSalir.Click
         Me.Close()
     End Sub
-
-    ''' <summary>
-    ''' Runs a statement whose values come as @p0, @p1 ... on the company connection: named
-    ''' parameters for SQL Server, positional ones for the AdminPAQ tables.
-    ''' </summary>
-    Friend Shared Sub Ejecuta(ByVal sql As String, ByVal ParamArray valores() As Object)
-        Comando(sql, valores).ExecuteNonQuery()
-    End Sub
-
-    Friend Shared Function Valor(ByVal sql As String, ByVal ParamArray valores() As Object) As Object
-        Return Comando(sql, valores).ExecuteScalar()
-    End Function
-
-    Friend Shared Function Tabla(ByVal sql As String, ByVal ParamArray valores() As Object) As DataTable
-        Dim dt As New DataTable
-        Using rd As System.Data.Common.DbDataReader = Comando(sql, valores).ExecuteReader()
-            dt.Load(rd)
-        End Using
-        Return dt
-    End Function
-
-    Private Shared Function Comando(ByVal sql As String, ByVal valores() As Object) As System.Data.Common.DbCommand
-        Dim marcas As MatchCollection = Regex.Matches(sql, "@p(\d+)")
-        If OdbConnection.sTipoSistema = "AdminPAQ" Then
-            Dim cn As OleDbConnection = OdbConnection.getConnection
-            If cn.State = ConnectionState.Closed Then cn.Open()
-            Dim cmd As New OleDbCommand(Regex.Replace(sql, "@p\d+", "?"), cn)
-            For Each m As Match In marcas
-                cmd.Parameters.AddWithValue("?", valores(CInt(m.Groups(1).Value)))
-            Next
-            Return cmd
-        Else
-            Dim cn As SqlConnection = OdbConnection.getConnectionSQL
-            If cn.State = ConnectionState.Closed Then cn.Open()
-            Dim cmd As New SqlCommand(sql, cn)
-            For i As Integer = 0 To valores.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, valores(i))
-            Next
-            Return cmd
-        End If
-    End Function
 End Class
 End Namespace

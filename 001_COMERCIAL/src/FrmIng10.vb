@@ -85,7 +85,7 @@ Public Class FrmIng10
                 ICLSLlenaControl.Mensaje(LblInfo, PictureBox2, "Los días por semana van de 1 a 7 y los turnos por día son al menos 1", 1)
                 Exit Sub
             End If
-            If CInt(FrmIng03.Valor("SELECT COUNT(*) FROM tblturnos WHERE nombregrup=@p0 AND idturno<>@p1", txtNombreGrupo.Text.Trim, idTurno)) > 0 Then
+            If CInt(Consulta("SELECT COUNT(*) FROM tblturnos WHERE nombregrup=? AND idturno<>?", txtNombreGrupo.Text.Trim, idTurno).Rows(0)(0)) > 0 Then
                 ICLSLlenaControl.Mensaje(LblInfo, PictureBox2, "Ya existe una jornada con ese nombre", 1)
                 Exit Sub
             End If
@@ -96,14 +96,14 @@ Public Class FrmIng10
             For h As Integer = 1 To 24
                 valores.Add(If(lstHoras.GetItemChecked(h - 1), 1, 0))
                 campos &= ",Horat" & h
-                marcas &= ",@p" & (h + 5)
-                asignaciones &= ",Horat" & h & "=@p" & (h + 5)
+                marcas &= ",?"
+                asignaciones &= ",Horat" & h & "=?"
             Next
             If idTurno = 0 Then
-                FrmIng03.Ejecuta("INSERT INTO tblturnos (Nombregrup,Diacomplet,TurnoDiari,Horaini,Diaadi,TurnoAdi" & campos & ") VALUES (@p0,@p1,@p2,@p3,@p4,@p5" & marcas & ")", valores.ToArray)
+                Ejecuta("INSERT INTO tblturnos (Nombregrup,Diacomplet,TurnoDiari,Horaini,Diaadi,TurnoAdi" & campos & ") VALUES (?,?,?,?,?,?" & marcas & ")", valores.ToArray)
             Else
                 valores.Add(idTurno)
-                FrmIng03.Ejecuta("UPDATE tblturnos SET Nombregrup=@p0,Diacomplet=@p1,TurnoDiari=@p2,Horaini=@p3,Diaadi=@p4,TurnoAdi=@p5" & asignaciones & " WHERE idturno=@p30", valores.ToArray)
+                Ejecuta("UPDATE tblturnos SET Nombregrup=?,Diacomplet=?,TurnoDiari=?,Horaini=?,Diaadi=?,TurnoAdi=?" & asignaciones & " WHERE idturno=?", valores.ToArray)
             End If
             llenar()
             limpiar()
@@ -122,13 +122,13 @@ Public Class FrmIng10
                 ICLSLlenaControl.Mensaje(LblInfo, PictureBox2, "Seleccione la jornada a eliminar", 1)
                 Exit Sub
             End If
-            If CInt(FrmIng03.Valor("SELECT COUNT(*) FROM grupos WHERE idturno=@p0", idTurno)) > 0 Or
-               CInt(FrmIng03.Valor("SELECT COUNT(*) FROM planea_produccion WHERE idturno=@p0", idTurno)) > 0 Then
+            If CInt(Consulta("SELECT COUNT(*) FROM grupos WHERE idturno=?", idTurno).Rows(0)(0)) > 0 Or
+               CInt(Consulta("SELECT COUNT(*) FROM planea_produccion WHERE idturno=?", idTurno).Rows(0)(0)) > 0 Then
                 ICLSLlenaControl.Mensaje(LblInfo, PictureBox2, "La jornada no se puede eliminar, ya que esta asignada a un grupo o a una orden planeada", 2)
                 Exit Sub
             End If
             If MsgBox("Deseas eliminar el registro seleccionado", vbYesNo) = vbYes Then
-                FrmIng03.Ejecuta("DELETE FROM tblturnos WHERE idturno=@p0", idTurno)
+                Ejecuta("DELETE FROM tblturnos WHERE idturno=?", idTurno)
                 llenar()
                 limpiar()
             End If

@@ -38,9 +38,9 @@ Public Class FrmRpOp01
         Dim producto As String = If(OdbConnection.sTipoSistema = "AdminPAQ", "MGW10005 P ON P.CIDPRODU01=PP.idprodu01", "admProductos P ON P.CIDPRODUCTO=PP.idprodu01")
         Dim codigo As String = If(OdbConnection.sTipoSistema = "AdminPAQ", "P.CCODIGOP01 AS Codigo, P.CNOMBREP01 AS Producto", "P.CCODIGOPRODUCTO AS Codigo, P.CNOMBREPRODUCTO AS Producto")
         If lblTitulo.Text = "Orden de producción planeada" Then
-            Return FrmIng03.Tabla("SELECT PP.orden AS Orden, PP.folio AS Folio, PP.padre AS Padre, PP.codigo AS Renglon, " & codigo & ", PP.proceso AS Proceso, PP.totalprod AS Cantidad, PP.maquina AS Maquina, PP.molde AS Operacion, PP.finicial AS Inicio, PP.ffinal AS Fin FROM planea_produccion PP INNER JOIN " & producto & " WHERE PP.orden BETWEEN @p0 AND @p1 ORDER BY PP.orden, PP.folio, PP.codigo", CDec(txtDesde.Text), CDec(txtHasta.Text))
+            Return ConsultaParametros.Consulta("SELECT PP.orden AS Orden, PP.folio AS Folio, PP.padre AS Padre, PP.codigo AS Renglon, " & codigo & ", PP.proceso AS Proceso, PP.totalprod AS Cantidad, PP.maquina AS Maquina, PP.molde AS Operacion, PP.finicial AS Inicio, PP.ffinal AS Fin FROM planea_produccion PP INNER JOIN " & producto & " WHERE PP.orden BETWEEN ? AND ? ORDER BY PP.orden, PP.folio, PP.codigo", CDec(txtDesde.Text), CDec(txtHasta.Text))
         End If
-        Return FrmIng03.Tabla("SELECT PP.orden AS Orden, PP.folio AS Folio, " & codigo & ", PP.proceso AS Proceso, PP.cantidad AS Cantidad FROM planea_produccion PP INNER JOIN " & producto & " WHERE PP.padre='0' AND PP.orden BETWEEN @p0 AND @p1 ORDER BY PP.orden, PP.folio", CDec(txtDesde.Text), CDec(txtHasta.Text))
+        Return ConsultaParametros.Consulta("SELECT PP.orden AS Orden, PP.folio AS Folio, " & codigo & ", PP.proceso AS Proceso, PP.cantidad AS Cantidad FROM planea_produccion PP INNER JOIN " & producto & " WHERE PP.padre='0' AND PP.orden BETWEEN ? AND ? ORDER BY PP.orden, PP.folio", CDec(txtDesde.Text), CDec(txtHasta.Text))
     End Function
 
     Private Sub tstExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tstExcel.Click

@@ -37,7 +37,7 @@ Public Class FrmRptPnl01
         Dim producto As String = If(OdbConnection.sTipoSistema = "AdminPAQ", "MGW10005 P ON P.CIDPRODU01=PP.idprodu01", "admProductos P ON P.CIDPRODUCTO=PP.idprodu01")
         Dim codigo As String = If(OdbConnection.sTipoSistema = "AdminPAQ", "P.CCODIGOP01", "P.CCODIGOPRODUCTO")
         Dim nombre As String = If(OdbConnection.sTipoSistema = "AdminPAQ", "P.CNOMBREP01", "P.CNOMBREPRODUCTO")
-        Return FrmIng03.Tabla("SELECT " & codigo & " AS Codigo, " & nombre & " AS Componente, SUM(PP.totalprod) AS Requerido FROM planea_produccion PP INNER JOIN " & producto & " WHERE (PP.seccion=1 OR PP.seccion=2) AND PP.orden BETWEEN @p0 AND @p1 GROUP BY " & codigo & ", " & nombre & " ORDER BY " & codigo, CDec(txtDesde.Text), CDec(txtHasta.Text))
+        Return ConsultaParametros.Consulta("SELECT " & codigo & " AS Codigo, " & nombre & " AS Componente, SUM(PP.totalprod) AS Requerido FROM planea_produccion PP INNER JOIN " & producto & " WHERE (PP.seccion=1 OR PP.seccion=2) AND PP.orden BETWEEN ? AND ? GROUP BY " & codigo & ", " & nombre & " ORDER BY " & codigo, CDec(txtDesde.Text), CDec(txtHasta.Text))
     End Function
 
     Private Sub tstExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tstExcel.Click
