@@ -608,7 +608,7 @@ Public Class FrmIng05
                         ' same literal form the insert used for this database type.
                         Lensamble = IIf(row("l_ensamble") = "True", ".T.", ".F.")
                     Else
-                        Lensamble = IIf(row("l_ensamble") = "True", "1", "0")
+                        Lensamble = IIf(CBool(row("l_ensamble")), "1", "0")
                     End If
                     ICLSManttoTablas.operacion("UPDATE moldes_maquina SET nivel_maq = " & row("nivel_maq") & " WHERE idprodu01 = " & row("idprodu01") & " AND cve_molde = " & row("cve_molde") & " AND cve_maq = '" & Replace(Trim(row("cve_maq")), "'", "''") & "'" & " AND l_ensamble = " & Lensamble & " AND ftrabajo = 1")
                 Next
