@@ -158,7 +158,7 @@ Public Class FrmIng07
                     datCargados = 5
                     ' The row is matched on all three ids together, so other substitutions for the
                     ' same product or raw material stay in the table.
-                    ICLSManttoTablas.operacion("DELETE FROM cat_sustitutos WHERE cidprodu01=" & Trim(Me.dgvCSustituto.SelectedCells(2).Value) & " AND cidprodu02=" & Trim(Me.dgvCSustituto.SelectedCells(4).Value) & " AND cidprodu03=" & Trim(Me.dgvCSustituto.SelectedCells(6).Value))
+                    ICLSManttoTablas.operacion("DELETE FROM cat_sustitutos WHERE cidprodu01=" & Trim(Me.dgvCSustituto.CurrentRow.Cells("cidprodu01").Value) & " AND cidprodu02=" & Trim(Me.dgvCSustituto.CurrentRow.Cells("cidprodu02").Value) & " AND cidprodu03=" & Trim(Me.dgvCSustituto.CurrentRow.Cells("cidprodu03").Value))
                     Me.txtConProducto.SelectAll()
                     ICLSLlenaControl.Mensaje(Me.lblMensajes, Me.picMensajes, "Proceso terminado... Puede continuar", 1)
                     ' The row is dropped from the grid only after the DELETE has run; the list is
