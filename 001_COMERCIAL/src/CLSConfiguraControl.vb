@@ -7,6 +7,12 @@ Public Class CLSConfiguraControl
         Dim ptsOrigen As Point
         Dim ptsTextBox As Point
         ptsTextBox = txtbusca.PointToScreen(ptsOrigen)
+        If miDT IsNot Nothing Then
+            FrmGen002_Busquedas.cargaMiDT = 1
+            FrmGen002_Busquedas.dt = miDT
+        Else
+            FrmGen002_Busquedas.cargaMiDT = 0
+        End If
         Dim ptsForm As Point
         ptsForm = FrmGen002_Busquedas.PointToClient(ptsTextBox)
         If pos = 0 Then
@@ -27,12 +33,6 @@ Public Class CLSConfiguraControl
                 .SetBounds(ptsTextBox.X, ptsTextBox.Y + txtbusca.Height - 80, 650, 500)
                 .BringToFront()
             End With
-        End If
-        If cargaMiDT = 1 Then
-            FrmGen002_Busquedas.cargaMiDT = 1
-            FrmGen002_Busquedas.dt = miDT
-        Else
-            FrmGen002_Busquedas.cargaMiDT = 0
         End If
         FrmGen002_Busquedas.ShowDialog()
     End Sub
