@@ -103,24 +103,24 @@ Partial Public Class FrmIng22
                     dtoptemp = iClsDevuelveDts.DevuelveDTS("distinct IIF (pp.seriedoc='', RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc)), RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc))+'_'+RTRIM(LTRIM(pp.seriedoc))) as Codigo," & _
                                              " pp.cnombrep01 as Descripcion, pp.ident as Identificador",
                                                  "planea_produccion pp inner join seguimiento s on pp.orden = s.cfolio and pp.SERIEDOC = s.SERIE INNER JOIN tblconceptostk ON s.estado = tblconceptostk.ident",
-                                                 "WHERE pp.seccion=1 AND pp.padre='0' AND s.estado >= 22 and pp.cancel_vir = 0 and pp.bcierrecos = 0 order by pp.ident", 1).Tables("datos")
+                                                 "WHERE pp.seccion=1 AND pp.padre='0' AND s.estado >= 22 and pp.cancel_vir = 0 and pp.bcierrecos = 0 order by pp.ident", 1).Tables(0)
                 Else
                     dtoptemp = iClsDevuelveDts.DevuelveDTS("distinct CASE WHEN (pp.seriedoc='' or pp.seriedoc=NULL) THEN RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc)) ELSE RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc))+'_'+RTRIM(LTRIM(pp.seriedoc)) END as Codigo," & _
                                              " pp.cnombrep01 as Descripcion, pp.ident as Identificador",
                                                  "planea_produccion pp inner join seguimiento s on pp.orden = s.cfolio and pp.SERIEDOC = s.SERIE INNER JOIN tblconceptostk ON s.estado = tblconceptostk.ident",
-                                                 "WHERE pp.seccion=1 AND pp.padre='0' AND s.estado >= 22 and pp.cancel_vir = 0 and pp.bcierrecos = 0 order by pp.ident", 2).Tables("datos")
+                                                 "WHERE pp.seccion=1 AND pp.padre='0' AND s.estado >= 22 and pp.cancel_vir = 0 and pp.bcierrecos = 0 order by pp.ident", 2).Tables(0)
                 End If
             ElseIf lblIdTipoCupon.Text = "2" Or lblIdTipoCupon.Text = "3" Then
                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
                     dtoptemp = iClsDevuelveDts.DevuelveDTS("distinct IIF (pp.seriedoc='', RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc)), RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc))+'_'+RTRIM(LTRIM(pp.seriedoc))) as Codigo," & _
                                              " pp.cnombrep01 as Descripcion, pp.ident as Identificador",
                                                  "planea_produccion pp inner join seguimiento s on pp.orden = s.cfolio and pp.SERIEDOC = s.SERIE INNER JOIN tblconceptostk ON s.estado = tblconceptostk.ident INNER jOIN tblCupones c on pp.ident = c.Id_docto",
-                                                 "WHERE pp.seccion=1 AND pp.padre='0' AND s.estado >= 22 and pp.cancel_vir = 0 and pp.bcierrecos = 0 and c.Estatus <> 0 order by pp.ident", 3).Tables("datos")
+                                                 "WHERE pp.seccion=1 AND pp.padre='0' AND s.estado >= 22 and pp.cancel_vir = 0 and pp.bcierrecos = 0 and c.Estatus <> 0 order by pp.ident", 3).Tables(0)
                 Else
                     dtoptemp = iClsDevuelveDts.DevuelveDTS("distinct CASE WHEN (pp.seriedoc='' or pp.seriedoc=NULL) THEN RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc)) ELSE RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc))+'_'+RTRIM(LTRIM(pp.seriedoc)) END as Codigo," & _
                                              " pp.cnombrep01 as Descripcion, pp.ident as Identificador",
                                                  "planea_produccion pp inner join seguimiento s on pp.orden = s.cfolio and pp.SERIEDOC = s.SERIE INNER JOIN tblconceptostk ON s.estado = tblconceptostk.ident INNER jOIN tblCupones c on pp.ident = c.Id_docto",
-                                                 "WHERE pp.seccion=1 AND pp.padre='0' AND s.estado >= 22 and pp.cancel_vir = 0 and pp.bcierrecos = 0 and c.Estatus <> 0 order by pp.ident", 4).Tables("datos")
+                                                 "WHERE pp.seccion=1 AND pp.padre='0' AND s.estado >= 22 and pp.cancel_vir = 0 and pp.bcierrecos = 0 and c.Estatus <> 0 order by pp.ident", 4).Tables(0)
                 End If
             End If
 
@@ -140,15 +140,15 @@ Partial Public Class FrmIng22
                     ' example, producir 0 and cantidad 120 give 120.
                     dtoptctemp = iClsDevuelveDts.DevuelveDTS("ap.CIDPRODU01, ap.CCODIGOP01, ap.CNOMBREP01, IIF(pp.producir = 0, pp.cantidad, pp.producir) as producir",
                                                  "planea_produccion pp inner join MGW10005 ap on pp.idprodu01 = ap.CIDPRODU01",
-                                                 "where ident =" & identificador, 4).Tables("datos")
+                                                 "where ident =" & identificador, 4).Tables(0)
                 ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
                     dtoptctemp = iClsDevuelveDts.DevuelveDTS("ap.CIDPRODUCTO, ap.CCODIGOPRODUCTO, ap.CNOMBREPRODUCTO, case when pp.producir = 0 then pp.cantidad else pp.producir end as producir",
                                              "planea_produccion pp inner join admProductos ap on pp.idprodu01 = ap.CIDPRODUCTO",
-                                             "where ident =" & identificador, 7).Tables("datos")
+                                             "where ident =" & identificador, 7).Tables(0)
                 Else
                     dtoptctemp = iClsDevuelveDts.DevuelveDTS("",
                                              "",
-                                             "", 20).Tables("datos")
+                                             "", 20).Tables(0)
                 End If
                 ' When the order has no matching product row, the product boxes keep their
                 ' previous values.

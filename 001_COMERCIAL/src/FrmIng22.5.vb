@@ -203,7 +203,7 @@ Partial Public Class FrmIng22
     ''' </summary>
     Private Sub limpiar()
         TxtPzaxBulto.Text = ""
-        TxtPzaxBulto.Enabled = False
+        TxtPzaxBulto.Enabled = True
         txtTotalBultos.Text = ""
         TxtPzaxBulto.Focus()
     End Sub
@@ -242,7 +242,7 @@ Partial Public Class FrmIng22
                         ' row two above has the same barcode as this one.
                         If cont_re > 0 Then
                             'Si es un cupon con código de barras y es cupón final de quality check deja modificar el campo num piezas si es el cupón final del check quality
-                            Dim resultado As Boolean = (DgvCupones.Item("num_piezas", cont_re - 1).ReadOnly = True) And (DgvCupones.Item("cod_barra", cont_re - 2).Value = reg.Cells("cod_barra").Value)
+                            Dim resultado As Boolean = (DgvCupones.Item("num_piezas", cont_re - 1).ReadOnly = True) AndAlso (DgvCupones.Item("cod_barra", cont_re - 2).Value = reg.Cells("cod_barra").Value)
                             If resultado Then
                                 'Si lee el cupón del quality check
                                 reg.Cells("num_piezas").ReadOnly = False
@@ -381,9 +381,9 @@ Partial Public Class FrmIng22
         cbTipoCupon.Items.Clear()
         ' Tipo is the same value that tblCupones.Tipo_cupon is joined on in llenar_grid, so the
         ' selected value lines up with the coupon queries.
-        cbTipoCupon.DataSource = iClsDevuelveDts.DevuelveDTS("distinct Tipo, Descrip", "tblEtiqueta", "Where 1=1 order by Tipo", 30).Tables(0)
         cbTipoCupon.ValueMember = "Tipo"
         cbTipoCupon.DisplayMember = "Descrip"
+        cbTipoCupon.DataSource = iClsDevuelveDts.DevuelveDTS("distinct Tipo, Descrip", "tblEtiqueta", "Where 1=1 order by Tipo", 30).Tables(0)
     End Sub
 End Class
 End Namespace
