@@ -461,7 +461,7 @@ Public Class FrmIng05
                     ' The duplicate test covers product, operation id and trimmed work-centre code
                     ' in any work mode. A centre already linked in batch mode cannot be added
                     ' again by cycles.
-                    If ICLSDevuelveDts.DevuelveBand("idprodu01", "moldes_maquina", "WHERE idprodu01 = " & IDpro & " AND cve_molde = " & IDmol & " AND cve_maq = '" & Replace(Trim(txtCMaquina.Text), "'", "''") & "'") = True Then
+                    If ICLSDevuelveDts.DevuelveBand("idprodu01", "moldes_maquina", "WHERE idprodu01 = " & IDpro & " AND cve_molde = " & IDmol & " AND cve_maq = '" & Replace(Trim(txtCMaquina.Text), "'", "''") & "'") = 1 Then
                         ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "El producto ya existe con esta operación " & Chr(13) & "y centro de trabajo", 3)
                         txtCProducto.SelectAll()
                         txtCProducto.Focus()
@@ -500,7 +500,7 @@ Public Class FrmIng05
                         Exit Sub
                     Else
                         IDmol = ICLSDevuelveDts.DevuelveValor("id_molde", "moldes", "WHERE codigo_m = '" & Replace(Trim(txtCMolde.Text), "'", "''") & "'", "S")
-                        If ICLSDevuelveDts.DevuelveBand("idprodu01", "moldes_maquina", "WHERE idprodu01 = " & IDpro & " AND cve_molde = " & IDmol & " AND cve_maq = '" & Replace(Trim(txtCMaquina.Text), "'", "''") & "'") = True Then
+                        If ICLSDevuelveDts.DevuelveBand("idprodu01", "moldes_maquina", "WHERE idprodu01 = " & IDpro & " AND cve_molde = " & IDmol & " AND cve_maq = '" & Replace(Trim(txtCMaquina.Text), "'", "''") & "'") = 1 Then
                             ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "El producto ya existe con esta operación " & Chr(13) & "en tiempo bach", 3)
                             txtCProducto.SelectAll()
                             txtCProducto.Focus()
@@ -530,7 +530,7 @@ Public Class FrmIng05
             End If
             If rdoTiempoUser.Checked = True Then
                 IDmol = ICLSDevuelveDts.DevuelveValor("id_molde", "moldes", "WHERE codigo_m = '" & Replace(Trim(txtCMolde.Text), "'", "''") & "'", "S")
-                If ICLSDevuelveDts.DevuelveBand("idprodu01", "moldes_maquina", "WHERE idprodu01 = " & IDpro & " AND cve_molde = " & IDmol & " AND cve_maq = '" & Replace(Trim(txtCMaquina.Text), "'", "''") & "'") = True Then
+                If ICLSDevuelveDts.DevuelveBand("idprodu01", "moldes_maquina", "WHERE idprodu01 = " & IDpro & " AND cve_molde = " & IDmol & " AND cve_maq = '" & Replace(Trim(txtCMaquina.Text), "'", "''") & "'") = 1 Then
                     ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "El producto ya existe con esta operación en  " & Chr(13) & "Tiempo definido por el usuario", 3)
                     txtCProducto.SelectAll()
                     txtCProducto.Focus()
