@@ -1,0 +1,216 @@
+Imports System.Reflection
+
+''' <summary>
+''' The engineering catalogues of 001 that the menu opens and no other test class covers: cycles
+''' (FrmIng05), substitute raw material with its query (FrmIng06, FrmIng07), label ranges (FrmIng21)
+''' and piecework coupons (FrmIng22), each opened as the program opens it, on a company database of
+''' the SQL Server stand-in (Prueba). Runs under Xvfb.
+''' </summary>
+Public Class EngineeringCatalogsTests
+
+    ' The user leaves the box (a lookup runs on its LostFocus).
+    Private Shared Sub Sale(ByVal caja As Control)
+        GetType(Control).GetMethod("OnLostFocus", Privado).Invoke(caja, {EventArgs.Empty})
+    End Sub
+
+    ' Picks the row of the given code in the F3 search (FrmGen002_Busquedas, shown modally by the
+    ' form), as Enter does; a search that never lists it (or Nothing) is closed, as Esc does.
+    Private Shared Function EligeEnBusqueda(ByVal codigo As String) As Timer
+        Dim reloj As New Timer With {.Interval = 100}
+        Dim limite As Date = Now.AddSeconds(10)
+        AddHandler reloj.Tick,
+            Sub()
+                Dim busqueda As Form = Abierta("FrmGen002_Busquedas")
+                If busqueda Is Nothing Then Return
+                Dim lista As DataGridView = Busca(Of DataGridView)(busqueda, "ContieneDat")
+                Dim hallada As DataGridViewRow = lista.Rows.Cast(Of DataGridViewRow).FirstOrDefault(Function(fila) codigo IsNot Nothing AndAlso Trim(CStr(fila.Cells(0).Value)) = codigo)
+                If hallada Is Nothing Then
+                    If Now > limite OrElse (codigo Is Nothing AndAlso Now > limite.AddSeconds(-9)) Then reloj.Stop() : busqueda.Close()
+                    Return
+                End If
+                reloj.Stop()
+                lista.CurrentCell = hallada.Cells(0)
+                Llama(busqueda, "SeleccionaRegistro")
+            End Sub
+        reloj.Start()
+        Return reloj
+    End Function
+
+    ' The order 15A (ident 5) of 100 caps, released (state 22), as the F3 lists of orders find it.
+    Private Shared Sub OrdenLiberada()
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CTIPOPRODUCTO) VALUES (1, 'TAPA', 'Tapa 38 mm', 1, 1)",
+                "INSERT INTO planea_produccion (ident, orden, folio, tipodoc, seriedoc, padre, codigo, seccion, idprodu01, CANTIDAD, producir, Cnombrep01, cancel_vir, bcierrecos) VALUES (5, 15, 'A', 'OP', '', '0', '1', 1, 1, 100, 0, 'Tapa 38 mm', 0, 0)",
+                "INSERT INTO seguimiento (ESTADO, cfolio, serie) VALUES (22, 15, '')",
+                "INSERT INTO tblconceptostk (Ident, ctipodoc, Descrip) VALUES (22, 1, 'Liberada')")
+    End Sub
+
+    ' The user picks the order in the F3 list the button opens (the first search under Mono shows
+    ' its rows blank and is left with Esc).
+    Private Shared Sub EligeOrden(ByVal f As Form)
+        Using reloj As Timer = EligeEnBusqueda(Nothing)
+            Busca(Of Button)(f, "btnFolio").PerformClick()
+        End Using
+        Using reloj As Timer = EligeEnBusqueda("15A->OP")
+            Busca(Of Button)(f, "btnFolio").PerformClick()
+        End Using
+    End Sub
+
+    ' M42002 "Ciclos de producción" (FrmIng05): two work centres get the cap's operation by cycle
+    ' time, each with its pieces per hour; the faster one ranks first; the same centre again is refused.
+    <Fact>
+    Public Sub CiclosGuardaPiezasPorHoraYOrdenaLosCentros()
+        Empresa("Ing", "estruc_producto", "moldes", "procesos", "moldes_maquina", "maquinas", "grupos")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO) VALUES (1, 'TAPA', 'Tapa 38 mm', 1)",
+                "INSERT INTO procesos (clave, nombre, V_inef) VALUES ('INY', 'Inyección', 3060)",
+                "INSERT INTO moldes (cve_molde, codigo_m, nombre, proceso, n_cav, tcambiom, estado) VALUES ('OP1', 'OP1', 'Tapa', 'INY', 4, 0, 1)",
+                "INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, id_molde, proceso, cantidad, n_optimo) VALUES ('0', '1', '11', 1, 1, 'INY', 1, 1)",
+                "INSERT INTO maquinas (clave, nombre, estado) VALUES ('M1', 'Inyectora', 0), ('M2', 'Inyectora 2', 0)",
+                "INSERT INTO grupos (Idturno, Proceso, Maquina) VALUES (1, 'INY', 'M1'), (1, 'INY', 'M2')")
+        Dim mensajes As New List(Of String)
+        Dim piezas As New List(Of String)
+        Dim repetido As String = Nothing
+        DesdeMenu("M42002", Sub(f)
+                                For Each centro In {"M1", "M2", "M1"}
+                                    For Each caja In {"txtCProducto", "txtCMolde", "txtCMaquina"}
+                                        Escribe(f, caja, If(caja = "txtCProducto", "TAPA", If(caja = "txtCMolde", "OP1", centro)))
+                                        Sale(Busca(f, caja))
+                                    Next
+                                    Escribe(f, "txtCiclo", If(centro = "M1", "12", "10"))
+                                    piezas.Add(Busca(f, "txtPxH").Text)
+                                    Pulsa(f, "tstGuardar")
+                                Next
+                                repetido = Busca(f, "lblMensajes").Text
+                            End Sub, mensajes)
+        Assert.Empty(mensajes)
+        ' 3060 / cycle seconds * 4 cavities
+        Assert.Equal({"1020", "1224", "1020"}, piezas)
+        Assert.Contains("ya existe", repetido)
+        Dim filas = Consulta("SELECT cve_maq, nivel_maq, ciclo, p_hora, ftrabajo FROM moldes_maquina ORDER BY cve_maq").Rows
+        Assert.Equal(2, filas.Count)
+        Assert.Equal({"M1", "2", "12", "1020", "1"}, filas(0).ItemArray.Select(Function(v) Convert.ToString(v).Trim()).ToArray())
+        Assert.Equal(1, CInt(filas(1)("nivel_maq")))
+    End Sub
+
+    ' M21006 "Materia prima sustituta" (FrmIng06): the cap's resin gets its substitute, once; the
+    ' query (FrmIng07, from the form's Consultar) shows it and deletes it.
+    <Fact>
+    Public Sub MateriaPrimaSustitutaSeGuardaUnaVezYSeElimina()
+        Empresa("Ing", "estruc_producto", "cat_sustitutos")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CTIPOPRODUCTO) VALUES (1, 'TAPA', 'Tapa 38 mm', 1, 1), (2, 'RESINA', 'Resina PP', 1, 1), (3, 'RESINA2', 'Resina PE', 1, 1)",
+                "INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, cantidad, n_optimo, comp_mt) VALUES ('0', '1', '1', 1, 1, 1, '0'), ('1', '2', '1', 2, 2.5, 1, '3')")
+        Dim mensajes As New List(Of String)
+        DesdeMenu("M21006", Sub(f)
+                                For vez = 1 To 2
+                                    For Each caja In {"txtCMPrima", "txtCSustituto", "txtCProducto"}
+                                        Escribe(f, caja, If(caja = "txtCMPrima", "RESINA", If(caja = "txtCSustituto", "RESINA2", "TAPA")))
+                                        Sale(Busca(f, caja))
+                                    Next
+                                    Pulsa(f, "tstGuardar")
+                                Next
+                            End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Assert.Equal({"1", "2", "3"}, Consulta("SELECT cidprodu01, cidprodu02, cidprodu03 FROM cat_sustitutos").Rows.Cast(Of DataRow).Single().ItemArray.Take(3).Select(Function(v) CStr(v)).ToArray())
+
+        Dim lista = NuevaForma("FrmIng07")
+        Dim sustituto As String = Nothing
+        Muestra(lista, Sub()
+                              sustituto = Busca(lista, "txtSustituto").Text
+                              Pulsa(lista, "tstEliminar")
+                          End Sub, mensajes, DialogResult.Yes)
+        Assert.Equal("Resina PE", sustituto)
+        Assert.Equal(0, Consulta("SELECT cidprodu01 FROM cat_sustitutos").Rows.Count)
+    End Sub
+
+    ' M42005 "Marbetes" (FrmIng21): labels 101-150 are assigned to the order picked; more labels
+    ' than the order has pending are refused.
+    <Fact>
+    Public Sub MarbetesAsignaElRangoALaOrdenHastaLosPendientes()
+        Empresa("Ing", "planea_produccion", "seguimiento", "tblconceptostk", "tblMarbetes")
+        OrdenLiberada()
+        Dim mensajes As New List(Of String)
+        Dim pendientes As String = Nothing, exceso As String = Nothing
+        DesdeMenu("M42005", Sub(f)
+                                EligeOrden(f)
+                                pendientes = Busca(f, "txtPendientes").Text
+                                Escribe(f, "TxtMarbeteInicio", "101")
+                                Escribe(f, "TxtMarbeteFin", "150")
+                                Pulsa(f, "tsbGuardar")
+                                Escribe(f, "TxtMarbeteInicio", "151")
+                                Escribe(f, "TxtMarbeteFin", "251")
+                                Pulsa(f, "tsbGuardar")
+                                exceso = Busca(f, "LblInfo").Text
+                            End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Assert.Equal("100", pendientes)
+        Assert.Contains("pendientes", exceso)
+        Dim fila = Consulta("SELECT Id_docto, Id_prod, marb_ini, marb_fin, marb_total FROM tblMarbetes").Rows.Cast(Of DataRow).Single()
+        Assert.Equal({"5", "1", "101", "150", "50"}, fila.ItemArray.Select(Function(v) CStr(v)).ToArray())
+    End Sub
+
+    ' The coupon tables, the cap's two activities and the user (in the host's users table) whose
+    ' password the coupons ask for.
+    Private Shared Sub Destajos()
+        Empresa("Ing", "planea_produccion", "seguimiento", "tblconceptostk", "tblCupones", "tblBitacora_Cupones", "tblActividades", "tblasignacion", "procesos", "tblEtiqueta", "tblconfiguraciontk")
+        OrdenLiberada()
+        Ejecuta("INSERT INTO tblEtiqueta (tipo, Abrevia, Id, Descrip) VALUES ('1', 'P', 1, 'Productivo')",
+                "INSERT INTO tblconfiguraciontk (ident, valor, Validar, ctipodoc) VALUES (1, 5000, 1, 662)",
+                "INSERT INTO procesos (clave, nombre) VALUES ('INY', 'Inyección'), ('EMP', 'Empaque')",
+                "INSERT INTO tblActividades (codactiv, nomactiv, IDPROCE) VALUES ('A1', 'Inyectar', '1'), ('A2', 'Empacar', '2')",
+                "INSERT INTO tblasignacion (idactivida, secuencia, IDPRODU01) VALUES (1, 1, 1), (2, 2, 1)")
+        Try
+            EjecutaEn("CompacWAdmin", Script("tbl00001tkC"))
+        Catch ex As SqlClient.SqlException
+            ' made by an earlier test of the run
+        End Try
+        EjecutaEn("CompacWAdmin", "INSERT INTO tbl00001tk (nombre, clave) VALUES ('Ana', 'x7')")
+        Principal().Usuario = CInt(ConsultaEn("CompacWAdmin", "SELECT MAX(iduser) FROM tbl00001tk").Rows(0)(0))
+    End Sub
+
+    ' M42006 "Cupones" (FrmIng22): 100 caps in bundles of 30 give four bundles (the last of 10), one
+    ' productive coupon per bundle and activity, numbered from the configured first barcode, each logged.
+    <Fact>
+    Public Sub CuponesProductivosUnoPorBultoYActividad()
+        Destajos()
+        Dim mensajes As New List(Of String)
+        Dim bultos As String = Nothing, renglones As Integer
+        DesdeMenu("M42006", Sub(f)
+                                EligeOrden(f)
+                                Dim piezas = Busca(f, "TxtPzaxBulto")
+                                piezas.Text = "30"
+                                GetType(Control).GetMethod("OnKeyUp", Privado).Invoke(piezas, {New KeyEventArgs(Keys.D0)})
+                                bultos = Busca(f, "txtTotalBultos").Text
+                                Escribe(f, "txtPwd", "x7")
+                                Pulsa(f, "tsbGuardar")
+                                renglones = Busca(Of DataGridView)(f, "DgvCupones").RowCount
+                            End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Assert.Equal("4", bultos)
+        Assert.Equal(8, renglones)
+        Dim cupones = Consulta("SELECT Num_bulto, Id_act, Num_piezas, Cod_barra FROM tblCupones WHERE Id_docto = 5 AND Tipo_cupon = '1' ORDER BY Cod_barra").Rows
+        Assert.Equal(8, cupones.Count)
+        Assert.Equal({"1", "1", "30", "5000"}, cupones(0).ItemArray.Select(Function(v) CStr(v)).ToArray())
+        Assert.Equal({"4", "2", "10", "5007"}, cupones(7).ItemArray.Select(Function(v) CStr(v)).ToArray())
+        Assert.Equal(8, CInt(Valor("SELECT COUNT(*) FROM tblBitacora_Cupones WHERE folio_doc = '15A->OP'")))
+    End Sub
+
+    ' FrmIng22: without the user's password nothing is saved, and an order that has its coupons gets
+    ' no second set.
+    <Fact>
+    Public Sub CuponesPidenLaContrasenaYNoSeRepiten()
+        Destajos()
+        Ejecuta("INSERT INTO tblCupones (Id_docto, Id_prod, Id_act, Num_bulto, Num_piezas, total_bult, Cod_barra, Estatus, Tipo_cupon, impreso, Id_proceso) VALUES (5, 1, 1, 1, 100, 1, '4000', 1, '1', 0, 1)")
+        Dim textos As New List(Of String)
+        DesdeMenu("M42006", Sub(f)
+                                EligeOrden(f)
+                                Escribe(f, "txtPwd", "otra")
+                                Pulsa(f, "tsbGuardar")
+                                textos.Add(Busca(f, "LblInfo").Text)
+                                Escribe(f, "txtPwd", "x7")
+                                Pulsa(f, "tsbGuardar")
+                                textos.Add(Busca(f, "LblInfo").Text)
+                            End Sub)
+        Assert.Contains("contraseña", textos(0))
+        Assert.Contains("ya esta registrada", textos(1))
+        Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM tblCupones")))
+    End Sub
+End Class
