@@ -15,6 +15,7 @@ Public Class FrmIng16
     Dim totalRen As Integer
 
     Private Sub FrmIng16_HandleDestroyed(ByVal sender As Object, ByVal e As EventArgs) Handles Me.HandleDestroyed
+        If Disposing Then Return
         Call Me.Dispose()
     End Sub
 
@@ -103,7 +104,7 @@ Public Class FrmIng16
         Me.DgvComponente.Focus()
         ' The grid does not let users add rows, so the first blank row for typing values has to be
         ' added here.
-        If Me.DgvComponente.RowCount = 1 Then
+        If Me.DgvComponente.RowCount = 0 Then
             Me.DgvComponente.Rows.Add()
         End If
     End Sub
