@@ -2,8 +2,8 @@ Imports System.Reflection
 
 ''' <summary>
 ''' The engineering catalogues of 001 that the menu opens and no other test class covers: cycles
-''' (FrmIng05), substitute raw material with its query (FrmIng06, FrmIng07), label ranges (FrmIng21)
-''' and piecework coupons (FrmIng22), each opened as the program opens it, on a company database of
+''' (FrmIng05), substitute raw material with its query (FrmIng06, FrmIng07), label ranges (FrmIng21),
+''' piecework coupons (FrmIng22) and characteristics (FrmIng16), each opened as the program opens it, on a company database of
 ''' the SQL Server stand-in (Prueba). Runs under Xvfb.
 ''' </summary>
 Public Class EngineeringCatalogsTests
@@ -212,5 +212,35 @@ Public Class EngineeringCatalogsTests
         Assert.Contains("contraseña", textos(0))
         Assert.Contains("ya esta registrada", textos(1))
         Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM tblCupones")))
+    End Sub
+    ' M80002 "Catálogo de Caracteristicas" (FrmIng16): a new characteristic is saved with the value
+    ' typed in its grid; typed again, it is loaded and deleted with its values.
+    <Fact>
+    Public Sub CaracteristicaSeGuardaConSusValoresYSeElimina()
+        Empresa("Ing", "tkscaracteristicas", "tksvalorcaracteristicas", "prinovioCaract_valor")
+        Dim mensajes As New List(Of String)
+        Dim guardada As DataTable = Nothing
+        Dim cargados As Integer
+        DesdeMenu("M80002", Sub(f)
+                                Pulsa(f, "tsbNuevo")
+                                Escribe(f, "TxtCodigo", "COL")
+                                Escribe(f, "txtDescrip", "Color")
+                                Sale(Busca(f, "txtDescrip"))
+                                Dim grid = Busca(Of DataGridView)(f, "DgvComponente")
+                                grid(0, 0).Value = "R"
+                                grid(1, 0).Value = "Rojo"
+                                Pulsa(f, "tsbGuardar")
+                                guardada = Consulta("SELECT c.Codigo, c.Descrip, v.Descripcor, v.Descriplar FROM tksvalorcaracteristicas v JOIN tkscaracteristicas c ON c.Idcaract = v.Idcaract")
+                                Pulsa(f, "tsbNuevo")
+                                Escribe(f, "TxtCodigo", "COL")
+                                Sale(Busca(f, "TxtCodigo"))
+                                cargados = grid.RowCount
+                                Pulsa(f, "ToolStripButton7")
+                            End Sub, mensajes, DialogResult.Yes)
+        Assert.Equal({"Desea eliminar la característica con todo y sus valores"}, mensajes)
+        Assert.Equal({"COL", "Color", "R", "Rojo"}, guardada.Rows.Cast(Of DataRow).Single().ItemArray.Select(Function(v) CStr(v)).ToArray())
+        ' the value and the blank line for the next one
+        Assert.Equal(2, cargados)
+        Assert.Equal(0, CInt(Valor("SELECT COUNT(*) FROM tkscaracteristicas")) + CInt(Valor("SELECT COUNT(*) FROM tksvalorcaracteristicas")))
     End Sub
 End Class
