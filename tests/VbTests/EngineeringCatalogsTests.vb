@@ -3,7 +3,7 @@ Imports System.Reflection
 ''' <summary>
 ''' The engineering catalogues of 001 that the menu opens and no other test class covers: cycles
 ''' (FrmIng05), substitute raw material with its query (FrmIng06, FrmIng07), label ranges (FrmIng21),
-''' piecework coupons (FrmIng22) and characteristics (FrmIng16), each opened as the program opens it, on a company database of
+''' piecework coupons (FrmIng22), characteristics (FrmIng16) and structure formulas (FrmIng23), each opened as the program opens it, on a company database of
 ''' the SQL Server stand-in (Prueba). Runs under Xvfb.
 ''' </summary>
 Public Class EngineeringCatalogsTests
@@ -242,5 +242,34 @@ Public Class EngineeringCatalogsTests
         ' the value and the blank line for the next one
         Assert.Equal(2, cargados)
         Assert.Equal(0, CInt(Valor("SELECT COUNT(*) FROM tkscaracteristicas")) + CInt(Valor("SELECT COUNT(*) FROM tksvalorcaracteristicas")))
+    End Sub
+    ' M21017 "Fórmulas para la estructura" (FrmIng23): a formula over two named values is saved and
+    ' evaluated; a value changed after the save is updated in place and the formula follows it.
+    <Fact>
+    Public Sub FormulaSeGuardaYSeEvaluaConSusValores()
+        Empresa("Ing", "tblNombreFormula", "tblValorFormulas", "tblFormulas", "estruc_producto")
+        Dim mensajes As New List(Of String)
+        Dim resultados As New List(Of String)
+        DesdeMenu("M21017", Sub(f)
+                                Escribe(f, "TxtCodigo", "CAJA")
+                                Dim valores = Busca(Of DataGridView)(f, "dgvValores")
+                                valores(0, 0).Value = "A"
+                                valores(1, 0).Value = "2"
+                                valores.Rows.Add("B", "3", "0")
+                                Dim formulas = Busca(Of DataGridView)(f, "DgvFormulas")
+                                formulas(0, 0).Value = "[A]*[B]+1"
+                                Pulsa(f, "tsbGuardar")
+                                formulas.CurrentCell = formulas(0, 0)
+                                Clic(f, "Button1")
+                                resultados.Add(Busca(f, "txtResult").Text)
+                                valores(1, 0).Value = "4"
+                                Pulsa(f, "tsbGuardar")
+                                Clic(f, "Button1")
+                                resultados.Add(Busca(f, "txtResult").Text)
+                            End Sub, mensajes)
+        Assert.Equal({"La transacción se realizó de forma correcta", "La transacción se realizó de forma correcta"}, mensajes)
+        Assert.Equal({"7", "13"}, resultados)
+        Assert.Equal("[A]*[B]+1", CStr(Valor("SELECT f.formula FROM tblFormulas f JOIN tblNombreFormula n ON n.idnomform = f.idnomform WHERE n.nombre = 'CAJA'")))
+        Assert.Equal({"A=4", "B=3"}, Consulta("SELECT nombre, valor FROM tblValorFormula ORDER BY nombre").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0)) & "=" & CStr(r(1))).ToArray())
     End Sub
 End Class
