@@ -60,7 +60,7 @@ Partial Public Class FrmIng09
                                        " AND cve_molde = " & Trim(dgvMolMaq.CurrentRow.Cells("cve_molde").Value) &
                                        " AND cve_maq = '" & Replace(Trim(dgvMolMaq.CurrentRow.Cells("cve_maq").Value), "'", "''") & "'")
         Else
-            ICLSManttoTablas.operacion("UPDATE moldes_maquina SET activa=1WHERE idprodu01 = " & Trim(dgvMolMaq.CurrentRow.Cells("idprodu01").Value) &
+            ICLSManttoTablas.operacion("UPDATE moldes_maquina SET activa=1 WHERE idprodu01 = " & Trim(dgvMolMaq.CurrentRow.Cells("idprodu01").Value) &
                                        " AND cve_molde = " & Trim(dgvMolMaq.CurrentRow.Cells("cve_molde").Value) &
                                        " AND cve_maq = '" & Replace(Trim(dgvMolMaq.CurrentRow.Cells("cve_maq").Value), "'", "''") & "'")
         End If
