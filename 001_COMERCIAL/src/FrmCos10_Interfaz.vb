@@ -84,7 +84,7 @@ Namespace COMERCIAL
 
                 ElseIf rdbLibre.Checked = True Then
                     sDestinosLibre = Nothing
-                    For i1 As Integer = 0 To dgvDestino.RowCount - 2
+                    For i1 As Integer = 0 To dgvDestino.RowCount - 1
                         sDestinosLibre = sDestinosLibre & "'" & dgvDestino.Item(0, i1).Value.ToString.Trim.Replace("'", "''") & "',"
                     Next
                     sDestinosLibre = sDestinosLibre.Substring(0, sDestinosLibre.Length - 1)
@@ -129,11 +129,11 @@ Namespace COMERCIAL
                         If UnidVendidas > 0 And PrecioV > 0 And TotalV > 0 Then
                             PrecioV = TotalV / UnidVendidas
 
-                            If RowPedido <> CInt(dtPedido(x1).Item(5)) Then
+                            If RowPedido <> CInt(dtPedido(x1).Item(6)) Then
                                 If sTipoSistema = "AdminPAQ" Then
                                     dgvProrrateo.Rows.Add(iCLSdevuelveDts.DevuelveValor("CCODIGOP01", "mgw10005", "where CIDPRODU01=" & dtPedido(x1).Item(3), "S").Trim, iCLSdevuelveDts.DevuelveValor("CNOMBREP01", "mgw10005", "where CIDPRODU01=" & dtPedido(x1).Item(2), "S").Trim)
                                 Else
-                                    dgvProrrateo.Rows.Add(iCLSdevuelveDts.DevuelveValor("CCODIGOPRODUCTO", "admProductos", "where CIDPRODUCTO=" & dtPedido(x1).Item(4), "S").Trim, iCLSdevuelveDts.DevuelveValor("CNOMBREPRODUCTO", "admProductos", "where CIDPRODUCTO=" & dtPedido(x1).Item(2), "S").Trim)
+                                    dgvProrrateo.Rows.Add(iCLSdevuelveDts.DevuelveValor("CCODIGOPRODUCTO", "admProductos", "where CIDPRODUCTO=" & dtPedido(x1).Item(6), "S").Trim, iCLSdevuelveDts.DevuelveValor("CNOMBREPRODUCTO", "admProductos", "where CIDPRODUCTO=" & dtPedido(x1).Item(6), "S").Trim)
                                 End If
 
                                 RowPedido = dtPedido(x1).Item(6)
@@ -155,7 +155,7 @@ Namespace COMERCIAL
                     Dim SumaProrCostos As Double = 0
                     Dim cPedido As Double = 0
 
-                    For x1 As Integer = 0 To dgvServicios.RowCount - 2
+                    For x1 As Integer = 0 To dgvServicios.RowCount - 1
                         If dgvProrrateo.Item(cDestino, 0).Value.ToString.Trim = dgvServicios.Item(0, x1).Value.ToString.Trim Then
                             cPedido = dgvServicios.Item(ColSPedido, x1).Value
                             Exit For
@@ -178,10 +178,10 @@ Namespace COMERCIAL
                                 Next
 
                                 If SumaProrUnidades < 1 Then
-                                    dgvProrrateo.Item(ProrProRaUni, x1 - 1).Value = FormatNumber(CDbl(dgvProrrateo.Item(ProrUnidades, x1 - 1).Value) + (1 - SumaProrUnidades), iDecimalesUnidades)
+                                    dgvProrrateo.Item(ProrProRaUni, x1 - 1).Value = FormatNumber(CDbl(dgvProrrateo.Item(ProrProRaUni, x1 - 1).Value) + (1 - SumaProrUnidades), iDecimalesUnidades)
                                     SumaProrUnidades = SumaProrUnidades + (1 - SumaProrUnidades)
                                 ElseIf SumaProrUnidades > 1 Then
-                                    dgvProrrateo.Item(ProrProRaCosto, x1 - 1).Value = FormatNumber(CDbl(dgvProrrateo.Item(ProrCostos, x1 - 1).Value) - (1 - SumaProrUnidades), iDecimalesUnidades)
+                                    dgvProrrateo.Item(ProrProRaCosto, x1 - 1).Value = FormatNumber(CDbl(dgvProrrateo.Item(ProrProRaUni, x1 - 1).Value) - (SumaProrUnidades - 1), iDecimalesUnidades)
                                     SumaProrUnidades = SumaProrUnidades - (SumaProrUnidades - 1)
                                 End If
 
@@ -200,7 +200,7 @@ Namespace COMERCIAL
 
                                 '''' Agrega el costo del servicio por pedido
 
-                                For x2 As Integer = 0 To dgvServicios.RowCount - 2
+                                For x2 As Integer = 0 To dgvServicios.RowCount - 1
                                     If dgvProrrateo.Item(ColPed, x1).Value IsNot Nothing Then
                                         If dgvProrrateo.Item(ColPed, x1).Value.ToString.Trim = dgvServicios.Item(ColPedId, x2).Value.ToString.Trim Then
                                             cPedido = dgvServicios.Item(ColPedCosto, x2).Value

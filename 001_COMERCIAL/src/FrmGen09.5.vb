@@ -29,18 +29,18 @@ Partial Public Class FrmGen09
                                                         & "FC.CFECHAEX01 AS fecha_cli,PP.CFECHAEX01 AS fecha_ent,PP.totalprod as totalprodPP,PP.salida_act,RTRIM(LTRIM(PP.proceso)) AS proceso,PP.PRODUCIR AS total_prod,PP.DURHORAS AS horas,PP.FINICIAL AS fecha_ini,format(PP.TINICIAL,'" & sFormato & "') AS t_ini,PP.FFINAL AS fecha_fin,format(PP.TFINAL,'" & sFormato & "') AS t_fin,RTRIM(LTRIM(PP.MAQUINA)) AS maquina,RTRIM(LTRIM(PP.MOLDE)) AS molde,mol.Nombre AS nombreMolde,PP.RECHUMANO AS rh,'' AS observa,PP.cancel_vir,'' AS intercalado,PP.orden AS ordenPP,RTRIM(LTRIM(PP.folio)) AS folioPP,RTRIM(LTRIM(PP.padre)) AS padrePP,RTRIM(LTRIM(PP.codigo)) AS codigoPP,PP.ident,PP.seccion,PP.mpreserva,PP.statord", "PLANEA_PRODUCCION PP LEFT JOIN admProductos M5 ON M5.CIDPRODUCTO=PP.IDPRODU01 LEFT JOIN admDocumentos M8 ON PP.ORDEN=M8.CFOLIO AND M8.CIDCONCEPTODOCUMENTO=2 LEFT JOIN FECHA_CLIENTE FC ON PP.CIDMOVIM01=FC.CIDMOVIM01 LEFT JOIN DIAS_NO_LABORALES DNL ON DNL.MAQUINA=PP.MAQUINA AND (DNL.fecha between PP.FINICIAL AND PP.FFINAL) AND DNL.idtblconce=2 left join moldes mol on mol.codigo_m=pp.molde", "ORDER BY PP.MAQUINA, PP.FINICIAL, PP.FFINAL, PP.TINICIAL", 0)
 
             End If
-            dtDatosProduccion = oDts.Tables("Datos")
+            dtDatosProduccion = oDts.Tables(0)
             If OdbConnection.sTipoSistema = "AdminPAQ" Then
                 ' The inner join keeps only series that have a matching planned order. There is no
                 ' ORDER BY, so row order is not fixed.
-                dtseries = ICLSDevuelveDts.DevuelveDTS("PS.Ident, PS.Identpp, PS.seccion, M5.CCODIGOP01 AS codigo, M5.CNOMBREP01 AS nombre, M8.CRAZONSO01 AS cliente,  DNL.FECHA AS fecha_manto,  TRIM(PS.padre) AS padrePP, TRIM(PS.codigo) AS codigoPP, FC.CFECHAEX01 AS fecha_cli, PP.CFECHAEX01 AS fecha_ent, DNL.turno AS turno_manto,IIF(seriedoc='',RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)),RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc+'_'+seriedoc))) AS orden_prod, PP.SERIE serie , PS.totalprod as totalprodPP, PP.salida_act, TRIM(PP.proceso) AS proceso , PP.PRODUCIR AS total_prod, PP.DURHORAS AS horas, PP.FINICIAL AS fecha_ini, PP.TINICIAL AS t_ini, PP.FFINAL AS fecha_fin, PP.TFINAL AS t_fin, TRIM(PP.MAQUINA) AS maquina, TRIM(PP.MOLDE) AS molde, PP.RECHUMANO AS rh, '' AS observa, PP.cancel_vir, '' AS intercalado, PS.idprodu01, PS.unidad, PS.cantidad, PS.cantidad_u, PS.producto, PS.mrp, PS.salida_act, PS.bautor, PS.idprodu01b, PS.movdestino, PP.orden AS ordenPP, TRIM(PP.folio) AS folioPP, PP.mpreserva, PP.statord ",
+                dtseries = ICLSDevuelveDts.DevuelveDTS("PS.Ident, PS.Identpp, PS.seccion, M5.CCODIGOP01 AS codigo, M5.CNOMBREP01 AS nombre, M8.CRAZONSO01 AS cliente,  DNL.FECHA AS fecha_manto,  TRIM(PS.padre) AS padrePP, TRIM(PS.codigo) AS codigoPP, FC.CFECHAEX01 AS fecha_cli, PP.CFECHAEX01 AS fecha_ent, DNL.turno AS turno_manto,IIF(seriedoc='',RTRIM(LTRIM(STR(PP.orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)),RTRIM(LTRIM(STR(PP.orden)+folio))+'->'+RTRIM(LTRIM(tipodoc+'_'+seriedoc))) AS orden_prod, PP.SERIE serie , PS.totalprod as totalprodPP, PP.salida_act, TRIM(PP.proceso) AS proceso , PP.PRODUCIR AS total_prod, PP.DURHORAS AS horas, PP.FINICIAL AS fecha_ini, PP.TINICIAL AS t_ini, PP.FFINAL AS fecha_fin, PP.TFINAL AS t_fin, TRIM(PP.MAQUINA) AS maquina, TRIM(PP.MOLDE) AS molde, PP.RECHUMANO AS rh, '' AS observa, PP.cancel_vir, '' AS intercalado, PS.idprodu01, PS.unidad, PS.cantidad, PS.cantidad_u, PS.producto, PS.mrp, PS.salida_act, PS.bautor, PS.idprodu01b, PS.movdestino, PP.orden AS ordenPP, TRIM(PP.folio) AS folioPP, PP.mpreserva, PP.statord ",
                                  "planeaseries PS inner join PLANEA_PRODUCCION PP on pp.ident =ps.Identpp LEFT JOIN MGW10005 M5 ON M5.CIDPRODU01 = PS.IDPRODU01 LEFT JOIN MGW10008 M8 ON PP.ORDEN = M8.CFOLIO AND M8.CIDCONCE01 = 2 LEFT JOIN FECHA_CLIENTE FC ON PP.CIDMOVIM01 = FC.CIDMOVIM01 LEFT JOIN DIAS_NO_LABORALES DNL ON DNL.MAQUINA = PP.MAQUINA AND (DNL.fecha between PP.FINICIAL  AND PP.FFINAL) AND DNL.idtblconce = 2 ",
-                                 "", 0).Tables("Datos")
+                                 "", 0).Tables(0)
             Else
 
-                dtseries = ICLSDevuelveDts.DevuelveDTS("PS.Ident,PS.Identpp,PS.seccion,M5.CCODIGOPRODUCTO AS codigo,M5.CNOMBREPRODUCTO AS nombre,M8.CRAZONSOCIAL AS cliente,DNL.FECHA AS fecha_manto,RTRIM(LTRIM(PS.padre)) AS padrePP,RTRIM(LTRIM(PS.codigo)) AS codigoPP, FC.CFECHAEX01 AS fecha_cli,PP.CFECHAEX01 AS fecha_ent,DNL.turno AS turno_manto,CASE WHEN(SERIEDOC='' or SERIEDOC=NULL) THEN LTRIM(RTRIM(STR(orden)+folio))+'->'+LTRIM(RTRIM(tipodoc)) ELSE LTRIM(RTRIM(STR(orden)+folio))+'->'+LTRIM(RTRIM(tipodoc+'_'+SERIEDOC)) END as orden_prod,PP.SERIE serie,PS.totalprod as totalprodPP,PP.salida_act,RTRIM(LTRIM(PP.proceso)) AS proceso,PP.PRODUCIR AS total_prod,PP.DURHORAS AS horas,PP.FINICIAL AS fecha_ini,PP.TINICIAL AS t_ini,PP.FFINAL AS fecha_fin,PP.TFINAL AS t_fin,RTRIM(LTRIM(PP.MAQUINA)) AS maquina,RTRIM(LTRIM(PP.MOLDE)) AS molde,PP.RECHUMANO AS rh,'' AS observa, PP.cancel_vir,'' AS intercalado,PS.idprodu01,PS.unidad,PS.cantidad,PS.cantidad_u,PS.producto,PS.mrp,PS.salida_act,PS.bautor,PS.idprodu01b,PS.movdestino,PP.orden AS ordenPP,RTRIM(LTRIM(PP.folio)) AS folioPP,PP.mpreserva,PP.statord",
+                dtseries = ICLSDevuelveDts.DevuelveDTS("PS.Ident,PS.Identpp,PS.seccion,M5.CCODIGOPRODUCTO AS codigo,M5.CNOMBREPRODUCTO AS nombre,M8.CRAZONSOCIAL AS cliente,DNL.FECHA AS fecha_manto,RTRIM(LTRIM(PS.padre)) AS padrePP,RTRIM(LTRIM(PS.codigo)) AS codigoPP, FC.CFECHAEX01 AS fecha_cli,PP.CFECHAEX01 AS fecha_ent,DNL.turno AS turno_manto,CASE WHEN(SERIEDOC='' or SERIEDOC=NULL) THEN LTRIM(RTRIM(STR(PP.orden)+folio))+'->'+LTRIM(RTRIM(tipodoc)) ELSE LTRIM(RTRIM(STR(PP.orden)+folio))+'->'+LTRIM(RTRIM(tipodoc+'_'+SERIEDOC)) END as orden_prod,PP.SERIE serie,PS.totalprod as totalprodPP,PP.salida_act,RTRIM(LTRIM(PP.proceso)) AS proceso,PP.PRODUCIR AS total_prod,PP.DURHORAS AS horas,PP.FINICIAL AS fecha_ini,PP.TINICIAL AS t_ini,PP.FFINAL AS fecha_fin,PP.TFINAL AS t_fin,RTRIM(LTRIM(PP.MAQUINA)) AS maquina,RTRIM(LTRIM(PP.MOLDE)) AS molde,PP.RECHUMANO AS rh,'' AS observa, PP.cancel_vir,'' AS intercalado,PS.idprodu01,PS.unidad,PS.cantidad,PS.cantidad_u,PS.producto,PS.mrp,PS.salida_act,PS.bautor,PS.idprodu01b,PS.movdestino,PP.orden AS ordenPP,RTRIM(LTRIM(PP.folio)) AS folioPP,PP.mpreserva,PP.statord",
                                  "planeaseries PS inner join PLANEA_PRODUCCION PP on pp.ident =ps.Identpp LEFT JOIN admProductos M5 ON M5.CIDPRODUCTO = PS.IDPRODU01 LEFT JOIN admDocumentos M8 ON PP.ORDEN = M8.CFOLIO AND M8.CIDCONCEPTODOCUMENTO = 2 LEFT JOIN FECHA_CLIENTE FC ON PP.CIDMOVIM01 = FC.CIDMOVIM01 LEFT JOIN DIAS_NO_LABORALES DNL ON DNL.MAQUINA = PP.MAQUINA AND (DNL.fecha between PP.FINICIAL  AND PP.FFINAL) AND DNL.idtblconce = 2",
-                                 "", 0).Tables("Datos")
+                                 "", 0).Tables(0)
             End If
 
             ' This clears the zero end date only in the production table. dtseries keeps whatever
@@ -57,10 +57,10 @@ Partial Public Class FrmGen09
 
             If OdbConnection.sTipoSistema = "AdminPAQ" Then
                 dtDatosPlaneacion = ICLSDevuelveDts.DevuelveDTS("LP.USUARIO, M5.CCODIGOP01 AS codigo, M5.CNOMBREP01 AS producto, LP.ORDEN, MR.DESCRIP AS descrip_rep, LP.TIPO_REP, LP.ORDEN_MOV, LP.FECHA, LP.HORAS_EXT",
-                                                                "LOG_REPROGRAMA LP INNER JOIN MGW10005 M5 ON LP.PRODUCTO = M5.CIDPRODU01 LEFT JOIN MOTIVO_REP MR ON LP.MOTIVO = MR.ident ", "", 0).Tables("Datos")
+                                                                "LOG_REPROGRAMA LP INNER JOIN MGW10005 M5 ON LP.PRODUCTO = M5.CIDPRODU01 LEFT JOIN MOTIVO_REP MR ON LP.MOTIVO = MR.ident ", "", 0).Tables(0)
             Else
                 dtDatosPlaneacion = ICLSDevuelveDts.DevuelveDTS("LP.USUARIO,M5.CCODIGOPRODUCTO AS codigo,M5.CNOMBREPRODUCTO AS producto,LP.ORDEN,MR.DESCRIP AS descrip_rep,LP.TIPO_REP,LP.ORDEN_MOV,LP.FECHA,LP.HORAS_EXT",
-                                                                "LOG_REPROGRAMA LP INNER JOIN admProductos M5 ON LP.PRODUCTO = M5.CIDPRODUCTO LEFT JOIN MOTIVO_REP MR ON LP.MOTIVO = MR.ident", "", 0).Tables("Datos")
+                                                                "LOG_REPROGRAMA LP INNER JOIN admProductos M5 ON LP.PRODUCTO = M5.CIDPRODUCTO LEFT JOIN MOTIVO_REP MR ON LP.MOTIVO = MR.ident", "", 0).Tables(0)
             End If
 
 
@@ -194,7 +194,7 @@ Partial Public Class FrmGen09
 
             '**********CREAMOS UN BINDINGSOURCE PARA GUARDAR ESE ALIAS***************
             Dim dtSource As New BindingSource
-            dtSource.DataSource = query
+            dtSource.DataSource = query.ToList()
             cmbOrdenesProd.DataSource = dtSource
             Me.cmbOrdenesProd.SelectedValue = ""
         Catch ex As Exception

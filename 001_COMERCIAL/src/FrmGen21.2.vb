@@ -7,7 +7,7 @@ Partial Public Class FrmGen21
             iclsConfiguraControl.InicializaForm(Me, "Asignación de Actividades a un Operacion")
             Me.BackColor = System.Drawing.SystemColors.Control
 
-            iCLSLlenaControl.Mensaje(Me.LblInfo, Me.PicMsg, "", "satisfactorio")
+            iCLSLlenaControl.Mensaje(Me.LblInfo, Me.PicMsg, "")
             textGrid = ""
 
             ' Starts the grid with one row whose sequence is the row count, e.g. 1 after the first Add,
@@ -38,8 +38,8 @@ Partial Public Class FrmGen21
                 OdbConnection.Gtabla = "estruc_producto INNER JOIN mgw10005 ON estruc_producto.idprodu01=mgw10005.cidprodu01"
                 OdbConnection.GCondicion = "where padre='0' and"
             Else
-                OdbConnection.GCampo1 = "CCODIGOPRODUCTO"
-                OdbConnection.GCampo2 = "CNOMBREPRODUCTO"
+                OdbConnection.GCampo1 = "admProductos.CCODIGOPRODUCTO"
+                OdbConnection.GCampo2 = "admProductos.CNOMBREPRODUCTO"
                 OdbConnection.GCampo3 = "CIDPRODUCTO"
                 OdbConnection.Gtabla = "estruc_producto inner join admProductos on estruc_producto.idprodu01=admProductos.CIDPRODUCTO"
                 OdbConnection.GCondicion = "where padre='0' and"
@@ -65,7 +65,7 @@ Partial Public Class FrmGen21
                     Me.txtCodOpe.Text = tabla(0)(0)
                     Me.txtNomOpe.Text = tabla(0)(1)
                     idOperacion = tabla(0)(2)
-                    molde01 = tabla(0)(3)
+                    molde01 = tabla(0)(2)
 
                     Me.txtCodOpe.Enabled = True
                     Me.btnOperacion.Enabled = True
