@@ -58,7 +58,7 @@ Public Class FrmGen03
     Private Sub txtCodigoP_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCodigoP.LostFocus
         Try
 
-            If BbanderaF3 = 1 Then
+            If BbanderaF3 = 0 Then
                 If Trim(txtCodigoP.Text) <> "" Then
                     If BbanderaF3 = 0 Then
                         DevuelveIdProducto()
@@ -200,9 +200,9 @@ Public Class FrmGen03
             End If
 
             sFiltroAlmacenes = ICLSLlenaControl.ElaboraFiltro("0", "cidalmacen")
-            ' A filter of "0" is rebuilt from every warehouse id above zero in the table for the
-            ' current system.
-            If sFiltroAlmacenes = "0" Then
+            ' A filter of "0" or none is rebuilt from every warehouse id above zero in the table for
+            ' the current system.
+            If sFiltroAlmacenes = "0" Or sFiltroAlmacenes = "" Then
                 Dim sCadenaN As String
                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
                     sCadenaN = ICLSLlenaControl.obtieneCampos("cidalmacen", "MGW10003", "WHERE cidalmacen > 0")
@@ -210,7 +210,7 @@ Public Class FrmGen03
                     sCadenaN = ICLSLlenaControl.obtieneCampos("cidalmacen", "admAlmacenes", "WHERE cidalmacen > 0")
                 End If
 
-                sFiltroAlmacenes = ICLSLlenaControl.ElaboraFiltro("", "cidalmacen", , sCadenaN)
+                sFiltroAlmacenes = ICLSLlenaControl.ElaboraFiltro("0", "cidalmacen", , sCadenaN)
             End If
 
             ' Total stock and lot stock use the same warehouse filter, so the two figures are
