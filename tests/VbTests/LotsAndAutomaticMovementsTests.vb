@@ -33,6 +33,17 @@ Public Class LotsAndAutomaticMovementsTests
             " = " & Control(Of TextBox)(f, "txtELote").Text
     End Function
 
+    ' Opens the F3 search with the button and picks the code; under Mono the search's grid shows its
+    ' rows blank the first time, so that first search is left with Esc.
+    Private Shared Sub Elige(ByVal f As Form, ByVal boton As String, ByVal codigo As String)
+        Using reloj = EligeEnBusqueda(Nothing)
+            Pulsa(f, boton)
+        End Using
+        Using reloj = EligeEnBusqueda(codigo)
+            Pulsa(f, boton)
+        End Using
+    End Sub
+
     ' A product code typed and left (no F3) loads its lots, in the catalogue's warehouses only.
     <Fact>
     Public Sub ConsultaDeLotes_CodigoEscritoCargaLosLotesDeLosAlmacenes()
@@ -63,13 +74,7 @@ Public Class LotsAndAutomaticMovementsTests
         Dim f = NuevaForma("FrmGen03")
         f.Show()
         Using vigia = Cierra(mensajes)
-            ' Under Mono the search's grid shows its rows blank the first time: that one is left with Esc.
-            Using reloj = EligeEnBusqueda(Nothing)
-                Pulsa(f, "cmdF3P")
-            End Using
-            Using reloj = EligeEnBusqueda("P01")
-                Pulsa(f, "cmdF3P")
-            End Using
+            Elige(f, "cmdF3P", "P01")
             Espera(Function() Not Cargando(f))
         End Using
         Try
@@ -78,6 +83,38 @@ Public Class LotsAndAutomaticMovementsTests
             Assert.Equal("L1:11 L2:3 = 14.000", Listados(f))
             Assert.Equal("20.000", Control(Of TextBox)(f, "txtETotal").Text)
             Assert.True(Control(Of TextBox)(f, "txtETotal").Visible)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+    ' M36000's order search lists the open orders of the order concept chosen (5, as its own search
+    ' returns it) and fills the order. The components it then lists come from a query of six columns
+    ' that the form reads as nine (first commit), so the list and the movements that follow fail.
+    <Fact>
+    Public Sub MovimientosEnAutomatico_BuscaLaOrdenAbiertaDelConcepto()
+        Empresa("Auto", "tblconfiguraciontk", "seguimiento", "procesos", "planea_produccion")
+        Ejecuta("INSERT INTO admUnidadesMedidaPeso (CIDUNIDAD, CABREVIATURA, CNOMBREUNIDAD) VALUES (1, 'KG', 'Kilogramo')",
+                "INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CIDUNIDADBASE, CTIPOPRODUCTO) VALUES (1, 'TAPA', 'Tapa 38 mm', 1, 1, 1)",
+                "INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE) VALUES (5, 'PED', 'Pedido', 2), (6, 'PED2', 'Pedido 2', 2)",
+                "INSERT INTO admDocumentos (CIDDOCUMENTO, CIDCONCEPTODOCUMENTO, CIDDOCUMENTODE, CFOLIO, CSERIEDOCUMENTO, CCANCELADO, CUNIDADESPENDIENTES, CFECHA) VALUES (1, 5, 2, 12, '', 0, 100, '20261201'), (2, 6, 2, 13, '', 0, 100, '20261201')",
+                "INSERT INTO seguimiento (cfolio, ESTADO, tipodoc, serie, partida) VALUES (12, 20, 'P', '', 1), (13, 20, 'P', '', 1)",
+                "INSERT INTO procesos (clave, nombre, merma) VALUES ('INY', 'Inyeccion', 0)",
+                "INSERT INTO planea_produccion (codigo, orden, folio, tipodoc, seriedoc, padre, idprodu01, proceso, seccion, CANTIDAD, TOTALPROD, serie, unidad, estado, cancel_vir, bcierrecos, movdestino) VALUES " &
+                "('1', 12, 'A01', 'P', '', '0', 1, 'INY', 1, 100, 100, 1, 1, 0, 0, 0, 0), ('1', 13, 'A01', 'P', '', '0', 1, 'INY', 1, 50, 50, 1, 1, 0, 0, 0, 0)")
+        ' The search form an earlier test closed is let go (My.Forms makes a new one): under Mono it breaks the next search.
+        Dim todas = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static Or BindingFlags.Instance
+        Dim formas As Object = Programa.GetType("My.MyProject").GetProperty("Forms", todas).GetValue(Nothing)
+        formas.GetType.GetProperty("FrmGen002_Busquedas", todas).SetValue(formas, Nothing)
+        Dim f = NuevaForma("FrmAlm05")
+        f.Show()
+        Campo(f, "sIdConcep", "5")
+        Using vigia = Cierra(mensajes)
+            Elige(f, "btnOrdProd", "12A01->P")
+        End Using
+        Try
+            Assert.Equal({"12A01->P"}, Campo(Of DataTable)(f, "dtOrdProd").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))).ToArray())
+            Assert.Equal("12A01->P", Control(Of TextBox)(f, "txtOrdProd").Text)
+            Assert.Equal("12A01->P", Control(Of ComboBox)(f, "CmbOrdPro").Text)
         Finally
             f.Dispose()
         End Try
