@@ -1,0 +1,275 @@
+Imports System.Reflection
+
+''' <summary>
+''' The engineering catalogues of 001 that the menu opens and no other test class covers: cycles
+''' (FrmIng05), substitute raw material with its query (FrmIng06, FrmIng07), label ranges (FrmIng21),
+''' piecework coupons (FrmIng22), characteristics (FrmIng16) and structure formulas (FrmIng23), each opened as the program opens it, on a company database of
+''' the SQL Server stand-in (Prueba). Runs under Xvfb.
+''' </summary>
+Public Class EngineeringCatalogsTests
+
+    ' The user leaves the box (a lookup runs on its LostFocus).
+    Private Shared Sub Sale(ByVal caja As Control)
+        GetType(Control).GetMethod("OnLostFocus", Privado).Invoke(caja, {EventArgs.Empty})
+    End Sub
+
+    ' Picks the row of the given code in the F3 search (FrmGen002_Busquedas, shown modally by the
+    ' form), as Enter does; a search that never lists it (or Nothing) is closed, as Esc does.
+    Private Shared Function EligeEnBusqueda(ByVal codigo As String) As Timer
+        Dim reloj As New Timer With {.Interval = 100}
+        Dim limite As Date = Now.AddSeconds(10)
+        AddHandler reloj.Tick,
+            Sub()
+                Dim busqueda As Form = Abierta("FrmGen002_Busquedas")
+                If busqueda Is Nothing Then Return
+                Dim lista As DataGridView = Busca(Of DataGridView)(busqueda, "ContieneDat")
+                Dim hallada As DataGridViewRow = lista.Rows.Cast(Of DataGridViewRow).FirstOrDefault(Function(fila) codigo IsNot Nothing AndAlso Trim(CStr(fila.Cells(0).Value)) = codigo)
+                If hallada Is Nothing Then
+                    If Now > limite OrElse (codigo Is Nothing AndAlso Now > limite.AddSeconds(-9)) Then reloj.Stop() : busqueda.Close()
+                    Return
+                End If
+                reloj.Stop()
+                lista.CurrentCell = hallada.Cells(0)
+                Llama(busqueda, "SeleccionaRegistro")
+            End Sub
+        reloj.Start()
+        Return reloj
+    End Function
+
+    ' The order 15A (ident 5) of 100 caps, released (state 22), as the F3 lists of orders find it.
+    Private Shared Sub OrdenLiberada()
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CTIPOPRODUCTO) VALUES (1, 'TAPA', 'Tapa 38 mm', 1, 1)",
+                "INSERT INTO planea_produccion (ident, orden, folio, tipodoc, seriedoc, padre, codigo, seccion, idprodu01, CANTIDAD, producir, Cnombrep01, cancel_vir, bcierrecos) VALUES (5, 15, 'A', 'OP', '', '0', '1', 1, 1, 100, 0, 'Tapa 38 mm', 0, 0)",
+                "INSERT INTO seguimiento (ESTADO, cfolio, serie) VALUES (22, 15, '')",
+                "INSERT INTO tblconceptostk (Ident, ctipodoc, Descrip) VALUES (22, 1, 'Liberada')")
+    End Sub
+
+    ' The user picks the order in the F3 list the button opens (the first search under Mono shows
+    ' its rows blank and is left with Esc).
+    Private Shared Sub EligeOrden(ByVal f As Form)
+        Using reloj As Timer = EligeEnBusqueda(Nothing)
+            Busca(Of Button)(f, "btnFolio").PerformClick()
+        End Using
+        Using reloj As Timer = EligeEnBusqueda("15A->OP")
+            Busca(Of Button)(f, "btnFolio").PerformClick()
+        End Using
+    End Sub
+
+    ' M42002 "Ciclos de producción" (FrmIng05): two work centres get the cap's operation by cycle
+    ' time, each with its pieces per hour; the faster one ranks first; the same centre again is refused.
+    <Fact>
+    Public Sub CiclosGuardaPiezasPorHoraYOrdenaLosCentros()
+        Empresa("Ing", "estruc_producto", "moldes", "procesos", "moldes_maquina", "maquinas", "grupos")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO) VALUES (1, 'TAPA', 'Tapa 38 mm', 1)",
+                "INSERT INTO procesos (clave, nombre, V_inef) VALUES ('INY', 'Inyección', 3060)",
+                "INSERT INTO moldes (cve_molde, codigo_m, nombre, proceso, n_cav, tcambiom, estado) VALUES ('OP1', 'OP1', 'Tapa', 'INY', 4, 0, 1)",
+                "INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, id_molde, proceso, cantidad, n_optimo) VALUES ('0', '1', '11', 1, 1, 'INY', 1, 1)",
+                "INSERT INTO maquinas (clave, nombre, estado) VALUES ('M1', 'Inyectora', 0), ('M2', 'Inyectora 2', 0)",
+                "INSERT INTO grupos (Idturno, Proceso, Maquina) VALUES (1, 'INY', 'M1'), (1, 'INY', 'M2')")
+        Dim mensajes As New List(Of String)
+        Dim piezas As New List(Of String)
+        Dim repetido As String = Nothing
+        DesdeMenu("M42002", Sub(f)
+                                For Each centro In {"M1", "M2", "M1"}
+                                    For Each caja In {"txtCProducto", "txtCMolde", "txtCMaquina"}
+                                        Escribe(f, caja, If(caja = "txtCProducto", "TAPA", If(caja = "txtCMolde", "OP1", centro)))
+                                        Sale(Busca(f, caja))
+                                    Next
+                                    Escribe(f, "txtCiclo", If(centro = "M1", "12", "10"))
+                                    piezas.Add(Busca(f, "txtPxH").Text)
+                                    Pulsa(f, "tstGuardar")
+                                Next
+                                repetido = Busca(f, "lblMensajes").Text
+                            End Sub, mensajes)
+        Assert.Empty(mensajes)
+        ' 3060 / cycle seconds * 4 cavities
+        Assert.Equal({"1020", "1224", "1020"}, piezas)
+        Assert.Contains("ya existe", repetido)
+        Dim filas = Consulta("SELECT cve_maq, nivel_maq, ciclo, p_hora, ftrabajo FROM moldes_maquina ORDER BY cve_maq").Rows
+        Assert.Equal(2, filas.Count)
+        Assert.Equal({"M1", "2", "12", "1020", "1"}, filas(0).ItemArray.Select(Function(v) Convert.ToString(v).Trim()).ToArray())
+        Assert.Equal(1, CInt(filas(1)("nivel_maq")))
+    End Sub
+
+    ' M21006 "Materia prima sustituta" (FrmIng06): the cap's resin gets its substitute, once; the
+    ' query (FrmIng07, from the form's Consultar) shows it and deletes it.
+    <Fact>
+    Public Sub MateriaPrimaSustitutaSeGuardaUnaVezYSeElimina()
+        Empresa("Ing", "estruc_producto", "cat_sustitutos")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CTIPOPRODUCTO) VALUES (1, 'TAPA', 'Tapa 38 mm', 1, 1), (2, 'RESINA', 'Resina PP', 1, 1), (3, 'RESINA2', 'Resina PE', 1, 1)",
+                "INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, cantidad, n_optimo, comp_mt) VALUES ('0', '1', '1', 1, 1, 1, '0'), ('1', '2', '1', 2, 2.5, 1, '3')")
+        Dim mensajes As New List(Of String)
+        DesdeMenu("M21006", Sub(f)
+                                For vez = 1 To 2
+                                    For Each caja In {"txtCMPrima", "txtCSustituto", "txtCProducto"}
+                                        Escribe(f, caja, If(caja = "txtCMPrima", "RESINA", If(caja = "txtCSustituto", "RESINA2", "TAPA")))
+                                        Sale(Busca(f, caja))
+                                    Next
+                                    Pulsa(f, "tstGuardar")
+                                Next
+                            End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Assert.Equal({"1", "2", "3"}, Consulta("SELECT cidprodu01, cidprodu02, cidprodu03 FROM cat_sustitutos").Rows.Cast(Of DataRow).Single().ItemArray.Take(3).Select(Function(v) CStr(v)).ToArray())
+
+        Dim lista = NuevaForma("FrmIng07")
+        Dim sustituto As String = Nothing
+        Muestra(lista, Sub()
+                              sustituto = Busca(lista, "txtSustituto").Text
+                              Pulsa(lista, "tstEliminar")
+                          End Sub, mensajes, DialogResult.Yes)
+        Assert.Equal("Resina PE", sustituto)
+        Assert.Equal(0, Consulta("SELECT cidprodu01 FROM cat_sustitutos").Rows.Count)
+    End Sub
+
+    ' M42005 "Marbetes" (FrmIng21): labels 101-150 are assigned to the order picked; more labels
+    ' than the order has pending are refused.
+    <Fact>
+    Public Sub MarbetesAsignaElRangoALaOrdenHastaLosPendientes()
+        Empresa("Ing", "planea_produccion", "seguimiento", "tblconceptostk", "tblMarbetes")
+        OrdenLiberada()
+        Dim mensajes As New List(Of String)
+        Dim pendientes As String = Nothing, exceso As String = Nothing
+        DesdeMenu("M42005", Sub(f)
+                                EligeOrden(f)
+                                pendientes = Busca(f, "txtPendientes").Text
+                                Escribe(f, "TxtMarbeteInicio", "101")
+                                Escribe(f, "TxtMarbeteFin", "150")
+                                Pulsa(f, "tsbGuardar")
+                                Escribe(f, "TxtMarbeteInicio", "151")
+                                Escribe(f, "TxtMarbeteFin", "251")
+                                Pulsa(f, "tsbGuardar")
+                                exceso = Busca(f, "LblInfo").Text
+                            End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Assert.Equal("100", pendientes)
+        Assert.Contains("pendientes", exceso)
+        Dim fila = Consulta("SELECT Id_docto, Id_prod, marb_ini, marb_fin, marb_total FROM tblMarbetes").Rows.Cast(Of DataRow).Single()
+        Assert.Equal({"5", "1", "101", "150", "50"}, fila.ItemArray.Select(Function(v) CStr(v)).ToArray())
+    End Sub
+
+    ' The coupon tables, the cap's two activities and the user (in the host's users table) whose
+    ' password the coupons ask for.
+    Private Shared Sub Destajos()
+        Empresa("Ing", "planea_produccion", "seguimiento", "tblconceptostk", "tblCupones", "tblBitacora_Cupones", "tblActividades", "tblasignacion", "procesos", "tblEtiqueta", "tblconfiguraciontk")
+        OrdenLiberada()
+        Ejecuta("INSERT INTO tblEtiqueta (tipo, Abrevia, Id, Descrip) VALUES ('1', 'P', 1, 'Productivo')",
+                "INSERT INTO tblconfiguraciontk (ident, valor, Validar, ctipodoc) VALUES (1, 5000, 1, 662)",
+                "INSERT INTO procesos (clave, nombre) VALUES ('INY', 'Inyección'), ('EMP', 'Empaque')",
+                "INSERT INTO tblActividades (codactiv, nomactiv, IDPROCE) VALUES ('A1', 'Inyectar', '1'), ('A2', 'Empacar', '2')",
+                "INSERT INTO tblasignacion (idactivida, secuencia, IDPRODU01) VALUES (1, 1, 1), (2, 2, 1)")
+        Try
+            EjecutaEn("CompacWAdmin", Script("tbl00001tkC"))
+        Catch ex As SqlClient.SqlException
+            ' made by an earlier test of the run
+        End Try
+        EjecutaEn("CompacWAdmin", "INSERT INTO tbl00001tk (nombre, clave) VALUES ('Ana', 'x7')")
+        Principal().Usuario = CInt(ConsultaEn("CompacWAdmin", "SELECT MAX(iduser) FROM tbl00001tk").Rows(0)(0))
+    End Sub
+
+    ' M42006 "Cupones" (FrmIng22): 100 caps in bundles of 30 give four bundles (the last of 10), one
+    ' productive coupon per bundle and activity, numbered from the configured first barcode, each logged.
+    <Fact>
+    Public Sub CuponesProductivosUnoPorBultoYActividad()
+        Destajos()
+        Dim mensajes As New List(Of String)
+        Dim bultos As String = Nothing, renglones As Integer
+        DesdeMenu("M42006", Sub(f)
+                                EligeOrden(f)
+                                Dim piezas = Busca(f, "TxtPzaxBulto")
+                                piezas.Text = "30"
+                                GetType(Control).GetMethod("OnKeyUp", Privado).Invoke(piezas, {New KeyEventArgs(Keys.D0)})
+                                bultos = Busca(f, "txtTotalBultos").Text
+                                Escribe(f, "txtPwd", "x7")
+                                Pulsa(f, "tsbGuardar")
+                                renglones = Busca(Of DataGridView)(f, "DgvCupones").RowCount
+                            End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Assert.Equal("4", bultos)
+        Assert.Equal(8, renglones)
+        Dim cupones = Consulta("SELECT Num_bulto, Id_act, Num_piezas, Cod_barra FROM tblCupones WHERE Id_docto = 5 AND Tipo_cupon = '1' ORDER BY Cod_barra").Rows
+        Assert.Equal(8, cupones.Count)
+        Assert.Equal({"1", "1", "30", "5000"}, cupones(0).ItemArray.Select(Function(v) CStr(v)).ToArray())
+        Assert.Equal({"4", "2", "10", "5007"}, cupones(7).ItemArray.Select(Function(v) CStr(v)).ToArray())
+        Assert.Equal(8, CInt(Valor("SELECT COUNT(*) FROM tblBitacora_Cupones WHERE folio_doc = '15A->OP'")))
+    End Sub
+
+    ' FrmIng22: without the user's password nothing is saved, and an order that has its coupons gets
+    ' no second set.
+    <Fact>
+    Public Sub CuponesPidenLaContrasenaYNoSeRepiten()
+        Destajos()
+        Ejecuta("INSERT INTO tblCupones (Id_docto, Id_prod, Id_act, Num_bulto, Num_piezas, total_bult, Cod_barra, Estatus, Tipo_cupon, impreso, Id_proceso) VALUES (5, 1, 1, 1, 100, 1, '4000', 1, '1', 0, 1)")
+        Dim textos As New List(Of String)
+        DesdeMenu("M42006", Sub(f)
+                                EligeOrden(f)
+                                Escribe(f, "txtPwd", "otra")
+                                Pulsa(f, "tsbGuardar")
+                                textos.Add(Busca(f, "LblInfo").Text)
+                                Escribe(f, "txtPwd", "x7")
+                                Pulsa(f, "tsbGuardar")
+                                textos.Add(Busca(f, "LblInfo").Text)
+                            End Sub)
+        Assert.Contains("contraseña", textos(0))
+        Assert.Contains("ya esta registrada", textos(1))
+        Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM tblCupones")))
+    End Sub
+    ' M80002 "Catálogo de Caracteristicas" (FrmIng16): a new characteristic is saved with the value
+    ' typed in its grid; typed again, it is loaded and deleted with its values.
+    <Fact>
+    Public Sub CaracteristicaSeGuardaConSusValoresYSeElimina()
+        Empresa("Ing", "tkscaracteristicas", "tksvalorcaracteristicas", "prinovioCaract_valor")
+        Dim mensajes As New List(Of String)
+        Dim guardada As DataTable = Nothing
+        Dim cargados As Integer
+        DesdeMenu("M80002", Sub(f)
+                                Pulsa(f, "tsbNuevo")
+                                Escribe(f, "TxtCodigo", "COL")
+                                Escribe(f, "txtDescrip", "Color")
+                                Sale(Busca(f, "txtDescrip"))
+                                Dim grid = Busca(Of DataGridView)(f, "DgvComponente")
+                                grid(0, 0).Value = "R"
+                                grid(1, 0).Value = "Rojo"
+                                Pulsa(f, "tsbGuardar")
+                                guardada = Consulta("SELECT c.Codigo, c.Descrip, v.Descripcor, v.Descriplar FROM tksvalorcaracteristicas v JOIN tkscaracteristicas c ON c.Idcaract = v.Idcaract")
+                                Pulsa(f, "tsbNuevo")
+                                Escribe(f, "TxtCodigo", "COL")
+                                Sale(Busca(f, "TxtCodigo"))
+                                cargados = grid.RowCount
+                                Pulsa(f, "ToolStripButton7")
+                            End Sub, mensajes, DialogResult.Yes)
+        Assert.Equal({"Desea eliminar la característica con todo y sus valores"}, mensajes)
+        Assert.Equal({"COL", "Color", "R", "Rojo"}, guardada.Rows.Cast(Of DataRow).Single().ItemArray.Select(Function(v) CStr(v)).ToArray())
+        ' the value and the blank line for the next one
+        Assert.Equal(2, cargados)
+        Assert.Equal(0, CInt(Valor("SELECT COUNT(*) FROM tkscaracteristicas")) + CInt(Valor("SELECT COUNT(*) FROM tksvalorcaracteristicas")))
+    End Sub
+    ' M21017 "Fórmulas para la estructura" (FrmIng23): a formula over two named values is saved and
+    ' evaluated; a value changed after the save is updated in place and the formula follows it.
+    <Fact>
+    Public Sub FormulaSeGuardaYSeEvaluaConSusValores()
+        Empresa("Ing", "tblNombreFormula", "tblValorFormulas", "tblFormulas", "estruc_producto")
+        Dim mensajes As New List(Of String)
+        Dim resultados As New List(Of String)
+        DesdeMenu("M21017", Sub(f)
+                                Escribe(f, "TxtCodigo", "CAJA")
+                                Dim valores = Busca(Of DataGridView)(f, "dgvValores")
+                                valores(0, 0).Value = "A"
+                                valores(1, 0).Value = "2"
+                                valores.Rows.Add("B", "3", "0")
+                                Dim formulas = Busca(Of DataGridView)(f, "DgvFormulas")
+                                formulas(0, 0).Value = "[A]*[B]+1"
+                                Pulsa(f, "tsbGuardar")
+                                formulas.CurrentCell = formulas(0, 0)
+                                Clic(f, "Button1")
+                                resultados.Add(Busca(f, "txtResult").Text)
+                                valores(1, 0).Value = "4"
+                                Pulsa(f, "tsbGuardar")
+                                Clic(f, "Button1")
+                                resultados.Add(Busca(f, "txtResult").Text)
+                            End Sub, mensajes)
+        Assert.Equal({"La transacción se realizó de forma correcta", "La transacción se realizó de forma correcta"}, mensajes)
+        Assert.Equal({"7", "13"}, resultados)
+        Assert.Equal("[A]*[B]+1", CStr(Valor("SELECT f.formula FROM tblFormulas f JOIN tblNombreFormula n ON n.idnomform = f.idnomform WHERE n.nombre = 'CAJA'")))
+        Assert.Equal({"A=4", "B=3"}, Consulta("SELECT nombre, valor FROM tblValorFormula ORDER BY nombre").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0)) & "=" & CStr(r(1))).ToArray())
+    End Sub
+End Class
