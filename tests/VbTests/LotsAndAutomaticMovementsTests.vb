@@ -1,0 +1,122 @@
+Imports System.Reflection
+
+''' <summary>
+''' M10001 "Consulta de lotes de producción" (FrmGen03) and M36000 "Movimientos en automático"
+''' (FrmAlm05), on a fresh company database of the SQL Server stand-in (SQLSERVER_INSTANCE) for each
+''' test (Prueba's helpers). The menu shows both forms modally; a path that opens the F3 search
+''' (a modal window of its own) is driven on the form shown modeless, as the other tests do, since
+''' a second top-level window over a modal one ends X under Xvfb.
+''' </summary>
+Public Class LotsAndAutomaticMovementsTests
+    Private ReadOnly mensajes As New List(Of String)
+
+    ''' <summary>
+    ''' Product P01 with lots L1 (10 and 5 in, 4 out: 11), L2 (3 in) and L3 (7 in, in warehouse 9
+    ''' that the catalogue lacks), and 20 in stock in warehouse 1 this month.
+    ''' </summary>
+    Private Shared Sub Lotes()
+        Empresa("Lotes", "tblconceptostk", "mov_embarque")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CTIPOPRODUCTO) VALUES (1, 'P01', 'Producto 1', 1, 1)",
+                "INSERT INTO admAlmacenes (CIDALMACEN, CCODIGOALMACEN, CNOMBREALMACEN) VALUES (1, '1', 'Materia prima'), (2, '2', 'Producto terminado')",
+                "INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO) VALUES (34, '34', 'Entrada'), (35, '35', 'Salida')",
+                "INSERT INTO admDocumentos (CIDDOCUMENTO, CIDCONCEPTODOCUMENTO, CIDDOCUMENTODE, CFOLIO, CFECHA) VALUES (1, 34, 33, 1, '20261201'), (2, 35, 32, 1, '20261202')",
+                "INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTO, CIDPRODUCTO, CIDALMACEN, CUNIDADES, CAFECTAEXISTENCIA, CTEXTOEXTRA2) VALUES " &
+                "(1, 1, 1, 1, 10, 1, 'L1'), (2, 1, 1, 2, 5, 1, 'L1'), (3, 1, 1, 1, 3, 1, 'L2'), (4, 2, 1, 1, 4, 2, 'L1'), (5, 1, 1, 9, 7, 1, 'L3')",
+                "INSERT INTO admEjercicios (CIDEJERCICIO, CFECINIPERIODO1) VALUES (1, '" & Date.Today.Year & "0101')",
+                "INSERT INTO admExistenciaCosto (CIDEJERCICIO, CIDPRODUCTO, CIDALMACEN, CENTRADASPERIODO" & Date.Today.Month & ") VALUES (1, 1, 1, 20)")
+    End Sub
+
+    ' The lots the form lists (lot: units) and its lot total.
+    Private Shared Function Listados(ByVal f As Form) As String
+        Dim grid = Control(Of DataGridView)(f, "GrdLotesP")
+        Return String.Join(" ", grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) Trim(CStr(r.Cells("gdrLote").Value)) & ":" & CDbl(r.Cells("gdrExistencias").Value))) &
+            " = " & Control(Of TextBox)(f, "txtELote").Text
+    End Function
+
+    ' Opens the F3 search with the button and picks the code; under Mono the search's grid shows its
+    ' rows blank the first time, so that first search is left with Esc.
+    Private Shared Sub Elige(ByVal f As Form, ByVal boton As String, ByVal codigo As String)
+        Using reloj = EligeEnBusqueda(Nothing)
+            Pulsa(f, boton)
+        End Using
+        Using reloj = EligeEnBusqueda(codigo)
+            Pulsa(f, boton)
+        End Using
+    End Sub
+
+    ' A product code typed and left (no F3) loads its lots, in the catalogue's warehouses only.
+    <Fact>
+    Public Sub ConsultaDeLotes_CodigoEscritoCargaLosLotesDeLosAlmacenes()
+        Lotes()
+        Dim forma As Form = Nothing
+        Dim listados As String = Nothing
+        Dim texto = mensajes.Concat(Menu("M10001_Click", "FrmGen03",
+            Function(f)
+                forma = f
+                Escribe(f, "txtCodigoP", "P01")
+                GetType(Control).GetMethod("OnLostFocus", Privado).Invoke(Busca(f, "txtCodigoP"), {EventArgs.Empty})
+                Return True
+            End Function,
+            Function(f)
+                If Cargando(f) Then Return False
+                listados = LotsAndAutomaticMovementsTests.Listados(f)
+                Return True
+            End Function)).ToList()
+        forma.Dispose()
+        Assert.Empty(texto)
+        Assert.Equal("L1:11 L2:3 = 14.000", listados)
+    End Sub
+
+    ' The F3 search fills the product and loads its lots; the warehouses' stock (20) differs from the lots' (14) and shows.
+    <Fact>
+    Public Sub ConsultaDeLotes_BusquedaF3CargaLosLotesYMuestraLaExistenciaTotal()
+        Lotes()
+        Dim f = NuevaForma("FrmGen03")
+        f.Show()
+        Using vigia = Cierra(mensajes)
+            Elige(f, "cmdF3P", "P01")
+            Espera(Function() Not Cargando(f))
+        End Using
+        Try
+            Assert.Empty(mensajes)
+            Assert.Equal("PRODUCTO 1", Control(Of TextBox)(f, "txtNombreP").Text)
+            Assert.Equal("L1:11 L2:3 = 14.000", Listados(f))
+            Assert.Equal("20.000", Control(Of TextBox)(f, "txtETotal").Text)
+            Assert.True(Control(Of TextBox)(f, "txtETotal").Visible)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+    ' M36000's order search lists the open orders of the order concept chosen (5, as its own search
+    ' returns it) and fills the order. The components it then lists come from a query of six columns
+    ' that the form reads as nine (first commit), so the list and the movements that follow fail.
+    <Fact>
+    Public Sub MovimientosEnAutomatico_BuscaLaOrdenAbiertaDelConcepto()
+        Empresa("Auto", "tblconfiguraciontk", "seguimiento", "procesos", "planea_produccion")
+        Ejecuta("INSERT INTO admUnidadesMedidaPeso (CIDUNIDAD, CABREVIATURA, CNOMBREUNIDAD) VALUES (1, 'KG', 'Kilogramo')",
+                "INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CIDUNIDADBASE, CTIPOPRODUCTO) VALUES (1, 'TAPA', 'Tapa 38 mm', 1, 1, 1)",
+                "INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE) VALUES (5, 'PED', 'Pedido', 2), (6, 'PED2', 'Pedido 2', 2)",
+                "INSERT INTO admDocumentos (CIDDOCUMENTO, CIDCONCEPTODOCUMENTO, CIDDOCUMENTODE, CFOLIO, CSERIEDOCUMENTO, CCANCELADO, CUNIDADESPENDIENTES, CFECHA) VALUES (1, 5, 2, 12, '', 0, 100, '20261201'), (2, 6, 2, 13, '', 0, 100, '20261201')",
+                "INSERT INTO seguimiento (cfolio, ESTADO, tipodoc, serie, partida) VALUES (12, 20, 'P', '', 1), (13, 20, 'P', '', 1)",
+                "INSERT INTO procesos (clave, nombre, merma) VALUES ('INY', 'Inyeccion', 0)",
+                "INSERT INTO planea_produccion (codigo, orden, folio, tipodoc, seriedoc, padre, idprodu01, proceso, seccion, CANTIDAD, TOTALPROD, serie, unidad, estado, cancel_vir, bcierrecos, movdestino) VALUES " &
+                "('1', 12, 'A01', 'P', '', '0', 1, 'INY', 1, 100, 100, 1, 1, 0, 0, 0, 0), ('1', 13, 'A01', 'P', '', '0', 1, 'INY', 1, 50, 50, 1, 1, 0, 0, 0, 0)")
+        ' The search form an earlier test closed is let go (My.Forms makes a new one): under Mono it breaks the next search.
+        Dim todas = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static Or BindingFlags.Instance
+        Dim formas As Object = Programa.GetType("My.MyProject").GetProperty("Forms", todas).GetValue(Nothing)
+        formas.GetType.GetProperty("FrmGen002_Busquedas", todas).SetValue(formas, Nothing)
+        Dim f = NuevaForma("FrmAlm05")
+        f.Show()
+        Campo(f, "sIdConcep", "5")
+        Using vigia = Cierra(mensajes)
+            Elige(f, "btnOrdProd", "12A01->P")
+        End Using
+        Try
+            Assert.Equal({"12A01->P"}, Campo(Of DataTable)(f, "dtOrdProd").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))).ToArray())
+            Assert.Equal("12A01->P", Control(Of TextBox)(f, "txtOrdProd").Text)
+            Assert.Equal("12A01->P", Control(Of ComboBox)(f, "CmbOrdPro").Text)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+End Class
