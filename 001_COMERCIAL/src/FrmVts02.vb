@@ -1,5 +1,3 @@
-Imports System.Data.SqlClient
-
 ' Written for the program: the folder holds no FrmVts02, which menu M31003 "Cerrar Pedidos" opens.
 ' A closed order keeps its tracking row with Observacio 99, the mark the shipping sheet (FrmEmb01)
 ' leaves out of the orders it can still ship.
@@ -65,20 +63,7 @@ Partial Public Class FrmVts02
     End Sub
 
     Private Sub cerrarPedido(ByVal folio As Long)
-        If OdbConnection.sTipoSistema = "AdminPAQ" Then
-            IClsManttoTablas.operacion("UPDATE Seguimiento SET Observacio=99 WHERE cfolio=" & folio.ToString(Globalization.CultureInfo.InvariantCulture) & " AND tipodoc='P'")
-        Else
-            Dim cn As SqlConnection = OdbConnection.getConnectionSQL
-            Try
-                cn.Open()
-                Using cmd As New SqlCommand("UPDATE Seguimiento SET Observacio=99 WHERE cfolio=@folio AND tipodoc='P'", cn)
-                    cmd.Parameters.AddWithValue("@folio", folio)
-                    cmd.ExecuteNonQuery()
-                End Using
-            Finally
-                cn.Close()
-            End Try
-        End If
+        ConsultaParametros.Ejecuta("UPDATE Seguimiento SET Observacio=99 WHERE cfolio=? AND tipodoc='P'", folio)
     End Sub
 
     Private Sub tsbSalir_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbSalir.Click
