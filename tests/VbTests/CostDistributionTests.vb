@@ -200,22 +200,9 @@ Public Class CostDistributionTests
         Assert.Equal({"FLE|Flete||||||||", "12A->OP|P1|Playera|5.00|10.00|50.00|3.00|30.00|1.00|100.00", "|||||||10.00|1.00|100.00"}, lineas)
     End Sub
 
-    ''' <summary>A cap made of 2.5 of resin, the resin at a standard cost of 4.</summary>
-    Private Sub DatosSimulador()
-        Empresa("Cd", "tblconceptostk", "procesos", "planea_produccion", "tblcostosgraltk", "tbldetallecostostk", "tblcostunidmtks", "moldes", "moldes_maquina", "grupos", "tblturnos", "tblcostosetks", "tblsegcostoetks", "unidad_conversion")
-        Ejecuta("CREATE TABLE tblConcepGastosPrinovio (idconcepto int IDENTITY(1,1) NOT NULL, Codconcep varchar(255) NULL, Nomconcep varchar(255) NULL, tipogasto int NULL, estado int NULL)",
-                "CREATE TABLE estruc_producto (padre varchar(255), codigo varchar(255), producto varchar(255), idprodu01 int, id_molde int, nombre varchar(255), lineas int, rh float, comp_mt varchar(255), unidad float, cantidad float, proceso varchar(255), n_optimo float, peso_u float, peso_c float, rango float, RetirarMP float, formula varchar(255), clasifi_presi bit)",
-                "INSERT INTO tblconceptostk (clave, descrip, ident, ctipodoc) VALUES ('K', 'Empresa', 3, 1000)",
-                "INSERT INTO procesos (clave, nombre, merma) VALUES ('INY', 'Inyección', 0)",
-                "INSERT INTO admUnidadesMedidaPeso (CIDUNIDAD, CNOMBREUNIDAD, CDESPLIEGUE) VALUES (1, 'Pieza', 'pz')",
-                "INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CIDUNIDADBASE, CCOSTOESTANDAR) VALUES (1, 'TAPA', 'Tapa 38 mm', 1, 1, 0), (2, 'RESINA', 'Resina PP', 1, 1, 4)",
-                "INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, id_molde, lineas, rh, proceso, comp_mt, cantidad, n_optimo, unidad, peso_u, peso_c, rango, RetirarMP, clasifi_presi) VALUES ('0', '1', '11', 1, 0, 1, 0, 'INY', '1', 1, 1, 1, 0, 0, 0, 0, 0), ('1', '2', '11', 2, 0, 1, 0, 'INY', '3', 2.5, 1, 1, 0, 0, 0, 0, 1)",
-                "INSERT INTO tblcostosetks (Cidprodu01, Fechacos, costo, idmoneda) VALUES (2, '2026-12-01', 4, 1)")
-    End Sub
-
     <Fact>
     Public Sub ApartadoDeCostosAExcel()
-        DatosSimulador()
+        CostJobsTests.DatosSimulador("Cd", 0)
         Dim desde = DateTime.Now.AddSeconds(-1)
         Dim paso = 0
         Dim mensajes = Menu("ApartadoDeCostosToolStripMenuItem_Click", "FrmCos01",

@@ -377,9 +377,10 @@ Public Class CostJobsTests
         Assert.Contains(Renglones(antes), Function(r) r.Contains("Costura|OP1|Ana|12A->OP|10"))
     End Sub
 
-    ''' <summary>A cap made of 2.5 of resin, the resin at a standard cost of 4.</summary>
-    Private Sub DatosSimulador()
-        Empresa("Cj", "tblconceptostk", "procesos", "planea_produccion", "tblcostosgraltk", "tbldetallecostostk", "tblcostunidmtks", "moldes", "moldes_maquina", "grupos", "tblturnos", "tblcostosetks", "tblsegcostoetks", "unidad_conversion")
+    ''' <summary>A cap made of 2.5 of resin (its mould's id given), the resin at a standard cost of 4, on a
+    ''' fresh company with the cost tables and the others given: M44001's data, which FrmCos10 and FrmCos06 share.</summary>
+    Friend Shared Sub DatosSimulador(ByVal prefijo As String, ByVal moldeResina As Integer, ByVal ParamArray masTablas() As String)
+        Empresa(prefijo, {"tblconceptostk", "procesos", "planea_produccion", "tblcostosgraltk", "tbldetallecostostk", "tblcostunidmtks", "moldes", "moldes_maquina", "grupos", "tblturnos", "tblcostosetks", "tblsegcostoetks", "unidad_conversion"}.Concat(masTablas).ToArray())
         Ejecuta(TablaConceptos)
         Ejecuta("CREATE TABLE estruc_producto (padre varchar(255), codigo varchar(255), producto varchar(255), idprodu01 int, id_molde int, nombre varchar(255), lineas int, rh float, comp_mt varchar(255), unidad float, cantidad float, proceso varchar(255), n_optimo float, peso_u float, peso_c float, rango float, RetirarMP float, formula varchar(255), clasifi_presi bit)")
         Ejecuta("INSERT INTO tblconceptostk (clave, descrip, ident, ctipodoc) VALUES ('K', 'Empresa', 3, 1000)")
@@ -387,7 +388,7 @@ Public Class CostJobsTests
         Ejecuta("INSERT INTO admUnidadesMedidaPeso (CIDUNIDAD, CNOMBREUNIDAD, CDESPLIEGUE) VALUES (1, 'Pieza', 'pz')")
         Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CIDUNIDADBASE, CCOSTOESTANDAR) VALUES (1, 'TAPA', 'Tapa 38 mm', 1, 1, 0), (2, 'RESINA', 'Resina PP', 1, 1, 4)")
         ' 2.5 of resin a cap.
-        Ejecuta("INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, id_molde, lineas, rh, proceso, comp_mt, cantidad, n_optimo, unidad, peso_u, peso_c, rango, RetirarMP, clasifi_presi) VALUES ('0', '1', '11', 1, 0, 1, 0, 'INY', '1', 1, 1, 1, 0, 0, 0, 0, 0), ('1', '2', '11', 2, 0, 1, 0, 'INY', '3', 2.5, 1, 1, 0, 0, 0, 0, 1)")
+        Ejecuta("INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, id_molde, lineas, rh, proceso, comp_mt, cantidad, n_optimo, unidad, peso_u, peso_c, rango, RetirarMP, clasifi_presi) VALUES ('0', '1', '11', 1, 0, 1, 0, 'INY', '1', 1, 1, 1, 0, 0, 0, 0, 0), ('1', '2', '11', 2, " & moldeResina & ", 1, 0, 'INY', '3', 2.5, 1, 1, 0, 0, 0, 0, 1)")
         ' The resin's standard cost as M44002 keeps it.
         Ejecuta("INSERT INTO tblcostosetks (Cidprodu01, Fechacos, costo, idmoneda) VALUES (2, '2026-12-01', 4, 1)")
     End Sub
@@ -413,7 +414,7 @@ Public Class CostJobsTests
 
     <Fact>
     Public Sub SimuladorDeCostoPorEstructura()
-        DatosSimulador()
+        DatosSimulador("Cj", 0)
         Dim materias As New List(Of String)
         Dim directo = ""
         Dim mensajes = Menu("M44001_Click_1", "FrmCos01", Simula(

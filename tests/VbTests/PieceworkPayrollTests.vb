@@ -57,14 +57,7 @@ Public Class PieceworkPayrollTests
     End Sub
     <Fact>
     Public Sub GastosDelSimuladorPorConcepto()
-        Empresa("Pn", "tblconceptostk", "procesos", "planea_produccion", "tblcostosgraltk", "tbldetallecostostk", "tblcostunidmtks", "moldes", "moldes_maquina", "grupos", "tblturnos", "tblcostosetks", "tblsegcostoetks", "unidad_conversion", "tblaccesostks")
-        Ejecuta("CREATE TABLE tblConcepGastosPrinovio (idconcepto int IDENTITY(1,1) NOT NULL, Codconcep varchar(255) NULL, Nomconcep varchar(255) NULL, tipogasto int NULL, estado int NULL)")
-        Ejecuta("CREATE TABLE estruc_producto (padre varchar(255), codigo varchar(255), producto varchar(255), idprodu01 int, id_molde int, nombre varchar(255), lineas int, rh float, comp_mt varchar(255), unidad float, cantidad float, proceso varchar(255), n_optimo float, peso_u float, peso_c float, rango float, RetirarMP float, formula varchar(255), clasifi_presi bit)")
-        Ejecuta("INSERT INTO tblconceptostk (clave, descrip, ident, ctipodoc) VALUES ('K', 'Empresa', 3, 1000)")
-        Ejecuta("INSERT INTO procesos (clave, nombre, merma) VALUES ('INY', 'Inyección', 0)")
-        Ejecuta("INSERT INTO admUnidadesMedidaPeso (CIDUNIDAD, CNOMBREUNIDAD, CDESPLIEGUE) VALUES (1, 'Pieza', 'pz')")
-        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CIDUNIDADBASE, CCOSTOESTANDAR) VALUES (1, 'TAPA', 'Tapa 38 mm', 1, 1, 0), (2, 'RESINA', 'Resina PP', 1, 1, 4)")
-        Ejecuta("INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, id_molde, lineas, rh, proceso, comp_mt, cantidad, n_optimo, unidad, peso_u, peso_c, rango, RetirarMP, clasifi_presi) VALUES ('0', '1', '11', 1, 0, 1, 0, 'INY', '1', 1, 1, 1, 0, 0, 0, 0, 0), ('1', '2', '11', 2, 1, 1, 0, 'INY', '3', 2.5, 1, 1, 0, 0, 0, 0, 1)")
+        CostJobsTests.DatosSimulador("Pn", 1, "tblaccesostks")
         ' The resin's mould makes 25 an hour.
         Ejecuta("INSERT INTO moldes (Codigo_M, nombre, proceso) VALUES ('M1', 'Molde', 'INY')")
         Ejecuta("INSERT INTO moldes_maquina (idprodu01, cve_molde, nivel_maq, p_hora) VALUES (2, '1', 1, 25)")
