@@ -77,9 +77,9 @@ Public Class FrmCos11
             For i = 0 To dtsMovimi.Rows.Count - 1
                 If dtsMovimi(i).Item("idservic") <> codMovimi Then
                     If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                        dgvProrrateo.Rows.Add(iCLSdevuelveDts.DevuelveValor("CCODIGOP01", "mgw10005", "where CIDPRODU01=" & dtsMovimi(i).Item("idservic"), "S").Trim(), iCLSdevuelveDts.DevuelveValor("CNOMBREP", "mgw10005", "where CIDPRODU01=" & dtsMovimi(i).Item("composic"), "S").Trim())
+                        dgvProrrateo.Rows.Add(iCLSdevuelveDts.DevuelveValor("CCODIGOP01", "mgw10005", "where CIDPRODU01=" & dtsMovimi(i).Item("idservic"), "S").Trim(), iCLSdevuelveDts.DevuelveValor("CNOMBREP", "mgw10005", "where CIDPRODU01=" & dtsMovimi(i).Item("idservic"), "S").Trim())
                     Else
-                        dgvProrrateo.Rows.Add(iCLSdevuelveDts.DevuelveValor("CCODIGOPRODUCTO", "admProductos", "where CIDPRODUCTO=" & dtsMovimi(i).Item("idservic"), "S").Trim(), iCLSdevuelveDts.DevuelveValor("CNOMBREPRODUCTO", "admProductos", "where CIDPRODUCTO=" & dtsMovimi(i).Item("composic"), "S").Trim(), "")
+                        dgvProrrateo.Rows.Add(iCLSdevuelveDts.DevuelveValor("CCODIGOPRODUCTO", "admProductos", "where CIDPRODUCTO=" & dtsMovimi(i).Item("idservic"), "S").Trim(), iCLSdevuelveDts.DevuelveValor("CNOMBREPRODUCTO", "admProductos", "where CIDPRODUCTO=" & dtsMovimi(i).Item("idservic"), "S").Trim(), "")
                     End If
 
                     dgvProrrateo.Rows(dgvProrrateo.RowCount - 1).DefaultCellStyle.BackColor = Color.Yellow
