@@ -95,10 +95,10 @@ Public Class FrmCos11
                     TotCostoMC = 0
                     TotCmovimm = 0
                 End If
-                sumCostoMC += dtsMovimi(i).Item("costoord")
-                sumCmovimm += dtsMovimi(i).Item("factor")
-                TotCostoMC += dtsMovimi(i).Item("costouni")
-                TotCmovimm += dtsMovimi(i).Item("cantidad")
+                sumCostoMC += dtsMovimi(i).Item("factor")
+                sumCmovimm += dtsMovimi(i).Item("resultad")
+                TotCostoMC += dtsMovimi(i).Item("composic")
+                TotCmovimm += dtsMovimi(i).Item("distribu")
                 dgvProrrateo.Rows.Add(dtsMovimi(i).Item(0), dtsMovimi(i).Item(1), dtsMovimi(i).Item(2), dtsMovimi(i).Item(5), dtsMovimi(i).Item(4), dtsMovimi(i).Item(6), dtsMovimi(i).Item(7), dtsMovimi(i).Item(8), dtsMovimi(i).Item(9), dtsMovimi(i).Item(10))
             Next
             dgvProrrateo.Rows.Add("", "", "", "", "", "", sumCostoMC, sumCmovimm, TotCostoMC, TotCmovimm)

@@ -53,7 +53,8 @@ Public Class CostConsultTests
         Assert.Empty(mensajes)
         Assert.Equal("1", folio)
         Assert.Equal(New Date(2026, 12, 5), fecha.Date)
-        ' The service heads its orders, each with its cost, units, factor and share of the 100.
-        Assert.Equal({"FLE|Flete||||||||", "12A->OP|P1|Playera|5|10|50|3|30|0.75|75", "13A->OP|P2|Gorra|2|10|20|1|10|0.25|25"}, filas.Take(3))
+        ' The service heads its orders, each with its cost, units, factor and share of the 100; the last
+        ' line totals the factors, results, composition and distribution.
+        Assert.Equal({"FLE|Flete||||||||", "12A->OP|P1|Playera|5|10|50|3|30|0.75|75", "13A->OP|P2|Gorra|2|10|20|1|10|0.25|25", "||||||4|40|1|100"}, filas)
     End Sub
 End Class
