@@ -124,8 +124,8 @@ Public Class FrmIng14
             End If
             ' FormatNumber here drops the leading zero (0.0015 shows as ".0015") and puts
             ' negatives in parentheses.
-            nodoH = nodoP.Nodes.Add(New Object() {cCodigoP, dNombreP, FormatNumber(CantP, OdbConnection.iDecimalesUnidades, TriState.False, TriState.True), strProductoR.Trim, dtLocal.Rows(j)(10).ToString.Trim})
-            Dim row As String = dtLocal.Rows(j)(11).ToString.Trim
+            nodoH = nodoP.Nodes.Add(New Object() {cCodigoP, dNombreP, FormatNumber(CantP, OdbConnection.iDecimalesUnidades, TriState.False, TriState.True), strProductoR.Trim, dtLocal.Rows(j)(9).ToString.Trim})
+            Dim row As String = dtLocal.Rows(j)(10).ToString.Trim
             Dim ind As Integer
             ' An empty image value falls back to image 0. A non-numeric value throws on
             ' conversion.
@@ -214,7 +214,7 @@ Public Class FrmIng14
                         CantP = Resultadof
                     End If
 
-                    nodoP = TreeGridView1.Nodes.Add(New Object() {dtLocal.Rows(j)(3).ToString.Trim, dtLocal.Rows(j)(4).ToString.Trim, FormatNumber(CantP, OdbConnection.iDecimalesUnidades, TriState.False, TriState.True), strProducto.Trim, dtLocal.Rows(j)(9).ToString.Trim})
+                    nodoP = TreeGridView1.Nodes.Add(New Object() {dtLocal.Rows(j)(4).ToString.Trim, dtLocal.Rows(j)(5).ToString.Trim, FormatNumber(CantP, OdbConnection.iDecimalesUnidades, TriState.False, TriState.True), strProducto.Trim, dtLocal.Rows(j)(9).ToString.Trim})
 
                     Dim row As String = dtLocal.Rows(j)(10).ToString.Trim
                     Dim ind As Integer
