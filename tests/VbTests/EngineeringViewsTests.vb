@@ -54,4 +54,26 @@ Public Class EngineeringViewsTests
         Assert.Equal(3, CInt(Valor("SELECT COUNT(*) FROM moldeintegrador WHERE id_molde = (SELECT id_molde FROM moldes WHERE cve_molde = 'M1')")))
         Assert.Equal(1, CInt(Valor("SELECT integrador FROM moldes")))
     End Sub
+
+    ' FrmIng18 "Eliminar": the chosen product of the mold found by its code is unlinked at once.
+    <Fact>
+    Public Sub MoldeIntegradorQuitaUnProducto()
+        Empresa("Ing", "moldes", "moldeintegrador")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO) VALUES (1, 'TAPA', 'Tapa'), (2, 'VASO', 'Vaso')",
+                "INSERT INTO moldes (cve_molde, nombre, integrador) VALUES ('M1', 'Familia', 1)")
+        Ejecuta("INSERT INTO moldeintegrador (idprodu01, id_molde) SELECT CIDPRODUCTO, (SELECT id_molde FROM moldes) FROM admProductos")
+        Dim forma = NuevaForma("FrmIng18")
+        Muestra(forma,
+            Sub()
+                Escribe(forma, "txtBusquedaMolde", "M1")
+                Campo(forma, "BbanderaF3Moldes", CByte(1))
+                Llama(forma, "txtBusquedaMolde_LostFocus", forma, EventArgs.Empty)
+                Dim grid = Busca(Of DataGridView)(forma, "dgvMoldeProductos")
+                grid.CurrentCell = grid.Rows(grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value) = "VASO").Index).Cells(0)
+                grid.Rows(grid.CurrentCell.RowIndex).Selected = True
+                Clic(forma, "tsbCancelar")
+            End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Assert.Equal({1}, Consulta("SELECT idprodu01 FROM moldeintegrador").Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToArray())
+    End Sub
 End Class
