@@ -31,18 +31,28 @@ Public Class EngineeringViewsTests
         Assert.Equal({"RESINA", "Resina PP", ".25", "N/A", "0"}, hijo.Select(Function(v) CStr(v)).ToArray())
     End Sub
 
+    ''' <summary>Three products and the mold M1 (integrating or not); FrmIng18 as FrmIng01 opens it.</summary>
+    Private Function MoldeConProductos(ByVal integrador As Integer) As Form
+        Empresa("Ing", "moldes", "moldeintegrador")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO) VALUES (1, 'TAPA', 'Tapa'), (2, 'VASO', 'Vaso'), (3, 'PLATO', 'Plato')",
+                "INSERT INTO moldes (cve_molde, nombre, integrador) VALUES ('M1', 'Familia', " & integrador & ")")
+        Return NuevaForma("FrmIng18")
+    End Function
+
+    ''' <summary>The user types the mold's code and presses Enter.</summary>
+    Private Shared Sub EligeMolde(ByVal forma As Form)
+        Escribe(forma, "txtBusquedaMolde", "M1")
+        Campo(forma, "BbanderaF3Moldes", CByte(1))
+        Llama(forma, "txtBusquedaMolde_LostFocus", forma, EventArgs.Empty)
+    End Sub
+
     ' FrmIng18: three products looked up by code are linked to the mold found by its code, which becomes integrating.
     <Fact>
     Public Sub MoldeIntegradorGuardaSusProductos()
-        Empresa("Ing", "moldes", "moldeintegrador")
-        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO) VALUES (1, 'TAPA', 'Tapa'), (2, 'VASO', 'Vaso'), (3, 'PLATO', 'Plato')",
-                "INSERT INTO moldes (cve_molde, nombre, integrador) VALUES ('M1', 'Familia', 0)")
-        Dim forma = NuevaForma("FrmIng18")
+        Dim forma = MoldeConProductos(0)
         Muestra(forma,
             Sub()
-                Escribe(forma, "txtBusquedaMolde", "M1")
-                Campo(forma, "BbanderaF3Moldes", CByte(1))
-                Llama(forma, "txtBusquedaMolde_LostFocus", forma, EventArgs.Empty)
+                EligeMolde(forma)
                 For Each codigo In {"TAPA", "VASO", "PLATO"}
                     Escribe(forma, "txtBusquedaProductos", codigo)
                     Llama(forma, "txtBusquedaProductos_LostFocus", forma, EventArgs.Empty)
@@ -58,16 +68,11 @@ Public Class EngineeringViewsTests
     ' FrmIng18 "Eliminar": the chosen product of the mold found by its code is unlinked at once.
     <Fact>
     Public Sub MoldeIntegradorQuitaUnProducto()
-        Empresa("Ing", "moldes", "moldeintegrador")
-        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO) VALUES (1, 'TAPA', 'Tapa'), (2, 'VASO', 'Vaso')",
-                "INSERT INTO moldes (cve_molde, nombre, integrador) VALUES ('M1', 'Familia', 1)")
-        Ejecuta("INSERT INTO moldeintegrador (idprodu01, id_molde) SELECT CIDPRODUCTO, (SELECT id_molde FROM moldes) FROM admProductos")
-        Dim forma = NuevaForma("FrmIng18")
+        Dim forma = MoldeConProductos(1)
+        Ejecuta("INSERT INTO moldeintegrador (idprodu01, id_molde) SELECT CIDPRODUCTO, (SELECT id_molde FROM moldes) FROM admProductos WHERE CIDPRODUCTO < 3")
         Muestra(forma,
             Sub()
-                Escribe(forma, "txtBusquedaMolde", "M1")
-                Campo(forma, "BbanderaF3Moldes", CByte(1))
-                Llama(forma, "txtBusquedaMolde_LostFocus", forma, EventArgs.Empty)
+                EligeMolde(forma)
                 Dim grid = Busca(Of DataGridView)(forma, "dgvMoldeProductos")
                 grid.CurrentCell = grid.Rows(grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value) = "VASO").Index).Cells(0)
                 grid.Rows(grid.CurrentCell.RowIndex).Selected = True
