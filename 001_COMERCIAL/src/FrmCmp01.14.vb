@@ -308,9 +308,11 @@ Partial Public Class FrmCmp01
         For ii = dlist.Count - 1 To 0 Step -1
             sCodProv.RemoveAt(dlist(ii))
         Next
-        ' The total label follows the reduced list, and the document is refilled for the current
-        ' position.
+        ' The total label follows the reduced list, and the header and document are refilled for
+        ' the supplier now at the current position.
         lblTotalDoctos.Text = sCodProv.Count
+        TxtCodigo.Text = sCodProv.Item(CInt(lblContDoctos.Text) - 1).Trim
+        TxtCodigo_LostFocus(TxtCodigo, EventArgs.Empty)
         llenarDocto()
     End Sub
 #End Region
