@@ -170,7 +170,7 @@ Partial Public Class FrmIng01
                 Else
                     ICLSLlenaControl.Mensaje(Mensajes, picMsj, "", 1)
                     If txtNombreP.Text <> "" Then
-                        ConUnidadMedida(2)
+                        ConUnidadMedida(1)
                     End If
                     preparaModificaEstructura()
                 End If

@@ -23,7 +23,7 @@ Partial Public Class FrmIng01
             If Me.chkEstructuraExistente.Checked = True Then
                 Dim clave As String = Trim(txtIdProd.Text) & Trim(txtIdMolde.Text)
                 Dim existe As Integer = ICLSdevuelveDts.DevuelveBand("PRODUCTO", "ESTRUC_PRODUCTO", " WHERE producto ='" & clave & "'")
-                If existe = 0 Then
+                If existe = 1 Then
                     ICLSLlenaControl.Mensaje(Mensajes, picMsj, "El producto con esta operación ya existe no se puede dar de alta")
                     Exit Sub
                 End If
