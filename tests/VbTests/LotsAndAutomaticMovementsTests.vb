@@ -101,10 +101,6 @@ Public Class LotsAndAutomaticMovementsTests
                 "INSERT INTO procesos (clave, nombre, merma) VALUES ('INY', 'Inyeccion', 0)",
                 "INSERT INTO planea_produccion (codigo, orden, folio, tipodoc, seriedoc, padre, idprodu01, proceso, seccion, CANTIDAD, TOTALPROD, serie, unidad, estado, cancel_vir, bcierrecos, movdestino) VALUES " &
                 "('1', 12, 'A01', 'P', '', '0', 1, 'INY', 1, 100, 100, 1, 1, 0, 0, 0, 0), ('1', 13, 'A01', 'P', '', '0', 1, 'INY', 1, 50, 50, 1, 1, 0, 0, 0, 0)")
-        ' The search form an earlier test closed is let go (My.Forms makes a new one): under Mono it breaks the next search.
-        Dim todas = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static Or BindingFlags.Instance
-        Dim formas As Object = Programa.GetType("My.MyProject").GetProperty("Forms", todas).GetValue(Nothing)
-        formas.GetType.GetProperty("FrmGen002_Busquedas", todas).SetValue(formas, Nothing)
         Dim f = NuevaForma("FrmAlm05")
         f.Show()
         Campo(f, "sIdConcep", "5")

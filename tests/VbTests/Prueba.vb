@@ -30,6 +30,10 @@ Friend Module Prueba
         Odb.GetField("sTipoSistema").SetValue(Nothing, "LORLEREL I COMERCIAL")
         Odb.GetMethod("CreaConnection").Invoke(Nothing, {Base, "LORLEREL I COMERCIAL"})
         Principal().PRutaEmpresa = Base
+        ' The F3 search window an earlier test used is let go (My.Forms makes a new one), as at the first F3
+        ' of a session: under Mono a reused one breaks the next search.
+        Dim formas As Object = Programa.GetType("My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Static).GetValue(Nothing)
+        formas.GetType.GetProperty("FrmGen002_Busquedas").SetValue(formas, Nothing)
         For Each tabla As String In tablas
             Ejecuta(Script(tabla & "C"))
         Next

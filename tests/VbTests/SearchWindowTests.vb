@@ -5,13 +5,10 @@
 ''' user's steps in it are posted by Prueba.Conduce, that also closes its message boxes.
 ''' </summary>
 Public Class SearchWindowTests
-    ' FrmGen20 with activities A1, B2, C3 and IN1 (costs 10 to 40), and a new default instance of the
-    ' search window, as at the first F3 of a session.
+    ' FrmGen20 with activities A1, B2, C3 and IN1 (costs 10 to 40); Empresa gives a new search window.
     Private Shared Function Actividades() As COMERCIAL.FrmGen20
         Empresa("Busq", "procesos", "tblActividades")
         Ejecuta("INSERT INTO tblactividades (codactiv, nomactiv, costactiv, minactiv, tipo_act, idproce) VALUES ('A1', 'Limpieza', 10, 5, 2, 0), ('B2', 'Corte fino', 20, 5, 2, 0), ('C3', 'Pintura', 30, 5, 2, 0), ('IN1', 'Barniz', 40, 5, 2, 0)")
-        Dim formas As Object = Programa.GetType("My.MyProject").GetProperty("Forms", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Static).GetValue(Nothing)
-        formas.GetType.GetProperty("FrmGen002_Busquedas").SetValue(formas, Nothing)
         Dim f As New COMERCIAL.FrmGen20()
         f.Show()
         Application.DoEvents()
