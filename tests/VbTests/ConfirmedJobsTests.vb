@@ -62,4 +62,57 @@ Public Class ConfirmedJobsTests
         Assert.Equal(3, EliminaOrden(DialogResult.Yes))
         Assert.Equal({"¿Deseas eliminar la orden de producción seleccionada?", "¿Deseas eliminar la orden de producción seleccionada?"}, mensajes)
     End Sub
+
+    ' Orders 10K01 (in process) and 11K01 (programmed, statord 0) of the cap; the user ANA with the
+    ' key K1 and the processes given (AutorizaProceso grants process 64 when the value mod 128 is below 64).
+    Private Shared Sub Ordenes(ByVal procesos As Integer)
+        Empresa("ConfCierre", "planea_produccion", "tblconceptostk", "tbl00002tk")
+        Servidor()
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO) VALUES (1, 'TAPA', 'Tapa 38 mm')",
+                "INSERT INTO planea_produccion (orden, folio, idprodu01, proceso, maquina, seccion, producir, finicial, statord, cidmovim01, serie) VALUES (10, 'K01', 1, 'INY', 'M1', 1, 100, '20200101', 1, 5, 1), (11, 'K01', 1, 'INY', 'M2', 1, 100, '20200101', 0, 6, 1)")
+        Usuario("K1")
+        EjecutaEn("CompacWAdmin", "UPDATE tbl00001tk SET autoproces = " & procesos & " WHERE clave = 'K1'")
+    End Sub
+
+    ' M80005: with every order listed, the key typed and the order of movement 'movimiento' picked,
+    ' the button is clicked and answered.
+    Private Sub CierreDeOrdenes(ByVal boton As String, ByVal movimiento As Integer, ByVal respuesta As DialogResult)
+        DesdeMenu("M80005",
+            Sub(f)
+                Espera(Function() f.ControlBox)
+                Control(Of CheckBox)(f, "chkOCerradas").Checked = True
+                Dim grid = Control(Of DataGridView)(f, "dgvOProduccion")
+                grid.CurrentCell = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells("cidmovim01").Value) = movimiento).Cells("oproduccion")
+                Escribe(f, "mskAcceso", "K1")
+                Clic(f, "tst" & boton & "OP")
+            End Sub, mensajes, respuesta)
+    End Sub
+
+    ' The state and closing date of each order, by movement.
+    Private Shared Function Estados() As String
+        Return String.Join("|", Consulta("SELECT cidmovim01, statord, fcierre FROM planea_produccion ORDER BY cidmovim01").Rows.Cast(Of DataRow).Select(Function(r) r(0) & ":" & r(1) & ":" & If(IsDBNull(r(2)), "", CDate(r(2)).ToString("yyyyMMdd"))))
+    End Function
+
+    ' M80005 "Cierre de Ordenes": on Yes, with a key whose user holds the order control, the order
+    ' is closed (statord 1) or cancelled (statord 2) with today's date.
+    <Fact>
+    Public Sub CierreDeOrdenes_CierraYCancelaLaOrden()
+        Ordenes(1)
+        Dim hoy As String = Date.Today.ToString("yyyyMMdd")
+        CierreDeOrdenes("Cerrar", 6, DialogResult.Yes)
+        Assert.Equal("5:1:|6:1:" & hoy, Estados())
+        CierreDeOrdenes("Cancelar", 5, DialogResult.Yes)
+        Assert.Equal("5:2:" & hoy & "|6:1:" & hoy, Estados())
+        Assert.Equal({"¿Desea Cerrar de la Orden: K01, Serie: 1, Producto: TAPA?", "¿Desea Cancelar de la Orden: K01, Serie: 1, Producto: TAPA?"}, mensajes)
+    End Sub
+
+    ' M80005: on No, or with a key whose user lacks the order control, no order changes.
+    <Fact>
+    Public Sub CierreDeOrdenes_NoCambiaSinConfirmarNiSinPrivilegio()
+        Ordenes(64)
+        CierreDeOrdenes("Cerrar", 6, DialogResult.No)
+        CierreDeOrdenes("Cancelar", 6, DialogResult.Yes)
+        Assert.Equal("5:1:|6:0:", Estados())
+        Assert.Equal(2, mensajes.Count)
+    End Sub
 End Class
