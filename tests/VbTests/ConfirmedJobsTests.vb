@@ -115,4 +115,40 @@ Public Class ConfirmedJobsTests
         Assert.Equal("5:1:|6:0:", Estados())
         Assert.Equal(2, mensajes.Count)
     End Sub
+
+    ' M20003: the units 7 and 9, the shipping sheet given on unit 9; unit 'unidad' picked in the
+    ' list and deleted with the answer given; the units left.
+    Private Function EliminaUnidad(ByVal unidad As Integer, ByVal respuesta As DialogResult) As String
+        DesdeMenu("M20003",
+            Sub(f)
+                Dim lista = Control(Of DataGridView)(f, "dgvTransportes")
+                lista.CurrentCell = lista.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells("unidad").Value) = unidad).Cells("nombre")
+                Clic(f, "ToolStripButton1")
+            End Sub, mensajes, respuesta)
+        Return String.Join(",", Consulta("SELECT unidad FROM cat_unidades ORDER BY unidad").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
+    End Function
+
+    Private Shared Sub Unidades()
+        Empresa("ConfUnidades", "tblconceptostk", "cat_unidades", "doc_embarque")
+        Ejecuta("INSERT INTO tblconceptostk (Ident, Descrip, ctipodoc) VALUES (1, 'ACTIVO', 30)",
+                "INSERT INTO cat_unidades (unidad, Nombre, Placas, Nocircula, Estado) VALUES (7, 'TORTON', 'ABC123', 3, 1), (9, 'PIPA', 'JKL456', 5, 1)",
+                "INSERT INTO doc_embarque (folio, unidad, fecha) VALUES (1, 9, '20261201')")
+    End Sub
+
+    ' M20003 "Unidades de embarque" (FrmEmb03): the unit picked is deleted on Yes.
+    <Fact>
+    Public Sub UnidadesDeEmbarque_EliminaLaUnidad()
+        Unidades()
+        Assert.Equal("9", EliminaUnidad(7, DialogResult.Yes))
+        Assert.Equal({"Deseas eliminar la celda seleccionada"}, mensajes)
+    End Sub
+
+    ' M20003: on No, or for a unit that has shipping sheets, the unit stays.
+    <Fact>
+    Public Sub UnidadesDeEmbarque_NoEliminaSinConfirmarNiConHojas()
+        Unidades()
+        Assert.Equal("7,9", EliminaUnidad(7, DialogResult.No))
+        Assert.Equal("7,9", EliminaUnidad(9, DialogResult.Yes))
+        Assert.Equal(2, mensajes.Count)
+    End Sub
 End Class
