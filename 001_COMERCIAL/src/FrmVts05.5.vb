@@ -12,12 +12,12 @@ Partial Public Class FrmVts05
                 ' Any value other than 3 here keeps the selection change caused by RemoveAt from
                 ' refilling the fields.
                 datCargados = 0
-                dgvListaClien.Rows.RemoveAt(dgvListaClien.CurrentCell.RowIndex)
+                ' The bound row is deleted from the table (Mono's grid would only drop its own row).
+                CType(dgvListaClien.CurrentRow.DataBoundItem, DataRowView).Delete()
                 For Each dRows As DataRow In dttClienteLista.Rows
-                    ' Only rows in the Modified state are deleted from LISTA_v2 and from the
-                    ' table; Unchanged rows stay.
-                    If dRows.RowState = DataRowState.Modified Then
-                        ' Restores the row's original values, so the DELETE keys on the stored
+                    ' Rows in the Deleted state are deleted from LISTA_v2; the others stay.
+                    If dRows.RowState = DataRowState.Deleted Then
+                        ' Restores the deleted row's values, so the DELETE keys on the stored
                         ' client and product ids.
                         dRows.RejectChanges()
                         ICLSManttoTablas.operacion("DELETE FROM LISTA_v2 WHERE CIDCLIEN01 = " & Trim(dRows("CIDCLIEN01")) & " AND CIDPRODU01 = " & Trim(dRows("CIDPRODU01")))
