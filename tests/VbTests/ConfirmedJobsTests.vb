@@ -151,4 +151,45 @@ Public Class ConfirmedJobsTests
         Assert.Equal("7,9", EliminaUnidad(9, DialogResult.Yes))
         Assert.Equal(2, mensajes.Count)
     End Sub
+
+    ' M20002: customer C001's list of products P01 and P02 shown (the first search, blank under
+    ' Mono, left with Esc), P02 picked and deleted with the answer given; the products left in the
+    ' list and in the grid.
+    Private Function EliminaDeLaLista(ByVal respuesta As DialogResult) As String
+        Empresa("ConfLista", "lista_v2", "log_precios_v2", "tbl00002tk", "tblconceptostk")
+        Ejecuta("INSERT INTO admParametros (CDECIMALESUNIDADES, CDECIMALESPRECIOVENTA, CDECIMALESTIPOSCAMBIO, CDECIMALESCOSTOS) VALUES (2, 2, 4, 2)",
+                "INSERT INTO admClientes (CIDCLIENTEPROVEEDOR, CCODIGOCLIENTE, CRAZONSOCIAL, CTIPOCLIENTE, CESTATUS) VALUES (1, 'C001', 'Cliente A', 1, 1)",
+                "INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CTIPOPRODUCTO, CPRECIO1, CIMPORTEEXTRA1) VALUES (1, 'P01', 'Producto 1', 1, 1, 50, 12), (2, 'P02', 'Producto 2', 1, 1, 70, 12)",
+                "INSERT INTO lista_v2 (CIDCLIEN01, CIDPRODU01, descuento, TIPOCAMBIO, FECHA_MOD, CLIENTEPRO) VALUES (1, 1, 80, 1, '20261201', 'CP-1'), (1, 2, 90, 1, '20261201', 'CP-2')")
+        Dim f As New COMERCIAL.FrmVts05()
+        Dim vigia As Timer = Cierra(mensajes, respuesta)
+        f.Show()
+        Using reloj As Timer = EligeEnBusqueda(Nothing)
+            Control(Of Button)(f, "cmdF3Clientes").PerformClick()
+        End Using
+        Using reloj As Timer = EligeEnBusqueda("C001")
+            Control(Of Button)(f, "cmdF3Clientes").PerformClick()
+        End Using
+        Dim lista As DataGridView = Control(Of DataGridView)(f, "dgvListaClien")
+        lista.CurrentCell = lista.Rows(1).Cells("CCODIGOP01")
+        Pulsa(f, "tstEliminar")
+        Dim enGrid As String = String.Join(",", lista.Rows.Cast(Of DataGridViewRow).Select(Function(r) Trim(CStr(r.Cells("CCODIGOP01").Value))))
+        f.Close()
+        vigia.Dispose()
+        Return String.Join(",", Consulta("SELECT CIDPRODU01 FROM lista_v2 ORDER BY CIDPRODU01").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0)))) & "|" & enGrid
+    End Function
+
+    ' M20002 "Lista de Precios Cliente/Producto" (FrmVts05): the product picked leaves the customer's
+    ' list on Yes.
+    <Fact>
+    Public Sub ListaDePrecios_EliminaElProducto()
+        Assert.Equal("1|P01", EliminaDeLaLista(DialogResult.Yes))
+        Assert.Equal({"¿Desea eliminar este registro?"}, mensajes)
+    End Sub
+
+    ' M20002: on No the customer's list stays whole.
+    <Fact>
+    Public Sub ListaDePrecios_NoEliminaSinConfirmar()
+        Assert.Equal("1,2|P01,P02", EliminaDeLaLista(DialogResult.No))
+    End Sub
 End Class
