@@ -69,9 +69,10 @@ Partial Public Class FrmVts03
 
                             Select Case ICLSLlenaControl.AutorizaProceso(mskAcceso.Text, 17)
                                 Case 0
+                                    ' The date is written as the company's database reads one: FoxPro's {^...} for AdminPAQ.
                                     ICLSManttoTablas.operacion("UPDATE FECHA_CLIENTE SET " & _
-                                                               "CFECHAEX01 = {^" & fechacliente2.ToString("yyyy/MM/dd") & _
-                                                               "}, NUMMOVFC = " & CStr(CInt(numMovFc) + 1) & _
+                                                               "CFECHAEX01 = " & If(sTipoSistema = "AdminPAQ", "{^" & fechacliente2.ToString("yyyy/MM/dd") & "}", "'" & fechacliente2.ToString("yyyyMMdd") & "'") & _
+                                                               ", NUMMOVFC = " & CStr(CInt(numMovFc) + 1) & _
                                                                " WHERE CIDMOVIM01 = " & idMovimG)
 
                                     ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Se modificó correctamente la fecha del cliente", 4)
