@@ -231,4 +231,56 @@ Public Class ConfirmedJobsTests
     Public Sub Caracteristicas_NoEliminaSinConfirmar()
         Assert.Equal("MP-01,CH=2,M=3", EliminaCaracteristicas(DialogResult.No))
     End Sub
+
+    ' M31002: open order 501 of client C001, its line 2 of 4 units with the client's date 18/12/2026
+    ' (changed no time yet), shown as the user picks it; the client's date set to 10/12/2026 with
+    ' the key of a user granted process 17 (value 1), saved and answered; the line's client date and
+    ' count of changes.
+    Private Function CambiaFechaCliente(ByVal respuesta As DialogResult) As String
+        Empresa("ConfFecha", "seguimiento", "seguimientolog", "mov_embarque", "tblconceptostk", "lista", "fecha_cliente", "log_entregas_parciales", "tblconfiguraciontk", "tbl00002tk")
+        Ejecuta("INSERT INTO admParametros (CDECIMALESUNIDADES, CDECIMALESPRECIOVENTA, CDECIMALESTIPOSCAMBIO, CDECIMALESCOSTOS) VALUES (2, 2, 4, 2)",
+                "INSERT INTO admClientes (CIDCLIENTEPROVEEDOR, CCODIGOCLIENTE, CRAZONSOCIAL, CESTATUS) VALUES (1, 'C001', 'Cliente A', 1)",
+                "INSERT INTO admUnidadesMedidaPeso (CIDUNIDAD, CNOMBREUNIDAD) VALUES (1, 'PIEZA')",
+                "INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE) VALUES (1, 'P01', 'Producto 1', 1)",
+                "INSERT INTO admDocumentos (CIDDOCUMENTO, CFOLIO, CIDCONCEPTODOCUMENTO, CIDDOCUMENTODE, CCANCELADO, CUNIDADESPENDIENTES, CIDCLIENTEPROVEEDOR, CRAZONSOCIAL, CFECHA) VALUES (1, 501, 2, 2, 0, 14, 1, 'Cliente A', '20261201')",
+                "INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTO, CIDPRODUCTO, CUNIDADES, CUNIDADESPENDIENTES, CFECHAEXTRA, CPRECIO) VALUES (1, 1, 1, 10, 10, '20261220', 5), (2, 1, 1, 4, 4, '20261220', 5)",
+                "INSERT INTO fecha_cliente (CFECHAEX01, CIDMOVIM01, NUMMOVFC) VALUES ('20261218', 1, 0), ('20261218', 2, 0)",
+                "INSERT INTO seguimiento (cfolio, ESTADO, tipodoc, serie, Observacio) VALUES (501, 10, 'P', '', 0)",
+                "INSERT INTO tblconfiguraciontk (ident, ctipodoc, Validar) VALUES (15, 101, 0)")
+        Usuario("K2")
+        EjecutaEn("CompacWAdmin", "UPDATE tbl00001tk SET autoproces = 1 WHERE clave = 'K2'")
+        Dim cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-MX")
+        Dim f As New COMERCIAL.FrmVts03()
+        Using vigia As Timer = Cierra(mensajes, respuesta)
+            f.Show()
+            Dim pedidos As DataGridView = Control(Of DataGridView)(f, "dgvPedidos")
+            Dim partidas As DataGridView = Control(Of DataGridView)(f, "dgvDetallesP")
+            Espera(Function() pedidos.RowCount > 0 AndAlso partidas.Enabled)
+            CType(partidas.BindingContext(partidas.DataSource), CurrencyManager).Position = 1
+            Espera(Function() Control(Of TextBox)(f, "txtDCantSur").Text <> "" AndAlso partidas.Enabled AndAlso Not Cargando(f))
+            Control(Of DateTimePicker)(f, "dtpDFechaCliN").Value = New Date(2026, 12, 10)
+            Escribe(f, "mskAcceso", "K2")
+            Pulsa(f, "tstGuardarCambiosP")
+            Espera(Function() Not Cargando(f) AndAlso partidas.Enabled)
+        End Using
+        f.Close()
+        Threading.Thread.CurrentThread.CurrentCulture = cultura
+        Dim linea = Consulta("SELECT CFECHAEX01, NUMMOVFC FROM fecha_cliente WHERE CIDMOVIM01 = 2").Rows(0)
+        Return CDate(linea(0)).ToString("yyyyMMdd") & ":" & CStr(linea(1)) & "|" & CDate(Valor("SELECT CFECHAEX01 FROM fecha_cliente WHERE CIDMOVIM01 = 1")).ToString("yyyyMMdd")
+    End Function
+
+    ' M31002 "Envios Parciales de Productos" (FrmVts03): the client's date of the line is changed on
+    ' Yes, with the key of a user granted the change, and the change is counted.
+    <Fact>
+    Public Sub EnviosParciales_CambiaLaFechaDelCliente()
+        Assert.Equal("20261210:1|20261218", CambiaFechaCliente(DialogResult.Yes))
+        Assert.Equal({"¿Desea modificar la fecha del cliente?"}, mensajes)
+    End Sub
+
+    ' M31002: on No the client's date stays.
+    <Fact>
+    Public Sub EnviosParciales_NoCambiaLaFechaSinConfirmar()
+        Assert.Equal("20261218:0|20261218", CambiaFechaCliente(DialogResult.No))
+    End Sub
 End Class
