@@ -1,9 +1,10 @@
 ''' <summary>
 ''' The jobs of 001 that ask Yes/No before they change anything, answered by the test's timer
 ''' (Prueba.Cierra): the production order deleted (FrmPln06, M32004), an order closed and cancelled
-''' (FrmPrd01, M80005), a transport unit deleted (FrmEmb03, M20003) and a product taken off a
-''' customer's price list (FrmVts05, M20002), each on a fresh company database of the SQL Server
-''' stand-in; with No nothing changes.
+''' (FrmPrd01, M80005), a transport unit deleted (FrmEmb03, M20003), a product taken off a
+''' customer's price list (FrmVts05, M20002), a row of quantities by characteristic deleted
+''' (Frmvts09) and a line's client date changed (FrmVts03, M31002), each on a fresh company database
+''' of the SQL Server stand-in; with No nothing changes.
 ''' </summary>
 Public Class ConfirmedJobsTests
     Private ReadOnly mensajes As New List(Of String)
