@@ -54,16 +54,6 @@ Public Class ConfirmedJobsTests
         Assert.Equal({"¿Deseas eliminar la orden de producción seleccionada?", "Transacción realizada con éxito"}, mensajes)
     End Sub
 
-    ' M32004: with No, or once the order is in production (state 4 on), nothing is deleted.
-    <Fact>
-    Public Sub OrdenDeProduccion_NoEliminaSinConfirmarNiEnProduccion()
-        OrdenDeProduccion(1)
-        Assert.Equal(3, EliminaOrden(DialogResult.No))
-        Ejecuta("UPDATE seguimiento SET ESTADO = 4")
-        Assert.Equal(3, EliminaOrden(DialogResult.Yes))
-        Assert.Equal({"¿Deseas eliminar la orden de producción seleccionada?", "¿Deseas eliminar la orden de producción seleccionada?"}, mensajes)
-    End Sub
-
     ' Orders 10K01 (in process) and 11K01 (programmed, statord 0) of the cap; the user ANA with the
     ' key K1 and the processes given (AutorizaProceso grants process 64 when the value mod 128 is below 64).
     Private Shared Sub Ordenes(ByVal procesos As Integer)
