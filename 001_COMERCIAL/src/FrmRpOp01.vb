@@ -2,20 +2,37 @@ Namespace COMERCIAL
 ''' <summary>
 ''' Production order report (menu Reportes › Orden de producción › General and Detallada): the
 ''' planning rows (planea_produccion) of the orders in a range, as the menu's title asks.
+''' Its layout (range, Consultar, Excel, the grid) also serves FrmRptPnl01 and FrmRpEst01, which
+''' give only their title, range check and query.
 ''' </summary>
 Public Class FrmRpOp01
     Dim ICLSConfiguraControl As New CLSConfiguraControl
     Dim ICLSLlenaControl As New CLSLlenaControl
 
+    ''' <summary>The title; here the one the menu sets on lblTitulo before showing the form.</summary>
+    Protected Overridable ReadOnly Property Titulo() As String
+        Get
+            Return lblTitulo.Text
+        End Get
+    End Property
+
+    ''' <summary>The message when the range is not given, or "" when it is.</summary>
+    Protected Overridable Function FaltaRango() As String
+        If Not IsNumeric(txtDesde.Text) Or Not IsNumeric(txtHasta.Text) Then Return "Indique el rango de órdenes de producción"
+        Return ""
+    End Function
+
     Private Sub FrmRpOp01_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        lblTitulo.Text = Titulo
         ICLSConfiguraControl.InicializaForm(Me, lblTitulo.Text)
         ICLSLlenaControl.Mensaje(LblInfo, PictureBox2, "", 0)
     End Sub
 
     Private Sub tstConsultar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tstConsultar.Click
         Try
-            If Not IsNumeric(txtDesde.Text) Or Not IsNumeric(txtHasta.Text) Then
-                ICLSLlenaControl.Mensaje(LblInfo, PictureBox2, "Indique el rango de órdenes de producción", 1)
+            Dim sFalta As String = FaltaRango()
+            If sFalta <> "" Then
+                ICLSLlenaControl.Mensaje(LblInfo, PictureBox2, sFalta, 1)
                 Exit Sub
             End If
             DgvReporte.DataSource = Consulta()
@@ -34,7 +51,7 @@ Public Class FrmRpOp01
     ''' the orders with its work centre, operation and dates; any other title lists the products
     ''' each order makes (the rows whose padre is '0').
     ''' </summary>
-    Private Function Consulta() As DataTable
+    Protected Overridable Function Consulta() As DataTable
         Dim producto As String = If(OdbConnection.sTipoSistema = "AdminPAQ", "MGW10005 P ON P.CIDPRODU01=PP.idprodu01", "admProductos P ON P.CIDPRODUCTO=PP.idprodu01")
         Dim codigo As String = If(OdbConnection.sTipoSistema = "AdminPAQ", "P.CCODIGOP01 AS Codigo, P.CNOMBREP01 AS Producto", "P.CCODIGOPRODUCTO AS Codigo, P.CNOMBREPRODUCTO AS Producto")
         If lblTitulo.Text = "Orden de producción planeada" Then
