@@ -9,11 +9,6 @@
 Public Class ConfirmedJobsTests
     Private ReadOnly mensajes As New List(Of String)
 
-    ' The server-address row FechaServer reads, so that it adds none of its own.
-    Private Shared Sub Servidor()
-        Ejecuta("INSERT INTO tblconceptostk (clave, descrip, ident, ctipodoc) VALUES ('', 'Dirección del Servidor SQL Server', 2, 5001)")
-    End Sub
-
     ' Production order 1 of the stock customer, one line, its tracking at the state given.
     Private Shared Sub OrdenDeProduccion(ByVal estado As Integer)
         Empresa("ConfOrden", "transacciodocto", "transacciomovi", "seguimiento", "seguimientolog", "tblturnos", "tblconceptostk", "tblconfiguraciontk", "estruc_producto")

@@ -13,29 +13,6 @@ Public Class EngineeringCatalogsTests
         GetType(Control).GetMethod("OnLostFocus", Privado).Invoke(caja, {EventArgs.Empty})
     End Sub
 
-    ' Picks the row of the given code in the F3 search (FrmGen002_Busquedas, shown modally by the
-    ' form), as Enter does; a search that never lists it (or Nothing) is closed, as Esc does.
-    Private Shared Function EligeEnBusqueda(ByVal codigo As String) As Timer
-        Dim reloj As New Timer With {.Interval = 100}
-        Dim limite As Date = Now.AddSeconds(10)
-        AddHandler reloj.Tick,
-            Sub()
-                Dim busqueda As Form = Abierta("FrmGen002_Busquedas")
-                If busqueda Is Nothing Then Return
-                Dim lista As DataGridView = Busca(Of DataGridView)(busqueda, "ContieneDat")
-                Dim hallada As DataGridViewRow = lista.Rows.Cast(Of DataGridViewRow).FirstOrDefault(Function(fila) codigo IsNot Nothing AndAlso Trim(CStr(fila.Cells(0).Value)) = codigo)
-                If hallada Is Nothing Then
-                    If Now > limite OrElse (codigo Is Nothing AndAlso Now > limite.AddSeconds(-9)) Then reloj.Stop() : busqueda.Close()
-                    Return
-                End If
-                reloj.Stop()
-                lista.CurrentCell = hallada.Cells(0)
-                Llama(busqueda, "SeleccionaRegistro")
-            End Sub
-        reloj.Start()
-        Return reloj
-    End Function
-
     ' The order 15A (ident 5) of 100 caps, released (state 22), as the F3 lists of orders find it.
     Private Shared Sub OrdenLiberada()
         Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CTIPOPRODUCTO) VALUES (1, 'TAPA', 'Tapa 38 mm', 1, 1)",

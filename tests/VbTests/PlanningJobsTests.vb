@@ -6,11 +6,6 @@
 Public Class PlanningJobsTests
     Private ReadOnly mensajes As New List(Of String)
 
-    ' The server-address row FechaServer reads, so that it adds none of its own.
-    Private Shared Sub Servidor()
-        Ejecuta("INSERT INTO tblconceptostk (clave, descrip, ident, ctipodoc) VALUES ('', 'Dirección del Servidor SQL Server', 2, 5001)")
-    End Sub
-
     ' M80005: the list opens on the orders closed or in process (statord >= 1), coloured by state;
     ' with "cerradas" ticked too it lists every order.
     <Fact>

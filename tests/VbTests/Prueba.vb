@@ -439,4 +439,9 @@ Friend Module Prueba
         EjecutaEn("CompacWAdmin", "INSERT INTO tbl00001tk (nombre, paterno, materno, clave, acceso, Totalopc, email, Clavec, Servsmtp, Puerto, Seguridad) VALUES ('ANA', 'RUIZ', 'SOTO', '" & clave & "', 0, 0, '', '', '', 25, 0)")
         Principal().Susuario = CStr(ConsultaEn("CompacWAdmin", "SELECT MAX(iduser) FROM tbl00001tk WHERE clave='" & clave & "'").Rows(0)(0))
     End Sub
+
+    ' The server-address row FechaServer reads, so that it adds none of its own.
+    Friend Sub Servidor()
+        Ejecuta("INSERT INTO tblconceptostk (clave, descrip, ident, ctipodoc) VALUES ('', 'Dirección del Servidor SQL Server', 2, 5001)")
+    End Sub
 End Module

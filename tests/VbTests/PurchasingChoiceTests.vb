@@ -33,20 +33,7 @@ Public Class PurchasingChoiceTests
         Dim f As New FrmCmp01()
         Using vigia As Timer = Cierra(mensajes)
             f.Show()
-            Using reloj As New Timer With {.Interval = 100}
-                AddHandler reloj.Tick, Sub()
-                                           Dim mrp As Form = Abierta("FrmCmp02")
-                                           If mrp Is Nothing OrElse Not mrp.Visible Then Return
-                                           reloj.Stop()
-                                           Control(Of RadioButton)(mrp, "rdbFolio").Checked = True
-                                           Pulsa(mrp, "ToolStripButton3")
-                                           Espera(Function() Control(Of DataGridView)(mrp, "dgvMateriasPrimas").RowCount > 0)
-                                           Control(Of CheckBox)(mrp, "cbSelectTodos").Checked = True
-                                           Pulsa(mrp, "tstCompras")
-                                       End Sub
-                reloj.Start()
-                Pulsa(f, "ToolStripButton1")
-            End Using
+            SalesOrdersTests.Requerimientos(f)
             Dim resumen As DataGridView = Control(Of DataGridView)(f, "dgvResumen")
             Assert.Equal(2, resumen.RowCount)
             Dim sur As Integer = resumen.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("cCodProv").Value) = "PRV02").Index

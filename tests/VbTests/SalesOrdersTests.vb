@@ -159,6 +159,25 @@ Public Class SalesOrdersTests
         f.Close()
     End Sub
 
+    ' Presses FrmCmp01's "Requerimientos" (ToolStripButton1); in the MRP window it shows (FrmCmp02) the
+    ' requirements are listed by folio, all chosen and sent to purchasing.
+    Friend Shared Sub Requerimientos(ByVal f As Form)
+        Using reloj As New Timer With {.Interval = 100}
+            AddHandler reloj.Tick, Sub()
+                                       Dim mrp As Form = Abierta("FrmCmp02")
+                                       If mrp Is Nothing Then Return
+                                       reloj.Stop()
+                                       Control(Of RadioButton)(mrp, "rdbFolio").Checked = True
+                                       Pulsa(mrp, "ToolStripButton3")
+                                       Espera(Function() Control(Of DataGridView)(mrp, "dgvMateriasPrimas").RowCount > 0)
+                                       Control(Of CheckBox)(mrp, "cbSelectTodos").Checked = True
+                                       Pulsa(mrp, "tstCompras")
+                                   End Sub
+            reloj.Start()
+            Pulsa(f, "ToolStripButton1")
+        End Using
+    End Sub
+
     ' FrmCmp01's "Requerimientos" (ToolStripButton1): the purchase lines that MRP (FrmCmp02, shown
     ' by the button) queues for each supplier fill one order per supplier, and the navigator moves
     ' to the next supplier's order with the next folio.
@@ -180,19 +199,8 @@ Public Class SalesOrdersTests
         Dim f As New FrmCmp01()
         f.Show()
         Dim mensajes As New List(Of String)
-        Using vigia As Timer = Cierra(mensajes), reloj As New Timer With {.Interval = 100}
-            AddHandler reloj.Tick, Sub()
-                                       Dim mrp As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) TypeOf x Is FrmCmp02 AndAlso x.Visible)
-                                       If mrp Is Nothing Then Return
-                                       reloj.Stop()
-                                       Control(Of RadioButton)(mrp, "rdbFolio").Checked = True
-                                       Pulsa(mrp, "ToolStripButton3")
-                                       Espera(Function() Control(Of DataGridView)(mrp, "dgvMateriasPrimas").RowCount > 0)
-                                       Control(Of CheckBox)(mrp, "cbSelectTodos").Checked = True
-                                       Pulsa(mrp, "tstCompras")
-                                   End Sub
-            reloj.Start()
-            Pulsa(f, "ToolStripButton1")
+        Using vigia As Timer = Cierra(mensajes)
+            Requerimientos(f)
         End Using
         Assert.Equal("", String.Join("|", mensajes))
         Dim lineas As DataGridView = Control(Of DataGridView)(f, "DgvCompras")
