@@ -11,8 +11,9 @@ Partial Public Class FrmVts03
             ' path must contain a backslash, or Mid gets a negative length.
             rutatemp = Mid(rutactual, 1, rutactual.LastIndexOf("\"))
         Else
-            ' The host system's company is a database name, with no folder: as FRMGEN04 does.
-            rutatemp = OdbConnection.StrRutaDatos2
+            ' The host system keeps its users (tbl00001tk, read with the key of a delivery-date
+            ' change) in CompacWAdmin, as FrmGen10 reads them.
+            rutatemp = "CompacWAdmin"
         End If
         CreaConnection(rutactual, sTipoSistema)
         lblEstado.Text = ""

@@ -18,10 +18,14 @@ Partial Public Class FrmVts03
                 Dim msqfolio As String = Trim(dgvPedidos(dgvPedidos.Columns("CIDDOCUM01").Index, intPedido).Value)
                 If txtPPCliente.Text <> Trim(dgvPedidos(dgvPedidos.Columns("CTEXTOEX01").Index, intPedido).Value) Or txtPObserva.Text <> Trim(dgvPedidos(dgvPedidos.Columns("COBSERVA01").Index, intPedido).Value) Then
 
+                    If sTipoSistema = "AdminPAQ" Then
                     ICLSManttoTablas.operacion("UPDATE MGW10008 SET " & _
                                                     "CTEXTOEX01 = " & LiteralTexto(txtPPCliente.Text) & ", " & _
                                                     "COBSERVA01 = " & LiteralTexto(txtPObserva.Text) & " " & _
                                                     "WHERE CIDDOCUM01 = " & msqfolio)
+                    Else
+                        ConsultaParametros.Ejecuta("UPDATE admDocumentos SET CTEXTOEXTRA1 = ?, COBSERVACIONES = ? WHERE CIDDOCUMENTO = ?", txtPPCliente.Text, txtPObserva.Text, msqfolio)
+                    End If
 
                     dgvPedidos(dgvPedidos.Columns("CTEXTOEX01").Index, intPedido).Value = txtPPCliente.Text
                     dgvPedidos(dgvPedidos.Columns("COBSERVA01").Index, intPedido).Value = txtPObserva.Text
@@ -43,9 +47,13 @@ Partial Public Class FrmVts03
 
                 If txtDObserva.Text <> Trim(dgvDetallesP(dgvDetallesP.Columns("OBSERVAPARTIDA").Index, intDetalle).Value) Then
 
+                    If sTipoSistema = "AdminPAQ" Then
                     ICLSManttoTablas.operacion("UPDATE MGW10010 SET " & _
                                                      "COBSERVA01 = " & LiteralTexto(txtDObserva.Text) & " " & _
                                                      "WHERE CIDMOVIM01 = " & idMovimG)
+                    Else
+                        ConsultaParametros.Ejecuta("UPDATE admMovimientos SET COBSERVAMOV = ? WHERE CIDMOVIMIENTO = ?", txtDObserva.Text, idMovimG)
+                    End If
 
                     dgvDetallesP(dgvDetallesP.Columns("OBSERVAPARTIDA").Index, intDetalle).Value = txtDObserva.Text
 
@@ -139,6 +147,7 @@ Partial Public Class FrmVts03
                                     Exit Try
                                 End If
 
+                                If sTipoSistema = "AdminPAQ" Then
                                 ICLSManttoTablas.operacion("UPDATE MGW10010 SET " & _
                                                             "CFECHAEX01 = {^" & fechaentrega2.ToString("yyyy/MM/dd") & _
                                                             "}, COBSERVA01 = " & LiteralTexto(Trim(txtDObserva.Text)) & _
@@ -147,6 +156,10 @@ Partial Public Class FrmVts03
                                 ICLSManttoTablas.operacion("UPDATE PLANEA_PRODUCCION SET " & _
                                                             "CFECHAEX01 = {^" & fechaentrega2.ToString("yyyy/MM/dd") & _
                                                             "} WHERE CIDMOVIM01 = " & idMovimG)
+                                Else
+                                    ConsultaParametros.Ejecuta("UPDATE admMovimientos SET CFECHAEXTRA = ?, COBSERVAMOV = ? WHERE CIDMOVIMIENTO = ?", fechaentrega2, Trim(txtDObserva.Text), idMovimG)
+                                    ConsultaParametros.Ejecuta("UPDATE PLANEA_PRODUCCION SET CFECHAEX01 = ? WHERE CIDMOVIM01 = ?", fechaentrega2, idMovimG)
+                                End If
 
                                 dgvDetallesP(dgvDetallesP.Columns("fechaD").Index, dgvDetallesP.CurrentRow.Index).Value = fechaentrega2
                                 txtDFechaEnt.Text = fechaentrega2
