@@ -120,6 +120,41 @@ Public Class SalesOrdersTests
         Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM log_entregas_parciales")))
     End Sub
 
+    ' FrmVts03's changes to the order saved (M31002): the order's observations, and the delivery
+    ' date of its first line moved up to 16/12/2026 with its
+    ' observations, confirmed with Yes and the key of the user in session; the line and its
+    ' production order take the new date, line 2 keeps its own.
+    <Fact>
+    Public Sub EnviosParciales_CambiaLaFechaDeEntrega()
+        PedidoAbierto("VtsFechaEntrega")
+        Ejecuta(Script("planea_produccionC"))
+        Ejecuta("INSERT INTO planea_produccion (orden, folio, idprodu01, cidmovim01, CFECHAEX01) VALUES (501, '', 1, 1, '20261220'), (501, '', 1, 2, '20261220')")
+        Usuario("K5")
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-MX")
+        Dim f As New FrmVts03()
+        f.Show()
+        Dim partidas As DataGridView = Control(Of DataGridView)(f, "dgvDetallesP")
+        Espera(Function() partidas.RowCount > 0 AndAlso partidas.Enabled AndAlso Not Cargando(f))
+        ' The first line picked as the grid reports a pick (its row already current).
+        Dispara(partidas, "SelectionChanged", EventArgs.Empty)
+        Espera(Function() Control(Of TextBox)(f, "txtDCantSur").Text <> "" AndAlso partidas.Enabled AndAlso Not Cargando(f))
+        Control(Of TextBox)(f, "txtPObserva").Text = "Entregar en anden 2"
+        Control(Of TextBox)(f, "txtDObserva").Text = "Adelantada"
+        Control(Of DateTimePicker)(f, "dtpDFechaEN").Value = New Date(2026, 12, 16)
+        Escribe(f, "mskAcceso", "K5")
+        Dim mensajes As New List(Of String)
+        Using vigia As Timer = Cierra(mensajes, DialogResult.Yes)
+            Pulsa(f, "tstGuardarCambiosP")
+            Espera(Function() Not Cargando(f) AndAlso partidas.Enabled)
+        End Using
+        f.Close()
+        Assert.Equal({"¿Desea modificar la fecha de entrega nueva?"}, mensajes.ToArray)
+        Assert.Equal("Entregar en anden 2", CStr(Valor("SELECT COBSERVACIONES FROM admDocumentos WHERE CIDDOCUMENTO = 1")))
+        Assert.Equal("20261216 Adelantada", CDate(Valor("SELECT CFECHAEXTRA FROM admMovimientos WHERE CIDMOVIMIENTO = 1")).ToString("yyyyMMdd") & " " & CStr(Valor("SELECT COBSERVAMOV FROM admMovimientos WHERE CIDMOVIMIENTO = 1")))
+        Assert.Equal("20261216|20261220", String.Join("|", Consulta("SELECT CFECHAEX01 FROM planea_produccion ORDER BY cidmovim01").Rows.Cast(Of DataRow).Select(Function(r) CDate(r(0)).ToString("yyyyMMdd"))))
+        Assert.Equal("20261220", CDate(Valor("SELECT CFECHAEXTRA FROM admMovimientos WHERE CIDMOVIMIENTO = 2")).ToString("yyyyMMdd"))
+    End Sub
+
     ' Frmvts09, the quantities by characteristic that FrmCmp01's quantity cell opens for a product
     ' sold by size: the product's values are its columns, and the total of what is typed comes
     ' back to the line.
