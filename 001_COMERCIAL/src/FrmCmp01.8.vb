@@ -228,9 +228,11 @@ Partial Public Class FrmCmp01
             ElseIf columna = Cprecio.Index Then
                 Exit Sub
             ElseIf columna = Ccantidad.Index Then
-                ' Frmvts09 is told the row and whether it is the last grid row (banderaG 1) or not
-                ' (0).
+                ' Frmvts09 is told the row, its product code (Label1, the first column of its
+                ' quantities, as FrmApt01 sets it) and whether it is the last grid row (banderaG 1)
+                ' or not (0).
                 Frmvts09.renglonGrid = DgvCompras.CurrentRow.Index
+                Frmvts09.Label1.Text = Trim(DgvCompras.Item(Ccodigo.Index, DgvCompras.CurrentRow.Index).Value)
                 If DgvCompras.CurrentRow.Index < DgvCompras.RowCount - 1 Then
                     Frmvts09.banderaG = 0
                 Else

@@ -228,4 +228,53 @@ Public Class PurchasingFormsTests
         f.Close()
     End Sub
 
+    ' FrmCmp01's quantity cell of a product sold by size opens Frmvts09 on that product: the sizes
+    ' typed are kept under the product's code, and opened again for the line they come back.
+    <Fact>
+    Public Sub OrdenDeCompra_CantidadesPorTallaQuedanConElProducto()
+        Empresa("CmpTallaProducto")
+        Ejecuta("UPDATE admProductos SET CBANCARACTERISTICAS = 1, CIDPADRECARACTERISTICA1 = 4 WHERE CIDPRODUCTO = 1")
+        Ejecuta("INSERT INTO admCaracteristicas (CIDPADRECARACTERISTICA, CNOMBRECARACTERISTICA) VALUES (4, 'Talla')")
+        Ejecuta("INSERT INTO admCaracteristicasValores (CIDVALORCARACTERISTICA, CIDPADRECARACTERISTICA, CNEMOCARACTERISTICA, CVALORCARACTERISTICA) VALUES (1, 4, 'CH', 'Chica'), (2, 4, 'M', 'Mediana')")
+        Dim f As New FrmCmp01()
+        f.Show()
+        Dim lineas = CType(Busca(f, "DgvCompras"), DataGridView)
+        Espera(Function() lineas.RowCount > 0)
+        lineas.Rows(0).Cells("Ccodigo").Value = "MP-01"
+        Dim vistas As New List(Of String)
+        ' Opens Frmvts09 from the quantity cell, keeps its product and quantities, types CH and M
+        ' when given and accepts.
+        Dim abre = Sub(chica As String, mediana As String)
+                       lineas.CurrentCell = lineas.Rows(0).Cells("Ccantidad")
+                       GetType(DataGridView).GetMethod("OnCellClick", Privado).Invoke(lineas, {New DataGridViewCellEventArgs(lineas.Columns("Ccantidad").Index, 0)})
+                       Using reloj As New Timer With {.Interval = 100}
+                           AddHandler reloj.Tick, Sub()
+                                                      Dim v As Form = Abierta("Frmvts09")
+                                                      If v Is Nothing Then Return
+                                                      reloj.Stop()
+                                                      Dim valores = CType(Busca(v, "DgvValores"), DataGridView)
+                                                      vistas.Add(String.Join(",", Enumerable.Range(0, 3).Select(Function(c) CStr(valores.Rows(0).Cells(c).Value))))
+                                                      If chica IsNot Nothing Then
+                                                          valores.Rows(0).Cells(1).Value = chica
+                                                          valores.Rows(0).Cells(2).Value = mediana
+                                                      End If
+                                                      Pulsa(v, "ToolStripButton5")
+                                                  End Sub
+                           reloj.Start()
+                           Dispara(Busca(f, "btnGrid"), "Click")
+                       End Using
+                   End Sub
+        abre("2", "3")
+        abre(Nothing, Nothing)
+        Dim guardadas As List(Of String) = CType(Odb.GetField("lstCaracteristicas").GetValue(Nothing), List(Of String))
+        Dim lista As String = String.Join("|", guardadas)
+        ' The quantities by characteristic stay for the order's save; they are cleared for the next test.
+        guardadas.Clear()
+        Dim cantidad As String = CStr(lineas.Rows(0).Cells("Ccantidad").Value)
+        f.Close()
+        Assert.Equal({"MP-01,,", "MP-01,2,3"}, vistas.ToArray)
+        Assert.Equal("MP-01,CH=2,M=3", lista)
+        Assert.Equal("5", cantidad)
+    End Sub
+
 End Class
