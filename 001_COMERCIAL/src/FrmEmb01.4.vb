@@ -13,7 +13,7 @@ Partial Public Class FrmEmb01
                 Dim cantidad As Double
 
                 Call IClsLlenaControl.Mensaje(.LblInfo, .picMsg, "", 3)
-                .Label23.Text = IClsDevuelveDts.DevuelveValor("E.Clave", "tblconceptostk as E INNER JOIN seguimiento as S ON E.Ident=S.Estado", "WHERE S.Cfolio =" & .dgvDocumento.Item(1, .dgvDocumento.CurrentRow.Index).Value & " AND E.ctipodoc=10", "S").Trim
+                .Label23.Text = IClsDevuelveDts.DevuelveValor("E.Clave", "tblconceptostk as E INNER JOIN seguimiento as S ON E.Ident=S.Estado", "WHERE S.Cfolio =" & .dgvDocumento.Item(0, .dgvDocumento.CurrentRow.Index).Value & " AND E.ctipodoc=10", "S").Trim
 
                 If Me.partida = 0 Then
 

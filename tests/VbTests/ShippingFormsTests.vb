@@ -69,6 +69,29 @@ Public Class ShippingFormsTests
         Assert.Equal(42, CInt(Valor("SELECT valor FROM tblconfiguraciontk WHERE ident=19 AND ctipodoc=1000")))
     End Sub
 
+    ' An order clicked in the sheet's list shows its tracking state (the key of its state), as the
+    ' first order shows it when the sheet opens.
+    <Fact>
+    Public Sub HojaDeEmbarque_ElPedidoElegidoMuestraSuEstado()
+        Empresa("EmbEstado")
+        Configuracion()
+        Ejecuta("INSERT INTO tblconceptostk (Ident, Clave, Descrip, ctipodoc) VALUES (10, 'CAP', 'Capturado', 10), (22, 'SUR', 'Surtido', 10)")
+        Pedido(1, 301, "Cliente A", 5)
+        Pedido(2, 302, "Cliente B", 3)
+        Ejecuta("UPDATE seguimiento SET ESTADO = 22 WHERE cfolio = 302")
+        Dim f As FrmEmb01 = HojaAbierta()
+        Dim pedidos As DataGridView = Control(Of DataGridView)(f, "dgvDocumento")
+        Dim estado As Label = Control(Of Label)(f, "Label23")
+        Dim mensajes As New List(Of String)
+        Using vigia As Timer = Cierra(mensajes)
+            pedidos.CurrentCell = pedidos.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells("Column1").Value) = 302).Cells("Column1")
+            GetType(Control).GetMethod("OnClick", Privado).Invoke(pedidos, {EventArgs.Empty})
+        End Using
+        Assert.Equal("", String.Join("|", mensajes))
+        Assert.Equal("SUR", estado.Text)
+        f.Close()
+    End Sub
+
     ' Adding a line to the sheet runs the licence test first; the licence can't be had, so the line is
     ' refused and the sheet stays as it was.
     <Fact>
