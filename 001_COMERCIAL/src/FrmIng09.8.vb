@@ -28,7 +28,9 @@ Partial Public Class FrmIng09
                 End If
 
                 ' The table is reloaded and the grid rebound so the changed active flag shows, and
-                ' the filter is applied again on the new data.
+                ' the filter is applied again on the new data; with the flag at 0 SelectionChanged
+                ' skips the rows the rebinding clears, as in the delete.
+                datosCargados = 0
                 Call CargarDatosMolMaq()
                 bsDatosMolMaq.DataSource = dtDatosMolMaq
                 dgvMolMaq.DataSource = bsDatosMolMaq
@@ -65,6 +67,7 @@ Partial Public Class FrmIng09
                                        " AND cve_maq = '" & Replace(Trim(dgvMolMaq.CurrentRow.Cells("cve_maq").Value), "'", "''") & "'")
         End If
 
+        datosCargados = 0
         Call CargarDatosMolMaq()
         bsDatosMolMaq.DataSource = dtDatosMolMaq
         dgvMolMaq.DataSource = bsDatosMolMaq

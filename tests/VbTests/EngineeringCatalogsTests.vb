@@ -68,6 +68,43 @@ Public Class EngineeringCatalogsTests
         Assert.Equal(1, CInt(filas(1)("nivel_maq")))
     End Sub
 
+    ' FrmIng09 (FrmIng05's "Consultar"): the relation given leave goes from the list; "ver
+    ' desactivados" shows it, and activated again it is back among the active ones.
+    <Fact>
+    Public Sub RelacionDadaDeBajaSeVeEntreLasDesactivadasYSeActiva()
+        Empresa("Ing", "estruc_producto", "moldes", "procesos", "moldes_maquina", "maquinas")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO) VALUES (1, 'TAPA', 'Tapa 38 mm', 1)",
+                "INSERT INTO procesos (clave, nombre, V_inef) VALUES ('INY', 'Inyección', 3060)",
+                "INSERT INTO moldes (cve_molde, codigo_m, nombre, proceso, n_cav, tcambiom, estado) VALUES ('OP1', 'OP1', 'Tapa', 'INY', 4, 0, 1)",
+                "INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, id_molde, proceso, cantidad, n_optimo) VALUES ('0', '1', '11', 1, 1, 'INY', 1, 2)",
+                "INSERT INTO maquinas (clave, nombre, estado) VALUES ('M1', 'Inyectora', 0)",
+                "INSERT INTO moldes_maquina (idprodu01, cve_molde, cve_maq, nivel_maq, ciclo, p_hora, l_ensamble, ftrabajo, pzas_fabri, activa) VALUES (1, '1', 'M1', 1, 12, 1020, 0, 1, 0, 1)")
+        Dim mensajes As New List(Of String)
+        Dim vistas As New List(Of Integer)
+        Dim activa As Object = Nothing
+        DesdeMenu("M42002", Sub(f)
+                                Conduce(Sub() Pulsa(f, "tstConsultar"),
+                                        Function()
+                                            Dim consulta = Abierta("FrmIng09")
+                                            If consulta Is Nothing OrElse Cargando(consulta) Then Return False
+                                            Dim grid = Busca(Of DataGridView)(consulta, "dgvMolMaq")
+                                            Pulsa(consulta, "tstBaja")
+                                            vistas.Add(grid.RowCount)
+                                            activa = Valor("SELECT activa FROM moldes_maquina")
+                                            Busca(Of CheckBox)(consulta, "chkVerDesactivados").Checked = True
+                                            vistas.Add(grid.RowCount)
+                                            Pulsa(consulta, "tstActivar")
+                                            Busca(Of CheckBox)(consulta, "chkVerDesactivados").Checked = False
+                                            vistas.Add(grid.RowCount)
+                                            Return True
+                                        End Function, Function() CierraMensajes(mensajes))
+                            End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Assert.Equal(0, CInt(activa))
+        Assert.Equal({0, 1, 1}, vistas)
+        Assert.Equal(1, CInt(Valor("SELECT activa FROM moldes_maquina")))
+    End Sub
+
     ' M21006 "Materia prima sustituta" (FrmIng06): the cap's resin gets its substitute, once; the
     ' query (FrmIng07, from the form's Consultar) shows it and deletes it.
     <Fact>
