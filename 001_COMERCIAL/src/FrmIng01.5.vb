@@ -35,7 +35,7 @@ Partial Public Class FrmIng01
                     Exit Sub
                 End If
                 Dim cod_hijo As String
-                If grdContDatos.Rows.Count < 2 Then
+                If grdContDatos.Rows.Count >= 2 Then
                     For i As Integer = 0 To grdContDatos.Rows.Count - 1
                         cod_hijo = ICLSLlenaControl.IdentUnico()
                         Thread.Sleep(10)
@@ -149,7 +149,7 @@ Partial Public Class FrmIng01
                         End If
                         If chkDuplicaEstruc.Checked = True Then
                             If CDbl(ICLSManttoTablas.estcomp_mt) < 3 Or CDbl(ICLSManttoTablas.estcomp_mt) = 4 Then
-                                n_optimo = ICLSdevuelveDts.DevuelveValor("n_optimo", "estruc_producto", "WHERE idprodu01=" & ICLSManttoTablas.estidprodu01 & " and padre='0'", "S").Trim
+                                n_optimo = ICLSdevuelveDts.DevuelveValor("n_optimo", "estruc_producto", "WHERE idprodu01=" & ICLSManttoTablas.estidprodu01 & " and padre='0'", "I").Trim
                             End If
                         End If
 

@@ -1,20 +1,21 @@
 ''' <summary>
 ''' FrmIng01 (M42001 Estructuras de productos) saving the structure of a product that has none:
-''' the root row and the component row in estruc_producto. Under Xvfb, on the SQL Server stand-in.
+''' the root row and the component rows in estruc_producto. Under Xvfb, on the SQL Server stand-in.
 ''' </summary>
 Public Class StructureSaveTests
 
     Private ReadOnly mensajes As New List(Of String)
 
-    ' A tapa with no structure yet, on mold M1, made of 2.5 of resina (a raw material, section 3): "Duplicar Estructura" ticked, the
-    ' product chosen (as the F3 search leaves it) and the question answered Yes, then saved.
-    <Fact>
-    Public Sub GuardaLaEstructuraNuevaConSuRaizYSuComponente()
+    ' A tapa with no structure yet, on mold M1: "Duplicar Estructura" ticked, the product chosen (as the
+    ' F3 search leaves it) and the question answered Yes; the component (id, code, quantity, section,
+    ' comp_mt) typed in the grid's row, followed by the empty row its editing adds; then saved. Returns
+    ' the rows saved, the root first.
+    Private Function GuardaEstructura(ByVal ParamArray componente() As String) As DataTable
         Empresa("Est", "estruc_producto", "procesos", "moldes", "tblconceptostk", "tblconfiguraciontk", "tblgextras")
-        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CTIPOPRODUCTO, CIDUNIDADBASE) VALUES (1, 'TAPA', 'Tapa 38 mm', 1, 1, 1), (2, 'RESINA', 'Resina PP', 1, 1, 1)",
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CTIPOPRODUCTO, CIDUNIDADBASE) VALUES (1, 'TAPA', 'Tapa 38 mm', 1, 1, 1), (2, 'RESINA', 'Resina PP', 1, 1, 1), (3, 'INSERTO', 'Inserto', 1, 1, 1)",
                 "INSERT INTO admUnidadesMedidaPeso (CIDUNIDAD, CNOMBREUNIDAD, CABREVIATURA) VALUES (1, 'Pieza', 'PZA')",
                 "INSERT INTO tblconfiguraciontk (ident, valor, descrip, validar, ctipodoc) VALUES (44, 1, 'Nivel óptimo', 0, 102), (38, 0, 'Modo lote', 0, 101)",
-                "INSERT INTO tblconceptostk (ident, clave, ctipodoc, valida) VALUES (3, 'MP', 90, 1)",
+                "INSERT INTO tblconceptostk (ident, clave, ctipodoc, valida) VALUES (3, 'MP', 90, 1), (1, 'PT', 90, 1)",
                 "INSERT INTO procesos (clave, nombre) VALUES ('INY', 'Inyección')",
                 "INSERT INTO moldes (codigo_m, cve_molde, nombre, proceso) VALUES ('M1', 'M1', 'Molde tapa', 'INY')")
         Dim molde As String = CStr(Valor("SELECT id_molde FROM moldes"))
@@ -33,23 +34,42 @@ Public Class StructureSaveTests
                 Dim grid = Busca(Of DataGridView)(forma, "grdContDatos")
                 If grid.Rows.Count = 0 Then grid.Rows.Add()
                 Dim fila = grid.Rows(0)
-                fila.Cells("grdidprodu01").Value = "2"
-                fila.Cells(4).Value = "RESINA"
-                fila.Cells("grdMP").Value = "Resina PP"
+                fila.Cells("grdidprodu01").Value = componente(0)
+                fila.Cells(4).Value = componente(1)
+                fila.Cells("grdMP").Value = componente(1)
                 fila.Cells("grdidunidad").Value = "1"
-                fila.Cells("grdCantidad").Value = "2.5"
-                fila.Cells("grdSeccion").Value = "MP"
-                fila.Cells("grdComp_mt").Value = "3"
+                fila.Cells("grdCantidad").Value = componente(2)
+                fila.Cells("grdSeccion").Value = componente(3)
+                fila.Cells("grdComp_mt").Value = componente(4)
+                grid.Rows.Add()
                 Clic(forma, "tstGuardar")
             End Sub, mensajes, DialogResult.Yes)
-        Dim filas = Consulta("SELECT padre, codigo, producto, idprodu01, cantidad, unidad FROM estruc_producto ORDER BY padre")
         Assert.Equal({"¿Desea Duplicar esta Estructura de Producto? S/N"}, mensajes)
+        Return Consulta("SELECT padre, codigo, producto, idprodu01, cantidad, unidad, n_optimo FROM estruc_producto ORDER BY padre")
+    End Function
+
+    ' 2.5 of resina (a raw material, section 3): the component gets its own code under the root's.
+    <Fact>
+    Public Sub GuardaLaEstructuraNuevaConSuRaizYSuComponente()
+        Dim filas = GuardaEstructura("2", "RESINA", "2.5", "MP", "3")
+        Dim molde As String = CStr(Valor("SELECT id_molde FROM moldes"))
         Assert.Equal(2, filas.Rows.Count)
         Assert.Equal("0", Trim(filas.Rows(0)("padre")))
         Assert.Equal("1" & molde, Trim(filas.Rows(0)("producto")))
         Assert.Equal(1, CInt(filas.Rows(0)("unidad")))
         Assert.Equal(Trim(filas.Rows(0)("codigo")), Trim(filas.Rows(1)("padre")))
+        Assert.NotEqual("", Trim(filas.Rows(1)("codigo")))
+        Assert.Equal("1" & molde, Trim(filas.Rows(1)("producto")))
         Assert.Equal(2, CInt(filas.Rows(1)("idprodu01")))
         Assert.Equal(2.5, CDbl(filas.Rows(1)("cantidad")))
+    End Sub
+
+    ' A made part (section 1) that has no structure of its own is saved with no optimum level.
+    <Fact>
+    Public Sub GuardaUnaPiezaFabricadaSinEstructuraPropia()
+        Dim filas = GuardaEstructura("3", "INSERTO", "1", "PT", "1")
+        Assert.Equal(2, filas.Rows.Count)
+        Assert.Equal(3, CInt(filas.Rows(1)("idprodu01")))
+        Assert.Equal(0, CInt(filas.Rows(1)("n_optimo")))
     End Sub
 End Class
