@@ -133,7 +133,7 @@ Public Class FrmIng04
     'ELIMINAR
     Private Sub elimina()
         If MsgBox("Desea eliminar la celda seleccionada", MsgBoxStyle.YesNo, "LORLEREL i® Producción") = vbYes Then
-            If ICLSdevuelveDts.DevuelveBand("Cve_maq", "Moldes_maquina", " WHERE Cve_maq = '" & Replace(Trim(DgvGrupo.Item(3, DgvGrupo.CurrentRow.Index).Value), "'", "''") & "'") = True Then
+            If ICLSdevuelveDts.DevuelveBand("Cve_maq", "Moldes_maquina", " WHERE Cve_maq = '" & Replace(Trim(DgvGrupo.Item(3, DgvGrupo.CurrentRow.Index).Value), "'", "''") & "'") = 1 Then
                 MsgBox("Para eliminar el centro de trabajo del grupo de trabajo., Primero se debe de eliminar la relación operacion centros de trabajo")
             Else
                 IClsManttoTablas.Gmaquinas = ICLSdevuelveDts.DevuelveValor("clave", "maquinas", "WHERE nombre ='" & Replace(Trim(DgvGrupo.Item(4, DgvGrupo.CurrentRow.Index).Value), "'", "''") & "'", "S")

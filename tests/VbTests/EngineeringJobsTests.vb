@@ -99,6 +99,25 @@ Public Class EngineeringJobsTests
         Assert.Equal(0, Consulta("SELECT Maquina FROM grupos").Rows.Count)
     End Sub
 
+    ' FrmIng04: a machine that still has an operation's cycles (moldes_maquina) stays in its group.
+    <Fact>
+    Public Sub GrupoNoQuitaLaMaquinaConCiclos()
+        Empresa("Ing", "procesos", "tblturnos", "maquinas", "grupos", "moldes_maquina")
+        Ejecuta("INSERT INTO procesos (clave, nombre) VALUES ('INY', 'Inyección')",
+                "INSERT INTO tblturnos (Nombregrup, Diacomplet, TurnoDiari) VALUES ('5x2', 5, 2)",
+                "INSERT INTO maquinas (clave, nombre, estado) VALUES ('M1', 'Inyectora 1', 0)",
+                "INSERT INTO grupos (Idturno, Proceso, Maquina) VALUES (1, 'INY', 'M1')",
+                "INSERT INTO moldes_maquina (idprodu01, cve_molde, cve_maq, nivel_maq, ciclo, p_hora, l_ensamble, ftrabajo, pzas_fabri, activa) VALUES (1, '1', 'M1', 1, 12, 1020, 0, 1, 0, 1)")
+        Dim forma = NuevaForma("FrmIng04")
+        Muestra(forma,
+            Sub()
+                Elige(Busca(Of DataGridView)(forma, "DgvGrupo"), 0)
+                Clic(forma, "ToolStripButton7")
+            End Sub, mensajes, DialogResult.Yes)
+        Assert.Contains(mensajes, Function(m) m.StartsWith("Para eliminar el centro de trabajo del grupo"))
+        Assert.Equal(1, Consulta("SELECT Maquina FROM grupos").Rows.Count)
+    End Sub
+
     ''' <summary>Two products: the cap with its one-level structure on an operation of the injection process, the glass without one.</summary>
     Private Sub ProductoConEstructura()
         Empresa("Ing", "estruc_producto", "moldes", "procesos", "moldes_maquina", "maquinas", "tblconfiguraciontk")
