@@ -47,6 +47,37 @@ Public Class MaterialMovementsTests
         Assert.Equal("PRODUCCION", CStr(docto.Rows(0)("referencia")))
     End Sub
 
+    ' M33002 "Insumos > Salidas": the issue concept picked with F3 lists the open orders of that
+    ' concept (order 12 in state 20, its host document neither cancelled nor served). The form is
+    ' shown modeless: the F3 search is a modal window of its own.
+    <Fact>
+    Public Sub SalidaDeMateriaPrimaListaLasOrdenesDelConcepto()
+        Empresa()
+        Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE, CIDALMASUM) VALUES (50, '33', 'Salida a produccion', 33, 1)")
+        Ejecuta("INSERT INTO admDocumentos (CIDDOCUMENTO, CIDCONCEPTODOCUMENTO, CIDDOCUMENTODE, CFOLIO, CSERIEDOCUMENTO, CCANCELADO, CUNIDADESPENDIENTES, CFECHA) VALUES (1, 50, 2, 12, '', 0, 100, '20261201')")
+        Ejecuta("INSERT INTO seguimiento (cfolio, estado, tipodoc, serie, partida) VALUES (12, 20, 'P', '', 1)")
+        Odb.GetField("tipoMovimiento").SetValue(Nothing, "Salida")
+        Odb.GetField("bDevolucion").SetValue(Nothing, CByte(1))
+        Dim forma = NuevaForma("FrmAmp01")
+        forma.Show()
+        Using vigia = Cierra(mensajes)
+            ' under Mono the search's grid shows its rows blank the first time: that one is left with Esc
+            Using reloj = EligeEnBusqueda(Nothing)
+                Pulsa(forma, "btnProd")
+            End Using
+            Using reloj = EligeEnBusqueda("33")
+                Pulsa(forma, "btnProd")
+            End Using
+        End Using
+        Try
+            Assert.Empty(mensajes)
+            Assert.Equal("33", Control(Of TextBox)(forma, "txtCodConcep").Text)
+            Assert.Equal({"12A01->P"}, Control(Of ComboBox)(forma, "CmbOrdPro").Items.Cast(Of Object).Select(Function(o) CStr(o)).ToArray)
+        Finally
+            forma.Dispose()
+        End Try
+    End Sub
+
     ' M34001 "Entregas de produccion > Entradas": the form lists the open orders of the entry
     ' concept, and the finished goods captured are saved as an entry movement.
     <Fact(Skip:="FrmApt01 cannot be made here: its designer's hidden font values come back from the protection stand-in as GraphicsUnit 1 (Display), which GDI+ refuses")>
