@@ -56,9 +56,6 @@ Partial Class FrmAlm06
     Friend WithEvents cAlmacfen As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents cMateriaPrima As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents cCantidadADist As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents cId02 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents unidad As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents cId03 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents cUnidad As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents cId04 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents cId01 As System.Windows.Forms.DataGridViewTextBoxColumn

@@ -48,9 +48,6 @@ Partial Class FrmAlm06
         Me.cCantidad = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.fcaducidad = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.cPlaneacion = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.cId02 = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.unidad = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.cId03 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.cMateriaPrima = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.cCantidadADist = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.PicMsg = New System.Windows.Forms.PictureBox()
@@ -602,7 +599,7 @@ Partial Class FrmAlm06
         DataGridViewCellStyle6.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.dgvDistribucion.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle6
         Me.dgvDistribucion.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
-        Me.dgvDistribucion.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.cMP01, Me.cMP05, Me.cMP06, Me.cMP02, Me.cMP03, Me.cCostoTotal, Me.cMP04, Me.cIdMovi, Me.idDocumento, Me.cFolio, Me.cId02, Me.unidad, Me.cId03})
+        Me.dgvDistribucion.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.cMP01, Me.cMP05, Me.cMP06, Me.cMP02, Me.cMP03, Me.cCostoTotal, Me.cMP04, Me.cIdMovi, Me.idDocumento, Me.cFolio})
         DataGridViewCellStyle7.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle7.BackColor = System.Drawing.SystemColors.Window
         DataGridViewCellStyle7.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -625,24 +622,6 @@ Partial Class FrmAlm06
         Me.dgvDistribucion.RowHeadersWidth = 170
         Me.dgvDistribucion.Size = New System.Drawing.Size(934, 220)
         Me.dgvDistribucion.TabIndex = 132
-        '
-        'cId02
-        '
-        Me.cId02.HeaderText = "cId02"
-        Me.cId02.Name = "cId02"
-        Me.cId02.Visible = False
-        '
-        'unidad
-        '
-        Me.unidad.HeaderText = "unidad"
-        Me.unidad.Name = "unidad"
-        Me.unidad.Visible = False
-        '
-        'cId03
-        '
-        Me.cId03.HeaderText = "cId03"
-        Me.cId03.Name = "cId03"
-        Me.cId03.Visible = False
         '
         'cMP01
         '

@@ -87,20 +87,46 @@ Public Class WarehouseSubstitutionTests
         Dim reparto As New List(Of String)
         Dim materiales As New List(Of String)
         DesdeMenu("M37002", Sub(f)
-                                Pulsa(f, "ToolStripButton1")
-                                Control(Of ComboBox)(f, "cmbFolioFin").SelectedIndex = 1
-                                Control(Of RadioButton)(f, "rdbFolio").Checked = True
-                                Pulsa(f, "ToolStripButton2")
-                                Dim mp = Control(Of DataGridView)(f, "dgvMateriaPrima")
-                                For Each r As DataGridViewRow In mp.Rows : materiales.Add(Celda(mp, r.Index, 0) & "|" & Celda(mp, r.Index, "cAlmacen")) : Next
-                                mp.Item("DataGridViewTextBoxColumn3", 0).Value = "202"
-                                Pulsa(f, "tsbAceptarMovEnl")
+                                Reparte(f, materiales)
                                 Dim d = Control(Of DataGridView)(f, "dgvDistribucion")
                                 For Each r As DataGridViewRow In d.Rows : reparto.Add(Celda(d, r.Index, "cMP01") & "|" & Celda(d, r.Index, "cMP05") & "|" & Celda(d, r.Index, "cMP03") & "|" & Celda(d, r.Index, "cCostoTotal")) : Next
                             End Sub, mensajes)
         Assert.Empty(mensajes)
         Assert.Equal({"RESINA|1"}, materiales.ToArray)
         Assert.Equal({"12A01->P|RESINA|80.00|1", "13A01->P|RESINA|120.00|1"}, reparto.ToArray)
+    End Sub
+
+    ' The orders 12 to 13 chosen by folio, 202 kg of their raw material typed and Aceptar; the
+    ' materials listed (code|warehouse) are added to materiales.
+    Private Shared Sub Reparte(ByVal f As Form, ByVal materiales As List(Of String))
+        Pulsa(f, "ToolStripButton1")
+        Control(Of ComboBox)(f, "cmbFolioFin").SelectedIndex = 1
+        Control(Of RadioButton)(f, "rdbFolio").Checked = True
+        Pulsa(f, "ToolStripButton2")
+        Dim mp = Control(Of DataGridView)(f, "dgvMateriaPrima")
+        For Each r As DataGridViewRow In mp.Rows : materiales.Add(Celda(mp, r.Index, 0) & "|" & Celda(mp, r.Index, "cAlmacen")) : Next
+        mp.Item("DataGridViewTextBoxColumn3", 0).Value = "202"
+        Pulsa(f, "tsbAceptarMovEnl")
+    End Sub
+
+    ' M37002 Guardar: each order's share is kept as a pending issue of the concept, with the
+    ' order, the product and unit of the distribution line, its warehouse and its planning line
+    ' (the host document after it is held, see WarehouseMovementsTests).
+    <Fact>
+    Public Sub ConsumosGuardaLaSalidaDeCadaOrden()
+        Consumos()
+        Ejecuta("INSERT INTO admUnidadesMedidaPeso (CIDUNIDAD, CABREVIATURA, CNOMBREUNIDAD) VALUES (1, 'KG', 'Kilogramo')")
+        DesdeMenu("M37002", Sub(f)
+                                Reparte(f, New List(Of String))
+                                Control(Of TextBox)(f, "txtCodConcep").Text = "35"
+                                Pulsa(f, "tsbGuardar")
+                            End Sub, mensajes)
+        Assert.Single(mensajes)
+        Dim docto = Consulta("SELECT concepto, tipomov FROM transacciodocto").Rows(0)
+        Assert.Equal("35|Salida", CStr(docto("concepto")).Trim & "|" & CStr(docto("tipomov")).Trim)
+        Dim movi = Consulta("SELECT codprod, unidades, codalm, ordprod, idprod, idalm, idunidad, lote FROM transacciomovi ORDER BY consec").Rows.Cast(Of DataRow).
+            Select(Function(r) String.Join("|", r.ItemArray.Select(Function(v) Convert.ToString(v).Trim))).ToArray
+        Assert.Equal({"RESINA|80|1|12A01->P|2|1|1|2", "RESINA|120|1|13A01->P|2|1|1|4"}, movi)
     End Sub
 
     ' Guardar with no concept saves nothing and says so.
