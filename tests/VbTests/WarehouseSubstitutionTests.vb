@@ -111,11 +111,14 @@ Public Class WarehouseSubstitutionTests
 
     ' M37002 Guardar: each order's share is kept as a pending issue of the concept, with the
     ' order, the product and unit of the distribution line, its warehouse and its planning line
-    ' (the host document after it is held, see WarehouseMovementsTests).
+    ' (with the company chosen and the concept in the host, the host document after it is held
+    ' with one message, see WarehouseMovementsTests).
     <Fact>
     Public Sub ConsumosGuardaLaSalidaDeCadaOrden()
         Consumos()
+        Odb.GetField("StrRutaDatos2").SetValue(Nothing, Base)
         Ejecuta("INSERT INTO admUnidadesMedidaPeso (CIDUNIDAD, CABREVIATURA, CNOMBREUNIDAD) VALUES (1, 'KG', 'Kilogramo')")
+        Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE) VALUES (50, '35', 'Consumo de produccion', 33)")
         DesdeMenu("M37002", Sub(f)
                                 Reparte(f, New List(Of String))
                                 Control(Of TextBox)(f, "txtCodConcep").Text = "35"
