@@ -394,7 +394,7 @@ Public Class CostJobsTests
     End Sub
 
     ''' <summary>M44001's steps: the cap's code, 100 to make, Calcular.</summary>
-    Private Shared Function Simula(ByVal despues As Func(Of Form, Boolean)) As Func(Of Form, Boolean)()
+    Friend Shared Function Simula(ByVal despues As Func(Of Form, Boolean)) As Func(Of Form, Boolean)()
         Return {
             Function(f)
                 Escribe(f, "txtCodigoP", "TAPA")

@@ -70,21 +70,8 @@ Public Class PieceworkPayrollTests
         Dim grupos As New List(Of String)
         Dim filas As New List(Of String)
         Dim plegados As New List(Of Boolean)
-        Dim mensajes = Menu("M44001_Click_1", "FrmCos01",
-            Function(f)
-                Escribe(f, "txtCodigoP", "TAPA")
-                Busca(f, "txtCodigoP").Focus()
-                Return True
-            End Function,
-            Function(f)
-                Busca(f, "txtCantidad").Focus()
-                Return True
-            End Function,
-            Function(f)
-                Escribe(f, "txtCantidad", "100")
-                Clic(f, "TsbCalcular")
-                Return True
-            End Function,
+        Dim pasos = CostJobsTests.Simula(Function(f) True).ToList()
+        pasos.Add(
             Function(f)
                 ' Gastos opens FrmCos06 modally: the ticks inside it come back here and read it.
                 If Not abierto Then
@@ -111,6 +98,7 @@ Public Class PieceworkPayrollTests
                 gastos.Close()
                 Return False
             End Function)
+        Dim mensajes = Menu("M44001_Click_1", "FrmCos01", pasos.ToArray())
 
         Assert.Empty(mensajes)
         Assert.Equal({"grbadm01:ADM --> Administración", "grbInd01:LUZ --> Energía"}, grupos)

@@ -1,7 +1,6 @@
 ''' <summary>
 ''' The production planning jobs of 001 against the SQL Server stand-in (SQLSERVER_INSTANCE), each
-''' form shown as the menu shows it, on a company database of its own (EngineeringFormsTests'
-''' helpers). Runs under Xvfb.
+''' form shown as the menu shows it, on a company database of its own (Prueba's helpers). Runs under Xvfb.
 ''' </summary>
 Public Class PlanningFormsTests
     Private ReadOnly mensajes As New List(Of String)
@@ -15,7 +14,7 @@ Public Class PlanningFormsTests
         ' the structure as the structure editor (FrmIng01) writes it: 2.5 of resin a cap
         Ejecuta("CREATE TABLE estruc_producto (padre varchar(255), codigo varchar(255), producto varchar(255), idprodu01 int, id_molde int, nombre varchar(255), lineas int, rh float, comp_mt varchar(255), unidad float, cantidad float, proceso varchar(255), n_optimo float, peso_u float, peso_c float, rango float, RetirarMP float, formula varchar(255))")
         Ejecuta("INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, proceso, comp_mt, cantidad, n_optimo, unidad) VALUES ('0', '1', '11', 1, 'INY', '1', 1, 1, 1), ('1', '2', '11', 2, 'INY', '3', 2.5, 1, 1)")
-        Ejecuta("INSERT INTO tblconceptostk (clave, descrip, ident, ctipodoc) VALUES ('', 'Dirección del Servidor SQL Server', 2, 5001)")
+        Servidor()
         Dim forma = NuevaForma("FrmPln01")
         Dim explosion As DataGridView = Nothing
         Muestra(forma,
