@@ -136,7 +136,7 @@ Partial Public Class FrmIng01
             ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
                 ' Same rule as the AdminPAQ branch, done inside the query: with control type 4 and
                 ' a nonzero XML unit, the unit key comes from that unit instead of the base unit.
-                dtsResults = ICLSdevuelveDts.DevuelveDTS("p.cidproducto, p.ccodigoproducto, p.ccontrolexistencia, p.cidunidadbase, p.cidunixml, p.cclavesat, case when p.ccontrolexistencia = 4 And p.cidunixml <> 0 then (select cclaveint from admUnidadesMedidaPeso where cidunidad = p.cidunixml) Else um.cclaveint End As cclaveint", "admProductos p left join admUnidadesMedidaPeso um On p.cidunidadbase = um.cidunidad And um.cidunidad <> 0", "where p.cidproducto = " & cidproducto & " And p.cstatusproducto = 1", 0).Tables(2)
+                dtsResults = ICLSdevuelveDts.DevuelveDTS("p.cidproducto, p.ccodigoproducto, p.ccontrolexistencia, p.cidunidadbase, p.cidunixml, p.cclavesat, case when p.ccontrolexistencia = 4 And p.cidunixml <> 0 then (select cclaveint from admUnidadesMedidaPeso where cidunidad = p.cidunixml) Else um.cclaveint End As cclaveint", "admProductos p left join admUnidadesMedidaPeso um On p.cidunidadbase = um.cidunidad And um.cidunidad <> 0", "where p.cidproducto = " & cidproducto & " And p.cstatusproducto = 1", 0).Tables(0)
             Else
             End If
             If dtsResults.Rows.Count > 0 Then 'Se verifica la existencia de datos para realizar la consulta primer condición

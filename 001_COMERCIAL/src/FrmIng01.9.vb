@@ -28,9 +28,9 @@ Partial Public Class FrmIng01
             Else
                 If strNombreProd = "" Or strNombreProd = "NULL" Then
                     Me.chkEstructuraExistente.Checked = False
+                    Exit Sub
                 End If
-
-                Exit Sub
+                Me.grdContDatos.Rows.Clear()
             End If
 
             If strNombreProd <> "" And strNombreProd <> "NULL" Then
@@ -38,8 +38,8 @@ Partial Public Class FrmIng01
                 ' Doubling single quotes keeps a product name that contains an apostrophe inside
                 ' the SQL string literal.
                 DTSEstrucProd = ICLSdevuelveDts.DevuelveDTS("*", "estruc_producto", " WHERE Producto ='" & strNombreProd.Replace("'", "''") & "'", OrigenDatos).Tables(0)
-                If DTSEstrucProd.Rows.Count < 1 Then
-                    Me.chkEstructuraExistente.Checked = True
+                If DTSEstrucProd.Rows.Count > 0 Then
+                    Me.chkEstructuraExistente.Checked = chkDuplicaEstruc.Checked
 
                     ' j counts grid rows and only advances for component rows. t counts every
                     ' DataTable row, including the padre "0" row, so the two differ once that row

@@ -1,20 +1,21 @@
 ''' <summary>
 ''' FrmIng01 (M42001 Estructuras de productos) saving the structure of a product that has none:
-''' the root row and the component rows in estruc_producto. Under Xvfb, on the SQL Server stand-in.
+''' the root row and the component rows in estruc_producto; then that structure opened again from
+''' the product's list, shown and changed. Under Xvfb, on the SQL Server stand-in.
 ''' </summary>
 Public Class StructureSaveTests
 
     Private ReadOnly mensajes As New List(Of String)
 
-    ' A tapa with no structure yet, on mold M1: "Duplicar Estructura" ticked, the product chosen (as the
-    ' F3 search leaves it) and the question answered Yes; the component (id, code, quantity, section,
-    ' comp_mt) typed in the grid's row, followed by the empty row its editing adds; then saved. Returns
-    ' the rows saved, the root first.
+    ' A tapa with no structure yet, on mold M1 (the products with the SAT keys the company checks):
+    ' "Duplicar Estructura" ticked, the product chosen (as the F3 search leaves it) and the question
+    ' answered Yes; the component (id, code, quantity, section, comp_mt) typed in the grid's row,
+    ' followed by the empty row its editing adds; then saved. Returns the rows saved, the root first.
     Private Function GuardaEstructura(ByVal ParamArray componente() As String) As DataTable
         Empresa("Est", "estruc_producto", "procesos", "moldes", "tblconceptostk", "tblconfiguraciontk", "tblgextras")
-        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CTIPOPRODUCTO, CIDUNIDADBASE) VALUES (1, 'TAPA', 'Tapa 38 mm', 1, 1, 1), (2, 'RESINA', 'Resina PP', 1, 1, 1), (3, 'INSERTO', 'Inserto', 1, 1, 1)",
-                "INSERT INTO admUnidadesMedidaPeso (CIDUNIDAD, CNOMBREUNIDAD, CABREVIATURA) VALUES (1, 'Pieza', 'PZA')",
-                "INSERT INTO tblconfiguraciontk (ident, valor, descrip, validar, ctipodoc) VALUES (44, 1, 'Nivel óptimo', 0, 102), (38, 0, 'Modo lote', 0, 101)",
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CTIPOPRODUCTO, CIDUNIDADBASE, CCLAVESAT) VALUES (1, 'TAPA', 'Tapa 38 mm', 1, 1, 1, '24112400'), (2, 'RESINA', 'Resina PP', 1, 1, 1, '13111000'), (3, 'INSERTO', 'Inserto', 1, 1, 1, '31161500')",
+                "INSERT INTO admUnidadesMedidaPeso (CIDUNIDAD, CNOMBREUNIDAD, CABREVIATURA, CCLAVEINT) VALUES (1, 'Pieza', 'PZA', 'H87')",
+                "INSERT INTO tblconfiguraciontk (ident, valor, descrip, validar, ctipodoc) VALUES (44, 1, 'Nivel óptimo', 0, 102), (38, 0, 'Modo lote', 0, 101), (49, 0, 'Anexo 20', 1, 101)",
                 "INSERT INTO tblconceptostk (ident, clave, ctipodoc, valida) VALUES (3, 'MP', 90, 1), (1, 'PT', 90, 1)",
                 "INSERT INTO procesos (clave, nombre) VALUES ('INY', 'Inyección')",
                 "INSERT INTO moldes (codigo_m, cve_molde, nombre, proceso) VALUES ('M1', 'M1', 'Molde tapa', 'INY')")
@@ -71,5 +72,74 @@ Public Class StructureSaveTests
         Assert.Equal(2, filas.Rows.Count)
         Assert.Equal(3, CInt(filas.Rows(1)("idprodu01")))
         Assert.Equal(0, CInt(filas.Rows(1)("n_optimo")))
+    End Sub
+
+    ' The saved structure opened again as the user opens it: the product typed lists its structures and
+    ' the first one is chosen.
+    Private Shared Sub AbreEstructura(ByVal forma As Form)
+        Campo(forma, "BbanderaF3", CByte(1))
+        Escribe(forma, "txtCodigoP", "TAPA")
+        Llama(forma, "txtCodigoP_LostFocus", forma, EventArgs.Empty)
+        Busca(Of ListBox)(forma, "lstEstructuras").SelectedIndex = 0
+        Llama(forma, "lstEstructuras_Click", forma, EventArgs.Empty)
+    End Sub
+
+    ' M42001 opened again: the chosen structure shows its root's code and its component in the grid,
+    ' followed by the empty row for a new one.
+    <Fact>
+    Public Sub AbreLaEstructuraGuardadaConSusComponentes()
+        GuardaEstructura("2", "RESINA", "2.5", "MP", "3")
+        mensajes.Clear()
+        Decimales(2)
+        Dim forma = NuevaForma("FrmIng01")
+        Dim fila As String() = Nothing, codigo As String = Nothing, filas As Integer
+        Muestra(forma,
+            Sub()
+                AbreEstructura(forma)
+                Dim grid = Busca(Of DataGridView)(forma, "grdContDatos")
+                fila = {Celda(grid, 0, "grdMP"), Celda(grid, 0, "grdNombreMP"), Celda(grid, 0, "grdCantidad"), Celda(grid, 0, "grdSeccion")}
+                filas = grid.Rows.Count
+                codigo = Busca(forma, "txtCodigo").Text
+            End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Assert.Equal({"RESINA", "Resina PP", "2.50", "MP"}, fila)
+        Assert.Equal(2, filas)
+        Assert.Equal(Trim(CStr(Valor("SELECT codigo FROM estruc_producto WHERE padre = '0'"))), codigo)
+    End Sub
+
+    ' The opened structure's changes are saved in place (they were refused as a new structure that
+    ' already exists), and the structure shown again holds its one component and the empty row.
+    <Fact>
+    Public Sub GuardaLosCambiosDeLaEstructuraAbierta()
+        GuardaEstructura("2", "RESINA", "2.5", "MP", "3")
+        mensajes.Clear()
+        Dim forma = NuevaForma("FrmIng01")
+        Dim grid = Busca(Of DataGridView)(forma, "grdContDatos")
+        Dim mostradas As Integer
+        Muestra(forma,
+            Sub()
+                AbreEstructura(forma)
+                grid.Rows(0).Cells("grdCantidad").Value = "3"
+                Escribe(forma, "txtRH", "7")
+                Clic(forma, "tstGuardar")
+                mostradas = grid.Rows.Count
+            End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Assert.Equal(2, mostradas)
+        Dim filas = Consulta("SELECT rh, cantidad FROM estruc_producto ORDER BY padre")
+        Assert.Equal(2, filas.Rows.Count)
+        Assert.Equal(7.0, CDbl(filas.Rows(0)("rh")))
+        Assert.Equal(3.0, CDbl(filas.Rows(1)("cantidad")))
+    End Sub
+
+    ' A component whose product lacks its SAT key is named in the warning when the structure opens.
+    <Fact>
+    Public Sub AvisaDelComponenteSinClaveSat()
+        GuardaEstructura("2", "RESINA", "2.5", "MP", "3")
+        mensajes.Clear()
+        Ejecuta("UPDATE admProductos SET CCLAVESAT = '' WHERE CIDPRODUCTO = 2")
+        Dim forma = NuevaForma("FrmIng01")
+        Muestra(forma, Sub() AbreEstructura(forma), mensajes, DialogResult.OK)
+        Assert.Equal({"El producto RESINA no tiene relación con los Códigos o UM del SAT."}, mensajes)
     End Sub
 End Class
