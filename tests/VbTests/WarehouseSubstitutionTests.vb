@@ -96,6 +96,29 @@ Public Class WarehouseSubstitutionTests
         Assert.Equal({"12A01->P|RESINA|80.00|1", "13A01->P|RESINA|120.00|1"}, reparto.ToArray)
     End Sub
 
+    ' M37002 by date: the raw material of the orders whose host document (order 12) or whose
+    ' production transaction (order 14, of type OP) falls in the range is listed once each; order
+    ' 13's document is out of range.
+    <Fact>
+    Public Sub ConsumosPorFechaListaLaMateriaPrimaDeLasOrdenesDelPeriodo()
+        Consumos()
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CIDUNIDADBASE, CTIPOPRODUCTO) VALUES (3, 'PIGMENTO', 'Pigmento azul', 1, 1, 1)")
+        Ejecuta("INSERT INTO planea_produccion (codigo, orden, folio, tipodoc, seriedoc, padre, idprodu01, proceso, seccion, CANTIDAD, ent_prod, bcierrecos) VALUES ('2', 14, 'A01', 'OP', '', '1', 3, 'INY', 3, 5, 0, 0)")
+        Ejecuta("INSERT INTO admDocumentos (CIDDOCUMENTO, CIDDOCUMENTODE, CFOLIO, CFECHA) VALUES (1, 2, 12, '20261203'), (2, 2, 13, '20261101')")
+        Ejecuta("INSERT INTO transacciodocto (folio, concep, fecha) VALUES (14, 'OP', '2026-12-05')")
+        Dim materiales As New List(Of String)
+        DesdeMenu("M37002", Sub(f)
+                                Control(Of DateTimePicker)(f, "dtpFechaI").Value = New Date(2026, 12, 1)
+                                Control(Of DateTimePicker)(f, "dtpFechaF").Value = New Date(2026, 12, 31)
+                                Control(Of RadioButton)(f, "rdbFecha").Checked = True
+                                Pulsa(f, "ToolStripButton2")
+                                Dim mp = Control(Of DataGridView)(f, "dgvMateriaPrima")
+                                For Each r As DataGridViewRow In mp.Rows : materiales.Add(Celda(mp, r.Index, 0) & "|" & Celda(mp, r.Index, 5)) : Next
+                            End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Assert.Equal({"RESINA|2", "PIGMENTO|3"}, materiales.ToArray)
+    End Sub
+
     ' The orders 12 to 13 chosen by folio, 202 kg of their raw material typed and Aceptar; the
     ' materials listed (code|warehouse) are added to materiales.
     Private Shared Sub Reparte(ByVal f As Form, ByVal materiales As List(Of String))
