@@ -82,7 +82,7 @@ Partial Public Class FrmAmp01
                 sIdProd = iclsDevuelveDts.DevuelveValor("CIDPRODUCTO", "admProductos", "where CCODIGOPRODUCTO='" & Replace(sCodProd, "'", "''") & "'", "S").Trim
                 sIdAlmacen = iclsDevuelveDts.DevuelveValor("CIDALMACEN", "admAlmacenes", "where CCODIGOALMACEN='" & Replace(sCodAlm, "'", "''") & "'", "S").Trim
 
-                dtsSeries = iclsDevuelveDts.DevuelveDTS("CNUMEROSERIE,CIDSERIE,CCOSTO,0", "admNumerosSerie", "where CIDPRODUCTO=" & sIdProd & "and CIDALMACEN=" & sIdAlmacen & " and CESTADO=1", 0).Tables(3)
+                dtsSeries = iclsDevuelveDts.DevuelveDTS("CNUMEROSERIE,CIDSERIE,CCOSTO,0", "admNumerosSerie", "where CIDPRODUCTO=" & sIdProd & "and CIDALMACEN=" & sIdAlmacen & " and CESTADO=1", 0).Tables(0)
             End If
         Else
             If OdbConnection.sTipoSistema = "AdminPAQ" Then
@@ -96,7 +96,7 @@ Partial Public Class FrmAmp01
                 sIdProd = iclsDevuelveDts.DevuelveValor("CIDPRODUCTO", "admProductos", "where CCODIGOPRODUCTO='" & Replace(sCodProd, "'", "''") & "'", "S").Trim
                 sIdAlmacen = iclsDevuelveDts.DevuelveValor("CIDALMACEN", "admAlmacenes", "where CCODIGOALMACEN='" & Replace(sCodAlm, "'", "''") & "'", "S").Trim
 
-                dtsSeries = iclsDevuelveDts.DevuelveDTS("ns.CNUMEROSERIE as CNUMEROSERIE, ns.CIDSERIE as CIDSERIE, ns.CCOSTO as CCOSTO, d.CFOLIO as CFOLIO", "admMovimientos m inner join admDocumentos d on m.CIDDOCUMENTO = d.CIDDOCUMENTO inner join admMovimientosSerie ms on m.CIDMOVIMIENTO = ms.CIDMOVIMIENTO inner join admNumerosSerie ns on ms.CIDSERIE = ns.CIDSERIE", "where m.CIDDOCUMENTODE = 33 and m.CTEXTOEXTRA1 = '" + CmbOrdPro.Text.Trim.Replace("'", "''") + "' and m.CIDPRODUCTO = " & sIdProd & " and ns.CIDALMACEN = " & sIdAlmacen & " and ns.CESTADO = 3 and ns.CIDSERIE NOT IN (select cidcapa from tblcapamov where ctipodoc = 32 and ctipocapa = 1 and ordprod = '" + CmbOrdPro.Text.Trim.Replace("'", "''") + "') order by m.CIDMOVIMIENTO, ns.CIDSERIE asc", 0).Tables(1)
+                dtsSeries = iclsDevuelveDts.DevuelveDTS("ns.CNUMEROSERIE as CNUMEROSERIE, ns.CIDSERIE as CIDSERIE, ns.CCOSTO as CCOSTO, d.CFOLIO as CFOLIO", "admMovimientos m inner join admDocumentos d on m.CIDDOCUMENTO = d.CIDDOCUMENTO inner join admMovimientosSerie ms on m.CIDMOVIMIENTO = ms.CIDMOVIMIENTO inner join admNumerosSerie ns on ms.CIDSERIE = ns.CIDSERIE", "where m.CIDDOCUMENTODE = 33 and m.CTEXTOEXTRA1 = '" + CmbOrdPro.Text.Trim.Replace("'", "''") + "' and m.CIDPRODUCTO = " & sIdProd & " and ns.CIDALMACEN = " & sIdAlmacen & " and ns.CESTADO = 3 and ns.CIDSERIE NOT IN (select cidcapa from tblcapamov where ctipodoc = 32 and ctipocapa = 1 and ordprod = '" + CmbOrdPro.Text.Trim.Replace("'", "''") + "') order by m.CIDMOVIMIENTO, ns.CIDSERIE asc", 0).Tables(0)
             End If
 
         End If
