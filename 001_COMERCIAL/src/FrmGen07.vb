@@ -197,7 +197,7 @@ Public Class FrmGen07
                 End If
 
                 If txtClave.Text <> dgvUsuarios.Item("cClave2", dgvUsuarios.CurrentRow.Index).Value.ToString.Trim Then
-                    If ICLSdevuelveDts.DevuelveBand("clave", "tbl00001tk", "WHERE clave='" & Funciones_Globales.ValidarSQL(txtClave.Text) & "'") = False Then
+                    If ICLSdevuelveDts.DevuelveBand("clave", "tbl00001tk", "WHERE clave='" & Funciones_Globales.ValidarSQL(txtClave.Text) & "'") = 1 Then
                         MsgBox("La clave que desea cambiar ya se encuentra dada de alta, favor de poner otra clave")
                         Exit Sub
                     End If

@@ -153,6 +153,35 @@ Public Class GeneralFormsTests
         Assert.Equal(Base, CStr(Odb.GetField("ruta").GetValue(Nothing)))
     End Sub
 
+    ' M60001 "Usuarios" (FrmGen07): a user's key changed to one that another user has is refused and
+    ' nothing is saved; changed to a free key, it is saved.
+    <Fact>
+    Public Sub Usuarios_CambiaLaClave()
+        Empresa("Gen")
+        Dim clave As String = "k" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim otra As String = clave & "o", nueva As String = clave & "n"
+        Usuario(otra)
+        Usuario(clave)
+        Dim mensajes As New List(Of String)
+        DesdeMenu("M60001", Sub(f)
+                                Dim lista As DataGridView = Control(Of DataGridView)(f, "dgvUsuarios")
+                                For Each fila As DataGridViewRow In lista.Rows
+                                    If (fila.Cells("cClave2").Value & "").Trim = clave Then lista.CurrentCell = fila.Cells("Paterno")
+                                Next
+                                GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(lista, {EventArgs.Empty})
+                                Escribe(f, "txtClave", otra)
+                                Pulsa(f, "TstEmbarque")
+                                Espera(Function() mensajes.Count > 0)
+                                Assert.Equal(1, ConsultaEn("CompacWAdmin", "SELECT iduser FROM tbl00001tk WHERE clave='" & clave & "'").Rows.Count)
+                                Escribe(f, "txtClave", nueva)
+                                Pulsa(f, "TstEmbarque")
+                            End Sub, mensajes)
+        Assert.Equal({"La clave que desea cambiar ya se encuentra dada de alta, favor de poner otra clave"}, mensajes)
+        Assert.Equal(0, ConsultaEn("CompacWAdmin", "SELECT iduser FROM tbl00001tk WHERE clave='" & clave & "'").Rows.Count)
+        Assert.Equal("RUIZ", CStr(ConsultaEn("CompacWAdmin", "SELECT paterno FROM tbl00001tk WHERE clave='" & nueva & "'").Rows(0)(0)).Trim)
+        Assert.Equal(1, ConsultaEn("CompacWAdmin", "SELECT iduser FROM tbl00001tk WHERE clave='" & otra & "'").Rows.Count)
+    End Sub
+
     ' M60006 "Fecha del Servidor" (FrmCng02): the server's address row is made on opening, and the
     ' address typed is saved in it.
     <Fact>
