@@ -46,8 +46,8 @@ Partial Public Class FrmIng09
 
                         End If
 
-                        If dsDatos.Tables("DATOS").Rows.Count > 0 Then
-                            For Each mRow As DataRow In dsDatos.Tables("DATOS").Rows
+                        If dsDatos.Tables(0).Rows.Count > 0 Then
+                            For Each mRow As DataRow In dsDatos.Tables(0).Rows
                                 Dim sFechaInic As String = mRow.Item("finicial")
                                 Dim sFechaFinal As String = mRow.Item("ffinal")
                                 If sFechaInic = "12:00:00 a.m." Then

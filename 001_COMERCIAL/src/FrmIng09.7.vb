@@ -48,7 +48,7 @@ Partial Public Class FrmIng09
                 End While
 
                 For Each dr As DataRow In DtSet.Tables(0).Rows
-                    Dim ftrabajo As String = If(OdbConnection.sTipoSistema = "adminPAQ", If(dr("l_ensamble") = "True", ".T.", ".F."), If(dr("l_ensamble") = "True", "1", "0"))
+                    Dim ftrabajo As String = If(OdbConnection.sTipoSistema = "adminPAQ", If(dr("l_ensamble") = "True", ".T.", ".F."), If(CBool(dr("l_ensamble")), "1", "0"))
 
                     ICLSManttoTablas.operacion("UPDATE moldes_maquina SET nivel_maq = " & dr("nivel_maq") & " WHERE idprodu01 = " & dr("idprodu01") & " AND cve_molde = " & dr("cve_molde") & " AND cve_maq = '" & Trim(dr("cve_maq")) & "'" & " AND l_ensamble = " & ftrabajo & " AND ftrabajo = 1")
                     Dim foundRows() As DataRow = dtDatosMolMaq.Select("idprodu01 = " & dr("idprodu01") & " AND cve_molde = " & dr("cve_molde") & " AND cve_maq = '" & dr("cve_maq") & "'" & " AND ftrabajo = 1")

@@ -105,6 +105,53 @@ Public Class EngineeringCatalogsTests
         Assert.Equal(1, CInt(Valor("SELECT activa FROM moldes_maquina")))
     End Sub
 
+    ' FrmIng09 (FrmIng05's "Consultar"): a relation whose product and mould have an order planned
+    ' ahead is kept, with the order named; once the order is cancelled, the relation is deleted.
+    <Fact>
+    Public Sub RelacionConOrdenPlaneadaSeQuedaYSinEllaSeElimina()
+        Empresa("Ing", "estruc_producto", "moldes", "procesos", "moldes_maquina", "maquinas", "planea_produccion", "tblconceptostk")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO) VALUES (1, 'TAPA', 'Tapa 38 mm', 1)",
+                "INSERT INTO procesos (clave, nombre, V_inef) VALUES ('INY', 'Inyección', 3060)",
+                "INSERT INTO moldes (cve_molde, codigo_m, nombre, proceso, n_cav, tcambiom, estado) VALUES ('OP1', 'OP1', 'Tapa', 'INY', 4, 0, 1)",
+                "INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, id_molde, proceso, cantidad, n_optimo) VALUES ('0', '1', '11', 1, 1, 'INY', 1, 2)",
+                "INSERT INTO maquinas (clave, nombre, estado) VALUES ('M1', 'Inyectora', 0), ('M2', 'Inyectora 2', 0)",
+                "INSERT INTO moldes_maquina (idprodu01, cve_molde, cve_maq, nivel_maq, ciclo, p_hora, l_ensamble, ftrabajo, pzas_fabri, activa) VALUES (1, '1', 'M1', 1, 12, 1020, 0, 1, 0, 1), (1, '1', 'M2', 2, 10, 1224, 0, 1, 0, 1)",
+                "INSERT INTO planea_produccion (orden, folio, producto, idprodu01, maquina, seccion, finicial, ffinal, cancel_vir) VALUES (15, 'A', '11', 1, 'M1', 1, '" & Today.AddDays(2).ToString("yyyyMMdd") & "', '" & Today.AddDays(3).ToString("yyyyMMdd") & "', 0)")
+        Dim mensajes As New List(Of String)
+        Dim aviso As String = Nothing
+        Dim quedan As New List(Of Integer)
+        Dim borrada As String = Nothing
+        Dim paso = 0
+        ' The program writes the day into its SQL as the company's Mexican settings print it.
+        Dim cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-MX")
+        DesdeMenu("M42002", Sub(f)
+                                Conduce(Sub() Pulsa(f, "tstConsultar"),
+                                        Function()
+                                            ' A step posted while a message box is up waits for the one under way.
+                                            Dim consulta = Abierta("FrmIng09")
+                                            If paso > 0 OrElse consulta Is Nothing OrElse Cargando(consulta) Then Return paso > 1
+                                            paso = 1
+                                            Dim grid = Busca(Of DataGridView)(consulta, "dgvMolMaq")
+                                            Pulsa(consulta, "tstEliminar")
+                                            aviso = Busca(consulta, "lblMensajes").Text
+                                            quedan.Add(CInt(Valor("SELECT COUNT(*) FROM moldes_maquina")))
+                                            Ejecuta("UPDATE planea_produccion SET cancel_vir = 1")
+                                            borrada = Trim(CStr(grid.CurrentRow.Cells("cve_maq").Value))
+                                            Pulsa(consulta, "tstEliminar")
+                                            quedan.Add(grid.RowCount)
+                                            paso = 2
+                                            Return True
+                                        End Function, Function() CierraMensajes(mensajes, DialogResult.Yes))
+                            End Sub, mensajes, DialogResult.Yes)
+        Threading.Thread.CurrentThread.CurrentCulture = cultura
+        Assert.Equal({"¿Desea eliminar este registro?", "¿Desea eliminar este registro?"}, mensajes)
+        Assert.Contains("Está programada la Orden: 15A", aviso)
+        Assert.Equal({2, 1}, quedan)
+        Assert.Equal(0, CInt(Valor("SELECT COUNT(*) FROM moldes_maquina WHERE cve_maq = '" & borrada & "'")))
+        Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM moldes_maquina")))
+    End Sub
+
     ' M21006 "Materia prima sustituta" (FrmIng06): the cap's resin gets its substitute, once; the
     ' query (FrmIng07, from the form's Consultar) shows it and deletes it.
     <Fact>
