@@ -1,7 +1,8 @@
 ''' <summary>
 ''' FrmIng01 (M42001 Estructuras de productos) saving the structure of a product that has none:
 ''' the root row and the component rows in estruc_producto; then that structure opened again from
-''' the product's list, shown and changed. Under Xvfb, on the SQL Server stand-in.
+''' the product's list, shown, changed, duplicated onto another product and mold, and a component
+''' deleted. Under Xvfb, on the SQL Server stand-in.
 ''' </summary>
 Public Class StructureSaveTests
 
@@ -141,5 +142,82 @@ Public Class StructureSaveTests
         Dim forma = NuevaForma("FrmIng01")
         Muestra(forma, Sub() AbreEstructura(forma), mensajes, DialogResult.OK)
         Assert.Equal({"El producto RESINA no tiene relación con los Códigos o UM del SAT."}, mensajes)
+    End Sub
+    ' "Duplicar Estructura" ticked on the opened structure of the tapa (the question answered Yes), the
+    ' product changed to another tapa and mold M2 chosen as the search leaves it, then saved: the copy is
+    ' a new structure of the other tapa on M2 with the source's component, and the source is unchanged.
+    <Fact>
+    Public Sub DuplicaLaEstructuraAbiertaEnOtroProductoYMolde()
+        GuardaEstructura("2", "RESINA", "2.5", "MP", "3")
+        mensajes.Clear()
+        Decimales(2)
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CTIPOPRODUCTO, CIDUNIDADBASE, CCLAVESAT) VALUES (4, 'TAPA2', 'Tapa 28 mm', 1, 1, 1, '24112400')",
+                "INSERT INTO moldes (codigo_m, cve_molde, nombre, proceso) VALUES ('M2', 'M2', 'Molde tapa 28', 'INY')")
+        Dim fuente = Consulta("SELECT padre, codigo, producto, idprodu01, cantidad FROM estruc_producto ORDER BY padre")
+        Dim molde2 As String = CStr(Valor("SELECT id_molde FROM moldes WHERE codigo_m = 'M2'"))
+        Dim forma = NuevaForma("FrmIng01")
+        Muestra(forma,
+            Sub()
+                Campo(forma, "BbanderaF3", CByte(1))
+                Escribe(forma, "txtCodigoP", "TAPA")
+                Llama(forma, "txtCodigoP_LostFocus", forma, EventArgs.Empty)
+                Busca(Of CheckBox)(forma, "chkDuplicaEstruc").Checked = True
+                Busca(Of ListBox)(forma, "lstEstructuras").SelectedIndex = 0
+                Llama(forma, "lstEstructuras_Click", forma, EventArgs.Empty)
+                Escribe(forma, "txtCodigoP", "TAPA2")
+                Llama(forma, "txtCodigoP_LostFocus", forma, EventArgs.Empty)
+                Escribe(forma, "txtCodigoM", "M2")
+                Escribe(forma, "txtIdMolde", molde2)
+                Escribe(forma, "txtNombreM", "Molde tapa 28")
+                Clic(forma, "tstGuardar")
+            End Sub, mensajes, DialogResult.Yes)
+        Assert.Equal({"¿Desea Duplicar esta Estructura de Producto? S/N"}, mensajes)
+        Dim copia = Consulta("SELECT padre, codigo, idprodu01, id_molde, cantidad FROM estruc_producto WHERE producto = '4" & molde2 & "' ORDER BY padre")
+        Assert.Equal(2, copia.Rows.Count)
+        Assert.Equal("0", Trim(copia.Rows(0)("padre")))
+        Assert.Equal(4, CInt(copia.Rows(0)("idprodu01")))
+        Assert.Equal(CInt(molde2), CInt(copia.Rows(0)("id_molde")))
+        Assert.Equal(Trim(copia.Rows(0)("codigo")), Trim(copia.Rows(1)("padre")))
+        Assert.Equal(2, CInt(copia.Rows(1)("idprodu01")))
+        Assert.Equal(2.5, CDbl(copia.Rows(1)("cantidad")))
+        Dim despues = Consulta("SELECT padre, codigo, producto, idprodu01, cantidad FROM estruc_producto WHERE producto = '" & Trim(fuente.Rows(0)("producto")) & "' ORDER BY padre")
+        Assert.Equal(fuente.Rows.Count, despues.Rows.Count)
+        For i As Integer = 0 To fuente.Rows.Count - 1
+            Assert.Equal(fuente.Rows(i).ItemArray, despues.Rows(i).ItemArray)
+        Next
+    End Sub
+    ' "Elim. Elemento" with no structure on screen is refused; then on the opened structure the resina's
+    ' row chosen and the question answered Yes: its row leaves estruc_producto at once (logged), and the
+    ' root and the other component stay.
+    <Fact>
+    Public Sub EliminaUnComponenteDeLaEstructuraAbierta()
+        GuardaEstructura("2", "RESINA", "2.5", "MP", "3")
+        mensajes.Clear()
+        Ejecuta(Script("log_estrucC"))
+        Servidor()
+        Usuario("K3")
+        Dim raiz As String = Trim(CStr(Valor("SELECT codigo FROM estruc_producto WHERE padre = '0'")))
+        Ejecuta("INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, id_molde, nombre, lineas, rh, comp_mt, unidad, cantidad, proceso, n_optimo, peso_u, peso_c, rango, RetirarMP, FORMULA) " &
+                "SELECT '" & raiz & "', 'C2', producto, 3, 0, '', 0, 0, '1', 1, 4, '', 0, 0, 0, 0, 0, '0' FROM estruc_producto WHERE padre = '0'")
+        Dim forma = NuevaForma("FrmIng01")
+        Dim grid = Busca(Of DataGridView)(forma, "grdContDatos")
+        Dim rehusado As String = Nothing, quedan As New List(Of String)
+        Muestra(forma,
+            Sub()
+                Clic(forma, "tstEliminar")
+                rehusado = Busca(forma, "Mensajes").Text
+                AbreEstructura(forma)
+                grid.CurrentCell = grid.Rows.Cast(Of DataGridViewRow).First(Function(f) Celda(grid, f.Index, "grdMP") = "RESINA").Cells("grdMP")
+                Clic(forma, "tstEliminar")
+                quedan.AddRange(grid.Rows.Cast(Of DataGridViewRow).Select(Function(f) Celda(grid, f.Index, "grdMP")))
+            End Sub, mensajes, DialogResult.Yes)
+        Assert.Equal("No se puede Eliminar por falta de registros", rehusado)
+        Assert.Equal({"Deseas eliminar el registro selecionado"}, mensajes)
+        Assert.Equal({"INSERTO", ""}, quedan)
+        Dim filas = Consulta("SELECT padre, idprodu01 FROM estruc_producto ORDER BY padre")
+        Assert.Equal(2, filas.Rows.Count)
+        Assert.Equal("0", Trim(filas.Rows(0)("padre")))
+        Assert.Equal(3, CInt(filas.Rows(1)("idprodu01")))
+        Assert.Equal("RESINA", Trim(CStr(Valor("SELECT producto FROM log_estruc WHERE movimiento = 'Eliminación'"))))
     End Sub
 End Class
