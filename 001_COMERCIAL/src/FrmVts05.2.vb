@@ -160,8 +160,7 @@ Partial Public Class FrmVts05
                         txtNomProducto.Text = Trim(UCase(DtsProd.Tables(0).Rows(0).Item("nombre").ToString))
                         ' For example, a CPRECIO1 of 12.5 with decim = 2 shows as "12.50".
                         txtPrecioL.Text = FormatNumber(DtsProd.Tables(0).Rows(0).Item("CPRECIO1").ToString, decim)
-                        ' This fills uEmpaque from the result's second table, not the first.
-                        uEmpaque = CDec(DtsProd.Tables(1).Rows(0).Item("CIMPORTE01").ToString)
+                        uEmpaque = CDec(DtsProd.Tables(0).Rows(0).Item("CIMPORTE01").ToString)
                     Else
                         ' A product that is not found shows a zero list price, so the old price
                         ' does not stay.

@@ -81,4 +81,31 @@ Public Class SalesJobsTests
         Assert.Equal(80.0, CDbl(Valor("SELECT descuento FROM lista_v2 WHERE CIDCLIEN01 = 1 AND CIDPRODU01 = 1")))
         Assert.Equal(1, Control(Of DataGridView)(f, "dgvListaClien").RowCount)
     End Sub
+
+    ' M20002: F3 in the product box picks the product and, on leaving the box, its code is looked up
+    ' again (name, list price and packing from the one table DevuelveDTS returns) with no error
+    ' shown.
+    <Fact>
+    Public Sub ListaDePrecios_F3EnElProductoLoBuscaAlSalir()
+        Empresa("VtsListaF3", "lista_v2", "log_precios_v2", "tbl00002tk", "tblconceptostk")
+        Ejecuta("INSERT INTO admClientes (CIDCLIENTEPROVEEDOR, CCODIGOCLIENTE, CRAZONSOCIAL, CTIPOCLIENTE, CESTATUS) VALUES (1, 'C001', 'Cliente A', 1, 1)")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CTIPOPRODUCTO, CPRECIO1, CIMPORTEEXTRA1) VALUES (1, 'P01', 'Producto 1', 1, 1, 50, 12)")
+        Dim mensajes As New List(Of String)
+        Dim f As New FrmVts05()
+        f.Show()
+        Using reloj As Timer = EligeEnBusqueda("C001")
+            Control(Of Button)(f, "cmdF3Clientes").PerformClick()
+        End Using
+        Dim producto As TextBox = Control(Of TextBox)(f, "txtCProducto")
+        producto.Focus()
+        Using vigia As Timer = Cierra(mensajes), reloj As Timer = EligeEnBusqueda("P01")
+            GetType(Control).GetMethod("OnKeyDown", Privado).Invoke(producto, {New KeyEventArgs(Keys.F3)})
+            GetType(Control).GetMethod("OnLostFocus", Privado).Invoke(producto, {EventArgs.Empty})
+            Application.DoEvents()
+        End Using
+        Assert.Empty(mensajes)
+        Assert.Equal("PRODUCTO 1", Control(Of TextBox)(f, "txtNomProducto").Text)
+        Assert.Equal("50.00", Control(Of TextBox)(f, "txtPrecioL").Text)
+        f.Close()
+    End Sub
 End Class
