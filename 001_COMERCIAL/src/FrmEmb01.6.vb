@@ -198,7 +198,7 @@ Partial Public Class FrmEmb01
                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
                     dgvLote.DataSource = IClsDevuelveDts.DevuelveDTS("Cunidades,lote,Disponible,Cnombrea01,Mgw10003.cidalmacen", "acumuladolotestk INNER JOIN Mgw10003 ON acumuladolotestk.cidalmacen = Mgw10003.cidalmacen", "WHERE Cidprodu01=" + enteroSql(idprod) + " AND cunidades>0 and lote like '%" + lote.Replace("'", "''") + "%'", 0).Tables(0)
                 Else
-                    dgvLote.DataSource = IClsDevuelveDts.DevuelveDTS("Cunidades,lote,Disponible,CNOMBREALMACEN as Cnombrea01,M3.cidalmacen", "acumuladolotestk INNER JOIN admAlmacenes M3 ON acumuladolotestk.cidalmacen=M3.cidalmacen", "WHERE Cidprodu01=" + enteroSql(idprod) + " AND cunidades>0 and lote like '%" + lote.Replace("'", "''") + "%'", 0).Tables(1)
+                    dgvLote.DataSource = IClsDevuelveDts.DevuelveDTS("Cunidades,lote,Disponible,CNOMBREALMACEN as Cnombrea01,M3.cidalmacen", "acumuladolotestk INNER JOIN admAlmacenes M3 ON acumuladolotestk.cidalmacen=M3.cidalmacen", "WHERE Cidprodu01=" + enteroSql(idprod) + " AND cunidades>0 and lote like '%" + lote.Replace("'", "''") + "%'", 0).Tables(0)
                 End If
                 IClsLlenaControl.TrimDataGridView(dgvLote)
                 ' Selects the lot that matches the line before stock is checked against column 16.
