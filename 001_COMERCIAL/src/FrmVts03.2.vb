@@ -51,7 +51,8 @@ Partial Public Class FrmVts03
 #Region "Rutinas Generales"
     <System.Diagnostics.DebuggerNonUserCode()>
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-
+        ' Under Mono the grids clear their selection as they are disposed: at 0 their handlers load nothing.
+        datCargados = 0
         Try
             ' COMPONENTS ARE ONLY DISPOSED ON AN EXPLICIT DISPOSE, NOT DURING FINALIZATION, AND
             ' THE CONTAINER MAY BE NOTHING IF NO COMPONENTS WERE CREATED.
