@@ -46,9 +46,17 @@ Public Class ConfirmedJobsTests
     Public Sub OrdenDeProduccion_EliminaLaOrden()
         OrdenDeProduccion(1)
         Assert.Equal(0, EliminaOrden(DialogResult.Yes))
-        ' After the sales tests FrmPln06 also shows a null-reference message on opening (not found yet).
-        Assert.Contains("¿Deseas eliminar la orden de producción seleccionada?", mensajes)
-        Assert.Contains("Transacción realizada con éxito", mensajes)
+        Assert.Equal({"¿Deseas eliminar la orden de producción seleccionada?", "Transacción realizada con éxito"}, mensajes)
+    End Sub
+
+    ' M32004: with No, or once the order is in production (state 4 on), nothing is deleted.
+    <Fact>
+    Public Sub OrdenDeProduccion_NoEliminaSinConfirmarNiEnProduccion()
+        OrdenDeProduccion(1)
+        Assert.Equal(3, EliminaOrden(DialogResult.No))
+        Ejecuta("UPDATE seguimiento SET ESTADO = 4")
+        Assert.Equal(3, EliminaOrden(DialogResult.Yes))
+        Assert.Equal({"¿Deseas eliminar la orden de producción seleccionada?", "¿Deseas eliminar la orden de producción seleccionada?"}, mensajes)
     End Sub
 
     ' Orders 10K01 (in process) and 11K01 (programmed, statord 0) of the cap; the user ANA with the
