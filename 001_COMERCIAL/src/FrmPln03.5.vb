@@ -126,7 +126,7 @@ Partial Public Class FrmPln03
                         ' The key is "row,col,token", the same shape buscaOrd compares against the
                         ' lOrdProd entries.
                         Dim estrae As String = buscaOrd(nRow & "," & nCol & "," & _dato(f), _dato(f))
-                        Dim dtDatosMenu = (From sdtDatosMenu In dtPlanea Where sdtDatosMenu("OrdenP") = estrae)
+                        Dim dtDatosMenu = (From sdtDatosMenu In dtPlanea Where sdtDatosMenu("OP") = estrae)
 
                         For Each RsTRow In dtDatosMenu
 
@@ -185,9 +185,9 @@ Partial Public Class FrmPln03
             ' last comma.
             Dim orde = Mid(itmOrdProd, 1, itmOrdProd.LastIndexOf(","))
             If sOrdProd = orde.Trim() Then
-                ' Drops the token's last character and appends the text after the entry's last
-                ' comma. For example, token "AB" and entry "3,7,AB,X" give "AX".
-                estrae = Mid(sOrdProd2, 1, sOrdProd2.Length - 1) + Mid(itmOrdProd, itmOrdProd.LastIndexOf(",") + 2)
+                ' Keeps the token up to its dash and appends the text after the entry's last
+                ' comma (the order's ident). For example, token "10-11" and entry "3,7,10-11,1" give "10-1".
+                estrae = Mid(sOrdProd2, 1, sOrdProd2.IndexOf("-") + 1) + Mid(itmOrdProd, itmOrdProd.LastIndexOf(",") + 2)
                 Exit For
             End If
         Next

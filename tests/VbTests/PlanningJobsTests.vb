@@ -126,11 +126,8 @@ Public Class PlanningJobsTests
         Assert.Equal(0, lineas)
     End Sub
 
-    ' M50005: the board puts the planned order on the row of its machine and mould, and a click on its
-    ' cell finds the order for the detail (a balloon, read by no test) without an error; another range
-    ' is reported only once picked.
-    <Fact>
-    Public Sub PizarronMuestraLaOrdenEnSuMaquina()
+    ' Order 10-1 (ident 1, serie 1) of the caps planned on machine M1 with mould OP1 from today for three days.
+    Private Shared Sub DatosPizarron()
         Empresa("PlnPizarron", "planea_produccion", "tblconceptostk", "seguimiento", "tblturnos", "procesos", "moldes", "moldes_maquina", "transacciodocto", "dias_no_laborales", "tiempome")
         Servidor()
         Ejecuta("INSERT INTO tblconceptostk (clave, descrip, ident, ctipodoc) VALUES ('PRD', 'Producción', 21, 10)",
@@ -142,6 +139,14 @@ Public Class PlanningJobsTests
                 "INSERT INTO transacciodocto (folio, concep, serie) VALUES (10, 'OP', '')",
                 "INSERT INTO seguimiento (cfolio, tipodoc, serie, ESTADO, partida) VALUES (10, 'OP', '', 21, 1)",
                 "INSERT INTO planea_produccion (orden, folio, tipodoc, seriedoc, padre, idprodu01, cnombrep01, maquina, molde, proceso, seccion, producir, finicial, ffinal, tinicial, tfinal, dias, turnos, turno_ex, bnolaboral, bmanto, serie, idturno, ent_prod, cancel_vir, bcierrecos) VALUES (10, '', 'OP', '', '0', 1, 'Tapa 38 mm', 'M1', 'OP1', 'INY', 1, 100, '" & Date.Today.ToString("yyyyMMdd") & "', '" & Date.Today.AddDays(2).ToString("yyyyMMdd") & "', 1, 1, 2, 1, 0, 0, 0, 1, 1, 0, 0, 0)")
+    End Sub
+
+    ' M50005: the board puts the planned order on the row of its machine and mould, and a click on its
+    ' cell finds the order for the detail (a balloon, read by no test) without an error; another range
+    ' is reported only once picked.
+    <Fact>
+    Public Sub PizarronMuestraLaOrdenEnSuMaquina()
+        DatosPizarron()
         Dim fila As String() = Nothing
         Dim aviso As String = Nothing
         DesdeMenu("M50005",
@@ -159,6 +164,37 @@ Public Class PlanningJobsTests
         Assert.Empty(mensajes)
         Assert.Equal({"M1", "OP1", "10-1"}, fila)
         Assert.Equal("No se puede ejecutar el reporte, corrija los parámetros", aviso)
+    End Sub
+
+    ' M50005, general view: once the board is redrawn (as its timer does) a click on the order's cell
+    ' (its number and serie) opens a menu of the cell's orders, each with the order's detail and its
+    ' dead times.
+    <Fact>
+    Public Sub PizarronGeneralMuestraElMenuDeLaOrden()
+        DatosPizarron()
+        Ejecuta("INSERT INTO tblconceptostk (clave, descrip, ident, ctipodoc) VALUES ('PNOP', 'Falta de material', 30, 70)",
+                "INSERT INTO tiempome (fecha, horas, identpp, identtc) VALUES ('" & Date.Today.ToString("yyyyMMdd") & "', 2, 1, 30)")
+        Dim items As New List(Of String)
+        Dim detalle As String = Nothing
+        DesdeMenu("M50005",
+            Sub(f)
+                Espera(Function() f.ControlBox AndAlso Not Cargando(f))
+                Control(Of RadioButton)(f, "rdbGeneral").Checked = True
+                Llama(f, "Timer1_Tick", Nothing, EventArgs.Empty)
+                Dim grid = Control(Of DataGridView)(f, "DgvMapa")
+                Dim celda = grid.Rows(0).Cells.Cast(Of DataGridViewCell).First(Function(c) c.ColumnIndex > 2 AndAlso Trim(CStr(c.Value)) <> "")
+                grid.CurrentCell = celda
+                GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(celda.ColumnIndex, 0)})
+                For Each item As ToolStripItem In f.ContextMenuStrip.Items
+                    items.Add(item.Text)
+                    detalle = item.ToolTipText
+                Next
+                f.ContextMenuStrip.Close()
+            End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Assert.Equal({"10-11"}, items)
+        Assert.StartsWith("Clave:    TAPA" & vbCr & "Producto: Tapa 38 mm", detalle)
+        Assert.EndsWith("<<TIEMPOS MUERTOS>>" & vbCr & Mid(Date.Today.ToString(), 1, 10) & "   2   Falta de material" & vbCr, detalle)
     End Sub
 
     ' Three finished orders (idents 1 to 3) of the caps, with labels, the orders' documents dated 2, 5 and 9 March 2026.
