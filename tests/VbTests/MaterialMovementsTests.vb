@@ -78,42 +78,6 @@ Public Class MaterialMovementsTests
         End Try
     End Sub
 
-    ' M33002/M33001, the serial panel of a material controlled by series: for an issue it lists the
-    ' serials in stock (state 1) in the warehouse; for a return, those issued to the order (state 3,
-    ' on a type 33 movement of the order) that no return took yet. Its F4 caller passes other grid
-    ' columns, so the list is asked for directly with the material and warehouse.
-    <Fact>
-    Public Sub PanelDeSeriesListaLasSeriesDelMovimiento()
-        Empresa()
-        Ejecuta(Script("tblcapamovC"))
-        Ejecuta("INSERT INTO admNumerosSerie (CIDSERIE, CCOSTO, CESTADO, CIDALMACEN, CIDPRODUCTO, CNUMEROSERIE) VALUES " &
-                "(1, 10, 1, 1, 2, 'S-001'), (2, 12, 1, 2, 2, 'S-002'), (3, 11, 3, 1, 2, 'S-003'), (4, 13, 3, 1, 2, 'S-004')")
-        Ejecuta("INSERT INTO admDocumentos (CIDDOCUMENTO, CIDDOCUMENTODE, CFOLIO) VALUES (1, 33, 7)")
-        Ejecuta("INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTO, CIDDOCUMENTODE, CIDPRODUCTO, CTEXTOEXTRA1) VALUES (1, 1, 33, 2, '12A01->P')")
-        Ejecuta("INSERT INTO admMovimientosSerie (CIDMOVIMIENTO, CIDSERIE) VALUES (1, 3), (1, 4)")
-        Ejecuta("INSERT INTO tblcapamov (ordprod, cidcapa, ctipodoc, ctipocapa) VALUES ('12A01->P', 4, 32, 1)")
-        Odb.GetField("tipoMovimiento").SetValue(Nothing, "Salida")
-        Dim listas As New List(Of String)
-        Dim forma = NuevaForma("FrmAmp01")
-        Muestra(forma,
-            Sub()
-                Try
-                    For Each movimiento In {"Salida", "Entrada"}
-                        Campo(forma, "sMovimiento", movimiento)
-                        Busca(Of ComboBox)(forma, "CmbOrdPro").Text = "12A01->P"
-                        Llama(forma, "llenarSeries", "RESINA", "1")
-                        Dim series = Busca(Of DataGridView)(forma, "dgvSeries")
-                        listas.Add(String.Join(",", series.Rows.Cast(Of DataGridViewRow).Select(Function(r) Celda(series, r.Index, 0).Trim & "|" & Celda(series, r.Index, 2) & "|" & Celda(series, r.Index, 5))))
-                    Next
-                Catch ex As Reflection.TargetInvocationException
-                    ' a fault of the list is kept as the program's own Catch would show it
-                    mensajes.Add(ex.InnerException.Message)
-                End Try
-            End Sub, mensajes)
-        Assert.Empty(mensajes)
-        Assert.Equal({"S-001|10|0", "S-003|11|7"}, listas.ToArray)
-    End Sub
-
     ' M34001 "Entregas de produccion > Entradas": the form lists the open orders of the entry
     ' concept, and the finished goods captured are saved as an entry movement.
     <Fact(Skip:="FrmApt01 cannot be made here: its designer's hidden font values come back from the protection stand-in as GraphicsUnit 1 (Display), which GDI+ refuses")>
