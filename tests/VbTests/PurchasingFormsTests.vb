@@ -137,6 +137,53 @@ Public Class PurchasingFormsTests
     End Sub
 
 
+    ' FrmCmp01's delete and cancel look the order up under concept 2: here the company's purchase-order
+    ' concept is that one, and order 5 (no serie) is under it.
+    Private Shared Function OrdenConceptoDos() As FrmCmp01
+        Empresa("CmpConcepto2")
+        Orden(1, 5, "2026-12-01", 1, 10, 20, 2, 5, 10)
+        Ejecuta("UPDATE admConceptos SET CIDCONCEPTODOCUMENTO = 2, CCODIGOCONCEPTO = '2' WHERE CIDCONCEPTODOCUMENTO = 17",
+                "UPDATE admDocumentos SET CIDCONCEPTODOCUMENTO = 2, CSERIEDOCUMENTO = ''")
+        Dim f As New FrmCmp01()
+        f.Show()
+        Busca(f, "txtFolio").Text = "5"
+        Dispara(Busca(f, "txtFolio"), "LostFocus")
+        Espera(Function() Busca(f, "TxtCodigo").Text <> "")
+        Assert.Equal("Sin liberar", Busca(f, "LblEdo").Text)
+        Return f
+    End Function
+
+    ' FrmCmp01's delete of an order not taken up by production: answered Yes, the order and its
+    ' lines are gone and the form offers the concept's next folio.
+    <Fact>
+    Public Sub OrdenDeCompra_EliminaLaOrdenSinEtapa()
+        Dim f As FrmCmp01 = OrdenConceptoDos()
+        Dim mensajes As New List(Of String)
+        Using vigia = Cierra(mensajes, DialogResult.Yes)
+            CType(Busca(f, "ToolStrip1"), ToolStrip).Items("tsbEliminar").PerformClick()
+        End Using
+        Assert.Equal({"Realmente deseas borrar el pedido"}, mensajes.ToArray)
+        Assert.Equal(0, CInt(Valor("SELECT COUNT(*) FROM admDocumentos")))
+        Assert.Equal(0, CInt(Valor("SELECT COUNT(*) FROM admMovimientos")))
+        Assert.Equal("1", Busca(f, "txtFolio").Text)
+        f.Close()
+    End Sub
+
+    ' FrmCmp01's cancel: answered Yes, the order stays marked cancelled and the user is told so.
+    <Fact>
+    Public Sub OrdenDeCompra_CancelaLaOrden()
+        Dim f As FrmCmp01 = OrdenConceptoDos()
+        Dim mensajes As New List(Of String)
+        Using vigia = Cierra(mensajes, DialogResult.Yes)
+            CType(Busca(f, "ToolStrip1"), ToolStrip).Items("tsbCancelar").PerformClick()
+        End Using
+        Assert.Equal({"Realmente deseas cancelar la Orden de compra", "El pedido se cancelo de forma correcta"}, mensajes.ToArray)
+        Assert.Equal(1, CInt(Valor("SELECT CCANCELADO FROM admDocumentos WHERE CFOLIO = 5")))
+        Assert.Equal(2, CInt(Valor("SELECT COUNT(*) FROM admMovimientos")))
+        f.Close()
+    End Sub
+
+
     ' M50021 "Órdenes de compra" (FrmRpCmp01): the orders of the folio range go to Excel, grouped by
     ' order, one line per product.
     <Fact>
