@@ -73,7 +73,8 @@ Public Class FrmEmb03
                         If dgvTransportes.CurrentCell.ColumnIndex = 4 Then
                             If est = 2 Or est = 4 Or est = 5 Then
                                 Dim fecha As Date = ICLSLlenaControl.FechaServer
-                                If (ICLSdevuelveDts.DevuelveBand("Unidad", "doc_embarque", "WHERE Unidad=" & dgvTransportes.Item("unidad", dgvTransportes.CurrentRow.Index).Value & " AND Fecha>=" & fecha.ToString("{^yyyy/MM/dd}")) = 1) Then
+                                If (If(sTipoSistema = "AdminPAQ", ICLSdevuelveDts.DevuelveBand("Unidad", "doc_embarque", "WHERE Unidad=" & dgvTransportes.Item("unidad", dgvTransportes.CurrentRow.Index).Value & " AND Fecha>=" & fecha.ToString("{^yyyy/MM/dd}")) = 1,
+                                        ConsultaParametros.Consulta("SELECT Unidad FROM doc_embarque WHERE Unidad = ? AND Fecha >= ?", dgvTransportes.Item("unidad", dgvTransportes.CurrentRow.Index).Value, fecha.Date).Rows.Count > 0)) Then
                                     Dim msg As String = ""
                                     Select Case (est)
                                         Case 2
@@ -124,7 +125,8 @@ Public Class FrmEmb03
             If dgvTransportes.CurrentCell.ColumnIndex = 4 Then
                 If est = 2 Or est = 4 Or est = 5 Then
                     Dim fecha As Date = ICLSLlenaControl.FechaServer
-                    If (ICLSdevuelveDts.DevuelveBand("Unidad", "doc_embarque", "WHERE Unidad=" & dgvTransportes.Item("unidad", dgvTransportes.CurrentRow.Index).Value & " AND Fecha>=" & fecha.ToString("{^yyyy/MM/dd}")) = 1) Then
+                    If (If(sTipoSistema = "AdminPAQ", ICLSdevuelveDts.DevuelveBand("Unidad", "doc_embarque", "WHERE Unidad=" & dgvTransportes.Item("unidad", dgvTransportes.CurrentRow.Index).Value & " AND Fecha>=" & fecha.ToString("{^yyyy/MM/dd}")) = 1,
+                            ConsultaParametros.Consulta("SELECT Unidad FROM doc_embarque WHERE Unidad = ? AND Fecha >= ?", dgvTransportes.Item("unidad", dgvTransportes.CurrentRow.Index).Value, fecha.Date).Rows.Count > 0)) Then
                         Dim msg As String = ""
                         Select Case (est)
                             Case 2
