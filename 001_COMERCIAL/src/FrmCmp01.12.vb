@@ -201,10 +201,13 @@ Partial Public Class FrmCmp01
                                     mRespuesta = SDK_ADMW.fEditarMovimiento()
                                     mRespuesta = SDK_ADMW.fSetDatoMovimiento("Cfechaex01", mfechaEx.ToString("MM/dd/yyyy"))
                                     mRespuesta = SDK_ADMW.fGuardaMovimiento()
-                                    ' The braces and "^" are literal text in the format, so a date
-                                    ' renders as {^yyyy/MM/dd}. The "/" is still culture
-                                    ' dependent.
+                                    ' FoxPro's {^yyyy/MM/dd} date literal is AdminPAQ's alone (its "/" is the
+                                    ' culture's date separator); the host system's company takes parameters.
+                                    If OdbConnection.sTipoSistema = "AdminPAQ" Then
                                     IClsManttoTablas.operacion("INSERT INTO fecha_cliente(Cfolio,Cidmovim01,Cfechaex01,Nummovfc,Fechaplan,Movplan,Tipo)value(" & mFolio & "," & mIDMOVIMIENT & "," & mfechaEx.ToString("{^yyyy/MM/dd}") & ",0," & mFecha.ToString("{^yyyy/MM/dd}") & ",0,.F.)")
+                                    Else
+                                        ConsultaParametros.Ejecuta("INSERT INTO fecha_cliente (CIDMOVIM01, CFECHAEX01, NUMMOVFC, fechaplan) VALUES (?, ?, 0, ?)", mIDMOVIMIENT, mfechaEx, mFecha)
+                                    End If
 
                                 End If
 

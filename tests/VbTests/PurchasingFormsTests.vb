@@ -183,6 +183,38 @@ Public Class PurchasingFormsTests
         f.Close()
     End Sub
 
+    ' FrmCmp01's save of a new order whose line carries the client's date: the line takes it, and
+    ' fecha_cliente gets the line's row with that date and the order's date as its plan date.
+    <Fact>
+    Public Sub OrdenDeCompra_GuardaLaFechaDelClienteDeLaLinea()
+        Empresa("CmpFechaCli")
+        Ejecuta(Script("fecha_clienteC"))
+        Decimales(2)
+        Dim mensajes As New List(Of String)
+        Dim f As New FrmCmp01()
+        f.Show()
+        Busca(f, "TxtCodigo").Text = "PRV01"
+        Dispara(Busca(f, "TxtCodigo"), "LostFocus")
+        Busca(Of DateTimePicker)(f, "dtpFechaPed").Value = New Date(2026, 12, 10)
+        Dim lineas = Busca(Of DataGridView)(f, "DgvCompras")
+        lineas.Rows(0).Cells("Ccodigo").Value = "MP-01"
+        lineas.Rows(0).Cells("Calmacen").Value = "MP"
+        lineas.Rows(0).Cells("Ccantidad").Value = "10"
+        lineas.Rows(0).Cells("Cprecio").Value = "20"
+        lineas.Rows(0).Cells("Cdescuento1").Value = "0%"
+        lineas.Rows(0).Cells("Cdescuento2").Value = "0"
+        lineas.Rows(0).Cells("Cfechaext").Value = "2026-12-20"
+        Using vigia = Cierra(mensajes, DialogResult.OK)
+            CType(Busca(f, "ToolStrip1"), ToolStrip).Items("tsbGuardar").PerformClick()
+        End Using
+        f.Close()
+        Assert.Equal({"El documento: 1 se cargo correctamente"}, mensajes.ToArray)
+        Dim movimiento As Integer = CInt(Valor("SELECT CIDMOVIMIENTO FROM admMovimientos"))
+        Assert.Equal("20261220", CDate(Valor("SELECT CFECHAEXTRA FROM admMovimientos")).ToString("yyyyMMdd"))
+        Dim fila As DataRow = Consulta("SELECT CIDMOVIM01, CFECHAEX01, fechaplan, NUMMOVFC FROM fecha_cliente").Rows.Cast(Of DataRow).Single()
+        Assert.Equal(movimiento & " 20261220 20261210 0", fila(0) & " " & CDate(fila(1)).ToString("yyyyMMdd") & " " & CDate(fila(2)).ToString("yyyyMMdd") & " " & fila(3))
+    End Sub
+
 
     ' M50021 "Órdenes de compra" (FrmRpCmp01): the orders of the folio range go to Excel, grouped by
     ' order, one line per product.
