@@ -173,7 +173,11 @@ Partial Public Class FrmVts03
 
                             If dtrFila.RowState <> DataRowState.Deleted Then
                                 If dtrFila("embarque") = 1 Then
+                                    If sTipoSistema = "AdminPAQ" Then
                                     ICLSManttoTablas.operacion("UPDATE LOG_ENTREGAS_PARCIALES SET FECHANUE = {^" & FECHANUE.ToString("yyyy/MM/dd") & "}, CANTIDAD = " & strCantidad & ", OBSERVA = '" & OBSERVA & "', cantidadr = " & cantidadr & ", fechar = {^" & dteFechaR.ToString("yyyy/MM/dd") & "} WHERE ident = " & Trim(dtrFila("ident")))
+                                    Else
+                                        ConsultaParametros.Ejecuta("UPDATE LOG_ENTREGAS_PARCIALES SET FECHANUE = ?, CANTIDAD = ?, OBSERVA = ?, cantidadr = ?, fechar = ? WHERE ident = ?", FECHANUE, strCantidad, OBSERVA, cantidadr, dteFechaR, Trim(dtrFila("ident")))
+                                    End If
                                 End If
                             End If
                         Next

@@ -305,4 +305,26 @@ Public Class SalesOrdersTests
         Assert.Equal(0.0, CDbl(Valor("SELECT CIMPORTEEXTRA2 FROM admMovimientos WHERE CIDMOVIMIENTO = 2")))
         Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM log_entregas_parciales")))
     End Sub
+
+    ' FrmVts03's partial deliveries saved on a line that already has one tied to a shipment: the new
+    ' delivery is logged and the shipped one keeps its quantity and dates.
+    <Fact>
+    Public Sub EnviosParciales_GuardaJuntoAUnaEntregaEmbarcada()
+        PedidoAbierto("VtsEmbarcada")
+        Dim dia As String = Today.AddDays(5).ToString("yyyyMMdd")
+        Ejecuta("INSERT INTO log_entregas_parciales (ident, FPEDIDO, IDMOV, IDDOC, CODIGOC, NOMBREC, CANTIDAD, cantidadr, FECHANUE, fechar, FECHAANT, PRECIOANT, PRECIONVO, OBSERVA, embarque) VALUES (1, '501', 2, 1, 'C001', 'Cliente A', 2, 2, '" & dia & "', '" & dia & "', '20261218', 5, 5, 'Embarcada', 1)")
+        Dim f As FrmVts03 = EnviosParciales()
+        Dim aviso As Label = Control(Of Label)(f, "lblMensajes")
+        Control(Of TextBox)(f, "txtDCantPar").Text = "2"
+        Pulsa(f, "tstCrearEP")
+        Dim mensajes As New List(Of String)
+        Using vigia As Timer = Cierra(mensajes)
+            Pulsa(f, "tstGuardarCambiosEP")
+            Espera(Function() aviso.Text.StartsWith("Proceso terminado") OrElse mensajes.Count > 0)
+        End Using
+        f.Close()
+        Assert.Equal("", String.Join("|", mensajes))
+        Assert.Equal(2, CInt(Valor("SELECT COUNT(*) FROM log_entregas_parciales WHERE IDMOV = 2 AND CANTIDAD = 2")))
+        Assert.Equal(dia & " " & dia & " Embarcada", CDate(Valor("SELECT FECHANUE FROM log_entregas_parciales WHERE ident = 1")).ToString("yyyyMMdd") & " " & CDate(Valor("SELECT fechar FROM log_entregas_parciales WHERE ident = 1")).ToString("yyyyMMdd") & " " & CStr(Valor("SELECT OBSERVA FROM log_entregas_parciales WHERE ident = 1")))
+    End Sub
 End Class
