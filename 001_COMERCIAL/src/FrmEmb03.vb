@@ -73,8 +73,7 @@ Public Class FrmEmb03
                         If dgvTransportes.CurrentCell.ColumnIndex = 4 Then
                             If est = 2 Or est = 4 Or est = 5 Then
                                 Dim fecha As Date = ICLSLlenaControl.FechaServer
-                                If (If(sTipoSistema = "AdminPAQ", ICLSdevuelveDts.DevuelveBand("Unidad", "doc_embarque", "WHERE Unidad=" & dgvTransportes.Item("unidad", dgvTransportes.CurrentRow.Index).Value & " AND Fecha>=" & fecha.ToString("{^yyyy/MM/dd}")) = 1,
-                                        ConsultaParametros.Consulta("SELECT Unidad FROM doc_embarque WHERE Unidad = ? AND Fecha >= ?", dgvTransportes.Item("unidad", dgvTransportes.CurrentRow.Index).Value, fecha.Date).Rows.Count > 0)) Then
+                                If UnidadConEmbarques(fecha) Then
                                     Dim msg As String = ""
                                     Select Case (est)
                                         Case 2
@@ -116,6 +115,17 @@ Public Class FrmEmb03
         End Try
 
     End Sub
+    ''' <summary>
+    ''' Whether the current grid row's unit has shipments from the given date on: FoxPro's date literal on
+    ''' AdminPAQ, parameters on the host system's company.
+    ''' </summary>
+    Private Function UnidadConEmbarques(ByVal fecha As Date) As Boolean
+        Dim unidad As Object = dgvTransportes.Item("unidad", dgvTransportes.CurrentRow.Index).Value
+        If sTipoSistema = "AdminPAQ" Then
+            Return ICLSdevuelveDts.DevuelveBand("Unidad", "doc_embarque", "WHERE Unidad=" & unidad & " AND Fecha>=" & fecha.ToString("{^yyyy/MM/dd}")) = 1
+        End If
+        Return ConsultaParametros.Consulta("SELECT Unidad FROM doc_embarque WHERE Unidad = ? AND Fecha >= ?", unidad, fecha.Date).Rows.Count > 0
+    End Function
     Private Sub dgvTransportes_CellBeginEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles dgvTransportes.CellBeginEdit
         anterior = dgvTransportes.Item("estado", dgvTransportes.CurrentRow.Index).Value
     End Sub
@@ -125,8 +135,7 @@ Public Class FrmEmb03
             If dgvTransportes.CurrentCell.ColumnIndex = 4 Then
                 If est = 2 Or est = 4 Or est = 5 Then
                     Dim fecha As Date = ICLSLlenaControl.FechaServer
-                    If (If(sTipoSistema = "AdminPAQ", ICLSdevuelveDts.DevuelveBand("Unidad", "doc_embarque", "WHERE Unidad=" & dgvTransportes.Item("unidad", dgvTransportes.CurrentRow.Index).Value & " AND Fecha>=" & fecha.ToString("{^yyyy/MM/dd}")) = 1,
-                            ConsultaParametros.Consulta("SELECT Unidad FROM doc_embarque WHERE Unidad = ? AND Fecha >= ?", dgvTransportes.Item("unidad", dgvTransportes.CurrentRow.Index).Value, fecha.Date).Rows.Count > 0)) Then
+                    If UnidadConEmbarques(fecha) Then
                         Dim msg As String = ""
                         Select Case (est)
                             Case 2
