@@ -12,9 +12,9 @@ rm -rf TestResults && mkdir -p TestResults/runner
 cp "$runner"/* TestResults/runner/
 sed -i 's#<runtime>#<runtime><legacyUnhandledExceptionPolicy enabled="1" />#' TestResults/runner/xunit.console.exe.config
 # The SQL Server stand-in (stubs/SqlServer) on 127.0.0.1,14330 with a fresh data folder and the login
-# sa/Prueba.01 (day-first dates, as the Spanish-language server the program writes them for), for the tests that reach the program's databases through SQLSERVER_INSTANCE.
+# sa/Prueba.01 and the try data of Prueba.sql (day-first dates, as the Spanish-language server the program writes them for), for the tests that reach the program's databases through SQLSERVER_INSTANCE.
 sqldata=$(mktemp -d)
-dotnet stubs/SqlServer/bin/Debug/SqlServerStandIn.dll --host 127.0.0.1 --port 14330 --data "$sqldata" --user sa --password Prueba.01 --dateformat dmy >TestResults/sqlserver.log 2>&1 &
+dotnet stubs/SqlServer/bin/Debug/SqlServerStandIn.dll --host 127.0.0.1 --port 14330 --data "$sqldata" --script stubs/SqlServer/Prueba.sql --user sa --password Prueba.01 --dateformat dmy >TestResults/sqlserver.log 2>&1 &
 sqlserver=$!
 trap 'kill $sqlserver 2>/dev/null; rm -rf "$sqldata"' EXIT
 for _ in $(seq 1 100); do (exec 3<>/dev/tcp/127.0.0.1/14330) 2>/dev/null && break; sleep 0.2; done

@@ -34,9 +34,12 @@ Friend Module Prueba
         ' of a session: under Mono a reused one breaks the next search.
         Dim formas As Object = Programa.GetType("My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Static).GetValue(Nothing)
         formas.GetType.GetProperty("FrmGen002_Busquedas").SetValue(formas, Nothing)
-        For Each tabla As String In tablas
+        ' The program's default rows come in as the company's open puts them: tblActualiza's script and
+        ' FrmGen001_Empresas.verifica_datos over it, into the tables that hold them.
+        For Each tabla As String In tablas.Union({"tblactualiza", "tblconfiguraciontk", "tblconceptostk"}, StringComparer.OrdinalIgnoreCase)
             Ejecuta(Script(tabla & "C"))
         Next
+        Llama(NuevaForma("FrmGen001_Empresas"), "verifica_datos")
         Return Base
     End Function
 

@@ -10,20 +10,10 @@ Public Class Start001Tests
 
     Private ReadOnly mensajes As New System.Collections.Generic.List(Of String)
     Private ReadOnly empresa As String = "Start001_" & Guid.NewGuid().ToString("N").Substring(0, 8)
-    Private ReadOnly usuario As String = "u" & Guid.NewGuid().ToString("N").Substring(0, 8)
 
-    ''' <summary>
-    ''' Data for the tries: a company database listed in CompacWAdmin.Empresas, and a user in
-    ''' CompacWAdmin.tbl00001tk (the table made by the program's own script).
-    ''' </summary>
+    ''' <summary>A company of the host's list (CompacWAdmin.Empresas) with its own database, as the host makes it.</summary>
     Private Sub PreparaServidor()
         EjecutaEn("CompacWAdmin", "CREATE DATABASE [" & empresa & "]")
-        Try
-            EjecutaEn("CompacWAdmin", Script("tbl00001tkC"))
-        Catch ex As System.Data.SqlClient.SqlException
-            ' made by an earlier test
-        End Try
-        EjecutaEn("CompacWAdmin", "INSERT INTO tbl00001tk (nombre, paterno, materno, clave, acceso) VALUES ('" & usuario & "', 'Prueba', 'Uno', 'buena', 0)")
         EjecutaEn("CompacWAdmin", "INSERT INTO Empresas (CidEmpresa, Cnombree01, CrutaDatos, CrutaRes01) VALUES (" &
                 (New Random).Next(1000, 1000000000) & ", 'Empresa " & empresa & "', 'C:\Compac\Empresas\" & empresa & "', '')")
     End Sub
@@ -55,10 +45,10 @@ Public Class Start001Tests
     End Function
 
     ''' <summary>Opens the company of this test in the open company list (FrmGen001_Empresas).</summary>
-    Private Function AbreEmpresa(ByVal lista As Form) As Boolean
+    Private Function AbreEmpresa(ByVal lista As Form, ByVal nombre As String) As Boolean
         Dim grid = CType(Busca(lista, "GrdEmpresas"), DataGridView)
         For Each fila As DataGridViewRow In grid.Rows
-            If Convert.ToString(fila.Cells("Cnombree01").Value).Trim() = "Empresa " & empresa Then
+            If Convert.ToString(fila.Cells("Cnombree01").Value).Trim() = nombre Then
                 grid.CurrentCell = fila.Cells("Cnombree01")
                 For Each boton As ToolStripItem In CType(Busca(lista, "ToolStrip1"), ToolStrip).Items
                     If boton.Name = "Abrir" Then boton.PerformClick()
@@ -74,20 +64,21 @@ Public Class Start001Tests
         Prueba.Conduce(abre, paso, AddressOf CierraMensajes, 120)
     End Sub
 
+    ''' <summary>
+    ''' The whole start as a new user runs it on the try data (stubs/SqlServer/Prueba.sql, which test.sh
+    ''' gives the stand-in): the registry as 003 writes it, the system type, a wrong and a right password for
+    ''' prueba, the company "Empresa de prueba" opened from the list, and the main window with no message
+    ''' but the refusal, its menus enabled for the first user by his tblaccesostks rows.
+    ''' </summary>
     <Fact>
     Public Sub LaCadenaDeInicioLeeElRegistroRechazaYAceptaElAccesoYMuestraLaEmpresa()
-        PreparaServidor()
         EscribeRegistro()
         Microsoft.Win32.Registry.ClassesRoot.DeleteSubKeyTree(".xlns\xl360sys", False)
-        ' tblconfiguraciontk rows that the main window's Load reads, in the program's own table.
-        EjecutaEn(empresa, Script("tblconfiguraciontkC"))
-        For Each fila In {"44, 0, 'Planeación', 1, 102", "40, 0, 'Orden de producción', 1, 102", "42, 1, 'Sustitución', 0, 102", "26, 2, 'Decimales', 1, 120"}
-            EjecutaEn(empresa, "INSERT INTO tblconfiguraciontk (ident, valor, descrip, validar, ctipodoc) VALUES (" & fila & ")")
-        Next
 
         Dim intentos = 0
         Dim elegida = False
-        Dim titulo As String = Nothing
+        Dim principal As Form = Nothing
+        Dim apagados As List(Of String) = Nothing
         Dim login = NuevaForma("FrmGen06")
         Conduce(Sub() login.ShowDialog(),
             Function()
@@ -98,62 +89,65 @@ Public Class Start001Tests
                     Return False
                 End If
                 If Abierta("FrmGen06") IsNot Nothing AndAlso intentos < 2 Then
-                    Busca(login, "txtUser").Text = usuario
-                    Busca(login, "txtClave").Text = If(intentos = 0, "mala", "buena")
+                    Busca(login, "txtUser").Text = "prueba"
+                    Busca(login, "txtClave").Text = If(intentos = 0, "mala", "prueba")
                     intentos += 1
                     CType(Busca(login, "Button1"), Button).PerformClick()
                     Return False
                 End If
                 Dim lista = Abierta("FrmGen001_Empresas")
                 If lista IsNot Nothing AndAlso Not elegida Then
-                    elegida = True
-                    elegida = AbreEmpresa(lista)
+                    elegida = AbreEmpresa(lista, "Empresa de prueba")
                     Return False
                 End If
-                Dim principal = Abierta("FrmPrincipal")
-                If principal IsNot Nothing AndAlso principal.Text.Contains("Empresa " & empresa) Then
-                    titulo = principal.Text
-                    Return True
-                End If
-                Return False
+                principal = Abierta("FrmPrincipal")
+                If principal Is Nothing OrElse Not principal.Text.Contains("Empresa de prueba") Then Return False
+                ' The menu as the first user sees it: each top-level item and Días no laborales (ident 44's group).
+                Dim menu = Control(Of MenuStrip)(principal, "tsmPrincipal")
+                apagados = menu.Items.Cast(Of ToolStripItem).Append(Opcion(menu.Items, "M20001")).Where(Function(i) Not i.Enabled).Select(Function(i) i.Name).ToList()
+                Return True
             End Function)
 
-        Assert.Contains(mensajes, Function(m) m.Contains("Contraseña incorrecta"))
         Assert.True(elegida, "the company list does not show the company")
+        Assert.NotNull(principal)
+        Assert.Equal({"MessageBoxForm: Contraseña incorrecta"}, mensajes)
         Assert.Equal("LORLEREL I COMERCIAL", CStr(Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(".xlns\xl360sys").GetValue("tipoSys")))
-        Assert.Equal(Instancia, CStr(Odb.GetField("sInstancia").GetValue(Nothing)))
-        Assert.Equal("Prueba.01", CStr(Odb.GetField("sPassword").GetValue(Nothing)))
-        Assert.NotNull(titulo)
-        Assert.DoesNotContain(mensajes, Function(m) m.StartsWith("ThreadExceptionDialog"))
+        Assert.Empty(apagados)
     End Sub
 
+    ''' <summary>
+    ''' Opening a new company makes the add-on's tables and puts in the program's default rows from
+    ''' tblActualiza; opening it again adds none twice and shows no message.
+    ''' </summary>
     <Fact>
-    Public Sub LaEmpresaElegidaCreaLasTablasDelComplemento()
+    Public Sub LaEmpresaElegidaCreaLasTablasYLosDatosDelComplemento()
         PreparaServidor()
         EscribeRegistro()
         Call New COMERCIAL.RegistroAdminPaq().get_informacion_Produccion()
         Odb.GetField("sTipoSistema").SetValue(Nothing, "LORLEREL I COMERCIAL")
-        Odb.GetMethod("CreaConnection").Invoke(Nothing, {"CompacWAdmin", "LORLEREL I COMERCIAL"})
+        For vez = 1 To 2
+            Odb.GetMethod("CreaConnection").Invoke(Nothing, {"CompacWAdmin", "LORLEREL I COMERCIAL"})
+            Dim lista = NuevaForma("FrmGen001_Empresas")
+            Dim abierta = False
+            Conduce(Sub() lista.ShowDialog(),
+                Function()
+                    If Not abierta AndAlso lista.Visible Then
+                        abierta = True
+                        abierta = AbreEmpresa(lista, "Empresa " & empresa)
+                    End If
+                    Return abierta AndAlso Not lista.Visible
+                End Function)
+            Assert.True(abierta, "the company list does not show the company")
+        Next
 
-        Dim lista = NuevaForma("FrmGen001_Empresas")
-        Dim abierta = False
-        Conduce(Sub() lista.ShowDialog(),
-            Function()
-                If Not abierta AndAlso lista.Visible Then
-                    abierta = True
-                    abierta = AbreEmpresa(lista)
-                End If
-                Return abierta AndAlso Not lista.Visible
-            End Function)
-
-        Assert.True(abierta, "the company list does not show the company")
         Dim tablas = ConsultaEn(empresa, "SELECT TABLE_NAME FROM INFORMATION_SCHEMA.TABLES").Rows.Cast(Of System.Data.DataRow).Select(Function(r) CStr(r(0)).ToLower()).ToList()
         For Each tabla In {"tbl00001tk", "tblconfiguraciontk", "tblaccesostks", "tksmenu", "seguimiento", "planea_produccion", "tblactualiza", "documentos_planea_produccion", "tblplaneamov"}
             Assert.Contains(tabla, tablas)
         Next
-        ' verifica_datos ran: the version row exists.
-        Assert.Equal(1, ConsultaEn(empresa, "SELECT ident FROM tblconfiguraciontk WHERE ctipodoc = 666").Rows.Count)
-        Assert.Contains(mensajes, Function(m) m.Contains("tblActualiza"))
+        Assert.Empty(mensajes)
+        ' verifica_datos put each default row in once.
+        Assert.Equal(1, ConsultaEn(empresa, "SELECT validar FROM tblconfiguraciontk WHERE ident = 44 AND ctipodoc = 102").Rows.Count)
+        Assert.Equal(2, ConsultaEn(empresa, "SELECT ident FROM tblconceptostk WHERE ctipodoc = 80").Rows.Count)
     End Sub
 
     <Fact>
