@@ -336,11 +336,21 @@ Public Class GeneralReportsTests
         EjecutaEn("CompacWAdmin", "INSERT INTO Empresas (CidEmpresa, Cnombree01, CrutaDatos, CrutaRes01) VALUES (" & (New Random).Next(1000, 1000000000) & ", '" & nombre & "', 'C:\Compac\Empresas\" & Base & "', '')")
         Principal().PRutaEmpresa = ""
         Dim mensajes As New List(Of String)
-        Dim forma As Type = DesdeMenu("M10002", Sub(f)
-                                                    Dim lista As DataGridView = Control(Of DataGridView)(f, "GrdEmpresas")
-                                                    lista.CurrentCell = lista.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("Cnombree01").Value).Trim = nombre).Cells("Cnombree01")
-                                                    Control(Of ToolStrip)(f, "ToolStrip1").Items("Abrir").PerformClick()
-                                                End Sub, mensajes)
+        Dim elige As Action(Of Form) = Sub(f)
+                                           Dim lista As DataGridView = Control(Of DataGridView)(f, "GrdEmpresas")
+                                           lista.CurrentCell = lista.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("Cnombree01").Value).Trim = nombre).Cells("Cnombree01")
+                                           Control(Of ToolStrip)(f, "ToolStrip1").Items("Abrir").PerformClick()
+                                       End Sub
+        ' The main window was never shown here: its Load shows it (Me.Visible), which runs the Load and the
+        ' company list once more, as at the program's start; the user picks the company there too.
+        Dim otra As New Timer With {.Interval = 200}
+        AddHandler otra.Tick, Sub()
+                                  Dim lista = Abierta("FrmGen001_Empresas")
+                                  If lista IsNot Nothing AndAlso Principal().Visible Then elige(lista)
+                              End Sub
+        otra.Start()
+        Dim forma As Type = DesdeMenu("M10002", elige, mensajes)
+        otra.Dispose()
         Assert.Equal(GetType(COMERCIAL.FrmGen001_Empresas), forma)
         Assert.Contains(nombre, Principal().Text)
         Assert.Equal(Base, Principal().PRutaEmpresa)
