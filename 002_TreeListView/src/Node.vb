@@ -167,28 +167,29 @@ Public Class Node
         mNodes.HitTest(e)
         If Me.mParentNode Is Nothing = False AndAlso _
             (mParentNode.State And NodeState.Collapsed) Then Exit Sub
-        ' The edges count as inside: a point exactly at X + Width still hits.
-        If e.X < Me.mBounds.X OrElse _
-            e.X > Me.mBounds.X + Me.mBounds.Width OrElse _
-            e.Y < Me.mBounds.Y OrElse _
-            e.Y > Me.mBounds.Y + Me.mBounds.Height Then Exit Sub
-        OnMouseDown(Me, e)
-        ' Any hit toggles selection, including a click that also lands on the plus/minus box.
-        Me.Selected = Not Me.Selected
-        mView.Invalidate()
+        ' The plus/minus box lies left of this node's bounds, so it is tested before them.
         If Me.BoxShown Then
 
             If Not e.X < Me.BoxBounds.X AndAlso _
                 Not e.X > Me.BoxBounds.X + Me.BoxBounds.Width AndAlso _
                 Not e.Y < Me.BoxBounds.Y AndAlso _
                 Not e.Y > Me.BoxBounds.Y + Me.BoxBounds.Height Then
-                If Not Me.mState And NodeState.Expanded Then
+                If Me.mState = NodeState.Expanded Then
                     Collapse()
                 Else
                     Expand()
                 End If
             End If
         End If
+        ' The edges count as inside: a point exactly at X + Width still hits.
+        If e.X < Me.mBounds.X OrElse _
+            e.X > Me.mBounds.X + Me.mBounds.Width OrElse _
+            e.Y < Me.mBounds.Y OrElse _
+            e.Y > Me.mBounds.Y + Me.mBounds.Height Then Exit Sub
+        OnMouseDown(Me, e)
+        ' Any hit toggles selection.
+        Me.Selected = Not Me.Selected
+        mView.Invalidate()
         ' Items are tested only when the click fell inside this node's bounds.
         For i = 0 To mItems.Count - 1
             mItems(i).HitTest(e)

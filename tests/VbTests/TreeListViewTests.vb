@@ -71,6 +71,27 @@ Public Class TreeListViewTests
     End Sub
 
     <Fact>
+    Public Sub AClickOnTheBoxTogglesTheNode()
+        Dim tree As New ClickableTree
+        Dim padre As TreeListView.Node = tree.Nodes.Add("Padre")
+        Dim hijo As TreeListView.Node = padre.Nodes.Add("Hijo")
+        Dim otro As TreeListView.Node = tree.Nodes.Add("Otro")
+        padre.Expand()
+        Using f As Form = Shown(tree)
+            Dim caja As Rectangle = padre.BoxBounds
+            Assert.Equal(hijo.Bounds.Y + hijo.Bounds.Height + 2, otro.Bounds.Y)
+
+            tree.Press(caja.X + 4, caja.Y + 4)
+            Paint(tree)
+            Assert.Equal(padre.Bounds.Y + padre.Bounds.Height + 2, otro.Bounds.Y)
+
+            tree.Press(caja.X + 4, caja.Y + 4)
+            Paint(tree)
+            Assert.Equal(hijo.Bounds.Y + hijo.Bounds.Height + 2, otro.Bounds.Y)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AClickMissesTheChildrenOfACollapsedNode()
         Dim tree As New ClickableTree
         Dim padre As TreeListView.Node = tree.Nodes.Add("Padre")
