@@ -196,7 +196,8 @@ Partial Public Class FrmAmp01
     End Sub
 
     Private Sub dtpFechaDev_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpFechaDev.LostFocus
-
+        dtpFechaDev.Visible = False
+        ponerFechaCapa(dgvDevCapas, dtpFechaDev)
     End Sub
 
     Private Sub dgvDevCapas_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvDevCapas.GotFocus
@@ -578,6 +579,172 @@ Partial Public Class FrmAmp01
 
     Private Sub tsbAgregarSerie_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbAgregarSerie.Click
         dgvSeries.Rows.Add()
+    End Sub
+
+    ''' <summary>
+    ''' Enter in the order list moves on to the component, as Enter does in the form's numeric
+    ''' boxes (CLSLlenaControl.numeros).
+    ''' </summary>
+    Private Sub CmbOrdPro_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles CmbOrdPro.KeyPress
+        If e.KeyChar = Chr(13) Then
+            SendKeys.Send("{TAB}")
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The quantity cells of the component grid (column 6, the one agregar reads) and of the lot
+    ''' panels take numbers only, through the form's numeric filter.
+    ''' </summary>
+    Private Sub DgvComponente_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles DgvComponente.EditingControlShowing, dgvCapas.EditingControlShowing, dgvDevCapas.EditingControlShowing
+        RemoveHandler e.Control.KeyPress, AddressOf cantidadCelda_KeyPress
+        Dim grid As DataGridView = CType(sender, DataGridView)
+        Dim iColumna As Integer = grid.CurrentCell.ColumnIndex
+        Dim bCantidad As Boolean
+        If grid Is DgvComponente Then
+            bCantidad = iColumna = 6
+        ElseIf grid Is dgvCapas Then
+            bCantidad = iColumna = C05.Index
+        Else
+            bCantidad = iColumna >= DEVUELTO.Index And iColumna <= CCANTIDAD.Index
+        End If
+        If bCantidad And TypeOf e.Control Is TextBox Then
+            AddHandler e.Control.KeyPress, AddressOf cantidadCelda_KeyPress
+        End If
+    End Sub
+
+    Private Sub cantidadCelda_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+        ICLSLlenacontrol.numeros(e, CType(sender, TextBox), 32767, iDecimal)
+    End Sub
+
+    ''' <summary>
+    ''' The quantity typed in a lot panel is shown with the unit decimals, as FrmApt01's lot grid
+    ''' does (dgvCapas_CellEndEdit there).
+    ''' </summary>
+    Private Sub dgvCapas_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvCapas.CellEndEdit, dgvDevCapas.CellEndEdit
+        Dim grid As DataGridView = CType(sender, DataGridView)
+        Dim bCantidad As Boolean
+        If grid Is dgvCapas Then
+            bCantidad = e.ColumnIndex = C05.Index
+        Else
+            bCantidad = e.ColumnIndex >= DEVUELTO.Index And e.ColumnIndex <= CCANTIDAD.Index
+        End If
+        If bCantidad And IsNumeric(grid.Item(e.ColumnIndex, e.RowIndex).Value) Then
+            grid.Item(e.ColumnIndex, e.RowIndex).Value = FormatNumber(grid.Item(e.ColumnIndex, e.RowIndex).Value, iDecimalesUnidades, TriState.False, TriState.True, TriState.True)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' A date of a lot panel (fabrication and expiry of a lot, the date of a customs entry) is
+    ''' taken with the panel's date picker (ponerdtpicker), as FrmGen22 takes its grid dates: a
+    ''' click on the cell, or a key that would start typing in it, opens the picker there. Only the
+    ''' grid that ponerdtpicker serves for the current movement opens it.
+    ''' </summary>
+    Private Sub dgvCapas_CellClick(ByVal sender As Object, ByVal e As EventArgs) Handles dgvCapas.CellClick, dgvCapas.CellBeginEdit, dgvDevCapas.CellClick, dgvDevCapas.CellBeginEdit
+        If Not esFechaCapa(CType(sender, DataGridView)) Then Exit Sub
+        If TypeOf e Is DataGridViewCellCancelEventArgs Then CType(e, DataGridViewCellCancelEventArgs).Cancel = True
+        ponerdtpicker()
+    End Sub
+
+    ''' <summary>
+    ''' Whether the grid's current cell is an editable date of the lot panel that ponerdtpicker
+    ''' serves for this movement (the return panel for returned lots, the lot panel otherwise).
+    ''' </summary>
+    Private Function esFechaCapa(ByVal grid As DataGridView) As Boolean
+        If grid.CurrentCell Is Nothing OrElse grid.CurrentCell.ReadOnly Then Return False
+        Dim bDevolucion As Boolean = sTipoCapa = "LOTES" And sMovimiento = "Entrada"
+        If (grid Is dgvDevCapas) <> bDevolucion Then Return False
+        Dim iColumna As Integer = grid.CurrentCell.ColumnIndex
+        If grid Is dgvDevCapas Then
+            Return iColumna = CFECHAFABRICACION.Index Or iColumna = CFECHACADUCIDAD.Index
+        End If
+        ' C03 is the expiry date of a lot; for a customs entry it holds the customs office.
+        Return iColumna = C02.Index Or (iColumna = C03.Index And sTipoCapa = "LOTES")
+    End Function
+
+    ''' <summary>
+    ''' The date picked goes to the date cell under the picker in short format
+    ''' (FrmGen22.ponerFecha); the picker hides when it loses the focus.
+    ''' </summary>
+    Private Sub ponerFechaCapa(ByVal grid As DataGridView, ByVal dtpFecha As DateTimePicker)
+        Try
+            If Not esFechaCapa(grid) Then Exit Sub
+            grid.CurrentCell.Value = FormatDateTime(dtpFecha.Value, DateFormat.ShortDate)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub dtpFechaProd_CloseUp(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpFechaProd.CloseUp
+        ponerFechaCapa(dgvCapas, dtpFechaProd)
+    End Sub
+
+    Private Sub dtpFechaProd_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dtpFechaProd.KeyUp
+        If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Escape Then
+            ponerFechaCapa(dgvCapas, dtpFechaProd)
+            dgvCapas.Focus()
+        End If
+    End Sub
+
+    Private Sub dtpFechaProd_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpFechaProd.LostFocus
+        dtpFechaProd.Visible = False
+        ponerFechaCapa(dgvCapas, dtpFechaProd)
+    End Sub
+
+    Private Sub dtpFechaDev_CloseUp(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpFechaDev.CloseUp
+        ponerFechaCapa(dgvDevCapas, dtpFechaDev)
+    End Sub
+
+    Private Sub dtpFechaDev_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dtpFechaDev.KeyUp
+        If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Escape Then
+            ponerFechaCapa(dgvDevCapas, dtpFechaDev)
+            dgvDevCapas.Focus()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' A serial typed in a row that Agregar added starts unselected, as llenarSeries lists the
+    ''' warehouse's serials ("0" and the blank mark), so that a click on the mark selects it.
+    ''' </summary>
+    Private Sub dgvSeries_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvSeries.CellEndEdit
+        If e.ColumnIndex = cSerie.Index And dgvSeries.Item(1, e.RowIndex).Value Is Nothing Then
+            dgvSeries.Item(1, e.RowIndex).Value = "0"
+            dgvSeries.Item(3, e.RowIndex).Value = My.Resources.nada
+        End If
+        totalSel()
+    End Sub
+
+    ''' <summary>
+    ''' The space bar marks or unmarks the current serial, as a click on its mark does.
+    ''' </summary>
+    Private Sub dgvSeries_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dgvSeries.KeyDown
+        If e.KeyCode = Keys.Space And dgvSeries.CurrentRow IsNot Nothing Then
+            e.Handled = True
+            dgvSeries_CellContentClick(sender, New DataGridViewCellEventArgs(3, dgvSeries.CurrentRow.Index))
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Aceptar of the return-lot panel, as Aceptar of the lot panel (ToolStripButton1_Click_1):
+    ''' the quantities given back in the panel (CCANTIDAD) go to the movement's lot list.
+    ''' </summary>
+    Private Sub tsbAceptarDevLotes_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbAceptarDevLotes.Click
+        Try
+            Dim dSuma As Double = 0
+            If dgvDevCapas.RowCount = 0 Then
+                MsgBox("No hay elemento que agregar", MsgBoxStyle.OkOnly)
+            Else
+                For iFila As Integer = 0 To dgvDevCapas.RowCount - 1
+                    If IsNumeric(dgvDevCapas.Item(CCANTIDAD.Index, iFila).Value) Then dSuma += CDbl(dgvDevCapas.Item(CCANTIDAD.Index, iFila).Value)
+                Next
+                If dSuma = 0 Then
+                    MsgBox("La cantidad no debe ser 0", MsgBoxStyle.OkOnly)
+                Else
+                    llenarListaCapas(dSuma)
+                End If
+            End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
     End Sub
 
 End Class
