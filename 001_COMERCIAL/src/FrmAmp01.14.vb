@@ -548,6 +548,14 @@ Partial Public Class FrmAmp01
         If e.KeyCode = Keys.Enter Then buscaTipo()
     End Sub
 
+    ''' <summary>
+    ''' The movement type shows the concept chosen in the search that TxtTipo's KeyDown opens for
+    ''' any letter; the key itself is not typed into it.
+    ''' </summary>
+    Private Sub TxtTipo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtTipo.KeyPress
+        e.Handled = True
+    End Sub
+
     Private Sub pnlDevLotes_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnlDevLotes.MouseDown
         dragging = True
         posicionX = e.X
