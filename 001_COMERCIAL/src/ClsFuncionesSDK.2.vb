@@ -97,13 +97,13 @@ Partial Public Class ClsFuncionesSDK
                 End If
             End If
             If Resp = 0 Then
-                Dim id As String = Nothing
-                ReDim idMovimientos(DgvMovimiento.RowCount + 0)
+                Dim id As String = "0"
+                ReDim idMovimientos(DgvMovimiento.RowCount - 1)
                 For i As Integer = 0 To DgvMovimiento.RowCount - 1
                     Dim rosenBird As String
                     If bBanAuto = 0 Then
                         rosenBird = Trim(DgvMovimiento.Item("codigo", i).Value)
-                        lote = Trim(DgvMovimiento.Item("Column5", i).Value)
+                        If DgvMovimiento.Columns.Contains("Column5") Then lote = Trim(DgvMovimiento.Item("Column5", i).Value)
                     Else
                         rosenBird = Trim(DgvMovimiento.Item("CodigoAuto", i).Value)
                     End If
@@ -115,7 +115,7 @@ Partial Public Class ClsFuncionesSDK
                     End If
                     Dim movim As New SDK_ADMW.tMovimiento
                     consec = (i + 1) * &H10
-                    If DgvMovimiento.ColumnCount >= 7 Then
+                    If DgvMovimiento.Columns.Contains("Column1") Then
                         impext = CType(DgvMovimiento.Item("Column1", i).Value, Double)
                     End If
                     If (CDbl(iddocto) = 4) Then
@@ -166,7 +166,7 @@ Partial Public Class ClsFuncionesSDK
                         movim.aPrecio = precio
                     Else
                     End If
-                    If Trim(DgvMovimiento.Item("Column4", i).Value) = "DEV" Then
+                    If DgvMovimiento.Columns.Contains("Column4") AndAlso Trim(DgvMovimiento.Item("Column4", i).Value) = "DEV" Then
                         If (control = "17" Or control = "9" Or control = "4" Or control = "3") Then
                             If OdbConnection.sTipoSistema = "AdminPAQ" Then
                                 Dim numplaneas = iclsDevuelveDts.DevuelveValor("seccion", "planea_produccion INNER JOIN mgw10005 ON planea_produccion.idprodu01 = mgw10005.cidprodu01 ", "WHERE IIF(seriedoc='',LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc)),LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc+'_'+seriedoc)))= '" & lote & "' and ccodigop01 ='" & rosenBird & "'", "I")
@@ -299,7 +299,7 @@ Partial Public Class ClsFuncionesSDK
                             Next
                         End If
                     End If
-                    If DgvMovimiento.ColumnCount >= 9 Then
+                    If DgvMovimiento.Columns.Contains("idPadre") Then
                         Dim PPR As Integer
                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
                             PPR = CInt(iclsDevuelveDts.DevuelveValor("idprodhijo", "subproducto SP inner join mgw10005 M05 on SP.idprodhijo=M05.CIDPRODU01", " where CCODIGOP01='" & DgvMovimiento.Item("Codigo", i).Value & "' and idprodpadr=" & DgvMovimiento.Item("idPadre", i).Value, "I"))
@@ -335,12 +335,14 @@ Partial Public Class ClsFuncionesSDK
                             idpp = iclsDevuelveDts.DevuelveValor("cidprodu01", "mgw10005", "WHERE ccodigop01='" & DgvMovimiento.Item("Codigo", i).Value & "'", "S")
                             iClsManttoTablas.operacion("UPDATE MGW10010 SET cimporte04=" & idpp & " WHERE cidmovim01=" & opcion)
                         Else
-                            idpp = iclsDevuelveDts.DevuelveValor("CIDPRODUCTO", "admproductos", "where CCODIGOPRODUCTO='" & DgvMovimiento.Item("CodigoPro", i).Value & "'", "S")
+                            idpp = iclsDevuelveDts.DevuelveValor("CIDPRODUCTO", "admproductos", "where CCODIGOPRODUCTO='" & If(DgvMovimiento.Columns.Contains("CodigoPro"), DgvMovimiento.Item("CodigoPro", i).Value, rosenBird) & "'", "S")
                             iClsManttoTablas.operacion("UPDATE admmovimientos SET cimporteextra4=" & idpp & " WHERE cidmovimiento=" & opcion)
                         End If
                     End If
-                    iClsManttoTablas.operacion("INSERT INTO tblplaneamov(idmovim,idplanea) values(" & opcion & "," & DgvMovimiento.Item("Column7", i).Value & ")")
-                    If Trim(DgvMovimiento.Item("Column4", i).Value) = "DEV" Then
+                    If DgvMovimiento.Columns.Contains("Column7") Then
+                        iClsManttoTablas.operacion("INSERT INTO tblplaneamov(idmovim,idplanea) values(" & opcion & "," & DgvMovimiento.Item("Column7", i).Value & ")")
+                    End If
+                    If DgvMovimiento.Columns.Contains("Column4") AndAlso Trim(DgvMovimiento.Item("Column4", i).Value) = "DEV" Then
                         Dim costo As Double
                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
                             Dim numplaneas = iclsDevuelveDts.DevuelveValor("seccion", "planea_produccion INNER JOIN mgw10005 ON planea_produccion.idprodu01 = mgw10005.cidprodu01 ", "WHERE IIF(seriedoc='',LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc)),LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc+'_'+seriedoc)))= '" & lote & "' and ccodigop01 ='" & rosenBird & "'", "I")
@@ -405,14 +407,14 @@ Partial Public Class ClsFuncionesSDK
                         Dim alm1 As String
                         If MovAlmacen = 1 Then
                             almMov = Trim(DgvMovimiento.Item("almacen", a).Value)
-                            alm1 = Trim(DgvMovimiento.Item("Column4", a).Value)
+                            If DgvMovimiento.Columns.Contains("Column4") Then alm1 = Trim(DgvMovimiento.Item("Column4", a).Value) Else alm1 = ""
                         Else
                             almMov = ""
                             alm1 = ""
                         End If
                         '**************************** DEVOLUCIONES ***************************************
                         id = 0
-                        If sSerie = 1 Then
+                        If sSerie = 1 AndAlso DgvMovimiento.Columns.Contains("serie") Then
                             codser = Trim(DgvMovimiento.Item("serie", a).Value)
                         Else
                             codser = 0
@@ -459,7 +461,7 @@ Partial Public Class ClsFuncionesSDK
                             If bBanAuto = 0 Then
                                 iClsManttoTablas.operacion("UPDATE Mgw10010 SET Cidmovto02=" & DgvMovimiento.Item("DocExt", a).Value & ",Cunidade05=" & DgvMovimiento.Item("cant", a).Value & ",Cporcent01=" & impuesto1 & " WHERE Cidmovim01=" & idMovimientos(a))
                             Else
-                                iClsManttoTablas.operacion("UPDATE Mgw10010 SET Cidmovto02=" & DgvMovimiento.Item("DocExt", a).Value & ",Cunidade05=" & DgvMovimiento.Item("CantAut", a).Value & ",Cporcent01=" & impuesto1 & " WHERE Cidmovim01=" & idMovimientos(a))
+                                iClsManttoTablas.operacion("UPDATE Mgw10010 SET Cidmovto02=" & DgvMovimiento.Item("DocExt", a).Value & ",Cunidade05=" & DgvMovimiento.Item("CantAuto", a).Value & ",Cporcent01=" & impuesto1 & " WHERE Cidmovim01=" & idMovimientos(a))
                             End If
                         Else
                             If bBanAuto = 0 Then
@@ -477,7 +479,7 @@ Partial Public Class ClsFuncionesSDK
                         If bBanAuto = 0 Then
                             unidadespendientes = unidadespendientes - CDbl(DgvMovimiento.Item("cant", a).Value)
                         Else
-                            unidadespendientes = unidadespendientes - CDbl(DgvMovimiento.Item("CantAnt", a).Value)
+                            unidadespendientes = unidadespendientes - CDbl(DgvMovimiento.Item("CantAuto", a).Value)
                         End If
                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
                             iClsManttoTablas.operacion("UPDATE Mgw10010 SET Cunidade03=" & unidadespendientes & " WHERE Cidmovim01=" & DgvMovimiento.Item("DocExt", a).Value)

@@ -28,7 +28,7 @@ Public Class WarehouseJobsTests
 
     ' M34003 "Traspasos": the lines typed are saved as one transfer document of the host, each
     ' line leaving the origin warehouse for the destination.
-    <Fact(Skip:="ClsFuncionesSDK stops the save: documentoAltonivel reads a grid column idPadre that no form's grid has")>
+    <Fact>
     Public Sub TraspasoGuardaElDocumentoDelAlmacenOrigenAlDestino()
         EmpresaElegida()
         Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE) VALUES (70, '34', 'Traspaso', 34)")
@@ -50,9 +50,13 @@ Public Class WarehouseJobsTests
             End Sub, mensajes)
         Assert.Empty(mensajes)
         Assert.Equal("Movimiento guardado", aviso)
-        Dim movs = Consulta("SELECT m.CIDALMACEN, m.CUNIDADES FROM admMovimientos m INNER JOIN admDocumentos d ON m.CIDDOCUMENTO = d.CIDDOCUMENTO WHERE d.CIDCONCEPTODOCUMENTO = 70 ORDER BY m.CIDMOVIMIENTO")
-        Assert.NotEmpty(movs.Rows)
+        Dim movs = Consulta("SELECT m.CIDALMACEN, m.CUNIDADES, m.CTEXTOEXTRA1 FROM admMovimientos m INNER JOIN admDocumentos d ON m.CIDDOCUMENTO = d.CIDDOCUMENTO WHERE d.CIDCONCEPTODOCUMENTO = 70 ORDER BY m.CIDMOVIMIENTO")
+        Assert.Single(movs.Rows)
         Assert.Equal(5.0, CDbl(movs.Rows(0)("CUNIDADES")))
+        ' out of warehouse 2, the destination's id kept beside it
+        Assert.Equal(2, CInt(movs.Rows(0)("CIDALMACEN")))
+        Assert.Equal("1", CStr(movs.Rows(0)("CTEXTOEXTRA1")))
+        Assert.Equal(1, CInt(Valor("SELECT edotrans FROM transacciodocto")))
     End Sub
 
     ''' <summary>

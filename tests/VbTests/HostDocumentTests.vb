@@ -1,0 +1,72 @@
+''' <summary>
+''' The saves of 001 that end in the host's document (ClsFuncionesSDK.documentoAltonivel): each form
+''' opened from the main window's menu (Prueba.DesdeMenu) on a fresh company database of the SQL
+''' Server stand-in (SQLSERVER_INSTANCE), chosen as the program holds it, so that the host SDK
+''' stand-in writes admDocumentos/admMovimientos there next to the program's own rows. Runs under Xvfb.
+''' </summary>
+Public Class HostDocumentTests
+    Private ReadOnly mensajes As New List(Of String)
+
+    ''' <summary>The company with a finished product, two raw materials and two warehouses, chosen.</summary>
+    Private Sub Empresa(ByVal ParamArray mas() As String)
+        Prueba.Empresa("Doc", {"tblconfiguraciontk", "tblconceptostk", "seguimiento", "transacciodocto", "transacciomovi",
+                        "procesos", "unidad_conversion", "planea_produccion", "tblReservado", "subproducto",
+                        "sustitucionmulti", "acumuladolotestk", "tblplaneamov", "tblmovcostos"}.Concat(mas).ToArray)
+        Odb.GetField("StrRutaDatos2").SetValue(Nothing, Base)
+        ' the user signed in (FrmGen06), whose name the host's movements keep
+        Principal().SNomusuario = "ANA"
+        Decimales(2)
+        Ejecuta("INSERT INTO admUnidadesMedidaPeso (CIDUNIDAD, CABREVIATURA, CNOMBREUNIDAD) VALUES (1, 'KG', 'Kilogramo')")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CIDUNIDADBASE, CTIPOPRODUCTO) VALUES (1, 'TAPA', 'Tapa 38 mm', 1, 1, 1), (2, 'RESINA', 'Resina PP', 1, 1, 1), (3, 'RESINA2', 'Resina PE', 1, 1, 1)")
+        Ejecuta("INSERT INTO admAlmacenes (CIDALMACEN, CCODIGOALMACEN, CNOMBREALMACEN) VALUES (1, 'MP', 'Materia prima'), (2, 'PT', 'Producto terminado')")
+    End Sub
+
+    ''' <summary>Opens the menu item's form as DesdeMenu does and disposes it after (left to the finalizer its layout fails under Mono).</summary>
+    Private Shared Sub Abre(ByVal item As String, ByVal accion As Action(Of Form), Optional ByVal mensajes As List(Of String) = Nothing)
+        Dim forma As Form = Nothing
+        DesdeMenu(item, Sub(f)
+                            forma = f
+                            accion(f)
+                        End Sub, mensajes)
+        forma?.Dispose()
+    End Sub
+
+    ''' <summary>The host's movements of the document of that concept: product code|warehouse code|units|extra text 1.</summary>
+    Private Shared Function Movimientos(ByVal idConcepto As Integer) As String()
+        Return Consulta("SELECT p.CCODIGOPRODUCTO, a.CCODIGOALMACEN, m.CUNIDADES, m.CTEXTOEXTRA1 FROM admMovimientos m INNER JOIN admDocumentos d ON m.CIDDOCUMENTO = d.CIDDOCUMENTO " &
+                        "INNER JOIN admProductos p ON m.CIDPRODUCTO = p.CIDPRODUCTO LEFT JOIN admAlmacenes a ON m.CIDALMACEN = a.CIDALMACEN WHERE d.CIDCONCEPTODOCUMENTO = " & idConcepto & " ORDER BY m.CIDMOVIMIENTO").
+            Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray.Select(Function(v) Convert.ToString(v).Trim))).ToArray
+    End Function
+
+    ''' <summary>Types the lines in a FrmAptMovimientos screen cell by cell as the user does, with the concept, then Guardar.</summary>
+    Private Shared Sub CapturaYGuarda(ByVal f As Form, ByVal concepto As String, ByVal ParamArray lineas()()() As String)
+        Control(Of TextBox)(f, "txtConcepto").Text = concepto
+        Control(Of DateTimePicker)(f, "dtpFecha").Value = New Date(2026, 3, 5)
+        Dim grid = Control(Of DataGridView)(f, "DgvEntradas")
+        For Each linea In lineas
+            Dim i = grid.Rows.Add()
+            For Each dato In linea
+                grid.Item(dato(0), i).Value = dato(1)
+                Llama(f, "DgvEntradas_CellEndEdit", grid, New DataGridViewCellEventArgs(grid.Columns(dato(0)).Index, i))
+            Next
+        Next
+        Pulsa(f, "tsbGuardar")
+    End Sub
+
+    ' M34005 "Entradas Administrativas": two lines typed are saved as one entry document of the
+    ' host, each into its warehouse, and the pending transaction is marked done.
+    <Fact>
+    Public Sub EntradaAdministrativaGuardaElDocumentoDelHost()
+        Empresa()
+        Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE) VALUES (60, '32', 'Entrada', 32)")
+        Dim aviso As String = Nothing
+        Abre("M34005", Sub(f)
+                           CapturaYGuarda(f, "32", {({"codigo", "TAPA"}), ({"cant", "5"}), ({"almacen", "PT"})}, {({"codigo", "RESINA"}), ({"cant", "7"}), ({"almacen", "MP"})})
+                           aviso = Control(Of Label)(f, "lblInfo").Text
+                       End Sub, mensajes)
+        Assert.Equal("", String.Join(" | ", mensajes))
+        Assert.Equal("Movimiento guardado", aviso)
+        Assert.Equal({"TAPA|PT|5|PT", "RESINA|MP|7|MP"}, Movimientos(60))
+        Assert.Equal(1, CInt(Valor("SELECT edotrans FROM transacciodocto")))
+    End Sub
+End Class
