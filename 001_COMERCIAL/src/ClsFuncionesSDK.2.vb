@@ -423,13 +423,13 @@ Partial Public Class ClsFuncionesSDK
                             user = user.Substring(0, 9).Trim
                         End If
                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                            If DgvMovimiento.Item(DgvMovimiento.ColumnCount - 1, a).Value = "DEV" Then
+                            If Trim(DgvMovimiento.Item(DgvMovimiento.ColumnCount - 1, a).Value) = "DEV" Then
                                 iClsManttoTablas.operacion("UPDATE Mgw10010 SET Ctextoex01='" & almMov & "',Cimporte02=" & id & ",Ctextoex03='" & user & "',Ctextoex02='" & alm1 & "',Cimporte03=" & codser & ",cobserva01='" & DgvMovimiento.Item(DgvMovimiento.ColumnCount - 5, a).Value & "' WHERE Cidmovim01=" & idMovimientos(a))
                             Else
                                 iClsManttoTablas.operacion("UPDATE Mgw10010 SET Ctextoex01='" & almMov & "',Cimporte02=" & id & ",Ctextoex03='" & user & "',Ctextoex02='" & alm1 & "',Cimporte03=" & codser & ",cobserva01='" & DgvMovimiento.Item(DgvMovimiento.ColumnCount - 1, a).Value & "' WHERE Cidmovim01=" & idMovimientos(a))
                             End If
                         Else
-                            If DgvMovimiento.Item(DgvMovimiento.ColumnCount - 1, a).Value = "DEV" Then
+                            If Trim(DgvMovimiento.Item(DgvMovimiento.ColumnCount - 1, a).Value) = "DEV" Then
                                 iClsManttoTablas.operacion("UPDATE admMovimientos SET CTEXTOEXTRA1='" & almMov & "',CIMPORTEEXTRA2=" & id & ",CTEXTOEXTRA3='" & user & "',CTEXTOEXTRA2='" & alm1 & "',CIMPORTEEXTRA3=" & codser & ",COBSERVAMOV='" & DgvMovimiento.Item(DgvMovimiento.ColumnCount - 2, a).Value & "' WHERE CIDMOVIMIENTO=" & idMovimientos(a))
                             Else
                                 iClsManttoTablas.operacion("UPDATE admMovimientos SET CTEXTOEXTRA1='" & almMov & "',CIMPORTEEXTRA2=" & id & ",CTEXTOEXTRA3='" & user & "',CTEXTOEXTRA2='" & alm1 & "',CIMPORTEEXTRA3=" & codser & ",COBSERVAMOV='" & DgvMovimiento.Item(DgvMovimiento.ColumnCount - 1, a).Value & "' WHERE CIDMOVIMIENTO=" & idMovimientos(a))

@@ -724,7 +724,7 @@ Partial Class FrmApt02
         'Codigo
         '
         Me.Codigo.HeaderText = "Código"
-        Me.Codigo.Name = "Codigo"
+        Me.Codigo.Name = "codigo"
         Me.Codigo.ReadOnly = True
         Me.Codigo.Width = 80
         '
@@ -742,7 +742,7 @@ Partial Class FrmApt02
         DataGridViewCellStyle5.NullValue = Nothing
         Me.Almacen.DefaultCellStyle = DataGridViewCellStyle5
         Me.Almacen.HeaderText = "Almacén"
-        Me.Almacen.Name = "Almacen"
+        Me.Almacen.Name = "almacen"
         Me.Almacen.ReadOnly = True
         Me.Almacen.Width = 180
         '

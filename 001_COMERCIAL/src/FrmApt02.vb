@@ -189,16 +189,13 @@ Public Class FrmApt02
 
     Private Sub cargar()
         Try
-            ' serie is recomputed on every save, so the value left by buscaTipo is not the one
-            ' passed to the SDK.
-            serie = iclsLlenaControl.ElaboraFiltro(2, "Ccodigoc01", "'", "")
             Dim respuesta As Long
             Dim fecha As Date = iclsLlenaControl.FechaServer
             ' The SDK receives the date as MM/dd/yyyy text, not the dd/MM/yyyy used for k.
             respuesta = iclsFuncionesSDK.documentoAltonivel(fecha.ToString("MM/dd/yyyy"), serie, DgvMaquila, "Alta RenvoRo", 19, "(Ninguno)", "", 1, 0, 3, "", 0, 0, 0, 0, "", 0)
-            ' Rows are only marked and the grid only cleared when the call returns 1. Otherwise
-            ' the batch stays in DgvMaquila and can be saved again.
-            If respuesta = 1 Then
+            ' Rows are only marked and the grid only cleared when the call returns 0 (the document
+            ' saved). Otherwise the batch stays in DgvMaquila and can be saved again.
+            If respuesta = 0 Then
                 For i = 0 To DgvMaquila.RowCount - 1
                     ' Row i of DgvMaquila is paired with idMovimientos(i), so the grid order must
                     ' match the order the movements were created. Writing that id into Movfinal

@@ -5,7 +5,19 @@
 ''' stand-in writes admDocumentos/admMovimientos there next to the program's own rows. Runs under Xvfb.
 ''' </summary>
 Public Class HostDocumentTests
+    Implements IDisposable
     Private ReadOnly mensajes As New List(Of String)
+
+    ' The dates are written as the program's users write them (day first): documentoAltonivel reads its date back so.
+    Private ReadOnly cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+
+    Public Sub New()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-MX")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Threading.Thread.CurrentThread.CurrentCulture = cultura
+    End Sub
 
     ''' <summary>The company with a finished product, two raw materials and two warehouses, chosen.</summary>
     Private Sub Empresa(ByVal ParamArray mas() As String)
@@ -68,5 +80,36 @@ Public Class HostDocumentTests
         Assert.Equal("Movimiento guardado", aviso)
         Assert.Equal({"TAPA|PT|5|PT", "RESINA|MP|7|MP"}, Movimientos(60))
         Assert.Equal(1, CInt(Valor("SELECT edotrans FROM transacciodocto")))
+    End Sub
+
+    ' M34004 "Salidas a Maquilas": two shipment lines marked for outsourcing, added to the batch
+    ' with the exit concept chosen, are saved as one exit document of the host; each shipment line
+    ' keeps its movement and leaves the list of lines to send.
+    <Fact>
+    Public Sub SalidaAMaquilaGuardaElDocumentoYMarcaLasLineas()
+        Empresa("doc_embarque", "mov_embarque")
+        Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE) VALUES (61, '33', 'Salida a maquila', 33)")
+        Ejecuta("INSERT INTO doc_embarque (folio, elaboro) VALUES (1, 'ANA')")
+        Ejecuta("INSERT INTO mov_embarque (folio, cidprodu01, cnombrep01, lote, cantidad, cidalmacen, smaquila, movfinal) VALUES " &
+                "(1, 1, 'Tapa 38 mm', '12A01->P', 30, 2, 1, 0), (1, 2, 'Resina PP', '', 20, 1, 1, 0)")
+        Dim quedan As Integer = -1
+        Abre("M34004", Sub(f)
+                           Dim lista = Control(Of DataGridView)(f, "dgvDocumento")
+                           Espera(Function() lista.Rows.Count = 2)
+                           Dim columna = lista.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.Visible).Index
+                           For fila = 0 To 1
+                               lista.CurrentCell = lista.Item(columna, fila)
+                               Llama(f, "dgvDocumento_CellClick", lista, New DataGridViewCellEventArgs(columna, fila))
+                               Pulsa(f, "tstAgregar")
+                           Next
+                           ' the exit concept as the concept search (buscaTipo) leaves it
+                           Campo(f, "serie", "33")
+                           Pulsa(f, "tstGuardar")
+                           quedan = lista.Rows.Count
+                       End Sub, mensajes)
+        Assert.Equal("El documento con folio 1 se guardó correctamente", String.Join(" | ", mensajes))
+        Assert.Equal({"TAPA|PT|30|", "RESINA|MP|20|"}, Movimientos(61))
+        Assert.Equal("1|2", String.Join("|", Consulta("SELECT movfinal FROM mov_embarque ORDER BY idmov").Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0)))))
+        Assert.Equal(0, quedan)
     End Sub
 End Class
