@@ -356,7 +356,9 @@ Partial Public Class ClsFuncionesSDK
                         Else
                             costo = CDbl(iclsDevuelveDts.DevuelveValor("ccostocapturado", "admmovimientos", "where cidmovimiento=" & opcion, "S"))
                         End If
-                        iClsManttoTablas.operacion("INSERT INTO tblmovcostos(ordprod,costo,idprodu01,iddocto,cantidad,idmovim,fecha,concepto,tipo)values('" & DgvMovimiento.Item("plan1", i).Value & "'," & costo & ",0," & idDocumento & "," & unid & "," & opcion & ",'" & fecha & "','" & CodConcepto & "','DV')")
+                        If DgvMovimiento.Columns.Contains("plan1") Then
+                            iClsManttoTablas.operacion("INSERT INTO tblmovcostos(ordprod,costo,idprodu01,iddocto,cantidad,idmovim,fecha,concepto,tipo)values('" & DgvMovimiento.Item("plan1", i).Value & "'," & costo & ",0," & idDocumento & "," & unid & "," & opcion & ",'" & fecha & "','" & CodConcepto & "','DV')")
+                        End If
                     End If
                     idMovimientos(i) = opcion
                     If Resp <> 0 Then

@@ -30,7 +30,7 @@ Public Class HostDocumentTests
         Decimales(2)
         Ejecuta("INSERT INTO admUnidadesMedidaPeso (CIDUNIDAD, CABREVIATURA, CNOMBREUNIDAD) VALUES (1, 'KG', 'Kilogramo')")
         Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CIDUNIDADBASE, CTIPOPRODUCTO) VALUES (1, 'TAPA', 'Tapa 38 mm', 1, 1, 1), (2, 'RESINA', 'Resina PP', 1, 1, 1), (3, 'RESINA2', 'Resina PE', 1, 1, 1)")
-        Ejecuta("INSERT INTO admAlmacenes (CIDALMACEN, CCODIGOALMACEN, CNOMBREALMACEN) VALUES (1, 'MP', 'Materia prima'), (2, 'PT', 'Producto terminado')")
+        Ejecuta("INSERT INTO admAlmacenes (CIDALMACEN, CCODIGOALMACEN, CNOMBREALMACEN) VALUES (1, '1', 'Materia prima'), (2, '2', 'Producto terminado')")
     End Sub
 
     ''' <summary>Opens the menu item's form as DesdeMenu does and disposes it after (left to the finalizer its layout fails under Mono).</summary>
@@ -73,12 +73,12 @@ Public Class HostDocumentTests
         Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE) VALUES (60, '32', 'Entrada', 32)")
         Dim aviso As String = Nothing
         Abre("M34005", Sub(f)
-                           CapturaYGuarda(f, "32", {({"codigo", "TAPA"}), ({"cant", "5"}), ({"almacen", "PT"})}, {({"codigo", "RESINA"}), ({"cant", "7"}), ({"almacen", "MP"})})
+                           CapturaYGuarda(f, "32", {({"codigo", "TAPA"}), ({"cant", "5"}), ({"almacen", "2"})}, {({"codigo", "RESINA"}), ({"cant", "7"}), ({"almacen", "1"})})
                            aviso = Control(Of Label)(f, "lblInfo").Text
                        End Sub, mensajes)
         Assert.Equal("", String.Join(" | ", mensajes))
         Assert.Equal("Movimiento guardado", aviso)
-        Assert.Equal({"TAPA|PT|5|PT", "RESINA|MP|7|MP"}, Movimientos(60))
+        Assert.Equal({"TAPA|2|5|2", "RESINA|1|7|1"}, Movimientos(60))
         Assert.Equal(1, CInt(Valor("SELECT edotrans FROM transacciodocto")))
     End Sub
 
@@ -108,8 +108,37 @@ Public Class HostDocumentTests
                            quedan = lista.Rows.Count
                        End Sub, mensajes)
         Assert.Equal("El documento con folio 1 se guardó correctamente", String.Join(" | ", mensajes))
-        Assert.Equal({"TAPA|PT|30|", "RESINA|MP|20|"}, Movimientos(61))
+        Assert.Equal({"TAPA|2|30|", "RESINA|1|20|"}, Movimientos(61))
         Assert.Equal("1|2", String.Join("|", Consulta("SELECT movfinal FROM mov_embarque ORDER BY idmov").Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0)))))
         Assert.Equal(0, quedan)
     End Sub
+
+    ' M37001 "Entradas por devolución": 30 kg of resin given back, spread over orders 12 and 13 by
+    ' what each took, are saved as one entry document of the host, a return line for each order.
+    <Fact>
+    Public Sub EntradaPorDevolucionGuardaElDocumentoDeLasOrdenes()
+        Empresa()
+        Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE) VALUES (60, '32', 'Entrada', 32)")
+        Ejecuta("INSERT INTO planea_produccion (codigo, orden, folio, tipodoc, seriedoc, padre, idprodu01, proceso, seccion, subgrupo, grupo, CANTIDAD, TOTALPROD, RESERVADO, SALIDA_ACT, ent_prod, serie, unidad, estado, cancel_vir, bcierrecos, producir) VALUES " &
+                "('1', 12, 'A01', 'P', '', '0', 1, 'INY', 1, '1', 1, 100, 100, 0, 0, 50, 1, 1, 0, 0, 0, 100), ('2', 12, 'A01', 'P', '', '1', 2, 'INY', 3, '1', 1, 250, 250, 0, 0, 100, 1, 1, 0, 0, 0, 0), " &
+                "('1', 13, 'A01', 'P', '', '0', 1, 'INY', 1, '1', 1, 100, 100, 0, 0, 50, 1, 1, 0, 0, 0, 100), ('2', 13, 'A01', 'P', '', '1', 2, 'INY', 3, '1', 1, 250, 250, 0, 0, 200, 1, 1, 0, 0, 0, 0)")
+        Abre("M37001", Sub(f)
+                           Control(Of DateTimePicker)(f, "dtpFecha").Value = New Date(2026, 3, 5)
+                           Pulsa(f, "tsbBuscar")
+                           Pulsa(f, "tsbAnalizar")
+                           Dim mp = Control(Of DataGridView)(f, "dgvMateriaPrima")
+                           mp.Item("almacenMP", 0).Value = "1"
+                           mp.Item("cantidadMP", 0).Value = "30"
+                           Pulsa(f, "tsbAceptarMovEnl")
+                           Control(Of TextBox)(f, "txtCodConcep").Text = "32"
+                           Pulsa(f, "tsbGuardar")
+                       End Sub, mensajes)
+        ' the one message is actualizaPlaneacion's, which the form calls after the save: it reads
+        ' another layout of the lines (Codigo, Cantidad, Sumas, IDENTSALIDA ...) that no grid has
+        Assert.Single(mensajes)
+        Assert.Equal({"RESINA|1|10|1", "RESINA|1|20|1"}, Movimientos(60))
+        Assert.Equal("12A01->P|13A01->P", String.Join("|", Consulta("SELECT ordprod FROM transacciomovi ORDER BY consec").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0)).Trim)))
+        Assert.Equal(1, CInt(Valor("SELECT edotrans FROM transacciodocto")))
+    End Sub
 End Class
+
