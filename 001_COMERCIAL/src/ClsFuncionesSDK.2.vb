@@ -408,7 +408,7 @@ Partial Public Class ClsFuncionesSDK
                         Dim almMov As String
                         Dim alm1 As String
                         If MovAlmacen = 1 Then
-                            almMov = Trim(DgvMovimiento.Item("almacen", a).Value)
+                            almMov = Trim(DgvMovimiento.Item(If(bBanAuto = 0, "almacen", "AlmacenAuto"), a).Value)
                             If DgvMovimiento.Columns.Contains("Column4") Then alm1 = Trim(DgvMovimiento.Item("Column4", a).Value) Else alm1 = ""
                         Else
                             almMov = ""

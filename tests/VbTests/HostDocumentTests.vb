@@ -140,5 +140,32 @@ Public Class HostDocumentTests
         Assert.Equal("12A01->P|13A01->P", String.Join("|", Consulta("SELECT ordprod FROM transacciomovi ORDER BY consec").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0)).Trim)))
         Assert.Equal(1, CInt(Valor("SELECT edotrans FROM transacciodocto")))
     End Sub
+
+    ' M37002 "Consumos": 202 kg of resin spread over orders 12 and 13 by what their host documents
+    ' consumed are saved as one exit document of the host, a line for each order.
+    <Fact>
+    Public Sub ConsumoGuardaElDocumentoDeLasOrdenes()
+        Empresa()
+        Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE) VALUES (50, '35', 'Consumo de produccion', 33)")
+        Ejecuta("INSERT INTO tblconceptostk (clave, descrip, ident, ctipodoc) VALUES ('A', 'Folio', 3, 1000)")
+        Ejecuta("INSERT INTO planea_produccion (codigo, orden, folio, tipodoc, seriedoc, padre, idprodu01, proceso, seccion, CANTIDAD, ent_prod, bcierrecos) VALUES " &
+                "('1', 12, 'A01', 'P', '', '0', 1, 'INY', 1, 100, 100, 0), ('2', 12, 'A01', 'P', '', '1', 2, 'INY', 3, 250, 0, 0), " &
+                "('1', 13, 'A01', 'P', '', '0', 1, 'INY', 1, 100, 100, 0), ('2', 13, 'A01', 'P', '', '1', 2, 'INY', 3, 250, 0, 0)")
+        Ejecuta("INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTODE, CIDPRODUCTO, CTEXTOEXTRA1, CUNIDADES) VALUES (1, 33, 2, '12A01->P', 40), (2, 33, 2, '13A01->P', 60)")
+        Abre("M37002", Sub(f)
+                           Control(Of DateTimePicker)(f, "dtpFecha").Value = New Date(2026, 3, 5)
+                           Pulsa(f, "ToolStripButton1")
+                           Control(Of ComboBox)(f, "cmbFolioFin").SelectedIndex = 1
+                           Control(Of RadioButton)(f, "rdbFolio").Checked = True
+                           Pulsa(f, "ToolStripButton2")
+                           Control(Of DataGridView)(f, "dgvMateriaPrima").Item("DataGridViewTextBoxColumn3", 0).Value = "202"
+                           Pulsa(f, "tsbAceptarMovEnl")
+                           Control(Of TextBox)(f, "txtCodConcep").Text = "35"
+                           Pulsa(f, "tsbGuardar")
+                       End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Assert.Equal({"RESINA|1|80|", "RESINA|1|120|"}, Movimientos(50))
+        Assert.Equal(1, CInt(Valor("SELECT edotrans FROM transacciodocto")))
+    End Sub
 End Class
 
