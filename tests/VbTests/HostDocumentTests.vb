@@ -167,5 +167,28 @@ Public Class HostDocumentTests
         Assert.Equal({"RESINA|1|80|", "RESINA|1|120|"}, Movimientos(50))
         Assert.Equal(1, CInt(Valor("SELECT edotrans FROM transacciodocto")))
     End Sub
+
+    ' M33001 "Insumos > Devoluciones": the materials given back by order 12, two lines as Agregar
+    ' leaves them, are saved as one entry document of the host, each a return line into its warehouse.
+    <Fact>
+    Public Sub DevolucionDeMateriaPrimaGuardaElDocumentoDeLaOrden()
+        Empresa()
+        Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE, CIDALMASUM) VALUES (61, '34', 'Devolucion de produccion', 32, 1)")
+        Dim aviso As String = Nothing
+        Abre("M33001", Sub(f)
+                           Campo(f, "serie", "34")
+                           Control(Of DateTimePicker)(f, "dtpfechaMov").Value = New Date(2026, 3, 5)
+                           Dim lineas = Control(Of DataGridView)(f, "DgvEntradas")
+                           lineas.Rows.Add("RESINA", "Resina PP", "15.00", "", "12A01->P", "TAPA", "KG", "1", "*", "N/A", "", "", "")
+                           lineas.Rows.Add("RESINA2", "Resina PE", "4.00", "", "12A01->P", "TAPA", "KG", "1", "*", "N/A", "", "", "")
+                           Pulsa(f, "tsbGuardar")
+                           aviso = Control(Of Label)(f, "lblInfo").Text
+                       End Sub, mensajes)
+        ' the one message is actualizaPlaneacion's (another layout of the lines, as in M37001)
+        Assert.Single(mensajes)
+        Assert.Equal("Movimiento guardado", aviso)
+        Assert.Equal({"RESINA|1|15|1", "RESINA2|1|4|1"}, Movimientos(61))
+        Assert.Equal(1, CInt(Valor("SELECT edotrans FROM transacciodocto")))
+    End Sub
 End Class
 
