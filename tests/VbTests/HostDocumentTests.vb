@@ -11,12 +11,17 @@ Public Class HostDocumentTests
     ' The dates are written as the program's users write them (day first): documentoAltonivel reads its date back so.
     Private ReadOnly cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
 
+    ' The user signed in (FrmGen06), whose name the host's movements keep; the one before is given back after.
+    Private ReadOnly usuario As String = Principal().SNomusuario
+
     Public Sub New()
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-MX")
+        Principal().SNomusuario = "ANA"
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Threading.Thread.CurrentThread.CurrentCulture = cultura
+        Principal().SNomusuario = usuario
     End Sub
 
     ''' <summary>The company with a finished product, two raw materials and two warehouses, chosen.</summary>
@@ -25,8 +30,6 @@ Public Class HostDocumentTests
                         "procesos", "unidad_conversion", "planea_produccion", "tblReservado", "subproducto",
                         "sustitucionmulti", "acumuladolotestk", "tblplaneamov", "tblmovcostos"}.Concat(mas).ToArray)
         Odb.GetField("StrRutaDatos2").SetValue(Nothing, Base)
-        ' the user signed in (FrmGen06), whose name the host's movements keep
-        Principal().SNomusuario = "ANA"
         Decimales(2)
         Ejecuta("INSERT INTO admUnidadesMedidaPeso (CIDUNIDAD, CABREVIATURA, CNOMBREUNIDAD) VALUES (1, 'KG', 'Kilogramo')")
         Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CIDUNIDADBASE, CTIPOPRODUCTO) VALUES (1, 'TAPA', 'Tapa 38 mm', 1, 1, 1), (2, 'RESINA', 'Resina PP', 1, 1, 1), (3, 'RESINA2', 'Resina PE', 1, 1, 1)")

@@ -62,9 +62,9 @@ Public Class WarehouseMovementsTests
     End Sub
 
     ' M34005 "Entradas Administrativas": the line typed is kept as a pending finished-goods entry
-    ' of the concept. The host document after it is held: ClsFuncionesSDK.documentoAltonivel reads
-    ' grid columns (idPadre, CostoMP, plan, CostoIndireto, Column7) that no form's grid has, and
-    ' its one message says so; these saves check the pending transaction and that one message.
+    ' of the concept. Run without the users' culture (dates day first) and a signed-in user, the
+    ' host document after it stops with one message (HostDocumentTests saves it whole with them);
+    ' these saves check the pending transaction and that one message.
     <Fact>
     Public Sub EntradaAdministrativaGuardaLaTransaccionDeEntrada()
         Empresa()

@@ -134,8 +134,8 @@ Public Class WarehouseSubstitutionTests
 
     ' M37002 Guardar: each order's share is kept as a pending issue of the concept, with the
     ' order, the product and unit of the distribution line, its warehouse and its planning line
-    ' (with the company chosen and the concept in the host, the host document after it is held
-    ' with one message, see WarehouseMovementsTests).
+    ' (without the users' culture and a signed-in user the host document after it stops with one
+    ' message, see WarehouseMovementsTests; HostDocumentTests saves it whole).
     <Fact>
     Public Sub ConsumosGuardaLaSalidaDeCadaOrden()
         Consumos()
