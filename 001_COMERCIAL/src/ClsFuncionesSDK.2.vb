@@ -390,7 +390,7 @@ Partial Public Class ClsFuncionesSDK
                 Dim user As String
                 user = FrmPrincipal.SNomusuario
                 For a = 0 To idMovimientos.Length - 1
-                    If traspaso = 1 Then
+                    If traspaso = 1 AndAlso DgvMovimiento.Columns.Contains("idalmacen") AndAlso DgvMovimiento.Columns.Contains("idalmacenD") Then
                         Dim tcodalm As String = DgvMovimiento.Item("idalmacen", a).Value
                         Dim tcodalm1 As String = Trim(DgvMovimiento.Item("idalmacenD", a).Value)
                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
@@ -452,7 +452,7 @@ Partial Public Class ClsFuncionesSDK
                         End If
                     End If
                     '**************************** DEVOLUCIONES ***************************************
-                    If transDocto = 1 Then
+                    If transDocto = 1 AndAlso DgvMovimiento.Columns.Contains("DocExt") Then
                         Dim impuesto1 As Double = 0
                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
                             impuesto1 = iclsDevuelveDts.DevuelveValor("Cimpuesto1", "mgw10000", "", "S").Trim()
