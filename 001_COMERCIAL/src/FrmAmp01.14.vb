@@ -433,7 +433,8 @@ Partial Public Class FrmAmp01
 
     ''' <summary>
     ''' Saves the captured rows as one movement document of the chosen concept, as FrmAlm05.Salidas
-    ''' does: the pending transaction, then the host document, then the planning totals.
+    ''' does: the pending transaction here, then the host document in bkwMovAlmacen, then the
+    ''' planning totals when it ends. The toolbar stays locked while the worker runs.
     ''' </summary>
     Private Sub tsbGuardar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbGuardar.Click
         Try
@@ -445,18 +446,38 @@ Partial Public Class FrmAmp01
             OdbConnection.tipoMovimiento = sMovimiento
             iclsFuncionesSDK.guardarTransaccion(dtFecha.ToString("dd/MM/yyyy"), serie, DgvEntradas, "PRODUCCION", 0, "(Ninguno)", "", 1, 0, 8, "", 0, 1, sMovimiento, "MP", 1, "")
             Dim iCodDoct As Integer = CInt(iclsDevuelveDts.DevuelveValor("TOP 1 iddocto", "transacciodocto", "ORDER BY iddocto desc", "S").Trim)
-            iclsFuncionesSDK.iniciaSDK()
-            Dim iResult As Long = CLng(iclsFuncionesSDK.documentoAltonivel(dtFecha.ToString("MM/dd/yyyy"), serie, DgvEntradas, "PRODUCCION", 0, "(Ninguno)", "", 1, 1, 0, "", 0, 0, iCodDoct, 0, "", 1))
-            iclsFuncionesSDK.terminaSDK()
-            If iResult = 0 Then
-                iclsFuncionesSDK.actualizaPlaneacion(DgvEntradas, iDecimal)
-                ICLSLlenacontrol.Mensaje(lblInfo, picMsg, "Movimiento guardado", 0)
-                DgvEntradas.Rows.Clear()
-                DgvComponente.Rows.Clear()
-            End If
+            tstMenu.Enabled = False
+            bkwMovAlmacen.RunWorkerAsync(New Object() {dtFecha, iCodDoct})
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' The host document of the pending transaction that Guardar wrote (its date and iddocto come
+    ''' in the argument); its result goes to RunWorkerCompleted.
+    ''' </summary>
+    Private Sub bkwMovAlmacen_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bkwMovAlmacen.DoWork
+        Dim datos() As Object = CType(e.Argument, Object())
+        iclsFuncionesSDK.iniciaSDK()
+        e.Result = CLng(iclsFuncionesSDK.documentoAltonivel(CDate(datos(0)).ToString("MM/dd/yyyy"), serie, DgvEntradas, "PRODUCCION", 0, "(Ninguno)", "", 1, 1, 0, "", 0, 0, CInt(datos(1)), 0, "", 1))
+        iclsFuncionesSDK.terminaSDK()
+    End Sub
+
+    ''' <summary>
+    ''' Back on the form: once the host document is made (result 0) the order's planning takes the
+    ''' movement and the capture is cleared; the toolbar is given back in any case.
+    ''' </summary>
+    Private Sub bkwMovAlmacen_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bkwMovAlmacen.RunWorkerCompleted
+        tstMenu.Enabled = True
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message)
+        ElseIf CLng(e.Result) = 0 Then
+            iclsFuncionesSDK.actualizaPlaneacion(DgvEntradas, iDecimal)
+            ICLSLlenacontrol.Mensaje(lblInfo, picMsg, "Movimiento guardado", 0)
+            DgvEntradas.Rows.Clear()
+            DgvComponente.Rows.Clear()
+        End If
     End Sub
 
     ''' <summary>

@@ -39,6 +39,7 @@ Public Class MaterialMovementsTests
                 ' the line as Agregar leaves it: 40 kg of resin from warehouse 1 for order 12A01->P
                 Busca(Of DataGridView)(forma, "DgvEntradas").Rows.Add("RESINA", "Resina PP", "40.00", "", "12A01->P", "TAPA", "KG", "1", "*", "N/A", "", "", "")
                 Clic(forma, "tsbGuardar")
+                Espera(Function() Not Cargando(forma))
             End Sub, mensajes)
         Dim docto = Consulta("SELECT concepto, tipomov, referencia FROM transacciodocto")
         Assert.Equal(1, docto.Rows.Count)

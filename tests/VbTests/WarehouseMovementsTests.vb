@@ -119,6 +119,7 @@ Public Class WarehouseMovementsTests
                                 ' the line as Agregar leaves it: 15 kg of resin back from order 12A01->P into warehouse 1
                                 Control(Of DataGridView)(f, "DgvEntradas").Rows.Add("RESINA", "Resina PP", "15.00", "", "12A01->P", "TAPA", "KG", "1", "*", "N/A", "", "", "")
                                 Pulsa(f, "tsbGuardar")
+                                Espera(Function() Not Cargando(f))
                             End Sub, mensajes)
         Assert.Single(mensajes)
         Assert.EndsWith("Insumos ->> Devoluciones", titulo)
