@@ -177,7 +177,9 @@ Partial Public Class FrmPrincipal
     ''' </summary>
     Public PIdEmpresa As String
     Public Susuario As String
-    Public SNomusuario As String
+    ' The signed-in user's name is one for the program: ClsFuncionesSDK.documentoAltonivel also reads it
+    ' from a form's worker thread (FrmAmp01's bkwMovAlmacen), where My.Forms gives another main window.
+    Public Shared SNomusuario As String
     ''''''''''''''''''''''''''' CLASES '''''''''''''''''''''''''''''
 
 #Region "DECLARACIONES VARAIBLES"

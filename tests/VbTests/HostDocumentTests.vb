@@ -185,6 +185,8 @@ Public Class HostDocumentTests
                            lineas.Rows.Add("RESINA", "Resina PP", "15.00", "", "12A01->P", "TAPA", "KG", "1", "*", "N/A", "", "", "")
                            lineas.Rows.Add("RESINA2", "Resina PE", "4.00", "", "12A01->P", "TAPA", "KG", "1", "*", "N/A", "", "", "")
                            Pulsa(f, "tsbGuardar")
+                           ' the host document is made by the form's worker (bkwMovAlmacen)
+                           Espera(Function() Not Cargando(f))
                            aviso = Control(Of Label)(f, "lblInfo").Text
                        End Sub, mensajes)
         ' the one message is actualizaPlaneacion's (another layout of the lines, as in M37001)
