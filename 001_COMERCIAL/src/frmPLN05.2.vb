@@ -412,31 +412,66 @@ Partial Public Class FRMPLN05
         isNewPedido = True
         ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Espere un momento... Cargando Información")
         ICLSLlenaControl.BloqueaControl(Me, True)
+        Operacion = Constantes.Llena_Detalles
         BW.RunWorkerAsync()
     End Sub
 
     ''' <summary>
-    ''' The order lines with planning rows of no grouping (movdestino 0), one row a line; Agregar
-    ''' marks the lines the user takes into the grouping.
+    ''' Saves or deletes the grouping that Operacion names (as FRMPLN04's worker does), then loads
+    ''' the order lines with planning rows of no grouping (movdestino 0), one row a line, into
+    ''' dttDatos; Agregar marks the lines the user takes into the grouping.
     ''' </summary>
     Private Sub BW_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BW.DoWork
-        dttTodosPedidos = ICLSdevuelveDTS.DevuelveDTS("M8.cfolio folio, M8.cfecha fecha, M8.crazonso01 cliente, M10.cidmovim01 MOVIMIENTO, M5.ccodigop01 codigo, M5.cnombrep01 nombre, M10.cunidades unidades, M10.cfechaex01 entrega",
+        Select Case Operacion
+            Case Constantes.Agrupa_Pedidos, Constantes.Modifica_Agrupamiento
+                GuardaAgrupacion()
+            Case Constantes.Elimina_Pedido
+                ConsultaParametros.Ejecuta("UPDATE planea_produccion SET movdestino=0 WHERE movdestino=?", CDec(folioPedido))
+        End Select
+        dttDatos = ICLSdevuelveDTS.DevuelveDTS("M8.cfolio folio, M8.cfecha fecha, M8.crazonso01 cliente, M10.cidmovim01 MOVIMIENTO, M5.ccodigop01 codigo, M5.cnombrep01 nombre, M10.cunidades unidades, M10.cfechaex01 entrega",
                                                       "MGW10010 M10 INNER JOIN MGW10008 M8 ON M10.ciddocum01=M8.ciddocum01 INNER JOIN MGW10005 M5 ON M10.cidprodu01=M5.cidprodu01",
                                                       "WHERE M10.cidmovim01 IN (SELECT cidmovim01 FROM planea_produccion WHERE movdestino=0) ORDER BY M8.cfolio, M10.cidmovim01", 0).Tables(0)
-        dttTodosPedidos.Columns.Add("Agregar", GetType(Boolean)).DefaultValue = False
-        For Each fila As DataRow In dttTodosPedidos.Rows
+        dttDatos.Columns.Add("Agregar", GetType(Boolean)).DefaultValue = False
+        For Each fila As DataRow In dttDatos.Rows
             fila("Agregar") = False
         Next
+        dttTodosPedidos = dttDatos.Copy()
     End Sub
 
     Private Sub BW_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BW.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, e.Error.Message, 2)
+        Else
+            LlenaPedidos()
+            Select Case Operacion
+                Case Constantes.Agrupa_Pedidos, Constantes.Modifica_Agrupamiento
+                    ' The saved grouping is shown as opened.
+                    Dim folio As String = folioPedido
+                    folioPedido = ""
+                    txtFolio.Text = folio
+                    CargaAgrupacion()
+                    ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "La agrupación " & folio & " se guardó correctamente")
+                Case Constantes.Elimina_Pedido
+                    Dim folio As String = folioPedido
+                    txtFolio.Text = ""
+                    tsbNuevo_Click(tsbNuevo, EventArgs.Empty)
+                    ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "La agrupación " & folio & " se eliminó correctamente")
+                Case Else
+                    ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "")
+            End Select
+        End If
+        ICLSLlenaControl.BloqueaControl(Me, False)
+    End Sub
+
+    ''' <summary>
+    ''' The orders of dttTodosPedidos, one row a folio.
+    ''' </summary>
+    Private Sub LlenaPedidos()
         dgvPedidos.Rows.Clear()
         For Each fila As DataRow In dttTodosPedidos.DefaultView.ToTable(True, "folio", "fecha", "cliente").Rows
             dgvPedidos.Rows.Add(fila("folio"), fila("fecha"), fila("cliente").ToString.Trim)
         Next
         ICLSLlenaControl.TrimDataGridView(dgvPedidos)
-        ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "")
-        ICLSLlenaControl.BloqueaControl(Me, False)
     End Sub
 
     ''' <summary>
@@ -469,15 +504,17 @@ Partial Public Class FRMPLN05
     End Sub
 
     ''' <summary>
-    ''' Starts a new grouping: no line is taken.
+    ''' Starts a new grouping: no line is taken, and the lines of an opened grouping leave the list.
     ''' </summary>
     Private Sub tsbNuevo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbNuevo.Click
         isNewPedido = True
         isEdited = False
         folioPedido = ""
+        dttTodosPedidos = dttDatos.Copy()
         For Each fila As DataRow In dttTodosPedidos.Rows
             fila("Agregar") = False
         Next
+        LlenaPedidos()
         dgvDetalles.Rows.Clear()
         dgvAgrupado.Rows.Clear()
         dgvComponentes.Rows.Clear()
@@ -486,6 +523,153 @@ Partial Public Class FRMPLN05
 
     Private Sub tstSalir1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tstSalir1.Click
         Close()
+    End Sub
+
+    ''' <summary>
+    ''' Guardar: a new grouping takes the folio written in Orden; an opened one is saved after
+    ''' Editar. The worker writes it (GuardaAgrupacion) and shows it again.
+    ''' </summary>
+    Private Sub tsbAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbAceptar.Click
+        dgvDetalles.EndEdit()
+        If dttTodosPedidos.Columns.Contains("Agregar") = False OrElse dttTodosPedidos.Select("Agregar=true").Length = 0 Then
+            ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Debe de definir una agrupación.", 2)
+            Exit Sub
+        End If
+        If isNewPedido Then
+            If Fix(Val(txtFolio.Text)) <= 0 Then
+                ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Escriba el folio de la orden de la agrupación.", 2)
+                Exit Sub
+            End If
+            folioPedido = CStr(Fix(Val(txtFolio.Text)))
+            Operacion = Constantes.Agrupa_Pedidos
+        ElseIf isEdited Then
+            Operacion = Constantes.Modifica_Agrupamiento
+        Else
+            ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Presione Editar para modificar la agrupación " & folioPedido, 2)
+            Exit Sub
+        End If
+        ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Espere un momento... Proceso activo")
+        ICLSLlenaControl.BloqueaControl(Me, True)
+        BW.RunWorkerAsync()
+    End Sub
+
+    ''' <summary>
+    ''' The planning rows of the checked lines take the grouping's folio as movdestino; an edited
+    ''' grouping first gives back all of its rows. Runs on the worker.
+    ''' </summary>
+    Private Sub GuardaAgrupacion()
+        Dim folio As Decimal = CDec(folioPedido)
+        If Operacion = Constantes.Modifica_Agrupamiento Then
+            ConsultaParametros.Ejecuta("UPDATE planea_produccion SET movdestino=0 WHERE movdestino=?", folio)
+        End If
+        For Each fila As DataRow In dttTodosPedidos.Select("Agregar=true")
+            ConsultaParametros.Ejecuta("UPDATE planea_produccion SET movdestino=? WHERE cidmovim01=? AND movdestino=0", folio, fila("MOVIMIENTO"))
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Editar: the opened grouping can take or give back lines until Guardar.
+    ''' </summary>
+    Private Sub tsbEditar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbEditar.Click
+        If isNewPedido OrElse folioPedido = "" Then
+            ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Debe de abrir una agrupación", 2)
+            Exit Sub
+        End If
+        isEdited = True
+        getPedidosAgrupados()
+        ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Seleccione las partidas a agregar o quitar de la agrupación " & folioPedido & ".")
+    End Sub
+
+    ''' <summary>
+    ''' Eliminar: the opened grouping (after a confirmation) gives back its planning rows.
+    ''' </summary>
+    Private Sub tsbCancelar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbCancelar.Click
+        If isNewPedido OrElse folioPedido = "" Then
+            ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Debe de abrir una agrupación", 2)
+            Exit Sub
+        End If
+        If MsgBox("¿Borrar la agrupación " & folioPedido & "?", Constantes.SinRetornoDeCarro) = Constantes.SiBoton Then
+            ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Espere un momento... Proceso activo")
+            ICLSLlenaControl.BloqueaControl(Me, True)
+            Operacion = Constantes.Elimina_Pedido
+            BW.RunWorkerAsync()
+        End If
+    End Sub
+
+    Private Sub cmdF3Produccion_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdF3Produccion.Click
+        ConsultaAgrupaciones()
+    End Sub
+
+    Private Sub txtFolio_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtFolio.KeyDown
+        If e.KeyCode = Keys.F3 Then
+            BbanderaF3 = 10
+            ConsultaAgrupaciones()
+        Else
+            BbanderaF3 = 0
+        End If
+    End Sub
+
+    Private Sub txtFolio_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtFolio.KeyPress
+        ICLSLlenaControl.numeros(e, txtFolio)
+    End Sub
+
+    ''' <summary>
+    ''' A folio written by hand (not picked with F3) opens its grouping.
+    ''' </summary>
+    Private Sub txtFolio_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFolio.LostFocus
+        If BbanderaF3 = 0 AndAlso txtFolio.Text.Trim <> "" AndAlso txtFolio.Text.Trim <> folioPedido Then
+            CargaAgrupacion()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The F3 search of the saved groupings: each folio (movdestino) with its orders.
+    ''' </summary>
+    Private Sub ConsultaAgrupaciones()
+        Try
+            Dim filas As DataTable = ConsultaParametros.Consulta("SELECT DISTINCT movdestino, orden FROM planea_produccion WHERE movdestino<>0 ORDER BY movdestino, orden")
+            dttBusqueda = New DataTable
+            dttBusqueda.Columns.Add("Codigo")
+            dttBusqueda.Columns.Add("Descripcion")
+            dttBusqueda.Columns.Add("Identificador")
+            For Each grupo In filas.Rows.Cast(Of DataRow).GroupBy(Function(f) CDec(f("movdestino")))
+                dttBusqueda.Rows.Add(grupo.Key.ToString("0"), String.Join(", ", grupo.Select(Function(f) f("orden").ToString.Trim).ToArray), grupo.Key.ToString("0"))
+            Next
+            ICLSConfiguraControl.BuscaF3(txtFolio, 2, 1, dttBusqueda)
+            If Trim(FrmGen002_Busquedas.GCodigo) <> "" Then
+                txtFolio.Text = Trim(FrmGen002_Busquedas.GCodigo)
+                CargaAgrupacion()
+            End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Opens the grouping of txtFolio: its lines, checked, beside the ones of no grouping, and its
+    ''' grouped products. A folio of no grouping leaves a new grouping as it is (an opened one is
+    ''' closed as Nuevo does).
+    ''' </summary>
+    Private Sub CargaAgrupacion()
+        Dim folio As Decimal = Fix(Val(txtFolio.Text))
+        Dim partidas As DataTable = ConsultaParametros.Consulta("SELECT M8.cfolio folio, M8.cfecha fecha, M8.crazonso01 cliente, M10.cidmovim01 MOVIMIENTO, M5.ccodigop01 codigo, M5.cnombrep01 nombre, M10.cunidades unidades, M10.cfechaex01 entrega " _
+                                                               & "FROM MGW10010 M10 INNER JOIN MGW10008 M8 ON M10.ciddocum01=M8.ciddocum01 INNER JOIN MGW10005 M5 ON M10.cidprodu01=M5.cidprodu01 " _
+                                                               & "WHERE M10.cidmovim01 IN (SELECT cidmovim01 FROM planea_produccion WHERE movdestino=?) ORDER BY M8.cfolio, M10.cidmovim01", folio)
+        If partidas.Rows.Count = 0 Then
+            If Not isNewPedido Then tsbNuevo_Click(tsbNuevo, EventArgs.Empty)
+            Exit Sub
+        End If
+        dttTodosPedidos = dttDatos.Copy()
+        For Each fila As DataRow In partidas.Rows
+            dttTodosPedidos.ImportRow(fila)
+            dttTodosPedidos.Rows(dttTodosPedidos.Rows.Count - 1)("Agregar") = True
+        Next
+        folioPedido = folio.ToString("0")
+        isNewPedido = False
+        isEdited = False
+        LlenaPedidos()
+        getPedidosAgrupados()
+        ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Se cargó la agrupación con el folio: " & folioPedido)
     End Sub
 
 End Class
