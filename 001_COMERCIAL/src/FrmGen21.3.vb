@@ -279,7 +279,7 @@ Partial Public Class FrmGen21
         tsbExport.Enabled = 0
 
         dgvAsignacion.Rows.Add()
-        dgvAsignacion(0, dgvAsignacion.Rows.Count - 1).Value = dgvAsignacion.Rows.Count
+        dgvAsignacion(2, dgvAsignacion.Rows.Count - 1).Value = dgvAsignacion.Rows.Count
 
         grbBotones.Enabled = 0
     End Sub

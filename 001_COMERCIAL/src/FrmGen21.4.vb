@@ -250,6 +250,50 @@ Partial Public Class FrmGen21
         excel.ExportarGridAExcel(dgvAsignacion, "ACTIVIDADES ASIGNADAS", txtCodProd.Text.Trim & " " & txtNomProd.Text.Trim, txtCodOpe.Text.Trim & " " & txtNomOpe.Text.Trim, "")
     End Sub
 
+    ''' <summary>
+    ''' Imports the activities of a workbook that Exportar wrote (its rows from 20: code in column 2,
+    ''' sequence in column 4) into the grid as new assignments of the product and mould on screen,
+    ''' with their catalogue cost, as FrmGen20 imports its catalogue; Guardar saves them. A code
+    ''' missing from the catalogue, or a code or sequence already listed, is left out.
+    ''' </summary>
+    Private Sub tsbImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbImport.Click
+        Try
+            Dim OpenFileDialog As New System.Windows.Forms.OpenFileDialog()
+            With OpenFileDialog
+                .Filter = "Excel Files |*.xlsx"
+                .Title = "Open File"
+                .ShowDialog()
+            End With
+            If OpenFileDialog.FileName.ToString = "" Then Exit Sub
+
+            iCLSLlenaControl.Mensaje(LblInfo, PicMsg, "Obteniendo datos", CLSLlenaControl.Information)
+            Dim app As New Microsoft.Office.Interop.Excel.Application()
+            Dim book As Microsoft.Office.Interop.Excel.Workbook = app.Workbooks.Open(OpenFileDialog.FileName.ToString)
+            Dim hoja As Microsoft.Office.Interop.Excel.Worksheet = book.Worksheets(1)
+            Dim filas As Integer = 20
+            Dim agregadas As Integer = 0
+            While Trim(Convert.ToString(hoja.Cells(filas, 2).Value)) <> ""
+                Dim sCodigo As String = Trim(Convert.ToString(hoja.Cells(filas, 2).Value))
+                Dim sSecuencia As String = Trim(Convert.ToString(hoja.Cells(filas, 4).Value))
+                Dim actividad As DataTable = Consulta("SELECT codactiv,nomactiv,idactivid,MINACTIV,COSTACTIV,nombre FROM tblactividades ACT inner join procesos PRO on ACT.IDPROCE=PRO.id_pross WHERE codactiv=?", sCodigo)
+                ' The entry row's suggested sequence (no code) does not count as listed.
+                Dim repetida As Boolean = dgvAsignacion.Rows.Cast(Of DataGridViewRow).Any(Function(r) Trim(Convert.ToString(r.Cells(0).Value)) <> "" AndAlso Trim(Convert.ToString(r.Cells(2).Value)) = sSecuencia)
+                If actividad.Rows.Count > 0 AndAlso buscaCodigo(sCodigo) = 0 AndAlso Not repetida Then
+                    With actividad.Rows(0)
+                        dgvAsignacion.Rows.Add(Trim(.Item(0)), Trim(.Item(1)), sSecuencia, FormatNumber(.Item(4), 2, TriState.False, TriState.False, TriState.False), idOperacion, .Item(2), "0", idProduc, .Item(3), .Item(4), .Item(5))
+                    End With
+                    agregadas += 1
+                End If
+                filas += 1
+            End While
+            app.Quit()
+            iCLSLlenaControl.Mensaje(LblInfo, PicMsg, "Actividades importadas: " & agregadas, CLSLlenaControl.Information)
+            PicMsg.Focus()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+    End Sub
+
     Private Sub FrmGen21_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
         If Disposing Then Return
 

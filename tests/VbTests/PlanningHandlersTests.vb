@@ -1,7 +1,7 @@
 ''' <summary>
-''' The planning and engineering jobs opened by the handlers of issue 24: the groupings of
-''' production-order lines (FRMPLN05, M80011) saved, opened with F3, edited and deleted, each
-''' form opened from the main window's menu on a fresh company database of the SQL Server stand-in.
+''' The planning and general jobs opened by the handlers of issue 24: the groupings of
+''' production-order lines (FRMPLN05, M80011) saved, opened with F3, edited and deleted, and the
+''' import of assigned activities (FrmGen21, M21011), each form opened from the main window's menu on a fresh company database of the SQL Server stand-in.
 ''' FRMPLN05 reads the order tables of the older host edition (MGW10008, MGW10010, MGW10005), which
 ''' the tests make in the company database. Runs under Xvfb.
 ''' </summary>
@@ -113,5 +113,64 @@ Public Class PlanningHandlersTests
         Assert.All(mensajes, Sub(m) Assert.StartsWith("Incorrect syntax near '/'", m))
         Assert.Equal("Presione Editar para modificar la agrupación 500", aviso)
         Assert.Equal({"11>500", "21>0"}, Agrupaciones())
+    End Sub
+
+    ' ---------------------------------------------------------------- M21011 FrmGen21
+
+    ' Opens the search with the button and picks the code.
+    Private Shared Sub Elige(ByVal f As Form, ByVal boton As String, ByVal codigo As String)
+        Using EligeEnBusqueda(codigo)
+            Control(Of Button)(f, boton).PerformClick()
+        End Using
+    End Sub
+
+    ' Answers the file dialog the form opens with the file, as the user picks it and presses Open.
+    Private Shared Function EligeArchivo(ByVal archivo As String) As Timer
+        Dim reloj As New Timer With {.Interval = 100}
+        AddHandler reloj.Tick,
+            Sub()
+                Dim dialogo As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso f.Text = "Open File")
+                If dialogo Is Nothing Then Return
+                reloj.Stop()
+                Todos(Of ComboBox)(dialogo).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = archivo
+                Todos(Of Button)(dialogo).First(Function(b) b.Text.Replace("&", "") = "Open").PerformClick()
+            End Sub
+        reloj.Start()
+        Return reloj
+    End Function
+
+    ' Products P10 and P20 whose preferred mould is M5: P10 with A1 (Lijar, sequence 1) and A3
+    ' (Pulir, sequence 2) assigned, P20 with A3 only; both activities of process Acabado.
+    Private Shared Sub DosProductosConMolde()
+        Empresa("Gen21", "estruc_producto", "moldes", "procesos", "tblActividades", "tblasignacion")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO) VALUES (10, 'P10', 'Producto 10'), (20, 'P20', 'Producto 20')",
+                "INSERT INTO moldes (cve_molde, nombre, estado) VALUES ('M5', 'Molde 5', 1)",
+                "INSERT INTO estruc_producto (padre, idprodu01, Id_Molde, n_optimo) VALUES ('0', 10, 1, 1), ('0', 20, 1, 1)",
+                "INSERT INTO procesos (nombre, clave) VALUES ('Acabado', 'AC')",
+                "INSERT INTO tblActividades (codactiv, nomactiv, COSTACTIV, IDPROCE, minactiv) VALUES ('A1', 'Lijar', 3, '1', 1), ('A3', 'Pulir', 4, '1', 2)",
+                "INSERT INTO tblasignacion (idmolde, idactivida, secuencia, costo, IDPRODU01) VALUES (1, 1, 1, 3, 10), (1, 2, 2, 4, 10), (1, 2, 2, 4, 20)")
+    End Sub
+
+    ' M21011 "Asignación de actividades", Importar: the activities of P10 exported to a workbook
+    ' are imported into P20 (A3, already listed, is left out) and saved with their catalogue cost.
+    <Fact>
+    Public Sub AsignacionDeActividades_ImportaLoExportado()
+        DosProductosConMolde()
+        Dim desde As DateTime = DateTime.Now.AddSeconds(-1)
+        Dim mensajes As New List(Of String)
+        DesdeMenu("M21011", Sub(f)
+                                Elige(f, "btnProducto", "P10")
+                                Pulsa(f, "tsbExport")
+                                Dim libro As String = IO.Directory.GetFiles(IO.Path.GetTempPath(), "Libro*.xlsx").Where(Function(a) IO.File.GetLastWriteTime(a) >= desde).OrderByDescending(Function(a) IO.File.GetLastWriteTime(a)).First()
+                                Elige(f, "btnProducto", "P20")
+                                Using EligeArchivo(libro)
+                                    Pulsa(f, "tsbImport")
+                                End Using
+                                Assert.Equal("Actividades importadas: 1", Control(Of Label)(f, "LblInfo").Text)
+                                Pulsa(f, "tsbGuardar")
+                            End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Dim guardadas As DataTable = Consulta("SELECT idmolde, idactivida, secuencia, costo FROM tblasignacion WHERE IDPRODU01=20 ORDER BY secuencia")
+        Assert.Equal({"1|1|1|3", "1|2|2|4"}, guardadas.Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray.Select(Function(v) CDbl(v).ToString()))).ToArray())
     End Sub
 End Class
