@@ -44,7 +44,7 @@ Partial Public Class FrmPln01
 
             ' Controls are locked before the background load begins, so the user cannot act on a
             ' half-loaded form.
-            ICLSLlenaControl.BloqueaControl(Me, 0)
+            ICLSLlenaControl.BloqueaControl(Me, True)
             ' Runs only after every earlier step succeeds. RunWorkerAsync throws if the worker is
             ' still busy, and the Catch below then just shows the message.
             BackgroundWorker1.RunWorkerAsync()

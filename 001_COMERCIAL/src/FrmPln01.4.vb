@@ -156,8 +156,8 @@ Partial Public Class FrmPln01
             grdFolios.DataSource = dttPed
 
             ICLSLlenaControl.Mensaje(Mensajes, Mensaje, "", Threading.EnumMensaje.ListoParaCargar)
-            ' IsBusy is already false when RunWorkerCompleted runs, so this passes True.
-            ICLSLlenaControl.BloqueaControl(Me, Not (BackgroundWorker1.IsBusy()))
+            ' The form, locked while the folios load, is given back once they are shown.
+            ICLSLlenaControl.BloqueaControl(Me, BackgroundWorker1.IsBusy())
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)

@@ -1,6 +1,7 @@
 ''' <summary>
 ''' The planning and general jobs opened by the handlers of issue 24: the groupings of
-''' production-order lines (FRMPLN05, M80011) saved, opened with F3, edited and deleted, and the
+''' production-order lines (FRMPLN05, M80011) saved, opened with F3, edited and deleted, the
+''' material list's planning, reservation and suspension of an order line (FrmPln01, M32001) and the
 ''' import of assigned activities (FrmGen21, M21011), each form opened from the main window's menu on a fresh company database of the SQL Server stand-in.
 ''' FRMPLN05 reads the order tables of the older host edition (MGW10008, MGW10010, MGW10005), which
 ''' the tests make in the company database. Runs under Xvfb.
@@ -172,5 +173,100 @@ Public Class PlanningHandlersTests
         Assert.Empty(mensajes)
         Dim guardadas As DataTable = Consulta("SELECT idmolde, idactivida, secuencia, costo FROM tblasignacion WHERE IDPRODU01=20 ORDER BY secuencia")
         Assert.Equal({"1|1|1|3", "1|2|2|4"}, guardadas.Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray.Select(Function(v) CDbl(v).ToString()))).ToArray())
+    End Sub
+
+    ' ---------------------------------------------------------------- M32001 FrmPln01
+
+    ' Order 10's line 1 (movement 5, 100 TAPA) in state 20, TAPA's structure, the company key K.
+    Private Shared Sub PartidaPorExplotar()
+        Empresa("Pln01", "tblconfiguraciontk", "tblconceptostk", "seguimiento", "seguimientolog", "transacciodocto", "transacciomovi", "procesos", "unidad_conversion", "planea_produccion")
+        ' the structure table as CostJobsTests makes it: the program's own script adds the working
+        ' columns (CANTIDAD_U...) that ClsFuncionesTK.EstructuraProducto adds again, and it stops there
+        Ejecuta("CREATE TABLE estruc_producto (padre varchar(255), codigo varchar(255), producto varchar(255), idprodu01 int, id_molde int, nombre varchar(255), lineas int, rh float, comp_mt varchar(255), unidad float, cantidad float, proceso varchar(255), n_optimo float, peso_u float, peso_c float, rango float, RetirarMP float, formula varchar(255), clasifi_presi bit)",
+                "INSERT INTO tblconceptostk (clave, descrip, ident, ctipodoc) VALUES ('K', 'Empresa', 3, 1000)",
+                "INSERT INTO procesos (clave, nombre, merma) VALUES ('INY', 'Inyección', 0)",
+                "INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CIDUNIDADBASE) VALUES (1, 'TAPA', 'Tapa 38 mm', 1, 1)",
+                "INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTO, CIDPRODUCTO, CIMPORTEEXTRA1) VALUES (5, 1, 1, 0)",
+                "INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, id_molde, lineas, rh, proceso, comp_mt, cantidad, n_optimo, unidad, peso_u, peso_c, rango, RetirarMP, clasifi_presi) VALUES ('0', '1', '11', 1, 0, 1, 0, 'INY', '1', 1, 1, 1, 0, 0, 0, 0, 0)",
+                "INSERT INTO seguimiento (cfolio, ESTADO, tipodoc, serie, partida, explo, Observacio) VALUES (10, 20, 'P', '', 1, 0, 0)")
+    End Sub
+
+    ' The line shown in FrmPln01 (as the order's click lists it) and its material list analysed.
+    Private Shared Sub AnalizaPartida(ByVal f As Form)
+        Espera(Function() Not Cargando(f))
+        Dim partidas = Control(Of DataGridView)(f, "grdPartidas")
+        partidas.Rows.Add("00010K01", "TAPA", "Tapa 38 mm", 100, Nothing, 1, 5, 0, 1, "", 1)
+        partidas.CurrentCell = partidas.Rows(0).Cells(1)
+        ' the state the analysis asks for, which no read of the form gives (GroupedOrdersTests does the same)
+        Campo(f, "IestadoPedido", CShort(9))
+        Pulsa(f, "tstAnalizar")
+        Espera(Function() Control(Of DataGridView)(f, "grdExplosion").RowCount >= 1 AndAlso Not Cargando(f))
+    End Sub
+
+    ' Generar: the analysed material list becomes the line's planning under order 10 and folio K01,
+    ' and the line is exploded (state 21, explo 1, its movement marked).
+    <Fact>
+    Public Sub ListaDeMateriales_GeneraLaPlaneacionDeLaPartida()
+        PartidaPorExplotar()
+        DesdeMenu("M32001", Sub(f)
+                                AnalizaPartida(f)
+                                Pulsa(f, "tstprogramar")
+                                Espera(Function() Not Cargando(f))
+                                Assert.Equal(0, Control(Of DataGridView)(f, "grdExplosion").RowCount)
+                            End Sub)
+        Dim plan = Consulta("SELECT orden, folio, tipodoc, padre, codigo, idprodu01, proceso, CANTIDAD, cidmovim01, idprodu01b, movdestino FROM planea_produccion")
+        Assert.Equal(1, plan.Rows.Count)
+        Assert.Equal("10|K01|P|0|1|1|INY|100|5|1|0", String.Join("|", plan.Rows(0).ItemArray.Select(Function(v) Convert.ToString(v).Trim)))
+        Assert.Equal("21|1", String.Join("|", Consulta("SELECT ESTADO, explo FROM seguimiento").Rows(0).ItemArray))
+        Assert.Equal(21, CInt(Valor("SELECT Estado FROM seguimientolog WHERE cFolio=10 AND partida=1")))
+        Assert.Equal(1.0, CDbl(Valor("SELECT CIMPORTEEXTRA1 FROM admMovimientos WHERE CIDMOVIMIENTO=5")))
+    End Sub
+
+    ' A reserved quantity written on the material list recalculates what is still to produce: 40 of
+    ' the 100 reserved leave 60.
+    <Fact>
+    Public Sub ListaDeMateriales_ReservarRecalculaElSaldo()
+        PartidaPorExplotar()
+        Dim saldo As Object = Nothing
+        DesdeMenu("M32001", Sub(f)
+                                AnalizaPartida(f)
+                                Dim explosion = Control(Of DataGridView)(f, "grdExplosion")
+                                explosion.CurrentCell = explosion.Rows(0).Cells("GrdReservado")
+                                explosion.BeginEdit(True)
+                                explosion.CurrentCell.Value = "40"
+                                explosion.EndEdit()
+                                explosion.CurrentCell = explosion.Rows(0).Cells("grdCodigo2")
+                                Espera(Function() Not Cargando(f))
+                                saldo = explosion.Rows(0).Cells("GrdSaldo").Value
+                            End Sub)
+        Assert.Equal(60.0, CDbl(saldo))
+    End Sub
+
+    ' Suspender Pedido: with the motive chosen, the confirmation and the user's password, the line's
+    ' tracking keeps its state and takes the motive, with its log entry; a wrong password suspends nothing.
+    <Fact>
+    Public Sub ListaDeMateriales_SuspendeLaPartidaConSuMotivo()
+        PartidaPorExplotar()
+        Ejecuta("INSERT INTO tblconceptostk (clave, descrip, ident, ctipodoc) VALUES ('V', 'Cliente canceló', 7, 40)")
+        Usuario("K7")
+        Dim mensajes As New List(Of String)
+        Dim avisos As New List(Of String)
+        DesdeMenu("M32001", Sub(f)
+                                Espera(Function() Not Cargando(f))
+                                Dim partidas = Control(Of DataGridView)(f, "grdPartidas")
+                                partidas.Rows.Add("00010K01", "TAPA", "Tapa 38 mm", 100, Nothing, 1, 5, 0, 1, "", 1)
+                                partidas.CurrentCell = partidas.Rows(0).Cells(1)
+                                Control(Of ComboBox)(f, "CboMotivoS").SelectedIndex = 0
+                                Escribe(f, "mskAcceso", "X")
+                                Clic(f, "cmdSuspender")
+                                avisos.Add(Control(Of Label)(f, "Mensajes").Text)
+                                Escribe(f, "mskAcceso", "K7")
+                                Clic(f, "cmdSuspender")
+                                avisos.Add(Control(Of Label)(f, "Mensajes").Text)
+                            End Sub, mensajes, DialogResult.Yes)
+        Assert.Equal({"¿El motivo de Suspensión es el correcto?", "¿El motivo de Suspensión es el correcto?"}, mensajes.ToArray())
+        Assert.Equal({"Contraseña incorrecta", "Se suspendió la partida 1 del pedido 10"}, avisos.ToArray())
+        Assert.Equal("20|7", String.Join("|", Consulta("SELECT ESTADO, Observacio FROM seguimiento").Rows(0).ItemArray))
+        Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM seguimientolog WHERE Observacio=7 AND Estado=20")))
     End Sub
 End Class
