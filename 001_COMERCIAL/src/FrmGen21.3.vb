@@ -299,9 +299,9 @@ Partial Public Class FrmGen21
                 PicMsg.Focus()
                 Exit Sub
             End If
-            ' The grid always ends with an empty entry row, so a single row means there is nothing
-            ' to save.
-            If dgvAsignacion.RowCount > 1 And dgvAsignacion(0, 0).Value <> "" Then
+            ' The grid holds an empty entry row (its first row when the product had no assignment,
+            ' with the added ones after it), so there is something to save when a row has a code.
+            If dgvAsignacion.Rows.Cast(Of DataGridViewRow).Any(Function(r) Convert.ToString(r.Cells(0).Value) <> "") Then
                 For i As Integer = 0 To dgvAsignacion.RowCount - 1
                     ' Rows with no activity code are skipped, which includes the trailing entry
                     ' row.

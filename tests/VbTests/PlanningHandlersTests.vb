@@ -141,7 +141,7 @@ Public Class PlanningHandlersTests
     End Function
 
     ' Products P10 and P20 whose preferred mould is M5: P10 with A1 (Lijar, sequence 1) and A3
-    ' (Pulir, sequence 2) assigned, P20 with A3 only; both activities of process Acabado.
+    ' (Pulir, sequence 2) assigned, P20 with none; both activities of process Acabado.
     Private Shared Sub DosProductosConMolde()
         Empresa("Gen21", "estruc_producto", "moldes", "procesos", "tblActividades", "tblasignacion")
         Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO) VALUES (10, 'P10', 'Producto 10'), (20, 'P20', 'Producto 20')",
@@ -149,11 +149,12 @@ Public Class PlanningHandlersTests
                 "INSERT INTO estruc_producto (padre, idprodu01, Id_Molde, n_optimo) VALUES ('0', 10, 1, 1), ('0', 20, 1, 1)",
                 "INSERT INTO procesos (nombre, clave) VALUES ('Acabado', 'AC')",
                 "INSERT INTO tblActividades (codactiv, nomactiv, COSTACTIV, IDPROCE, minactiv) VALUES ('A1', 'Lijar', 3, '1', 1), ('A3', 'Pulir', 4, '1', 2)",
-                "INSERT INTO tblasignacion (idmolde, idactivida, secuencia, costo, IDPRODU01) VALUES (1, 1, 1, 3, 10), (1, 2, 2, 4, 10), (1, 2, 2, 4, 20)")
+                "INSERT INTO tblasignacion (idmolde, idactivida, secuencia, costo, IDPRODU01) VALUES (1, 1, 1, 3, 10), (1, 2, 2, 4, 10)")
     End Sub
 
     ' M21011 "Asignación de actividades", Importar: the activities of P10 exported to a workbook
-    ' are imported into P20 (A3, already listed, is left out) and saved with their catalogue cost.
+    ' are imported into P20 (the entry row's suggested sequence 1 does not keep A1 out) and saved
+    ' with their catalogue cost.
     <Fact>
     Public Sub AsignacionDeActividades_ImportaLoExportado()
         DosProductosConMolde()
@@ -167,7 +168,7 @@ Public Class PlanningHandlersTests
                                 Using EligeArchivo(libro)
                                     Pulsa(f, "tsbImport")
                                 End Using
-                                Assert.Equal("Actividades importadas: 1", Control(Of Label)(f, "LblInfo").Text)
+                                Assert.Equal("Actividades importadas: 2", Control(Of Label)(f, "LblInfo").Text)
                                 Pulsa(f, "tsbGuardar")
                             End Sub, mensajes)
         Assert.Empty(mensajes)
