@@ -157,7 +157,8 @@ Partial Public Class FrmEmb01
     Private Sub cancelaFolio()
         Dim foliain As Integer
         foliain = IClsDevuelveDts.DevuelveValor("valor", "tblconfiguraciontk", "WHERE ident =19 AND ctipodoc =1000", "S")
-        If foliain = txtFolio.Text Then
+        ' A saved sheet opened for update keeps its folio: only a new sheet's folio is handed back.
+        If foliain = txtFolio.Text AndAlso operacion <> "actualizar" Then
             IClsManttoTablas.operacion("UPDATE tblconfiguraciontk SET Valor =" & txtFolio.Text - 1 & " WHERE ident =19 AND ctipodoc =1000")
         End If
     End Sub
@@ -326,6 +327,194 @@ Partial Public Class FrmEmb01
         If e.KeyCode = Windows.Forms.Keys.Enter Then
             despliega()
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Actualizar and Ver embarques: the saved shipment picked in the F3 search comes onto the sheet
+    ''' to be updated.
+    ''' </summary>
+    Private Sub tstActualizar_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tstActualizar.Click, btnVerEmbarques.Click
+        Try
+            OdbConnection.GCampo1 = "RTRIM(LTRIM(str(folio)))"
+            OdbConnection.GCampo2 = "Elaboro"
+            OdbConnection.GCampo3 = "folio"
+            OdbConnection.Gtabla = "doc_embarque"
+            OdbConnection.GCondicion = "WHERE "
+            IClsConfiguraControl.BuscaF3(Me.txtFolio, 1, 5, Nothing)
+            If FrmGen002_Busquedas.GCodigo <> "" Then
+                cargaEmbarque(CLng(FrmGen002_Busquedas.GCodigo))
+            End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Fills the header and the shipment grid from doc_embarque and mov_embarque. The lines read are
+    ''' the first totalReg rows, which Guardar leaves as they are; a folio taken for a new sheet is
+    ''' handed back first.
+    ''' </summary>
+    Private Sub cargaEmbarque(ByVal folio As Long)
+        Dim dtDoc As DataTable = ConsultaParametros.Consulta("SELECT Fecha, Unidad, Elaboro, Instruccio, Estatus FROM doc_embarque WHERE folio = ?", folio)
+        If dtDoc.Rows.Count = 0 Then Exit Sub
+        Dim productos As String = "admProductos P ON M.cidprodu01 = P.CIDPRODUCTO"
+        Dim codigo As String = "P.CCODIGOPRODUCTO"
+        If OdbConnection.sTipoSistema = "AdminPAQ" Then
+            productos = "mgw10005 P ON M.cidprodu01 = P.Cidprodu01"
+            codigo = "P.Ccodigop01"
+        End If
+        Dim dtMov As DataTable = ConsultaParametros.Consulta("SELECT M.folio, M.pedido, M.lote, M.pedidocli, M.crazonso01, " & codigo & " AS codigo, M.cnombrep01, M.formaemp, M.piezasemp, M.cantidad, M.Smaquila, M.observacio, M.idclien01, M.cidprodu01, M.movorigen, M.tipoemb, M.Partida, M.Cfechae, M.idmov, M.Identpar, M.Cidalmacen FROM mov_embarque M LEFT JOIN " & productos & " WHERE M.folio = ? ORDER BY M.idmov", folio)
+
+        If operacion <> "actualizar" Then cancelaFolio()
+        limpia()
+        operacion = "actualizar"
+        txtFolio.Text = folio
+        If Not IsDBNull(dtDoc(0)("Fecha")) Then dtpEmbarques.Value = CDate(dtDoc(0)("Fecha"))
+        TxtCodUni.Text = Trim(Convert.ToString(dtDoc(0)("Unidad")))
+        despliega()
+        TxtElabora.Text = Trim(Convert.ToString(dtDoc(0)("Elaboro")))
+        txtInstruccion.Text = Trim(Convert.ToString(dtDoc(0)("Instruccio")))
+        txtEstatus.Text = Trim(Convert.ToString(dtDoc(0)("Estatus")))
+
+        For Each mov As DataRow In dtMov.Rows
+            dgvEmbarques.Rows.Add(mov("folio"), mov("pedido"), Trim(Convert.ToString(mov("lote"))), Trim(Convert.ToString(mov("pedidocli"))),
+                                  Trim(Convert.ToString(mov("crazonso01"))), Trim(Convert.ToString(mov("codigo"))), Trim(Convert.ToString(mov("cnombrep01"))),
+                                  Trim(Convert.ToString(mov("formaemp"))), FormatNumber(Val(Convert.ToString(mov("piezasemp"))), iDecimal),
+                                  FormatNumber(Val(Convert.ToString(mov("cantidad"))), iDecimal), If(Val(Convert.ToString(mov("Smaquila"))) = 1, "C/M", "S/M"),
+                                  Convert.ToString(mov("observacio")), mov("idclien01"), mov("cidprodu01"), mov("movorigen"), mov("tipoemb"),
+                                  Trim(Convert.ToString(mov("Partida"))), mov("Smaquila"), Mid(Convert.ToString(mov("Cfechae")), 1, 10), "",
+                                  mov("idmov"), False, mov("Identpar"), mov("Cidalmacen"))
+        Next
+        totalReg = dgvEmbarques.RowCount
+
+        If txtEstatus.Text = "1" Then
+            ActivarDesactivar(1, 1, 0, 1, 1, 0, 1)
+        Else
+            ActivarDesactivar(1, 1, 0, 1, 1, 1, 0)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Liberar: the saved sheet is released (Estatus 1), the state in which the shipments are
+    ''' invoiced (FrmVts07) and the sheet asks the password to be changed.
+    ''' </summary>
+    Private Sub tstLiberar_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tstLiberar.Click
+        Try
+            ConsultaParametros.Ejecuta("UPDATE doc_embarque SET Estatus = ? WHERE folio = ?", 1, CLng(txtFolio.Text))
+            txtEstatus.Text = "1"
+            ActivarDesactivar(1, 1, 0, 1, 1, 0, 1)
+            IClsLlenaControl.Mensaje(LblInfo, picMsg, "El embarque fue liberado", 2)
+            picMsg.Focus()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Suspensión: with the password, the released sheet leaves the released state for 2, the state
+    ''' Guardar gives a released sheet changed under the password; it may be released again.
+    ''' </summary>
+    Private Sub tstSuspencion_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tstSuspencion.Click
+        Try
+            If txtPwd.Text <> "admin" Or txtPwd.Text = "" Then
+                MsgBox("Proporcione la contraseña correcta")
+                Exit Sub
+            End If
+            ConsultaParametros.Ejecuta("UPDATE doc_embarque SET Estatus = ? WHERE folio = ?", 2, CLng(txtFolio.Text))
+            txtEstatus.Text = "2"
+            ActivarDesactivar(1, 1, 0, 1, 1, 1, 0)
+            IClsLlenaControl.Mensaje(LblInfo, picMsg, "El embarque fue suspendido", 2)
+            picMsg.Focus()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Enter in the access box checks the password as Agregar does: the right one shows the
+    ''' "Insert. agregar" hint.
+    ''' </summary>
+    Private Sub txtPwd_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles txtPwd.KeyPress
+        If e.KeyChar = ChrW(Keys.Enter) Then
+            If txtPwd.Text <> "admin" Or txtPwd.Text = "" Then
+                MsgBox("Proporcione la contraseña correcta")
+                Label22.Visible = False
+            Else
+                Label22.Visible = True
+            End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Supr or a double click takes the line off the sheet (Label15). The lines of a saved sheet
+    ''' stay, since Guardar only adds the lines after them.
+    ''' </summary>
+    Private Sub dgvEmbarques_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs) Handles dgvEmbarques.KeyUp
+        If e.KeyCode = Keys.Delete Then quitaPartida()
+    End Sub
+
+    Private Sub dgvEmbarques_CellDoubleClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles dgvEmbarques.CellDoubleClick
+        If e.RowIndex >= 0 Then quitaPartida()
+    End Sub
+
+    Private Sub quitaPartida()
+        If dgvEmbarques.CurrentRow Is Nothing Then Exit Sub
+        If operacion = "actualizar" AndAlso dgvEmbarques.CurrentRow.Index < totalReg Then
+            IClsLlenaControl.Mensaje(LblInfo, picMsg, "No se puede eliminar el movimiento", Principal)
+            picMsg.Focus()
+            Exit Sub
+        End If
+        dgvEmbarques.Rows.Remove(dgvEmbarques.CurrentRow)
+    End Sub
+
+    ''' <summary>
+    ''' Imprimir: the sheet on screen, as saved, in the shipping report (rptEmb1) of the report window,
+    ''' with the rows the shipping report of FrmConfiguraRpt gives it.
+    ''' </summary>
+    Private Sub ImprimirToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ImprimirToolStripMenuItem.Click
+        Try
+            Dim productos As String = "admProductos P ON M.cidprodu01 = P.CIDPRODUCTO"
+            Dim clientes As String = "admClientes C ON M.idclien01 = C.CIDCLIENTEPROVEEDOR"
+            Dim codigos As String = "P.CCODIGOPRODUCTO AS Ccodigop01, C.CCODIGOCLIENTE AS ccodigoc01"
+            If OdbConnection.sTipoSistema = "AdminPAQ" Then
+                productos = "mgw10005 P ON M.cidprodu01 = P.Cidprodu01"
+                clientes = "Mgw10002 C ON M.idclien01 = C.cidclien01"
+                codigos = "P.Ccodigop01, C.ccodigoc01"
+            End If
+            Dim dtHoja As DataTable = ConsultaParametros.Consulta("SELECT D.folio, D.fecha, D.elaboro, U.nombre, M.crazonso01, M.cnombrep01, M.cantidad, M.pedidocli, M.formaemp, M.lote, M.observacio, D.instruccio, M.piezasemp, " & codigos &
+                " FROM doc_embarque D INNER JOIN mov_embarque M ON D.folio = M.folio INNER JOIN cat_unidades U ON D.unidad = U.unidad INNER JOIN " & productos & " INNER JOIN " & clientes &
+                " WHERE D.folio = ? ORDER BY M.idmov", CLng(txtFolio.Text))
+
+            Dim dtsReportes As New DtsReportes
+            For Each fila As DataRow In dtHoja.Rows
+                Dim objRow As DtsReportes.dttReportesRow = dtsReportes.dttReportes.NewdttReportesRow()
+                objRow.Col1 = fila("folio").ToString
+                objRow.Col2 = fila("fecha").ToString
+                objRow.Col3 = fila("elaboro").ToString
+                objRow.Col4 = fila("nombre").ToString
+                objRow.Col5 = fila("crazonso01").ToString
+                objRow.Col6 = fila("Ccodigop01").ToString
+                objRow.Col7 = fila("cnombrep01").ToString
+                objRow.Col8 = FormatNumber(fila("cantidad").ToString, iDecimal)
+                objRow.Col9 = fila("pedidocli").ToString
+                objRow.Col10 = fila("formaemp").ToString
+                objRow.Col11 = fila("lote").ToString
+                objRow.Col12 = fila("observacio").ToString
+                objRow.Col13 = fila("instruccio").ToString
+                objRow.Col14 = fila("ccodigoc01").ToString
+                objRow.Col15 = FormatNumber(fila("piezasemp").ToString, iDecimal)
+                dtsReportes.dttReportes.AdddttReportesRow(objRow)
+            Next
+            Dim Reporte As New FrmReportes02("rptEmb1.rdlc", "dtsReportes_dttReportes", dtsReportes.dttReportes, "DtsReportes_dttImagen", Nothing)
+            Reporte.addParametros("NombreEmp", FrmPrincipal.PNomEmpresa)
+            Do
+                IClsDevuelveDts.activaReporte(Reporte)
+                If bErrorRep <> 1 Then Exit Do
+                bErrorRep = 0
+            Loop
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
     End Sub
 
 End Class
