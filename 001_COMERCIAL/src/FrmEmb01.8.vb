@@ -379,8 +379,8 @@ Partial Public Class FrmEmb01
         For Each mov As DataRow In dtMov.Rows
             dgvEmbarques.Rows.Add(mov("folio"), mov("pedido"), Trim(Convert.ToString(mov("lote"))), Trim(Convert.ToString(mov("pedidocli"))),
                                   Trim(Convert.ToString(mov("crazonso01"))), Trim(Convert.ToString(mov("codigo"))), Trim(Convert.ToString(mov("cnombrep01"))),
-                                  Trim(Convert.ToString(mov("formaemp"))), FormatNumber(Val(Convert.ToString(mov("piezasemp"))), iDecimal),
-                                  FormatNumber(Val(Convert.ToString(mov("cantidad"))), iDecimal), If(Val(Convert.ToString(mov("Smaquila"))) = 1, "C/M", "S/M"),
+                                  Trim(Convert.ToString(mov("formaemp"))), FormatNumber(If(IsDBNull(mov("piezasemp")), 0, mov("piezasemp")), iDecimal),
+                                  FormatNumber(If(IsDBNull(mov("cantidad")), 0, mov("cantidad")), iDecimal), If(Convert.ToString(mov("Smaquila")) = "1", "C/M", "S/M"),
                                   Convert.ToString(mov("observacio")), mov("idclien01"), mov("cidprodu01"), mov("movorigen"), mov("tipoemb"),
                                   Trim(Convert.ToString(mov("Partida"))), mov("Smaquila"), Mid(Convert.ToString(mov("Cfechae")), 1, 10), "",
                                   mov("idmov"), False, mov("Identpar"), mov("Cidalmacen"))
