@@ -423,6 +423,17 @@ Partial Public Class FrmIng01
         agregaServicio("unidad")
     End Sub
 
+    ' The service's amounts take only numbers with the company's decimals, as the structure's
+    ' quantity (TxtCantidad) does: per unit produced (txtUnidad) or per production order
+    ' (txtCantidadServ).
+    Private Sub txtUnidad_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtUnidad.KeyPress
+        ICLSLlenaControl.numeros(e, txtUnidad, 25, OdbConnection.iDecimalesUnidades)
+    End Sub
+
+    Private Sub txtCantidadServ_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCantidadServ.KeyPress
+        ICLSLlenaControl.numeros(e, txtCantidadServ, 25, OdbConnection.iDecimalesUnidades)
+    End Sub
+
     ''' <summary>
     ''' Adds one line to the structure tree: the code and description, with the image of its kind
     ''' (the grid's grdComp_mt for a component).

@@ -129,6 +129,18 @@ Partial Public Class FrmIng01
 
     End Sub
 
+    ''' <summary>
+    ''' F3 opens the product search as the F3 button beside the box does; any other key marks the
+    ''' code as typed, so lostFocus_txtCodigoP looks it up when the box is left.
+    ''' </summary>
+    Private Sub txtCodigoP_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtCodigoP.KeyUp
+        If e.KeyCode = Keys.F3 Then
+            cmbF3P_Click(sender, e)
+        Else
+            BbanderaF3 = 1
+        End If
+    End Sub
+
     Private Sub cmbF3P_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdF3P.Click
         LimpiaPantallaAE()
         If chkDuplicaEstruc.Checked = False Then LimpiaPantalla()

@@ -92,8 +92,8 @@ Partial Public Class FrmIng01
                         End If
 
                         Dim sIdUnico As String = ICLSLlenaControl.IdentUnico()
-                        grdContDatos.Item(3, grdContDatos.CurrentRow.Index).Value = sCodProd
-                        grdContDatos.Item(4, grdContDatos.CurrentRow.Index).Value = FrmGen002_Busquedas.GDescripcion.Trim
+                        grdContDatos.Item(grdMP.Index, grdContDatos.CurrentRow.Index).Value = sCodProd
+                        grdContDatos.Item(grdNombreMP.Index, grdContDatos.CurrentRow.Index).Value = FrmGen002_Busquedas.GDescripcion.Trim
                         txtidMP.Text = FrmGen002_Busquedas.Gidentificador
 
                         If ICLSdevuelveDts.DevuelveValor("idprodu01", "estruc_producto", "where idprodu01=" & txtidMP.Text & " and padre='0'", "S").Trim <> "NULL" Then
@@ -123,7 +123,7 @@ Partial Public Class FrmIng01
                         Me.iNivelOp = 0
 
                         If sCodAnt = "" Then
-                            AgregarNodo(grdContDatos.Rows(grdContDatos.CurrentRow.Index).Cells("grdComp_mt").Value, sCodProd, grdContDatos.Item(11, grdContDatos.CurrentRow.Index).Value)
+                            AgregarNodo(grdContDatos.Rows(grdContDatos.CurrentRow.Index).Cells("grdComp_mt").Value, sCodProd, grdContDatos.Item(grdNombreMP.Index, grdContDatos.CurrentRow.Index).Value)
                         Else
                             If sCodAnt <> sCodProd Then
                                 Dim intRowCount As Integer = TreeGridView1.Rows.Count - 2
@@ -151,6 +151,95 @@ Partial Public Class FrmIng01
             MessageBox.Show(ex.Message)
         End Try
 
+    End Sub
+
+    ''' <summary>
+    ''' Keeps the cell's value and the row's component code before the edit: CellEndEdit puts back
+    ''' a quantity that is no number, and desplegarVentana renames the tree's node of the code.
+    ''' </summary>
+    Private Sub grdContDatos_CellBeginEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles grdContDatos.CellBeginEdit
+        sValorAnt = Convert.ToString(grdContDatos.Item(e.ColumnIndex, e.RowIndex).Value)
+        sCodAnt = Trim(Convert.ToString(grdContDatos.Item(grdMP.Index, e.RowIndex).Value))
+    End Sub
+
+    ''' <summary>
+    ''' A quantity typed in the grid is rounded to the company's decimals, or put back when it is no
+    ''' number.
+    ''' </summary>
+    Private Sub grdContDatos_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdContDatos.CellEndEdit
+        If e.ColumnIndex = grdCantidad.Index Then
+            Dim sValor As String = Trim(Convert.ToString(grdContDatos.Item(e.ColumnIndex, e.RowIndex).Value))
+            If IsNumeric(sValor) Then
+                grdContDatos.Item(e.ColumnIndex, e.RowIndex).Value = FormatNumber(sValor, OdbConnection.iDecimalesUnidades, TriState.True, TriState.False, TriState.False)
+            Else
+                grdContDatos.Item(e.ColumnIndex, e.RowIndex).Value = sValorAnt
+            End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' A unit or section chosen in the grid is taken at once: the toolbar's Guardar does not end
+    ''' the cell's edit, and the save reads the cell.
+    ''' </summary>
+    Private Sub grdContDatos_CurrentCellDirtyStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdContDatos.CurrentCellDirtyStateChanged
+        If grdContDatos.IsCurrentCellDirty AndAlso TypeOf grdContDatos.CurrentCell Is DataGridViewComboBoxCell Then
+            grdContDatos.CommitEdit(DataGridViewDataErrorContexts.Commit)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The unit named in a row gives its id (grdidunidad, that the save writes) and the section
+    ''' named its component kind (grdComp_mt), as the section's key of document type 90 numbers it.
+    ''' </summary>
+    Private Sub grdContDatos_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdContDatos.CellValueChanged
+        Try
+            If e.RowIndex < 0 Then Exit Sub
+            Dim sValor As String = Trim(Convert.ToString(grdContDatos.Item(e.ColumnIndex, e.RowIndex).Value))
+            If e.ColumnIndex = grdUnidad.Index Then
+                Dim dtsUnidad As DataTable
+                If OdbConnection.sTipoSistema = "AdminPAQ" Then
+                    dtsUnidad = ConsultaParametros.Consulta("SELECT CIDUNIDAD FROM MGW10026 WHERE CNOMBREU01 = ?", sValor)
+                Else
+                    dtsUnidad = ConsultaParametros.Consulta("SELECT CIDUNIDAD FROM admUnidadesMedidaPeso WHERE CNOMBREUNIDAD = ?", sValor)
+                End If
+                If dtsUnidad.Rows.Count > 0 Then grdContDatos.Item(grdidunidad.Index, e.RowIndex).Value = Trim(dtsUnidad.Rows(0)(0).ToString)
+            ElseIf e.ColumnIndex = grdSeccion.Index Then
+                Dim dtsSeccion As DataTable = ConsultaParametros.Consulta("SELECT ident FROM tblconceptostk WHERE ctipodoc = " & TiposDoc.Inventario & " AND clave = ?", sValor)
+                If dtsSeccion.Rows.Count > 0 Then grdContDatos.Item(grdComp_mt.Index, e.RowIndex).Value = Trim(dtsSeccion.Rows(0)(0).ToString)
+            End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' F3 on a row's component (Elemento) opens the product search at the cell, as desplegarVentana
+    ''' fills the row from the product chosen.
+    ''' </summary>
+    Private Sub grdContDatos_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles grdContDatos.KeyDown
+        If e.KeyCode = Keys.F3 AndAlso grdContDatos.CurrentCell IsNot Nothing AndAlso grdContDatos.CurrentCell.ColumnIndex = grdMP.Index Then
+            e.Handled = True
+            sCodAnt = Trim(Convert.ToString(grdContDatos.Item(grdMP.Index, grdContDatos.CurrentRow.Index).Value))
+            Dim sCodProd As String = ""
+            desplegarVentana(sCodProd)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The quantity's editor takes only numbers with the company's decimals, as the quantity box
+    ''' of the structure (TxtCantidad) does; the other text columns keep the editor unfiltered.
+    ''' </summary>
+    Private Sub grdContDatos_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles grdContDatos.EditingControlShowing
+        Dim editor As TextBox = TryCast(e.Control, TextBox)
+        If editor Is Nothing Then Exit Sub
+        RemoveHandler editor.KeyPress, AddressOf grdCantidad_KeyPress
+        If grdContDatos.CurrentCell.ColumnIndex = grdCantidad.Index Then
+            AddHandler editor.KeyPress, AddressOf grdCantidad_KeyPress
+        End If
+    End Sub
+
+    Private Sub grdCantidad_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+        ICLSLlenaControl.numeros(e, CType(sender, TextBox), 25, OdbConnection.iDecimalesUnidades)
     End Sub
 
     Public Function bBuscarEnGrid(ByVal sCodProd As String)
