@@ -54,7 +54,11 @@ Partial Public Class FrmApt01
 
     End Sub
 
-    Private Sub btnSeguimiento_Click(sender As Object, e As EventArgs) Handles btnSeguimiento.Click
+    ''' <summary>
+    ''' The tracking panel of the order: planned, delivered and pending of each item. The toolbar's
+    ''' "Plan. vs Prod." (planned vs produced) opens the same panel.
+    ''' </summary>
+    Private Sub btnSeguimiento_Click(sender As Object, e As EventArgs) Handles btnSeguimiento.Click, ToolStripButton2.Click
         If CmbOrdPro.Text <> "" Then
             seguimiento(btnSeguimiento, "General")
         Else
@@ -93,14 +97,15 @@ Partial Public Class FrmApt01
 
     Private Sub dgvSubProd_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvSubProd.CellContentClick
         Try
-            If e.ColumnIndex = 0 Then
+            ' The image (cSubSel) shows the selection flag (cIdSel) that ToolStripButton12 reads.
+            If e.ColumnIndex = cSubSel.Index Then
 
-                If dgvSubProd.CurrentRow.Cells(4).Value = "0" Then
-                    dgvSubProd.CurrentRow.Cells(0).Value = My.Resources.si
-                    dgvSubProd.CurrentRow.Cells(6).Value = "1"
+                If dgvSubProd.CurrentRow.Cells(cIdSel.Index).Value = "0" Then
+                    dgvSubProd.CurrentRow.Cells(cSubSel.Index).Value = My.Resources.si
+                    dgvSubProd.CurrentRow.Cells(cIdSel.Index).Value = "1"
                 Else
-                    dgvSubProd.CurrentRow.Cells(1).Value = My.Resources.nada
-                    dgvSubProd.CurrentRow.Cells(7).Value = "0"
+                    dgvSubProd.CurrentRow.Cells(cSubSel.Index).Value = My.Resources.nada
+                    dgvSubProd.CurrentRow.Cells(cIdSel.Index).Value = "0"
                 End If
 
             End If

@@ -296,5 +296,121 @@ Partial Public Class FrmApt01
         If e.KeyChar = ChrW(Keys.Enter) Then tsbAceptarCalidad.PerformClick()
     End Sub
 
+    ''' <summary>
+    ''' Enter in the production order's list moves on to the next field, as the order's list of the
+    ''' cost screen (FrmCos01) does; F1 opens the list, as F1 opens the search of the form's other
+    ''' code fields.
+    ''' </summary>
+    Private Sub CmbOrdPro_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles CmbOrdPro.KeyPress
+        If e.KeyChar = Chr(13) Then
+            SendKeys.Send("{TAB}")
+        End If
+    End Sub
+
+    Private Sub CmbOrdPro_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CmbOrdPro.KeyDown
+        If e.KeyCode = Keys.F1 Then
+            CmbOrdPro.DroppedDown = True
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Aceptar of the serials panel that buscaProducto opens for a product kept by serial number:
+    ''' each serial typed (or generated) becomes one unit of the entry in lstCapas, as
+    ''' llenarListaSerie keeps the serials of a return, and their count is the quantity; Agregar
+    ''' then adds the line.
+    ''' </summary>
+    Private Sub ToolStripButton6_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton6.Click
+        Dim iSeries As Integer = 0
+        For Each fila As DataGridViewRow In dgvSeries.Rows
+            Dim sSerie As String = Trim(Convert.ToString(fila.Cells(0).Value))
+            If Not fila.IsNewRow AndAlso sSerie <> "" Then
+                lstCapas.Add(New clsCapas With {.sPedimento = sSerie, .dUnidades = 1, .sCodigoP = TxtProd.Text.Trim, .sCodigoA = TxtAlm.Text.Trim, .sOrdProd = CmbOrdPro.Text.Trim})
+                iSeries += 1
+            End If
+        Next
+        If iSeries = 0 Then
+            MsgBox("No existen series para agregar", MsgBoxStyle.Information)
+            Exit Sub
+        End If
+        txtCant.Text = FormatNumber(iSeries, OdbConnection.iDecimalesUnidades, TriState.True, TriState.False, TriState.False)
+        ventana(False, pnlSeries)
+    End Sub
+
+    ''' <summary>
+    ''' Aceptar of the mass generation of serials: as many serials as asked, counting up from the
+    ''' first one's trailing digits with their width kept (A0098, A0099, A0100), go to the serials'
+    ''' grid; the panel closes back to it.
+    ''' </summary>
+    Private Sub ToolStripButton9_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton9.Click
+        Dim sInicial As String = txtSerieIni.Text.Trim
+        Dim iCantidad As Integer = CInt(Val(txtCanSerie.Text))
+        If sInicial = "" Or iCantidad <= 0 Then
+            iclsLlenaControl.Mensaje(LblInfo, PicMsg, "Introduzca la serie inicial y la cantidad de series", itwWARNING)
+            Exit Sub
+        End If
+        Dim iDigitos As Integer = 0
+        While iDigitos < sInicial.Length AndAlso Char.IsDigit(sInicial(sInicial.Length - 1 - iDigitos))
+            iDigitos += 1
+        End While
+        Dim sPrefijo As String = sInicial.Substring(0, sInicial.Length - iDigitos)
+        Dim dNumero As Decimal = If(iDigitos > 0, CDec(sInicial.Substring(sPrefijo.Length)), 0)
+        For i As Integer = 0 To iCantidad - 1
+            dgvSeries.Rows.Add(sPrefijo & (dNumero + i).ToString.PadLeft(iDigitos, "0"c))
+        Next
+        pnlGenMasi.Visible = False
+    End Sub
+
+    ''' <summary>
+    ''' Aceptar of the sub-products panel that buscaProducto opens for a product whose
+    ''' sub-products are active: each one selected becomes an entry line of the order, marked with
+    ''' its parent's code (column 8), which agregar reads to take the sub-products' cost off the
+    ''' parent's line, and the cells of agregar's line that the grid holds (code, name, warehouse,
+    ''' quantity, order, id, cost, warehouse's id).
+    ''' </summary>
+    Private Sub ToolStripButton12_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton12.Click
+        Try
+            For Each fila As DataGridViewRow In dgvSubProd.Rows
+                If Convert.ToString(fila.Cells(cIdSel.Index).Value) = "1" Then
+                    Dim sCodigo As String = Trim(Convert.ToString(fila.Cells(cSubCod.Index).Value))
+                    Dim dtsProducto As DataTable
+                    Dim dtsAlmacen As DataTable
+                    If OdbConnection.sTipoSistema = "AdminPAQ" Then
+                        dtsProducto = ConsultaParametros.Consulta("SELECT cidprodu01 FROM mgw10005 WHERE ccodigop01 = ?", sCodigo)
+                        dtsAlmacen = ConsultaParametros.Consulta("SELECT cidalmacen FROM mgw10003 WHERE ccodigoa01 = ?", TxtAlm.Text.Trim)
+                    ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
+                        dtsProducto = ConsultaParametros.Consulta("SELECT CIDPRODUCTO FROM admProductos WHERE CCODIGOPRODUCTO = ?", sCodigo)
+                        dtsAlmacen = ConsultaParametros.Consulta("SELECT CIDALMACEN FROM admAlmacenes WHERE CCODIGOALMACEN = ?", TxtAlm.Text.Trim)
+                    Else
+                        dtsProducto = ConsultaParametros.Consulta("SELECT ProductID FROM orgProduct WHERE ProductKey = ?", sCodigo)
+                        dtsAlmacen = ConsultaParametros.Consulta("SELECT DepotID FROM orgDepot WHERE DepotID = ?", TxtAlm.Text.Trim)
+                    End If
+                    Dim inum As Integer = DgvEntradas.Rows.Add()
+                    DgvEntradas.Rows(inum).Cells(0).Value = sCodigo
+                    DgvEntradas.Rows(inum).Cells(1).Value = Trim(Convert.ToString(fila.Cells(cSubProd.Index).Value))
+                    DgvEntradas.Rows(inum).Cells(2).Value = TxtAlm.Text
+                    DgvEntradas.Rows(inum).Cells(3).Value = FormatNumber(fila.Cells(cSubCant.Index).Value, CInt(OdbConnection.iDecimalesUnidades), TriState.False, TriState.False, TriState.True)
+                    DgvEntradas.Rows(inum).Cells(8).Value = TxtProd.Text
+                    DgvEntradas.Rows(inum).Cells(9).Value = CmbOrdPro.Text.Trim
+                    DgvEntradas.Rows(inum).Cells(11).Value = FormatNumber(fila.Cells(cSubCos.Index).Value, CInt(OdbConnection.iDecimalesUnidades), TriState.True, TriState.True, TriState.UseDefault)
+                    If dtsProducto.Rows.Count > 0 Then DgvEntradas.Rows(inum).Cells(10).Value = dtsProducto.Rows(0)(0).ToString.Trim
+                    If dtsAlmacen.Rows.Count > 0 Then DgvEntradas.Rows(inum).Cells(13).Value = dtsAlmacen.Rows(0)(0).ToString.Trim
+                End If
+            Next
+            ventana(False, pnlSubProd)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Aceptar of the administrative entry panel that buscaProducto opens when the order's lot
+    ''' already holds units: the lot is only checked there (the panel's note: the movement makes no
+    ''' entry in the host system), so accepting closes the panel and gives the form back.
+    ''' </summary>
+    Private Sub btnAdmon_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAdmon.Click
+        ventana(False, pnlAdmon)
+    End Sub
+
+
 End Class
 End Namespace
