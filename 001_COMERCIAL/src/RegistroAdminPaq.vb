@@ -162,6 +162,9 @@ Public Class RegistroAdminPaq
         If Not regeditkey1 Is Nothing Then
             sVar = CStr(regeditkey1.GetValue("TIPOSISTEMA"))
         End If
+        ' The system chosen at the first start (FrmGen18 keeps it as tipoSys) where the key holds none.
+        Dim sistema As RegistryKey = Registry.ClassesRoot.OpenSubKey(".xlns\xl360sys", False)
+        If sVar = "" AndAlso sistema IsNot Nothing Then sVar = CStr(sistema.GetValue("tipoSys"))
 
         Return sVar
 

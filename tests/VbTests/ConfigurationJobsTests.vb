@@ -20,8 +20,7 @@ Public Class ConfigurationJobsTests
         ' The form's date picker gives dates as the program's users write them (day first).
         Dim cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-MX")
-        Ejecuta("INSERT INTO tblconceptostk (ident, ctipodoc, descrip) VALUES (0, 80, 'X'), (1, 80, 'CICLO COMPLETO'), (2, 80, 'MANTENIMIENTO')",
-                "INSERT INTO tblturnos (nombregrup, turnodiari) VALUES ('MATUTINO', 2)")
+        Ejecuta("INSERT INTO tblturnos (nombregrup, turnodiari) VALUES ('MATUTINO', 2)")
         Dim forma As Type
         Try
             forma = DesdeMenu("M20001", Sub(f)
@@ -72,7 +71,7 @@ Public Class ConfigurationJobsTests
     Public Sub AccesosDirectos_GuardaElAccesoElegido()
         Empresa("Cfg", "tksmenu", "tblconfiguraciontk", "tblaccesostks")
         Ejecuta("INSERT INTO tksmenu (idmenu, nombrem, edom, image, nameform, nomm) VALUES (1, 'Clientes', 1, 'clientes', 'FrmGen01', 'M10001'), (2, 'Pedidos', 0, 'pedidos', 'FrmVts01', 'M30002')",
-                "INSERT INTO tblconfiguraciontk (ident, valor, descrip, validar, ctipodoc) VALUES (44, 0, 'Cambio LRE', 0, 102)")
+                "UPDATE tblconfiguraciontk SET validar = 0 WHERE ident = 44 AND ctipodoc = 102")
         ' What the company choice gives the toolbar's builder.
         Dim aem As Object = GetType(COMERCIAL.FrmPrincipal).GetField("aem", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Principal())
         aem.GetType.GetField("StrRutaDatos").SetValue(aem, Base)

@@ -13,8 +13,7 @@ Public Class ConfirmedJobsTests
     Private Shared Sub OrdenDeProduccion(ByVal estado As Integer)
         Empresa("ConfOrden", "transacciodocto", "transacciomovi", "seguimiento", "seguimientolog", "tblturnos", "tblconceptostk", "tblconfiguraciontk", "estruc_producto")
         Servidor()
-        Ejecuta("INSERT INTO tblconfiguraciontk (ident, valor, descrip, validar, ctipodoc) VALUES (44, 0, 'Planeación', 1, 102), (25, 1, 'Cliente stock', 0, 101), (14, 3, 'Días de entrega', 0, 101)",
-                "INSERT INTO tblconceptostk (clave, descrip, ident, ctipodoc) VALUES ('PLN', 'Planeación', 20, 10)",
+        Ejecuta("UPDATE tblconfiguraciontk SET valor = 1 WHERE ident = 25 AND ctipodoc = 101", "UPDATE tblconfiguraciontk SET valor = 3 WHERE ident = 14 AND ctipodoc = 101",
                 "INSERT INTO admParametros (CDECIMALESUNIDADES, CDECIMALESPRECIOVENTA, CDECIMALESTIPOSCAMBIO) VALUES (2, 2, 4)",
                 "INSERT INTO tblturnos (Nombregrup, Diacomplet) VALUES ('Lunes a sábado', 6)",
                 "INSERT INTO admClientes (CIDCLIENTEPROVEEDOR, CCODIGOCLIENTE, CRAZONSOCIAL) VALUES (1, 'STOCK', 'Almacén propio')",
@@ -126,8 +125,7 @@ Public Class ConfirmedJobsTests
 
     Private Shared Sub Unidades()
         Empresa("ConfUnidades", "tblconceptostk", "cat_unidades", "doc_embarque")
-        Ejecuta("INSERT INTO tblconceptostk (Ident, Descrip, ctipodoc) VALUES (1, 'ACTIVO', 30)",
-                "INSERT INTO cat_unidades (unidad, Nombre, Placas, Nocircula, Estado) VALUES (7, 'TORTON', 'ABC123', 3, 1), (9, 'PIPA', 'JKL456', 5, 1)",
+        Ejecuta("INSERT INTO cat_unidades (unidad, Nombre, Placas, Nocircula, Estado) VALUES (7, 'TORTON', 'ABC123', 3, 1), (9, 'PIPA', 'JKL456', 5, 1)",
                 "INSERT INTO doc_embarque (folio, unidad, fecha) VALUES (1, 9, '20261201')")
     End Sub
 

@@ -28,7 +28,7 @@ Public Class CostDistributionTests
         Empresa("Cd", "tblconceptostk", "tblfactorserv", "planea_produccion", "tblDistribucion", "tblmovcostos")
         ' The SDK opens the company the program's data path names.
         Odb.GetField("StrRutaDatos2").SetValue(Nothing, Base)
-        Ejecuta("INSERT INTO tblconceptostk (ident, ctipodoc, clave) VALUES (3, 1000, 'A')",
+        Ejecuta("UPDATE tblconceptostk SET clave = 'A' WHERE ident = 3 AND ctipodoc = 1000",
                 "INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO) VALUES (1, 'FLE', 'Flete'), (2, 'P1', 'Playera'), (3, 'P2', 'Gorra')",
                 "INSERT INTO tblfactorserv (idprodu01, idservicio, factor) VALUES (2, 1, 3), (3, 1, 1)",
                 "INSERT INTO planea_produccion (orden, folio, tipodoc, padre, seccion, idprodu01, seriedoc, bcierrecos, ent_prod) VALUES (12, 'A', 'OP', '0', 1, 2, '', 0, 10), (13, 'A', 'OP', '0', 1, 3, '', 0, 10)",

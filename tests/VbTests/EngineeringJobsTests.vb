@@ -121,7 +121,7 @@ Public Class EngineeringJobsTests
     ''' <summary>Two products: the cap with its one-level structure on an operation of the injection process, the glass without one.</summary>
     Private Sub ProductoConEstructura()
         Empresa("Ing", "estruc_producto", "moldes", "procesos", "moldes_maquina", "maquinas", "tblconfiguraciontk")
-        Ejecuta("INSERT INTO tblconfiguraciontk (ident, ctipodoc, validar) VALUES (44, 102, 0)")
+        Ejecuta("UPDATE tblconfiguraciontk SET validar = 0 WHERE ident = 44 AND ctipodoc = 102")
         Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO) VALUES (1, 'TAPA', 'Tapa 38 mm'), (2, 'VASO', 'Vaso')")
         Ejecuta("INSERT INTO procesos (clave, nombre, V_inef, Merma) VALUES ('INY', 'Inyección', 3060, 0.05)")
         Ejecuta("INSERT INTO moldes (cve_molde, codigo_m, nombre, proceso, n_cav, tcambiom, estado) VALUES ('OP1', 'OP1', 'Tapa', 'INY', 4, 0, 1)")

@@ -137,8 +137,7 @@ Public Class GeneralReportsTests
         Ejecuta("INSERT INTO admClientes (CIDCLIENTEPROVEEDOR, CCODIGOCLIENTE, CRAZONSOCIAL, CTIPOCLIENTE) VALUES (3, 'C3', 'Cliente Tres', 1)",
                 "INSERT INTO admDocumentos (CIDDOCUMENTO, CFOLIO, CIDDOCUMENTODE, CIDCONCEPTODOCUMENTO, CIDCLIENTEPROVEEDOR, CRAZONSOCIAL, CFECHA, CUNIDADESPENDIENTES, CTOTALUNIDADES) VALUES (1, 101, 2, 2, 3, 'Cliente Tres', '20261201', 5, 10), (2, 102, 2, 2, 3, 'Cliente Tres', '20261201', 4, 4)",
                 "INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTO, CIDPRODUCTO, CUNIDADES, CUNIDADESPENDIENTES, CFECHAEXTRA, CNUMEROMOVIMIENTO) VALUES (1, 1, 7, 10, 5, '" & Now.AddDays(3).ToString("yyyyMMdd") & "', 100), (2, 2, 7, 4, 4, '" & Now.AddDays(4).ToString("yyyyMMdd") & "', 100)",
-                "INSERT INTO seguimiento (cfolio, ESTADO, tipodoc, serie, DEPTO, FECHA) VALUES (101, 20, 'P', '', 'PLANEACION', '20261205'), (102, 5, 'P', '', 'VENTAS', '20261205')",
-                "INSERT INTO tblconceptostk (ident, clave, descrip, ctipodoc) VALUES (20, 'EN PLANEACION', 'x', 10), (5, 'CAPTURADO', 'x', 10)")
+                "INSERT INTO seguimiento (cfolio, ESTADO, tipodoc, serie, DEPTO, FECHA) VALUES (101, 20, 'P', '', 'PLANEACION', '20261205'), (102, 0, 'P', '', 'VENTAS', '20261205')")
     End Sub
 
     ' M50003 "Estado de pedidos" (FrmGen05): each department lists its open order lines, and the
@@ -165,7 +164,7 @@ Public Class GeneralReportsTests
     <Fact>
     Public Sub EstadoDePedidos_HistoriaDelFolio()
         Pedidos("seguimiento", "seguimientolog", "tblconceptostk", "log_entregas_parciales")
-        Ejecuta("INSERT INTO seguimientolog (cfolio, estado, depto, fecha, tipodoc) VALUES (101, 5, 'VENTAS', '20261201', 'P'), (101, 20, 'PLANEACION', '20261205', 'P')")
+        Ejecuta("INSERT INTO seguimientolog (cfolio, estado, depto, fecha, tipodoc) VALUES (101, 0, 'VENTAS', '20261201', 'P'), (101, 20, 'PLANEACION', '20261205', 'P')")
         DesdeMenu("M50003", Sub(f)
                                 Espera(Function() Control(Of RadioButton)(f, "rbDA").Checked)
                                 Dim historia As DataGridView = Control(Of DataGridView)(f, "dgvRepFolio")
@@ -173,7 +172,7 @@ Public Class GeneralReportsTests
                                 Escribe(f, "txtFFolio", "101")
                                 Pulsa(f, "tstConsultar")
                                 Espera(Function() Not Cargando(f))
-                                Assert.Equal({"CAPTURADO", "EN PLANEACION"}, historia.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(2).Value).Trim).ToArray)
+                                Assert.Equal({"SIN LIBERAR", "EN PLANEACION"}, historia.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(2).Value).Trim).ToArray)
                                 Escribe(f, "txtFFolio", "999")
                                 Pulsa(f, "tstConsultar")
                                 Espera(Function() Not Cargando(f))
@@ -226,7 +225,7 @@ Public Class GeneralReportsTests
         DesdeMenu("M50002", Sub(f)
                                 Espera(Function() Not Cargando(f))
                                 Assert.Equal("Proceso terminado... Puede continuar", Mensaje(f))
-                                Assert.Equal(2, Control(Of DataGridView)(f, "dgvTipEstatus").RowCount)
+                                Assert.Equal(8, Control(Of DataGridView)(f, "dgvTipEstatus").RowCount)
                                 Assert.Equal(Now.Date.AddDays(-15), Control(Of DateTimePicker)(f, "dtpFechaIni").Value.Date)
                                 Pulsa(f, "tstConsulta")
                                 Assert.Null(Campo(Of System.Data.DataRow())(f, "rowsPedPenFiltro"))
@@ -351,10 +350,12 @@ Public Class GeneralReportsTests
         otra.Start()
         Dim forma As Type = DesdeMenu("M10002", elige, mensajes)
         otra.Dispose()
+        Dim visible As Boolean = Principal().Visible
         Assert.Equal(GetType(COMERCIAL.FrmGen001_Empresas), forma)
         Assert.Contains(nombre, Principal().Text)
         Assert.Equal(Base, Principal().PRutaEmpresa)
         Assert.Equal(Base, CStr(Odb.GetField("ruta").GetValue(Nothing)))
+        Assert.True(visible)
     End Sub
 
     ' M70001 "Acerca de..." (FrmGen17): the program's version.

@@ -92,7 +92,7 @@ Public Class GeneralUtilitiesTests
         Empresa("TesCredito", "seguimiento", "seguimientolog", "tblconceptostk", "tblconfiguraciontk", "tiempos_de_liberacion")
         Ejecuta("INSERT INTO admParametros (CDECIMALESUNIDADES, CDECIMALESPRECIOVENTA, CDECIMALESTIPOSCAMBIO) VALUES (2, 2, 2)",
                 "INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE) VALUES (2, 'PED', 'Pedido', 2)",
-                "INSERT INTO tblconceptostk (Ident, Clave, Descrip, Depto, ctipodoc) VALUES (15, 'CRED', 'Credito', 'Ventas', 10), (90, 'LIB', 'Liberado', 'Credito', 10), (126, 'RECH', 'Rechazado', 'Credito', 10), (7, 'T', 'Sin credito', '', 40)",
+                "INSERT INTO tblconceptostk (Ident, Clave, Descrip, Depto, ctipodoc) VALUES (7, 'T', 'Sin credito', '', 40)",
                 "INSERT INTO admClientes (CIDCLIENTEPROVEEDOR, CCODIGOCLIENTE, CRAZONSOCIAL, CESTATUS, CLIMITECREDITOCLIENTE) VALUES (1, 'C001', 'Cliente A', 1, 5000)",
                 "INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO) VALUES (10, 'P10', 'Producto 10'), (11, 'P11', 'Producto 11')",
                 "INSERT INTO admDocumentos (CIDDOCUMENTO, CFOLIO, CIDDOCUMENTODE, CIDCONCEPTODOCUMENTO, CIDCLIENTEPROVEEDOR, CRAZONSOCIAL, CFECHA, CFECHAVENCIMIENTO, CNETO, CIMPUESTO1, CTOTAL, CIMPORTEEXTRA1, CIMPRESO, CNATURALEZA) VALUES (1, 101, 2, 2, 1, 'Cliente A', '20261201', '20261231', 100, 16, 116, 1, 0, 2), (2, 90, 4, 4, 1, 'Cliente A', '20261101', '20261201', 0, 0, 1500, 0, 0, 0), (3, 91, 13, 13, 1, 'Cliente A', '20261102', '20261202', 0, 0, 700, 0, 0, 1)",
@@ -123,7 +123,7 @@ Public Class GeneralUtilitiesTests
                                                     Assert.Equal(2, Control(Of DataGridView)(f, "DgvPedidos").RowCount)
                                                     Assert.Equal("Cliente A", Control(Of TextBox)(f, "TxtNombre").Text)
                                                     Assert.Equal("C001", Control(Of TextBox)(f, "TxtCodigo").Text.Trim)
-                                                    Assert.Equal("CRED", Control(Of Label)(f, "LblEdo").Text)
+                                                    Assert.Equal("CREDITO", Control(Of Label)(f, "LblEdo").Text)
                                                     Assert.Equal(116D, CDec(Control(Of TextBox)(f, "TxtTotal").Text))
                                                     Assert.Equal(5000D, CDec(Control(Of Label)(f, "Label16").Text))
                                                     Assert.Equal(916D, CDec(Control(Of Label)(f, "Label17").Text))

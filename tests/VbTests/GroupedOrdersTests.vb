@@ -31,7 +31,7 @@ Public Class GroupedOrdersTests
         Ejecuta("INSERT INTO MGW10010 VALUES (11, 1, 2, 1, 100, '2026-12-20'), (12, 1, 2, 2, 50, '2026-12-20'), (21, 2, 2, 1, 30, '2026-12-21')")
         Ejecuta("INSERT INTO seguimiento (cfolio, ESTADO, tipodoc, serie, partida) VALUES (101, 20, 'P', '', 1), (102, 20, 'P', '', 1)")
         ' the line range of the grouping (none), the days to the delivery date and the stock customer
-        Ejecuta("INSERT INTO tblconfiguraciontk (ctipodoc, ident, valor) VALUES (101, 28, 0), (101, 29, 0), (101, 14, 3), (101, 25, 9)")
+        Ejecuta("UPDATE tblconfiguraciontk SET valor = 3 WHERE ident = 14 AND ctipodoc = 101", "UPDATE tblconfiguraciontk SET valor = 9 WHERE ident = 25 AND ctipodoc = 101")
     End Sub
 
     ''' <summary>FRMPLN04 opened as M80008 opens it, loaded, with a new grouping of both orders.</summary>
@@ -156,7 +156,7 @@ Public Class GroupedOrdersTests
     <Fact>
     Public Sub ListaDeMaterialesSeExportaAExcel()
         Empresa("Agr", "tblconfiguraciontk", "tblconceptostk", "seguimiento", "transacciodocto", "transacciomovi", "procesos", "unidad_conversion", "planea_produccion", "estruc_producto")
-        Ejecuta("INSERT INTO tblconceptostk (clave, descrip, ident, ctipodoc) VALUES ('K', 'Empresa', 3, 1000)")
+        Ejecuta("UPDATE tblconceptostk SET clave = 'K' WHERE ident = 3 AND ctipodoc = 1000")
         Ejecuta("INSERT INTO procesos (clave, nombre, merma) VALUES ('INY', 'Inyección', 0)")
         Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CIDUNIDADBASE) VALUES (1, 'TAPA', 'Tapa 38 mm', 1, 1)")
         Ejecuta("INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, proceso, comp_mt, cantidad, n_optimo, unidad) VALUES ('0', '1', '11', 1, 'INY', '1', 1, 1, 1)")

@@ -150,7 +150,7 @@ Public Class HostDocumentTests
     Public Sub ConsumoGuardaElDocumentoDeLasOrdenes()
         Empresa()
         Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE) VALUES (50, '35', 'Consumo de produccion', 33)")
-        Ejecuta("INSERT INTO tblconceptostk (clave, descrip, ident, ctipodoc) VALUES ('A', 'Folio', 3, 1000)")
+        Ejecuta("UPDATE tblconceptostk SET clave = 'A' WHERE ident = 3 AND ctipodoc = 1000")
         Ejecuta("INSERT INTO planea_produccion (codigo, orden, folio, tipodoc, seriedoc, padre, idprodu01, proceso, seccion, CANTIDAD, ent_prod, bcierrecos) VALUES " &
                 "('1', 12, 'A01', 'P', '', '0', 1, 'INY', 1, 100, 100, 0), ('2', 12, 'A01', 'P', '', '1', 2, 'INY', 3, 250, 0, 0), " &
                 "('1', 13, 'A01', 'P', '', '0', 1, 'INY', 1, 100, 100, 0), ('2', 13, 'A01', 'P', '', '1', 2, 'INY', 3, 250, 0, 0)")

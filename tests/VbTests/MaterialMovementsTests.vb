@@ -84,7 +84,7 @@ Public Class MaterialMovementsTests
     <Fact(Skip:="FrmApt01 cannot be made here: its designer's hidden font values come back from the protection stand-in as GraphicsUnit 1 (Display), which GDI+ refuses")>
     Public Sub EntradaDeProductoTerminadoListaLasOrdenesYGuardaElMovimiento()
         Empresa()
-        Ejecuta("INSERT INTO tblconfiguraciontk (ident, valor, descrip, Validar, ctipodoc) VALUES (46, 0, 'Fecha capturada', 0, 101), (44, 0, 'Planeacion', 0, 102)")
+        Ejecuta("UPDATE tblconfiguraciontk SET validar = 0 WHERE ident = 44 AND ctipodoc = 102")
         Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE) VALUES (2, '2', 'Pedido', 2), (60, '32', 'Entrada de produccion', 32)")
         Ejecuta("INSERT INTO admDocumentos (CIDDOCUMENTO, CIDCONCEPTODOCUMENTO, CFOLIO, CSERIEDOCUMENTO, CCANCELADO, CUNIDADESPENDIENTES) VALUES (1, 2, 12, '', 0, 100)")
         Odb.GetField("tipoMovimiento").SetValue(Nothing, "Entrada")
@@ -114,7 +114,6 @@ Public Class MaterialMovementsTests
     <Fact(Skip:="FrmApt01 cannot be made here: its designer's hidden font values come back from the protection stand-in as GraphicsUnit 1 (Display), which GDI+ refuses")>
     Public Sub EntradaDeUnConceptoSujetoADevolucionPideAutorizacion()
         Empresa()
-        Ejecuta("INSERT INTO tblconfiguraciontk (ident, valor, descrip, Validar, ctipodoc) VALUES (46, 0, 'Fecha capturada', 0, 101)")
         Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE) VALUES (60, '32', 'Entrada de produccion', 32)")
         Ejecuta("INSERT INTO tblconceptostk (clave, descrip, ident, ctipodoc) VALUES ('32', 'Sujetos a devolucion', 6, 1000)")
         Odb.GetField("tipoMovimiento").SetValue(Nothing, "Entrada")

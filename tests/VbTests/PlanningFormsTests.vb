@@ -8,7 +8,7 @@ Public Class PlanningFormsTests
     <Fact>
     Public Sub ListaDeMaterialesExplotaLaEstructuraDeLaPartida()
         Empresa("Pln", "tblconfiguraciontk", "tblconceptostk", "seguimiento", "transacciodocto", "transacciomovi", "procesos", "unidad_conversion", "planea_produccion")
-        Ejecuta("INSERT INTO tblconceptostk (clave, descrip, ident, ctipodoc) VALUES ('K', 'Empresa', 3, 1000)")
+        Ejecuta("UPDATE tblconceptostk SET clave = 'K' WHERE ident = 3 AND ctipodoc = 1000")
         Ejecuta("INSERT INTO procesos (clave, nombre, merma) VALUES ('INY', 'Inyección', 0)")
         Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CIDUNIDADBASE) VALUES (1, 'TAPA', 'Tapa 38 mm', 1, 1), (2, 'RESINA', 'Resina PP', 1, 1)")
         ' the structure as the structure editor (FrmIng01) writes it: 2.5 of resin a cap

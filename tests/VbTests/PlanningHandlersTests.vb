@@ -184,7 +184,7 @@ Public Class PlanningHandlersTests
         ' the structure table as CostJobsTests makes it: the program's own script adds the working
         ' columns (CANTIDAD_U...) that ClsFuncionesTK.EstructuraProducto adds again, and it stops there
         Ejecuta("CREATE TABLE estruc_producto (padre varchar(255), codigo varchar(255), producto varchar(255), idprodu01 int, id_molde int, nombre varchar(255), lineas int, rh float, comp_mt varchar(255), unidad float, cantidad float, proceso varchar(255), n_optimo float, peso_u float, peso_c float, rango float, RetirarMP float, formula varchar(255), clasifi_presi bit)",
-                "INSERT INTO tblconceptostk (clave, descrip, ident, ctipodoc) VALUES ('K', 'Empresa', 3, 1000)",
+                "UPDATE tblconceptostk SET clave = 'K' WHERE ident = 3 AND ctipodoc = 1000",
                 "INSERT INTO procesos (clave, nombre, merma) VALUES ('INY', 'Inyección', 0)",
                 "INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CIDUNIDADBASE) VALUES (1, 'TAPA', 'Tapa 38 mm', 1, 1)",
                 "INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTO, CIDPRODUCTO, CIMPORTEEXTRA1) VALUES (5, 1, 1, 0)",

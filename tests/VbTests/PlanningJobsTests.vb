@@ -39,8 +39,8 @@ Public Class PlanningJobsTests
     Private Shared Sub DatosOrden(ByVal planeacion As Boolean)
         Empresa("PlnOrden", "transacciodocto", "transacciomovi", "seguimiento", "seguimientolog", "tblturnos", "tblconceptostk", "tblconfiguraciontk", "estruc_producto")
         Servidor()
-        Ejecuta("INSERT INTO tblconceptostk (clave, descrip, ident, ctipodoc) VALUES ('PLN', 'Planeación', 20, 10)",
-                "INSERT INTO tblconfiguraciontk (ident, valor, descrip, validar, ctipodoc) VALUES (44, 0, 'Planeación', " & If(planeacion, 1, 0) & ", 102), (25, 1, 'Cliente stock', 0, 101), (14, 3, 'Días de entrega', 0, 101)",
+        Ejecuta("UPDATE tblconfiguraciontk SET validar = " & If(planeacion, 1, 0) & " WHERE ident = 44 AND ctipodoc = 102",
+                "UPDATE tblconfiguraciontk SET valor = 1 WHERE ident = 25 AND ctipodoc = 101", "UPDATE tblconfiguraciontk SET valor = 3 WHERE ident = 14 AND ctipodoc = 101",
                 "INSERT INTO admParametros (CDECIMALESUNIDADES, CDECIMALESPRECIOVENTA, CDECIMALESTIPOSCAMBIO) VALUES (2, 2, 4)",
                 "INSERT INTO tblturnos (Nombregrup, Diacomplet) VALUES ('Lunes a sábado', 6)",
                 "INSERT INTO admClientes (CIDCLIENTEPROVEEDOR, CCODIGOCLIENTE, CRAZONSOCIAL, CRFC) VALUES (1, 'STOCK', 'Almacén propio', 'XAXX010101000')",
@@ -77,7 +77,7 @@ Public Class PlanningJobsTests
         Assert.Equal(1, linea.Count)
         Assert.Equal({"1", "STOCK", "TAPA", "PT", "100", "1", "1"}, linea(0).ItemArray.Select(Function(x) Convert.ToString(x).Trim()).ToArray())
         Assert.Equal(New Date(2026, 3, 10), fecha)
-        Assert.Equal("PLN", CStr(Valor("SELECT depto FROM seguimiento WHERE cfolio = 1 AND tipodoc = 'OP' AND partida = 1 AND estado = 20")).Trim())
+        Assert.Equal("EN PLANEACION", CStr(Valor("SELECT depto FROM seguimiento WHERE cfolio = 1 AND tipodoc = 'OP' AND partida = 1 AND estado = 20")).Trim())
     End Sub
 
     ' Without planning the days to deliver are counted on the calendar.
@@ -130,8 +130,7 @@ Public Class PlanningJobsTests
     Private Shared Sub DatosPizarron()
         Empresa("PlnPizarron", "planea_produccion", "tblconceptostk", "seguimiento", "tblturnos", "procesos", "moldes", "moldes_maquina", "transacciodocto", "dias_no_laborales", "tiempome")
         Servidor()
-        Ejecuta("INSERT INTO tblconceptostk (clave, descrip, ident, ctipodoc) VALUES ('PRD', 'Producción', 21, 10)",
-                "INSERT INTO tblturnos (Nombregrup, Diacomplet, TurnoDiari, Diaadi) VALUES ('Semana', 6, 1, 0)",
+        Ejecuta("INSERT INTO tblturnos (Nombregrup, Diacomplet, TurnoDiari, Diaadi) VALUES ('Semana', 6, 1, 0)",
                 "INSERT INTO procesos (clave, nombre) VALUES ('INY', 'Inyección')",
                 "INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO) VALUES (1, 'TAPA', 'Tapa 38 mm')",
                 "INSERT INTO moldes (codigo_m, nombre, proceso) VALUES ('OP1', 'Tapa', 'INY')",

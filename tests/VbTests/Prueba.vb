@@ -29,6 +29,8 @@ Friend Module Prueba
         Odb.GetField("sPassword").SetValue(Nothing, "Prueba.01")
         Odb.GetField("sTipoSistema").SetValue(Nothing, "LORLEREL I COMERCIAL")
         Odb.GetMethod("CreaConnection").Invoke(Nothing, {Base, "LORLEREL I COMERCIAL"})
+        ' A main window an earlier test left shown (its Load shows it) is let go: the tests find it hidden.
+        If Principal().Visible Then SueltaPrincipal()
         Principal().PRutaEmpresa = Base
         ' The F3 search window an earlier test used is let go (My.Forms makes a new one), as at the first F3
         ' of a session: under Mono a reused one breaks the next search.
@@ -106,6 +108,12 @@ Friend Module Prueba
         Dim formas As Object = Programa.GetType("My.MyProject").GetProperty("Forms", todas).GetValue(Nothing)
         Return CType(formas.GetType.GetProperty("FrmPrincipal", todas).GetValue(formas), COMERCIAL.FrmPrincipal)
     End Function
+
+    ' Lets go the main window (My.Forms makes a new one, not yet loaded, as at the program's start).
+    Friend Sub SueltaPrincipal()
+        Dim formas As Object = Programa.GetType("My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Static).GetValue(Nothing)
+        formas.GetType.GetProperty("FrmPrincipal").SetValue(formas, Nothing)
+    End Sub
 
     ' A new form of the program of that name (COMERCIAL.<nombre>).
     Friend Function NuevaForma(ByVal nombre As String) As Form

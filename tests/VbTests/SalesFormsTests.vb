@@ -56,7 +56,6 @@ Public Class SalesFormsTests
     <Fact>
     Public Sub UnidadesDeTransporte_AltaGuardaLaUnidad()
         Empresa("EmbUnidades")
-        Ejecuta("INSERT INTO tblconceptostk (Ident, Descrip, ctipodoc) VALUES (1, 'ACTIVO', 30)")
         ' FrmEmb03's HandleDestroyed calls Dispose, which under Mono destroys the handle again without
         ' end when the form closes; the form is left open.
         Dim f As New FrmEmb03()

@@ -77,7 +77,6 @@ Public Class SalesOrdersTests
         Ejecuta("INSERT INTO fecha_cliente (CFECHAEX01, CIDMOVIM01) VALUES ('20261218', 1)")
         Ejecuta("INSERT INTO fecha_cliente (CFECHAEX01, CIDMOVIM01) VALUES ('20261218', 2)")
         Ejecuta("INSERT INTO seguimiento (cfolio, ESTADO, tipodoc, serie, Observacio) VALUES (501, 10, 'P', '', 0)")
-        Ejecuta("INSERT INTO tblconfiguraciontk (ident, ctipodoc, Validar) VALUES (15, 101, 0)")
     End Sub
 
     ' FrmVts03 (M31002) open on the order, with line 2 selected as a user clicks it (under Mono the

@@ -15,9 +15,7 @@ Public Class ShippingFormsTests
     ' the last shipping folio (row 19), here 41.
     Private Shared Sub Configuracion()
         Ejecuta("INSERT INTO admParametros (CDECIMALESUNIDADES) VALUES (2)")
-        Ejecuta("INSERT INTO tblconfiguraciontk (ident, valor, Validar, ctipodoc) VALUES (44, 0, 1, 102)")
-        Ejecuta("INSERT INTO tblconfiguraciontk (ident, valor, Validar, ctipodoc) VALUES (19, 41, 0, 1000)")
-        Ejecuta("INSERT INTO tblconceptostk (Ident, Clave, Descrip, ctipodoc) VALUES (3, 'L', 'LOTE', 1000)")
+        Ejecuta("UPDATE tblconfiguraciontk SET valor = 41 WHERE ident = 19 AND ctipodoc = 1000", "UPDATE tblconceptostk SET clave = 'L' WHERE ident = 3 AND ctipodoc = 1000")
     End Sub
 
     Private Shared Sub Pedido(ByVal id As Integer, ByVal folio As Integer, ByVal cliente As String, ByVal pendientes As Integer)
@@ -75,7 +73,6 @@ Public Class ShippingFormsTests
     Public Sub HojaDeEmbarque_ElPedidoElegidoMuestraSuEstado()
         Empresa("EmbEstado")
         Configuracion()
-        Ejecuta("INSERT INTO tblconceptostk (Ident, Clave, Descrip, ctipodoc) VALUES (10, 'CAP', 'Capturado', 10), (22, 'SUR', 'Surtido', 10)")
         Pedido(1, 301, "Cliente A", 5)
         Pedido(2, 302, "Cliente B", 3)
         Ejecuta("UPDATE seguimiento SET ESTADO = 22 WHERE cfolio = 302")
@@ -88,7 +85,7 @@ Public Class ShippingFormsTests
             GetType(Control).GetMethod("OnClick", Privado).Invoke(pedidos, {EventArgs.Empty})
         End Using
         Assert.Equal("", String.Join("|", mensajes))
-        Assert.Equal("SUR", estado.Text)
+        Assert.Equal("SURTIDO", estado.Text)
         f.Close()
     End Sub
 
@@ -147,7 +144,6 @@ Public Class ShippingFormsTests
     <Fact>
     Public Sub UnidadesDeTransporte_CambioGuardaLaUnidadElegida()
         Empresa("EmbCambio")
-        Ejecuta("INSERT INTO tblconceptostk (Ident, Descrip, ctipodoc) VALUES (1, 'ACTIVO', 30)")
         Ejecuta("INSERT INTO cat_unidades (unidad, Nombre, Placas, Nocircula, Estado) VALUES (7, 'TORTON', 'ABC123', 3, 1)")
         Ejecuta("INSERT INTO cat_unidades (unidad, Nombre, Placas, Nocircula, Estado) VALUES (9, 'PIPA', 'JKL456', 5, 1)")
         Using f As New FrmEmb03()
@@ -169,7 +165,6 @@ Public Class ShippingFormsTests
     <Fact>
     Public Sub UnidadesDeTransporte_UnidadConEmbarquePendienteNoCambiaDeEstado()
         Empresa("EmbPendiente")
-        Ejecuta("INSERT INTO tblconceptostk (Ident, Descrip, ctipodoc) VALUES (1, 'ACTIVO', 30), (2, 'MANTENIMIENTO', 30)")
         Ejecuta("INSERT INTO cat_unidades (unidad, Nombre, Placas, Nocircula, Estado) VALUES (7, 'TORTON', 'ABC123', 3, 2)")
         Ejecuta("INSERT INTO doc_embarque (folio, unidad, estatus, Fecha) VALUES (41, 7, 0, '" & Date.Today.AddDays(1).ToString("yyyyMMdd") & "')")
         Dim mensajes As New List(Of String)

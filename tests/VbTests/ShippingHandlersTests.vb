@@ -9,8 +9,7 @@ Public Class ShippingHandlersTests
     Private Shared Sub Embarques(ByVal prefijo As String, ByVal estatus As Integer)
         Prueba.Empresa(prefijo, "seguimiento", "mov_embarque", "doc_embarque", "cat_unidades", "tblconceptostk", "tblconfiguraciontk", "acumuladolotestk")
         Ejecuta("INSERT INTO admParametros (CDECIMALESUNIDADES) VALUES (2)",
-                "INSERT INTO tblconfiguraciontk (ident, valor, Validar, ctipodoc) VALUES (44, 0, 1, 102)", ' lead: default row
-                "INSERT INTO tblconfiguraciontk (ident, valor, Validar, ctipodoc) VALUES (19, 41, 0, 1000)", ' lead: default row
+                "UPDATE tblconfiguraciontk SET valor = 41 WHERE ident = 19 AND ctipodoc = 1000",
                 "INSERT INTO cat_unidades (unidad, Nombre, Placas, Nocircula, Estado) VALUES (7, 'TORTON', 'ABC123', 3, 1), (8, 'RABON', 'XYZ789', 2, 1)",
                 "INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO) VALUES (5, 'PT-5', 'Tapa roscada'), (6, 'PT-6', 'Envase')",
                 "INSERT INTO admClientes (CIDCLIENTEPROVEEDOR, CCODIGOCLIENTE, CRAZONSOCIAL) VALUES (3, 'C3', 'Cliente A')",

@@ -72,6 +72,7 @@ Public Class Start001Tests
     ''' </summary>
     <Fact>
     Public Sub LaCadenaDeInicioLeeElRegistroRechazaYAceptaElAccesoYMuestraLaEmpresa()
+        SueltaPrincipal()
         EscribeRegistro()
         Microsoft.Win32.Registry.ClassesRoot.DeleteSubKeyTree(".xlns\xl360sys", False)
 
@@ -148,6 +149,18 @@ Public Class Start001Tests
         ' verifica_datos put each default row in once.
         Assert.Equal(1, ConsultaEn(empresa, "SELECT validar FROM tblconfiguraciontk WHERE ident = 44 AND ctipodoc = 102").Rows.Count)
         Assert.Equal(2, ConsultaEn(empresa, "SELECT ident FROM tblconceptostk WHERE ctipodoc = 80").Rows.Count)
+    End Sub
+
+    ''' <summary>A later start: the login takes the system chosen at the first start (FrmGen18) and asks no more.</summary>
+    <Fact>
+    Public Sub ElInicioSiguienteTomaElSistemaElegido()
+        EscribeRegistro()
+        Microsoft.Win32.Registry.ClassesRoot.CreateSubKey(".xlns\xl360sys").SetValue("tipoSys", "LORLEREL I COMERCIAL")
+        Odb.GetField("sTipoSistema").SetValue(Nothing, Nothing)
+        Dim login = NuevaForma("FrmGen06")
+        Conduce(Sub() login.ShowDialog(), Function() Abierta("FrmGen06") IsNot Nothing)
+
+        Assert.Equal("LORLEREL I COMERCIAL", CStr(Odb.GetField("sTipoSistema").GetValue(Nothing)))
     End Sub
 
     <Fact>

@@ -13,10 +13,7 @@ Public Class StructureHandlersTests
                 "INSERT INTO admUnidadesMedidaPeso (CIDUNIDAD, CNOMBREUNIDAD, CABREVIATURA, CCLAVEINT) VALUES (1, 'Pieza', 'PZA', 'H87'), (2, 'Kilo', 'KG', 'KGM')",
                 "INSERT INTO procesos (clave, nombre) VALUES ('INY', 'Inyección')",
                 "INSERT INTO moldes (codigo_m, cve_molde, nombre, proceso) VALUES ('M1', 'M1', 'Molde tapa', 'INY')")
-        ' lead: default row
-        Ejecuta("INSERT INTO tblconfiguraciontk (ident, valor, descrip, validar, ctipodoc) VALUES (44, 1, 'Nivel óptimo', 0, 102), (38, 0, 'Modo lote', 0, 101), (49, 0, 'Anexo 20', 1, 101)")
-        ' lead: default row
-        Ejecuta("INSERT INTO tblconceptostk (ident, clave, ctipodoc, valida) VALUES (3, 'MP', 90, 1), (1, 'PT', 90, 1)")
+        Ejecuta("UPDATE tblconfiguraciontk SET valor = 1, validar = 0 WHERE ident = 44 AND ctipodoc = 102", "UPDATE tblconfiguraciontk SET validar = 1 WHERE ident = 49 AND ctipodoc = 101")
         Dim molde As String = CStr(Valor("SELECT id_molde FROM moldes"))
         Ejecuta("INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, id_molde, nombre, lineas, rh, comp_mt, unidad, cantidad, proceso, n_optimo, peso_u, peso_c, rango, RetirarMP, FORMULA) VALUES " &
                 "('0', 'R1', '1" & molde & "', 1, " & molde & ", '', 1, 0, '', 1, 0, 'INY', 1, 1, 0, 0, 0, '0'), " &

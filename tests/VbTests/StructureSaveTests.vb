@@ -16,8 +16,7 @@ Public Class StructureSaveTests
         Empresa("Est", "estruc_producto", "procesos", "moldes", "tblconceptostk", "tblconfiguraciontk", "tblgextras")
         Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CTIPOPRODUCTO, CIDUNIDADBASE, CCLAVESAT) VALUES (1, 'TAPA', 'Tapa 38 mm', 1, 1, 1, '24112400'), (2, 'RESINA', 'Resina PP', 1, 1, 1, '13111000'), (3, 'INSERTO', 'Inserto', 1, 1, 1, '31161500')",
                 "INSERT INTO admUnidadesMedidaPeso (CIDUNIDAD, CNOMBREUNIDAD, CABREVIATURA, CCLAVEINT) VALUES (1, 'Pieza', 'PZA', 'H87')",
-                "INSERT INTO tblconfiguraciontk (ident, valor, descrip, validar, ctipodoc) VALUES (44, 1, 'Nivel óptimo', 0, 102), (38, 0, 'Modo lote', 0, 101), (49, 0, 'Anexo 20', 1, 101)",
-                "INSERT INTO tblconceptostk (ident, clave, ctipodoc, valida) VALUES (3, 'MP', 90, 1), (1, 'PT', 90, 1)",
+                "UPDATE tblconfiguraciontk SET valor = 1, validar = 0 WHERE ident = 44 AND ctipodoc = 102", "UPDATE tblconfiguraciontk SET validar = 1 WHERE ident = 49 AND ctipodoc = 101",
                 "INSERT INTO procesos (clave, nombre) VALUES ('INY', 'Inyección')",
                 "INSERT INTO moldes (codigo_m, cve_molde, nombre, proceso) VALUES ('M1', 'M1', 'Molde tapa', 'INY')")
         Dim molde As String = CStr(Valor("SELECT id_molde FROM moldes"))

@@ -67,7 +67,7 @@ Public Class WarehouseJobsTests
         Empresa()
         Odb.GetField("StrRutaDatos2").SetValue(Nothing, Base)
         Ejecuta("INSERT INTO seguimiento (cfolio, tipodoc, serie, partida, estado) VALUES (12, 'P', '', 1, 21)")
-        Ejecuta("INSERT INTO tblconfiguraciontk (ident, valor, descrip, Validar, ctipodoc) VALUES (44, 0, 'Operaciones', 0, 102)")
+        Ejecuta("UPDATE tblconfiguraciontk SET validar = 0 WHERE ident = 44 AND ctipodoc = 102")
         Ejecuta("UPDATE planea_produccion SET molde = ''")
     End Sub
 

@@ -180,7 +180,7 @@ Public Class WarehouseMovementsTests
                     "('3', 12, 'A01', 'P', '', '2', 4, 4, 'INY', 4, 30, 0, 1, 1, 0, 0, '20260301', '20260310', '20260301')")
         Ejecuta("UPDATE planea_produccion SET SUFIJO = 0")
         Ejecuta("INSERT INTO seguimiento (cfolio, tipodoc, serie, partida, estado) VALUES (12, 'P', '', 1, 21)")
-        Ejecuta("INSERT INTO tblconceptostk (clave, descrip, ident, ctipodoc) VALUES ('A', 'Folio', 3, 1000)")
+        Ejecuta("UPDATE tblconceptostk SET clave = 'A' WHERE ident = 3 AND ctipodoc = 1000")
         Ejecuta("INSERT INTO cat_sustitutos (cidprodu01, cidprodu02, cidprodu03, factor) VALUES (2, 4, 5, 1)")
         Dim componentes As New List(Of String)
         Dim mezclas As New List(Of String)
