@@ -1,7 +1,7 @@
 -- Data for tries with the SQL Server stand-in (--script Prueba.sql), not defaults of the program:
 -- one company in the host's list, with its own database, and the user for the first login in the
 -- add-on's user table (made as the program's script tbl00001tkC makes it). The program itself
--- makes the company's add-on tables when the company is picked.
+-- makes the company's other add-on tables when the company is picked.
 CREATE DATABASE Prueba
 INSERT INTO Empresas (CidEmpresa, Cnombree01, CrutaDatos, CrutaRes01) VALUES (1, 'Empresa de prueba', 'C:\Compac\Empresas\Prueba', '')
 CREATE TABLE [dbo].[tbl00001tk](
@@ -195,5 +195,6 @@ INSERT INTO tblaccesostks (iduser, idacceso, operacion, edoitem) VALUES
 (1, 'M70002', 2, 1),
 (1, 'tsmSalir', 2, 1)
 -- The host system's parameters of the company (its decimals), which the main window reads when the
--- add-on's own decimals setting is off.
+-- add-on's own decimals setting is off, and its order concept (2), which Tesorería (FrmTes01) opens with.
 INSERT INTO admParametros (CDECIMALESUNIDADES, CDECIMALESPRECIOVENTA, CDECIMALESCOSTOS, CDECIMALESTIPOSCAMBIO, CIMPUESTO1) VALUES (2, 2, 2, 2, 16)
+INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE) VALUES (2, 'PED', 'Pedido', 2)
