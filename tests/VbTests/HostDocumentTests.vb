@@ -36,16 +36,6 @@ Public Class HostDocumentTests
         Ejecuta("INSERT INTO admAlmacenes (CIDALMACEN, CCODIGOALMACEN, CNOMBREALMACEN) VALUES (1, '1', 'Materia prima'), (2, '2', 'Producto terminado')")
     End Sub
 
-    ''' <summary>Opens the menu item's form as DesdeMenu does and disposes it after (left to the finalizer its layout fails under Mono).</summary>
-    Private Shared Sub Abre(ByVal item As String, ByVal accion As Action(Of Form), Optional ByVal mensajes As List(Of String) = Nothing)
-        Dim forma As Form = Nothing
-        DesdeMenu(item, Sub(f)
-                            forma = f
-                            accion(f)
-                        End Sub, mensajes)
-        forma?.Dispose()
-    End Sub
-
     ''' <summary>The host's movements of the document of that concept: product code|warehouse code|units|extra text 1.</summary>
     Private Shared Function Movimientos(ByVal idConcepto As Integer) As String()
         Return Consulta("SELECT p.CCODIGOPRODUCTO, a.CCODIGOALMACEN, m.CUNIDADES, m.CTEXTOEXTRA1 FROM admMovimientos m INNER JOIN admDocumentos d ON m.CIDDOCUMENTO = d.CIDDOCUMENTO " &

@@ -361,6 +361,20 @@ Friend Module Prueba
     End Function
 
     ''' <summary>
+    ''' Opens the menu item's form and runs the steps on it as Prueba.DesdeMenu does, then disposes the
+    ''' form: shown modally it outlives Close, and left to the finalizer its layout fails under Mono
+    ''' and ends the run; the menu makes a new one next time.
+    ''' </summary>
+    Friend Sub Abre(ByVal item As String, ByVal accion As Action(Of Form), Optional ByVal mensajes As List(Of String) = Nothing)
+        Dim forma As Form = Nothing
+        DesdeMenu(item, Sub(f)
+                            forma = f
+                            accion(f)
+                        End Sub, mensajes)
+        forma?.Dispose()
+    End Sub
+
+    ''' <summary>
     ''' Runs a modal window (abre) while a timer drives the user's steps: each tick, unless cierraMensaje closed
     ''' a message box, paso is posted (so that it may open further modal windows) until it returns True
     ''' or the time limit passes; then the modal forms are closed.

@@ -29,20 +29,6 @@ Public Class WarehouseMovementsTests
     End Sub
 
     ''' <summary>
-    ''' Opens the menu item's form and runs the steps on it as Prueba.DesdeMenu does, then disposes the
-    ''' form: shown modally it outlives Close, and left to the finalizer its layout fails under Mono
-    ''' and ends the run; the menu makes a new one next time.
-    ''' </summary>
-    Private Shared Sub Abre(ByVal item As String, ByVal accion As Action(Of Form), Optional ByVal mensajes As List(Of String) = Nothing)
-        Dim forma As Form = Nothing
-        DesdeMenu(item, Sub(f)
-                            forma = f
-                            accion(f)
-                        End Sub, mensajes)
-        forma?.Dispose()
-    End Sub
-
-    ''' <summary>
     ''' Types a line in a FrmAptMovimientos screen as the user does, cell by cell, with the entry
     ''' concept 32, then Guardar.
     ''' </summary>
