@@ -345,32 +345,28 @@ Partial Public Class FrmIng01
                 sCantidad = FormatNumber(txtCantidadServ.Text, iDecimalesUnidades, TriState.False, TriState.True, TriState.True)
             End If
 
-            ' Cells are written by fixed column index, so these numbers must match the grid's
-            ' column order.
-            grdContDatos.Item(14, grdContDatos.RowCount - 1).Value = txtCodMon.Text
-            grdContDatos.Item(15, grdContDatos.RowCount - 1).Value = Me.TxtDescrip.Text
-            ' Column 20 holds the key of the concept whose ident is 7, which pairs with the "7"
-            ' written to column 19.
-            grdContDatos.Item(20, grdContDatos.RowCount - 1).Value = ICLSdevuelveDts.DevuelveValor("LTRIM(RTRIM(clave))", "TblConceptosTK", "WHERE CtipoDoc=90 AND ident=7", "S").Trim
-            grdContDatos.Item(19, grdContDatos.RowCount - 1).Value = "7"
-            grdContDatos.Item(10, grdContDatos.RowCount - 1).Value = TxtUnidMed.Text
-            grdContDatos.Item(11, grdContDatos.RowCount - 1).Value = sUnidadMedida
+            ' The service fills the grid's last, empty row: each value goes to the column that the
+            ' save (tstGuardar) reads for it.
+            grdContDatos.Item(grdMP.Index, grdContDatos.RowCount - 1).Value = txtCodMon.Text
+            grdContDatos.Item(grdNombreMP.Index, grdContDatos.RowCount - 1).Value = Me.TxtDescrip.Text
+            ' The section is the key of the concept whose ident is 7, which pairs with the "7"
+            ' written as the row's kind (grdComp_mt).
+            grdContDatos.Item(grdSeccion.Index, grdContDatos.RowCount - 1).Value = ICLSdevuelveDts.DevuelveValor("LTRIM(RTRIM(clave))", "TblConceptosTK", "WHERE CtipoDoc=90 AND ident=7", "S").Trim
+            grdContDatos.Item(grdComp_mt.Index, grdContDatos.RowCount - 1).Value = "7"
+            grdContDatos.Item(grdUnidad.Index, grdContDatos.RowCount - 1).Value = TxtUnidMed.Text
+            grdContDatos.Item(grdidunidad.Index, grdContDatos.RowCount - 1).Value = sUnidadMedida
             ' This reformats without grouping and without a leading zero. With 0.5 and 2 decimals
             ' the cell shows ".50".
-            grdContDatos.Item(12, grdContDatos.RowCount - 1).Value = FormatNumber(CDbl(sCantidad), iDecimalesUnidades, TriState.False, TriState.True, TriState.False)
-            grdContDatos.Item(18, grdContDatos.RowCount - 1).Value = sIdMov
-            grdContDatos.Item(22, grdContDatos.RowCount - 1).Value = sKidMov
-            grdContDatos.Item(6, grdContDatos.RowCount - 1).Value = txtIdProdServ.Text             'Identificador del servicio asociado
-            grdContDatos.Item(16, grdContDatos.RowCount - 1).Value = "0"
-            grdContDatos.Item(5, grdContDatos.RowCount - 1).Value = txtCodigo.Text
-            grdContDatos.Item(1, grdContDatos.RowCount - 1).Value = "0"
-            grdContDatos.Item(0, grdContDatos.RowCount - 1).Value = "1"
-            grdContDatos.Item(21, grdContDatos.RowCount - 1).Value = sTipoMov
+            grdContDatos.Item(grdCantidad.Index, grdContDatos.RowCount - 1).Value = FormatNumber(CDbl(sCantidad), iDecimalesUnidades, TriState.False, TriState.True, TriState.False)
+            grdContDatos.Item(grdcodigo.Index, grdContDatos.RowCount - 1).Value = sIdMov
+            grdContDatos.Item(grdProducto.Index, grdContDatos.RowCount - 1).Value = sKidMov
+            grdContDatos.Item(grdidprodu01.Index, grdContDatos.RowCount - 1).Value = txtIdProdServ.Text             'Identificador del servicio asociado
+            grdContDatos.Item(intGravado.Index, grdContDatos.RowCount - 1).Value = "0"
+            grdContDatos.Item(Padre.Index, grdContDatos.RowCount - 1).Value = txtCodigo.Text
+            grdContDatos.Item(cTipoServ.Index, grdContDatos.RowCount - 1).Value = sTipoMov
 
-            ' The node is built from the row above the one just filled, since the filled row is
-            ' always the last. With 3 rows, row 2 receives the service and row 1 supplies
-            ' grdComp_mt and column 7.
-            AgregarNodo(grdContDatos.Rows(grdContDatos.RowCount - 2).Cells("grdComp_mt").Value, txtCodMon.Text, grdContDatos(7, grdContDatos.RowCount - 2).Value)
+            ' The tree gets the service's line: its kind, code and description.
+            AgregarNodo(grdContDatos.Rows(grdContDatos.RowCount - 1).Cells("grdComp_mt").Value, txtCodMon.Text, grdContDatos(grdNombreMP.Index, grdContDatos.RowCount - 1).Value)
             ' A fresh blank row is appended after filling the last one, so the grid always ends in
             ' an empty row that the next service fills.
             grdContDatos.Rows.Add()

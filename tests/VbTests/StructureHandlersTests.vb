@@ -111,4 +111,30 @@ Public Class StructureHandlersTests
         Assert.Equal(3.46, CDbl(componente.Rows(0)("cantidad")))
         Assert.Equal("1", Trim(CStr(componente.Rows(0)("comp_mt"))))
     End Sub
+
+    ' "Serv. por orden" on the opened structure: the production service chosen with F3 and 3 a
+    ' production order, Aceptar puts it on the grid's empty row and Guardar saves it under the root as
+    ' the structure's service line (section 7, kind PROD-2, the service's unit).
+    <Fact>
+    Public Sub ElServicioPorOrdenSeGuardaEnLaEstructura()
+        Estructura()
+        Ejecuta(Script("tblmonextC"), "INSERT INTO tblgextras (codgtoext, nomgtoext, iunigtoext) VALUES ('MAQ', 'Maquila', 1)", "INSERT INTO tblmonext (monto, idgtoext) VALUES (12.5, 1)")
+        DesdeMenu("M42001",
+            Sub(f)
+                EscribeProducto(f)
+                Dim lista As ListBox = Control(Of ListBox)(f, "lstEstructuras")
+                lista.SelectedIndex = 0
+                Evento(lista, "OnClick", EventArgs.Empty)
+                Clic(f, "btnServicio")
+                Using EligeEnBusqueda("MAQ")
+                    Clic(f, "btnConcepto")
+                End Using
+                Escribe(f, "txtCantidadServ", "3")
+                Clic(f, "ToolStripButton2")
+                Clic(f, "tstGuardar")
+            End Sub)
+        Dim servicio = Consulta("SELECT padre, idprodu01, comp_mt, nombre, unidad, cantidad FROM estruc_producto WHERE codigo NOT IN ('R1', 'C1')")
+        Assert.Equal(1, servicio.Rows.Count)
+        Assert.Equal("R1|1|7|PROD-2|1|3", String.Join("|", servicio.Rows(0).ItemArray.Select(Function(v) Convert.ToString(v).Trim)))
+    End Sub
 End Class
