@@ -429,7 +429,7 @@ Partial Public Class ClsAutomatizacionOffice
             If sTipoSistema = "AdminPAQ" Then
                 cRuta = Mid(rutaE, 1, rutaE.LastIndexOf("\"))
             Else
-                cRuta = "VelrilorWAdmin"
+                cRuta = "CompacWAdmin"
             End If
             OdbConnection.CreaConnection(cRuta, sTipoSistema)
             dttUsuarios = ICLSDevuelveDts.DevuelveDTS("iduser, email", "tbl00001tk", "", 22).Tables(0)

@@ -18,7 +18,7 @@ Partial Public Class FrmCng01
         If OdbConnection.sTipoSistema = "AdminPAQ" Then
             rutatemp = Mid$(rutactual, rutactual.LastIndexOf("EMPRESA") + 1, rutactual.LastIndexOf("\"))
         ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
-            rutatemp = "VelrilorWAdmin"
+            rutatemp = "CompacWAdmin"
         Else
             rutatemp = rutactual
         End If

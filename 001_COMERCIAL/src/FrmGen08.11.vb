@@ -33,7 +33,7 @@ Partial Public Class FrmGen08
                 ' path with no backslash makes Mid fail.
                 sRutaDestino = Mid(sRutaOrigen, 1, sRutaOrigen.LastIndexOf("\"))
             Else
-                sRutaDestino = "VelrilorWAdmin"
+                sRutaDestino = "CompacWAdmin"
             End If
 
             ' From here the connection points at the user database. It must be pointed back at

@@ -40,7 +40,7 @@ Partial Public Class FrmPln02
         ' and the connection is set back to the company path afterwards. IIf evaluates both
         ' branches. Mid cuts the path at its last backslash, so "C:\Empresas\Demo" gives
         ' "C:\Empresas". A path with no backslash makes the length -1, and Mid throws.
-        OdbConnection.CreaConnection(IIf(OdbConnection.sTipoSistema = "AdminPAQ" And UCase(Mid(cstruc, 1, 15)) <> "ESTRUC_PRODUCTO", Mid(sRutaActual, 1, sRutaActual.LastIndexOf("\")), "VelrilorWAdmin"), OdbConnection.sTipoSistema)
+        OdbConnection.CreaConnection(IIf(OdbConnection.sTipoSistema = "AdminPAQ" And UCase(Mid(cstruc, 1, 15)) <> "ESTRUC_PRODUCTO", Mid(sRutaActual, 1, sRutaActual.LastIndexOf("\")), "CompacWAdmin"), OdbConnection.sTipoSistema)
         ' sUsuario is compared with the stored clave after trimming. The result is 1 on a match
         ' and 0 otherwise.
         If Not sUsuario = Trim(ICLSDevuelveDts.DevuelveValor("clave", "tbl00001tk", "where iduser=" & FrmPrincipal.Susuario, "S")) Then

@@ -248,7 +248,7 @@ Partial Public Class FrmPrincipal
                             ' makes Mid throw.
                             rutaConexion = Mid(rutaEmpresa, 1, rutaEmpresa.LastIndexOf("\"))
                         Else
-                            rutaConexion = "VelrilorWAdmin"
+                            rutaConexion = "CompacWAdmin"
                         End If
                         ' The user's key is read from the parent connection. The company
                         ' connection is then restored, so every later query runs against the

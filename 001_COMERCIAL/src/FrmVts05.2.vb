@@ -9,7 +9,7 @@ Partial Public Class FrmVts05
             rutatemp = Mid(rutactual, 28, rutactual.LastIndexOf("\"))
 
         ElseIf OdbConnection.sTipoSistema <> "LORLEREL I COMERCIAL" Then
-            rutatemp = "VelrilorWAdmin"
+            rutatemp = "CompacWAdmin"
         Else
             rutatemp = rutactual
         End If
