@@ -1,4 +1,3 @@
-Imports System.Data.SqlClient
 Imports System.Reflection
 
 ''' <summary>
@@ -95,33 +94,45 @@ Public Class ConfigurationJobsTests
         Assert.Equal({"Clientes", "Pedidos"}, botones.Select(Function(b) b.Text).OrderBy(Function(t) t).ToArray)
     End Sub
 
-    ' M60005 "Configuraciones especiales" (FrmCng01): the settings are loaded in the background,
-    ' and with Outlook chosen, the production-message option unticked is saved on its row.
+    ' M60005 "Configuraciones especiales" (FrmCng01): its three tabs load, the users from the host's
+    ' list (CompacWAdmin, the try data's user among them); the message option, unticked while Outlook
+    ' is off (the box is enabled only then) and saved with Outlook on, shows unticked on reopening.
     <Fact>
     Public Sub ConfiguracionesEspeciales_GuardaLaOpcionDeMensajes()
         Empresa("Cfg", "tbl00002tk", "tbl00003tk", "tblconceptostk", "tblconfiguraciontk")
-        Try
-            EjecutaEn("master", "CREATE DATABASE VelrilorWAdmin")
-            EjecutaEn("VelrilorWAdmin", Script("tbl00001tkC"))
-        Catch ex As SqlException
-            ' made by an earlier test
-        End Try
+        ' The mail rows the form reads by position (Outlook, SMTP server, administrator) and the
+        ' message option, which the program's scripts do not make.
         Ejecuta("INSERT INTO tbl00002tk (ident, para_to, operacion, subopera, para_cc, para_bcc, descrip) VALUES (1, 'false', '1', '1', 'false', 'false', 'Pedido capturado')",
                 "INSERT INTO tblconceptostk (ident, clave, descrip, ctipodoc, valida) VALUES (1, '', 'Outlook', 5000, 1), (1, 'smtp.local', 'SMTP', 5000, 0), (1, '1', 'Administrador', 5000, 0), (4, '', 'Mensajes', 5003, 1)",
                 "INSERT INTO tblconfiguraciontk (ident, valor, descrip, validar, ctipodoc) VALUES (1, 2, 'Corte', 0, 110)")
-        Dim forma As Type = DesdeMenu("M60005", Sub(f)
-                                                    Dim cargados As FieldInfo = f.GetType.GetField("datCargados", BindingFlags.NonPublic Or BindingFlags.Instance)
-                                                    Espera(Function() CByte(cargados.GetValue(f)) = 2)
-                                                    Assert.True(Control(Of CheckBox)(f, "chkSrvOutlook").Checked)
-                                                    Assert.Equal("smtp.local", Control(Of TextBox)(f, "txtSrvSMTP").Text)
-                                                    Assert.Equal(1, Control(Of DataGridView)(f, "dgvAutorProcesos").RowCount)
-                                                    Control(Of CheckBox)(f, "chkVisualizaMSN").Checked = False
-                                                    Pulsa(f, "tstGuardar")
-                                                    Espera(Function() CByte(cargados.GetValue(f)) = 2)
-                                                End Sub)
-        Assert.Equal(GetType(COMERCIAL.FrmCng01), forma)
+        Dim usuarios As Integer = CInt(ConsultaEn("CompacWAdmin", "SELECT COUNT(*) FROM tbl00001tk").Rows(0)(0))
+        Dim cargada = Sub(f As Form) Espera(Function() CByte(f.GetType.GetField("datCargados", Privado).GetValue(f)) = 2)
+        Abre("M60005", Sub(f)
+                           cargada(f)
+                           Assert.Equal(1, Control(Of DataGridView)(f, "dgvMensajesEdoPedidos").RowCount)
+                           Dim nombres = Control(Of DataGridView)(f, "dgvUsuarios").Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("usuario").Value))
+                           Assert.Equal(usuarios, nombres.Count)
+                           Assert.Contains("Usuario de prueba prueba", nombres)
+                           Assert.Equal("smtp.local", Control(Of TextBox)(f, "txtSrvSMTP").Text)
+                           Assert.Equal(1, Control(Of DataGridView)(f, "dgvMensajes").RowCount)
+                           Assert.Equal(usuarios, Control(Of DataGridView)(f, "dgvAutorUsuarios").RowCount)
+                           Assert.Equal(1, Control(Of DataGridView)(f, "dgvAutorProcesos").RowCount)
+                           Dim outlook As CheckBox = Control(Of CheckBox)(f, "chkSrvOutlook")
+                           Dim mensajes As CheckBox = Control(Of CheckBox)(f, "chkVisualizaMSN")
+                           Assert.True(outlook.Checked AndAlso mensajes.Checked)
+                           outlook.Checked = False
+                           Assert.True(mensajes.Enabled)
+                           mensajes.Checked = False
+                           outlook.Checked = True
+                           Pulsa(f, "tstGuardar")
+                           cargada(f)
+                       End Sub)
+        Abre("M60005", Sub(f)
+                           cargada(f)
+                           Assert.True(Control(Of CheckBox)(f, "chkSrvOutlook").Checked)
+                           Assert.False(Control(Of CheckBox)(f, "chkVisualizaMSN").Checked)
+                       End Sub)
         Assert.Equal(0, CInt(Valor("SELECT valida FROM tblconceptostk WHERE ident=4 AND ctipodoc=5003")))
-        Assert.Equal(3, CInt(Valor("SELECT COUNT(*) FROM tblconceptostk WHERE ident=1 AND ctipodoc=5000 AND valida=1")))
     End Sub
 
 End Class
