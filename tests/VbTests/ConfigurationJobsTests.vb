@@ -100,10 +100,12 @@ Public Class ConfigurationJobsTests
     <Fact>
     Public Sub ConfiguracionesEspeciales_GuardaLaOpcionDeMensajes()
         Empresa("Cfg", "tbl00002tk", "tbl00003tk", "tblconceptostk", "tblconfiguraciontk")
-        ' The mail rows the form reads by position (Outlook, SMTP server, administrator) and the
-        ' message option, which the program's scripts do not make.
+        ' The user's mail settings on the rows the program ships (Outlook chosen, the SMTP server, the
+        ' message option on).
         Ejecuta("INSERT INTO tbl00002tk (ident, para_to, operacion, subopera, para_cc, para_bcc, descrip) VALUES (1, 'false', '1', '1', 'false', 'false', 'Pedido capturado')",
-                "INSERT INTO tblconceptostk (ident, clave, descrip, ctipodoc, valida) VALUES (1, '', 'Outlook', 5000, 1), (1, 'smtp.local', 'SMTP', 5000, 0), (1, '1', 'Administrador', 5000, 0), (4, '', 'Mensajes', 5003, 1)",
+                "UPDATE tblconceptostk SET valida = 1 WHERE ctipodoc = 5000 AND descrip = 'Outlook'",
+                "UPDATE tblconceptostk SET clave = 'smtp.local' WHERE ctipodoc = 5000 AND descrip = 'SMTP'",
+                "UPDATE tblconceptostk SET valida = 1 WHERE ident = 4 AND ctipodoc = 5003",
                 "INSERT INTO tblconfiguraciontk (ident, valor, descrip, validar, ctipodoc) VALUES (1, 2, 'Corte', 0, 110)")
         Dim usuarios As Integer = CInt(ConsultaEn("CompacWAdmin", "SELECT COUNT(*) FROM tbl00001tk").Rows(0)(0))
         Dim cargada = Sub(f As Form) Espera(Function() CByte(f.GetType.GetField("datCargados", Privado).GetValue(f)) = 2)
