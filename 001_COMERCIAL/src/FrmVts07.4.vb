@@ -53,13 +53,13 @@ Partial Public Class FrmVts07
                         IClsLlenaControl.Mensaje(Me.LblInfo, Me.PictureBox2, "", 1)
                         totalFacturas = 0
                         Dim i As Integer
-                        dgvFacturasP.CurrentCell = dgvFacturasP(6, 0)
+                        dgvFacturasP.CurrentCell = dgvFacturasP(0, 0)
                         ReDim folioEmb(dgvFacturasP.RowCount + 1)
                         cadena = ""
-                        cont = 0
+                        cont = 1
                         For i = 0 To dgvFacturasP.RowCount - 1
-                            If dgvFacturasP.Rows(i).Cells(0).Value = True Then
-                                cadena = cadena + "mov_embarque.folio=" & dgvFacturasP(1, i).Value & " OR "
+                            If dgvFacturasP.Rows(i).Cells(colESTATUS.Index).Value = True Then
+                                cadena = cadena + "mov_embarque.folio=" & dgvFacturasP(Cfolio.Index, i).Value & " OR "
                             End If
                         Next
                         If Me.cadena <> "" Then
@@ -158,7 +158,7 @@ Partial Public Class FrmVts07
         Else
             dtTotal = IClsDevuelveDts.DevuelveDTS("DISTINCT pedido,M2.CRAZONSOCIAL,pedido,idclien01,Crfc,CNOMBRECALLE,Ccolonia,M2.CCODIGOCLIENTE,CIDAGENTEVENTA,0 as estatus,CIDDIRECCION,doc_embarque.folio", "doc_embarque INNER JOIN mov_embarque ON doc_embarque.folio=mov_embarque.folio INNER JOIN admClientes M2 ON M2.CIDCLIENTEPROVEEDOR=mov_embarque.idclien01 LEFT JOIN admDomicilios M11 ON M2.CIDCLIENTEPROVEEDOR=M11.CIDCATALOGO", "WHERE (" & Me.cadena & ") AND M2.cestatus =1 AND CTIPODIRECCION=0 And Smaquila=0 AND doc_embarque.estatus =1 AND movfinal=0", 0).Tables(0)
         End If
-        mover(3)
+        mover(cont)
     End Sub
 
     Private Sub BackgroundWorker2_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bg.RunWorkerCompleted, BackgroundWorker2.RunWorkerCompleted

@@ -6,11 +6,13 @@ Partial Public Class FrmVts07
 
     Private Sub mover(ByVal indice As Integer)
         Try
-            txtCli.Text = dtTotal(indice - 1)("cliente")
-            txtrfc.Text = dtTotal(indice - 1)("rfc")
-            txtDir.Text = Trim(dtTotal(indice - 1)("calle")) & " " & Trim(dtTotal(indice - 1)("colonia"))
-            txtCodCli.Text = Trim(dtTotal(indice - 1)("codcliente"))
-            idDirec = Trim(dtTotal(indice - 1)("id_direccion"))
+            ' Both systems' queries return the client's name, street, code and address id at the same
+            ' places (1, 5, 7 and 10) under their own names.
+            txtCli.Text = dtTotal(indice - 1)(1)
+            txtrfc.Text = dtTotal(indice - 1)("Crfc")
+            txtDir.Text = Trim(dtTotal(indice - 1)(5)) & " " & Trim(dtTotal(indice - 1)("Ccolonia"))
+            txtCodCli.Text = Trim(dtTotal(indice - 1)(7))
+            idDirec = Trim(dtTotal(indice - 1)(10))
             Dim dtMov As DataTable
             If OdbConnection.sTipoSistema = "AdminPAQ" Then
                 dtMov = IClsDevuelveDts.DevuelveDTS("Cnombrep01,cantidad,pedido,Movorigen,Cidprodu01,Ccodigoa01,Folio,idmov", "mov_embarque INNER JOIN mgw10003 ON " & _
@@ -35,26 +37,27 @@ Partial Public Class FrmVts07
                 End If
 
                 dgvDocumento.Item(colPedido.Index, i).Value = dtMov(i)("pedido").ToString
-                dgvDocumento.Item(colKilos.Index, i).Value = dtMov(i)("Movorigen").ToString
-                Dim idPed As String = Trim(dtMov(i)("cantidad").ToString)
+                dgvDocumento.Item(colKilos.Index, i).Value = dtMov(i)("cantidad").ToString
+                Dim idPed As String = Trim(dtMov(i)("Movorigen").ToString)
 
                 dgvDocumento.Item(IdRef.Index, i).Value = idPed
 
                 Dim drDatos = From fila In dtDocumento _
-                       Where fila("idmov").ToString = idPed
+                       Where fila("Cidmovim01").ToString = idPed
                 For Each dr As DataRow In drDatos
                     dgvDocumento.Item(colPin.Index, i).Value = FormatNumber(dr("Cprecio"), decPrecio, TriState.True, TriState.True, TriState.True)
                 Next
 
                 If dgvDocumento.Item(colCantidad.Index, i).Value = "" Then dgvDocumento.Item(colImporte.Index, i).Value = FormatNumber(0, decPrecio, TriState.False, TriState.True, TriState.True)
 
-                dgvDocumento.Item(colTotal.Index, i).Value = FormatNumber(dgvDocumento.Item(colKilos.Index, i).Value * dgvDocumento.Item(IdRef.Index, i).Value, decPrecio, TriState.False, TriState.UseDefault, TriState.UseDefault)
+                dgvDocumento.Item(colTotal.Index, i).Value = FormatNumber(dgvDocumento.Item(colKilos.Index, i).Value * dgvDocumento.Item(colPin.Index, i).Value, decPrecio, TriState.False, TriState.UseDefault, TriState.UseDefault)
                 Total += CDbl(dgvDocumento.Item(colTotal.Index, i).Value)
 
-                dgvDocumento.Item(colID.Index, i).Value = dtMov(i)("Folio").ToString
-                dgvDocumento.Item(colALMA.Index, i).Value = dtMov(i)("Cidalmacen").ToString
-                dgvDocumento.Item(colAgente.Index, i).Value = dtMov(i)("idmov").ToString
-                dgvDocumento.Item(colUMEDIDA.Index, i).Value = dtMov(i)("Ccodigoa01").ToString
+                dgvDocumento.Item(colID.Index, i).Value = dtMov(i)("idmov").ToString
+                ' The warehouse's code, as the host's movement takes it (Ccodigoa01 or CCODIGOALMACEN).
+                dgvDocumento.Item(colALMA.Index, i).Value = dtMov(i)(5).ToString
+                dgvDocumento.Item(colAgente.Index, i).Value = dtMov(i)("Movorigen").ToString
+                dgvDocumento.Item(colUMEDIDA.Index, i).Value = dtMov(i)(5).ToString
             Next
 
             txtIdAg.Text = dgvDocumento.Item("idmov", 0).Value

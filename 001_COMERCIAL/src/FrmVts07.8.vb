@@ -53,7 +53,7 @@ Partial Public Class FrmVts07
                     Dim ffact As Date = IClsLlenaControl.FechaServer
                     Dim moneda As String = cmbMonedas.SelectedValue
                     Dim agente As String = cmbAgente.SelectedValue
-                    resultado = IClsFuncionesSDK.documentoAltonivel(ffact.ToString("MM/dd/yyyy"), tipoconcepto, dgvDocumento, "Alta TeknoProd", moneda, txtCodCli.Text, agente, 1, 1, 112, txtserie.Text, 0, 0, 992, 2, "", 0)
+                    resultado = IClsFuncionesSDK.documentoAltonivel(ffact.ToString("MM/dd/yyyy"), tipoconcepto, dgvDocumento, "Alta TeknoProd", moneda, txtCodCli.Text, agente, 1, 1, 112, txtserie.Text, 0, 0, 0, 0, "", 0)
 
                     ' If the SDK result is anything other than Ok, nothing below runs. No
                     ' quantities change and no message is shown.
@@ -103,7 +103,7 @@ Partial Public Class FrmVts07
 
                                 ' Only this exact value reads the adm tables. Any other system
                                 ' name reads the Mgw tables.
-                                If OdbConnection.sTipoSistema = "CONTPAQ I COMERCIAL" Then
+                                If OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
 
                                     pendientes = IClsDevuelveDts.DevuelveValor("CUNIDADESPENDIENTES", "admMovimientos", "WHERE CIDMOVIMIENTO=" & idMovOrigen, "S")
 

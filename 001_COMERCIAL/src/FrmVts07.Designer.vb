@@ -1142,7 +1142,7 @@ Partial Class FrmVts07
         'Idmov
         '
         Me.colAgente.HeaderText = "Idmov"
-        Me.colAgente.Name = "Idmov"
+        Me.colAgente.Name = "idmov"
         Me.colAgente.ReadOnly = True
         Me.colAgente.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
         Me.colAgente.Visible = False

@@ -74,4 +74,55 @@ Public Class SalesDocumentsTests
         Assert.Equal(0, Control(Of DataGridView)(f, "dgvFacturasP").RowCount)
         Assert.Equal("Remisión", Boton(f, "tsbFactura").Text)
     End Sub
+
+    ' M31005 "Factura": the released shipment ticked in the list is invoiced (Facturar, then Guardar) in the
+    ' host's document of the concept chosen; the order line keeps what is still to invoice and the
+    ' shipment line points at the invoice's movement.
+    <Fact>
+    Public Sub Factura_FacturaElEmbarqueElegido()
+        Empresa("VtsFacturar", "doc_embarque", "mov_embarque", "cat_unidades", "seguimiento", "sustitucionmulti", "unidad_conversion")
+        Odb.GetField("StrRutaDatos2").SetValue(Nothing, Base)
+        Ejecuta("INSERT INTO admMonedas (CIDMONEDA, CNOMBREMONEDA) VALUES (1, 'Peso mexicano')",
+                "INSERT INTO admAgentes (CIDAGENTE, CCODIGOAGENTE, CNOMBREAGENTE) VALUES (1, 'A1', 'Agente 1')",
+                "INSERT INTO admDocumentosModelo (CIDDOCUMENTODE) VALUES (12)",
+                "INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE, CVERFACELE) VALUES (4, '4', 'Factura', 12, '0')",
+                "INSERT INTO admClientes (CIDCLIENTEPROVEEDOR, CCODIGOCLIENTE, CRAZONSOCIAL, CRFC, CESTATUS) VALUES (3, 'C3', 'Cliente A', 'CAA010101AB1', 1)",
+                "INSERT INTO admDomicilios (CIDDIRECCION, CIDCATALOGO, CTIPOCATALOGO, CTIPODIRECCION, CNOMBRECALLE, CCOLONIA) VALUES (1, 3, 1, 0, 'Hidalgo 10', 'Centro')",
+                "INSERT INTO admAlmacenes (CIDALMACEN, CCODIGOALMACEN, CNOMBREALMACEN) VALUES (1, '1', 'Producto terminado')",
+                "INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE) VALUES (5, 'PT-5', 'Tapa roscada', 1)",
+                "INSERT INTO admDocumentos (CIDDOCUMENTO, CFOLIO, CIDCONCEPTODOCUMENTO, CIDDOCUMENTODE, CIDCLIENTEPROVEEDOR, CRAZONSOCIAL, CIDAGENTE, CUNIDADESPENDIENTES) VALUES (1, 301, 2, 2, 3, 'Cliente A', 1, 20)",
+                "INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTO, CIDPRODUCTO, CIDALMACEN, CUNIDADES, CUNIDADESPENDIENTES, CPRECIO) VALUES (1, 1, 5, 1, 20, 20, 5)",
+                "INSERT INTO seguimiento (cfolio, ESTADO, tipodoc, serie, Observacio) VALUES (301, 10, 'P', '', 0)",
+                "INSERT INTO cat_unidades (unidad, Nombre, Estado) VALUES (7, 'TORTON', 1)",
+                "INSERT INTO doc_embarque (folio, elaboro, unidad, estatus) VALUES (41, 'JUAN', 7, 1)",
+                "INSERT INTO mov_embarque (folio, pedido, idclien01, cidprodu01, cnombrep01, lote, cantidad, movorigen, Smaquila, movfinal, Cidalmacen) VALUES (41, 301, 3, 5, 'Tapa roscada', 'L-01', 12, 1, 0, 0, 1)")
+        ' The host's document takes its date back as the program's users write it (day first), with the user's name.
+        Dim cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture, usuario As String = Principal().SNomusuario
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-MX")
+        Principal().SNomusuario = "ANA"
+        Dim mensajes As New List(Of String), factura As String = ""
+        Try
+            Abre("M31005", Sub(f)
+                               Dim lista As DataGridView = Control(Of DataGridView)(f, "dgvFacturasP")
+                               Espera(Function() lista.RowCount > 0 AndAlso Not Cargando(f))
+                               lista.Rows(0).Cells("Column4").Value = True
+                               Pulsa(f, "tsbFactura")
+                               Espera(Function() Not Cargando(f) AndAlso Boton(f, "TsbGuardar").Enabled)
+                               factura = String.Join("|", Control(Of TextBox)(f, "txtCli").Text, Control(Of TextBox)(f, "txtDir").Text, Control(Of TextBox)(f, "txtTotal").Text)
+                               Pulsa(f, "TsbGuardar")
+                           End Sub, mensajes)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = cultura
+            Principal().SNomusuario = usuario
+        End Try
+        Assert.Equal({"El documento con folio 1 se guardó correctamente", "El registro se grabo correctamente"}, mensajes)
+        Assert.Equal("Cliente A|Hidalgo 10 Centro|69.60", factura)
+        Assert.Equal("1|4|1", String.Join("|", Consulta("SELECT CFOLIO, CIDCONCEPTODOCUMENTO, CIMPRESO FROM admDocumentos WHERE CIDDOCUMENTODE = 12").Rows(0).ItemArray))
+        Dim movimiento As DataRow = Consulta("SELECT m.CIDMOVIMIENTO, p.CCODIGOPRODUCTO, a.CCODIGOALMACEN, m.CUNIDADES, m.CIDMOVTOORIGEN FROM admMovimientos m INNER JOIN admProductos p ON m.CIDPRODUCTO = p.CIDPRODUCTO " &
+                                                 "INNER JOIN admAlmacenes a ON m.CIDALMACEN = a.CIDALMACEN WHERE m.CIDDOCUMENTODE = 12").Rows(0)
+        Assert.Equal("PT-5|1|12|1", String.Join("|", movimiento.ItemArray.Skip(1)))
+        Assert.Equal(8.0, CDbl(Valor("SELECT CUNIDADESPENDIENTES FROM admMovimientos WHERE CIDMOVIMIENTO = 1")))
+        Assert.Equal(8.0, CDbl(Valor("SELECT CUNIDADESPENDIENTES FROM admDocumentos WHERE CIDDOCUMENTO = 1")))
+        Assert.Equal(CInt(movimiento(0)), CInt(Valor("SELECT movfinal FROM mov_embarque WHERE folio = 41")))
+    End Sub
 End Class
