@@ -98,14 +98,17 @@ Partial Public Class ClsFuncionesSDK
         Try
             Dim dato As String
             Dim nuevosalida As Double
+            ' The line's planning row (planea_produccion.ident) is where guardarTransaccion keeps the
+            ' movement's lote: lote2 in the finished-goods layout of the lines, Column23 in the raw-material one.
+            Dim sIdent As String = If(dgvMovimientos.Columns.Contains("lote2"), "lote2", "Column23")
             For movimiento As Integer = 0 To dgvMovimientos.RowCount - 1
-                Dim partFactor = iclsDevuelveDts.DevuelveValor("factconv", "unidad_conversion", "WHERE Codigop='" & dgvMovimientos.Item("Codigo", movimiento).Value.ToString.Trim & "'", "S")
-                If partFactor <> "NULL" Then
+                Dim partFactor = iclsDevuelveDts.DevuelveValor("factconv", "unidad_conversion", "WHERE Codigop='" & dgvMovimientos.Item("codigo", movimiento).Value.ToString.Trim & "'", "S")
+                If partFactor <> "NULL" AndAlso dgvMovimientos.Columns.Contains("Sumas") Then
                     dgvMovimientos.Item("Cantidad", movimiento).Value = CDbl(dgvMovimientos.Item("Sumas", movimiento).Value) / CDbl(partFactor)
                 End If
-                dato = dgvMovimientos.Item("IDENTSALIDA", movimiento).Value
-                If dgvMovimientos.Item("ident", movimiento).Value.ToString.Contains(",") Then
-                    Dim enteros = Split(dgvMovimientos.Item("Descripcion", movimiento).Value, ",")
+                dato = dgvMovimientos.Item(sIdent, movimiento).Value
+                If dgvMovimientos.Item(sIdent, movimiento).Value.ToString.Contains(",") Then
+                    Dim enteros = Split(dgvMovimientos.Item(sIdent, movimiento).Value, ",")
                     Dim fsum As Double = 0
 
                     'hacer la sumatoria de los totales en las salida de planeacion
@@ -120,19 +123,19 @@ Partial Public Class ClsFuncionesSDK
                             nuevosalida = dato
                         End If
                         If OdbConnection.tipoMovimiento = "Entrada" Then
-                            nuevosalida = nuevosalida - CDbl(dgvMovimientos.Item("precio", movimiento).Value)
+                            nuevosalida = nuevosalida - CDbl(dgvMovimientos.Item("cant", movimiento).Value)
                         Else
                         End If
                         iClsManttoTablas.operacion("UPDATE planea_produccion SET Salida_act =" & nuevosalida & " WHERE Ident =" & enteros(campo))
                         nuevosalida = 0
                     Next
                 Else
-                    If Trim(dgvMovimientos.Item("TIPOCONCEPTO", movimiento).Value) = "1" Then
-                        dato = iclsDevuelveDts.DevuelveValor("Salida_act", "planea_produccion", " WHERE Ident=" & dgvMovimientos.Item("descrip", movimiento).Value, "S")
-                    ElseIf CInt(iclsDevuelveDts.DevuelveValor("seccion", "planea_produccion", " WHERE Ident=" & dgvMovimientos.Item("KEY", movimiento).Value, "S")) < 0 Then
-                        dato = iclsDevuelveDts.DevuelveValor("Salida_act", "planea_produccion", " WHERE Ident=" & dgvMovimientos.Item("ident", movimiento).Value, "S")
+                    If dgvMovimientos.Columns.Contains("TIPOCONCEPTO") AndAlso Trim(dgvMovimientos.Item("TIPOCONCEPTO", movimiento).Value) = "1" Then
+                        dato = iclsDevuelveDts.DevuelveValor("Salida_act", "planea_produccion", " WHERE Ident=" & dgvMovimientos.Item(sIdent, movimiento).Value, "S")
+                    ElseIf CInt(iclsDevuelveDts.DevuelveValor("seccion", "planea_produccion", " WHERE Ident=" & dgvMovimientos.Item(sIdent, movimiento).Value, "S")) < 0 Then
+                        dato = iclsDevuelveDts.DevuelveValor("Salida_act", "planea_produccion", " WHERE Ident=" & dgvMovimientos.Item(sIdent, movimiento).Value, "S")
                     Else
-                        dato = iclsDevuelveDts.DevuelveValor("Salida_act", "planeaseries", " WHERE Ident=" & dgvMovimientos.Item("pos", movimiento).Value, "S")
+                        dato = iclsDevuelveDts.DevuelveValor("Salida_act", "planeaseries", " WHERE Ident=" & dgvMovimientos.Item(sIdent, movimiento).Value, "S")
                     End If
                     If dato = "NULL" Then
                         nuevosalida = 0
@@ -140,19 +143,19 @@ Partial Public Class ClsFuncionesSDK
                         nuevosalida = dato
                     End If
                     If OdbConnection.tipoMovimiento = "Entrada" Then
-                        nuevosalida = nuevosalida - CDbl(dgvMovimientos.Item("precio", movimiento).Value)
+                        nuevosalida = nuevosalida - CDbl(dgvMovimientos.Item("cant", movimiento).Value)
                     ElseIf OdbConnection.tipoMovimiento = "EntradaDistri" Then
-                        nuevosalida = nuevosalida - CDbl(dgvMovimientos.Item("precio", movimiento).Value)
+                        nuevosalida = nuevosalida - CDbl(dgvMovimientos.Item("cant", movimiento).Value)
                     Else
-                        nuevosalida = nuevosalida + CDbl(dgvMovimientos.Item("Costo", movimiento).Value)
+                        nuevosalida = nuevosalida + CDbl(dgvMovimientos.Item("cant", movimiento).Value)
                     End If
-                    If Trim(dgvMovimientos.Item("Costo_no", movimiento).Value) = "1" Then
-                        iClsManttoTablas.operacion("UPDATE planea_produccion SET Salida_act =" & nuevosalida & " WHERE Ident =" & dgvMovimientos.Item("HoraR", movimiento).Value)
+                    If dgvMovimientos.Columns.Contains("Costo_no") AndAlso Trim(dgvMovimientos.Item("Costo_no", movimiento).Value) = "1" Then
+                        iClsManttoTablas.operacion("UPDATE planea_produccion SET Salida_act =" & nuevosalida & " WHERE Ident =" & dgvMovimientos.Item(sIdent, movimiento).Value)
                     Else
-                        If CInt(iclsDevuelveDts.DevuelveValor("seccion", "planea_produccion", " WHERE Ident=" & dgvMovimientos.Item("pos", movimiento).Value, "S")) < 0 Then
-                            iClsManttoTablas.operacion("UPDATE planea_produccion SET Salida_act =" & nuevosalida & " WHERE Ident =" & dgvMovimientos.Item("IDENTSALIDA", movimiento).Value)
+                        If CInt(iclsDevuelveDts.DevuelveValor("seccion", "planea_produccion", " WHERE Ident=" & dgvMovimientos.Item(sIdent, movimiento).Value, "S")) < 0 Then
+                            iClsManttoTablas.operacion("UPDATE planea_produccion SET Salida_act =" & nuevosalida & " WHERE Ident =" & dgvMovimientos.Item(sIdent, movimiento).Value)
                         Else
-                            iClsManttoTablas.operacion("UPDATE planeaseries SET Salida_act =" & nuevosalida & " WHERE Ident =" & dgvMovimientos.Item("NumPrg", movimiento).Value)
+                            iClsManttoTablas.operacion("UPDATE planeaseries SET Salida_act =" & nuevosalida & " WHERE Ident =" & dgvMovimientos.Item(sIdent, movimiento).Value)
                         End If
                     End If
                     nuevosalida = 0

@@ -28,7 +28,7 @@ Public Class HostDocumentTests
     Private Sub Empresa(ByVal ParamArray mas() As String)
         Prueba.Empresa("Doc", {"tblconfiguraciontk", "tblconceptostk", "seguimiento", "transacciodocto", "transacciomovi",
                         "procesos", "unidad_conversion", "planea_produccion", "tblReservado", "subproducto",
-                        "sustitucionmulti", "acumuladolotestk", "tblplaneamov", "tblmovcostos"}.Concat(mas).ToArray)
+                        "sustitucionmulti", "acumuladolotestk", "tblplaneamov", "tblmovcostos", "planeaseries"}.Concat(mas).ToArray)
         Odb.GetField("StrRutaDatos2").SetValue(Nothing, Base)
         Decimales(2)
         Ejecuta("INSERT INTO admUnidadesMedidaPeso (CIDUNIDAD, CABREVIATURA, CNOMBREUNIDAD) VALUES (1, 'KG', 'Kilogramo')")
@@ -107,7 +107,8 @@ Public Class HostDocumentTests
     End Sub
 
     ' M37001 "Entradas por devolución": 30 kg of resin given back, spread over orders 12 and 13 by
-    ' what each took, are saved as one entry document of the host, a return line for each order.
+    ' what each took, are saved as one entry document of the host, a return line for each order;
+    ' order 12's line leaves the exits of its planning line's series.
     <Fact>
     Public Sub EntradaPorDevolucionGuardaElDocumentoDeLasOrdenes()
         Empresa()
@@ -115,6 +116,7 @@ Public Class HostDocumentTests
         Ejecuta("INSERT INTO planea_produccion (codigo, orden, folio, tipodoc, seriedoc, padre, idprodu01, proceso, seccion, subgrupo, grupo, CANTIDAD, TOTALPROD, RESERVADO, SALIDA_ACT, ent_prod, serie, unidad, estado, cancel_vir, bcierrecos, producir) VALUES " &
                 "('1', 12, 'A01', 'P', '', '0', 1, 'INY', 1, '1', 1, 100, 100, 0, 0, 50, 1, 1, 0, 0, 0, 100), ('2', 12, 'A01', 'P', '', '1', 2, 'INY', 3, '1', 1, 250, 250, 0, 0, 100, 1, 1, 0, 0, 0, 0), " &
                 "('1', 13, 'A01', 'P', '', '0', 1, 'INY', 1, '1', 1, 100, 100, 0, 0, 50, 1, 1, 0, 0, 0, 100), ('2', 13, 'A01', 'P', '', '1', 2, 'INY', 3, '1', 1, 250, 250, 0, 0, 200, 1, 1, 0, 0, 0, 0)")
+        Ejecuta("INSERT INTO planeaseries (ident, idprodu01, salida_act) VALUES (2, 2, 30)")
         Abre("M37001", Sub(f)
                            Control(Of DateTimePicker)(f, "dtpFecha").Value = New Date(2026, 3, 5)
                            Pulsa(f, "tsbBuscar")
@@ -126,12 +128,11 @@ Public Class HostDocumentTests
                            Control(Of TextBox)(f, "txtCodConcep").Text = "32"
                            Pulsa(f, "tsbGuardar")
                        End Sub, mensajes)
-        ' the one message is actualizaPlaneacion's, which the form calls after the save: it reads
-        ' another layout of the lines (Codigo, Cantidad, Sumas, IDENTSALIDA ...) that no grid has
-        Assert.Single(mensajes)
+        Assert.Empty(mensajes)
         Assert.Equal({"RESINA|1|10|1", "RESINA|1|20|1"}, Movimientos(60))
         Assert.Equal("12A01->P|13A01->P", String.Join("|", Consulta("SELECT ordprod FROM transacciomovi ORDER BY consec").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0)).Trim)))
         Assert.Equal(1, CInt(Valor("SELECT edotrans FROM transacciodocto")))
+        Assert.Equal(20, CDbl(Valor("SELECT salida_act FROM planeaseries")))
     End Sub
 
     ' M37002 "Consumos": 202 kg of resin spread over orders 12 and 13 by what their host documents
@@ -179,7 +180,8 @@ Public Class HostDocumentTests
                            Espera(Function() Not Cargando(f))
                            aviso = Control(Of Label)(f, "lblInfo").Text
                        End Sub, mensajes)
-        ' the one message is actualizaPlaneacion's (another layout of the lines, as in M37001)
+        ' the one message is the server's, from actualizaPlaneacion: these lines hold "*" where the
+        ' raw-material layout keeps the planning row (Column23)
         Assert.Single(mensajes)
         Assert.Equal("Movimiento guardado", aviso)
         Assert.Equal({"RESINA|1|15|1", "RESINA2|1|4|1"}, Movimientos(61))
