@@ -6,11 +6,12 @@ Partial Public Class FrmAlm06
 
 
     ''' <summary>
-    ''' Column of DgvEntradas that holds the planning id (idplanea), the same column as cPlaneacion.
+    ''' Column of DgvEntradas that holds the planning id (idplanea): Column23, where Guardar puts the
+    ''' distribution line's ident (cMP04).
     ''' </summary>
     Private ReadOnly Property m_siIDPlanea As Short
         Get
-            Return cPlaneacion.Index
+            Return Column23.Index
         End Get
     End Property
 
@@ -52,7 +53,8 @@ Partial Public Class FrmAlm06
                         iclsFuncionesSDK.terminaSDK()
                     End If
 
-                    If cCodConsumo = 19 Then
+                    ' documentoAltonivel answers 0 once the host document is saved.
+                    If cCodConsumo = 0 Then
                         iclsFuncionesSDK.actualizaPlaneacion(DgvEntradas, iDecimalesUnidades)
                         For i = 0 To DgvEntradas.Rows.Count - 1
                             Dim nUnidades As Double = 0
@@ -60,7 +62,7 @@ Partial Public Class FrmAlm06
                             If sTipoSistema = "AdminPAQ" Then
                                 cidProducto = iclsDevuelveDts.DevuelveValor("cidprodu01", "mgw10005", "WHERE ccodigop01='" & DgvEntradas.Item(codigo.Index, i).Value & "'", "S")
                             ElseIf sTipoSistema = "LORLEREL I COMERCIAL" Then
-                                cidProducto = iclsDevuelveDts.DevuelveValor("CIDPRODUCTO", "admProductos", "WHERE CCODIGOPRODUCTO='" & DgvEntradas.Item(descrip.Index, i).Value & "'", "S")
+                                cidProducto = iclsDevuelveDts.DevuelveValor("CIDPRODUCTO", "admProductos", "WHERE CCODIGOPRODUCTO='" & DgvEntradas.Item(codigo.Index, i).Value & "'", "S")
                             Else
                                 cidProducto = iclsDevuelveDts.DevuelveValor("ProductID", "orgProduct", "WHERE ProductKey='" & DgvEntradas.Item(cUnidad.Index, i).Value & "'", "S")
                             End If
@@ -74,41 +76,41 @@ Partial Public Class FrmAlm06
                             End If
 
 
-                            Dim nCunidades As String = iclsDevuelveDts.DevuelveValor("Cunidades", "acumuladolotestk", "WHERE Cidprodu01=" & cidProducto & " and Lote='" & DgvEntradas.Item(cLote.Index, i).Value & "'", "S")
+                            Dim nCunidades As String = iclsDevuelveDts.DevuelveValor("Cunidades", "acumuladolotestk", "WHERE Cidprodu01=" & cidProducto & " and Lote='" & DgvEntradas.Item(Column5.Index, i).Value & "'", "S")
                             If nCunidades <> "NULL" Then
                                 If tipoMovimiento = "Entrada" Then
-                                    nUnidades = CType(nCunidades, Double) + DgvEntradas.Item(cUnidades.Index, i).Value
+                                    nUnidades = CType(nCunidades, Double) + DgvEntradas.Item(cant.Index, i).Value
                                 Else
-                                    nUnidades = CType(nCunidades, Double) - DgvEntradas.Item(cCantidad.Index, i).Value
+                                    nUnidades = CType(nCunidades, Double) - DgvEntradas.Item(cant.Index, i).Value
                                 End If
                                 If DgvEntradas.Item(fcaducidad.Index, i).Value = "" Then
 
                                     If sTipoSistema = "AdminPAQ" Then
-                                        iclsManttoTablas.operacion("UPDATE acumuladolotestk SET Cunidades=" & nUnidades & ",Ufentrada=" & dFecha.ToString("{^yyyy/MM/dd}") & "WHERE Cidprodu01=" & cidProducto & " and Lote='" & DgvEntradas.Item(cLote.Index, i).Value & "'")
+                                        iclsManttoTablas.operacion("UPDATE acumuladolotestk SET Cunidades=" & nUnidades & ",Ufentrada=" & dFecha.ToString("{^yyyy/MM/dd}") & "WHERE Cidprodu01=" & cidProducto & " and Lote='" & DgvEntradas.Item(Column5.Index, i).Value & "'")
                                     Else
-                                        iclsManttoTablas.operacion("UPDATE acumuladolotestk SET Cunidades=" & nUnidades & ",Ufentrada='" & dFecha.ToString("yyyyMMdd") & "' WHERE Cidprodu01=" & cidProducto & " and Lote='" & DgvEntradas.Item(cLote.Index, i).Value & "'")
+                                        iclsManttoTablas.operacion("UPDATE acumuladolotestk SET Cunidades=" & nUnidades & ",Ufentrada='" & dFecha.ToString("yyyyMMdd") & "' WHERE Cidprodu01=" & cidProducto & " and Lote='" & DgvEntradas.Item(Column5.Index, i).Value & "'")
 
                                     End If
                                 Else
                                     Dim nCantidadAcumulado As Double = 0
-                                    Dim dtAcumulado As DataTable = iclsDevuelveDts.DevuelveDTS("lote,acumulado", "tblreservado", "where idplanea=" & DgvEntradas.Item(cPlaneacion.Index, i).Value, 0).Tables(0)
+                                    Dim dtAcumulado As DataTable = iclsDevuelveDts.DevuelveDTS("lote,acumulado", "tblreservado", "where idplanea=" & DgvEntradas.Item(m_siIDPlanea, i).Value, 0).Tables(0)
                                     For j = 0 To dtAcumulado.Rows.Count - 1
-                                        Dim nCantidadRestar As Double = dtAcumulado(j)(1) - DgvEntradas.Item(cCantidad.Index, i).Value
+                                        Dim nCantidadRestar As Double = dtAcumulado(j)(1) - DgvEntradas.Item(cant.Index, i).Value
                                         iclsManttoTablas.operacion("update acumuladolotestk set  cunidades = cunidades-" & nCantidadRestar & " where lote='" & dtAcumulado(j)(0) & "'")
                                         iclsManttoTablas.operacion("Update tblreservado set acumulado=acumulado-" & nCantidadRestar & " WHERE idplanea=" & DgvEntradas.Item(m_siIDPlanea, i).Value)
                                         nCantidadAcumulado += dtAcumulado(j)(1)
                                     Next
-                                    nUnidades = DgvEntradas.Item(cCantidad.Index, i).Value - (nCunidades + nCantidadAcumulado)
+                                    nUnidades = DgvEntradas.Item(cant.Index, i).Value - (nCunidades + nCantidadAcumulado)
                                     If sTipoSistema = "AdminPAQ" Then
-                                        iclsManttoTablas.operacion("UPDATE acumuladolotestk SET Cunidades=" & nUnidades & ",Ufentrada=" & dFecha.ToString("{^yyyy/MM/dd}") & "WHERE Cidprodu01=" & cidProducto & " and Lote='" & DgvEntradas.Item(cLote.Index, i).Value & "'")
+                                        iclsManttoTablas.operacion("UPDATE acumuladolotestk SET Cunidades=" & nUnidades & ",Ufentrada=" & dFecha.ToString("{^yyyy/MM/dd}") & "WHERE Cidprodu01=" & cidProducto & " and Lote='" & DgvEntradas.Item(Column5.Index, i).Value & "'")
                                     Else
-                                        iclsManttoTablas.operacion("UPDATE acumuladolotestk SET Cunidades=" & nUnidades & ",Ufentrada='" & dFecha.ToString("yyyyMMdd") & "' WHERE Cidprodu01=" & cidProducto & " and Lote='" & DgvEntradas.Item(cLote.Index, i).Value & "'")
+                                        iclsManttoTablas.operacion("UPDATE acumuladolotestk SET Cunidades=" & nUnidades & ",Ufentrada='" & dFecha.ToString("yyyyMMdd") & "' WHERE Cidprodu01=" & cidProducto & " and Lote='" & DgvEntradas.Item(Column5.Index, i).Value & "'")
 
                                     End If
 
                                 End If
                             Else
-                                If DgvEntradas.Item(cPlaneacion.Index, i).Value <> "" Then
+                                If DgvEntradas.Item(m_siIDPlanea, i).Value <> "" Then
                                     'se actualiza en acumulado usado*******
                                     Dim dtAcumulado As DataTable = iclsDevuelveDts.DevuelveDTS("lote,cantidad", "tblreservado", "where idplanea=" & DgvEntradas.Item(m_siIDPlanea, i).Value, 0).Tables(0)
                                     For j = 0 To dtAcumulado.Rows.Count - 1

@@ -136,7 +136,9 @@ Public Class HostDocumentTests
     End Sub
 
     ' M37002 "Consumos": 202 kg of resin spread over orders 12 and 13 by what their host documents
-    ' consumed are saved as one exit document of the host, a line for each order.
+    ' consumed are saved as one exit document of the host, a line for each order; order 12's line
+    ' then leaves the resin's lot of the order and goes to the exits of its planning line's series,
+    ' order 13's, with no lot of its own, takes what was reserved for it from lot L7.
     <Fact>
     Public Sub ConsumoGuardaElDocumentoDeLasOrdenes()
         Empresa()
@@ -146,6 +148,9 @@ Public Class HostDocumentTests
                 "('1', 12, 'A01', 'P', '', '0', 1, 'INY', 1, 100, 100, 0), ('2', 12, 'A01', 'P', '', '1', 2, 'INY', 3, 250, 0, 0), " &
                 "('1', 13, 'A01', 'P', '', '0', 1, 'INY', 1, 100, 100, 0), ('2', 13, 'A01', 'P', '', '1', 2, 'INY', 3, 250, 0, 0)")
         Ejecuta("INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTODE, CIDPRODUCTO, CTEXTOEXTRA1, CUNIDADES) VALUES (1, 33, 2, '12A01->P', 40), (2, 33, 2, '13A01->P', 60)")
+        Ejecuta("INSERT INTO acumuladolotestk (cidprodu01, lote, cunidades) VALUES (2, '12A01->P', 100), (2, 'L7', 300)")
+        Ejecuta("INSERT INTO tblReservado (lote, cantidad, idplanea, acumulado) VALUES ('L7', 50, 4, '0')")
+        Ejecuta("INSERT INTO planeaseries (ident, idprodu01, salida_act) VALUES (2, 2, 5)")
         Abre("M37002", Sub(f)
                            Control(Of DateTimePicker)(f, "dtpFecha").Value = New Date(2026, 3, 5)
                            Pulsa(f, "ToolStripButton1")
@@ -160,6 +165,8 @@ Public Class HostDocumentTests
         Assert.Empty(mensajes)
         Assert.Equal({"RESINA|1|80|", "RESINA|1|120|"}, Movimientos(50))
         Assert.Equal(1, CInt(Valor("SELECT edotrans FROM transacciodocto")))
+        Assert.Equal("12A01->P|20 L7|250", String.Join(" ", Consulta("SELECT lote, cunidades FROM acumuladolotestk ORDER BY lote").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0)).Trim & "|" & CDbl(r(1)))))
+        Assert.Equal(85, CDbl(Valor("SELECT salida_act FROM planeaseries")))
     End Sub
 
     ' M33001 "Insumos > Devoluciones": the materials given back by order 12, two lines as Agregar
