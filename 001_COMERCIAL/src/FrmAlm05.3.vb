@@ -206,10 +206,10 @@ Partial Public Class FrmAlm05
                         Dim bAdminDestino As Boolean = OdbConnection.sTipoSistema = "AdminPAQ"
                         If bAdminDestino Then
                             dtDestino = iclsDevuelveDts.DevuelveDTS("m5.ccodigop01,m5.cnombrep01,m5.Cidprodu01,pp.totalprod,pp.Salida_act,m26.Cabrevia01,pp.padre,pp.codigo,pp.seccion,pp.Ident,pp.reservado", "planea_produccion pp INNER JOIN Mgw10005 m5 ON pp.idprodu01 = m5.cidprodu01 INNER JOIN Mgw10026 m26 ON pp.unidad=m26.Cidunidad",
-                            "WHERE ident=" & dgvComponente.Item(0, i).Value, 0).Tables(0)
+                            "WHERE ident=" & dgvComponente.Item(DataGridViewTextBoxColumn36.Index, i).Value, 0).Tables(0)
                         Else
                             dtDestino = iclsDevuelveDts.DevuelveDTS("m5.CCODIGOPRODUCTO,m5.CNOMBREPRODUCTO,m5.CIDPRODUCTO,pp.cantidad,pp.Salida_act,m26.CABREVIATURA,pp.padre,pp.codigo,pp.seccion,pp.Ident,pp.reservado", "planea_produccion pp INNER JOIN admProductos m5 ON pp.idprodu01 = m5.CIDPRODUCTO INNER JOIN admUnidadesMedidaPeso m26 ON pp.unidad=m26.CIDUNIDAD",
-                                                                    "WHERE ident=" & dgvComponente(12, i).Value, 0).Tables(0)
+                                                                    "WHERE ident=" & dgvComponente(DataGridViewTextBoxColumn36.Index, i).Value, 0).Tables(0)
                         End If
                         DgvEntradas.Rows.Clear()
                         Dim sUnidad As String
@@ -224,7 +224,7 @@ Partial Public Class FrmAlm05
                         Dim susecod As String = ""
                         Dim sCodigo As String = CStr(dtDestino.Rows(0).Item(2))
                         Dim vbSalidaAct As String = CmbOrdPro.Text
-                        Dim Comp_Proce As String = CStr(dgvComponente.Item(10, i).Value)
+                        Dim Comp_Proce As String = CStr(dgvComponente.Item(cSelec.Index, i).Value)
                         Dim sCosto As Double = 0.0, dPorlimp As Double = 0.0
                         Dim iConsec As Integer
                         Comp_Proce = iclsDevuelveDts.DevuelveValor("clave", "procesos", "WHERE nombre='" & Comp_Proce & "'", "S").Trim
@@ -278,10 +278,10 @@ Partial Public Class FrmAlm05
                             If bIdAlmNulo Then sAlmacEnt = idAlmacenE
                         End If
 
-                        dCantProd = CDbl(dgvComponente(11, i).Value)
+                        dCantProd = CDbl(dgvComponente(cSolic.Index, i).Value)
                         DgvEntradas.Rows.Add(dtDestino.Rows(0)(0).ToString().Trim(), dtDestino.Rows(0)(1).ToString().Trim(), sAlmacEntrada, dCantProd, CmbOrdPro.Text,
-                                             dtDestino.Rows(0).Item(10), sAlmacEnt, sUnidad, sIdent, "", "1", dgvComponente(14, i).Value, dCosto, susecod, sused)
-                        pgbEntradas.Value = ((i + 1) * 11100) / dgvComponente.RowCount
+                                             dtDestino.Rows(0).Item(2), sAlmacEnt, sUnidad, sIdent, "", "1", dgvComponente(cSelec.Index, i).Value, dCosto, susecod, sused)
+                        pgbEntradas.Value = ((i + 1) * 100) / dgvComponente.RowCount
                         msg &= dtDestino.Rows(0).Item(0).ToString().Trim() & " :" & Chr(13)
                         Dim bSalidas As Boolean = iProceso = 0
                         If bSalidas Then iProceso = Salidas()
@@ -299,7 +299,7 @@ Partial Public Class FrmAlm05
                         End If
                     End If
                 Next
-                pgbEntradas.Value = 11100
+                pgbEntradas.Value = 100
                 MsgBox("¡El proceso se realizó de forma exitosa!" & Chr(13) & "****************************************************************" & Chr(13) & msg, MsgBoxStyle.OkOnly)
                 tsbGenera.Enabled = False
                 OdbConnection.sFolio = "0"

@@ -124,20 +124,14 @@ Partial Public Class FrmAlm05
                         dtConsulta = iclsDevuelveDts.DevuelveDTS("admProductos.Cnombreproducto,nombre,ident,ccodigoproducto,cantidad,cantidad-ent_prod as requerido", "Planea_Produccion INNER JOIN admProductos ON Planea_Produccion.Idprodu01=admProductos.Cidproducto INNER JOIN procesos ON planea_produccion.proceso=procesos.clave", "WHERE (seccion=1 OR seccion=2) AND RTRIM(LTRIM(STR(orden)))+RTRIM(LTRIM(folio))+'->'+RTRIM(LTRIM(tipodoc))+" & FamDoc & "='" & CmbOrdPro.Text.Replace("'", "''") & "' AND CTIPOPRODUCTO <> 2 AND Estado=0 AND Movdestino=0").Tables(0)
                     End If
 
-                    ' Cleared first so repeated searches do not add to the previous rows.
+                    ' Cleared first so repeated searches do not add to the previous rows. Each
+                    ' line as the query gives it (name, process, ident, code, quantity, still
+                    ' required); only lines in Estado 0 come, so each starts unmoved (cross) and
+                    ' asks for what it still requires.
                     dgvComponente.Rows.Clear()
                     For i As Integer = 0 To dtConsulta.Rows.Count - 1 Step 1
-                        Dim dcantidad As Double
-                        If CType(dtConsulta(i)(3), Double) = CType(dtConsulta(i)(4), Double) = True Then
-                            dcantidad = CDbl(dtConsulta(i)(5)) - CDbl(dtConsulta(i)(6))
-                        Else
-                            dcantidad = dtConsulta(i)(5)
-                        End If
-                        If CDbl(dtConsulta(i)(7)) = 0 Then
-                            dgvComponente.Rows.Add(dtConsulta(i)(0).ToString.Trim, dtConsulta(i)(1).ToString.Trim, dtConsulta(i)(2).ToString.Trim, My.Resources.nada, dtConsulta(i)(0).ToString.Trim, "0", dtConsulta(i)(3), dtConsulta(i)(4), FormatNumber(dcantidad, iDecimalesUnidades, TriState.True, TriState.False, TriState.False), My.Resources.cross)
-                        Else
-                            dgvComponente.Rows.Add(dtConsulta(i)(2).ToString.Trim, dtConsulta(i)(1).ToString.Trim, dtConsulta(i)(0).ToString.Trim, My.Resources.nada, dtConsulta(i)(0).ToString.Trim, "1", dtConsulta(i)(2), dtConsulta(i)(8), FormatNumber(dcantidad, iDecimalesUnidades, TriState.False, TriState.UseDefault, TriState.True), My.Resources.tick)
-                        End If
+                        Dim dcantidad As Double = CDbl(dtConsulta(i)("requerido"))
+                        dgvComponente.Rows.Add(dtConsulta(i)(0).ToString.Trim, dtConsulta(i)(1).ToString.Trim, dtConsulta(i)(2).ToString.Trim, My.Resources.nada, dtConsulta(i)(3).ToString.Trim, "0", dtConsulta(i)(4), dtConsulta(i)(5), FormatNumber(dcantidad, iDecimalesUnidades, TriState.True, TriState.False, TriState.False), My.Resources.cross)
                     Next
                 End If
             End If

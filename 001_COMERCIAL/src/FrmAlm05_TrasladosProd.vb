@@ -114,7 +114,7 @@ Partial Public Class FrmAlm05
                     clave_producto = iclsDevuelveDts.DevuelveValor("codigo", "planea_produccion", "WHERE ident=" & DgvEntradas(8, i).Value, "S").Trim
                     serie = iclsDevuelveDts.DevuelveValor("serie", "planea_produccion", "WHERE ident=" & DgvEntradas(8, i).Value, "S").Trim
                     orden = iclsDevuelveDts.DevuelveValor("orden", "planea_produccion", "WHERE ident=" & DgvEntradas(8, i).Value, "S").Trim
-                    cantidad_terminado = CDbl(DgvEntradas(12, i).Value)
+                    cantidad_terminado = CDbl(DgvEntradas(CantAuto.Index, i).Value)
                     Dim dtMp As DataTable
                     If serie = "NULL" Then
                         serie = "1"
@@ -153,6 +153,18 @@ Partial Public Class FrmAlm05
         pgbEntradas.Value = 0
         pgbSalidas.Value = 0
         dgvComponente.Rows.Clear()
+        ' The concept and warehouse assumed for the user's automatic movements, as FrmGen08 keeps
+        ' them ("concept,warehouse"): 1005 for the entries, 1006 for the exits.
+        For Each asumido As DataRow In ConsultaParametros.Consulta("SELECT ctipodoc, clave FROM tblconceptostk WHERE ident = ? AND ctipodoc IN (1005, 1006)", CInt(Val(FrmPrincipal.Susuario))).Rows
+            Dim valores() As String = (asumido(1).ToString.Trim & ",").Split(","c)
+            If CInt(asumido(0)) = 1005 Then
+                txtConcepEnt.Text = valores(0)
+                txtAlmEnt.Text = valores(1)
+            Else
+                txtConcepSal.Text = valores(0)
+                txtAlmSal.Text = valores(1)
+            End If
+        Next
 
         If bChecaExis = 0 Then
             tsbExisten.Enabled = True
@@ -213,6 +225,69 @@ Partial Public Class FrmAlm05
         End Try
     End Sub
 
+    ''' <summary>
+    ''' F3 of the boxes the designer creates each after its button: the exit concept (Button1, the
+    ''' host's concepts of document type 33), the entry concept (btnComponente, type 32), the exit
+    ''' warehouse (Button2) and the entry warehouse (Button3). The code chosen goes to the box.
+    ''' </summary>
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click, btnComponente.Click, Button2.Click, Button3.Click
+        Try
+            Dim txtBusca As TextBox
+            If sender Is Button1 Or sender Is btnComponente Then
+                txtBusca = If(sender Is Button1, txtConcepSal, txtConcepEnt)
+                If OdbConnection.sTipoSistema = "AdminPAQ" Then
+                    GCampo1 = "ccodigoc01"
+                    GCampo2 = "cnombrec01"
+                    GCampo3 = "cidconce01"
+                    Gtabla = "mgw10006"
+                    GCondicion = "WHERE ciddocum01=" & If(sender Is Button1, "33", "32") & " and "
+                Else
+                    GCampo1 = "CCODIGOCONCEPTO"
+                    GCampo2 = "CNOMBRECONCEPTO"
+                    GCampo3 = "CIDCONCEPTODOCUMENTO"
+                    Gtabla = "admConceptos"
+                    GCondicion = "where CIDDOCUMENTODE=" & If(sender Is Button1, "33", "32") & " and "
+                End If
+            Else
+                txtBusca = If(sender Is Button2, txtAlmSal, txtAlmEnt)
+                If OdbConnection.sTipoSistema = "AdminPAQ" Then
+                    GCampo1 = "ccodigoa01"
+                    GCampo2 = "cnombrea01"
+                    GCampo3 = "cidalmacen"
+                    Gtabla = "mgw10003"
+                    GCondicion = "WHERE cidalmacen>0 and "
+                Else
+                    GCampo1 = "CCODIGOALMACEN"
+                    GCampo2 = "CNOMBREALMACEN"
+                    GCampo3 = "CIDALMACEN"
+                    Gtabla = "admAlmacenes"
+                    GCondicion = "where CIDALMACEN>0 and "
+                End If
+            End If
+            IClsConfiguraControl.BuscaF3(txtBusca, 2, 0, Nothing)
+            If FrmGen002_Busquedas.GCodigo <> "" Then txtBusca.Text = FrmGen002_Busquedas.GCodigo
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The concept and warehouse codes in the boxes (typed, chosen with F3 or assumed for the
+    ''' user) are the ones Salidas and Entradas use; a warehouse also gives its id.
+    ''' </summary>
+    Private Sub txtConcepSal_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtConcepSal.TextChanged, txtConcepEnt.TextChanged, txtAlmSal.TextChanged, txtAlmEnt.TextChanged
+        sCodConS = txtConcepSal.Text.Trim
+        sCodConE = txtConcepEnt.Text.Trim
+        sCodAlmS = txtAlmSal.Text.Trim
+        sCodAlmE = txtAlmEnt.Text.Trim
+        If sender Is txtAlmSal Or sender Is txtAlmEnt Then
+            Dim sSql As String = If(OdbConnection.sTipoSistema = "AdminPAQ", "SELECT cidalmacen FROM mgw10003 WHERE ccodigoa01 = ?", "SELECT CIDALMACEN FROM admAlmacenes WHERE CCODIGOALMACEN = ?")
+            Dim dtAlmacen As DataTable = ConsultaParametros.Consulta(sSql, CType(sender, TextBox).Text.Trim)
+            Dim iAlmacen As Integer = If(dtAlmacen.Rows.Count > 0, CInt(dtAlmacen(0)(0)), 0)
+            If sender Is txtAlmSal Then idAlmacenS = iAlmacen Else idAlmacenE = iAlmacen
+        End If
+    End Sub
+
     Private Sub CmbOrdPro_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbOrdPro.SelectedIndexChanged
 
     End Sub
@@ -261,9 +336,9 @@ Partial Public Class FrmAlm05
 
     Private Sub dgvComponente_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvComponente.CellEndEdit
         If dgvComponente.CurrentCell.ColumnIndex = 8 Then
-            If CDbl(dgvComponente.Item(11, dgvComponente.CurrentRow.Index).Value) < CDbl(dgvComponente.Item(6, dgvComponente.CurrentRow.Index).Value) Then
+            If CDbl(dgvComponente.Item(cReque.Index, dgvComponente.CurrentRow.Index).Value) < CDbl(dgvComponente.Item(cSolic.Index, dgvComponente.CurrentRow.Index).Value) Then
                 MsgBox("El valor solicitado es mayor a lo requerido", vbDefaultButton2)
-                dgvComponente.Item(4, dgvComponente.CurrentRow.Index).Value = (dgvComponente.Item(5, dgvComponente.CurrentRow.Index).Value)
+                dgvComponente.Item(cSolic.Index, dgvComponente.CurrentRow.Index).Value = (dgvComponente.Item(cReque.Index, dgvComponente.CurrentRow.Index).Value)
             Else
                 dgvComponente.Item(8, dgvComponente.CurrentRow.Index).Value = FormatNumber(dgvComponente.Item(8, dgvComponente.CurrentRow.Index).Value, _
                                                                                                  iDecimalesUnidades)

@@ -88,8 +88,7 @@ Public Class LotsAndAutomaticMovementsTests
         End Try
     End Sub
     ' M36000's order search lists the open orders of the order concept chosen (5, as its own search
-    ' returns it) and fills the order. The components it then lists come from a query of six columns
-    ' that the form reads as nine (first commit), so the list and the movements that follow fail.
+    ' returns it) and fills the order.
     <Fact>
     Public Sub MovimientosEnAutomatico_BuscaLaOrdenAbiertaDelConcepto()
         Empresa("Auto", "tblconfiguraciontk", "seguimiento", "procesos", "planea_produccion")
@@ -114,5 +113,58 @@ Public Class LotsAndAutomaticMovementsTests
         Finally
             f.Dispose()
         End Try
+    End Sub
+
+    ' M36000 "Movimientos en automático", Genera: order 12's line as planned (100 TAPA of 250 kg of
+    ' RESINA), with the exit concept and warehouse chosen with F3 and the entry ones assumed for the
+    ' user (FrmGen08): the resin leaves warehouse 1 on the exit concept and the caps enter warehouse 2
+    ' on the entry concept, each a host document with its pending transaction done.
+    <Fact>
+    Public Sub MovimientosEnAutomatico_GeneraLaSalidaYLaEntradaDeLaOrden()
+        Empresa("Auto", "tblconfiguraciontk", "tblconceptostk", "seguimiento", "transacciodocto", "transacciomovi", "procesos", "unidad_conversion",
+                "planea_produccion", "tblReservado", "sustitucionmulti", "acumuladolotestk", "tblplaneamov", "tblmovcostos", "tblcapamov", "tblgextras", "moldes", "tblmonext")
+        Odb.GetField("StrRutaDatos2").SetValue(Nothing, Base)
+        Decimales(2)
+        Usuario("A36")
+        Ejecuta("INSERT INTO admUnidadesMedidaPeso (CIDUNIDAD, CABREVIATURA, CNOMBREUNIDAD) VALUES (1, 'PZA', 'Pieza'), (2, 'KG', 'Kilogramo')",
+                "INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CIDUNIDADBASE, CTIPOPRODUCTO) VALUES (1, 'TAPA', 'Tapa 38 mm', 1, 1, 1), (2, 'RESINA', 'Resina PP', 1, 2, 1)",
+                "INSERT INTO admAlmacenes (CIDALMACEN, CCODIGOALMACEN, CNOMBREALMACEN) VALUES (1, '1', 'Materia prima'), (2, '2', 'Producto terminado')",
+                "INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE) VALUES (5, 'PED', 'Pedido', 2), (60, '33', 'Salida a produccion', 33), (61, '32', 'Entrada de produccion', 32)",
+                "INSERT INTO admDocumentos (CIDDOCUMENTO, CIDCONCEPTODOCUMENTO, CIDDOCUMENTODE, CFOLIO, CSERIEDOCUMENTO, CCANCELADO, CUNIDADESPENDIENTES, CFECHA) VALUES (1, 5, 2, 12, '', 0, 100, '20261201')",
+                "INSERT INTO seguimiento (cfolio, ESTADO, tipodoc, serie, partida) VALUES (12, 20, 'P', '', 1)",
+                "INSERT INTO procesos (clave, nombre, merma) VALUES ('INY', 'Inyeccion', 0)",
+                "INSERT INTO planea_produccion (codigo, orden, folio, tipodoc, seriedoc, padre, idprodu01, proceso, seccion, CANTIDAD, TOTALPROD, CANTIDAD_U, RESERVADO, SALIDA_ACT, ent_prod, unidad, serie, estado, cancel_vir, bcierrecos, movdestino) VALUES " &
+                "('1', 12, 'A01', 'P', '', '0', 1, 'INY', 1, 100, 100, 1, 0, 0, 0, 1, 1, 0, 0, 0, 0), ('2', 12, 'A01', 'P', '', '1', 2, 'INY', 3, 250, 250, 2.5, 0, 0, 0, 2, 1, 0, 0, 0, 0)",
+                "INSERT INTO tblconceptostk (ident, clave, descrip, ctipodoc) VALUES (" & Principal().Susuario & ", '32,2', 'Entradas', 1005)")
+        Dim componente As String = Nothing
+        ' the program's users write dates day first (documentoAltonivel reads them back so), signed in by name
+        Dim cultura = Threading.Thread.CurrentThread.CurrentCulture
+        Dim nombre = Principal().SNomusuario
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-MX")
+        Principal().SNomusuario = "ANA"
+        Try
+            Abre("M36000", Sub(f)
+                               Campo(f, "sIdConcep", "5")
+                               Elige(f, "btnOrdProd", "12A01->P")
+                               ' the exit concept and warehouse chosen with F3; the entry ones are the user's
+                               Elige(f, "Button1", "33")
+                               Elige(f, "Button2", "1")
+                               Dim grid = Control(Of DataGridView)(f, "dgvComponente")
+                               componente = String.Join("|", {"DataGridViewTextBoxColumn31", "cSelec", "cCodigo", "cReque", "cSolic"}.Select(Function(c) Celda(grid, 0, c)))
+                               Pulsa(f, "tsbExisten")
+                               Pulsa(f, "btnAceptar")
+                               grid.Rows(0).Cells("colIdComponent").Value = True
+                               Pulsa(f, "tsbGenera")
+                           End Sub, mensajes)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = cultura
+            Principal().SNomusuario = nombre
+        End Try
+        Assert.Equal("Tapa 38 mm|Inyeccion|TAPA|100|100.00", componente)
+        Assert.Contains(mensajes, Function(m) m.StartsWith("¡El proceso se realizó de forma exitosa!"))
+        Dim movimientos = Consulta("SELECT c.CCODIGOCONCEPTO, p.CCODIGOPRODUCTO, a.CCODIGOALMACEN, m.CUNIDADES FROM admMovimientos m INNER JOIN admDocumentos d ON m.CIDDOCUMENTO = d.CIDDOCUMENTO INNER JOIN admConceptos c ON d.CIDCONCEPTODOCUMENTO = c.CIDCONCEPTODOCUMENTO " &
+                                   "INNER JOIN admProductos p ON m.CIDPRODUCTO = p.CIDPRODUCTO INNER JOIN admAlmacenes a ON m.CIDALMACEN = a.CIDALMACEN ORDER BY m.CIDMOVIMIENTO")
+        Assert.Equal({"33|RESINA|1|250", "32|TAPA|2|100"}, movimientos.Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray.Select(Function(v) Convert.ToString(v).Trim))).ToArray)
+        Assert.Equal({"Salida|1", "Entrada|1"}, Consulta("SELECT tipomov, edotrans FROM transacciodocto ORDER BY iddocto").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString.Trim & "|" & r(1).ToString).ToArray)
     End Sub
 End Class
