@@ -25,23 +25,23 @@ Partial Public Class FrmAmp01
             End If
             If sSerie = "1" Then
                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                    NumProdR = iclsDevuelveDts.DevuelveDTS("m5.ccodigop01,m5.cnombrep01,m5.Cidprodu01,pp.totalprod,pp.Salida_act,m26.Cabrevia01,pp.padre,pp.codigo,pp.seccion,pp.Ident,pp.reservado,proceso", _
+                    NumProdR = iclsDevuelveDts.DevuelveDTS("m5.ccodigop01,m5.cnombrep01,m5.Cidprodu01,pp.totalprod,pp.Salida_act,m26.Cabrevia01,pp.padre,pp.codigo,pp.seccion,pp.Ident,pp.reservado,proceso,pp.cantidad", _
                                                                  "planea_produccion pp INNER JOIN Mgw10005 m5 ON pp.idprodu01 = m5.cidprodu01  INNER JOIN Mgw10026 m26 ON pp.unidad=m26.Cidunidad", "WHERE alltrim(str(pp.orden)) + allTRIM(pp.folio) + '->' + alltrim(tipodoc)+" & punto & "+alltrim(seriedoc) ='" & CmbOrdPro.Text.Trim & "' AND pp.Padre='" & idprodr & "' AND (pp.seccion>=3 and pp.seccion<7) and grupo=" & idgpo, 0).Tables(0)
                 ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
-                    NumProdR = iclsDevuelveDts.DevuelveDTS("m5.CCODIGOPRODUCTO,m5.CNOMBREPRODUCTO,m5.CIDPRODUCTO,pp.totalprod,pp.Salida_act,m26.CABREVIATURA,pp.padre,pp.codigo,pp.seccion,pp.Ident,pp.reservado,proceso", _
+                    NumProdR = iclsDevuelveDts.DevuelveDTS("m5.CCODIGOPRODUCTO,m5.CNOMBREPRODUCTO,m5.CIDPRODUCTO,pp.totalprod,pp.Salida_act,m26.CABREVIATURA,pp.padre,pp.codigo,pp.seccion,pp.Ident,pp.reservado,proceso,pp.cantidad", _
                                                                  "planea_produccion pp INNER JOIN admProductos m5 ON pp.idprodu01 = m5.CIDPRODUCTO INNER JOIN admUnidadesMedidaPeso m26 ON pp.unidad=m26.CIDUNIDAD", "WHERE LTRIM(RTRIM(str(pp.orden)))+LTRIM(RTRIM(pp.folio))+'->'+LTRIM(RTRIM(tipodoc))+" & punto & "+LTRIM(RTRIM(seriedoc)) ='" & CmbOrdPro.Text.Trim & "' AND pp.Padre='" & idprodr & "' AND (pp.seccion>=3 and pp.seccion<7) and grupo=" & idgpo, 0).Tables(0)
                 Else
-                    NumProdR = iclsDevuelveDts.DevuelveDTS("op.ProductKey,op.ProductName,op.ProductID,pp.totalprod,pp.Salida_act,op.Unit,pp.padre,pp.codigo,pp.seccion,pp.Ident,pp.reservado,proceso", _
+                    NumProdR = iclsDevuelveDts.DevuelveDTS("op.ProductKey,op.ProductName,op.ProductID,pp.totalprod,pp.Salida_act,op.Unit,pp.padre,pp.codigo,pp.seccion,pp.Ident,pp.reservado,proceso,pp.cantidad", _
                                                                  "planea_produccion pp INNER JOIN orgProduct op ON pp.idprodu01 = op.ProductID", "WHERE LTRIM(RTRIM(str(pp.orden))+LTRIM(RTRIM(pp.folio))+'->'+LTRIM(RTRIM(pp.tipodoc))+" & punto & "+LTRIM(RTRIM(seriedoc)) ='" & CmbOrdPro.Text.Trim & "' AND pp.Padre='" & idprodr & "' AND (pp.seccion>=3 and pp.seccion<7)", 0).Tables(0)
                 End If
 
             Else
                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                    NumProdR = iclsDevuelveDts.DevuelveDTS("ccodigop01,mgw10005.cnombrep01,Mgw10005.Cidprodu01,totalprod,Salida_act,Cabrevia01,padre,codigo,seccion,Ident, 0 reservado", _
+                    NumProdR = iclsDevuelveDts.DevuelveDTS("ccodigop01,mgw10005.cnombrep01,Mgw10005.Cidprodu01,totalprod,Salida_act,Cabrevia01,padre,codigo,seccion,Ident, 0 reservado,cantidad", _
                                                                  "planeaseries INNER JOIN Mgw10005 ON planeaseries.idprodu01 = mgw10005.cidprodu01 INNER JOIN Mgw10026 m26 ON planeaseries.unidad=m26.Cidunidad", "WHERE identpp=" & identif & " AND padre='" & idprodr & "' AND (seccion>=3 and seccion<7)", 0).Tables(0)
 
                 Else
-                    NumProdR = iclsDevuelveDts.DevuelveDTS("CCODIGOPRODUCTO,m5.CNOMBREPRODUCTO,m5.CIDPRODUCTO,totalprod,Salida_act,cabreviatura,padre,codigo,seccion,Ident,0 reservado", _
+                    NumProdR = iclsDevuelveDts.DevuelveDTS("CCODIGOPRODUCTO,m5.CNOMBREPRODUCTO,m5.CIDPRODUCTO,totalprod,Salida_act,cabreviatura,padre,codigo,seccion,Ident,0 reservado,cantidad", _
                                                                  "planeaseries INNER JOIN admProductos M5 ON planeaseries.idprodu01 = M5.CIDPRODUCTO INNER JOIN admUnidadesMedidaPeso ON planeaseries.unidad=admUnidadesMedidaPeso.Cidunidad", "WHERE identpp=" & identif & " AND padre='" & idprodr & "' AND (seccion>=3 and seccion<7)", 0).Tables(0)
                 End If
             End If
@@ -77,11 +77,11 @@ Partial Public Class FrmAmp01
                             filtro2 = "cidalmacen=" & almacenSel
                         End If
                     End If
-                    ValExiste = FormatNumber(iclsFuncionesTk.ExistenciasAdmin(NumProdR(i1).Item("codigo").ToString.Trim, filtro2), iDecimal, TriState.True, TriState.UseDefault, TriState.False)
-                    ValExiste = ValExiste - buscaCodigo(NumProdR(i1).Item("ccodigop01").ToString.Trim, idAlmMatComp)
+                    ValExiste = FormatNumber(iclsFuncionesTk.ExistenciasAdmin(NumProdR(i1)(2).ToString.Trim, filtro2), iDecimal, TriState.True, TriState.UseDefault, TriState.False)
+                    ValExiste = ValExiste - buscaCodigo(NumProdR(i1)(0).ToString.Trim, idAlmMatComp)
                 End If
-                If UniMed <> NumProdR(i1).Item("Ccodigo3").ToString.Trim Then
-                    Dim ConversionUnidad As String = iclsDevuelveDts.DevuelveValor("factconv", "unidad_conversion", "WHERE Codigop='" & NumProdR(i1).Item("Ccodigop01").ToString.Trim & "'", "S")
+                If UniMed <> NumProdR(i1)(5).ToString.Trim Then
+                    Dim ConversionUnidad As String = iclsDevuelveDts.DevuelveValor("factconv", "unidad_conversion", "WHERE Codigop='" & NumProdR(i1)(0).ToString.Trim & "'", "S")
                     If ConversionUnidad <> "NULL" Then
                         Dim valConv As Double = (1 / ConversionUnidad) * ValExiste
                         ValExiste = FormatNumber(valConv, iDecimal, TriState.True, TriState.False, TriState.False)
@@ -108,21 +108,21 @@ Partial Public Class FrmAmp01
                         Requerido = iclsDevuelveDts.DevuelveValor("Cantidad-Salida_act", "planea_produccion", "WHERE idprodu01=" & NumProdR(i1).Item("ccodigop01") & " AND LTRIM(RTRIM((STR(orden)+folio))='" & CmbOrdPro.Text & "'", "S").Trim
                     End If
                 End If
-                Requerido = Requerido - buscaRequerido(NumProdR(i1).Item("ccodigop01").ToString.Trim, TxtCodigo.Text, CmbOrdPro.Text, "N/A", NumProdR(i1).Item("cnombrep01").ToString.Trim, 0)
+                Requerido = Requerido - buscaRequerido(NumProdR(i1)(0).ToString.Trim, TxtCodigo.Text, CmbOrdPro.Text, "N/A", NumProdR(i1)(1).ToString.Trim, 0)
 
-                DgvComponente.Rows.Add(NumProdR(i1).Item("ccodigop01").ToString.Trim, _
-                                       NumProdR(i1).Item("cnombrep01").ToString.Trim, _
+                DgvComponente.Rows.Add(NumProdR(i1)(0).ToString.Trim, _
+                                       NumProdR(i1)(1).ToString.Trim, _
                                        FormatNumber(Requerido, iDecimal, TriState.True, TriState.True, TriState.False), _
-                                       NumProdR(i1).Item("Cidarticulo"), _
+                                       NumProdR(i1)(5), _
                                        idAlmMatComp, _
                                        FormatNumber(ValExiste, iDecimal, TriState.True, TriState.False, TriState.False), _
                                        FormatNumber("0", iDecimal, TriState.False, TriState.True, TriState.True), _
                                        "", _
-                                       NumProdR(i1).Item("CntoKit").ToString.Trim, _
+                                       "", _
                                        "N/A", _
                                        NumProdR(i1).Item("seccion").ToString.Trim)
 
-                If NumProdR(i1).Item("ccodigop01").ToString.Trim = "MA-3" Then
+                If NumProdR(i1)(0).ToString.Trim = "MA-3" Then
                     DgvComponente.Rows(DgvComponente.RowCount - 1).DefaultCellStyle.BackColor = pnlInsumo.BackColor
                 End If
                 Dim bAplica As Boolean = CInt(iclsDevuelveDts.DevuelveValor("valor", "tblconfiguraciontk", "WHERE ident=42 AND ctipodoc=102", "S").Trim) = 1
@@ -282,8 +282,8 @@ Partial Public Class FrmAmp01
 
                 Dim ValExiste As Double = 0.0
                 If sMovimiento = "Salida" Then
-                    ValExiste = FormatNumber(iclsFuncionesTk.ExistenciasAdmin(NumProd(i1).Item("Cidprodu01").ToString.Trim, filtro2), iDecimal, TriState.UseDefault, TriState.False, TriState.UseDefault)
-                    ValExiste = ValExiste - buscaCodigo(NumProd(i1).Item("ccodigop01").ToString.Trim, idAlmMatComp)
+                    ValExiste = FormatNumber(iclsFuncionesTk.ExistenciasAdmin(NumProd(i1)(2).ToString.Trim, filtro2), iDecimal, TriState.UseDefault, TriState.False, TriState.UseDefault)
+                    ValExiste = ValExiste - buscaCodigo(NumProd(i1)(0).ToString.Trim, idAlmMatComp)
                 End If
                 Dim producirAlm As Double = 0.0
                 Dim ordesreserv As DataTable
@@ -313,15 +313,15 @@ Partial Public Class FrmAmp01
                                           NumProd(i1).Item("proceso").ToString.Trim)
                     DgvComponente.Rows(DgvComponente.Rows.Count - 1).DefaultCellStyle.BackColor = Color.DarkSalmon
                 Else
-                    DgvComponente.Rows.Add(NumProd(i1).Item("Cidprodu01").ToString.Trim, _
+                    DgvComponente.Rows.Add(NumProd(i1)(0).ToString.Trim, _
                                           NumProd(i1).Item("cnombrep01").ToString.Trim, _
                                           FormatNumber(producirAlm, iDecimal, TriState.True, TriState.False, TriState.False), _
-                                           NumProd(i1).Item("Cidarticulo"), _
+                                           NumProd(i1)(5), _
                                           idAlmMatComp, _
                                           FormatNumber(ValExiste, iDecimal, TriState.True, TriState.True, TriState.False), _
                                           FormatNumber("0", iDecimal, TriState.False, TriState.True, TriState.True), _
                                           "", _
-                                          NumProd(i1).Item("CntoKit"), _
+                                          "", _
                                           "N/A", _
                                           NumProd(i1).Item("codigo").ToString.Trim)
                 End If

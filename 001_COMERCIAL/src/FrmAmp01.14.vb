@@ -317,8 +317,9 @@ Partial Public Class FrmAmp01
     End Function
 
     ''' <summary>
-    ''' F3 over the products of the chosen order (dtMovimientos, filled by llenarTablas). The
-    ''' chosen one gives identif, and llenaMp lists its materials.
+    ''' F3 over the products of the chosen order (dtMovimientos, filled by llenarTablas), under the
+    ''' names the search's grid binds (Codigo, Descripcion, Identificador). The chosen one gives
+    ''' identif, and llenaMp lists its materials.
     ''' </summary>
     Private Sub Button3_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
@@ -326,9 +327,9 @@ Partial Public Class FrmAmp01
             Dim sOrden As String = CmbOrdPro.Text.Trim
             If sOrden.Contains("->") Then sOrden = sOrden.Substring(0, sOrden.IndexOf("->"))
             Dim dtProductos As New DataTable
-            dtProductos.Columns.Add("codigo")
-            dtProductos.Columns.Add("nombre")
-            dtProductos.Columns.Add("ident")
+            dtProductos.Columns.Add("Codigo")
+            dtProductos.Columns.Add("Descripcion")
+            dtProductos.Columns.Add("Identificador")
             For Each dr As DataRow In dtMovimientos.Rows
                 If dr(0).ToString.Trim = sOrden Then dtProductos.Rows.Add(dr(1).ToString.Trim, dr(2).ToString.Trim, dr(7).ToString.Trim)
             Next

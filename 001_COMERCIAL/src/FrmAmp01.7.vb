@@ -83,12 +83,13 @@ Partial Public Class FrmAmp01
                         grbMovMp.Enabled = True
                         tstMenu.Enabled = False
 
-                        Dim sCantidad As String = DgvComponente.Item(5, DgvComponente.CurrentRow.Index).Value
+                        ' llenarSeries takes the material's code (column 0, as llenaMp lists it) and its warehouse.
+                        Dim sCantidad As String = DgvComponente.Item(0, DgvComponente.CurrentRow.Index).Value
                         Dim sProducto As String = DgvComponente.Item(4, DgvComponente.CurrentRow.Index).Value
 
                         llenarSeries(sCantidad, sProducto)
                         DgvComponente.Item(4, DgvComponente.CurrentRow.Index).Value = sProducto
-                        DgvComponente.Item(5, DgvComponente.CurrentRow.Index).Value = sCantidad
+                        DgvComponente.Item(0, DgvComponente.CurrentRow.Index).Value = sCantidad
                         dgvSeries.Focus()
                         Exit Sub
                     Else

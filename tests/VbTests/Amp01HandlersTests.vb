@@ -57,6 +57,90 @@ Public Class Amp01HandlersTests
         Assert.Equal(1, Consulta("SELECT * FROM transacciodocto").Rows.Count)
     End Sub
 
+    ' Opens the F3 search with the button and picks the code; under Mono the search's grid shows its
+    ' rows blank the first time, so that first search is left with Esc.
+    Private Shared Sub Elige(ByVal f As Form, ByVal boton As String, ByVal codigo As String)
+        Using reloj = EligeEnBusqueda(Nothing)
+            Pulsa(f, boton)
+        End Using
+        Using reloj = EligeEnBusqueda(codigo)
+            Pulsa(f, boton)
+        End Using
+    End Sub
+
+    ' Order 12 (of the issue concept, as its orders are listed) planned as FrmPln01 writes it: 100
+    ' caps (line A01) of 250 kg of resin; 300 kg of resin in warehouse 1 this month.
+    Private Sub Orden12()
+        Empresa()
+        Ejecuta(Script("sustitucionmultiC"),
+                "INSERT INTO admDocumentos (CIDDOCUMENTO, CIDCONCEPTODOCUMENTO, CIDDOCUMENTODE, CFOLIO, CSERIEDOCUMENTO, CCANCELADO, CUNIDADESPENDIENTES, CFECHA) VALUES (1, 50, 2, 12, '', 0, 100, '20261201')",
+                "INSERT INTO seguimiento (cfolio, estado, tipodoc, serie, partida) VALUES (12, 20, 'P', '', 1)",
+                "INSERT INTO procesos (clave, nombre, merma) VALUES ('INY', 'Inyeccion', 0)",
+                "INSERT INTO admEjercicios (CIDEJERCICIO, CFECINIPERIODO1) VALUES (1, '" & Date.Today.Year & "0101')",
+                "INSERT INTO admExistenciaCosto (CIDEJERCICIO, CIDPRODUCTO, CIDALMACEN, CENTRADASPERIODO" & Date.Today.Month & ") VALUES (1, 2, 1, 300)",
+                "INSERT INTO planea_produccion (codigo, orden, folio, tipodoc, seriedoc, padre, idprodu01, proceso, seccion, subgrupo, grupo, CANTIDAD, TOTALPROD, CANTIDAD_U, RESERVADO, SALIDA_ACT, ent_prod, unidad, serie, estado, cancel_vir, bcierrecos, movdestino) VALUES " &
+                "('1', 12, 'A01', 'P', '', '0', 1, 'INY', 1, '1', 1, 100, 100, 1, 0, 0, 0, 1, 1, 0, 0, 0, 0), ('2', 12, 'A01', 'P', '', '1', 2, 'INY', 3, '1', 1, 250, 250, 2.5, 0, 0, 0, 1, 1, 0, 0, 0, 0)")
+    End Sub
+
+    ' The issue concept, order 12 and its caps chosen as the user does: the caps' materials listed.
+    Private Shared Function ListaDeLaOrden(ByVal f As Form) As DataGridView
+        Elige(f, "btnProd", "33")
+        Control(Of ComboBox)(f, "CmbOrdPro").SelectedIndex = 0
+        Elige(f, "btnComponente", "TAPA")
+        Return Control(Of DataGridView)(f, "DgvComponente")
+    End Function
+
+    ' M33002 "Insumos > Salidas": the order's product chosen with F3 (btnComponente) lists its
+    ' materials (llenaMp): the resin, in kg, from the concept's warehouse 1 with its stock; 40 kg
+    ' typed and added are saved as the host's issue for the order.
+    <Fact>
+    Public Sub ComponenteDeLaOrdenListaSusMaterialesYSeSurten()
+        Orden12()
+        Dim materiales As String = Nothing
+        ' the program's users write dates day first (documentoAltonivel reads them back so), signed in by name
+        Dim cultura = Threading.Thread.CurrentThread.CurrentCulture
+        Dim nombre = Principal().SNomusuario
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-MX")
+        Principal().SNomusuario = "ANA"
+        Try
+            Abre("M33002", Sub(f)
+                               Dim lista = ListaDeLaOrden(f)
+                               materiales = String.Join(" ", lista.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join("|", {0, 1, 3, 4, 5}.Select(Function(c) Celda(lista, r.Index, c)))))
+                               Teclea(lista, 6, 0, "40")
+                               Pulsa(f, "tsbagregar")
+                               Pulsa(f, "tsbGuardar")
+                               Espera(Function() Not Cargando(f))
+                           End Sub, mensajes)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = cultura
+            Principal().SNomusuario = nombre
+        End Try
+        Assert.Equal("RESINA|Resina PP|KG|1|300.00", materiales)
+        Dim salida = Consulta("SELECT p.CCODIGOPRODUCTO, m.CIDALMACEN, m.CUNIDADES FROM admMovimientos m INNER JOIN admDocumentos d ON m.CIDDOCUMENTO = d.CIDDOCUMENTO INNER JOIN admProductos p ON m.CIDPRODUCTO = p.CIDPRODUCTO WHERE d.CIDDOCUMENTODE = 33")
+        Assert.Equal({"RESINA|1|40"}, salida.Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray.Select(Function(v) Convert.ToString(v).Trim))).ToArray)
+        ' the pending transaction keeps the order and the unit the list gave
+        Assert.Equal("RESINA|40|12A01->P|1", String.Join("|", Consulta("SELECT codprod, unidades, ordprod, idunidad FROM transacciomovi").Rows(0).ItemArray.Select(Function(v) Convert.ToString(v).Trim)))
+    End Sub
+
+    ' M33002 "Insumos > Salidas": F4 on a listed material controlled by series opens the serial
+    ' panel with the serials of the material in its warehouse.
+    <Fact>
+    Public Sub MaterialConSeriesMuestraSusSeriesDelAlmacen()
+        Orden12()
+        Ejecuta("UPDATE admProductos SET CCONTROLEXISTENCIA = 4 WHERE CIDPRODUCTO = 2",
+                "INSERT INTO admNumerosSerie (CIDSERIE, CIDPRODUCTO, CIDALMACEN, CESTADO, CNUMEROSERIE, CCOSTO) VALUES (1, 2, 1, 1, 'S-01', 5), (2, 2, 1, 1, 'S-02', 5), (3, 2, 2, 1, 'S-03', 5)")
+        Dim series As String() = Nothing
+        Abre("M33002", Sub(f)
+                           Dim lista = ListaDeLaOrden(f)
+                           lista.CurrentCell = lista.Item(0, 0)
+                           Dispara(lista, "OnKeyDown", New KeyEventArgs(Keys.F4))
+                           Assert.True(Control(Of Panel)(f, "pnlSeries").Visible)
+                           series = Control(Of DataGridView)(f, "dgvSeries").Rows.Cast(Of DataGridViewRow).Select(Function(r) Convert.ToString(r.Cells(0).Value).Trim).ToArray
+                       End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Assert.Equal({"S-01", "S-02"}, series)
+    End Sub
+
     ' M33001 "Insumos > Devoluciones": in the return-lot panel a lot typed in a new row takes its
     ' expiry date from the panel's date picker, and its quantity takes numbers only and is shown
     ' with the unit decimals.
