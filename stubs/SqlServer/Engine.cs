@@ -300,6 +300,16 @@ sealed class Engine : IDisposable
                 Done(0, 0, false);
                 return;
             }
+            case AlterTableDropTableElementStatement ad:
+            {
+                var steps = tr.AlterTableDrop(ad);
+                NonQuery("SAVEPOINT alter_table", tr);
+                try { foreach (var sql in steps) NonQuery(sql, tr); }
+                catch { NonQuery("ROLLBACK TO alter_table", tr); NonQuery("RELEASE alter_table", tr); throw; }
+                NonQuery("RELEASE alter_table", tr);
+                Done(0, 0, false);
+                return;
+            }
             case CreateIndexStatement ci:
                 NonQuery(tr.CreateIndex(ci), tr);
                 Done(0, 0, false);

@@ -580,6 +580,39 @@ sealed class Translator
         return list;
     }
 
+    /// <summary>ALTER TABLE ... DROP COLUMN: the table is rebuilt without the columns, as SQLite cannot
+    /// drop a key column in place; the indexes on the other columns are made again.</summary>
+    public List<string> AlterTableDrop(AlterTableDropTableElementStatement at)
+    {
+        Collect(at);
+        string table = at.SchemaObjectName.BaseIdentifier.Value;
+        var cols = TableColumns(null, table);
+        var drop = new List<string>();
+        foreach (var el in at.AlterTableDropTableElements)
+        {
+            if (el.TableElementType == TableElementType.Constraint || el.TableElementType == TableElementType.Index || (el.TableElementType == TableElementType.NotSpecified && drop.Count == 0))
+                throw Unsupported("ALTER TABLE DROP of a constraint");
+            if (!cols.Any(c => c.Name.Equals(el.Name.Value, StringComparison.OrdinalIgnoreCase)))
+                throw new TsqlException(4924, $"ALTER TABLE DROP COLUMN failed because column '{el.Name.Value}' does not exist in table '{table}'.");
+            drop.Add(Quote(el.Name.Value));
+        }
+        var (sql, indexes) = _e.TableSql(table);
+        int open = sql.IndexOf('(');
+        var parts = SplitParts(sql.Substring(open + 1, sql.LastIndexOf(')') - open - 1));
+        parts.RemoveAll(p => drop.Any(d => p.StartsWith(d + " ", StringComparison.OrdinalIgnoreCase)));
+        string keep = string.Join(", ", cols.Select(c => Quote(c.Name)).Where(c => !drop.Contains(c, StringComparer.OrdinalIgnoreCase)));
+        string tmp = Quote("rebuild_" + table);
+        var list = new List<string>
+        {
+            "CREATE TABLE " + tmp + " (" + string.Join(", ", parts) + ")",
+            "INSERT INTO " + tmp + " (" + keep + ") SELECT " + keep + " FROM " + Quote(table),
+            "DROP TABLE " + Quote(table),
+            "ALTER TABLE " + tmp + " RENAME TO " + Quote(table)
+        };
+        list.AddRange(indexes.Where(i => !drop.Any(d => i.Contains(d, StringComparison.OrdinalIgnoreCase))));
+        return list;
+    }
+
     /// <summary>The comma-separated parts of a table definition, outside quotes and parentheses.</summary>
     static List<string> SplitParts(string body)
     {
