@@ -47,6 +47,9 @@ Partial Public Class ClsFuncionesTK
             If cCod_prod1Nivel <> "NULL" Then
                 'Estructura
                 dtEstruc = ICLSdevuelveDts.DevuelveDTS("*,'' CANTIDAD_U ,0 RESERVADO ,0 PASA_EXP ,'' SUFIJO ,0 DISPONIBLE,0.0 TOTALPROD ,'' CIDMOVIM01 , 0 EXPLOSION,'' SALIDA_ACT,'' IDENT ,'' FACTORBAN,0 grupo,1 subgrupo", "ESTRUC_PRODUCTO", " WHERE Codigo='" & Replace(cCod_prod1Nivel, "'", "''") & "' ORDER BY PADRE ASC", 0).Tables(0)
+                ' The query's 0 gives EXPLOSION as a number; the explosion sets and tests it as the
+                ' Boolean that EstructuraProducto adds.
+                dtEstruc.Columns.Remove("EXPLOSION") : dtEstruc.Columns.Add("EXPLOSION", GetType(Boolean))
                 'Diseño de Explosón
                 For a As Int32 = 0 To dtEstruc.Rows.Count - 1
                     ' Forces the root row to be explodable, with the requested quantity and a unit

@@ -14,6 +14,9 @@ Partial Public Class ClsFuncionesTK
         ' Apostrophes are doubled so the code stays inside the SQL literal. Rows come in
         ' descending component type.
         dtsBasculas = ICLSdevuelveDts.DevuelveDTS("*,'' CANTIDAD_U ,0 RESERVADO ,0 PASA_EXP ,'' SUFIJO ,0 DISPONIBLE,0.0 TOTALPROD ,'' CIDMOVIM01 , 0 EXPLOSION,'' SALIDA_ACT,'' IDENT ,'' FACTORBAN,0 grupo,0 subgrupo", "ESTRUC_PRODUCTO", " WHERE Padre='" & Replace(CODIGO_B, "'", "''") & "' ORDER BY Comp_mt desc", 0).Tables(0)
+        ' EXPLOSION as the Boolean of the explosion's table (EstructuraProductoRecursiva), not the
+        ' query's number.
+        dtsBasculas.Columns.Remove("EXPLOSION") : dtsBasculas.Columns.Add("EXPLOSION", GetType(Boolean))
         For iFilasXagregar = 0 To dtsBasculas.Rows.Count - 1
             dtsBasculas.Rows(iFilasXagregar)("PADRE") = CODIGO_PADRE
             ' Keeps the per-unit quantity before CANTIDAD is scaled below.

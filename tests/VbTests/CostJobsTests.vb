@@ -382,7 +382,6 @@ Public Class CostJobsTests
     Friend Shared Sub DatosSimulador(ByVal prefijo As String, ByVal moldeResina As Integer, ByVal ParamArray masTablas() As String)
         Empresa(prefijo, {"tblconceptostk", "procesos", "planea_produccion", "tblcostosgraltk", "tbldetallecostostk", "tblcostunidmtks", "moldes", "moldes_maquina", "grupos", "tblturnos", "tblcostosetks", "tblsegcostoetks", "unidad_conversion"}.Concat(masTablas).ToArray())
         Ejecuta(TablaConceptos)
-        Ejecuta("CREATE TABLE estruc_producto (padre varchar(255), codigo varchar(255), producto varchar(255), idprodu01 int, id_molde int, nombre varchar(255), lineas int, rh float, comp_mt varchar(255), unidad float, cantidad float, proceso varchar(255), n_optimo float, peso_u float, peso_c float, rango float, RetirarMP float, formula varchar(255), clasifi_presi bit)")
         Ejecuta("UPDATE tblconceptostk SET clave = 'K' WHERE ident = 3 AND ctipodoc = 1000")
         Ejecuta("INSERT INTO procesos (clave, nombre, merma) VALUES ('INY', 'Inyección', 0)")
         Ejecuta("INSERT INTO admUnidadesMedidaPeso (CIDUNIDAD, CNOMBREUNIDAD, CDESPLIEGUE) VALUES (1, 'Pieza', 'pz')")

@@ -225,7 +225,6 @@ Public Class CostReportTests
     <Fact>
     Public Sub ExplosionDeEstructura_IncluyeLosComponentesDelProducto()
         PreparaEmpresa()
-        Ejecuta(Script("estruc_productoC"))
         Ejecuta("INSERT INTO Estruc_Producto (padre,codigo,producto,idprodu01,id_molde,nombre,lineas,rh,comp_mt,unidad,cantidad,proceso,n_optimo,peso_u,peso_c,rango,RetirarMP) VALUES ('0', '1', '1001', 1, 0, 'Playera', 1, 2, '1', 1, 1, 'ENS', 1, 0, 0, 0, 0)")
         Ejecuta("INSERT INTO Estruc_Producto (padre,codigo,producto,idprodu01,id_molde,nombre,lineas,rh,comp_mt,unidad,cantidad,proceso,n_optimo,peso_u,peso_c,rango,RetirarMP) VALUES ('1', '2', '1001', 2, 0, 'Resina', 1, 0, '3', 1, 2.5, 'ENS', 1, 0, 0, 0, 0)")
         Dim funciones = Activator.CreateInstance(Programa.GetType("COMERCIAL.ClsFuncionesTK"))

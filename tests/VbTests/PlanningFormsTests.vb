@@ -12,7 +12,6 @@ Public Class PlanningFormsTests
         Ejecuta("INSERT INTO procesos (clave, nombre, merma) VALUES ('INY', 'Inyección', 0)")
         Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CIDUNIDADBASE) VALUES (1, 'TAPA', 'Tapa 38 mm', 1, 1), (2, 'RESINA', 'Resina PP', 1, 1)")
         ' the structure as the structure editor (FrmIng01) writes it: 2.5 of resin a cap
-        Ejecuta("CREATE TABLE estruc_producto (padre varchar(255), codigo varchar(255), producto varchar(255), idprodu01 int, id_molde int, nombre varchar(255), lineas int, rh float, comp_mt varchar(255), unidad float, cantidad float, proceso varchar(255), n_optimo float, peso_u float, peso_c float, rango float, RetirarMP float, formula varchar(255))")
         Ejecuta("INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, proceso, comp_mt, cantidad, n_optimo, unidad) VALUES ('0', '1', '11', 1, 'INY', '1', 1, 1, 1), ('1', '2', '11', 2, 'INY', '3', 2.5, 1, 1)")
         Servidor()
         Dim forma = NuevaForma("FrmPln01")
@@ -30,8 +29,7 @@ Public Class PlanningFormsTests
                 Espera(Function() explosion.RowCount >= 1)
             End Sub, mensajes)
         Assert.Empty(mensajes)
-        ' the line's product heads the list with the order's quantity (its components need the
-        ' shared explosion to expand children on SQL Server, see the report)
+        ' the line's product heads the list with the order's quantity
         Assert.True(explosion.RowCount >= 1)
         Assert.Equal("TAPA", CStr(explosion.Rows(0).Cells("grdCodigo2").Value))
         Assert.Equal(100.0, CDbl(explosion.Rows(0).Cells("grdCantidad").Value))

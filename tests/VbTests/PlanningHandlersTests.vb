@@ -181,10 +181,7 @@ Public Class PlanningHandlersTests
     ' Order 10's line 1 (movement 5, 100 TAPA) in state 20, TAPA's structure, the company key K.
     Private Shared Sub PartidaPorExplotar()
         Empresa("Pln01", "tblconfiguraciontk", "tblconceptostk", "seguimiento", "seguimientolog", "transacciodocto", "transacciomovi", "procesos", "unidad_conversion", "planea_produccion")
-        ' the structure table as CostJobsTests makes it: the program's own script adds the working
-        ' columns (CANTIDAD_U...) that ClsFuncionesTK.EstructuraProducto adds again, and it stops there
-        Ejecuta("CREATE TABLE estruc_producto (padre varchar(255), codigo varchar(255), producto varchar(255), idprodu01 int, id_molde int, nombre varchar(255), lineas int, rh float, comp_mt varchar(255), unidad float, cantidad float, proceso varchar(255), n_optimo float, peso_u float, peso_c float, rango float, RetirarMP float, formula varchar(255), clasifi_presi bit)",
-                "UPDATE tblconceptostk SET clave = 'K' WHERE ident = 3 AND ctipodoc = 1000",
+        Ejecuta("UPDATE tblconceptostk SET clave = 'K' WHERE ident = 3 AND ctipodoc = 1000",
                 "INSERT INTO procesos (clave, nombre, merma) VALUES ('INY', 'Inyección', 0)",
                 "INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CIDUNIDADBASE) VALUES (1, 'TAPA', 'Tapa 38 mm', 1, 1)",
                 "INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTO, CIDPRODUCTO, CIMPORTEEXTRA1) VALUES (5, 1, 1, 0)",
@@ -202,6 +199,23 @@ Public Class PlanningHandlersTests
         Campo(f, "IestadoPedido", CShort(9))
         Pulsa(f, "tstAnalizar")
         Espera(Function() Control(Of DataGridView)(f, "grdExplosion").RowCount >= 1 AndAlso Not Cargando(f))
+    End Sub
+
+    ' Analizar on a company made from the program's scripts: the line's 100 caps and, under them, the
+    ' 2.5 of resin a cap that the structure holds (a component row as FrmIng01 writes it).
+    <Fact>
+    Public Sub ListaDeMateriales_ExplotaLaEstructuraConSusComponentes()
+        PartidaPorExplotar()
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CIDUNIDADBASE) VALUES (2, 'RESINA', 'Resina PP', 1, 1)",
+                "INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, id_molde, nombre, lineas, rh, comp_mt, unidad, cantidad, proceso, n_optimo, peso_u, peso_c, rango, RetirarMP, FORMULA) VALUES ('1', '2', '11', 2, 0, '', 0, 0, '3', 1, 2.5, '', 0, 0, 0, 0, 0, '0')")
+        Dim filas As New List(Of String)
+        DesdeMenu("M32001", Sub(f)
+                                AnalizaPartida(f)
+                                For Each r As DataGridViewRow In Control(Of DataGridView)(f, "grdExplosion").Rows
+                                    filas.Add(r.Cells("grdCodigo2").Value & "|" & CDbl(r.Cells("grdCantidad").Value) & "|" & r.Cells("GrdPadre").Value)
+                                Next
+                            End Sub)
+        Assert.Equal({"TAPA|100|0", "RESINA|250|1"}, filas)
     End Sub
 
     ' Generar: the analysed material list becomes the line's planning under order 10 and folio K01,

@@ -37,8 +37,9 @@ Friend Module Prueba
         Dim formas As Object = Programa.GetType("My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Static).GetValue(Nothing)
         formas.GetType.GetProperty("FrmGen002_Busquedas").SetValue(formas, Nothing)
         ' The program's default rows come in as the company's open puts them: tblActualiza's script and
-        ' FrmGen001_Empresas.verifica_datos over it, into the tables that hold them.
-        For Each tabla As String In tablas.Union({"tblactualiza", "tblconfiguraciontk", "tblconceptostk"}, StringComparer.OrdinalIgnoreCase)
+        ' FrmGen001_Empresas.verifica_datos over it, into the tables that hold them (and the tables its
+        ' ALTER rows bring up to date, which the open has made).
+        For Each tabla As String In tablas.Union({"tblactualiza", "tblconfiguraciontk", "tblconceptostk", "estruc_producto"}, StringComparer.OrdinalIgnoreCase)
             Ejecuta(Script(tabla & "C"))
         Next
         Llama(NuevaForma("FrmGen001_Empresas"), "verifica_datos")
