@@ -96,7 +96,7 @@ Partial Public Class FrmPln01
                 DtsReactiva = ICLSDevuelveDts.DevuelveDTS("CASE WHEN (seriedoc='' or seriedoc=NULL) THEN rtrim(ltrim(STR(orden)+folio+'->'+planea_produccion.tipodoc)) ELSE rtrim(ltrim(STR(orden)+folio+'->'+planea_produccion.tipodoc+'_'+seriedoc)) END,ProductKey,ProductName,cfolio,planea_produccion.tipodoc,orden,codigo,seriedoc", "planea_produccion inner join seguimiento on (planea_produccion.orden=seguimiento.cfolio and seguimiento.tipodoc=planea_produccion.tipodoc and seguimiento.serie=planea_produccion.seriedoc) inner join orgProduct on planea_produccion.idprodu01=orgProduct.ProductID", "where padre='0' and seguimiento.estado=21 and salida_act = (select sum(salida_act) from planea_produccion pp where pp.padre=planea_produccion.codigo and pp.orden=planea_produccion.orden)", 3).Tables(0)
             End If
             For x As Integer = 0 To DtsReactiva.Rows.Count - 1
-                dgvReactiva.Rows.Add(DtsReactiva(x)(0), DtsReactiva(x)(1), DtsReactiva(x)(2), DtsReactiva(x)(3), 1, DtsReactiva(x)(4), DtsReactiva(x)(5).ToString.Trim, DtsReactiva(x)(6), DtsReactiva(x)(7), DtsReactiva(x)(8))
+                dgvReactiva.Rows.Add(DtsReactiva(x)(0), DtsReactiva(x)(1), DtsReactiva(x)(2), 1, DtsReactiva(x)(3), DtsReactiva(x)(4), DtsReactiva(x)(7), DtsReactiva(x)(8), DtsReactiva(x)(9))
             Next
 
             pnlReactiva.Visible = True
@@ -122,7 +122,7 @@ Partial Public Class FrmPln01
     End Sub
 
     ''' <summary>
-    ''' Commits a checkbox edit as soon as it is clicked. Without this, the value read at dgvChkR
+    ''' Commits a checkbox edit as soon as it is clicked. Without this, the value read at cSeleccion
     ''' keeps its old state until the cell loses focus.
     ''' </summary>
     Private Sub dgvReactiva_CurrentCellDirtyStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvReactiva.CurrentCellDirtyStateChanged
@@ -210,27 +210,27 @@ Partial Public Class FrmPln01
 
 
             For X As Integer = 0 To dgvReactiva.Rows.Count - 1
-                If dgvReactiva.Item("dgvChkR", X).Value = 1 Then
+                If dgvReactiva.Item("cSeleccion", X).Value = 1 Then
 
                     ' Each row runs separate statements. If one throws, the loop stops at the
                     ' catch, earlier rows stay changed and the panel stays open. State 20 is the
                     ' only state that grdPartidas_CellClick accepts without a warning.
-                    IClsManttoTablas.operacion("Update seguimiento set estado=20,EXPLO=0 where cfolio=" & ValorNumerico(dgvReactiva.Item("Id", X).Value) & " and tipodoc='" & Replace(dgvReactiva.Item("tipodoc", X).Value & "", "'", "''") & "' and serie='" & Replace(dgvReactiva.Item("seriedoc", X).Value & "", "'", "''") & "' and partida=" & ValorNumerico(dgvReactiva.Item("partida", X).Value))
-                    If dgvReactiva.Item("tipod", X).Value = "P" Then
+                    IClsManttoTablas.operacion("Update seguimiento set estado=20,EXPLO=0 where cfolio=" & ValorNumerico(dgvReactiva.Item("cFolio", X).Value) & " and tipodoc='" & Replace(dgvReactiva.Item("cTipo", X).Value & "", "'", "''") & "' and serie='" & Replace(dgvReactiva.Item("cSerieDoc", X).Value & "", "'", "''") & "' and partida=" & ValorNumerico(dgvReactiva.Item("cPartida", X).Value))
+                    If dgvReactiva.Item("cTipo", X).Value = "P" Then
                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                            IClsManttoTablas.operacion("update mgw10010 set cimporte01=0 WHERE cidmovim01=" & ValorNumerico(dgvReactiva.Item("cmov", X).Value))
+                            IClsManttoTablas.operacion("update mgw10010 set cimporte01=0 WHERE cidmovim01=" & ValorNumerico(dgvReactiva.Item("cIdMovim", X).Value))
                         Else
-                            IClsManttoTablas.operacion("update admMovimientos set CIMPORTEEXTRA1=0 WHERE CIDMOVIMIENTO=" & ValorNumerico(dgvReactiva.Item("cmov", X).Value))
+                            IClsManttoTablas.operacion("update admMovimientos set CIMPORTEEXTRA1=0 WHERE CIDMOVIMIENTO=" & ValorNumerico(dgvReactiva.Item("cIdMovim", X).Value))
                         End If
                     Else
-                        IClsManttoTablas.operacion("update transacciomovi set costo=0 WHERE idmovi=" & ValorNumerico(dgvReactiva.Item("Idmovi", X).Value))
+                        IClsManttoTablas.operacion("update transacciomovi set costo=0 WHERE idmovi=" & ValorNumerico(dgvReactiva.Item("cIdMovim", X).Value))
                     End If
 
 
                     If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                        IClsManttoTablas.operacion("delete from planea_produccion WHERE IIF(seriedoc='',rtrim(ltrim(STR(orden)+folio+'->'+planea_produccion.tipodoc)),rtrim(ltrim(STR(orden)+folio+'->'+planea_produccion.tipodoc+'_'+seriedoc)))='" & dgvReactiva.Item("PedId", X).Value.ToString.Trim.Replace("'", "''") & "'")
+                        IClsManttoTablas.operacion("delete from planea_produccion WHERE IIF(seriedoc='',rtrim(ltrim(STR(orden)+folio+'->'+planea_produccion.tipodoc)),rtrim(ltrim(STR(orden)+folio+'->'+planea_produccion.tipodoc+'_'+seriedoc)))='" & dgvReactiva.Item("DataGridViewTextBoxColumn64", X).Value.ToString.Trim.Replace("'", "''") & "'")
                     Else
-                        IClsManttoTablas.operacion("delete from planea_produccion where CASE WHEN (seriedoc='' or seriedoc=NULL) THEN rtrim(ltrim(STR(orden)+folio+'->'+planea_produccion.tipodoc)) ELSE rtrim(ltrim(STR(orden)+folio+'->'+planea_produccion.tipodoc+'_'+seriedoc)) END = '" & dgvReactiva.Item("grdReac", X).Value.ToString.Trim.Replace("'", "''") & "'")
+                        IClsManttoTablas.operacion("delete from planea_produccion where CASE WHEN (seriedoc='' or seriedoc=NULL) THEN rtrim(ltrim(STR(orden)+folio+'->'+planea_produccion.tipodoc)) ELSE rtrim(ltrim(STR(orden)+folio+'->'+planea_produccion.tipodoc+'_'+seriedoc)) END = '" & dgvReactiva.Item("DataGridViewTextBoxColumn64", X).Value.ToString.Trim.Replace("'", "''") & "'")
                     End If
                 End If
             Next

@@ -223,6 +223,31 @@ Public Class PlanningHandlersTests
         Assert.Equal(1.0, CDbl(Valor("SELECT CIMPORTEEXTRA1 FROM admMovimientos WHERE CIDMOVIMIENTO=5")))
     End Sub
 
+    ' Reactivar undoes Generar: the generated line (its planning with a raw material, RESINA) is
+    ' listed ticked; accepted, its planning is deleted, its tracking is back in state 20 and not
+    ' exploded and its movement unmarked.
+    <Fact>
+    Public Sub ListaDeMateriales_ReactivaLaPartidaGenerada()
+        PartidaPorExplotar()
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CIDUNIDADBASE) VALUES (2, 'RESINA', 'Resina', 1, 1)",
+                "INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, id_molde, lineas, rh, proceso, comp_mt, cantidad, n_optimo, unidad, peso_u, peso_c, rango, RetirarMP) VALUES ('1', '2', '11', 2, 0, 1, 0, 'INY', '3', 2.5, 1, 1, 0, 0, 0, 0)")
+        Dim listada As String = Nothing
+        DesdeMenu("M32001", Sub(f)
+                                AnalizaPartida(f)
+                                Pulsa(f, "tstprogramar")
+                                Espera(Function() Not Cargando(f))
+                                Pulsa(f, "tstReactiva")
+                                Dim lista = Control(Of DataGridView)(f, "dgvReactiva")
+                                listada = String.Join("|", lista.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(" ", r.Cells.Cast(Of DataGridViewCell).Select(Function(c) Convert.ToString(c.Value).Trim))))
+                                Pulsa(f, "ToolStripButton4")
+                                Espera(Function() Not Cargando(f))
+                            End Sub)
+        Assert.Equal("10K01->P TAPA Tapa 38 mm 1 10 P  1 5", listada)
+        Assert.Equal(0, CInt(Valor("SELECT COUNT(*) FROM planea_produccion")))
+        Assert.Equal("20|0", String.Join("|", Consulta("SELECT ESTADO, explo FROM seguimiento").Rows(0).ItemArray))
+        Assert.Equal(0.0, CDbl(Valor("SELECT CIMPORTEEXTRA1 FROM admMovimientos WHERE CIDMOVIMIENTO=5")))
+    End Sub
+
     ' A reserved quantity written on the material list recalculates what is still to produce: 40 of
     ' the 100 reserved leave 60.
     <Fact>
