@@ -81,7 +81,7 @@ Public Class MaterialMovementsTests
 
     ' M34001 "Entregas de produccion > Entradas": the form lists the open orders of the entry
     ' concept, and the finished goods captured are saved as an entry movement.
-    <Fact(Skip:="FrmApt01 cannot be made here: its designer's hidden font values come back from the protection stand-in as GraphicsUnit 1 (Display), which GDI+ refuses")>
+    <Fact(Skip:="FrmApt01 needs the real hidden values (README): its grids' row-header width, the protection stand-in's 1, is below DataGridView's minimum of 4")>
     Public Sub EntradaDeProductoTerminadoListaLasOrdenesYGuardaElMovimiento()
         Empresa()
         Ejecuta("UPDATE tblconfiguraciontk SET validar = 0 WHERE ident = 44 AND ctipodoc = 102")
@@ -111,7 +111,7 @@ Public Class MaterialMovementsTests
 
     ' A concept listed as subject to return (tblconceptostk ident 6) is not saved at once: Guardar
     ' asks for an authorization and locks the form; Cancelar gives it back with nothing saved.
-    <Fact(Skip:="FrmApt01 cannot be made here: its designer's hidden font values come back from the protection stand-in as GraphicsUnit 1 (Display), which GDI+ refuses")>
+    <Fact(Skip:="FrmApt01 needs the real hidden values (README): its grids' row-header width, the protection stand-in's 1, is below DataGridView's minimum of 4")>
     Public Sub EntradaDeUnConceptoSujetoADevolucionPideAutorizacion()
         Empresa()
         Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE) VALUES (60, '32', 'Entrada de produccion', 32)")
