@@ -57,17 +57,6 @@ Public Class Amp01HandlersTests
         Assert.Equal(1, Consulta("SELECT * FROM transacciodocto").Rows.Count)
     End Sub
 
-    ' Opens the F3 search with the button and picks the code; under Mono the search's grid shows its
-    ' rows blank the first time, so that first search is left with Esc.
-    Private Shared Sub Elige(ByVal f As Form, ByVal boton As String, ByVal codigo As String)
-        Using reloj = EligeEnBusqueda(Nothing)
-            Pulsa(f, boton)
-        End Using
-        Using reloj = EligeEnBusqueda(codigo)
-            Pulsa(f, boton)
-        End Using
-    End Sub
-
     ' Order 12 (of the issue concept, as its orders are listed) planned as FrmPln01 writes it: 100
     ' caps (line A01) of 250 kg of resin; 300 kg of resin in warehouse 1 this month.
     Private Sub Orden12()
@@ -84,9 +73,9 @@ Public Class Amp01HandlersTests
 
     ' The issue concept, order 12 and its caps chosen as the user does: the caps' materials listed.
     Private Shared Function ListaDeLaOrden(ByVal f As Form) As DataGridView
-        Elige(f, "btnProd", "33")
+        EligeConF3(f, "btnProd", "33")
         Control(Of ComboBox)(f, "CmbOrdPro").SelectedIndex = 0
-        Elige(f, "btnComponente", "TAPA")
+        EligeConF3(f, "btnComponente", "TAPA")
         Return Control(Of DataGridView)(f, "DgvComponente")
     End Function
 

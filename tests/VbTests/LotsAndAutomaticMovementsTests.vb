@@ -33,17 +33,6 @@ Public Class LotsAndAutomaticMovementsTests
             " = " & Control(Of TextBox)(f, "txtELote").Text
     End Function
 
-    ' Opens the F3 search with the button and picks the code; under Mono the search's grid shows its
-    ' rows blank the first time, so that first search is left with Esc.
-    Private Shared Sub Elige(ByVal f As Form, ByVal boton As String, ByVal codigo As String)
-        Using reloj = EligeEnBusqueda(Nothing)
-            Pulsa(f, boton)
-        End Using
-        Using reloj = EligeEnBusqueda(codigo)
-            Pulsa(f, boton)
-        End Using
-    End Sub
-
     ' A product code typed and left (no F3) loads its lots, in the catalogue's warehouses only.
     <Fact>
     Public Sub ConsultaDeLotes_CodigoEscritoCargaLosLotesDeLosAlmacenes()
@@ -74,7 +63,7 @@ Public Class LotsAndAutomaticMovementsTests
         Dim f = NuevaForma("FrmGen03")
         f.Show()
         Using vigia = Cierra(mensajes)
-            Elige(f, "cmdF3P", "P01")
+            EligeConF3(f, "cmdF3P", "P01")
             Espera(Function() Not Cargando(f))
         End Using
         Try
@@ -104,7 +93,7 @@ Public Class LotsAndAutomaticMovementsTests
         f.Show()
         Campo(f, "sIdConcep", "5")
         Using vigia = Cierra(mensajes)
-            Elige(f, "btnOrdProd", "12A01->P")
+            EligeConF3(f, "btnOrdProd", "12A01->P")
         End Using
         Try
             Assert.Equal({"12A01->P"}, Campo(Of DataTable)(f, "dtOrdProd").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))).ToArray())
@@ -145,10 +134,10 @@ Public Class LotsAndAutomaticMovementsTests
         Try
             Abre("M36000", Sub(f)
                                Campo(f, "sIdConcep", "5")
-                               Elige(f, "btnOrdProd", "12A01->P")
+                               EligeConF3(f, "btnOrdProd", "12A01->P")
                                ' the exit concept and warehouse chosen with F3; the entry ones are the user's
-                               Elige(f, "Button1", "33")
-                               Elige(f, "Button2", "1")
+                               EligeConF3(f, "Button1", "33")
+                               EligeConF3(f, "Button2", "1")
                                Dim grid = Control(Of DataGridView)(f, "dgvComponente")
                                componente = String.Join("|", {"DataGridViewTextBoxColumn31", "cSelec", "cCodigo", "cReque", "cSolic"}.Select(Function(c) Celda(grid, 0, c)))
                                Pulsa(f, "tsbExisten")

@@ -432,6 +432,17 @@ Friend Module Prueba
         Return Menu(manejador, Nothing, Function(f) paso())
     End Function
 
+    ' Opens the F3 search with the button and picks the code; under Mono the search's grid shows its
+    ' rows blank the first time, so that first search is left with Esc.
+    Friend Sub EligeConF3(ByVal f As Form, ByVal boton As String, ByVal codigo As String)
+        Using reloj = EligeEnBusqueda(Nothing)
+            Pulsa(f, boton)
+        End Using
+        Using reloj = EligeEnBusqueda(codigo)
+            Pulsa(f, boton)
+        End Using
+    End Sub
+
     ' Picks the row of the given code in the F3 search (FrmGen002_Busquedas, shown modally by the
     ' form), as Enter does; Nothing closes the search as Esc does.
     Friend Function EligeEnBusqueda(ByVal codigo As String) As Timer

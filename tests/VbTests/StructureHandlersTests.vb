@@ -34,6 +34,14 @@ Public Class StructureHandlersTests
         Evento(caja, "OnLostFocus", EventArgs.Empty)
     End Sub
 
+    ' The tapa's saved structure chosen from its list, which loads it into the form.
+    Private Shared Sub AbreEstructura(ByVal f As Form)
+        EscribeProducto(f)
+        Dim lista As ListBox = Control(Of ListBox)(f, "lstEstructuras")
+        lista.SelectedIndex = 0
+        Evento(lista, "OnClick", EventArgs.Empty)
+    End Sub
+
     ' A product code typed (no F3) is looked up when the box is left: its name and id show and its
     ' saved structure is listed (the typed code was not looked up, and the structures without
     ' product were listed instead).
@@ -85,10 +93,7 @@ Public Class StructureHandlersTests
         Dim celdas As New List(Of String)
         DesdeMenu("M42001",
             Sub(f)
-                EscribeProducto(f)
-                Dim lista As ListBox = Control(Of ListBox)(f, "lstEstructuras")
-                lista.SelectedIndex = 0
-                Evento(lista, "OnClick", EventArgs.Empty)
+                AbreEstructura(f)
                 Dim grid As DataGridView = Control(Of DataGridView)(f, "grdContDatos")
                 For Each texto As String In {"3.456", "tres"}
                     grid.CurrentCell = grid.Rows(0).Cells("grdCantidad")
@@ -121,10 +126,7 @@ Public Class StructureHandlersTests
         Ejecuta(Script("tblmonextC"), "INSERT INTO tblgextras (codgtoext, nomgtoext, iunigtoext) VALUES ('MAQ', 'Maquila', 1)", "INSERT INTO tblmonext (monto, idgtoext) VALUES (12.5, 1)")
         DesdeMenu("M42001",
             Sub(f)
-                EscribeProducto(f)
-                Dim lista As ListBox = Control(Of ListBox)(f, "lstEstructuras")
-                lista.SelectedIndex = 0
-                Evento(lista, "OnClick", EventArgs.Empty)
+                AbreEstructura(f)
                 Clic(f, "btnServicio")
                 Using EligeEnBusqueda("MAQ")
                     Clic(f, "btnConcepto")
