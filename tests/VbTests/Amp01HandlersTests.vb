@@ -86,24 +86,14 @@ Public Class Amp01HandlersTests
     Public Sub ComponenteDeLaOrdenListaSusMaterialesYSeSurten()
         Orden12()
         Dim materiales As String = Nothing
-        ' the program's users write dates day first (documentoAltonivel reads them back so), signed in by name
-        Dim cultura = Threading.Thread.CurrentThread.CurrentCulture
-        Dim nombre = Principal().SNomusuario
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-MX")
-        Principal().SNomusuario = "ANA"
-        Try
-            Abre("M33002", Sub(f)
-                               Dim lista = ListaDeLaOrden(f)
-                               materiales = String.Join(" ", lista.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join("|", {0, 1, 3, 4, 5}.Select(Function(c) Celda(lista, r.Index, c)))))
-                               Teclea(lista, 6, 0, "40")
-                               Pulsa(f, "tsbagregar")
-                               Pulsa(f, "tsbGuardar")
-                               Espera(Function() Not Cargando(f))
-                           End Sub, mensajes)
-        Finally
-            Threading.Thread.CurrentThread.CurrentCulture = cultura
-            Principal().SNomusuario = nombre
-        End Try
+        AbreComoUsuario("M33002", Sub(f)
+                                      Dim lista = ListaDeLaOrden(f)
+                                      materiales = String.Join(" ", lista.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join("|", {0, 1, 3, 4, 5}.Select(Function(c) Celda(lista, r.Index, c)))))
+                                      Teclea(lista, 6, 0, "40")
+                                      Pulsa(f, "tsbagregar")
+                                      Pulsa(f, "tsbGuardar")
+                                      Espera(Function() Not Cargando(f))
+                                  End Sub, mensajes)
         Assert.Equal("RESINA|Resina PP|KG|1|300.00", materiales)
         Dim salida = Consulta("SELECT p.CCODIGOPRODUCTO, m.CIDALMACEN, m.CUNIDADES FROM admMovimientos m INNER JOIN admDocumentos d ON m.CIDDOCUMENTO = d.CIDDOCUMENTO INNER JOIN admProductos p ON m.CIDPRODUCTO = p.CIDPRODUCTO WHERE d.CIDDOCUMENTODE = 33")
         Assert.Equal({"RESINA|1|40"}, salida.Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray.Select(Function(v) Convert.ToString(v).Trim))).ToArray)

@@ -126,29 +126,19 @@ Public Class LotsAndAutomaticMovementsTests
                 "('1', 12, 'A01', 'P', '', '0', 1, 'INY', 1, 100, 100, 1, 0, 0, 0, 1, 1, 0, 0, 0, 0), ('2', 12, 'A01', 'P', '', '1', 2, 'INY', 3, 250, 250, 2.5, 0, 0, 0, 2, 1, 0, 0, 0, 0)",
                 "INSERT INTO tblconceptostk (ident, clave, descrip, ctipodoc) VALUES (" & Principal().Susuario & ", '32,2', 'Entradas', 1005)")
         Dim componente As String = Nothing
-        ' the program's users write dates day first (documentoAltonivel reads them back so), signed in by name
-        Dim cultura = Threading.Thread.CurrentThread.CurrentCulture
-        Dim nombre = Principal().SNomusuario
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-MX")
-        Principal().SNomusuario = "ANA"
-        Try
-            Abre("M36000", Sub(f)
-                               Campo(f, "sIdConcep", "5")
-                               EligeConF3(f, "btnOrdProd", "12A01->P")
-                               ' the exit concept and warehouse chosen with F3; the entry ones are the user's
-                               EligeConF3(f, "Button1", "33")
-                               EligeConF3(f, "Button2", "1")
-                               Dim grid = Control(Of DataGridView)(f, "dgvComponente")
-                               componente = String.Join("|", {"DataGridViewTextBoxColumn31", "cSelec", "cCodigo", "cReque", "cSolic"}.Select(Function(c) Celda(grid, 0, c)))
-                               Pulsa(f, "tsbExisten")
-                               Pulsa(f, "btnAceptar")
-                               grid.Rows(0).Cells("colIdComponent").Value = True
-                               Pulsa(f, "tsbGenera")
-                           End Sub, mensajes)
-        Finally
-            Threading.Thread.CurrentThread.CurrentCulture = cultura
-            Principal().SNomusuario = nombre
-        End Try
+        AbreComoUsuario("M36000", Sub(f)
+                                      Campo(f, "sIdConcep", "5")
+                                      EligeConF3(f, "btnOrdProd", "12A01->P")
+                                      ' the exit concept and warehouse chosen with F3; the entry ones are the user's
+                                      EligeConF3(f, "Button1", "33")
+                                      EligeConF3(f, "Button2", "1")
+                                      Dim grid = Control(Of DataGridView)(f, "dgvComponente")
+                                      componente = String.Join("|", {"DataGridViewTextBoxColumn31", "cSelec", "cCodigo", "cReque", "cSolic"}.Select(Function(c) Celda(grid, 0, c)))
+                                      Pulsa(f, "tsbExisten")
+                                      Pulsa(f, "btnAceptar")
+                                      grid.Rows(0).Cells("colIdComponent").Value = True
+                                      Pulsa(f, "tsbGenera")
+                                  End Sub, mensajes)
         Assert.Equal("Tapa 38 mm|Inyeccion|TAPA|100|100.00", componente)
         Assert.Contains(mensajes, Function(m) m.StartsWith("¡El proceso se realizó de forma exitosa!"))
         Dim movimientos = Consulta("SELECT c.CCODIGOCONCEPTO, p.CCODIGOPRODUCTO, a.CCODIGOALMACEN, m.CUNIDADES FROM admMovimientos m INNER JOIN admDocumentos d ON m.CIDDOCUMENTO = d.CIDDOCUMENTO INNER JOIN admConceptos c ON d.CIDCONCEPTODOCUMENTO = c.CIDCONCEPTODOCUMENTO " &

@@ -375,6 +375,21 @@ Friend Module Prueba
         forma?.Dispose()
     End Sub
 
+    ' Abre, as the user ANA signed in (FrmGen06), whose name the host's movements keep, writing dates day
+    ' first as the program's users do (documentoAltonivel reads its date back so); both are given back after.
+    Friend Sub AbreComoUsuario(ByVal item As String, ByVal accion As Action(Of Form), ByVal mensajes As List(Of String))
+        Dim cultura = Threading.Thread.CurrentThread.CurrentCulture
+        Dim nombre = Principal().SNomusuario
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-MX")
+        Principal().SNomusuario = "ANA"
+        Try
+            Abre(item, accion, mensajes)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = cultura
+            Principal().SNomusuario = nombre
+        End Try
+    End Sub
+
     ''' <summary>
     ''' Runs a modal window (abre) while a timer drives the user's steps: each tick, unless cierraMensaje closed
     ''' a message box, paso is posted (so that it may open further modal windows) until it returns True

@@ -96,25 +96,16 @@ Public Class SalesDocumentsTests
                 "INSERT INTO cat_unidades (unidad, Nombre, Estado) VALUES (7, 'TORTON', 1)",
                 "INSERT INTO doc_embarque (folio, elaboro, unidad, estatus) VALUES (41, 'JUAN', 7, 1)",
                 "INSERT INTO mov_embarque (folio, pedido, idclien01, cidprodu01, cnombrep01, lote, cantidad, movorigen, Smaquila, movfinal, Cidalmacen) VALUES (41, 301, 3, 5, 'Tapa roscada', 'L-01', 12, 1, 0, 0, 1)")
-        ' The host's document takes its date back as the program's users write it (day first), with the user's name.
-        Dim cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture, usuario As String = Principal().SNomusuario
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-MX")
-        Principal().SNomusuario = "ANA"
         Dim mensajes As New List(Of String), factura As String = ""
-        Try
-            Abre("M31005", Sub(f)
-                               Dim lista As DataGridView = Control(Of DataGridView)(f, "dgvFacturasP")
-                               Espera(Function() lista.RowCount > 0 AndAlso Not Cargando(f))
-                               lista.Rows(0).Cells("Column4").Value = True
-                               Pulsa(f, "tsbFactura")
-                               Espera(Function() Not Cargando(f) AndAlso Boton(f, "TsbGuardar").Enabled)
-                               factura = String.Join("|", Control(Of TextBox)(f, "txtCli").Text, Control(Of TextBox)(f, "txtDir").Text, Control(Of TextBox)(f, "txtTotal").Text)
-                               Pulsa(f, "TsbGuardar")
-                           End Sub, mensajes)
-        Finally
-            Threading.Thread.CurrentThread.CurrentCulture = cultura
-            Principal().SNomusuario = usuario
-        End Try
+        AbreComoUsuario("M31005", Sub(f)
+                                      Dim lista As DataGridView = Control(Of DataGridView)(f, "dgvFacturasP")
+                                      Espera(Function() lista.RowCount > 0 AndAlso Not Cargando(f))
+                                      lista.Rows(0).Cells("Column4").Value = True
+                                      Pulsa(f, "tsbFactura")
+                                      Espera(Function() Not Cargando(f) AndAlso Boton(f, "TsbGuardar").Enabled)
+                                      factura = String.Join("|", Control(Of TextBox)(f, "txtCli").Text, Control(Of TextBox)(f, "txtDir").Text, Control(Of TextBox)(f, "txtTotal").Text)
+                                      Pulsa(f, "TsbGuardar")
+                                  End Sub, mensajes)
         Assert.Equal({"El documento con folio 1 se guardó correctamente", "El registro se grabo correctamente"}, mensajes)
         Assert.Equal("Cliente A|Hidalgo 10 Centro|69.60", factura)
         Assert.Equal("1|4|1", String.Join("|", Consulta("SELECT CFOLIO, CIDCONCEPTODOCUMENTO, CIMPRESO FROM admDocumentos WHERE CIDDOCUMENTODE = 12").Rows(0).ItemArray))
