@@ -133,8 +133,11 @@ Public Class PlanningHandlersTests
                 Dim dialogo As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso f.Text = "Open File")
                 If dialogo Is Nothing Then Return
                 reloj.Stop()
-                Todos(Of ComboBox)(dialogo).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = archivo
-                Todos(Of Button)(dialogo).First(Function(b) b.Text.Replace("&", "") = "Open").PerformClick()
+                ' first the file's folder, wherever the dialog starts (Mono's last folder may be gone)
+                For Each nombre As String In {IO.Path.GetDirectoryName(archivo), archivo}
+                    Todos(Of ComboBox)(dialogo).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = nombre
+                    Todos(Of Button)(dialogo).First(Function(b) b.Text.Replace("&", "") = "Open").PerformClick()
+                Next
             End Sub
         reloj.Start()
         Return reloj
