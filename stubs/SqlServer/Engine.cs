@@ -290,19 +290,10 @@ sealed class Engine : IDisposable
                 NonQuery(tr.CreateTable(ct), tr);
                 Done(0, 0, false);
                 return;
-            case AlterTableAddTableElementStatement at:
+            case AlterTableAddTableElementStatement:
+            case AlterTableDropTableElementStatement:
             {
-                var steps = tr.AlterTableAdd(at);
-                NonQuery("SAVEPOINT alter_table", tr);
-                try { foreach (var sql in steps) NonQuery(sql, tr); }
-                catch { NonQuery("ROLLBACK TO alter_table", tr); NonQuery("RELEASE alter_table", tr); throw; }
-                NonQuery("RELEASE alter_table", tr);
-                Done(0, 0, false);
-                return;
-            }
-            case AlterTableDropTableElementStatement ad:
-            {
-                var steps = tr.AlterTableDrop(ad);
+                var steps = st is AlterTableAddTableElementStatement at ? tr.AlterTableAdd(at) : tr.AlterTableDrop((AlterTableDropTableElementStatement)st);
                 NonQuery("SAVEPOINT alter_table", tr);
                 try { foreach (var sql in steps) NonQuery(sql, tr); }
                 catch { NonQuery("ROLLBACK TO alter_table", tr); NonQuery("RELEASE alter_table", tr); throw; }
