@@ -5,10 +5,8 @@ Partial Public Class FrmCng01
     Inherits System.Windows.Forms.Form
 
     Private Sub FRMCNG01_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        If Disposing Then Return
         Me.BackgroundWorker1.Dispose()
         Me.BackgroundWorker2.Dispose()
-        Me.Dispose()
     End Sub
 
     Private Sub FRMCNG01_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -18,8 +18,6 @@ Public Class FrmGen03
 #Region "Formulario"
 
     Private Sub FRMGEN03_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        If Disposing Then Return
-        MyBase.Dispose()
     End Sub
 
     Private Sub FRMGEN03_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load

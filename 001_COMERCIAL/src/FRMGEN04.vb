@@ -99,10 +99,8 @@ Public Class FrmGen04
     Private vConsulta3Where As String
 
     Private Sub FRMGEN04_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        If Disposing Then Return
         BackgroundWorker1.Dispose()
         BackgroundWorker2.Dispose()
-        MyBase.Dispose()
     End Sub
 
     Private Sub FRMGEN04_Load(sender As Object, e As EventArgs) Handles Me.Load

@@ -9,11 +9,9 @@ Partial Public Class FrmGen09
     ''' Releases the three workers first and then the form's own resources.
     ''' </summary>
     Private Sub FRMGEN09_HandleDestroyed(sender As Object, e As System.EventArgs) Handles Me.HandleDestroyed
-        If Disposing Then Return
         BackgroundWorker1.Dispose()
         BackgroundWorker2.Dispose()
         BackgroundWorker3.Dispose()
-        MyBase.Dispose()
     End Sub
 
     Private Sub FRMGEN09_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load

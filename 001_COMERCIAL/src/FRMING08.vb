@@ -25,10 +25,8 @@ Public Class FrmIng08
     End Sub
 
     Private Sub FRMING08_HandleDestroyed(sender As Object, e As EventArgs) Handles Me.HandleDestroyed
-        If Disposing Then Return
 
         Me.BackgroundWorker1.Dispose()
-        MyBase.Dispose()
     End Sub
 
     Private Sub FRMING08_Load(sender As Object, e As EventArgs) Handles MyBase.Load

@@ -7,14 +7,12 @@ Partial Public Class FrmIng09
     Inherits Form
 
     ''' <summary>
-    ''' When the window handle goes away, the three workers are disposed before the form itself.
+    ''' When the window handle goes away, the three workers are disposed.
     ''' </summary>
     Private Sub FRMING09_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.HandleDestroyed
-        If Disposing Then Return
         Me.BackgroundWorker1.Dispose() 'Liberamos de la memoria  
         Me.BackgroundWorker2.Dispose() 'Liberamos de la memoria  
         Me.BackgroundWorker3.Dispose() 'Liberamos de la memoria  
-        Me.Dispose() 'Liberamos de la memoria  
     End Sub
 
     Private Sub FRMING09_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -45,9 +45,7 @@ Partial Public Class FRMPLN04
         BW.RunWorkerAsync()
     End Sub
     Private Sub Agrupar_pedidos_HandleDestroyed(sender As Object, e As System.EventArgs) Handles MyBase.HandleDestroyed
-        If Disposing Then Return
         Me.BW.Dispose()
-        MyBase.Dispose()
     End Sub
     ''' <summary>
     ''' Runs on a worker thread. The Operacion set by the caller picks the task. Every task that

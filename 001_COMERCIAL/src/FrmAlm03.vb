@@ -14,12 +14,7 @@ Public Class FrmAlm03
     Private cantidad As Double
 
     Private Sub FrmApt03_HandleDestroyed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        ' Disposing destroys the handle too: the form is already going, and disposing it again from here
-        ' recurses until the stack overflows.
-        If Disposing Then Return
         BackgroundWorker1.Dispose()
-        MyBase.Dispose()
-        MyClass.Close()
     End Sub
 
     Private Sub FrmApt03_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

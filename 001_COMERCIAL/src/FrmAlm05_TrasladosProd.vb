@@ -181,9 +181,6 @@ Partial Public Class FrmAlm05
     End Sub
 
     Private Sub FrmAlm05_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        ' Disposing destroys the handle too: the form is already going.
-        If Disposing Then Return
-        Me.Close()
     End Sub
 
     Private Sub btnAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAceptar.Click

@@ -164,9 +164,6 @@ Partial Public Class FrmAlm06
     End Sub
 
     Private Sub FrmAlm06_HandleDestroyed(sender As Object, e As EventArgs) Handles Me.HandleDestroyed
-        If Disposing Then Return
-        Me.Close()
-        Me.Dispose()
     End Sub
 
     Private Sub rdbConsumo_CheckedChanged(sender As Object, e As EventArgs) Handles rdbConsumo.CheckedChanged

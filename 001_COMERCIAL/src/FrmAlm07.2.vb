@@ -16,11 +16,6 @@ Partial Public Class FrmAlm07
     ''' time it runs, the window handle is already destroyed.
     ''' </summary>
     Private Sub FrmAlm07_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs)
-        ' Close is called during teardown, after the handle is gone, not from a live window.
-        Me.Close()
-        ' Dispose releases the form and its child controls. A Component tolerates repeated Dispose
-        ' calls, so a second call from the normal close path does no harm.
-        Me.Dispose()
     End Sub
 
     ''' <summary>

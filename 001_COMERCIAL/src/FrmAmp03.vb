@@ -19,12 +19,8 @@ Public Class FrmAmp03
     Private WithEvents bsMezclas As New BindingSource
 
     Private Sub FRMAMP03_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        ' Disposing destroys the handle too: the form is already going, and disposing it again from here
-        ' recurses until the stack overflows.
-        If Disposing Then Return
         Me.BackgroundWorker1.Dispose()
         Me.BackgroundWorker2.Dispose()
-        MyBase.Dispose()
     End Sub
 
     Private Sub FRMAMP03_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load

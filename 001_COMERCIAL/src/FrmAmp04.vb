@@ -119,12 +119,8 @@ Public Class FrmAmp04
     End Sub
 
     Private Sub FRMAMP04_HandleDestroyed(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.HandleDestroyed
-        ' Disposing destroys the handle too: the form is already going, and disposing it again from here
-        ' recurses until the stack overflows.
-        If Disposing Then Return
         Me.BackgroundWorker1.Dispose()
         Me.BackgroundWorker2.Dispose()
-        MyBase.Dispose()
     End Sub
 
     Private Sub cmbOrdenesProd_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbOrdenesProd.SelectionChangeCommitted

@@ -13,12 +13,9 @@ Partial Public Class FrmApt01
     End Sub
 
     Private Sub FrmEntradaAlm_PT_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        If Disposing Then Return
-        ' The worker is disposed before the form itself.
         bgwMovimientos.Dispose()
         If OdbConnection.sTipoSistema = "AdminPAQ" Then
         End If
-        Dispose()
     End Sub
 
     Private Sub FrmEntradaAlm_PT_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown

@@ -11,11 +11,7 @@ Public Class FrmApt02
     Dim idMov1 As String
     Dim k As String
     Private Sub FrmApt02_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        ' Disposing destroys the handle too: the form is already going, and disposing it again from here
-        ' recurses until the stack overflows.
-        If Disposing Then Return
         BackgroundWorker1.Dispose()
-        MyBase.Dispose()
     End Sub
 
     Private Sub FrmMaquilas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

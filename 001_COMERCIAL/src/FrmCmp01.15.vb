@@ -197,8 +197,6 @@ Partial Public Class FrmCmp01
         Me.Dispose()
     End Sub
     Private Sub FrmCmp01_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        If Disposing Then Return
-        Me.Dispose()
     End Sub
     ''' <summary>
     ''' Lists every stored supplier price for each product in _lDatosComp. A product is skipped when

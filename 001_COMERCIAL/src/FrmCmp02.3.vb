@@ -8,8 +8,6 @@ Partial Public Class FrmCmp02
     Inherits System.Windows.Forms.Form
 
     Private Sub FRM_MRP_HandleDestroyed(sender As Object, e As System.EventArgs) Handles Me.HandleDestroyed
-        If Disposing Then Return
-        Me.Dispose()
     End Sub
 
     Private Sub FRM_MRP_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

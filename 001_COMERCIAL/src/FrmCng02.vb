@@ -35,11 +35,9 @@ Public Class FrmCng02
     End Sub
 
     Private Sub FRMCNG02_v2_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.HandleDestroyed
-        If Disposing Then Return
         BackgroundWorker1.Dispose()
         BackgroundWorker2.Dispose()
         BackgroundWorker3.Dispose()
-        MyBase.Dispose()
     End Sub
     Private Sub tstSalir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tstSalir.Click
         Me.Close()

@@ -4,8 +4,6 @@ Public Class FrmConfiguraRpt
     Dim ICLSConfiguraControl As New CLSConfiguraControl
 
     Private Sub FrmConfiguraRpt_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        If Disposing Then Return
-        Dispose()
     End Sub
 
     Private Sub FrmConfiguraRpt_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

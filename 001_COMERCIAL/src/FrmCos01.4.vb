@@ -201,8 +201,6 @@ Partial Public Class FrmCos01
     End Sub
 
     Private Sub FrmCos01_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        If Disposing Then Return
-        Dispose()
     End Sub
 
     Private Sub FrmCos01_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

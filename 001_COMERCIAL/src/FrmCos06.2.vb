@@ -13,8 +13,6 @@ Partial Public Class FrmCos06
     Dim pic As PictureBox
     Dim expanderPanel As Panel, expanderGroup As GroupBox
     Private Sub FrmCos06_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        If Disposing Then Return
-        dispose()
     End Sub
 
     ''' <summary>

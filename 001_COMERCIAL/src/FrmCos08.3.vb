@@ -3,9 +3,6 @@ Partial Public Class FrmCos08
     Inherits System.Windows.Forms.Form
 
     Private Sub FrmCos08_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        If Disposing Then Return
-        Me.Close()
-        MyBase.Dispose()
     End Sub
 
     ''' <summary>

@@ -185,9 +185,6 @@ Partial Public Class FrmCos10
     End Sub
 
     Private Sub FrmCos10_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        If Disposing Then Return
-        Me.Close()
-        MyBase.Dispose()
     End Sub
 
 End Class

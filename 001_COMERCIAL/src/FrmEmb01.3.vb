@@ -3,16 +3,12 @@ Partial Public Class FrmEmb01
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Runs cancelaFolio before disposing the worker and the form, so it can still reach the form's
+    ''' Runs cancelaFolio before disposing the worker, so it can still reach the form's
     ''' members.
     ''' </summary>
     Private Sub FrmEmb01_HandleDestroyed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
         cancelaFolio()
         BackgroundWorker1.Dispose()
-        ' Disposing destroys the handle too: when the form is already going, disposing it again
-        ' from here recurses until the stack overflows.
-        If Disposing Then Return
-        Me.Dispose()
     End Sub
 
     ''' <summary>

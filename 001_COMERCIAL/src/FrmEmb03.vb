@@ -6,8 +6,6 @@ Public Class FrmEmb03
     Dim IClsManttoTablas As New ClsManttoTablas
     Public operacion As String = Nothing
     Private Sub FrmEmb03_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        If Disposing Then Return
-        Dispose()
     End Sub
     Dim anterior As String
     Private Sub FrmTransporte_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

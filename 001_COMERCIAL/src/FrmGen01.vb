@@ -14,12 +14,10 @@ Public Class FrmGen01
     ''' </summary>
     Dim BbanderaF3 As Byte = 1
     ''' <summary>
-    ''' The worker and the form are disposed when the window handle goes away.
+    ''' The worker is disposed when the window handle goes away.
     ''' </summary>
     Private Sub FRMGEN05_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        If Disposing Then Return
         BackgroundWorker1.Dispose()
-        MyBase.Dispose()
     End Sub
 
     Private Sub FRMGEN05_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -25,11 +25,9 @@ Public Class FrmGen05
     Dim txFolio As String
 
     Private Sub FRMGEN05_HandleDestroyed(sender As Object, e As EventArgs) Handles MyBase.HandleDestroyed
-        If Disposing Then Return
         'Liberar recursos por el destroy
         BackgroundWorker1.Dispose()
         BackgroundWorker2.Dispose()
-        MyBase.Dispose()
     End Sub
     Private Sub FRMGEN05_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         'Se obtiene el path actual desde donde se esta parado para hacer la conexión aun cuando esta migrado el sistema o depurada la empresa

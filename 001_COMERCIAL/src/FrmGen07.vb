@@ -16,9 +16,7 @@ Public Class FrmGen07
     End Sub
 
     Private Sub FrmGen07_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        If Disposing Then Return
         OdbConnection.CreaConnection(rutaActual, OdbConnection.sTipoSistema)
-        Me.Dispose()
     End Sub
 
     Private Sub FrmUsuarios_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -5,7 +5,6 @@ Partial Public Class FrmGen08
     Inherits System.Windows.Forms.Form
 
     Private Sub FRMConfigura_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        If Disposing Then Return
         Dim intValor As Integer
         ' Filled from stored text. VB turns "True" or "False" text into a Boolean and throws
         ' InvalidCastException on any other text. Nothing here catches it, so an unexpected value
@@ -88,7 +87,7 @@ Partial Public Class FrmGen08
 
         End If
 
-        ' The main menu is updated before the workers and the form are disposed.
+        ' The main menu is updated before the workers are disposed.
         BackgroundWorker1.Dispose()
         BackgroundWorker2.Dispose()
         BackgroundWorker3.Dispose()
@@ -98,7 +97,6 @@ Partial Public Class FrmGen08
         Me.saltarEspera = False
         BackgroundWorker5.Dispose()
 
-        MyBase.Dispose()
 
     End Sub
 

@@ -30,9 +30,7 @@ Public Class FrmGen10
     Dim d As Date = Nothing
 
     Private Sub FRMGEN10_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        If Disposing Then Return
         Me.BackgroundWorker1.Dispose()
-        MyBase.Dispose()
     End Sub
     Private Sub FRMGEN10_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 

@@ -88,8 +88,6 @@ Public Class FrmGen19
     End Sub
 
     Private Sub FrmGen19_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        If Disposing Then Return
-        Me.Dispose()
     End Sub
 
     Private Sub tsbEliminar_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbEliminar.Click

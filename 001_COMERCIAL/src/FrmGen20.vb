@@ -128,8 +128,6 @@ Public Class FrmGen20
 
 
     Private Sub FrmGen20_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        If Disposing Then Return
-        Me.Dispose()
     End Sub
 
     Private Sub btnConcepto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConcepto.Click

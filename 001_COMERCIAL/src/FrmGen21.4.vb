@@ -295,9 +295,7 @@ Partial Public Class FrmGen21
     End Sub
 
     Private Sub FrmGen21_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        If Disposing Then Return
 
-        Dispose()
     End Sub
 
     Private Sub dgvAsignacion_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvAsignacion.CellEndEdit

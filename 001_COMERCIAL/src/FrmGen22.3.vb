@@ -157,8 +157,6 @@ Partial Public Class FrmGen22
     End Sub
 
     Private Sub FrmGen22_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        If Disposing Then Return
-        MyBase.Dispose()
     End Sub
     Private Sub Folios()
         txtFolio.Text = iCLSdevuelveDts.DevuelveValor("max(folio) folio", "tblcapturaoper", "", "S").Trim

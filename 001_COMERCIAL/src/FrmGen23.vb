@@ -87,8 +87,6 @@ Public Class FrmGen23
     End Function
 
     Private Sub FrmGen23_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        If Disposing Then Return
-        Dispose()
     End Sub
 
 End Class

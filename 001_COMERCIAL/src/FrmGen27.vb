@@ -211,9 +211,6 @@ Public Class FrmGen27
     End Sub
 
     Private Sub FrmGen27_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.HandleDestroyed
-        If Disposing Then Return
-        Me.Close()
-        Me.Dispose()
     End Sub
 
     Private Sub dgvFactor_CellEndEdit(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvFactor.CellEndEdit

@@ -7,8 +7,6 @@ Public Class FrmIng02
     Dim iclsConfiguraControl As New CLSConfiguraControl
     Public operacion As String
     Private Sub FrmIng02_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        If Disposing Then Return
-        Dispose()
     End Sub
 #Region "Eventos form"
     Private Sub FrmMaquinas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

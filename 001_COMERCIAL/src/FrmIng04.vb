@@ -13,8 +13,6 @@ Public Class FrmIng04
 
     'Salir del Formulario
     Private Sub FrmIng04_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        If Disposing Then Return
-        Dispose()
     End Sub
 
     'CARGA DEL FORMULARIO

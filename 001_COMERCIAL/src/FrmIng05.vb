@@ -25,8 +25,6 @@ Public Class FrmIng05
     Dim rutatemp As String
 
     Private Sub FRMING05_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        If Disposing Then Return
-        Dispose()
     End Sub
     Private Sub FRMING05_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         rutactual = FrmPrincipal.PRutaEmpresa

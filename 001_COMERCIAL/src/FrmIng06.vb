@@ -14,8 +14,6 @@ Public Class FrmIng06
 #Region "Procedimientos y Funciones Generadas"
 
     Private Sub FRMING06_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        If Disposing Then Return
-        MyBase.Dispose()
     End Sub
     Private Sub FRMING06_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try

@@ -22,11 +22,9 @@ Public Class FrmIng07
 
 
     Private Sub FRMING07_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        If Disposing Then Return
 
         Me.BackgroundWorker1.Dispose()
         datCargados = 0
-        MyBase.Dispose()
     End Sub
 
     Private Sub FRMING07_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load

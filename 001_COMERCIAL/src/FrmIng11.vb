@@ -26,8 +26,6 @@ Public Class FrmIng11
     Public KeyAscii As Short
 
     Private Sub FrmIng11_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        If Disposing Then Return
-        MyBase.Dispose()
     End Sub
 
     Private Sub FrmProceso_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -18,9 +18,7 @@ Public Class FrmIng12
     Dim dtListaClone        As DataSet 'Respaldo
     Dim sfecha              As String
     Private Sub FRMING12_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.HandleDestroyed
-        If Disposing Then Return
         BackgroundWorker1.Dispose()
-        MyBase.Dispose()
     End Sub
 
     Private Sub FRMING12_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

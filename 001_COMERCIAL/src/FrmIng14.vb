@@ -38,9 +38,6 @@ Public Class FrmIng14
 #End Region
 
     Private Sub FrmIng14_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        If Disposing Then Return
-        Dispose()
-        Close()
     End Sub
 
     ''' <summary>

@@ -11,12 +11,10 @@ Public Class FrmIng15
     Dim rutatemp As String
 
     ''' <summary>
-    ''' Disposes the worker together with the form when the window handle is destroyed.
+    ''' Disposes the worker when the window handle is destroyed.
     ''' </summary>
     Private Sub FRMING15_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        If Disposing Then Return
         BackgroundWorker1.Dispose()
-        Dispose()
     End Sub
 
     Private Sub FRMING15_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

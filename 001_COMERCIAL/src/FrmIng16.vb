@@ -15,8 +15,6 @@ Public Class FrmIng16
     Dim totalRen As Integer
 
     Private Sub FrmIng16_HandleDestroyed(ByVal sender As Object, ByVal e As EventArgs) Handles Me.HandleDestroyed
-        If Disposing Then Return
-        Call Me.Dispose()
     End Sub
 
     Private Sub FrmCaract_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load

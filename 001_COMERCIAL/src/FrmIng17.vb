@@ -15,8 +15,6 @@ Public Class FrmIng17
     Private ColumHeader(,) As Integer
 
     Private Sub FrmAltaProd_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        If Disposing Then Return
-        Dispose()
     End Sub
 
     ''' <summary>

@@ -234,8 +234,6 @@ Public Class FrmIng18
         Next
     End Sub
     Private Sub FrmIng18_HandleDestroyed(sender As System.Object, e As System.EventArgs) Handles Me.HandleDestroyed
-        If Disposing Then Return
-        Me.Dispose()
     End Sub
 
     Private Sub tstSalir1_Click(sender As System.Object, e As System.EventArgs) Handles tstSalir1.Click

@@ -43,10 +43,8 @@ Public Class FrmIng20
     End Sub
 
     Private Sub FrmIng2_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.HandleDestroyed
-        If Disposing Then Return
 
         BackgroundWorker1.Dispose()
-        MyBase.Dispose()
 
     End Sub
 

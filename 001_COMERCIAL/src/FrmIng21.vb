@@ -331,9 +331,6 @@ Public Class FrmIng21
     End Sub
 
     Private Sub FrmIng21_HandleDestroyed(sender As Object, e As EventArgs) Handles Me.HandleDestroyed
-        If Disposing Then Return
-        Dispose(True)
-        Me.Close()
     End Sub
 
 End Class

@@ -51,9 +51,6 @@ Partial Public Class FrmIng22
     End Sub
 
     Private Sub FrmIng22_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.HandleDestroyed
-        If Disposing Then Return
-        Me.Dispose(Not LOGIN)
-        Me.Close()
     End Sub
 
     Private Sub btnFolio_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnFolio.Click

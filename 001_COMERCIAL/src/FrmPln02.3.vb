@@ -12,12 +12,10 @@ Partial Public Class FrmPln02
     End Sub
 
     ''' <summary>
-    ''' Disposes the background worker before the form itself is disposed.
+    ''' Disposes the background worker when the window handle is destroyed.
     ''' </summary>
     Private Sub FRMPLN02_HandleDestroyed(sender As Object, e As EventArgs) Handles MyBase.HandleDestroyed
-        If Disposing Then Return
         Me.bgwPedidos.Dispose()
-        MyBase.Dispose()
     End Sub
 
     ''' <summary>

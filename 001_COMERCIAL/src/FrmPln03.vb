@@ -42,9 +42,7 @@ Partial Public Class FrmPln03
     Friend WithEvents NumUpDownFrec As System.Windows.Forms.NumericUpDown
 
     Private Sub FrmPln03_HandleDestroyed(sender As Object, e As EventArgs) Handles MyBase.HandleDestroyed
-        If Disposing Then Return
         BackgroundWorker1.Dispose()
-        MyBase.Dispose()
     End Sub
 
     Private Sub FrmMapa_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

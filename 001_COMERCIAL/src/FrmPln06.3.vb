@@ -7,9 +7,6 @@ Partial Class FrmPln06
     ''' HandleDestroyed event with AddHandler or a Handles clause.
     ''' </summary>
     Private Sub FrmPln06_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.HandleDestroyed
-        If Disposing Then Return
-        Me.Dispose(True)
-        Me.Close()
     End Sub
 End Class
 End Namespace

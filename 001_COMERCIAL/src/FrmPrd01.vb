@@ -69,11 +69,7 @@ Public Class FrmPrd01
     End Function
 
     Private Sub FRMPRD01_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        ' Disposing destroys the handle too, and so does a handle recreated (ControlBox changed): disposing
-        ' from here then recurses, or ends the shown form.
-        If Disposing OrElse RecreatingHandle Then Return
         Me.BackgroundWorker1.Dispose()
-        MyBase.Dispose()
     End Sub
 
     ''' <summary>

@@ -13,9 +13,7 @@ Public Class FrmRh01
     Private WithEvents dtDiasNoLab As DataTable
 
     Private Sub FRMRH01_HandleDestroyed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        If Disposing Then Return
         Me.BackgroundWorker1.Dispose()
-        MyBase.Dispose()
     End Sub
     Private Sub FrmDiasNoLaboral_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         rutactual = FrmPrincipal.PRutaEmpresa

@@ -93,8 +93,6 @@ Public Class FrmRpCmp01
     End Sub
 
     Private Sub FrmRpCmp01_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.HandleDestroyed
-        If Disposing Then Return
-        Me.Dispose()
     End Sub
 
     Private Sub tsbCancelarMovEnl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbCancelarMovEnl.Click

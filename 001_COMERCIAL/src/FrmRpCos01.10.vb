@@ -114,8 +114,6 @@ Partial Public Class FrmRpCos01
     End Sub
 
     Private Sub FrmRpCos01_HandleDestroyed(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Me.Close()
-        Me.Dispose()
     End Sub
     Private Sub dtpFechaI_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpFechaI.ValueChanged
         Me.dtpFechaF.MinDate = Me.dtpFechaI.Value

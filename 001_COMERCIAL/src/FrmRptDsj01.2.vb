@@ -229,9 +229,6 @@ Partial Public Class FrmRptDsj01
     End Sub
 
     Private Sub FrmRptDsj01_HandleDestroyed(sender As Object, e As EventArgs) Handles Me.HandleDestroyed
-        If Disposing Then Return
-        Me.Close()
-        Me.Dispose()
     End Sub
 
     Private Sub btnOperarioIni_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOperarioIni.Click

@@ -309,9 +309,6 @@ Partial Class FrmRptDsj04
     End Sub
 
     Private Sub FrmRptDsj04_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        If Disposing Then Return
-        Close()
-        Dispose()
     End Sub
 End Class
 End Namespace

@@ -101,10 +101,7 @@ Partial Public Class FrmRptIng22
         Me.Dispose()
     End Sub
     Private Sub FrmRptIng22_HandleDestroyed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.HandleDestroyed
-        If Disposing Then Return
         CAMBIOS_TEMPORALES_USUARIOS()
-        Me.Close()
-        Me.Dispose()
     End Sub
     ''' <summary>
     ''' Ticking a range only enables its controls. Clearing it disables them, clears the message

@@ -35,13 +35,10 @@ Partial Public Class FrmTes01
     Dim iIdConcep As Integer
     Dim tipoDocto As Integer         'Determina el tipo de Documento
     Private Sub FrmTes01_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        ' A handle recreated (ControlBox changed by BloqueaControl) is not the form going away.
-        If Disposing OrElse RecreatingHandle Then Return
         '----------------------------
         'Referenciadas al final
         '----------------------------
         BackgroundWorker1.Dispose()
-        Me.Dispose()
     End Sub
 
 #End Region

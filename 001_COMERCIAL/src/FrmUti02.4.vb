@@ -55,8 +55,6 @@ Partial Public Class FrmUti02
     End Sub
 
     Private Sub FrmUti02_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        If Disposing Then Return
-        MyBase.Dispose()
     End Sub
 #End Region
 

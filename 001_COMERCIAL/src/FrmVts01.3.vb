@@ -3,9 +3,7 @@ Partial Public Class FrmVts01
     Inherits System.Windows.Forms.Form
 
     Private Sub FrmVts01_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        If Disposing Then Return
         BackgroundWorker1.Dispose()
-        Dispose()
     End Sub
 
     Private Sub FrmVts001_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

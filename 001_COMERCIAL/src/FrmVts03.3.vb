@@ -51,14 +51,11 @@ Partial Public Class FrmVts03
     ''' Releases the five background workers when the window handle goes away.
     ''' </summary>
     Private Sub FRMVTS03_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        ' Disposing destroys the handle too: disposing again from here recurses.
-        If Disposing Then Return
         BackgroundWorker1.Dispose()
         BackgroundWorker2.Dispose()
         BackgroundWorker3.Dispose()
         BackgroundWorker4.Dispose()
         BackgroundWorker5.Dispose()
-        Me.Dispose()
     End Sub
 
     Private Sub CargarDatos()

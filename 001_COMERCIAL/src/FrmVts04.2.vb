@@ -8,9 +8,6 @@ Partial Public Class FrmVts04
 
 
     Private Sub FRMVTS04_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        ' Disposing destroys the handle too: disposing again from here recurses.
-        If Disposing Then Return
-        Me.Dispose()
     End Sub
 
 

@@ -37,8 +37,6 @@ Partial Public Class FrmVts05
     End Sub
 
     Private Sub FRMVTS05_v2_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        If Disposing Then Return
-        MyBase.Dispose()
 
     End Sub
 

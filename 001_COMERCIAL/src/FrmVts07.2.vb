@@ -36,13 +36,10 @@ Partial Public Class FrmVts07
     ''' are released here so their resources do not outlive the screen.
     ''' </summary>
     Private Sub FrmVts07_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        ' Disposing destroys the handle too: disposing again from here recurses.
-        If Disposing Then Return
         BackgroundWorker1.Dispose()
         BackgroundWorker2.Dispose()
         If OdbConnection.sTipoSistema <> "AdminPAQ" Then
         End If
-        Me.Dispose()
     End Sub
     ''' <summary>
     ''' InitializeComponent must run first so every designer control exists before other setup

@@ -7,9 +7,6 @@ Partial Public Class FrmVts11
 
 
     Private Sub FrmVts11_HandleDestroyed(sender As Object, e As System.EventArgs) Handles Me.HandleDestroyed
-        ' Disposing destroys the handle too: disposing again from here recurses.
-        If Disposing Then Return
-        MyBase.Dispose()
     End Sub
 
     Private Sub FrmVts11_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load

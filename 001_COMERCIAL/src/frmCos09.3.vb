@@ -9,9 +9,6 @@ Partial Public Class frmCos09
     Private WithEvents Panel1 As System.Windows.Forms.Panel
 
     Private Sub frmCos09_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
-        If Disposing Then Return
-        MyBase.Dispose()
-        Me.Close()
     End Sub
 
     Private Sub frmCos09_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -9,10 +9,6 @@ Partial Public Class FrmIng13
 #Region "Eventos del Formulario"
 
     Private Sub FRMING11_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.HandleDestroyed
-        ' Disposing destroys the handle too, and so does a handle recreated (ControlBox changed): disposing
-        ' from here then recurses, or ends the shown form.
-        If Disposing OrElse RecreatingHandle Then Return
-        Me.Dispose()
     End Sub
 
     Private Sub FRMPLN011_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
