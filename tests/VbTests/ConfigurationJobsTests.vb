@@ -38,6 +38,19 @@ Public Class ConfigurationJobsTests
         Assert.Equal(2, CInt(Valor("SELECT COUNT(*) FROM dias_no_laborales WHERE idtblconce=1 AND idtblturno=1")))
     End Sub
 
+    ' A closed screen's handle is destroyed here, so its HandleDestroyed runs at every close: it stays
+    ' closed, not disposed (as a closed modal form on Windows), and the menu shows the same form again.
+    <Fact>
+    Public Sub CerrarUnaPantalla_NoLaDesecha()
+        Empresa("Cfg", "dias_no_laborales", "tblturnos", "tblconceptostk", "maquinas", "grupos")
+        Dim formas As New List(Of Form)
+        For i = 1 To 2
+            DesdeMenu("M20001", Sub(f) formas.Add(f))
+        Next
+        Assert.False(formas(0).IsDisposed)
+        Assert.Same(formas(0), formas(1))
+    End Sub
+
     ' M21012/M21016 "Factor distribución de gasto" (FrmGen27): for the service the F3 list gives,
     ' a product put in the grid is saved with its factor, and saving again updates that row.
     <Fact>

@@ -69,9 +69,10 @@ Public Class ConfirmedJobsTests
         EjecutaEn("CompacWAdmin", "UPDATE tbl00001tk SET autoproces = " & procesos & " WHERE clave = 'K1'")
     End Sub
 
-    ' M80005: with every order listed, the key typed and the order of movement 'movimiento' picked,
+    ' M80005, opened anew: with every order listed, the key typed and the order of movement 'movimiento' picked,
     ' the button is clicked and answered.
     Private Sub CierreDeOrdenes(ByVal boton As String, ByVal movimiento As Integer, ByVal respuesta As DialogResult)
+        SueltaFormas()
         DesdeMenu("M80005",
             Sub(f)
                 Espera(Function() f.ControlBox)

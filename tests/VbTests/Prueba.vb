@@ -32,10 +32,7 @@ Friend Module Prueba
         ' A main window an earlier test left shown (its Load shows it) is let go: the tests find it hidden.
         If Principal().Visible Then SueltaPrincipal()
         Principal().PRutaEmpresa = Base
-        ' The F3 search window an earlier test used is let go (My.Forms makes a new one), as at the first F3
-        ' of a session: under Mono a reused one breaks the next search.
-        Dim formas As Object = Programa.GetType("My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Static).GetValue(Nothing)
-        formas.GetType.GetProperty("FrmGen002_Busquedas").SetValue(formas, Nothing)
+        SueltaFormas()
         ' The program's default rows come in as the company's open puts them: tblActualiza's script and
         ' FrmGen001_Empresas.verifica_datos over it, into the tables that hold them (and the tables its
         ' ALTER rows bring up to date, which the open has made).
@@ -114,6 +111,20 @@ Friend Module Prueba
     Friend Sub SueltaPrincipal()
         Dim formas As Object = Programa.GetType("My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Static).GetValue(Nothing)
         formas.GetType.GetProperty("FrmPrincipal").SetValue(formas, Nothing)
+    End Sub
+
+    ' Lets go the forms earlier steps opened, but the main window (My.Forms makes new ones, as at the program's
+    ' start): a closed form keeps what it showed, and each test starts on a company of its own. The messages a
+    ' form shows as it goes are closed.
+    Friend Sub SueltaFormas()
+        Dim formas As Object = Programa.GetType("My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Static).GetValue(Nothing)
+        Using vigia As Timer = Cierra(New List(Of String))
+            For Each campo As FieldInfo In formas.GetType.GetFields(BindingFlags.Public Or BindingFlags.Instance)
+                If campo.Name.StartsWith("m_") AndAlso campo.Name <> "m_FrmPrincipal" AndAlso campo.GetValue(formas) IsNot Nothing Then
+                    formas.GetType.GetProperty(campo.Name.Substring(2)).SetValue(formas, Nothing)
+                End If
+            Next
+        End Using
     End Sub
 
     ' A new form of the program of that name (COMERCIAL.<nombre>).
