@@ -78,7 +78,7 @@ Public Class ClsGeneraTablas
         strTablas(32) = "tbl00004tk.*"
         strTablas(33) = "tbl00005tk.*"
         strTablas(34) = "tblaccesostks.*"
-        strTablas(35) = "tblConcepgastostks.*"
+        strTablas(35) = "tblConcepGastosPrinovio.*"
         strTablas(36) = "tblconceptostk.*"
         strTablas(37) = "tblconfiguraciontk.*"
         strTablas(38) = "tblcostosetks.*"
@@ -364,9 +364,9 @@ Public Class ClsGeneraTablas
             Genera_Archivo(StrRutaDatos, "\tblaccesostks.dbf", byteArrayInputStream, "dbf")
         End If
 
-        If System.IO.File.Exists(StrRutaDatos & "\tblConcepgastostks.dbf") = False Then
+        If System.IO.File.Exists(StrRutaDatos & "\tblConcepGastosPrinovio.dbf") = False Then
             byteArrayInputStream = My.Resources.tblconcepgastostks
-            Genera_Archivo(StrRutaDatos, "\tblConcepgastostks.dbf", byteArrayInputStream, "dbf")
+            Genera_Archivo(StrRutaDatos, "\tblConcepGastosPrinovio.dbf", byteArrayInputStream, "dbf")
         End If
 
         If System.IO.File.Exists(StrRutaDatos & "\tblconceptostk.dbf") = False Then
@@ -813,7 +813,7 @@ Public Class ClsGeneraTablas
             strSQL = "USE [" & sBaseDatos & "]" & vbCr & strSQL
             iClsManttoTablas.operacion(strSQL)
         End If
-        ' tbl00001tk, tbl00005tks and tblconceptosgastos are created only on the SQL side.
+        ' tbl00001tk and tbl00005tks are created only on the SQL side.
         ' GeneraTablasAdminPAQ writes no .dbf for them.
         NombreTabla = "tbl00001tk"
         If existeTabla(NombreTabla, sBaseDatos) = False Then
@@ -867,15 +867,10 @@ Public Class ClsGeneraTablas
         End If
 
 
-        NombreTabla = "tblConcepgastostks"
+        ' The cost concepts that the cost screens (FrmCos01, FrmCos04, FrmCos05, FrmCos06) read and write.
+        NombreTabla = "tblConcepGastosPrinovio"
         If existeTabla(NombreTabla, sBaseDatos) = False Then
             strSQL = My.Resources.tblConcepgastostksC
-            strSQL = "USE [" & sBaseDatos & "]" & vbCr & strSQL
-            iClsManttoTablas.operacion(strSQL)
-        End If
-        NombreTabla = "tblconceptosgastos"
-        If existeTabla(NombreTabla, sBaseDatos) = False Then
-            strSQL = My.Resources.tblconceptosgastosC
             strSQL = "USE [" & sBaseDatos & "]" & vbCr & strSQL
             iClsManttoTablas.operacion(strSQL)
         End If

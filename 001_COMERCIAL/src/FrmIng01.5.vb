@@ -80,14 +80,20 @@ Partial Public Class FrmIng01
             ICLSManttoTablas.estrango = Me.txtRangoD.Text
             If Me.chkEstructuraExistente.Checked = True Then
                 Dim strValorRetirarMP As String
+                ' The structure's own row is costed with the raw material (clasifi_presi), as the
+                ' explosion takes it for a material with a structure of its own (section 1): its
+                ' process and mould are the ones FrmCos01's cost takes.
+                Dim strClasifiPresi As String
                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
                     strValorRetirarMP = ".F."
+                    strClasifiPresi = ".T."
                 Else
                     strValorRetirarMP = "0"
+                    strClasifiPresi = "1"
                 End If
                 txtIdMolde.Text = ICLSdevuelveDts.DevuelveValor("id_Molde", "Moldes", " WHERE Codigo_M ='" & txtCodigoM.Text & "'", "S").Trim
                 ICLSManttoTablas.operacion("INSERT INTO Estruc_Producto (padre,codigo,producto,idprodu01,id_molde,nombre,lineas,rh,comp_mt,unidad,cantidad," & _
-                                           "proceso,n_optimo,peso_u,peso_c,rango, RetirarMP,FORMULA) " & _
+                                           "proceso,n_optimo,peso_u,peso_c,rango, RetirarMP,FORMULA,clasifi_presi) " & _
                                         "VALUES ('" & "0" & "','" & Identificador & "','" & Trim(txtIdProd.Text) & Trim(txtIdMolde.Text) & "'," & txtIdProd.Text & _
                                                 "," & txtIdMolde.Text & ",''," & ICLSManttoTablas.estlineas & "," & ICLSManttoTablas.estrh & ",''," & _
                                                 CStr(ICLSManttoTablas.estunidad) & ",0,'" & ICLSManttoTablas.estproceso & "'," & _
@@ -96,7 +102,7 @@ Partial Public Class FrmIng01
                                                 ICLSManttoTablas.estpeso_c & "," & _
                                                 ICLSManttoTablas.estrango & "," & _
                                                 strValorRetirarMP & _
-                                                ",'0')")
+                                                ",'0'," & strClasifiPresi & ")")
             Else
                 ICLSManttoTablas.operacion("UPDATE Estruc_Producto SET N_Optimo=" & _
                                             Me.txtNivelOptimo.Text & _
@@ -107,6 +113,7 @@ Partial Public Class FrmIng01
                                             ",peso_c=" & ICLSManttoTablas.estpeso_c & _
                                             ",rango=" & ICLSManttoTablas.estrango & _
                                             ",id_molde=" & txtIdMolde.Text & _
+                                            ",clasifi_presi=" & If(OdbConnection.sTipoSistema = "AdminPAQ", ".T.", "1") & _
                                             ",proceso='" & Me.cboProcesos.SelectedValue & "' WHERE CODIGO=" & "'" & Identificador & "'")
             End If
             If grdContDatos.Rows.Count < 1 Then
@@ -141,6 +148,15 @@ Partial Public Class FrmIng01
                             End If
                         End If
 
+                        ' A row of a material section, PT (1) or MP (3), is costed as raw material
+                        ' (clasifi_presi) by FrmCos01, the rest (services...) as packaging.
+                        Dim strClasifiPresi As String
+                        If Trim(ICLSManttoTablas.estcomp_mt) = MATERIAL Or Trim(ICLSManttoTablas.estcomp_mt) = MATERIA_PRIMA Then
+                            strClasifiPresi = If(OdbConnection.sTipoSistema = "AdminPAQ", ".T.", "1")
+                        Else
+                            strClasifiPresi = If(OdbConnection.sTipoSistema = "AdminPAQ", ".F.", "0")
+                        End If
+
                         Dim estServicio As String = Nothing
                         If Me.grdContDatos.Rows(i).Cells("grdComp_mt").Value = "7" Then
                             estServicio = Me.grdContDatos.Rows(i).Cells("cTipoServ").Value
@@ -155,7 +171,7 @@ Partial Public Class FrmIng01
 
                         If Gravado = "0" Then
                             ICLSManttoTablas.operacion("INSERT INTO Estruc_Producto (padre,codigo,producto,idprodu01,id_molde,nombre,lineas,rh,comp_mt,unidad,cantidad," & _
-                                                      "proceso,n_optimo,peso_u,peso_c,rango, RetirarMP,FORMULA) " & _
+                                                      "proceso,n_optimo,peso_u,peso_c,rango, RetirarMP,FORMULA,clasifi_presi) " & _
                                            "VALUES ('" & Identificador & "','" & _
                                                        ICLSManttoTablas.estcodigo & "','" & _
                                                        ICLSManttoTablas.estproducto & "'," & _
@@ -165,12 +181,12 @@ Partial Public Class FrmIng01
                                                        CStr(ICLSManttoTablas.estunidad) & "," & _
                                                        CStr(ICLSManttoTablas.estcantidad) & ",''," & _
                                                        n_optimo & ",0,0,0," & _
-                                                       strValorRetirarMP & ",'" & codigoFormula & "')")
+                                                       strValorRetirarMP & ",'" & codigoFormula & "'," & strClasifiPresi & ")")
                             Me.grdContDatos.Rows(i).Cells("intGravado").Value = "1"
                         Else
                             ICLSManttoTablas.operacion("UPDATE Estruc_Producto SET CANTIDAD=" & _
                                                         CStr(ICLSManttoTablas.estcantidad) & ",comp_mt='" & _
-                                                        ICLSManttoTablas.estcomp_mt & "' WHERE CODIGO='" & ICLSManttoTablas.estcodigo & "'")
+                                                        ICLSManttoTablas.estcomp_mt & "',clasifi_presi=" & strClasifiPresi & " WHERE CODIGO='" & ICLSManttoTablas.estcodigo & "'")
                             ICLSManttoTablas.operacion("UPDATE Estruc_Producto SET RetirarMP=" & _
                                                         strValorRetirarMP & " WHERE CODIGO='" & ICLSManttoTablas.estcodigo & "'")
                         End If
