@@ -472,7 +472,7 @@ Partial Class FrmIng01
         Me.l13.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.l13.Location = New System.Drawing.Point(487, 70)
         Me.l13.Name = "l13"
-        Me.l13.Size = New System.Drawing.Size(599, 349)
+        Me.l13.Size = New System.Drawing.Size(599, 2)
         Me.l13.TabIndex = 6
         '
         'txtNombreM
@@ -490,7 +490,7 @@ Partial Class FrmIng01
         Me.l12.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.l12.Location = New System.Drawing.Point(490, 106)
         Me.l12.Name = "l12"
-        Me.l12.Size = New System.Drawing.Size(576, 30)
+        Me.l12.Size = New System.Drawing.Size(576, 2)
         Me.l12.TabIndex = 3
         '
         'txtCodigoM
@@ -681,7 +681,7 @@ Partial Class FrmIng01
         Me.l4.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.l4.Location = New System.Drawing.Point(498, 63)
         Me.l4.Name = "l4"
-        Me.l4.Size = New System.Drawing.Size(578, 485)
+        Me.l4.Size = New System.Drawing.Size(578, 2)
         Me.l4.TabIndex = 34
         '
         'txtNivelOptimo
@@ -740,13 +740,13 @@ Partial Class FrmIng01
         Me.grdContDatos.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.grdContDatos.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.grdContDatos.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.grdMP, Me.grdNombreMP, Me.grdSeccion, Me.grdComp_mt, Me.grdUnidad, Me.grdidunidad, Me.grdCantidad, Me.grdcodigo, Me.grdProducto, Me.grdidprodu01, Me.intGravado, Me.Padre, Me.RetirarMP, Me.NivelOp, Me.cTipoServ, Me.cFormula})
-        Me.grdContDatos.Location = New System.Drawing.Point(594, 82)
+        Me.grdContDatos.Location = New System.Drawing.Point(160, 205)
         Me.grdContDatos.MultiSelect = False
         Me.grdContDatos.Name = "grdContDatos"
         Me.grdContDatos.RowHeadersVisible = False
         Me.grdContDatos.RowHeadersWidth = 26
         Me.grdContDatos.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.grdContDatos.Size = New System.Drawing.Size(763, 386)
+        Me.grdContDatos.Size = New System.Drawing.Size(580, 370)
         Me.grdContDatos.TabIndex = 33
         '
         'grdMP
@@ -1051,7 +1051,7 @@ Partial Class FrmIng01
         Me.pnlMsg.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
         Me.pnlMsg.Controls.Add(Me.Mensajes)
         Me.pnlMsg.Controls.Add(Me.picMsj)
-        Me.pnlMsg.Location = New System.Drawing.Point(190, 31)
+        Me.pnlMsg.Location = New System.Drawing.Point(780, 31)
         Me.pnlMsg.Name = "pnlMsg"
         Me.pnlMsg.Size = New System.Drawing.Size(959, 25)
         Me.pnlMsg.TabIndex = 26
@@ -1085,7 +1085,7 @@ Partial Class FrmIng01
         Me.Panel6.Controls.Add(Me.tlsMenu)
         Me.Panel6.Location = New System.Drawing.Point(189, -2)
         Me.Panel6.Name = "Panel6"
-        Me.Panel6.Size = New System.Drawing.Size(963, 30)
+        Me.Panel6.Size = New System.Drawing.Size(963, 56)
         Me.Panel6.TabIndex = 25
         '
         'tlsMenu
@@ -1354,7 +1354,7 @@ Partial Class FrmIng01
         Me.Panel1.Controls.Add(Me.pnlBuscaProd)
         Me.Panel1.Location = New System.Drawing.Point(3, 44)
         Me.Panel1.Name = "Panel1"
-        Me.Panel1.Size = New System.Drawing.Size(1354, 550)
+        Me.Panel1.Size = New System.Drawing.Size(1354, 560)
         Me.Panel1.TabIndex = 28
         '
         'Label16
@@ -2410,7 +2410,7 @@ Partial Class FrmIng01
         'FrmIng01
         '
         Me.BackColor = System.Drawing.SystemColors.ControlLight
-        Me.ClientSize = New System.Drawing.Size(1179, 0)
+        Me.ClientSize = New System.Drawing.Size(1179, 600)
         Me.Controls.Add(Me.pnlValores)
         Me.Controls.Add(Me.TreeGridView1)
         Me.Controls.Add(Me.PnlEstructuraMult)
@@ -2420,13 +2420,13 @@ Partial Class FrmIng01
         Me.Controls.Add(Me.btnServicio)
         Me.Controls.Add(Me.btnAgregar)
         Me.Controls.Add(Me.pnlArchivos)
-        Me.Controls.Add(Me.Panel1)
+        Me.Controls.Add(Me.grdContDatos)
         Me.Controls.Add(Me.chkDuplicaEstruc)
         Me.Controls.Add(Me.txtidMP)
         Me.Controls.Add(Me.chkBEstruc)
         Me.Controls.Add(Me.pnlMsg)
         Me.Controls.Add(Me.Panel6)
-        Me.Controls.Add(Me.grdContDatos)
+        Me.Controls.Add(Me.Panel1)
         Me.Controls.Add(Me.pnlEstructura)
         Me.ForeColor = System.Drawing.SystemColors.WindowText
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.Sizable
