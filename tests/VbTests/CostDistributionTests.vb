@@ -234,6 +234,6 @@ Public Class CostDistributionTests
         Dim filas = Enumerable.Range(1, 20).Select(Function(r) String.Join("|", Enumerable.Range(1, 6).Select(Function(c) Convert.ToString(hoja.Cells(r, c).Value)))).ToList()
         Assert.Contains("TAPA --> Tapa 38 mm|||Código|Nombre|Peso grs.", filas)
         ' 2.5 of resin a cap for 100 caps, at the resin's standard cost.
-        Assert.Contains("RESINA|Resina PP|250.00|pz|4.00|=C8*D8*250.00", filas)
+        Assert.Contains("RESINA|Resina PP|250.00|pz|4.00|=C9*D9*250.00", filas)
     End Sub
 End Class

@@ -12,8 +12,7 @@ Public Class CostJobsTests
 
     <Fact>
     Public Sub CatalogoDeIndirectosAlta()
-        Empresa("Cj", "tbldetallecostostk")
-        Ejecuta(TablaConceptos)
+        Empresa("Cj", "tbldetallecostostk", "tblConcepgastostks")
         Dim filas = -1
         Dim mensajes = Menu("M44003_Click_1", "FrmCos05",
             Function(f)
@@ -97,8 +96,6 @@ Public Class CostJobsTests
         Assert.Equal(0, CInt(Valor("SELECT COUNT(*) FROM tblcostosetks")))
     End Sub
 
-    Private Const TablaConceptos As String = "CREATE TABLE tblConcepGastosPrinovio (idconcepto int IDENTITY(1,1) NOT NULL, Codconcep varchar(255) NULL, Nomconcep varchar(255) NULL, tipogasto int NULL, estado int NULL)"
-
     <Fact>
     Public Sub MontoAIndirectoAlta()
         Empresa("Cj", "tblcostosgraltk", "tblcostunidmtks", "procesos")
@@ -123,8 +120,7 @@ Public Class CostJobsTests
 
     ''' <summary>A monthly machine cost of 19200 (192 hours), a process with two machines and a cost centre.</summary>
     Private Sub DatosProrrateo()
-        Empresa("Cj", "tblcostosgraltk", "tblcostunidmtks", "procesos", "tbldetallecostostk", "grupos")
-        Ejecuta(TablaConceptos)
+        Empresa("Cj", "tblcostosgraltk", "tblcostunidmtks", "procesos", "tbldetallecostostk", "grupos", "tblConcepgastostks")
         Ejecuta("INSERT INTO tblcostunidmtks (codi, nombre, cantidadhr) VALUES ('U004', 'Mensual', 192)")
         Ejecuta("INSERT INTO tblcostosgraltk (Codcosto, Nomcosto, Montocosto, Tipo, Estado, idunidad) VALUES ('REN', 'Renta', 19200, 'M', 0, 1)")
         Ejecuta("INSERT INTO procesos (nombre, clave) VALUES ('Costura', 'CST')")
@@ -377,17 +373,18 @@ Public Class CostJobsTests
         Assert.Contains(Renglones(antes), Function(r) r.Contains("Costura|OP1|Ana|12A->OP|10"))
     End Sub
 
-    ''' <summary>A cap made of 2.5 of resin (its mould's id given), the resin at a standard cost of 4, on a
+    ''' <summary>A cap injected on a mould (its id given) from 2.5 of resin, the resin at a standard cost of 4, on a
     ''' fresh company with the cost tables and the others given: M44001's data, which FrmCos10 and FrmCos06 share.</summary>
-    Friend Shared Sub DatosSimulador(ByVal prefijo As String, ByVal moldeResina As Integer, ByVal ParamArray masTablas() As String)
-        Empresa(prefijo, {"tblconceptostk", "procesos", "planea_produccion", "tblcostosgraltk", "tbldetallecostostk", "tblcostunidmtks", "moldes", "moldes_maquina", "grupos", "tblturnos", "tblcostosetks", "tblsegcostoetks", "unidad_conversion"}.Concat(masTablas).ToArray())
-        Ejecuta(TablaConceptos)
+    Friend Shared Sub DatosSimulador(ByVal prefijo As String, ByVal molde As Integer, ByVal ParamArray masTablas() As String)
+        Empresa(prefijo, {"tblconceptostk", "procesos", "planea_produccion", "tblcostosgraltk", "tbldetallecostostk", "tblcostunidmtks", "moldes", "moldes_maquina", "grupos", "tblturnos", "tblcostosetks", "tblsegcostoetks", "unidad_conversion", "tblConcepgastostks"}.Concat(masTablas).ToArray())
         Ejecuta("UPDATE tblconceptostk SET clave = 'K' WHERE ident = 3 AND ctipodoc = 1000")
         Ejecuta("INSERT INTO procesos (clave, nombre, merma) VALUES ('INY', 'Inyección', 0)")
         Ejecuta("INSERT INTO admUnidadesMedidaPeso (CIDUNIDAD, CNOMBREUNIDAD, CDESPLIEGUE) VALUES (1, 'Pieza', 'pz')")
         Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CIDUNIDADBASE, CCOSTOESTANDAR) VALUES (1, 'TAPA', 'Tapa 38 mm', 1, 1, 0), (2, 'RESINA', 'Resina PP', 1, 1, 4)")
-        ' 2.5 of resin a cap.
-        Ejecuta("INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, id_molde, lineas, rh, proceso, comp_mt, cantidad, n_optimo, unidad, peso_u, peso_c, rango, RetirarMP, clasifi_presi) VALUES ('0', '1', '11', 1, 0, 1, 0, 'INY', '1', 1, 1, 1, 0, 0, 0, 0, 0), ('1', '2', '11', 2, " & moldeResina & ", 1, 0, 'INY', '3', 2.5, 1, 1, 0, 0, 0, 0, 1)")
+        ' 2.5 of resin (section MP) a cap, as FrmIng01 saved them before it marked the raw material; the
+        ' company's next open marks them (tblActualiza).
+        Ejecuta("INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, id_molde, lineas, rh, proceso, comp_mt, cantidad, n_optimo, unidad, peso_u, peso_c, rango, RetirarMP) VALUES ('0', '1', '11', 1, " & molde & ", 1, 0, 'INY', '', 0, 1, 1, 0, 0, 0, 0), ('1', '2', '11', 2, 0, 0, 0, '', '3', 2.5, 0, 1, 0, 0, 0, 0)")
+        Llama(NuevaForma("FrmGen001_Empresas"), "verifica_datos")
         ' The resin's standard cost as M44002 keeps it.
         Ejecuta("INSERT INTO tblcostosetks (Cidprodu01, Fechacos, costo, idmoneda) VALUES (2, '2026-12-01', 4, 1)")
     End Sub
@@ -427,8 +424,9 @@ Public Class CostJobsTests
             End Function))
 
         Assert.Empty(mensajes)
-        ' 2.5 of resin a cap for 100 caps, at the resin's standard cost of 4.
-        Assert.Equal({"RESINA|Resina PP|250.00|pz|4.00|1000.00"}, materias)
+        ' 2.5 of resin a cap for 100 caps, at the resin's standard cost of 4; the cap's own row (its process
+        ' and mould) is listed too, with no standard cost of its own.
+        Assert.Equal({"TAPA|Tapa 38 mm|100.00|pz|0.00|.00", "RESINA|Resina PP|250.00|pz|4.00|1000.00"}, materias)
         Assert.Equal("1,000.00", directo)
     End Sub
 
@@ -515,8 +513,7 @@ Public Class CostJobsTests
 
     <Fact>
     Public Sub CatalogoDeIndirectosReactiva()
-        Empresa("Cj", "tbldetallecostostk")
-        Ejecuta(TablaConceptos)
+        Empresa("Cj", "tbldetallecostostk", "tblConcepgastostks")
         Ejecuta("INSERT INTO tblConcepGastosPrinovio (Codconcep, Nomconcep, tipogasto, estado) VALUES ('LUZ', 'Energía eléctrica', 0, 1)")
         Dim filas = -1
         Dim mensajes = Menu("M44003_Click_1", "FrmCos05",

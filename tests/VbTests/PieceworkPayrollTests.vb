@@ -58,9 +58,9 @@ Public Class PieceworkPayrollTests
     <Fact>
     Public Sub GastosDelSimuladorPorConcepto()
         CostJobsTests.DatosSimulador("Pn", 1, "tblaccesostks")
-        ' The resin's mould makes 25 an hour.
+        ' The cap's mould makes 25 an hour.
         Ejecuta("INSERT INTO moldes (Codigo_M, nombre, proceso) VALUES ('M1', 'Molde', 'INY')")
-        Ejecuta("INSERT INTO moldes_maquina (idprodu01, cve_molde, nivel_maq, p_hora) VALUES (2, '1', 1, 25)")
+        Ejecuta("INSERT INTO moldes_maquina (idprodu01, cve_molde, nivel_maq, p_hora) VALUES (1, '1', 1, 25)")
         ' A monthly rent of 19200 (192 hours) of the indirect concept LUZ, half of it (50 of a factor of 100) on injection.
         Ejecuta("INSERT INTO tblConcepGastosPrinovio (Codconcep, Nomconcep, tipogasto, estado) VALUES ('LUZ', 'Energía', 0, 0), ('ADM', 'Administración', 1, 0)")
         Ejecuta("INSERT INTO tblcostunidmtks (codi, nombre, cantidadhr) VALUES ('U004', 'Mensual', 192)")
