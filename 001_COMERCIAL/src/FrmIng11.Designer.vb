@@ -93,7 +93,7 @@ Partial Class FrmIng11
         Me.Panel2.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.Panel2.Controls.Add(Me.PictureBox2)
         Me.Panel2.Controls.Add(Me.LblInfo)
-        Me.Panel2.Location = New System.Drawing.Point(0, 51)
+        Me.Panel2.Location = New System.Drawing.Point(47, 88)
         Me.Panel2.Name = "Panel2"
         Me.Panel2.Size = New System.Drawing.Size(359, 34)
         Me.Panel2.TabIndex = 32
@@ -203,17 +203,17 @@ Partial Class FrmIng11
         Me.GroupBox1.Controls.Add(Me.chkGenera)
         Me.GroupBox1.Controls.Add(Me.Label1)
         Me.GroupBox1.Controls.Add(Me.Label5)
-        Me.GroupBox1.Controls.Add(Me.Panel6)
         Me.GroupBox1.Controls.Add(Me.txtmerma)
+        Me.GroupBox1.Controls.Add(Me.Panel6)
         Me.GroupBox1.Controls.Add(Me.Label6)
-        Me.GroupBox1.Controls.Add(Me.Panel7)
         Me.GroupBox1.Controls.Add(Me.txtDescrip)
+        Me.GroupBox1.Controls.Add(Me.Panel7)
         Me.GroupBox1.Controls.Add(Me.Label4)
-        Me.GroupBox1.Controls.Add(Me.Panel5)
         Me.GroupBox1.Controls.Add(Me.txtValInef)
+        Me.GroupBox1.Controls.Add(Me.Panel5)
         Me.GroupBox1.Controls.Add(Me.Label3)
-        Me.GroupBox1.Controls.Add(Me.Panel4)
         Me.GroupBox1.Controls.Add(Me.txtClave)
+        Me.GroupBox1.Controls.Add(Me.Panel4)
         Me.GroupBox1.Controls.Add(Me.txtSecuencia)
         Me.GroupBox1.Location = New System.Drawing.Point(585, 85)
         Me.GroupBox1.Name = "GroupBox1"
