@@ -432,7 +432,7 @@ Partial Class FrmCos01
         '
         Me.TabCostos.Controls.Add(Me.TabPage1)
         Me.TabCostos.Controls.Add(Me.TabPage2)
-        Me.TabCostos.Location = New System.Drawing.Point(-300, 110)
+        Me.TabCostos.Location = New System.Drawing.Point(0, 110)
         Me.TabCostos.Name = "TabCostos"
         Me.TabCostos.SelectedIndex = 0
         Me.TabCostos.Size = New System.Drawing.Size(1582, 653)
@@ -447,8 +447,8 @@ Partial Class FrmCos01
         Me.TabPage1.Controls.Add(Me.dgvEmpaque)
         Me.TabPage1.Controls.Add(Me.dgvMateriaPrima)
         Me.TabPage1.Controls.Add(Me.DgvComponentes)
-        Me.TabPage1.Controls.Add(Me.EncProducto)
         Me.TabPage1.Controls.Add(Me.pnlBuscaProd)
+        Me.TabPage1.Controls.Add(Me.EncProducto)
         Me.TabPage1.Location = New System.Drawing.Point(4, 22)
         Me.TabPage1.Name = "TabPage1"
         Me.TabPage1.Padding = New System.Windows.Forms.Padding(3)
@@ -629,7 +629,7 @@ Partial Class FrmCos01
         DataGridViewCellStyle5.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle5.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
         Me.dgvEmpaque.DefaultCellStyle = DataGridViewCellStyle5
-        Me.dgvEmpaque.Location = New System.Drawing.Point(-600, 267)
+        Me.dgvEmpaque.Location = New System.Drawing.Point(952, 271)
         Me.dgvEmpaque.Name = "dgvEmpaque"
         DataGridViewCellStyle6.Alignment = System.Windows.Forms.DataGridViewContentAlignment.TopCenter
         DataGridViewCellStyle6.BackColor = System.Drawing.SystemColors.Control
@@ -819,7 +819,7 @@ Partial Class FrmCos01
         DataGridViewCellStyle19.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle19.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
         Me.DgvComponentes.DefaultCellStyle = DataGridViewCellStyle19
-        Me.DgvComponentes.Location = New System.Drawing.Point(290, 557)
+        Me.DgvComponentes.Location = New System.Drawing.Point(6, 557)
         Me.DgvComponentes.Name = "DgvComponentes"
         DataGridViewCellStyle20.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle20.BackColor = System.Drawing.SystemColors.Control
@@ -870,7 +870,7 @@ Partial Class FrmCos01
         Me.pnlBuscaProd.Controls.Add(Me.cmdF3P)
         Me.pnlBuscaProd.Controls.Add(Me.txtCodigoP)
         Me.pnlBuscaProd.Controls.Add(Me.Label21)
-        Me.pnlBuscaProd.Location = New System.Drawing.Point(3, -13)
+        Me.pnlBuscaProd.Location = New System.Drawing.Point(3, 0)
         Me.pnlBuscaProd.Name = "pnlBuscaProd"
         Me.pnlBuscaProd.Size = New System.Drawing.Size(1483, 61)
         Me.pnlBuscaProd.TabIndex = 129
@@ -1908,7 +1908,7 @@ Partial Class FrmCos01
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1570, 633)
+        Me.ClientSize = New System.Drawing.Size(1570, 763)
         Me.Controls.Add(Me.DataGridView1)
         Me.Controls.Add(Me.TabCostos)
         Me.Controls.Add(Me.pnlMsg)
