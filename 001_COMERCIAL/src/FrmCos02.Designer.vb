@@ -65,7 +65,7 @@ Partial Class FrmCos02
         Me.pnlMenu.Controls.Add(Me.ToolStrip1)
         Me.pnlMenu.Location = New System.Drawing.Point(1, 2)
         Me.pnlMenu.Name = "pnlMenu"
-        Me.pnlMenu.Size = New System.Drawing.Size(884, 26)
+        Me.pnlMenu.Size = New System.Drawing.Size(884, 40)
         Me.pnlMenu.TabIndex = 2
         '
         'ToolStrip1
@@ -197,9 +197,9 @@ Partial Class FrmCos02
         Me.pnlBuscaProd.Controls.Add(Me.cmdF3P)
         Me.pnlBuscaProd.Controls.Add(Me.txtCodigoP)
         Me.pnlBuscaProd.Controls.Add(Me.Label21)
-        Me.pnlBuscaProd.Location = New System.Drawing.Point(-1715, 1503)
+        Me.pnlBuscaProd.Location = New System.Drawing.Point(25, 45)
         Me.pnlBuscaProd.Name = "pnlBuscaProd"
-        Me.pnlBuscaProd.Size = New System.Drawing.Size(832, 400)
+        Me.pnlBuscaProd.Size = New System.Drawing.Size(832, 625)
         Me.pnlBuscaProd.TabIndex = 57
         '
         'Panel6
@@ -373,7 +373,7 @@ Partial Class FrmCos02
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(882, 575)
+        Me.ClientSize = New System.Drawing.Size(882, 675)
         Me.Controls.Add(Me.pnlBuscaProd)
         Me.Controls.Add(Me.pnlMenu)
         Me.Controls.Add(Me.pnlMsg)
