@@ -46,7 +46,7 @@ Public Class StructureSaveTests
                 Clic(forma, "tstGuardar")
             End Sub, mensajes, DialogResult.Yes)
         Assert.Equal({"¿Desea Duplicar esta Estructura de Producto? S/N"}, mensajes)
-        Return Consulta("SELECT padre, codigo, producto, idprodu01, cantidad, unidad, n_optimo FROM estruc_producto ORDER BY padre")
+        Return Consulta("SELECT padre, codigo, producto, idprodu01, cantidad, unidad, n_optimo, clasifi_presi FROM estruc_producto ORDER BY padre")
     End Function
 
     ' 2.5 of resina (a raw material, section 3): the component gets its own code under the root's.
@@ -63,6 +63,8 @@ Public Class StructureSaveTests
         Assert.Equal("1" & molde, Trim(filas.Rows(1)("producto")))
         Assert.Equal(2, CInt(filas.Rows(1)("idprodu01")))
         Assert.Equal(2.5, CDbl(filas.Rows(1)("cantidad")))
+        ' Both rows are costed as raw material (FrmCos01): the root with its process and mould, the resin.
+        Assert.Equal({True, True}, {CBool(filas.Rows(0)("clasifi_presi")), CBool(filas.Rows(1)("clasifi_presi"))})
     End Sub
 
     ' A made part (section 1) that has no structure of its own is saved with no optimum level.
