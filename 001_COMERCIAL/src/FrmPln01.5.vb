@@ -31,9 +31,9 @@ Partial Public Class FrmPln01
             ' example, ">" at index 5 gives Mid start 7, the character after it; everything after
             ' ">" becomes the document type.
             sTipoDocto = Mid(sFolio, sFolio.IndexOf(">") + 2)
-            ' This skips the first character and takes as many characters as the 0-based index of
-            ' "-". sFolio is later put into SQL unquoted, so this must leave numeric text.
-            sFolio = Mid(sFolio, 2, sFolio.IndexOf("-"))
+            ' The characters before "-" (as many as its 0-based index): "10->P" gives "10". sFolio
+            ' is later put into SQL unquoted, so this must leave numeric text.
+            sFolio = Mid(sFolio, 1, sFolio.IndexOf("-"))
             sSerieC = grdFolios.CurrentRow.Cells("cSerie").Value
             txtcliente.Text = grdFolios.CurrentRow.Cells("CCODIGOC01").Value.ToString
             ' The explosion grid is also emptied because it belongs to the last selected order.
@@ -50,9 +50,9 @@ Partial Public Class FrmPln01
             ' "P" documents are built from the in-memory dttPedidos and dttProductos tables. Any
             ' other type is read from the database as a production order.
             If sTipoDocto = "P" Then
-                ' For "P" documents, only state 3 loads without the out-of-area warning. Every
-                ' other state still fills the grid, then warns.
-                If IestadoPedido = 3 Then
+                ' For "P" documents, only state 20 (en planeación, the state the list holds) loads
+                ' without the out-of-area warning. Every other state still fills the grid, then warns.
+                If IestadoPedido = 20 Then
                     Me.queryPartidas = From Partidas In dttPedidos
                             Join Producto In dttProductos
                             On Partidas("CIDPRODU01") Equals Producto("CIDPRODU01")
@@ -164,9 +164,9 @@ Partial Public Class FrmPln01
                     ICLSLlenaControl.Mensaje(Me.Mensajes, Me.Mensaje, "El folio se encuentra fuera del area de responsabilidad...", 2)
                 End If
             Else
-                ' For non-"P" documents, only state 14 loads tracked lines and may write log
+                ' For non-"P" documents, only state 20 loads tracked lines and may write log
                 ' entries. Other states load the plain production order and warn.
-                If IestadoPedido = 14 Then
+                If IestadoPedido = 20 Then
                     ' This repeats the state lookup without the ident>=20 filter and with a
                     ' different last argument. It overwrites lblEstadoM and IestadoPedido.
                     tablaSE = ICLSDevuelveDts.DevuelveDTS("Clave, Ident", "tblconceptostk TC inner join seguimiento S on TC.ident=S.estado", " where S.cFolio=" & sFolio & " and ctipodoc=10 and tipodoc='" & Replace(sTipoDocto, "'", "''") & "' and serie='" & Replace(sSerie, "'", "''") & "'", 20).Tables(0)

@@ -278,7 +278,7 @@ Partial Public Class FrmPln01
 
         Dim FOLIO As String = grdFolios.CurrentRow.Cells("grdfolio").Value
 
-        FOLIO = Mid(FOLIO, 3, FOLIO.IndexOf("-"))
+        FOLIO = Mid(FOLIO, 1, FOLIO.IndexOf("-"))
         Dim pedido As String = grdFolios.CurrentRow.Cells("grdfolio").Value.ToString.Trim
         Dim serie As String = grdFolios.CurrentRow.Cells("cSerie").Value
         ' The tipodoc is the text after the ">" of "->".

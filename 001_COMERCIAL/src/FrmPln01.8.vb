@@ -11,9 +11,9 @@ Partial Public Class FrmPln01
 
             If grdPartidas.RowCount > 0 Then
                 ICLSLlenaControl.Mensaje(Mensajes, Mensaje, "Espere un momento... Proceso activo", 1)
-                ' Only status 9 is analysed; any other status replaces the wait message with the
-                ' out-of-area notice.
-                If IestadoPedido = 9 Then
+                ' Only status 20 (en planeación) is analysed; any other status replaces the wait
+                ' message with the out-of-area notice.
+                If IestadoPedido = 20 Then
                     cargarExplosion()
                 Else
                     ICLSLlenaControl.Mensaje(Mensajes, Mensaje, "El folio se encuentra fuera del area de responsabilidad...", 2)
@@ -65,7 +65,9 @@ Partial Public Class FrmPln01
     ''' <summary>
     ''' Generar: the analysed material list of the selected line becomes its production planning,
     ''' one planea_produccion row a component from the explosion grid's columns (which bear the
-    ''' table's names), under the line's order and folio (company key and line, as in GrdOrden);
+    ''' table's names), under the line's order and folio (company key and line, as in GrdOrden), as
+    ''' its first series, neither cancelled nor closed (serie 1, cancel_vir and bcierrecos 0: what the
+    ''' planning and the warehouse screens' order searches list);
     ''' the line then leaves the lines to analyse: its tracking goes to state 21 and exploded
     ''' (explo 1) and an order line's movement is marked exploded, what Reactivar
     ''' (ToolStripButton4_Click) undoes. The list is read again.
@@ -91,8 +93,8 @@ Partial Public Class FrmPln01
             End If
             For Each fila As DataGridViewRow In grdExplosion.Rows
                 ConsultaParametros.Ejecuta("INSERT INTO planea_produccion (orden, folio, tipodoc, seriedoc, padre, codigo, producto, idprodu01, proceso, Cnombrep01, seccion, grupo, subgrupo, " _
-                                           & "CANTIDAD, RESERVADO, TOTALPROD, CANTIDAD_U, UNIDAD, RECHUMANO, SUFIJO, SALIDA_ACT, MpReserva, cidmovim01, idprodu01b, CFECHAEX01, movdestino, estado, Mrp) " _
-                                           & "VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, 0, 0, 0)",
+                                           & "CANTIDAD, RESERVADO, TOTALPROD, CANTIDAD_U, UNIDAD, RECHUMANO, SUFIJO, SALIDA_ACT, MpReserva, cidmovim01, idprodu01b, CFECHAEX01, movdestino, estado, Mrp, serie, cancel_vir, bcierrecos) " _
+                                           & "VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, 0, 0, 0, 1, 0, 0)",
                                            lFolio, sFolioPlan, sTipo, sSerie, Trim(fila.Cells("GrdPadre").Value & ""), Trim(fila.Cells("Grd_Codigo").Value & ""),
                                            Trim(fila.Cells("GrdProducto").Value & ""), CInt(Val(fila.Cells("GrdIdprodu01").Value & "")), Trim(fila.Cells("grdProceso").Value & ""),
                                            Trim(fila.Cells("grdNombreP").Value & ""), CInt(Val(fila.Cells("GrdComp_mt").Value & "")), CInt(Val(fila.Cells("cContSecuencia").Value & "")),

@@ -533,7 +533,7 @@ Partial Class FrmPln01
         DataGridViewCellStyle5.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle5.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
         Me.grdPartidas.DefaultCellStyle = DataGridViewCellStyle5
-        Me.grdPartidas.Location = New System.Drawing.Point(138, 261)
+        Me.grdPartidas.Location = New System.Drawing.Point(1, 205)
         Me.grdPartidas.Name = "grdPartidas"
         Me.grdPartidas.ReadOnly = True
         DataGridViewCellStyle6.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
@@ -548,7 +548,7 @@ Partial Class FrmPln01
         Me.grdPartidas.RowHeadersWidth = 20
         Me.grdPartidas.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.grdPartidas.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.grdPartidas.Size = New System.Drawing.Size(891, 196)
+        Me.grdPartidas.Size = New System.Drawing.Size(1027, 100)
         Me.grdPartidas.StandardTab = False
         Me.grdPartidas.TabIndex = 7
         '
@@ -684,7 +684,7 @@ Partial Class FrmPln01
         DataGridViewCellStyle10.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle10.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
         Me.grdExplosion.DefaultCellStyle = DataGridViewCellStyle10
-        Me.grdExplosion.Location = New System.Drawing.Point(1, 221)
+        Me.grdExplosion.Location = New System.Drawing.Point(1, 308)
         Me.grdExplosion.Name = "grdExplosion"
         DataGridViewCellStyle11.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle11.BackColor = System.Drawing.SystemColors.Control
@@ -698,7 +698,7 @@ Partial Class FrmPln01
         Me.grdExplosion.RowHeadersWidth = 25
         Me.grdExplosion.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.CellSelect
         Me.grdExplosion.ShowCellErrors = False
-        Me.grdExplosion.Size = New System.Drawing.Size(1027, 215)
+        Me.grdExplosion.Size = New System.Drawing.Size(1027, 140)
         Me.grdExplosion.StandardTab = True
         Me.grdExplosion.TabIndex = 6
         '
@@ -1190,7 +1190,7 @@ Partial Class FrmPln01
         Me.pnlReactiva.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.pnlReactiva.Controls.Add(Me.Panel7)
         Me.pnlReactiva.Controls.Add(Me.GroupBox2)
-        Me.pnlReactiva.Location = New System.Drawing.Point(-192, 74)
+        Me.pnlReactiva.Location = New System.Drawing.Point(1, 74)
         Me.pnlReactiva.Name = "pnlReactiva"
         Me.pnlReactiva.Size = New System.Drawing.Size(1037, 372)
         Me.pnlReactiva.TabIndex = 11
