@@ -1223,6 +1223,7 @@ Partial Class FrmPln01
         'ToolStrip3
         '
         Me.ToolStrip3.BackColor = System.Drawing.Color.Transparent
+        Me.ToolStrip3.Dock = System.Windows.Forms.DockStyle.None
         Me.ToolStrip3.GripStyle = System.Windows.Forms.ToolStripGripStyle.Hidden
         Me.ToolStrip3.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton4, Me.ToolStripButton5, Me.ToolStripSeparator2, Me.ToolStripButton6})
         Me.ToolStrip3.Location = New System.Drawing.Point(897, 0)

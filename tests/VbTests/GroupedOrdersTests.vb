@@ -1,8 +1,7 @@
 ''' <summary>
 ''' The grouping jobs of 001 against the SQL Server stand-in (SQLSERVER_INSTANCE): the sales orders
 ''' grouped by product (FRMPLN04, M80008) and the production-order lines grouped with their planning
-''' (FRMPLN05, M80011), and the material list's export (FrmPln01, M32001), each form shown as the
-''' menu shows it on a company database of its own (EngineeringFormsTests' helpers). These forms read
+''' (FRMPLN05, M80011), each form shown as the menu shows it on a company database of its own (EngineeringFormsTests' helpers). These forms read
 ''' the order tables of the older host edition (MGW10008, MGW10010, MGW10005...); the tests make them
 ''' in the company database. Runs under Xvfb.
 ''' </summary>
@@ -150,40 +149,5 @@ Public Class GroupedOrdersTests
         Assert.Equal("TAPA", CStr(agrupado.Rows(0).Cells(1).Value))
         Assert.Equal(130.0, CDbl(agrupado.Rows(0).Cells(3).Value))
         Assert.Equal("Cliente A, Cliente B", CStr(agrupado.Rows(0).Cells(4).Value))
-    End Sub
-
-    ' M32001 "Lista de materiales", Excel: the material list of the analysed line goes to a workbook.
-    <Fact>
-    Public Sub ListaDeMaterialesSeExportaAExcel()
-        Empresa("Agr", "tblconfiguraciontk", "tblconceptostk", "seguimiento", "transacciodocto", "transacciomovi", "procesos", "unidad_conversion", "planea_produccion", "estruc_producto")
-        Ejecuta("UPDATE tblconceptostk SET clave = 'K' WHERE ident = 3 AND ctipodoc = 1000")
-        Ejecuta("INSERT INTO procesos (clave, nombre, merma) VALUES ('INY', 'Inyección', 0)")
-        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CIDUNIDADBASE) VALUES (1, 'TAPA', 'Tapa 38 mm', 1, 1)")
-        Ejecuta("INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, proceso, comp_mt, cantidad, n_optimo, unidad) VALUES ('0', '1', '11', 1, 'INY', '1', 1, 1, 1)")
-        Dim forma = NuevaForma("FrmPln01")
-        Dim inicio = DateTime.Now.AddSeconds(-1)
-        Dim antes, despues As String
-        antes = Nothing : despues = Nothing
-        Muestra(forma,
-            Sub()
-                Dim explosion = Busca(Of DataGridView)(forma, "grdExplosion")
-                Dim bgw = CType(Campo(Of Object)(forma, "BackgroundWorker1"), ComponentModel.BackgroundWorker)
-                Espera(Function() Not bgw.IsBusy AndAlso Busca(Of ToolStrip)(forma, "ToolStrip1").Enabled)
-                ' with nothing analysed there is nothing to export
-                Clic(forma, "tstExcel")
-                antes = Busca(Of Label)(forma, "Mensajes").Text
-                Dim partidas = Busca(Of DataGridView)(forma, "grdPartidas")
-                partidas.Rows.Add("00010K01", "TAPA", "Tapa 38 mm", 100, Nothing, 1, 1, 0, 1, "", 1)
-                partidas.CurrentCell = partidas.Rows(0).Cells(1)
-                forma.GetType().GetField("IestadoPedido", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(forma, CShort(9))
-                Clic(forma, "tstAnalizar")
-                Espera(Function() explosion.RowCount >= 1 AndAlso Busca(Of ToolStrip)(forma, "ToolStrip1").Enabled)
-                Clic(forma, "tstExcel")
-                despues = Busca(Of Label)(forma, "Mensajes").Text
-            End Sub, mensajes)
-        Assert.Empty(mensajes)
-        Assert.Equal("No hay datos para mostrar", antes)
-        Assert.Equal("", despues)
-        Assert.Contains(IO.Directory.GetFiles(IO.Path.GetTempPath(), "Libro*.xlsx"), Function(f) IO.File.GetLastWriteTime(f) >= inicio)
     End Sub
 End Class

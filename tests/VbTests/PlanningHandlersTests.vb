@@ -181,74 +181,119 @@ Public Class PlanningHandlersTests
 
     ' ---------------------------------------------------------------- M32001 FrmPln01
 
-    ' Order 10's line 1 (movement 5, 100 TAPA) in state 20, TAPA's structure, the company key K.
+    ' Order 10 (concept PED) of Agua Pura SA: its line 1 (movement 5) of 100 TAPA in planning (state
+    ' 20), TAPA's structure with 2.5 of resin a cap, the company key K.
     Private Shared Sub PartidaPorExplotar()
         Empresa("Pln01", "tblconfiguraciontk", "tblconceptostk", "seguimiento", "seguimientolog", "transacciodocto", "transacciomovi", "procesos", "unidad_conversion", "planea_produccion")
         Ejecuta("UPDATE tblconceptostk SET clave = 'K' WHERE ident = 3 AND ctipodoc = 1000",
                 "INSERT INTO procesos (clave, nombre, merma) VALUES ('INY', 'Inyección', 0)",
-                "INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CIDUNIDADBASE) VALUES (1, 'TAPA', 'Tapa 38 mm', 1, 1)",
-                "INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTO, CIDPRODUCTO, CIMPORTEEXTRA1) VALUES (5, 1, 1, 0)",
-                "INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, id_molde, lineas, rh, proceso, comp_mt, cantidad, n_optimo, unidad, peso_u, peso_c, rango, RetirarMP, clasifi_presi) VALUES ('0', '1', '11', 1, 0, 1, 0, 'INY', '1', 1, 1, 1, 0, 0, 0, 0, 0)",
+                "INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE) VALUES (2, 'PED', 'Pedido', 2)",
+                "INSERT INTO admClientes (CIDCLIENTEPROVEEDOR, CCODIGOCLIENTE, CRAZONSOCIAL) VALUES (1, 'AGUA', 'Agua Pura SA')",
+                "INSERT INTO admDocumentos (CIDDOCUMENTO, CFOLIO, CIDCONCEPTODOCUMENTO, CIDDOCUMENTODE, CIDCLIENTEPROVEEDOR, CRAZONSOCIAL, CTOTALUNIDADES, CUNIDADESPENDIENTES) VALUES (1, 10, 2, 2, 1, 'Agua Pura SA', 100, 100)",
+                "INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CIDUNIDADBASE) VALUES (1, 'TAPA', 'Tapa 38 mm', 1, 1), (2, 'RESINA', 'Resina PP', 1, 1)",
+                "INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTO, CIDPRODUCTO, CNUMEROMOVIMIENTO, CUNIDADESPENDIENTES, CFECHAEXTRA, CIMPORTEEXTRA1) VALUES (5, 1, 1, 1, 100, '2026-12-20', 0)",
+                "INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, id_molde, lineas, rh, proceso, comp_mt, cantidad, n_optimo, unidad, peso_u, peso_c, rango, RetirarMP, clasifi_presi) VALUES ('0', '1', '11', 1, 0, 1, 0, 'INY', '1', 1, 1, 1, 0, 0, 0, 0, 0), ('1', '2', '11', 2, 0, 0, 0, 'INY', '3', 2.5, 1, 1, 0, 0, 0, 0, 0)",
                 "INSERT INTO seguimiento (cfolio, ESTADO, tipodoc, serie, partida, explo, Observacio) VALUES (10, 20, 'P', '', 1, 0, 0)")
     End Sub
 
-    ' The line shown in FrmPln01 (as the order's click lists it) and its material list analysed.
-    Private Shared Sub AnalizaPartida(ByVal f As Form)
+    ' A click on the grid's row, as the user gives it: the cell is made current, then clicked.
+    Private Shared Sub ClicEnFila(ByVal grid As DataGridView, ByVal fila As Integer)
+        Dim celda = grid.Rows(fila).Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+        grid.CurrentCell = celda
+        grid.GetType().GetMethod("OnCellClick", Privado).Invoke(grid, {New DataGridViewCellEventArgs(celda.ColumnIndex, fila)})
+    End Sub
+
+    ' The order picked in the list and its line picked, as the user does; the lines it shows.
+    Private Shared Function EligePartida(ByVal f As Form) As String()
         Espera(Function() Not Cargando(f))
+        ClicEnFila(Control(Of DataGridView)(f, "grdFolios"), 0)
         Dim partidas = Control(Of DataGridView)(f, "grdPartidas")
-        partidas.Rows.Add("00010K01", "TAPA", "Tapa 38 mm", 100, Nothing, 1, 5, 0, 1, "", 1)
-        partidas.CurrentCell = partidas.Rows(0).Cells(1)
-        ' the state the analysis asks for, which no read of the form gives (GroupedOrdersTests does the same)
-        Campo(f, "IestadoPedido", CShort(9))
+        If partidas.RowCount > 0 Then ClicEnFila(partidas, 0)
+        Return partidas.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("GrdOrden").Value & " " & r.Cells("GrdCodigo").Value & " " & CDbl(r.Cells("GrdUnidades").Value))).ToArray()
+    End Function
+
+    ' The order's line picked and Analizar: its material list.
+    Private Shared Sub AnalizaPartida(ByVal f As Form)
+        EligePartida(f)
         Pulsa(f, "tstAnalizar")
         Espera(Function() Control(Of DataGridView)(f, "grdExplosion").RowCount >= 1 AndAlso Not Cargando(f))
     End Sub
 
-    ' Analizar on a company made from the program's scripts: the line's 100 caps and, under them, the
-    ' 2.5 of resin a cap that the structure holds (a component row as FrmIng01 writes it).
+    ' The order in planning is listed by its folio; picked, it shows its line with the order's key
+    ' (folio, company key, line); Analizar explodes the line's structure: its 100 caps and, under
+    ' them, the 2.5 of resin a cap.
     <Fact>
-    Public Sub ListaDeMateriales_ExplotaLaEstructuraConSusComponentes()
+    Public Sub ListaDeMateriales_ListaElPedidoYExplotaSuPartida()
         PartidaPorExplotar()
-        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CIDUNIDADBASE) VALUES (2, 'RESINA', 'Resina PP', 1, 1)",
-                "INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, id_molde, nombre, lineas, rh, comp_mt, unidad, cantidad, proceso, n_optimo, peso_u, peso_c, rango, RetirarMP, FORMULA) VALUES ('1', '2', '11', 2, 0, '', 0, 0, '3', 1, 2.5, '', 0, 0, 0, 0, 0, '0')")
+        Dim folios As String() = Nothing
+        Dim lineas As String() = Nothing
         Dim filas As New List(Of String)
         DesdeMenu("M32001", Sub(f)
-                                AnalizaPartida(f)
+                                Espera(Function() Not Cargando(f))
+                                folios = Control(Of DataGridView)(f, "grdFolios").Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("grdfolio").Value)).ToArray()
+                                lineas = EligePartida(f)
+                                Pulsa(f, "tstAnalizar")
+                                Espera(Function() Control(Of DataGridView)(f, "grdExplosion").RowCount >= 1 AndAlso Not Cargando(f))
                                 For Each r As DataGridViewRow In Control(Of DataGridView)(f, "grdExplosion").Rows
                                     filas.Add(r.Cells("grdCodigo2").Value & "|" & CDbl(r.Cells("grdCantidad").Value) & "|" & r.Cells("GrdPadre").Value)
                                 Next
                             End Sub)
+        Assert.Equal({"10->P"}, folios)
+        Assert.Equal({"00010K01 TAPA 100"}, lineas)
         Assert.Equal({"TAPA|100|0", "RESINA|250|1"}, filas)
     End Sub
 
+    ' An order line in another state (21, en producción) is shown with the out-of-area notice and
+    ' Analizar explodes nothing.
+    <Fact>
+    Public Sub ListaDeMateriales_NoAnalizaUnaPartidaFueraDePlaneacion()
+        PartidaPorExplotar()
+        Dim aviso As String = Nothing
+        Dim explosion As Integer = -1
+        DesdeMenu("M32001", Sub(f)
+                                Espera(Function() Not Cargando(f))
+                                Ejecuta("UPDATE seguimiento SET ESTADO = 21")
+                                EligePartida(f)
+                                Pulsa(f, "tstAnalizar")
+                                Espera(Function() Not Cargando(f))
+                                aviso = Control(Of Label)(f, "Mensajes").Text
+                                explosion = Control(Of DataGridView)(f, "grdExplosion").RowCount
+                            End Sub)
+        Assert.Equal("El folio se encuentra fuera del area de responsabilidad...", aviso)
+        Assert.Equal(0, explosion)
+    End Sub
+
     ' Generar: the analysed material list becomes the line's planning under order 10 and folio K01,
-    ' and the line is exploded (state 21, explo 1, its movement marked).
+    ' as its first series, neither cancelled nor closed (what the warehouse screens' order searches
+    ' take), and the line is exploded (state 21, explo 1, its movement marked) and leaves the list.
     <Fact>
     Public Sub ListaDeMateriales_GeneraLaPlaneacionDeLaPartida()
         PartidaPorExplotar()
+        Dim folios As Integer = -1
         DesdeMenu("M32001", Sub(f)
                                 AnalizaPartida(f)
                                 Pulsa(f, "tstprogramar")
                                 Espera(Function() Not Cargando(f))
                                 Assert.Equal(0, Control(Of DataGridView)(f, "grdExplosion").RowCount)
+                                folios = Control(Of DataGridView)(f, "grdFolios").RowCount
                             End Sub)
-        Dim plan = Consulta("SELECT orden, folio, tipodoc, padre, codigo, idprodu01, proceso, CANTIDAD, cidmovim01, idprodu01b, movdestino FROM planea_produccion")
-        Assert.Equal(1, plan.Rows.Count)
-        Assert.Equal("10|K01|P|0|1|1|INY|100|5|1|0", String.Join("|", plan.Rows(0).ItemArray.Select(Function(v) Convert.ToString(v).Trim)))
+        Assert.Equal(0, folios)
+        Dim plan = Consulta("SELECT orden, folio, tipodoc, padre, codigo, idprodu01, proceso, CANTIDAD, cidmovim01, idprodu01b, movdestino, serie, cancel_vir, bcierrecos FROM planea_produccion ORDER BY codigo")
+        Assert.Equal({"10|K01|P|0|1|1|INY|100|5|1|0|1|False|0", "10|K01|P|1|2|2|INY|250|5|1|0|1|False|0"},
+                     plan.Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray.Select(Function(v) Convert.ToString(v).Trim))).ToArray())
         Assert.Equal("21|1", String.Join("|", Consulta("SELECT ESTADO, explo FROM seguimiento").Rows(0).ItemArray))
         Assert.Equal(21, CInt(Valor("SELECT Estado FROM seguimientolog WHERE cFolio=10 AND partida=1")))
         Assert.Equal(1.0, CDbl(Valor("SELECT CIMPORTEEXTRA1 FROM admMovimientos WHERE CIDMOVIMIENTO=5")))
     End Sub
 
-    ' Reactivar undoes Generar: the generated line (its planning with a raw material, RESINA) is
-    ' listed ticked; accepted, its planning is deleted, its tracking is back in state 20 and not
-    ' exploded and its movement unmarked.
+    ' Reactivar undoes Generar: the generated line is listed ticked; accepted, its planning is
+    ' deleted, its tracking is back in state 20 and not exploded, its movement unmarked, and the order
+    ' is listed again.
     <Fact>
     Public Sub ListaDeMateriales_ReactivaLaPartidaGenerada()
         PartidaPorExplotar()
-        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CIDUNIDADBASE) VALUES (2, 'RESINA', 'Resina', 1, 1)",
-                "INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, id_molde, lineas, rh, proceso, comp_mt, cantidad, n_optimo, unidad, peso_u, peso_c, rango, RetirarMP) VALUES ('1', '2', '11', 2, 0, 1, 0, 'INY', '3', 2.5, 1, 1, 0, 0, 0, 0)")
         Dim listada As String = Nothing
+        Dim folios As Integer = -1
         DesdeMenu("M32001", Sub(f)
                                 AnalizaPartida(f)
                                 Pulsa(f, "tstprogramar")
@@ -258,11 +303,34 @@ Public Class PlanningHandlersTests
                                 listada = String.Join("|", lista.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(" ", r.Cells.Cast(Of DataGridViewCell).Select(Function(c) Convert.ToString(c.Value).Trim))))
                                 Pulsa(f, "ToolStripButton4")
                                 Espera(Function() Not Cargando(f))
+                                folios = Control(Of DataGridView)(f, "grdFolios").RowCount
                             End Sub)
         Assert.Equal("10K01->P TAPA Tapa 38 mm 1 10 P  1 5", listada)
+        Assert.Equal(1, folios)
         Assert.Equal(0, CInt(Valor("SELECT COUNT(*) FROM planea_produccion")))
         Assert.Equal("20|0", String.Join("|", Consulta("SELECT ESTADO, explo FROM seguimiento").Rows(0).ItemArray))
         Assert.Equal(0.0, CDbl(Valor("SELECT CIMPORTEEXTRA1 FROM admMovimientos WHERE CIDMOVIMIENTO=5")))
+    End Sub
+
+    ' Excel: with nothing analysed there is nothing to export; the analysed line's material list
+    ' goes to a workbook.
+    <Fact>
+    Public Sub ListaDeMateriales_ExportaAExcel()
+        PartidaPorExplotar()
+        Dim inicio = DateTime.Now.AddSeconds(-1)
+        Dim antes As String = Nothing
+        Dim despues As String = Nothing
+        DesdeMenu("M32001", Sub(f)
+                                Espera(Function() Not Cargando(f))
+                                Pulsa(f, "tstExcel")
+                                antes = Control(Of Label)(f, "Mensajes").Text
+                                AnalizaPartida(f)
+                                Pulsa(f, "tstExcel")
+                                despues = Control(Of Label)(f, "Mensajes").Text
+                            End Sub)
+        Assert.Equal("No hay datos para mostrar", antes)
+        Assert.Equal("", despues)
+        Assert.Contains(IO.Directory.GetFiles(IO.Path.GetTempPath(), "Libro*.xlsx"), Function(a) IO.File.GetLastWriteTime(a) >= inicio)
     End Sub
 
     ' A reserved quantity written on the material list recalculates what is still to produce: 40 of
@@ -295,10 +363,7 @@ Public Class PlanningHandlersTests
         Dim mensajes As New List(Of String)
         Dim avisos As New List(Of String)
         DesdeMenu("M32001", Sub(f)
-                                Espera(Function() Not Cargando(f))
-                                Dim partidas = Control(Of DataGridView)(f, "grdPartidas")
-                                partidas.Rows.Add("00010K01", "TAPA", "Tapa 38 mm", 100, Nothing, 1, 5, 0, 1, "", 1)
-                                partidas.CurrentCell = partidas.Rows(0).Cells(1)
+                                EligePartida(f)
                                 Control(Of ComboBox)(f, "CboMotivoS").SelectedIndex = 0
                                 Escribe(f, "mskAcceso", "X")
                                 Clic(f, "cmdSuspender")
