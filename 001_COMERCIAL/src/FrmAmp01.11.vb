@@ -349,9 +349,10 @@ Partial Public Class FrmAmp01
         Me.grbMovMp.Enabled = True
         Me.tstMenu.Enabled = True
         Me.DgvComponente.Focus()
-        ' Resets the series count for the current component. With iDecimal = 2 this writes ".00",
+        ' Resets the series count for the current component: the quantity to move (Column14, where
+        ' llenaMp starts it and ACEPTAR puts the serials' count). With iDecimal = 2 this writes ".00",
         ' since the leading zero is suppressed.
-        Me.DgvComponente.Item("cantSerie", Me.DgvComponente.CurrentRow.Index).Value = FormatNumber("0", Me.iDecimal, TriState.False, TriState.True, TriState.False)
+        Me.DgvComponente.Item("Column14", Me.DgvComponente.CurrentRow.Index).Value = FormatNumber("0", Me.iDecimal, TriState.False, TriState.True, TriState.False)
     End Sub
 End Class
 End Namespace

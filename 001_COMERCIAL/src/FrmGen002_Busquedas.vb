@@ -48,6 +48,9 @@ Public Class FrmGen002_Busquedas
         GDescripcion = ""
         Gidentificador = ""
         BuscaDat.Text = ""
+        ' The grid is let go of the previous search's list, so that binding bsDatos again binds its
+        ' columns to this search's list (Mono's grid keeps a bound column on the old list's column).
+        ContieneDat.DataSource = Nothing
 
         If Me.cargaMiDT = 0 Then
             Call llenar()

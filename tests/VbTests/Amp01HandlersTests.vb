@@ -120,6 +120,25 @@ Public Class Amp01HandlersTests
         Assert.Equal({"S-01", "S-02"}, series)
     End Sub
 
+    ' M33002 "Insumos > Salidas": the serial panel's CANCELAR puts the material's quantity to issue
+    ' (typed 40) back to zero and gives the form back.
+    <Fact>
+    Public Sub CancelarSeriesDejaEnCeroLaCantidad()
+        Orden12()
+        Ejecuta("UPDATE admProductos SET CCONTROLEXISTENCIA = 4 WHERE CIDPRODUCTO = 2")
+        Dim cantidad As String = Nothing
+        Abre("M33002", Sub(f)
+                           Dim lista = ListaDeLaOrden(f)
+                           Teclea(lista, 6, 0, "40")
+                           Dispara(lista, "OnKeyDown", New KeyEventArgs(Keys.F4))
+                           Clic(f, "ToolStripButton5")
+                           Assert.True(Control(Of ToolStrip)(f, "tstMenu").Enabled)
+                           cantidad = Celda(lista, 0, 6)
+                       End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Assert.Equal(0, CDbl(cantidad))
+    End Sub
+
     ' M33001 "Insumos > Devoluciones": in the return-lot panel a lot typed in a new row takes its
     ' expiry date from the panel's date picker, and its quantity takes numbers only and is shown
     ' with the unit decimals.

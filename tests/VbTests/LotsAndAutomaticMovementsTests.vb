@@ -104,6 +104,30 @@ Public Class LotsAndAutomaticMovementsTests
         End Try
     End Sub
 
+    ' M36000: the order search (F3) after the exit concept's search lists the open orders and fills the order.
+    <Fact>
+    Public Sub MovimientosEnAutomatico_BuscaLaOrdenTrasOtraBusqueda()
+        Empresa("Auto", "tblconfiguraciontk", "seguimiento", "procesos", "planea_produccion")
+        Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE) VALUES (5, 'PED', 'Pedido', 2), (60, '33', 'Salida a produccion', 33)",
+                "INSERT INTO admDocumentos (CIDDOCUMENTO, CIDCONCEPTODOCUMENTO, CIDDOCUMENTODE, CFOLIO, CSERIEDOCUMENTO, CCANCELADO, CUNIDADESPENDIENTES, CFECHA) VALUES (1, 5, 2, 12, '', 0, 100, '20261201')",
+                "INSERT INTO seguimiento (cfolio, ESTADO, tipodoc, serie, partida) VALUES (12, 20, 'P', '', 1)",
+                "INSERT INTO planea_produccion (codigo, orden, folio, tipodoc, seriedoc, padre, idprodu01, proceso, seccion, CANTIDAD, TOTALPROD, serie, unidad, estado, cancel_vir, bcierrecos, movdestino) VALUES ('1', 12, 'A01', 'P', '', '0', 1, 'INY', 1, 100, 100, 1, 1, 0, 0, 0, 0)")
+        Dim concepto As String = Nothing, orden As String = Nothing
+        Abre("M36000", Sub(f)
+                           Campo(f, "sIdConcep", "5")
+                           Using reloj = EligeEnBusqueda("33")
+                               Pulsa(f, "Button1")
+                           End Using
+                           concepto = Control(Of TextBox)(f, "txtConcepSal").Text
+                           Using reloj = EligeEnBusqueda("12A01->P")
+                               Pulsa(f, "btnOrdProd")
+                           End Using
+                           orden = Control(Of TextBox)(f, "txtOrdProd").Text
+                       End Sub, mensajes)
+        Assert.Equal("33", concepto)
+        Assert.Equal("12A01->P", orden)
+    End Sub
+
     ' M36000 "Movimientos en automático", Genera: order 12's line as planned (100 TAPA of 250 kg of
     ' RESINA), with the exit concept and warehouse chosen with F3 and the entry ones assumed for the
     ' user (FrmGen08): the resin leaves warehouse 1 on the exit concept and the caps enter warehouse 2
