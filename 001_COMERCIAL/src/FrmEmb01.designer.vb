@@ -1811,7 +1811,7 @@ Me.Label11.AutoSize = True
 Me.Label11.BackColor = System.Drawing.Color.Transparent
 Me.Label11.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
 Me.Label11.ForeColor = System.Drawing.Color.Blue
-Me.Label11.Location = New System.Drawing.Point(299, 2)
+Me.Label11.Location = New System.Drawing.Point(450, 42)
 Me.Label11.Name = "Label11"
 Me.Label11.Size = New System.Drawing.Size(119, 13)
 Me.Label11.TabIndex = 23
@@ -1823,7 +1823,7 @@ Me.Label10.AutoSize = True
 Me.Label10.BackColor = System.Drawing.Color.WhiteSmoke
 Me.Label10.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
 Me.Label10.ForeColor = System.Drawing.Color.Blue
-Me.Label10.Location = New System.Drawing.Point(43, 10)
+Me.Label10.Location = New System.Drawing.Point(43, 42)
 Me.Label10.Name = "Label10"
 Me.Label10.Size = New System.Drawing.Size(48, 13)
 Me.Label10.TabIndex = 22
@@ -1832,7 +1832,7 @@ Me.Label10.Text = "Acceso"
 'Panel6
 '
 Me.Panel6.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-Me.Panel6.Location = New System.Drawing.Point(95, 1)
+Me.Panel6.Location = New System.Drawing.Point(95, 38)
 Me.Panel6.Name = "Panel6"
 Me.Panel6.Size = New System.Drawing.Size(133, 21)
 Me.Panel6.TabIndex = 21
@@ -1841,7 +1841,7 @@ Me.Panel6.TabIndex = 21
 '
 Me.txtPwd.BackColor = System.Drawing.Color.WhiteSmoke
 Me.txtPwd.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-Me.txtPwd.Location = New System.Drawing.Point(98, 5)
+Me.txtPwd.Location = New System.Drawing.Point(98, 42)
 Me.txtPwd.Name = "txtPwd"
 Me.txtPwd.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
 Me.txtPwd.Size = New System.Drawing.Size(128, 13)
@@ -2149,11 +2149,11 @@ Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
 Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
 Me.ClientSize = New System.Drawing.Size(978, 502)
 Me.Controls.Add(Me.Label33)
-Me.Controls.Add(Me.TbCEmb)
+Me.Controls.Add(Me.Panel1)
 Me.Controls.Add(Me.Label30)
 Me.Controls.Add(Me.txtInstruccion)
 Me.Controls.Add(Me.pnlMsg)
-Me.Controls.Add(Me.Panel1)
+Me.Controls.Add(Me.TbCEmb)
 Me.Controls.Add(Me.grb01)
 Me.Controls.Add(Me.grb06)
 Me.Name = "FrmEmb01"
