@@ -281,9 +281,9 @@ Partial Class FrmAmp01
         '
         Me.Panel1.AutoSize = True
         Me.Panel1.Controls.Add(Me.tstMenu)
-        Me.Panel1.Location = New System.Drawing.Point(-136, 52)
+        Me.Panel1.Location = New System.Drawing.Point(0, 100)
         Me.Panel1.Name = "Panel1"
-        Me.Panel1.Size = New System.Drawing.Size(1219, 45)
+        Me.Panel1.Size = New System.Drawing.Size(340, 45)
         Me.Panel1.TabIndex = 132
         '
         'tstMenu
@@ -390,8 +390,8 @@ Partial Class FrmAmp01
         Me.grbMovMp.Controls.Add(Me.Panel17)
         Me.grbMovMp.Controls.Add(Me.Panel13)
         Me.grbMovMp.Controls.Add(Me.txtDesConcep)
-        Me.grbMovMp.Controls.Add(Me.Panel3)
         Me.grbMovMp.Controls.Add(Me.btnProd)
+        Me.grbMovMp.Controls.Add(Me.Panel3)
         Me.grbMovMp.Controls.Add(Me.txtCodConcep)
         Me.grbMovMp.Controls.Add(Me.Label15)
         Me.grbMovMp.Controls.Add(Me.txtObservDoc)
@@ -675,7 +675,7 @@ Partial Class FrmAmp01
         '
         Me.TxtCodigo.BackColor = System.Drawing.Color.WhiteSmoke
         Me.TxtCodigo.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtCodigo.Location = New System.Drawing.Point(141, 32)
+        Me.TxtCodigo.Location = New System.Drawing.Point(141, 76)
         Me.TxtCodigo.Name = "TxtCodigo"
         Me.TxtCodigo.Size = New System.Drawing.Size(304, 20)
         Me.TxtCodigo.TabIndex = 273
