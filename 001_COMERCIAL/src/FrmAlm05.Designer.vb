@@ -832,7 +832,7 @@ Partial Class FrmAlm05
         '
         Me.btnComponente.Image = My.Resources.Resources.magnifier_zoom_actual_equal
         Me.btnComponente.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btnComponente.Location = New System.Drawing.Point(92, 312)
+        Me.btnComponente.Location = New System.Drawing.Point(470, 90)
         Me.btnComponente.Name = "btnComponente"
         Me.btnComponente.Size = New System.Drawing.Size(83, 29)
         Me.btnComponente.TabIndex = 1312
