@@ -419,7 +419,7 @@ Partial Class FrmAmp01
         Me.grbMovMp.Controls.Add(Me.DgvComponente)
         Me.grbMovMp.Location = New System.Drawing.Point(-136, 3)
         Me.grbMovMp.Name = "grbMovMp"
-        Me.grbMovMp.Size = New System.Drawing.Size(1241, 253)
+        Me.grbMovMp.Size = New System.Drawing.Size(1241, 443)
         Me.grbMovMp.TabIndex = 375
         Me.grbMovMp.TabStop = False
         '
@@ -665,7 +665,7 @@ Partial Class FrmAmp01
         Me.Label12.BackColor = System.Drawing.Color.Transparent
         Me.Label12.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label12.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.Label12.Location = New System.Drawing.Point(118, 35)
+        Me.Label12.Location = New System.Drawing.Point(18, 79)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(20, 13)
         Me.Label12.TabIndex = 269
@@ -798,7 +798,7 @@ Partial Class FrmAmp01
         DataGridViewCellStyle2.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle2.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
         Me.DgvComponente.DefaultCellStyle = DataGridViewCellStyle2
-        Me.DgvComponente.Location = New System.Drawing.Point(478, 32)
+        Me.DgvComponente.Location = New System.Drawing.Point(150, 255)
         Me.DgvComponente.Name = "DgvComponente"
         Me.DgvComponente.RowHeadersVisible = False
         Me.DgvComponente.RowHeadersWidth = 18
@@ -885,7 +885,7 @@ Partial Class FrmAmp01
         Me.grbDetalle.Controls.Add(Me.pnlInsumo)
         Me.grbDetalle.Controls.Add(Me.dgvCopia)
         Me.grbDetalle.Controls.Add(Me.Panel4)
-        Me.grbDetalle.Location = New System.Drawing.Point(-135, 252)
+        Me.grbDetalle.Location = New System.Drawing.Point(0, 446)
         Me.grbDetalle.Name = "grbDetalle"
         Me.grbDetalle.Size = New System.Drawing.Size(1220, 312)
         Me.grbDetalle.TabIndex = 376
@@ -2250,7 +2250,7 @@ Partial Class FrmAmp01
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1087, 531)
+        Me.ClientSize = New System.Drawing.Size(1087, 760)
         Me.Controls.Add(Me.pnlSeguimiento)
         Me.Controls.Add(Me.pnlMovCapas)
         Me.Controls.Add(Me.pnlDevLotes)
