@@ -344,7 +344,7 @@ Partial Public Class FrmAmp01
 
 
     Private Sub ToolStripButton5_Click(sender As Object, e As EventArgs) Handles ToolStripButton5.Click
-        Me.pnlSeries.Visible = True
+        Me.pnlSeries.Visible = False
         Me.grbDetalle.Enabled = True
         Me.grbMovMp.Enabled = True
         Me.tstMenu.Enabled = True

@@ -121,7 +121,7 @@ Public Class Amp01HandlersTests
     End Sub
 
     ' M33002 "Insumos > Salidas": the serial panel's CANCELAR puts the material's quantity to issue
-    ' (typed 40) back to zero and gives the form back.
+    ' (typed 40) back to zero, closes the panel and gives the form back.
     <Fact>
     Public Sub CancelarSeriesDejaEnCeroLaCantidad()
         Orden12()
@@ -132,6 +132,7 @@ Public Class Amp01HandlersTests
                            Teclea(lista, 6, 0, "40")
                            Dispara(lista, "OnKeyDown", New KeyEventArgs(Keys.F4))
                            Clic(f, "ToolStripButton5")
+                           Assert.False(Control(Of Panel)(f, "pnlSeries").Visible)
                            Assert.True(Control(Of ToolStrip)(f, "tstMenu").Enabled)
                            cantidad = Celda(lista, 0, 6)
                        End Sub, mensajes)
