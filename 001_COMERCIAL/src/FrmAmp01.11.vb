@@ -344,14 +344,15 @@ Partial Public Class FrmAmp01
 
 
     Private Sub ToolStripButton5_Click(sender As Object, e As EventArgs) Handles ToolStripButton5.Click
-        Me.pnlSeries.Visible = True
+        Me.pnlSeries.Visible = False
         Me.grbDetalle.Enabled = True
         Me.grbMovMp.Enabled = True
         Me.tstMenu.Enabled = True
         Me.DgvComponente.Focus()
-        ' Resets the series count for the current component. With iDecimal = 2 this writes ".00",
+        ' Resets the series count for the current component: the quantity to move (Column14, where
+        ' llenaMp starts it and ACEPTAR puts the serials' count). With iDecimal = 2 this writes ".00",
         ' since the leading zero is suppressed.
-        Me.DgvComponente.Item("cantSerie", Me.DgvComponente.CurrentRow.Index).Value = FormatNumber("0", Me.iDecimal, TriState.False, TriState.True, TriState.False)
+        Me.DgvComponente.Item("Column14", Me.DgvComponente.CurrentRow.Index).Value = FormatNumber("0", Me.iDecimal, TriState.False, TriState.True, TriState.False)
     End Sub
 End Class
 End Namespace
