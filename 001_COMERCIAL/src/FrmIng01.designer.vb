@@ -1244,7 +1244,7 @@ Partial Class FrmIng01
         Me.Panel8.Controls.Add(Me.Label11)
         Me.Panel8.Controls.Add(Me.Panel9)
         Me.Panel8.Controls.Add(Me.txtValidar)
-        Me.Panel8.Location = New System.Drawing.Point(14, 263)
+        Me.Panel8.Location = New System.Drawing.Point(160, 578)
         Me.Panel8.Name = "Panel8"
         Me.Panel8.Size = New System.Drawing.Size(167, 21)
         Me.Panel8.TabIndex = 27
