@@ -125,8 +125,8 @@ Partial Class FrmTes01
         Me.Panel1.BackgroundImage = My.Resources.Resources.BarraM
         Me.Panel1.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.Panel1.Controls.Add(Me.Label19)
-        Me.Panel1.Controls.Add(Me.Panel14)
         Me.Panel1.Controls.Add(Me.txtPwd)
+        Me.Panel1.Controls.Add(Me.Panel14)
         Me.Panel1.Controls.Add(Me.Label14)
         Me.Panel1.Controls.Add(Me.LblEdo)
         Me.Panel1.Controls.Add(Me.ToolStrip1)
@@ -141,7 +141,7 @@ Partial Class FrmTes01
         Me.Label19.BackColor = System.Drawing.Color.WhiteSmoke
         Me.Label19.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label19.ForeColor = System.Drawing.Color.Blue
-        Me.Label19.Location = New System.Drawing.Point(3, 6)
+        Me.Label19.Location = New System.Drawing.Point(242, 11)
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(65, 13)
         Me.Label19.TabIndex = 6
