@@ -1785,8 +1785,8 @@ Me.Panel1.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
 Me.Panel1.Controls.Add(Me.CmbMotivo)
 Me.Panel1.Controls.Add(Me.Label11)
 Me.Panel1.Controls.Add(Me.Label10)
-Me.Panel1.Controls.Add(Me.Panel6)
 Me.Panel1.Controls.Add(Me.txtPwd)
+Me.Panel1.Controls.Add(Me.Panel6)
 Me.Panel1.Controls.Add(Me.ToolStrip1)
 Me.Panel1.Location = New System.Drawing.Point(406, 21)
 Me.Panel1.Name = "Panel1"
