@@ -114,18 +114,18 @@ Partial Class FrmGen07
         Me.GroupBox1.Controls.Add(Me.txtClave2)
         Me.GroupBox1.Controls.Add(Me.btnConcep)
         Me.GroupBox1.Controls.Add(Me.Label6)
-        Me.GroupBox1.Controls.Add(Me.Panel5)
         Me.GroupBox1.Controls.Add(Me.txtClave)
         Me.GroupBox1.Controls.Add(Me.Label4)
-        Me.GroupBox1.Controls.Add(Me.Panel4)
+        Me.GroupBox1.Controls.Add(Me.Panel5)
         Me.GroupBox1.Controls.Add(Me.txtNombre)
         Me.GroupBox1.Controls.Add(Me.Label3)
-        Me.GroupBox1.Controls.Add(Me.Panel3)
+        Me.GroupBox1.Controls.Add(Me.Panel4)
         Me.GroupBox1.Controls.Add(Me.txtMaterno)
-        Me.GroupBox1.Controls.Add(Me.Panel9)
+        Me.GroupBox1.Controls.Add(Me.Panel3)
         Me.GroupBox1.Controls.Add(Me.Label2)
         Me.GroupBox1.Controls.Add(Me.txtPaterno)
         Me.GroupBox1.Controls.Add(Me.Label1)
+        Me.GroupBox1.Controls.Add(Me.Panel9)
         Me.GroupBox1.Location = New System.Drawing.Point(14, 146)
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(1048, 194)
@@ -412,9 +412,9 @@ Partial Class FrmGen07
         Me.Panel2.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.Panel2.Controls.Add(Me.picMsg)
         Me.Panel2.Controls.Add(Me.LblInfo)
-        Me.Panel2.Location = New System.Drawing.Point(11, 338)
+        Me.Panel2.Location = New System.Drawing.Point(11, 678)
         Me.Panel2.Name = "Panel2"
-        Me.Panel2.Size = New System.Drawing.Size(1049, 336)
+        Me.Panel2.Size = New System.Drawing.Size(1049, 50)
         Me.Panel2.TabIndex = 1
         '
         'picMsg
@@ -448,7 +448,7 @@ Partial Class FrmGen07
         Me.Panel1.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.Panel1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Panel1.Controls.Add(Me.ToolStrip1)
-        Me.Panel1.Location = New System.Drawing.Point(746, 70)
+        Me.Panel1.Location = New System.Drawing.Point(14, 70)
         Me.Panel1.Name = "Panel1"
         Me.Panel1.Size = New System.Drawing.Size(313, 67)
         Me.Panel1.TabIndex = 5
@@ -836,7 +836,7 @@ Partial Class FrmGen07
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1072, 672)
+        Me.ClientSize = New System.Drawing.Size(1072, 730)
         Me.Controls.Add(Me.GroupBox2)
         Me.Controls.Add(Me.Panel2)
         Me.Controls.Add(Me.Panel1)
