@@ -184,7 +184,7 @@ Partial Class FrmIng02
         Me.GroupBox2.Controls.Add(Me.Label4)
         Me.GroupBox2.Controls.Add(Me.Panel5)
         Me.GroupBox2.Controls.Add(Me.DgvMaquinas)
-        Me.GroupBox2.Location = New System.Drawing.Point(-183, 308)
+        Me.GroupBox2.Location = New System.Drawing.Point(27, 308)
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(563, 216)
         Me.GroupBox2.TabIndex = 2
