@@ -147,7 +147,7 @@ Partial Class FrmGen03
         Me.cmdF3P.ForeColor = System.Drawing.SystemColors.WindowText
         Me.cmdF3P.Image = My.Resources.Resources.magnifier_zoom_actual_equal
         Me.cmdF3P.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.cmdF3P.Location = New System.Drawing.Point(300, 161)
+        Me.cmdF3P.Location = New System.Drawing.Point(447, 161)
         Me.cmdF3P.Name = "cmdF3P"
         Me.cmdF3P.Size = New System.Drawing.Size(250, 32)
         Me.cmdF3P.TabIndex = 0
