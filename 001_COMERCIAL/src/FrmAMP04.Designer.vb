@@ -97,8 +97,8 @@ Partial Class FrmAmp04
         Me.pnlMenu.AutoSize = True
         Me.pnlMenu.BackgroundImage = My.Resources.Resources.BarraM
         Me.pnlMenu.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
-        Me.pnlMenu.Controls.Add(Me.Panel10)
         Me.pnlMenu.Controls.Add(Me.mskAcceso)
+        Me.pnlMenu.Controls.Add(Me.Panel10)
         Me.pnlMenu.Controls.Add(Me.Label13)
         Me.pnlMenu.Controls.Add(Me.tstMenu)
         Me.pnlMenu.ForeColor = System.Drawing.SystemColors.WindowText
