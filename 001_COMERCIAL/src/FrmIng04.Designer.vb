@@ -156,12 +156,12 @@ Partial Class FrmIng04
         '
         'GroupBox1
         '
-        Me.GroupBox1.Controls.Add(Me.Panel3)
         Me.GroupBox1.Controls.Add(Me.Panel8)
         Me.GroupBox1.Controls.Add(Me.dgvMaquinas)
         Me.GroupBox1.Controls.Add(Me.Label4)
         Me.GroupBox1.Controls.Add(Me.Label1)
         Me.GroupBox1.Controls.Add(Me.CmbProceso)
+        Me.GroupBox1.Controls.Add(Me.Panel3)
         Me.GroupBox1.Controls.Add(Me.CmbGrupo)
         Me.GroupBox1.Location = New System.Drawing.Point(423, 70)
         Me.GroupBox1.Name = "GroupBox1"
