@@ -84,8 +84,8 @@ Partial Class FrmGen01
         '
         Me.pnlBuscaProd.BackColor = System.Drawing.SystemColors.ControlLightLight
         Me.pnlBuscaProd.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.pnlBuscaProd.Controls.Add(Me.Panel4)
         Me.pnlBuscaProd.Controls.Add(Me.txtcantidad)
+        Me.pnlBuscaProd.Controls.Add(Me.Panel4)
         Me.pnlBuscaProd.Controls.Add(Me.txtNombreP)
         Me.pnlBuscaProd.Controls.Add(Me.Panel5)
         Me.pnlBuscaProd.Controls.Add(Me.Label2)
@@ -549,13 +549,13 @@ Partial Class FrmGen01
         Me.ClientSize = New System.Drawing.Size(938, 606)
         Me.Controls.Add(Me.EncProducto)
         Me.Controls.Add(Me.pnlBuscaProd)
-        Me.Controls.Add(Me.Panel6)
         Me.Controls.Add(Me.txtNombreAlm)
-        Me.Controls.Add(Me.Panel7)
         Me.Controls.Add(Me.Button3)
         Me.Controls.Add(Me.Label5)
         Me.Controls.Add(Me.TxtAlm)
         Me.Controls.Add(Me.pnlMenu)
+        Me.Controls.Add(Me.Panel7)
+        Me.Controls.Add(Me.Panel6)
         Me.Controls.Add(Me.pnlMsg)
         Me.Controls.Add(Me.Panel3)
         Me.Controls.Add(Me.Panel8)
