@@ -845,9 +845,9 @@ Partial Class FrmGen05
         Me.Panel16.BackColor = System.Drawing.SystemColors.Control
         Me.Panel16.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Panel16.Controls.Add(Me.Label3)
-        Me.Panel16.Controls.Add(Me.Panel9)
         Me.Panel16.Controls.Add(Me.txtdepto)
         Me.Panel16.Controls.Add(Me.txtEdoA)
+        Me.Panel16.Controls.Add(Me.Panel9)
         Me.Panel16.Controls.Add(Me.Label4)
         Me.Panel16.Controls.Add(Me.Panel10)
         Me.Panel16.Location = New System.Drawing.Point(509, 43)
@@ -880,8 +880,8 @@ Partial Class FrmGen05
         Me.Panel2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Panel2.Controls.Add(Me.btnFolio)
         Me.Panel2.Controls.Add(Me.Label2)
-        Me.Panel2.Controls.Add(Me.Panel14)
         Me.Panel2.Controls.Add(Me.txtFFolio)
+        Me.Panel2.Controls.Add(Me.Panel14)
         Me.Panel2.Location = New System.Drawing.Point(112, 75)
         Me.Panel2.Name = "Panel2"
         Me.Panel2.Size = New System.Drawing.Size(225, 49)
