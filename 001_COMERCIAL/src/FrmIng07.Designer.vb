@@ -353,9 +353,9 @@ Partial Class FrmIng07
         '
         Me.Panel5.BackColor = System.Drawing.SystemColors.Control
         Me.Panel5.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel5.Controls.Add(Me.Panel4)
         Me.Panel5.Controls.Add(Me.Label9)
         Me.Panel5.Controls.Add(Me.txtConProducto)
+        Me.Panel5.Controls.Add(Me.Panel4)
         Me.Panel5.Location = New System.Drawing.Point(7, 125)
         Me.Panel5.Name = "Panel5"
         Me.Panel5.Size = New System.Drawing.Size(941, 54)
@@ -365,10 +365,10 @@ Partial Class FrmIng07
         '
         Me.Panel6.BackColor = System.Drawing.SystemColors.Control
         Me.Panel6.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel6.Controls.Add(Me.Panel9)
         Me.Panel6.Controls.Add(Me.txtSustituto)
-        Me.Panel6.Controls.Add(Me.Panel8)
+        Me.Panel6.Controls.Add(Me.Panel9)
         Me.Panel6.Controls.Add(Me.txtMateriaP)
+        Me.Panel6.Controls.Add(Me.Panel8)
         Me.Panel6.Controls.Add(Me.Panel7)
         Me.Panel6.Controls.Add(Me.txtProducto)
         Me.Panel6.Controls.Add(Me.Label7)
