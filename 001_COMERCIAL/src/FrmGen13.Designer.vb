@@ -677,12 +677,12 @@ Partial Class FrmGen13
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.SystemColors.Control
         Me.ClientSize = New System.Drawing.Size(746, 499)
+        Me.Controls.Add(Me.btnBProd)
         Me.Controls.Add(Me.Panel2)
         Me.Controls.Add(Me.Label7)
         Me.Controls.Add(Me.dtpaux)
         Me.Controls.Add(Me.Panel4)
         Me.Controls.Add(Me.pnlMsg)
-        Me.Controls.Add(Me.btnBProd)
         Me.Controls.Add(Me.DTPFV)
         Me.Controls.Add(Me.Panel1)
         Me.Controls.Add(Me.Panel12)
