@@ -491,7 +491,7 @@ Partial Class FrmRpCmp01
         Me.Panel13.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.Panel13.Controls.Add(Me.lblTitulo)
         Me.Panel13.Controls.Add(Me.ToolStrip6)
-        Me.Panel13.Location = New System.Drawing.Point(38, 241)
+        Me.Panel13.Location = New System.Drawing.Point(38, 5)
         Me.Panel13.Name = "Panel13"
         Me.Panel13.Size = New System.Drawing.Size(755, 42)
         Me.Panel13.TabIndex = 25
