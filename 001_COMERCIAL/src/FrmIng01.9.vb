@@ -27,7 +27,7 @@ Partial Public Class FrmIng01
                 Me.grdContDatos.Rows.Clear()
             Else
                 If strNombreProd = "" Or strNombreProd = "NULL" Then
-                    Me.chkEstructuraExistente.Checked = False
+                    Me.chkEstructuraExistente.Checked = True
                     Exit Sub
                 End If
                 Me.grdContDatos.Rows.Clear()

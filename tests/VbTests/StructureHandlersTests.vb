@@ -22,7 +22,7 @@ Public Class StructureHandlersTests
     End Sub
 
     ' Raises the control's own event, as the user's key or leaving the box does.
-    Private Shared Sub Evento(ByVal c As Control, ByVal metodo As String, ByVal args As EventArgs)
+    Friend Shared Sub Evento(ByVal c As Control, ByVal metodo As String, ByVal args As EventArgs)
         GetType(Control).GetMethod(metodo, Privado).Invoke(c, {args})
     End Sub
 

@@ -8,17 +8,23 @@ Public Class StructureSaveTests
 
     Private ReadOnly mensajes As New List(Of String)
 
-    ' A tapa with no structure yet, on mold M1 (the products with the SAT keys the company checks):
-    ' "Duplicar Estructura" ticked, the product chosen (as the F3 search leaves it) and the question
-    ' answered Yes; the component (id, code, quantity, section, comp_mt) typed in the grid's row,
-    ' followed by the empty row its editing adds; then saved. Returns the rows saved, the root first.
-    Private Function GuardaEstructura(ByVal ParamArray componente() As String) As DataTable
+    ' The tapa, resina and inserto (the products with the SAT keys the company checks), unit Pieza, and
+    ' mold M1 of process INY; no structure yet.
+    Private Shared Sub Productos()
         Empresa("Est", "estruc_producto", "procesos", "moldes", "tblconceptostk", "tblconfiguraciontk", "tblgextras")
         Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CTIPOPRODUCTO, CIDUNIDADBASE, CCLAVESAT) VALUES (1, 'TAPA', 'Tapa 38 mm', 1, 1, 1, '24112400'), (2, 'RESINA', 'Resina PP', 1, 1, 1, '13111000'), (3, 'INSERTO', 'Inserto', 1, 1, 1, '31161500')",
                 "INSERT INTO admUnidadesMedidaPeso (CIDUNIDAD, CNOMBREUNIDAD, CABREVIATURA, CCLAVEINT) VALUES (1, 'Pieza', 'PZA', 'H87')",
                 "UPDATE tblconfiguraciontk SET valor = 1, validar = 0 WHERE ident = 44 AND ctipodoc = 102", "UPDATE tblconfiguraciontk SET validar = 1 WHERE ident = 49 AND ctipodoc = 101",
                 "INSERT INTO procesos (clave, nombre) VALUES ('INY', 'Inyección')",
                 "INSERT INTO moldes (codigo_m, cve_molde, nombre, proceso) VALUES ('M1', 'M1', 'Molde tapa', 'INY')")
+    End Sub
+
+    ' A tapa with no structure yet, on mold M1 (the products with the SAT keys the company checks):
+    ' "Duplicar Estructura" ticked, the product chosen (as the F3 search leaves it) and the question
+    ' answered Yes; the component (id, code, quantity, section, comp_mt) typed in the grid's row,
+    ' followed by the empty row its editing adds; then saved. Returns the rows saved, the root first.
+    Private Function GuardaEstructura(ByVal ParamArray componente() As String) As DataTable
+        Productos()
         Dim molde As String = CStr(Valor("SELECT id_molde FROM moldes"))
         Dim forma = NuevaForma("FrmIng01")
         Muestra(forma,
@@ -74,6 +80,45 @@ Public Class StructureSaveTests
         Assert.Equal(2, filas.Rows.Count)
         Assert.Equal(3, CInt(filas.Rows(1)("idprodu01")))
         Assert.Equal(0, CInt(filas.Rows(1)("n_optimo")))
+    End Sub
+
+    ' A new structure entered from the menu as the user does: the tapa's code typed and its box left,
+    ' mold M1 chosen with the F3 button beside its box, F3 on the grid's Elemento picks the resina, its
+    ' quantity typed and section MP chosen; Guardar saves the structure's own row (padre '0', the tapa
+    ' on M1) and the resina under it (the resina's row alone was saved, under an empty padre).
+    <Fact>
+    Public Sub LaEstructuraNuevaEscritaGuardaSuRaiz()
+        Productos()
+        Decimales(2)
+        DesdeMenu("M42001",
+            Sub(f)
+                Dim caja = Control(Of TextBox)(f, "txtCodigoP")
+                caja.Text = "TAPA"
+                StructureHandlersTests.Evento(caja, "OnKeyUp", New KeyEventArgs(Keys.A))
+                StructureHandlersTests.Evento(caja, "OnLostFocus", EventArgs.Empty)
+                EligeConF3(f, "cmdF3M", "M1")
+                Dim grid = Control(Of DataGridView)(f, "grdContDatos")
+                grid.CurrentCell = grid.Rows(0).Cells("grdMP")
+                Using EligeEnBusqueda("RESINA")
+                    StructureHandlersTests.Evento(grid, "OnKeyDown", New KeyEventArgs(Keys.F3))
+                End Using
+                grid.CurrentCell = grid.Rows(0).Cells("grdCantidad")
+                grid.BeginEdit(True)
+                grid.EditingControl.Text = "2.5"
+                grid.EndEdit()
+                grid.CurrentCell = grid.Rows(0).Cells("grdSeccion")
+                grid.BeginEdit(True)
+                CType(grid.EditingControl, ComboBox).SelectedItem = "MP"
+                grid.EndEdit()
+                Clic(f, "tstGuardar")
+            End Sub)
+        Dim filas = Consulta("SELECT padre, codigo, producto, idprodu01, cantidad FROM estruc_producto ORDER BY padre")
+        Assert.Equal(2, filas.Rows.Count)
+        Assert.Equal("0", Trim(filas.Rows(0)("padre")))
+        Assert.Equal("1" & CStr(Valor("SELECT id_molde FROM moldes")), Trim(filas.Rows(0)("producto")))
+        Assert.Equal(Trim(filas.Rows(0)("codigo")), Trim(filas.Rows(1)("padre")))
+        Assert.Equal(2, CInt(filas.Rows(1)("idprodu01")))
+        Assert.Equal(2.5, CDbl(filas.Rows(1)("cantidad")))
     End Sub
 
     ' The saved structure opened again as the user opens it: the product typed lists its structures and
