@@ -158,6 +158,7 @@ Partial Public Class FrmIng01
             txtCodigoM.Text = ""
             BbanderaF3 = 1
             ConMoldes()
+            losFocus_txtCodigoM()
             ' A grid row is added only when a mould was chosen. Focus then goes to the first cell
             ' of row 0.
             If txtCodigoM.Text <> "" Then

@@ -83,9 +83,10 @@ Public Class StructureSaveTests
     End Sub
 
     ' A new structure entered from the menu as the user does: the tapa's code typed and its box left,
-    ' mold M1 chosen with the F3 button beside its box, F3 on the grid's Elemento picks the resina, its
-    ' quantity typed and section MP chosen; Guardar saves the structure's own row (padre '0', the tapa
-    ' on M1) and the resina under it (the resina's row alone was saved, under an empty padre).
+    ' a key typed in the mold's box opens its search and M1 is chosen, F3 on the grid's Elemento picks
+    ' the resina, its quantity typed and section MP chosen; Guardar saves the structure's own row
+    ' (padre '0', the tapa on M1) and the resina under it (the resina's row alone was saved, under an
+    ' empty padre).
     <Fact>
     Public Sub LaEstructuraNuevaEscritaGuardaSuRaiz()
         Productos()
@@ -96,7 +97,9 @@ Public Class StructureSaveTests
                 caja.Text = "TAPA"
                 StructureHandlersTests.Evento(caja, "OnKeyUp", New KeyEventArgs(Keys.A))
                 StructureHandlersTests.Evento(caja, "OnLostFocus", EventArgs.Empty)
-                EligeConF3(f, "cmdF3M", "M1")
+                Using EligeEnBusqueda("M1")
+                    StructureHandlersTests.Evento(Control(Of TextBox)(f, "txtCodigoM"), "OnKeyDown", New KeyEventArgs(Keys.M))
+                End Using
                 Dim grid = Control(Of DataGridView)(f, "grdContDatos")
                 grid.CurrentCell = grid.Rows(0).Cells("grdMP")
                 Using EligeEnBusqueda("RESINA")
