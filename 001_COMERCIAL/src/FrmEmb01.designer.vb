@@ -1223,15 +1223,15 @@ Me.grb01.Controls.Add(Me.btnVerEmbarques)
 Me.grb01.Controls.Add(Me.Panel14)
 Me.grb01.Controls.Add(Me.dtpEmbarques)
 Me.grb01.Controls.Add(Me.Label2)
-Me.grb01.Controls.Add(Me.Panel3)
 Me.grb01.Controls.Add(Me.txtFolio)
+Me.grb01.Controls.Add(Me.Panel3)
 Me.grb01.Controls.Add(Me.Label1)
-Me.grb01.Controls.Add(Me.Panel9)
 Me.grb01.Controls.Add(Me.TxtElabora)
+Me.grb01.Controls.Add(Me.Panel9)
 Me.grb01.Controls.Add(Me.Label3)
-Me.grb01.Location = New System.Drawing.Point(427, 33)
+Me.grb01.Location = New System.Drawing.Point(2, 490)
 Me.grb01.Name = "grb01"
-Me.grb01.Size = New System.Drawing.Size(538, 36)
+Me.grb01.Size = New System.Drawing.Size(1166, 100)
 Me.grb01.TabIndex = 18
 Me.grb01.TabStop = False
 '
@@ -1273,15 +1273,15 @@ Me.Panel14.BackColor = System.Drawing.SystemColors.Control
 Me.Panel14.Controls.Add(Me.Label31)
 Me.Panel14.Controls.Add(Me.Label14)
 Me.Panel14.Controls.Add(Me.Label16)
-Me.Panel14.Controls.Add(Me.Panel16)
 Me.Panel14.Controls.Add(Me.txtNomUni)
-Me.Panel14.Controls.Add(Me.Panel17)
+Me.Panel14.Controls.Add(Me.Panel16)
 Me.Panel14.Controls.Add(Me.btnBusca)
+Me.Panel14.Controls.Add(Me.Panel17)
 Me.Panel14.Controls.Add(Me.TxtCodUni)
 Me.Panel14.Controls.Add(Me.Label21)
 Me.Panel14.Location = New System.Drawing.Point(531, 37)
 Me.Panel14.Name = "Panel14"
-Me.Panel14.Size = New System.Drawing.Size(631, 50)
+Me.Panel14.Size = New System.Drawing.Size(631, 60)
 Me.Panel14.TabIndex = 16
 '
 'Label31
@@ -1365,7 +1365,7 @@ Me.btnBusca.UseVisualStyleBackColor = False
 Me.TxtCodUni.BackColor = System.Drawing.SystemColors.Control
 Me.TxtCodUni.BorderStyle = System.Windows.Forms.BorderStyle.None
 Me.TxtCodUni.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-Me.TxtCodUni.Location = New System.Drawing.Point(91, 14)
+Me.TxtCodUni.Location = New System.Drawing.Point(91, 42)
 Me.TxtCodUni.Name = "TxtCodUni"
 Me.TxtCodUni.Size = New System.Drawing.Size(110, 15)
 Me.TxtCodUni.TabIndex = 4
@@ -1462,9 +1462,9 @@ Me.grb06.Controls.Add(Me.Label22)
 Me.grb06.Controls.Add(Me.Panel10)
 Me.grb06.Controls.Add(Me.Label15)
 Me.grb06.Controls.Add(Me.dgvEmbarques)
-Me.grb06.Location = New System.Drawing.Point(-112, 152)
+Me.grb06.Location = New System.Drawing.Point(2, 590)
 Me.grb06.Name = "grb06"
-Me.grb06.Size = New System.Drawing.Size(120, 39)
+Me.grb06.Size = New System.Drawing.Size(945, 475)
 Me.grb06.TabIndex = 51
 Me.grb06.TabStop = False
 '
@@ -2147,7 +2147,7 @@ Me.Column30.Visible = False
 '
 Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
 Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-Me.ClientSize = New System.Drawing.Size(978, 502)
+Me.ClientSize = New System.Drawing.Size(1170, 1068)
 Me.Controls.Add(Me.Label33)
 Me.Controls.Add(Me.Panel1)
 Me.Controls.Add(Me.Label30)
