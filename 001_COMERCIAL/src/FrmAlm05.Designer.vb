@@ -359,7 +359,7 @@ Partial Class FrmAlm05
         '
         Me.txtOrdNom.BackColor = System.Drawing.SystemColors.Control
         Me.txtOrdNom.BorderStyle = System.Windows.Forms.BorderStyle.None
-        Me.txtOrdNom.Location = New System.Drawing.Point(460, 206)
+        Me.txtOrdNom.Location = New System.Drawing.Point(465, 128)
         Me.txtOrdNom.Name = "txtOrdNom"
         Me.txtOrdNom.Size = New System.Drawing.Size(108, 13)
         Me.txtOrdNom.TabIndex = 1208
@@ -391,7 +391,7 @@ Partial Class FrmAlm05
         '
         Me.txtOrdProd.BackColor = System.Drawing.SystemColors.Control
         Me.txtOrdProd.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.txtOrdProd.Location = New System.Drawing.Point(0, 577)
+        Me.txtOrdProd.Location = New System.Drawing.Point(120, 130)
         Me.txtOrdProd.Name = "txtOrdProd"
         Me.txtOrdProd.Size = New System.Drawing.Size(71, 19)
         Me.txtOrdProd.TabIndex = 1209
