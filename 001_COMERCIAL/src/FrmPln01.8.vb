@@ -67,7 +67,8 @@ Partial Public Class FrmPln01
     ''' one planea_produccion row a component from the explosion grid's columns (which bear the
     ''' table's names), under the line's order and folio (company key and line, as in GrdOrden), as
     ''' its first series, neither cancelled nor closed (serie 1, cancel_vir and bcierrecos 0: what the
-    ''' planning and the warehouse screens' order searches list);
+    ''' planning and the warehouse screens' order searches list), nothing entered yet (ent_prod 0, from
+    ''' which those screens count what is still required);
     ''' the line then leaves the lines to analyse: its tracking goes to state 21 and exploded
     ''' (explo 1) and an order line's movement is marked exploded, what Reactivar
     ''' (ToolStripButton4_Click) undoes. The list is read again.
@@ -93,8 +94,8 @@ Partial Public Class FrmPln01
             End If
             For Each fila As DataGridViewRow In grdExplosion.Rows
                 ConsultaParametros.Ejecuta("INSERT INTO planea_produccion (orden, folio, tipodoc, seriedoc, padre, codigo, producto, idprodu01, proceso, Cnombrep01, seccion, grupo, subgrupo, " _
-                                           & "CANTIDAD, RESERVADO, TOTALPROD, CANTIDAD_U, UNIDAD, RECHUMANO, SUFIJO, SALIDA_ACT, MpReserva, cidmovim01, idprodu01b, CFECHAEX01, movdestino, estado, Mrp, serie, cancel_vir, bcierrecos) " _
-                                           & "VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, 0, 0, 0, 1, 0, 0)",
+                                           & "CANTIDAD, RESERVADO, TOTALPROD, CANTIDAD_U, UNIDAD, RECHUMANO, SUFIJO, SALIDA_ACT, MpReserva, cidmovim01, idprodu01b, CFECHAEX01, movdestino, estado, Mrp, serie, cancel_vir, bcierrecos, ent_prod) " _
+                                           & "VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, 0, 0, 0, 1, 0, 0, 0)",
                                            lFolio, sFolioPlan, sTipo, sSerie, Trim(fila.Cells("GrdPadre").Value & ""), Trim(fila.Cells("Grd_Codigo").Value & ""),
                                            Trim(fila.Cells("GrdProducto").Value & ""), CInt(Val(fila.Cells("GrdIdprodu01").Value & "")), Trim(fila.Cells("grdProceso").Value & ""),
                                            Trim(fila.Cells("grdNombreP").Value & ""), CInt(Val(fila.Cells("GrdComp_mt").Value & "")), CInt(Val(fila.Cells("cContSecuencia").Value & "")),

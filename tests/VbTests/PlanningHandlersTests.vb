@@ -265,7 +265,7 @@ Public Class PlanningHandlersTests
 
     ' Generar: the analysed material list becomes the line's planning under order 10 and folio K01,
     ' as its first series, neither cancelled nor closed (what the warehouse screens' order searches
-    ' take), and the line is exploded (state 21, explo 1, its movement marked) and leaves the list.
+    ' take), nothing entered yet (from which they count what is still required), and the line is exploded (state 21, explo 1, its movement marked) and leaves the list.
     <Fact>
     Public Sub ListaDeMateriales_GeneraLaPlaneacionDeLaPartida()
         PartidaPorExplotar()
@@ -278,8 +278,8 @@ Public Class PlanningHandlersTests
                                 folios = Control(Of DataGridView)(f, "grdFolios").RowCount
                             End Sub)
         Assert.Equal(0, folios)
-        Dim plan = Consulta("SELECT orden, folio, tipodoc, padre, codigo, idprodu01, proceso, CANTIDAD, cidmovim01, idprodu01b, movdestino, serie, cancel_vir, bcierrecos FROM planea_produccion ORDER BY codigo")
-        Assert.Equal({"10|K01|P|0|1|1|INY|100|5|1|0|1|False|0", "10|K01|P|1|2|2|INY|250|5|1|0|1|False|0"},
+        Dim plan = Consulta("SELECT orden, folio, tipodoc, padre, codigo, idprodu01, proceso, CANTIDAD, cidmovim01, idprodu01b, movdestino, serie, cancel_vir, bcierrecos, ent_prod FROM planea_produccion ORDER BY codigo")
+        Assert.Equal({"10|K01|P|0|1|1|INY|100|5|1|0|1|False|0|0", "10|K01|P|1|2|2|INY|250|5|1|0|1|False|0|0"},
                      plan.Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray.Select(Function(v) Convert.ToString(v).Trim))).ToArray())
         Assert.Equal("21|1", String.Join("|", Consulta("SELECT ESTADO, explo FROM seguimiento").Rows(0).ItemArray))
         Assert.Equal(21, CInt(Valor("SELECT Estado FROM seguimientolog WHERE cFolio=10 AND partida=1")))
