@@ -140,7 +140,7 @@ Partial Public Class FrmTes01
     End Sub
     Private Sub TxtNoPedido_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtNoPedido.KeyPress
 
-        Call IClsLlenaControl.Letras(e, TxtNoPedido, False)
+        Call IClsLlenaControl.Letras(e, TxtNoPedido)
 
     End Sub
     Private Sub TxtNoPedido_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtNoPedido.KeyUp

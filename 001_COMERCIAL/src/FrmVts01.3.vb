@@ -79,7 +79,7 @@ Partial Public Class FrmVts01
         End If
     End Sub
     Private Sub TxtNoPedido_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtNoPedido.KeyPress
-        IClsLlenaControl.Letras(e, TxtNoPedido, True)
+        IClsLlenaControl.Letras(e, TxtNoPedido)
     End Sub
 
     Private Sub TxtNoPedido_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtNoPedido.KeyUp

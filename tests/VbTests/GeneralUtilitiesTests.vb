@@ -103,10 +103,16 @@ Public Class GeneralUtilitiesTests
         Return clave
     End Function
 
-    ' Types the order number and leaves the box, once the form's load has finished.
+    ' Types the order number key by key (each goes into the box unless its KeyPress refuses it) and
+    ' leaves the box, once the form's load has finished.
     Private Shared Sub CargaPedido(ByVal f As Form, ByVal folio As String)
         Espera(Function() Not Cargando(f))
-        Escribe(f, "TxtNoPedido", folio)
+        Dim caja As TextBox = Control(Of TextBox)(f, "TxtNoPedido")
+        For Each c As Char In folio
+            Dim tecla As New KeyPressEventArgs(c)
+            GetType(Control).GetMethod("OnKeyPress", Privado).Invoke(caja, {tecla})
+            If Not tecla.Handled Then caja.SelectedText = c
+        Next
         Llama(f, "TxtNoPedido_LostFocus", f, EventArgs.Empty)
     End Sub
 
