@@ -78,18 +78,16 @@ Partial Public Class FrmIng01
             ICLSManttoTablas.estpeso_u = Me.txtPesoUnitario.Text
             ICLSManttoTablas.estpeso_c = Me.txtPesoColada.Text
             ICLSManttoTablas.estrango = Me.txtRangoD.Text
+            ' The raw-material mark (clasifi_presi) as the data source writes it. The structure's own
+            ' row is costed with the raw material, as the explosion takes it for a material with a
+            ' structure of its own (section 1): its process and mould are the ones FrmCos01's cost takes.
+            Dim strMarcaMP As String = If(OdbConnection.sTipoSistema = "AdminPAQ", ".T.", "1")
             If Me.chkEstructuraExistente.Checked = True Then
                 Dim strValorRetirarMP As String
-                ' The structure's own row is costed with the raw material (clasifi_presi), as the
-                ' explosion takes it for a material with a structure of its own (section 1): its
-                ' process and mould are the ones FrmCos01's cost takes.
-                Dim strClasifiPresi As String
                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
                     strValorRetirarMP = ".F."
-                    strClasifiPresi = ".T."
                 Else
                     strValorRetirarMP = "0"
-                    strClasifiPresi = "1"
                 End If
                 txtIdMolde.Text = ICLSdevuelveDts.DevuelveValor("id_Molde", "Moldes", " WHERE Codigo_M ='" & txtCodigoM.Text & "'", "S").Trim
                 ICLSManttoTablas.operacion("INSERT INTO Estruc_Producto (padre,codigo,producto,idprodu01,id_molde,nombre,lineas,rh,comp_mt,unidad,cantidad," & _
@@ -102,7 +100,7 @@ Partial Public Class FrmIng01
                                                 ICLSManttoTablas.estpeso_c & "," & _
                                                 ICLSManttoTablas.estrango & "," & _
                                                 strValorRetirarMP & _
-                                                ",'0'," & strClasifiPresi & ")")
+                                                ",'0'," & strMarcaMP & ")")
             Else
                 ICLSManttoTablas.operacion("UPDATE Estruc_Producto SET N_Optimo=" & _
                                             Me.txtNivelOptimo.Text & _
@@ -113,7 +111,7 @@ Partial Public Class FrmIng01
                                             ",peso_c=" & ICLSManttoTablas.estpeso_c & _
                                             ",rango=" & ICLSManttoTablas.estrango & _
                                             ",id_molde=" & txtIdMolde.Text & _
-                                            ",clasifi_presi=" & If(OdbConnection.sTipoSistema = "AdminPAQ", ".T.", "1") & _
+                                            ",clasifi_presi=" & strMarcaMP & _
                                             ",proceso='" & Me.cboProcesos.SelectedValue & "' WHERE CODIGO=" & "'" & Identificador & "'")
             End If
             If grdContDatos.Rows.Count < 1 Then
@@ -150,10 +148,8 @@ Partial Public Class FrmIng01
 
                         ' A row of a material section, PT (1) or MP (3), is costed as raw material
                         ' (clasifi_presi) by FrmCos01, the rest (services...) as packaging.
-                        Dim strClasifiPresi As String
-                        If Trim(ICLSManttoTablas.estcomp_mt) = MATERIAL Or Trim(ICLSManttoTablas.estcomp_mt) = MATERIA_PRIMA Then
-                            strClasifiPresi = If(OdbConnection.sTipoSistema = "AdminPAQ", ".T.", "1")
-                        Else
+                        Dim strClasifiPresi As String = strMarcaMP
+                        If Trim(ICLSManttoTablas.estcomp_mt) <> MATERIAL And Trim(ICLSManttoTablas.estcomp_mt) <> MATERIA_PRIMA Then
                             strClasifiPresi = If(OdbConnection.sTipoSistema = "AdminPAQ", ".F.", "0")
                         End If
 

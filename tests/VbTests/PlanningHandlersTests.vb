@@ -265,7 +265,8 @@ Public Class PlanningHandlersTests
 
     ' Generar: the analysed material list becomes the line's planning under order 10 and folio K01,
     ' as its first series, neither cancelled nor closed (what the warehouse screens' order searches
-    ' take), nothing entered yet (from which they count what is still required), and the line is exploded (state 21, explo 1, its movement marked) and leaves the list.
+    ' take), nothing entered yet (from which they count what is still required), and the line is
+    ' exploded (state 21, explo 1, its movement marked) and leaves the list.
     <Fact>
     Public Sub ListaDeMateriales_GeneraLaPlaneacionDeLaPartida()
         PartidaPorExplotar()
