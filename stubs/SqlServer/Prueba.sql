@@ -194,6 +194,19 @@ INSERT INTO tblaccesostks (iduser, idacceso, operacion, edoitem) VALUES
 (1, 'M70001', 2, 1),
 (1, 'M70002', 2, 1),
 (1, 'tsmSalir', 2, 1)
+-- The company's identifier (tblconceptostk 1000/3, in the table as the program's script tblconceptostkC
+-- makes it), which the user gives in Configuración general (FrmGen08), a form that does not open here
+-- (README, stubs/Protection): the folios of planning (Lista de materiales) and of lots carry it. The
+-- program adds the table's other rows when the company is picked.
+CREATE TABLE [dbo].[tblconceptostk](
+	[Ident] [int] NULL,
+	[Clave] [varchar](255) NULL,
+	[Descrip] [varchar](255) NULL,
+	[Depto] [varchar](255) NULL,
+	[ctipodoc] [int] NULL,
+	[valida] [float] NULL
+)
+INSERT INTO tblconceptostk (ident, clave, descrip, depto, ctipodoc, valida) VALUES (3, 'K', 'Identificador de la empresa', 'General', 1000, 0)
 -- The host system's parameters of the company (its decimals), which the main window reads when the
 -- add-on's own decimals setting is off, and its order concept (2), which Tesorería (FrmTes01) opens with.
 INSERT INTO admParametros (CDECIMALESUNIDADES, CDECIMALESPRECIOVENTA, CDECIMALESCOSTOS, CDECIMALESTIPOSCAMBIO, CIMPUESTO1) VALUES (2, 2, 2, 2, 16)
