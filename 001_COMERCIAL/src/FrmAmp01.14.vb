@@ -250,40 +250,41 @@ Partial Public Class FrmAmp01
     End Sub
 
     ''' <summary>
-    ''' The movement type is the concept of the document: the same search as the concept field.
+    ''' The movement type is the concept of the document that Guardar writes (32 entries, 33 issues).
     ''' </summary>
     Private Sub buscaTipo()
-        buscarConcepto()
-        TxtTipo.Text = txtDesConcep.Text
+        buscarConcepto(True)
     End Sub
 
     ''' <summary>
-    ''' F3 over the host's concepts of the movement's document type (32 entries, 33 issues). The
-    ''' chosen concept gives sIdConcep and serie, its warehouse gives idAlmacen, and the open
-    ''' orders of that concept fill CmbOrdPro.
+    ''' F3 over the host's order concepts (document type 2): the chosen concept gives sIdConcep and
+    ''' its open orders fill CmbOrdPro. With bTipo, F3 over the concepts of the movement's document
+    ''' type (32 entries, 33 issues): the chosen concept gives serie, its warehouse idAlmacen.
     ''' </summary>
-    Private Sub buscarConcepto()
+    Private Sub buscarConcepto(Optional ByVal bTipo As Boolean = False)
         Try
             If OdbConnection.sTipoSistema = "AdminPAQ" Then
                 OdbConnection.GCampo1 = "Ccodigoc01"
                 OdbConnection.GCampo2 = "Cnombrec01"
                 OdbConnection.Gtabla = "Mgw10006"
                 OdbConnection.GCampo3 = "Cidconce01"
-                OdbConnection.GCondicion = If(sMovimiento = "Salida", "WHERE Ciddocum01 = 33 AND ", "WHERE Ciddocum01 = 32 AND ")
+                OdbConnection.GCondicion = If(Not bTipo, "WHERE Ciddocum01 = 2 AND ", If(sMovimiento = "Salida", "WHERE Ciddocum01 = 33 AND ", "WHERE Ciddocum01 = 32 AND "))
             Else
                 OdbConnection.GCampo1 = "CCODIGOCONCEPTO"
                 OdbConnection.GCampo2 = "CNOMBRECONCEPTO"
                 OdbConnection.Gtabla = "admConceptos"
                 OdbConnection.GCampo3 = "CIDCONCEPTODOCUMENTO"
-                OdbConnection.GCondicion = If(sMovimiento = "Salida", "WHERE CIDDOCUMENTODE = 33 AND ", "WHERE CIDDOCUMENTODE = 32 AND ")
+                OdbConnection.GCondicion = If(Not bTipo, "WHERE CIDDOCUMENTODE = 2 AND ", If(sMovimiento = "Salida", "WHERE CIDDOCUMENTODE = 33 AND ", "WHERE CIDDOCUMENTODE = 32 AND "))
             End If
-            IClsConfiguraControl.BuscaF3(txtCodConcep, 1, 0, Nothing)
-            If FrmGen002_Busquedas.GCodigo <> "" Then
+            IClsConfiguraControl.BuscaF3(If(bTipo, TxtTipo, txtCodConcep), 1, 0, Nothing)
+            If FrmGen002_Busquedas.GCodigo <> "" And bTipo Then
+                TxtTipo.Text = FrmGen002_Busquedas.GDescripcion
+                serie = FrmGen002_Busquedas.GCodigo
+                idAlmacen = almacenConcepto(FrmGen002_Busquedas.Gidentificador)
+            ElseIf FrmGen002_Busquedas.GCodigo <> "" Then
                 txtCodConcep.Text = FrmGen002_Busquedas.GCodigo
                 txtDesConcep.Text = FrmGen002_Busquedas.GDescripcion
-                serie = FrmGen002_Busquedas.GCodigo
                 sIdConcep = FrmGen002_Busquedas.Gidentificador
-                idAlmacen = almacenConcepto(sIdConcep)
                 llenarTablas()
                 CmbOrdPro.Items.Clear()
                 For i As Integer = 0 To dtOrdProd.Rows.Count - 1

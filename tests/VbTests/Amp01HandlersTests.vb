@@ -57,13 +57,14 @@ Public Class Amp01HandlersTests
         Assert.Equal(1, Consulta("SELECT * FROM transacciodocto").Rows.Count)
     End Sub
 
-    ' Order 12 (of the issue concept, as its orders are listed) planned as FrmPln01 writes it: 100
+    ' Order 12 (a document of the order concept PED) planned as FrmPln01 writes it (state 21): 100
     ' caps (line A01) of 250 kg of resin; 300 kg of resin in warehouse 1 this month.
     Private Sub Orden12()
         Empresa()
         Ejecuta(Script("sustitucionmultiC"),
-                "INSERT INTO admDocumentos (CIDDOCUMENTO, CIDCONCEPTODOCUMENTO, CIDDOCUMENTODE, CFOLIO, CSERIEDOCUMENTO, CCANCELADO, CUNIDADESPENDIENTES, CFECHA) VALUES (1, 50, 2, 12, '', 0, 100, '20261201')",
-                "INSERT INTO seguimiento (cfolio, estado, tipodoc, serie, partida) VALUES (12, 20, 'P', '', 1)",
+                "INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE) VALUES (2, 'PED', 'Pedido', 2)",
+                "INSERT INTO admDocumentos (CIDDOCUMENTO, CIDCONCEPTODOCUMENTO, CIDDOCUMENTODE, CFOLIO, CSERIEDOCUMENTO, CCANCELADO, CUNIDADESPENDIENTES, CFECHA) VALUES (1, 2, 2, 12, '', 0, 100, '20261201')",
+                "INSERT INTO seguimiento (cfolio, estado, tipodoc, serie, partida) VALUES (12, 21, 'P', '', 1)",
                 "INSERT INTO procesos (clave, nombre, merma) VALUES ('INY', 'Inyeccion', 0)",
                 "INSERT INTO admEjercicios (CIDEJERCICIO, CFECINIPERIODO1) VALUES (1, '" & Date.Today.Year & "0101')",
                 "INSERT INTO admExistenciaCosto (CIDEJERCICIO, CIDPRODUCTO, CIDALMACEN, CENTRADASPERIODO" & Date.Today.Month & ") VALUES (1, 2, 1, 300)",
@@ -71,9 +72,12 @@ Public Class Amp01HandlersTests
                 "('1', 12, 'A01', 'P', '', '0', 1, 'INY', 1, '1', 1, 100, 100, 1, 0, 0, 0, 1, 1, 0, 0, 0, 0), ('2', 12, 'A01', 'P', '', '1', 2, 'INY', 3, '1', 1, 250, 250, 2.5, 0, 0, 0, 1, 1, 0, 0, 0, 0)")
     End Sub
 
-    ' The issue concept, order 12 and its caps chosen as the user does: the caps' materials listed.
+    ' The order concept, Solo Planeadas, the issue concept as the movement type, order 12 and its
+    ' caps chosen as the user does: the caps' materials listed.
     Private Shared Function ListaDeLaOrden(ByVal f As Form) As DataGridView
-        EligeConF3(f, "btnProd", "33")
+        EligeConF3(f, "btnProd", "PED")
+        Control(Of CheckBox)(f, "chkPlanea").Checked = True
+        EligeConF3(f, "btnMovimiento", "33")
         Control(Of ComboBox)(f, "CmbOrdPro").SelectedIndex = 0
         EligeConF3(f, "btnComponente", "TAPA")
         Return Control(Of DataGridView)(f, "DgvComponente")

@@ -48,14 +48,15 @@ Public Class MaterialMovementsTests
         Assert.Equal("PRODUCCION", CStr(docto.Rows(0)("referencia")))
     End Sub
 
-    ' M33002 "Insumos > Salidas": the issue concept picked with F3 lists the open orders of that
-    ' concept (order 12 in state 20, its host document neither cancelled nor served). The form is
-    ' shown modeless: the F3 search is a modal window of its own.
+    ' M33002 "Insumos > Salidas": the order concept picked with F3 (Concepto) lists the open orders of
+    ' that concept (order 12 in state 20, its host document neither cancelled nor served); the issue
+    ' concept picked with Tipo de Movimiento's F3 is the one Guardar writes. The form is shown
+    ' modeless: the F3 search is a modal window of its own.
     <Fact>
     Public Sub SalidaDeMateriaPrimaListaLasOrdenesDelConcepto()
         Empresa()
-        Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE, CIDALMASUM) VALUES (50, '33', 'Salida a produccion', 33, 1)")
-        Ejecuta("INSERT INTO admDocumentos (CIDDOCUMENTO, CIDCONCEPTODOCUMENTO, CIDDOCUMENTODE, CFOLIO, CSERIEDOCUMENTO, CCANCELADO, CUNIDADESPENDIENTES, CFECHA) VALUES (1, 50, 2, 12, '', 0, 100, '20261201')")
+        Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE, CIDALMASUM) VALUES (2, 'PED', 'Pedido', 2, 0), (50, '33', 'Salida a produccion', 33, 1)")
+        Ejecuta("INSERT INTO admDocumentos (CIDDOCUMENTO, CIDCONCEPTODOCUMENTO, CIDDOCUMENTODE, CFOLIO, CSERIEDOCUMENTO, CCANCELADO, CUNIDADESPENDIENTES, CFECHA) VALUES (1, 2, 2, 12, '', 0, 100, '20261201')")
         Ejecuta("INSERT INTO seguimiento (cfolio, estado, tipodoc, serie, partida) VALUES (12, 20, 'P', '', 1)")
         Odb.GetField("tipoMovimiento").SetValue(Nothing, "Salida")
         Odb.GetField("bDevolucion").SetValue(Nothing, CByte(1))
@@ -66,13 +67,17 @@ Public Class MaterialMovementsTests
             Using reloj = EligeEnBusqueda(Nothing)
                 Pulsa(forma, "btnProd")
             End Using
-            Using reloj = EligeEnBusqueda("33")
+            Using reloj = EligeEnBusqueda("PED")
                 Pulsa(forma, "btnProd")
+            End Using
+            Using reloj = EligeEnBusqueda("33")
+                Pulsa(forma, "btnMovimiento")
             End Using
         End Using
         Try
             Assert.Empty(mensajes)
-            Assert.Equal("33", Control(Of TextBox)(forma, "txtCodConcep").Text)
+            Assert.Equal("PED", Control(Of TextBox)(forma, "txtCodConcep").Text)
+            Assert.Equal("SALIDA A PRODUCCION", Control(Of TextBox)(forma, "TxtTipo").Text)
             Assert.Equal({"12A01->P"}, Control(Of ComboBox)(forma, "CmbOrdPro").Items.Cast(Of Object).Select(Function(o) CStr(o)).ToArray)
         Finally
             forma.Dispose()
