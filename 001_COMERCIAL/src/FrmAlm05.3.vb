@@ -15,6 +15,7 @@ Partial Public Class FrmAlm05
         Dim sCondwhere As String = "cidalmacen=" & idAlmacenS
         Try
             Dim sProdMaster As String
+            dgvComponente.EndEdit()
 
             pgbEntradas.Value = 0
             OdbConnection.sFolio = "1"

@@ -290,16 +290,16 @@ Partial Public Class FrmAlm05
     End Sub
 
     Private Sub dgvComponente_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvComponente.CellContentClick
-        If e.ColumnIndex = 8 Then
+        If e.ColumnIndex = cSelecMov.Index Then
             If dgvComponente.Item(6, e.RowIndex).Value = 0 Then
                 MsgBox("No se puede realizar el movimiento, este componente ya fue consumido en su totalidad", MsgBoxStyle.Information)
             Else
                 If dgvComponente.Item(5, e.RowIndex).Value = 0 Then
-                    dgvComponente.Item(8, e.RowIndex).Value = My.Resources.tick
-                    dgvComponente.Item(9, e.RowIndex).Value = "1"
+                    dgvComponente.Item(cSelecMov.Index, e.RowIndex).Value = My.Resources.tick
+                    dgvComponente.Item(5, e.RowIndex).Value = "1"
                 Else
-                    dgvComponente.Item(8, e.RowIndex).Value = My.Resources.cross
-                    dgvComponente.Item(9, e.RowIndex).Value = "0"
+                    dgvComponente.Item(cSelecMov.Index, e.RowIndex).Value = My.Resources.cross
+                    dgvComponente.Item(5, e.RowIndex).Value = "0"
 
                 End If
             End If

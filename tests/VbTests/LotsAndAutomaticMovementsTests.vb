@@ -134,6 +134,78 @@ Public Class LotsAndAutomaticMovementsTests
     ' on the entry concept, each a host document with its pending transaction done.
     <Fact>
     Public Sub MovimientosEnAutomatico_GeneraLaSalidaYLaEntradaDeLaOrden()
+        OrdenPlaneada()
+        Dim componente As String = Nothing
+        AbreComoUsuario("M36000", Sub(f)
+                                      Dim grid = LineasDeLaOrden(f)
+                                      componente = String.Join("|", {"DataGridViewTextBoxColumn31", "cSelec", "cCodigo", "cReque", "cSolic"}.Select(Function(c) Celda(grid, 0, c)))
+                                      Pulsa(f, "tsbExisten")
+                                      Pulsa(f, "btnAceptar")
+                                      grid.Rows(0).Cells("colIdComponent").Value = True
+                                      Pulsa(f, "tsbGenera")
+                                  End Sub, mensajes)
+        Assert.Equal("Tapa 38 mm|Inyeccion|TAPA|100|100.00", componente)
+        Assert.Contains(mensajes, Function(m) m.StartsWith("¡El proceso se realizó de forma exitosa!"))
+        Assert.Equal({"33|RESINA|1|250", "32|TAPA|2|100"}, Movimientos())
+        Assert.Equal({"Salida|1", "Entrada|1"}, Consulta("SELECT tipomov, edotrans FROM transacciodocto ORDER BY iddocto").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString.Trim & "|" & r(1).ToString).ToArray)
+    End Sub
+
+    ' M36000, Gen. Mov: the line's Mover box ticked as the user does (Space on the cell, which stays
+    ' in the cell's edit while the current cell does not move) is moved.
+    <Fact>
+    Public Sub MovimientosEnAutomatico_GeneraLaLineaMarcadaConEspacio()
+        OrdenPlaneada()
+        AbreComoUsuario("M36000", Sub(f)
+                                      Dim grid = LineasDeLaOrden(f)
+                                      grid.Focus()
+                                      grid.CurrentCell = grid.Rows(0).Cells("colIdComponent")
+                                      Dispara(grid, "OnKeyDown", New KeyEventArgs(Keys.Space))
+                                      Dispara(grid, "OnKeyUp", New KeyEventArgs(Keys.Space))
+                                      Pulsa(f, "tsbGenera")
+                                  End Sub, mensajes)
+        Assert.Equal({"33|RESINA|1|250", "32|TAPA|2|100"}, Movimientos())
+    End Sub
+
+    ' M36000: a click on the line's Cant. Solicitada (to type the quantity) leaves the quantity a
+    ' number and the Selec column an image, which the grid paints.
+    <Fact>
+    Public Sub MovimientosEnAutomatico_ClicEnLaCantidadDejaLaImagenDeSelec()
+        OrdenPlaneada()
+        Dim solicitada As Object = Nothing, selec As Object = Nothing
+        AbreComoUsuario("M36000", Sub(f)
+                                      Dim grid = LineasDeLaOrden(f)
+                                      Dispara(grid, "OnCellContentClick", New DataGridViewCellEventArgs(grid.Columns("cSolic").Index, 0))
+                                      solicitada = grid.Rows(0).Cells("cSolic").Value
+                                      selec = grid.Rows(0).Cells("cSelecMov").Value
+                                  End Sub, mensajes)
+        Assert.Equal("100.00", solicitada)
+        Assert.IsAssignableFrom(Of Drawing.Image)(selec)
+    End Sub
+
+    ' Raises a control's event as the user's action does (OnKeyDown, OnCellContentClick...).
+    Private Shared Sub Dispara(ByVal control As Control, ByVal metodo As String, ByVal e As EventArgs)
+        control.GetType().GetMethod(metodo, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(control, {e})
+    End Sub
+
+    ' The order chosen with F3, the exit concept and warehouse chosen with F3 (the entry ones are the
+    ' user's): its lines listed.
+    Private Shared Function LineasDeLaOrden(ByVal f As Form) As DataGridView
+        Campo(f, "sIdConcep", "5")
+        EligeConF3(f, "btnOrdProd", "12A01->P")
+        EligeConF3(f, "Button1", "33")
+        EligeConF3(f, "Button2", "1")
+        Return Control(Of DataGridView)(f, "dgvComponente")
+    End Function
+
+    ' The host's movements: concept, product, warehouse, units.
+    Private Shared Function Movimientos() As String()
+        Return Consulta("SELECT c.CCODIGOCONCEPTO, p.CCODIGOPRODUCTO, a.CCODIGOALMACEN, m.CUNIDADES FROM admMovimientos m INNER JOIN admDocumentos d ON m.CIDDOCUMENTO = d.CIDDOCUMENTO INNER JOIN admConceptos c ON d.CIDCONCEPTODOCUMENTO = c.CIDCONCEPTODOCUMENTO " &
+                        "INNER JOIN admProductos p ON m.CIDPRODUCTO = p.CIDPRODUCTO INNER JOIN admAlmacenes a ON m.CIDALMACEN = a.CIDALMACEN ORDER BY m.CIDMOVIMIENTO").Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray.Select(Function(v) Convert.ToString(v).Trim))).ToArray
+    End Function
+
+    ' Order 12's line as planned (100 TAPA of 250 kg of RESINA), the entry concept and warehouse
+    ' assumed for the user (FrmGen08).
+    Private Sub OrdenPlaneada()
         Empresa("Auto", "tblconfiguraciontk", "tblconceptostk", "seguimiento", "transacciodocto", "transacciomovi", "procesos", "unidad_conversion",
                 "planea_produccion", "tblReservado", "sustitucionmulti", "acumuladolotestk", "tblplaneamov", "tblmovcostos", "tblcapamov", "tblgextras", "moldes", "tblmonext")
         Odb.GetField("StrRutaDatos2").SetValue(Nothing, Base)
@@ -149,25 +221,5 @@ Public Class LotsAndAutomaticMovementsTests
                 "INSERT INTO planea_produccion (codigo, orden, folio, tipodoc, seriedoc, padre, idprodu01, proceso, seccion, CANTIDAD, TOTALPROD, CANTIDAD_U, RESERVADO, SALIDA_ACT, ent_prod, unidad, serie, estado, cancel_vir, bcierrecos, movdestino) VALUES " &
                 "('1', 12, 'A01', 'P', '', '0', 1, 'INY', 1, 100, 100, 1, 0, 0, 0, 1, 1, 0, 0, 0, 0), ('2', 12, 'A01', 'P', '', '1', 2, 'INY', 3, 250, 250, 2.5, 0, 0, 0, 2, 1, 0, 0, 0, 0)",
                 "INSERT INTO tblconceptostk (ident, clave, descrip, ctipodoc) VALUES (" & Principal().Susuario & ", '32,2', 'Entradas', 1005)")
-        Dim componente As String = Nothing
-        AbreComoUsuario("M36000", Sub(f)
-                                      Campo(f, "sIdConcep", "5")
-                                      EligeConF3(f, "btnOrdProd", "12A01->P")
-                                      ' the exit concept and warehouse chosen with F3; the entry ones are the user's
-                                      EligeConF3(f, "Button1", "33")
-                                      EligeConF3(f, "Button2", "1")
-                                      Dim grid = Control(Of DataGridView)(f, "dgvComponente")
-                                      componente = String.Join("|", {"DataGridViewTextBoxColumn31", "cSelec", "cCodigo", "cReque", "cSolic"}.Select(Function(c) Celda(grid, 0, c)))
-                                      Pulsa(f, "tsbExisten")
-                                      Pulsa(f, "btnAceptar")
-                                      grid.Rows(0).Cells("colIdComponent").Value = True
-                                      Pulsa(f, "tsbGenera")
-                                  End Sub, mensajes)
-        Assert.Equal("Tapa 38 mm|Inyeccion|TAPA|100|100.00", componente)
-        Assert.Contains(mensajes, Function(m) m.StartsWith("¡El proceso se realizó de forma exitosa!"))
-        Dim movimientos = Consulta("SELECT c.CCODIGOCONCEPTO, p.CCODIGOPRODUCTO, a.CCODIGOALMACEN, m.CUNIDADES FROM admMovimientos m INNER JOIN admDocumentos d ON m.CIDDOCUMENTO = d.CIDDOCUMENTO INNER JOIN admConceptos c ON d.CIDCONCEPTODOCUMENTO = c.CIDCONCEPTODOCUMENTO " &
-                                   "INNER JOIN admProductos p ON m.CIDPRODUCTO = p.CIDPRODUCTO INNER JOIN admAlmacenes a ON m.CIDALMACEN = a.CIDALMACEN ORDER BY m.CIDMOVIMIENTO")
-        Assert.Equal({"33|RESINA|1|250", "32|TAPA|2|100"}, movimientos.Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray.Select(Function(v) Convert.ToString(v).Trim))).ToArray)
-        Assert.Equal({"Salida|1", "Entrada|1"}, Consulta("SELECT tipomov, edotrans FROM transacciodocto ORDER BY iddocto").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString.Trim & "|" & r(1).ToString).ToArray)
     End Sub
 End Class
