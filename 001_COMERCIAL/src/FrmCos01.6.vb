@@ -66,7 +66,7 @@ Partial Public Class FrmCos01
                             dgvComodin.Item(2, indiface).Value = dtsDet(j)(3).ToString.Trim
                         End If
                         dgvComodin.Item(5, indiface).Value = FormatNumber(subtMoproc, txtDecimal.Text, TriState.False, TriState.UseDefault, TriState.True)
-                        dgvComodin.Item(6, indiface).Value = FormatNumber(dtsDet(j)(4), txtDecimal.Text, TriState.False, TriState.False, TriState.True)
+                        dgvComodin.Item(4, indiface).Value = FormatNumber(dtsDet(j)(4), txtDecimal.Text, TriState.False, TriState.False, TriState.True)
                         indiface += 1
                         Exit For
                     End If

@@ -430,6 +430,25 @@ Public Class CostJobsTests
         Assert.Equal("1,000.00", directo)
     End Sub
 
+    ' M44001, Exportar after Calcular: the workbook goes on past the direct cost to the indirect
+    ' concept's section, its cost of the cap's process.
+    <Fact>
+    Public Sub SimuladorExportaLosIndirectos()
+        DatosSimulador("Cj", 0)
+        Ejecuta("INSERT INTO tblcostunidmtks (codi, nombre, cantidadhr) VALUES ('U004', 'Mensual', 192)",
+                "INSERT INTO tblcostosgraltk (Codcosto, Nomcosto, Montocosto, Tipo, Estado, idunidad) VALUES ('REN', 'Renta', 19200, 'M', 0, 1)",
+                "INSERT INTO tblConcepGastosPrinovio (Codconcep, Nomconcep, tipogasto, estado) VALUES ('IND', 'Indirectos', 0, 0)",
+                "INSERT INTO tbldetallecostostk (idcosto, porcentaje, idproceso, idconcepto, Cantidad, Factor) VALUES (1, 50, 1, 1, 1, 1)")
+        Dim antes = DateTime.Now
+        Dim mensajes = Menu("M44001_Click_1", "FrmCos01", Simula(
+            Function(f)
+                Clic(f, "tsbExporta")
+                Return True
+            End Function))
+        Assert.Empty(mensajes)
+        Assert.Contains(Renglones(antes), Function(r) r.StartsWith("Inyección|Renta <<1>>|50|"))
+    End Sub
+
     <Fact>
     Public Sub MontoAIndirectoNoRepiteElCodigo()
         Empresa("Cj", "tblcostosgraltk", "tblcostunidmtks", "procesos")
