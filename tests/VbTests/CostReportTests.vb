@@ -196,6 +196,26 @@ Public Class CostReportTests
         Assert.Equal(75.0, CDbl(filas(0)(13)))
     End Sub
 
+    ' M50172 "Consumos reales vs estimados": an order planned under its process key (INY) whose
+    ' resin issue is not linked to the plan line (no tblplaneamov row) lists the planned resin.
+    <Fact>
+    Public Sub RealVsEstimado_ListaLaOrdenDeUnProcesoConClave()
+        PreparaEmpresa()
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE, CCOSTOESTANDAR) VALUES (2, '2002', 'Resina', 1, 3)",
+                "UPDATE planea_produccion SET proceso = 'INY'",
+                "INSERT INTO planea_produccion (codigo, orden, folio, tipodoc, padre, idprodu01, proceso, seriedoc, seccion, subgrupo, grupo, CANTIDAD, RESERVADO, producir, serie, bcierrecos) VALUES ('2', 12, 'A', 'OP', '1', 2, 'INY', '', 3, '0', 0, 25, 0, 25, 1, 0)",
+                "INSERT INTO admDocumentos (CIDDOCUMENTO, CFOLIO, CIDDOCUMENTODE, CFECHA) VALUES (30, 9, 33, '2026-12-08')",
+                "INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTO, CIDDOCUMENTODE, CIDPRODUCTO, CUNIDADES, CCOSTOCAPTURADO, CTEXTOEXTRA1, CIMPORTEEXTRA3, CIMPORTEEXTRA4) VALUES (300, 30, 33, 2, 20, 3, '12A->OP', 0, 1)")
+        Dim mensajes As New List(Of String)
+        Dim filas = Reporte("M50172_Click",
+            Sub(forma)
+                TodasLasOrdenes(forma)
+                CType(Busca(forma, "rdbEstandar"), RadioButton).Checked = True
+            End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Assert.Equal("2002|25", String.Join(" ", filas.Select(Function(f) f(3) & "|" & CDbl(f(9)))))
+    End Sub
+
     ' M50174 "Insumos faltantes": what is still to be consumed of each planned material, valued at
     ' standard cost: 25 planned, 20 consumed.
     <Fact>
