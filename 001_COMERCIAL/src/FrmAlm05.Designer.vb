@@ -210,9 +210,9 @@ Partial Class FrmAlm05
         '
         Me.pnlMenu.AutoSize = True
         Me.pnlMenu.Controls.Add(Me.tstMenu)
-        Me.pnlMenu.Location = New System.Drawing.Point(488, 58)
+        Me.pnlMenu.Location = New System.Drawing.Point(8, 58)
         Me.pnlMenu.Name = "pnlMenu"
-        Me.pnlMenu.Size = New System.Drawing.Size(123, 29)
+        Me.pnlMenu.Size = New System.Drawing.Size(560, 45)
         Me.pnlMenu.TabIndex = 1308
         '
         'tstMenu
@@ -226,7 +226,7 @@ Partial Class FrmAlm05
         Me.tstMenu.Location = New System.Drawing.Point(0, 0)
         Me.tstMenu.Name = "tstMenu"
         Me.tstMenu.RenderMode = System.Windows.Forms.ToolStripRenderMode.System
-        Me.tstMenu.Size = New System.Drawing.Size(122, 29)
+        Me.tstMenu.Size = New System.Drawing.Size(560, 45)
         Me.tstMenu.TabIndex = 7
         Me.tstMenu.Text = "ToolStrip1"
         '
@@ -307,16 +307,12 @@ Partial Class FrmAlm05
         '
         'grbMovimientos
         '
-        Me.grbMovimientos.Controls.Add(Me.Panel3)
         Me.grbMovimientos.Controls.Add(Me.txtOrdNom)
         Me.grbMovimientos.Controls.Add(Me.btnOrdProd)
-        Me.grbMovimientos.Controls.Add(Me.Panel1)
         Me.grbMovimientos.Controls.Add(Me.txtOrdProd)
         Me.grbMovimientos.Controls.Add(Me.dgvComponente)
-        Me.grbMovimientos.Controls.Add(Me.Panel14)
         Me.grbMovimientos.Controls.Add(Me.txtDesConcep)
         Me.grbMovimientos.Controls.Add(Me.btnConcep)
-        Me.grbMovimientos.Controls.Add(Me.Panel7)
         Me.grbMovimientos.Controls.Add(Me.txtCodConcep)
         Me.grbMovimientos.Controls.Add(Me.Label38)
         Me.grbMovimientos.Controls.Add(Me.Label13)
@@ -340,6 +336,10 @@ Partial Class FrmAlm05
         Me.grbMovimientos.Controls.Add(Me.CmbOrdPro)
         Me.grbMovimientos.Controls.Add(Me.Label1)
         Me.grbMovimientos.Controls.Add(Me.chkPlanea)
+        Me.grbMovimientos.Controls.Add(Me.Panel3)
+        Me.grbMovimientos.Controls.Add(Me.Panel1)
+        Me.grbMovimientos.Controls.Add(Me.Panel14)
+        Me.grbMovimientos.Controls.Add(Me.Panel7)
         Me.grbMovimientos.Location = New System.Drawing.Point(395, 113)
         Me.grbMovimientos.Name = "grbMovimientos"
         Me.grbMovimientos.Size = New System.Drawing.Size(593, 488)
@@ -350,18 +350,18 @@ Partial Class FrmAlm05
         'Panel3
         '
         Me.Panel3.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel3.Location = New System.Drawing.Point(123, 9)
+        Me.Panel3.Location = New System.Drawing.Point(187, 38)
         Me.Panel3.Name = "Panel3"
-        Me.Panel3.Size = New System.Drawing.Size(125, 26)
+        Me.Panel3.Size = New System.Drawing.Size(106, 24)
         Me.Panel3.TabIndex = 1343
         '
         'txtOrdNom
         '
         Me.txtOrdNom.BackColor = System.Drawing.SystemColors.Control
         Me.txtOrdNom.BorderStyle = System.Windows.Forms.BorderStyle.None
-        Me.txtOrdNom.Location = New System.Drawing.Point(465, 128)
+        Me.txtOrdNom.Location = New System.Drawing.Point(338, 43)
         Me.txtOrdNom.Name = "txtOrdNom"
-        Me.txtOrdNom.Size = New System.Drawing.Size(108, 13)
+        Me.txtOrdNom.Size = New System.Drawing.Size(238, 13)
         Me.txtOrdNom.TabIndex = 1208
         '
         'btnOrdProd
@@ -371,9 +371,9 @@ Partial Class FrmAlm05
         Me.btnOrdProd.ForeColor = System.Drawing.SystemColors.WindowText
         Me.btnOrdProd.Image = My.Resources.Resources.magnifier_zoom_actual_equal
         Me.btnOrdProd.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btnOrdProd.Location = New System.Drawing.Point(381, 297)
+        Me.btnOrdProd.Location = New System.Drawing.Point(294, 38)
         Me.btnOrdProd.Name = "btnOrdProd"
-        Me.btnOrdProd.Size = New System.Drawing.Size(79, 29)
+        Me.btnOrdProd.Size = New System.Drawing.Size(40, 22)
         Me.btnOrdProd.TabIndex = 1342
         Me.btnOrdProd.Text = "F3"
         Me.btnOrdProd.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -391,9 +391,9 @@ Partial Class FrmAlm05
         '
         Me.txtOrdProd.BackColor = System.Drawing.SystemColors.Control
         Me.txtOrdProd.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.txtOrdProd.Location = New System.Drawing.Point(120, 130)
+        Me.txtOrdProd.Location = New System.Drawing.Point(190, 41)
         Me.txtOrdProd.Name = "txtOrdProd"
-        Me.txtOrdProd.Size = New System.Drawing.Size(71, 19)
+        Me.txtOrdProd.Size = New System.Drawing.Size(100, 19)
         Me.txtOrdProd.TabIndex = 1209
         '
         'dgvComponente
@@ -435,6 +435,7 @@ Partial Class FrmAlm05
         '
         Me.colIdComponent.HeaderText = "Mover"
         Me.colIdComponent.Name = "colIdComponent"
+        Me.colIdComponent.Width = 50
         '
         'DataGridViewTextBoxColumn31
         '
@@ -445,7 +446,7 @@ Partial Class FrmAlm05
         Me.DataGridViewTextBoxColumn31.ReadOnly = True
         Me.DataGridViewTextBoxColumn31.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
         Me.DataGridViewTextBoxColumn31.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
-        Me.DataGridViewTextBoxColumn31.Width = 351
+        Me.DataGridViewTextBoxColumn31.Width = 90
         '
         'cSelec
         '
@@ -530,9 +531,9 @@ Partial Class FrmAlm05
         '
         Me.txtDesConcep.BackColor = System.Drawing.SystemColors.Control
         Me.txtDesConcep.BorderStyle = System.Windows.Forms.BorderStyle.None
-        Me.txtDesConcep.Location = New System.Drawing.Point(460, 25)
+        Me.txtDesConcep.Location = New System.Drawing.Point(202, 13)
         Me.txtDesConcep.Name = "txtDesConcep"
-        Me.txtDesConcep.Size = New System.Drawing.Size(192, 19)
+        Me.txtDesConcep.Size = New System.Drawing.Size(170, 19)
         Me.txtDesConcep.TabIndex = 1301
         '
         'btnConcep
@@ -542,9 +543,9 @@ Partial Class FrmAlm05
         Me.btnConcep.ForeColor = System.Drawing.SystemColors.WindowText
         Me.btnConcep.Image = My.Resources.Resources.magnifier_zoom_actual_equal
         Me.btnConcep.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btnConcep.Location = New System.Drawing.Point(381, 119)
+        Me.btnConcep.Location = New System.Drawing.Point(158, 9)
         Me.btnConcep.Name = "btnConcep"
-        Me.btnConcep.Size = New System.Drawing.Size(79, 29)
+        Me.btnConcep.Size = New System.Drawing.Size(40, 22)
         Me.btnConcep.TabIndex = 1313
         Me.btnConcep.Text = "F3"
         Me.btnConcep.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -555,16 +556,16 @@ Partial Class FrmAlm05
         Me.Panel7.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Panel7.Location = New System.Drawing.Point(61, 6)
         Me.Panel7.Name = "Panel7"
-        Me.Panel7.Size = New System.Drawing.Size(304, 25)
+        Me.Panel7.Size = New System.Drawing.Size(96, 25)
         Me.Panel7.TabIndex = 1332
         '
         'txtCodConcep
         '
         Me.txtCodConcep.BackColor = System.Drawing.SystemColors.Control
         Me.txtCodConcep.BorderStyle = System.Windows.Forms.BorderStyle.None
-        Me.txtCodConcep.Location = New System.Drawing.Point(164, 13)
+        Me.txtCodConcep.Location = New System.Drawing.Point(64, 13)
         Me.txtCodConcep.Name = "txtCodConcep"
-        Me.txtCodConcep.Size = New System.Drawing.Size(212, 13)
+        Me.txtCodConcep.Size = New System.Drawing.Size(90, 13)
         Me.txtCodConcep.TabIndex = 1302
         '
         'Label38
@@ -583,9 +584,9 @@ Partial Class FrmAlm05
         Me.Label13.BackColor = System.Drawing.Color.Transparent
         Me.Label13.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label13.ForeColor = System.Drawing.Color.DarkRed
-        Me.Label13.Location = New System.Drawing.Point(7, 78)
+        Me.Label13.Location = New System.Drawing.Point(7, 62)
         Me.Label13.Name = "Label13"
-        Me.Label13.Size = New System.Drawing.Size(333, 19)
+        Me.Label13.Size = New System.Drawing.Size(570, 16)
         Me.Label13.TabIndex = 1311
         Me.Label13.Text = "No aplica para productos con criterio de control (Lotes, Pedimentos, Series y Car" & _
     "acterísticas)"
@@ -594,15 +595,15 @@ Partial Class FrmAlm05
         '
         Me.dtpfechaMov.Enabled = False
         Me.dtpfechaMov.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
-        Me.dtpfechaMov.Location = New System.Drawing.Point(451, 10)
+        Me.dtpfechaMov.Location = New System.Drawing.Point(430, 10)
         Me.dtpfechaMov.Name = "dtpfechaMov"
-        Me.dtpfechaMov.Size = New System.Drawing.Size(125, 19)
+        Me.dtpfechaMov.Size = New System.Drawing.Size(145, 19)
         Me.dtpfechaMov.TabIndex = 1310
         '
         'Label8
         '
         Me.Label8.AutoSize = True
-        Me.Label8.Location = New System.Drawing.Point(408, 50)
+        Me.Label8.Location = New System.Drawing.Point(385, 13)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(38, 13)
         Me.Label8.TabIndex = 993
@@ -617,7 +618,7 @@ Partial Class FrmAlm05
         Me.Panel2.Controls.Add(Me.Label7)
         Me.Panel2.Location = New System.Drawing.Point(0, 92)
         Me.Panel2.Name = "Panel2"
-        Me.Panel2.Size = New System.Drawing.Size(329, 22)
+        Me.Panel2.Size = New System.Drawing.Size(290, 22)
         Me.Panel2.TabIndex = 1325
         '
         'Label7
@@ -639,9 +640,9 @@ Partial Class FrmAlm05
         Me.Panel32.BackgroundImage = My.Resources.Resources.degradado2
         Me.Panel32.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.Panel32.Controls.Add(Me.Label6)
-        Me.Panel32.Location = New System.Drawing.Point(0, 91)
+        Me.Panel32.Location = New System.Drawing.Point(297, 92)
         Me.Panel32.Name = "Panel32"
-        Me.Panel32.Size = New System.Drawing.Size(194, 22)
+        Me.Panel32.Size = New System.Drawing.Size(290, 22)
         Me.Panel32.TabIndex = 1325
         '
         'Label6
@@ -660,9 +661,9 @@ Partial Class FrmAlm05
         '
         Me.Button2.Image = My.Resources.Resources.magnifier_zoom_actual_equal
         Me.Button2.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.Button2.Location = New System.Drawing.Point(546, 62)
+        Me.Button2.Location = New System.Drawing.Point(246, 140)
         Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(32, 20)
+        Me.Button2.Size = New System.Drawing.Size(40, 22)
         Me.Button2.TabIndex = 1212
         Me.Button2.Text = "F3"
         Me.Button2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -674,7 +675,7 @@ Partial Class FrmAlm05
         Me.Label4.BackColor = System.Drawing.Color.Transparent
         Me.Label4.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label4.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.Label4.Location = New System.Drawing.Point(383, 65)
+        Me.Label4.Location = New System.Drawing.Point(3, 144)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(51, 14)
         Me.Label4.TabIndex = 1214
@@ -684,18 +685,18 @@ Partial Class FrmAlm05
         '
         Me.txtAlmSal.BackColor = System.Drawing.Color.WhiteSmoke
         Me.txtAlmSal.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.txtAlmSal.Location = New System.Drawing.Point(129, 64)
+        Me.txtAlmSal.Location = New System.Drawing.Point(62, 142)
         Me.txtAlmSal.Name = "txtAlmSal"
-        Me.txtAlmSal.Size = New System.Drawing.Size(247, 17)
+        Me.txtAlmSal.Size = New System.Drawing.Size(180, 17)
         Me.txtAlmSal.TabIndex = 1316
         '
         'Button3
         '
         Me.Button3.Image = My.Resources.Resources.magnifier_zoom_actual_equal
         Me.Button3.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.Button3.Location = New System.Drawing.Point(288, 129)
+        Me.Button3.Location = New System.Drawing.Point(540, 140)
         Me.Button3.Name = "Button3"
-        Me.Button3.Size = New System.Drawing.Size(86, 22)
+        Me.Button3.Size = New System.Drawing.Size(40, 22)
         Me.Button3.TabIndex = 1213
         Me.Button3.Text = "F3"
         Me.Button3.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -707,7 +708,7 @@ Partial Class FrmAlm05
         Me.Label5.BackColor = System.Drawing.Color.Transparent
         Me.Label5.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label5.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.Label5.Location = New System.Drawing.Point(7, 67)
+        Me.Label5.Location = New System.Drawing.Point(297, 144)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(51, 14)
         Me.Label5.TabIndex = 1264
@@ -717,9 +718,9 @@ Partial Class FrmAlm05
         '
         Me.txtAlmEnt.BackColor = System.Drawing.Color.WhiteSmoke
         Me.txtAlmEnt.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.txtAlmEnt.Location = New System.Drawing.Point(237, 45)
+        Me.txtAlmEnt.Location = New System.Drawing.Point(356, 142)
         Me.txtAlmEnt.Name = "txtAlmEnt"
-        Me.txtAlmEnt.Size = New System.Drawing.Size(139, 17)
+        Me.txtAlmEnt.Size = New System.Drawing.Size(180, 17)
         Me.txtAlmEnt.TabIndex = 1317
         '
         'GroupBox1
@@ -799,9 +800,9 @@ Partial Class FrmAlm05
         '
         Me.Button1.Image = My.Resources.Resources.magnifier_zoom_actual_equal
         Me.Button1.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.Button1.Location = New System.Drawing.Point(546, 149)
+        Me.Button1.Location = New System.Drawing.Point(246, 114)
         Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(31, 20)
+        Me.Button1.Size = New System.Drawing.Size(40, 22)
         Me.Button1.TabIndex = 1314
         Me.Button1.Text = "F3"
         Me.Button1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -813,7 +814,7 @@ Partial Class FrmAlm05
         Me.Label3.BackColor = System.Drawing.Color.Transparent
         Me.Label3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label3.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.Label3.Location = New System.Drawing.Point(3, 152)
+        Me.Label3.Location = New System.Drawing.Point(3, 118)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(57, 14)
         Me.Label3.TabIndex = 1282
@@ -823,18 +824,18 @@ Partial Class FrmAlm05
         '
         Me.txtConcepSal.BackColor = System.Drawing.Color.WhiteSmoke
         Me.txtConcepSal.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.txtConcepSal.Location = New System.Drawing.Point(128, 149)
+        Me.txtConcepSal.Location = New System.Drawing.Point(62, 116)
         Me.txtConcepSal.Name = "txtConcepSal"
-        Me.txtConcepSal.Size = New System.Drawing.Size(248, 18)
+        Me.txtConcepSal.Size = New System.Drawing.Size(180, 18)
         Me.txtConcepSal.TabIndex = 1324
         '
         'btnComponente
         '
         Me.btnComponente.Image = My.Resources.Resources.magnifier_zoom_actual_equal
         Me.btnComponente.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btnComponente.Location = New System.Drawing.Point(470, 90)
+        Me.btnComponente.Location = New System.Drawing.Point(540, 114)
         Me.btnComponente.Name = "btnComponente"
-        Me.btnComponente.Size = New System.Drawing.Size(83, 29)
+        Me.btnComponente.Size = New System.Drawing.Size(40, 22)
         Me.btnComponente.TabIndex = 1312
         Me.btnComponente.Text = "F3"
         Me.btnComponente.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -846,7 +847,7 @@ Partial Class FrmAlm05
         Me.Label12.BackColor = System.Drawing.Color.Transparent
         Me.Label12.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label12.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.Label12.Location = New System.Drawing.Point(127, 33)
+        Me.Label12.Location = New System.Drawing.Point(297, 118)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(57, 14)
         Me.Label12.TabIndex = 1283
@@ -856,9 +857,9 @@ Partial Class FrmAlm05
         '
         Me.txtConcepEnt.BackColor = System.Drawing.Color.WhiteSmoke
         Me.txtConcepEnt.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.txtConcepEnt.Location = New System.Drawing.Point(228, 28)
+        Me.txtConcepEnt.Location = New System.Drawing.Point(356, 116)
         Me.txtConcepEnt.Name = "txtConcepEnt"
-        Me.txtConcepEnt.Size = New System.Drawing.Size(141, 17)
+        Me.txtConcepEnt.Size = New System.Drawing.Size(180, 17)
         Me.txtConcepEnt.TabIndex = 1325
         '
         'CmbOrdPro
@@ -881,7 +882,7 @@ Partial Class FrmAlm05
         Me.Label1.BackColor = System.Drawing.Color.Transparent
         Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label1.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.Label1.Location = New System.Drawing.Point(26, 158)
+        Me.Label1.Location = New System.Drawing.Point(118, 42)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(56, 14)
         Me.Label1.TabIndex = 1258
@@ -889,7 +890,7 @@ Partial Class FrmAlm05
         '
         'chkPlanea
         '
-        Me.chkPlanea.Location = New System.Drawing.Point(8, 130)
+        Me.chkPlanea.Location = New System.Drawing.Point(8, 38)
         Me.chkPlanea.Name = "chkPlanea"
         Me.chkPlanea.Size = New System.Drawing.Size(104, 21)
         Me.chkPlanea.TabIndex = 1309
@@ -1079,7 +1080,7 @@ Partial Class FrmAlm05
         DataGridViewCellStyle17.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle17.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.DgvEntradas.DefaultCellStyle = DataGridViewCellStyle17
-        Me.DgvEntradas.Location = New System.Drawing.Point(675, 69)
+        Me.DgvEntradas.Location = New System.Drawing.Point(995, 112)
         Me.DgvEntradas.Name = "DgvEntradas"
         Me.DgvEntradas.ReadOnly = True
         DataGridViewCellStyle18.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
@@ -1093,7 +1094,7 @@ Partial Class FrmAlm05
         Me.DgvEntradas.RowHeadersVisible = False
         Me.DgvEntradas.RowHeadersWidth = 24
         Me.DgvEntradas.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.DgvEntradas.Size = New System.Drawing.Size(822, 352)
+        Me.DgvEntradas.Size = New System.Drawing.Size(383, 315)
         Me.DgvEntradas.TabIndex = 1337
         '
         'CodigoAuto
@@ -1215,7 +1216,7 @@ Partial Class FrmAlm05
         Me.pnlExistencias.Controls.Add(Me.plnExist)
         Me.pnlExistencias.Controls.Add(Me.Panel9)
         Me.pnlExistencias.Controls.Add(Me.GroupBox3)
-        Me.pnlExistencias.Location = New System.Drawing.Point(999, 84)
+        Me.pnlExistencias.Location = New System.Drawing.Point(900, 84)
         Me.pnlExistencias.Name = "pnlExistencias"
         Me.pnlExistencias.Size = New System.Drawing.Size(481, 410)
         Me.pnlExistencias.TabIndex = 1338
