@@ -387,11 +387,8 @@ Partial Class FrmAmp01
         Me.grbMovMp.Controls.Add(Me.txtDescComp)
         Me.grbMovMp.Controls.Add(Me.Label16)
         Me.grbMovMp.Controls.Add(Me.txtSeriePla)
-        Me.grbMovMp.Controls.Add(Me.Panel17)
-        Me.grbMovMp.Controls.Add(Me.Panel13)
         Me.grbMovMp.Controls.Add(Me.txtDesConcep)
         Me.grbMovMp.Controls.Add(Me.btnProd)
-        Me.grbMovMp.Controls.Add(Me.Panel3)
         Me.grbMovMp.Controls.Add(Me.txtCodConcep)
         Me.grbMovMp.Controls.Add(Me.Label15)
         Me.grbMovMp.Controls.Add(Me.txtObservDoc)
@@ -401,7 +398,6 @@ Partial Class FrmAmp01
         Me.grbMovMp.Controls.Add(Me.chkPlanea)
         Me.grbMovMp.Controls.Add(Me.txtUnidMed)
         Me.grbMovMp.Controls.Add(Me.dtpfechaMov)
-        Me.grbMovMp.Controls.Add(Me.Panel7)
         Me.grbMovMp.Controls.Add(Me.Label2)
         Me.grbMovMp.Controls.Add(Me.txtCant)
         Me.grbMovMp.Controls.Add(Me.btnComponente)
@@ -409,7 +405,6 @@ Partial Class FrmAmp01
         Me.grbMovMp.Controls.Add(Me.TxtCodigo)
         Me.grbMovMp.Controls.Add(Me.Label1)
         Me.grbMovMp.Controls.Add(Me.CheckBox1)
-        Me.grbMovMp.Controls.Add(Me.Panel16)
         Me.grbMovMp.Controls.Add(Me.TxtFecha)
         Me.grbMovMp.Controls.Add(Me.btnMovimiento)
         Me.grbMovMp.Controls.Add(Me.Label11)
@@ -417,7 +412,12 @@ Partial Class FrmAmp01
         Me.grbMovMp.Controls.Add(Me.Label10)
         Me.grbMovMp.Controls.Add(Me.CmbOrdPro)
         Me.grbMovMp.Controls.Add(Me.DgvComponente)
-        Me.grbMovMp.Location = New System.Drawing.Point(-136, 3)
+        Me.grbMovMp.Controls.Add(Me.Panel16)
+        Me.grbMovMp.Controls.Add(Me.Panel17)
+        Me.grbMovMp.Controls.Add(Me.Panel13)
+        Me.grbMovMp.Controls.Add(Me.Panel7)
+        Me.grbMovMp.Controls.Add(Me.Panel3)
+        Me.grbMovMp.Location = New System.Drawing.Point(0, 3)
         Me.grbMovMp.Name = "grbMovMp"
         Me.grbMovMp.Size = New System.Drawing.Size(1241, 443)
         Me.grbMovMp.TabIndex = 375
@@ -439,7 +439,7 @@ Partial Class FrmAmp01
         '
         Me.btnPlanea.Font = New System.Drawing.Font("Microsoft Sans Serif", 6.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.btnPlanea.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.btnPlanea.Location = New System.Drawing.Point(148, 10)
+        Me.btnPlanea.Location = New System.Drawing.Point(370, 8)
         Me.btnPlanea.Name = "btnPlanea"
         Me.btnPlanea.Size = New System.Drawing.Size(22, 19)
         Me.btnPlanea.TabIndex = 283
@@ -473,7 +473,7 @@ Partial Class FrmAmp01
         Me.txtSeriePla.BackColor = System.Drawing.Color.WhiteSmoke
         Me.txtSeriePla.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
         Me.txtSeriePla.Enabled = False
-        Me.txtSeriePla.Location = New System.Drawing.Point(751, 27)
+        Me.txtSeriePla.Location = New System.Drawing.Point(449, 31)
         Me.txtSeriePla.Name = "txtSeriePla"
         Me.txtSeriePla.Size = New System.Drawing.Size(67, 20)
         Me.txtSeriePla.TabIndex = 281
@@ -501,26 +501,26 @@ Partial Class FrmAmp01
         Me.txtDesConcep.BackColor = System.Drawing.SystemColors.Control
         Me.txtDesConcep.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.txtDesConcep.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.txtDesConcep.Location = New System.Drawing.Point(795, 169)
+        Me.txtDesConcep.Location = New System.Drawing.Point(870, 54)
         Me.txtDesConcep.Name = "txtDesConcep"
-        Me.txtDesConcep.Size = New System.Drawing.Size(411, 16)
+        Me.txtDesConcep.Size = New System.Drawing.Size(335, 16)
         Me.txtDesConcep.TabIndex = 236
         '
         'Panel3
         '
         Me.Panel3.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.Panel3.Location = New System.Drawing.Point(794, 136)
+        Me.Panel3.Location = New System.Drawing.Point(866, 26)
         Me.Panel3.Name = "Panel3"
-        Me.Panel3.Size = New System.Drawing.Size(412, 29)
+        Me.Panel3.Size = New System.Drawing.Size(276, 24)
         Me.Panel3.TabIndex = 235
         '
         'btnProd
         '
         Me.btnProd.Image = My.Resources.Resources.magnifier_zoom_actual_equal
         Me.btnProd.ImageAlign = System.Drawing.ContentAlignment.BottomCenter
-        Me.btnProd.Location = New System.Drawing.Point(1144, 137)
+        Me.btnProd.Location = New System.Drawing.Point(1144, 27)
         Me.btnProd.Name = "btnProd"
-        Me.btnProd.Size = New System.Drawing.Size(61, 27)
+        Me.btnProd.Size = New System.Drawing.Size(61, 22)
         Me.btnProd.TabIndex = 234
         Me.btnProd.Text = "F3"
         Me.btnProd.TextAlign = System.Drawing.ContentAlignment.BottomLeft
@@ -531,9 +531,9 @@ Partial Class FrmAmp01
         Me.txtCodConcep.BackColor = System.Drawing.SystemColors.Control
         Me.txtCodConcep.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.txtCodConcep.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.txtCodConcep.Location = New System.Drawing.Point(793, 111)
+        Me.txtCodConcep.Location = New System.Drawing.Point(870, 30)
         Me.txtCodConcep.Name = "txtCodConcep"
-        Me.txtCodConcep.Size = New System.Drawing.Size(349, 16)
+        Me.txtCodConcep.Size = New System.Drawing.Size(270, 16)
         Me.txtCodConcep.TabIndex = 233
         '
         'Label15
@@ -541,7 +541,7 @@ Partial Class FrmAmp01
         Me.Label15.AutoSize = True
         Me.Label15.BackColor = System.Drawing.Color.Transparent
         Me.Label15.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.Label15.Location = New System.Drawing.Point(1070, 47)
+        Me.Label15.Location = New System.Drawing.Point(796, 32)
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(70, 13)
         Me.Label15.TabIndex = 232
@@ -550,7 +550,7 @@ Partial Class FrmAmp01
         'txtObservDoc
         '
         Me.txtObservDoc.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.txtObservDoc.Location = New System.Drawing.Point(483, 24)
+        Me.txtObservDoc.Location = New System.Drawing.Point(520, 24)
         Me.txtObservDoc.Multiline = True
         Me.txtObservDoc.Name = "txtObservDoc"
         Me.txtObservDoc.Size = New System.Drawing.Size(265, 121)
@@ -561,7 +561,7 @@ Partial Class FrmAmp01
         Me.Label14.BackColor = System.Drawing.Color.Transparent
         Me.Label14.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label14.ForeColor = System.Drawing.Color.SteelBlue
-        Me.Label14.Location = New System.Drawing.Point(483, 4)
+        Me.Label14.Location = New System.Drawing.Point(520, 4)
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(265, 20)
         Me.Label14.TabIndex = 279
@@ -591,7 +591,7 @@ Partial Class FrmAmp01
         '
         'chkPlanea
         '
-        Me.chkPlanea.Location = New System.Drawing.Point(161, 13)
+        Me.chkPlanea.Location = New System.Drawing.Point(395, 10)
         Me.chkPlanea.Name = "chkPlanea"
         Me.chkPlanea.Size = New System.Drawing.Size(108, 16)
         Me.chkPlanea.TabIndex = 271
@@ -603,7 +603,7 @@ Partial Class FrmAmp01
         Me.txtUnidMed.BackColor = System.Drawing.Color.WhiteSmoke
         Me.txtUnidMed.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
         Me.txtUnidMed.Enabled = False
-        Me.txtUnidMed.Location = New System.Drawing.Point(916, 72)
+        Me.txtUnidMed.Location = New System.Drawing.Point(1058, 78)
         Me.txtUnidMed.Name = "txtUnidMed"
         Me.txtUnidMed.Size = New System.Drawing.Size(143, 20)
         Me.txtUnidMed.TabIndex = 276
@@ -612,16 +612,16 @@ Partial Class FrmAmp01
         '
         Me.dtpfechaMov.Enabled = False
         Me.dtpfechaMov.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
-        Me.dtpfechaMov.Location = New System.Drawing.Point(1113, 50)
+        Me.dtpfechaMov.Location = New System.Drawing.Point(265, 8)
         Me.dtpfechaMov.Name = "dtpfechaMov"
-        Me.dtpfechaMov.Size = New System.Drawing.Size(83, 20)
+        Me.dtpfechaMov.Size = New System.Drawing.Size(100, 20)
         Me.dtpfechaMov.TabIndex = 275
         '
         'Panel7
         '
-        Me.Panel7.Location = New System.Drawing.Point(795, 50)
+        Me.Panel7.Location = New System.Drawing.Point(866, 50)
         Me.Panel7.Name = "Panel7"
-        Me.Panel7.Size = New System.Drawing.Size(385, 21)
+        Me.Panel7.Size = New System.Drawing.Size(340, 24)
         Me.Panel7.TabIndex = 273
         '
         'Label2
@@ -630,7 +630,7 @@ Partial Class FrmAmp01
         Me.Label2.BackColor = System.Drawing.Color.Transparent
         Me.Label2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label2.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.Label2.Location = New System.Drawing.Point(796, 56)
+        Me.Label2.Location = New System.Drawing.Point(796, 80)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(64, 13)
         Me.Label2.TabIndex = 272
@@ -641,7 +641,7 @@ Partial Class FrmAmp01
         Me.txtCant.BackColor = System.Drawing.Color.WhiteSmoke
         Me.txtCant.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
         Me.txtCant.Enabled = False
-        Me.txtCant.Location = New System.Drawing.Point(875, 51)
+        Me.txtCant.Location = New System.Drawing.Point(870, 78)
         Me.txtCant.Name = "txtCant"
         Me.txtCant.Size = New System.Drawing.Size(184, 20)
         Me.txtCant.TabIndex = 274
@@ -651,7 +651,7 @@ Partial Class FrmAmp01
         '
         Me.btnComponente.Image = My.Resources.Resources.magnifier_zoom_actual_equal
         Me.btnComponente.ImageAlign = System.Drawing.ContentAlignment.BottomCenter
-        Me.btnComponente.Location = New System.Drawing.Point(449, 51)
+        Me.btnComponente.Location = New System.Drawing.Point(449, 76)
         Me.btnComponente.Name = "btnComponente"
         Me.btnComponente.Size = New System.Drawing.Size(31, 21)
         Me.btnComponente.TabIndex = 271
@@ -716,17 +716,17 @@ Partial Class FrmAmp01
         Me.TxtFecha.BackColor = System.Drawing.SystemColors.Control
         Me.TxtFecha.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.TxtFecha.Enabled = False
-        Me.TxtFecha.Location = New System.Drawing.Point(273, 8)
+        Me.TxtFecha.Location = New System.Drawing.Point(141, 8)
         Me.TxtFecha.Multiline = True
         Me.TxtFecha.Name = "TxtFecha"
-        Me.TxtFecha.Size = New System.Drawing.Size(172, 19)
+        Me.TxtFecha.Size = New System.Drawing.Size(120, 19)
         Me.TxtFecha.TabIndex = 275
         '
         'btnMovimiento
         '
         Me.btnMovimiento.Image = My.Resources.Resources.magnifier_zoom_actual_equal
         Me.btnMovimiento.ImageAlign = System.Drawing.ContentAlignment.BottomCenter
-        Me.btnMovimiento.Location = New System.Drawing.Point(455, 9)
+        Me.btnMovimiento.Location = New System.Drawing.Point(449, 53)
         Me.btnMovimiento.Name = "btnMovimiento"
         Me.btnMovimiento.Size = New System.Drawing.Size(61, 22)
         Me.btnMovimiento.TabIndex = 221
@@ -754,7 +754,7 @@ Partial Class FrmAmp01
         'Label10
         '
         Me.Label10.AutoSize = True
-        Me.Label10.Location = New System.Drawing.Point(214, 11)
+        Me.Label10.Location = New System.Drawing.Point(18, 12)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(37, 13)
         Me.Label10.TabIndex = 222
@@ -2250,7 +2250,7 @@ Partial Class FrmAmp01
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1087, 760)
+        Me.ClientSize = New System.Drawing.Size(1245, 760)
         Me.Controls.Add(Me.pnlSeguimiento)
         Me.Controls.Add(Me.pnlMovCapas)
         Me.Controls.Add(Me.pnlDevLotes)
