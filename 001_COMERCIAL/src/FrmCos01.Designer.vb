@@ -435,7 +435,7 @@ Partial Class FrmCos01
         Me.TabCostos.Location = New System.Drawing.Point(0, 110)
         Me.TabCostos.Name = "TabCostos"
         Me.TabCostos.SelectedIndex = 0
-        Me.TabCostos.Size = New System.Drawing.Size(1582, 653)
+        Me.TabCostos.Size = New System.Drawing.Size(1570, 653)
         Me.TabCostos.TabIndex = 8
         '
         'TabPage1
@@ -641,7 +641,7 @@ Partial Class FrmCos01
         Me.dgvEmpaque.RowHeadersDefaultCellStyle = DataGridViewCellStyle6
         Me.dgvEmpaque.RowHeadersVisible = False
         Me.dgvEmpaque.RowHeadersWidth = 65
-        Me.dgvEmpaque.Size = New System.Drawing.Size(1544, 350)
+        Me.dgvEmpaque.Size = New System.Drawing.Size(614, 244)
         Me.dgvEmpaque.TabIndex = 69
         '
         'cME01
@@ -1325,9 +1325,9 @@ Partial Class FrmCos01
         Me.GroupBox2.Controls.Add(Me.rdbCostotekno)
         Me.GroupBox2.Controls.Add(Me.rdbCostoAdmin)
         Me.GroupBox2.Controls.Add(Me.Label8)
-        Me.GroupBox2.Location = New System.Drawing.Point(247, 97)
+        Me.GroupBox2.Location = New System.Drawing.Point(4, 38)
         Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(807, 30)
+        Me.GroupBox2.Size = New System.Drawing.Size(1210, 64)
         Me.GroupBox2.TabIndex = 147
         Me.GroupBox2.TabStop = False
         Me.GroupBox2.Text = "Costo de materia prima"
@@ -1335,7 +1335,7 @@ Partial Class FrmCos01
         'chkAsignado
         '
         Me.chkAsignado.AutoSize = True
-        Me.chkAsignado.Location = New System.Drawing.Point(613, 37)
+        Me.chkAsignado.Location = New System.Drawing.Point(290, 26)
         Me.chkAsignado.Name = "chkAsignado"
         Me.chkAsignado.Size = New System.Drawing.Size(289, 17)
         Me.chkAsignado.TabIndex = 16
@@ -1346,7 +1346,7 @@ Partial Class FrmCos01
         '
         Me.Panel2.BackColor = System.Drawing.SystemColors.ControlLight
         Me.Panel2.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.Panel2.Location = New System.Drawing.Point(553, 36)
+        Me.Panel2.Location = New System.Drawing.Point(280, 22)
         Me.Panel2.Name = "Panel2"
         Me.Panel2.Size = New System.Drawing.Size(1, 23)
         Me.Panel2.TabIndex = 157
@@ -1354,7 +1354,7 @@ Partial Class FrmCos01
         'chkUltimo
         '
         Me.chkUltimo.AutoSize = True
-        Me.chkUltimo.Location = New System.Drawing.Point(513, 37)
+        Me.chkUltimo.Location = New System.Drawing.Point(180, 26)
         Me.chkUltimo.Name = "chkUltimo"
         Me.chkUltimo.Size = New System.Drawing.Size(95, 17)
         Me.chkUltimo.TabIndex = 17
@@ -1364,7 +1364,7 @@ Partial Class FrmCos01
         'chkPromedio
         '
         Me.chkPromedio.AutoSize = True
-        Me.chkPromedio.Location = New System.Drawing.Point(415, 38)
+        Me.chkPromedio.Location = New System.Drawing.Point(95, 26)
         Me.chkPromedio.Name = "chkPromedio"
         Me.chkPromedio.Size = New System.Drawing.Size(80, 17)
         Me.chkPromedio.TabIndex = 17
@@ -1376,7 +1376,7 @@ Partial Class FrmCos01
         Me.chkEstandar.AutoSize = True
         Me.chkEstandar.Checked = True
         Me.chkEstandar.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.chkEstandar.Location = New System.Drawing.Point(333, 39)
+        Me.chkEstandar.Location = New System.Drawing.Point(10, 26)
         Me.chkEstandar.Name = "chkEstandar"
         Me.chkEstandar.Size = New System.Drawing.Size(78, 17)
         Me.chkEstandar.TabIndex = 16
@@ -1387,7 +1387,7 @@ Partial Class FrmCos01
         '
         Me.Label2.BackColor = System.Drawing.Color.Transparent
         Me.Label2.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.Label2.Location = New System.Drawing.Point(1031, 14)
+        Me.Label2.Location = New System.Drawing.Point(920, 16)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(223, 34)
         Me.Label2.TabIndex = 57
@@ -1395,7 +1395,7 @@ Partial Class FrmCos01
         '
         'txtDecimal
         '
-        Me.txtDecimal.Location = New System.Drawing.Point(1252, 24)
+        Me.txtDecimal.Location = New System.Drawing.Point(1150, 24)
         Me.txtDecimal.Name = "txtDecimal"
         Me.txtDecimal.Size = New System.Drawing.Size(48, 13)
         Me.txtDecimal.TabIndex = 80
@@ -1405,15 +1405,15 @@ Partial Class FrmCos01
         'dtpFecha
         '
         Me.dtpFecha.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
-        Me.dtpFecha.Location = New System.Drawing.Point(261, 24)
+        Me.dtpFecha.Location = New System.Drawing.Point(810, 24)
         Me.dtpFecha.Name = "dtpFecha"
-        Me.dtpFecha.Size = New System.Drawing.Size(67, 20)
+        Me.dtpFecha.Size = New System.Drawing.Size(100, 20)
         Me.dtpFecha.TabIndex = 12
         '
         'rdbCostotekno
         '
         Me.rdbCostotekno.AutoSize = True
-        Me.rdbCostotekno.Location = New System.Drawing.Point(-412, 8)
+        Me.rdbCostotekno.Location = New System.Drawing.Point(590, 16)
         Me.rdbCostotekno.Name = "rdbCostotekno"
         Me.rdbCostotekno.Size = New System.Drawing.Size(210, 17)
         Me.rdbCostotekno.TabIndex = 9
@@ -1424,7 +1424,7 @@ Partial Class FrmCos01
         '
         Me.rdbCostoAdmin.AutoSize = True
         Me.rdbCostoAdmin.Checked = True
-        Me.rdbCostoAdmin.Location = New System.Drawing.Point(639, 29)
+        Me.rdbCostoAdmin.Location = New System.Drawing.Point(590, 38)
         Me.rdbCostoAdmin.Name = "rdbCostoAdmin"
         Me.rdbCostoAdmin.Size = New System.Drawing.Size(210, 17)
         Me.rdbCostoAdmin.TabIndex = 1
