@@ -7,34 +7,37 @@ Partial Public Class ClsFuncionesSDK
     Public Sub AcumuladoExistencias(ByRef dgvMovimientos As DataGridView)
         Try
             Dim fechaserver As Date = iclsLlenaControl.FechaServer
+            ' The lines' quantity and order as the product-entry grids name them (FrmAlm05's with Auto).
+            Dim sCant As String = If(dgvMovimientos.Columns.Contains("CantAuto"), "CantAuto", "cant")
+            Dim sOrden As String = If(dgvMovimientos.Columns.Contains("Column5Auto"), "Column5Auto", "Column5")
             For movimiento As Integer = 0 To dgvMovimientos.RowCount - 1
                 Dim dato As String = ""
                 Dim cantexistencia As Double = 0
 
-                Dim idprod As String = dgvMovimientos.Item("Codigo", movimiento).Value
-                dato = iclsDevuelveDts.DevuelveValor("Cunidades", "acumuladolotestk", "WHERE Cidprodu01=" & dgvMovimientos.Item("Ident", movimiento).Value & " and Lote='" & dgvMovimientos.Item("Lote", movimiento).Value & "'", "S")
+                Dim idprod As String = dgvMovimientos.Item("idProd1", movimiento).Value
+                dato = iclsDevuelveDts.DevuelveValor("Cunidades", "acumuladolotestk", "WHERE Cidprodu01=" & dgvMovimientos.Item("idProd1", movimiento).Value & " and Lote='" & dgvMovimientos.Item("lote2", movimiento).Value & "'", "S")
                 If dato <> "NULL" Then
                     'tipoMovimiento
                     If OdbConnection.tipoMovimiento = "Entrada" Then
-                        cantexistencia = CDbl(dato) + CDbl(dgvMovimientos.Item("Sumenos", movimiento).Value)
+                        cantexistencia = CDbl(dato) + CDbl(dgvMovimientos.Item(sCant, movimiento).Value)
                     Else
-                        cantexistencia = CDbl(dato) - CDbl(dgvMovimientos.Item("Sumenos", movimiento).Value)
+                        cantexistencia = CDbl(dato) - CDbl(dgvMovimientos.Item(sCant, movimiento).Value)
                     End If
 
                     If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                        iClsManttoTablas.operacion("UPDATE acumuladolotestk SET Cunidades=" & cantexistencia & ",Ufentrada=" & fechaserver.ToString("{^yyyy/MM/dd}") & " WHERE Cidprodu01=" & dgvMovimientos.Item("Ident", movimiento).Value & " and Lote='" & dgvMovimientos.Item("Lote", movimiento).Value & "'")
+                        iClsManttoTablas.operacion("UPDATE acumuladolotestk SET Cunidades=" & cantexistencia & ",Ufentrada=" & fechaserver.ToString("{^yyyy/MM/dd}") & " WHERE Cidprodu01=" & dgvMovimientos.Item("idProd1", movimiento).Value & " and Lote='" & dgvMovimientos.Item("lote2", movimiento).Value & "'")
                     Else
-                        iClsManttoTablas.operacion("UPDATE acumuladolotestk SET Cunidades=" & cantexistencia & ",Ufentrada='" & fechaserver.ToString("yyyyMMdd") & "' WHERE Cidprodu01=" & dgvMovimientos.Item("Ident", movimiento).Value & " and Lote='" & dgvMovimientos.Item("Lote", movimiento).Value & "'")
+                        iClsManttoTablas.operacion("UPDATE acumuladolotestk SET Cunidades=" & cantexistencia & ",Ufentrada='" & fechaserver.ToString("yyyyMMdd") & "' WHERE Cidprodu01=" & dgvMovimientos.Item("idProd1", movimiento).Value & " and Lote='" & dgvMovimientos.Item("lote2", movimiento).Value & "'")
                     End If
 
 
                 Else
                     If OdbConnection.tipoMovimiento = "Entrada" Then
                         Dim idalmacen As Integer = 4
-                        Dim precio As String = dgvMovimientos.Item("Clave_alfa", movimiento).Value
+                        Dim precio As String = dgvMovimientos.Item(sOrden, movimiento).Value
                         precio = precio.Substring(precio.IndexOf(">") + 1)
                         If precio = "P" Then
-                            Dim numero As String = Mid(dgvMovimientos.Item("CDOCUMENTO", movimiento).Value, 2, dgvMovimientos.Item("Sumenos", movimiento).Value.ToString.IndexOf(iclsDevuelveDts.DevuelveValor("Clave", "tblconceptostk", "WHERE ident=3 AND ctipodoc=1000", "S").Trim))
+                            Dim numero As String = Mid(dgvMovimientos.Item(sOrden, movimiento).Value, 1, dgvMovimientos.Item(sOrden, movimiento).Value.ToString.IndexOf(iclsDevuelveDts.DevuelveValor("Clave", "tblconceptostk", "WHERE ident=3 AND ctipodoc=1000", "S").Trim))
                             Dim numclie As String
                             If OdbConnection.sTipoSistema = "AdminPAQ" Then
                                 numclie = iclsDevuelveDts.DevuelveValor("Ccodigoc01", "tblconfiguraciontk INNER JOIN Mgw10002 ON tblconfiguraciontk.valor = mgw10002.cidclien01 INNER JOIN MGW10008 ON  Mgw10002.Cidclien01=Mgw10008.Cidclien01", "WHERE ident=25 AND Ciddocum02=2 and Cfolio=" & numero, "S").Trim
@@ -51,9 +54,9 @@ Partial Public Class ClsFuncionesSDK
                         End If
 
                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                            iClsManttoTablas.operacion("INSERT INTO acumuladolotestk (Cidprodu01,Cunidades,lote,Fechae,Ufentrada,Ufsalida,Disponible,Existencia,Cidalmacen,excedente) value (" & dgvMovimientos.Item("Ident", movimiento).Value & "," & CDbl(dgvMovimientos.Item("Sumas", movimiento).Value) & ",'" & dgvMovimientos.Item("Lote", movimiento).Value & "'," & fechaserver.ToString("{^yyyy/MM/dd}") & "," & fechaserver.ToString("{^yyyy/MM/dd}") & "," & fechaserver.ToString("{^yyyy/MM/dd}") & "," & idalmacen & ",0,0,0)")
+                            iClsManttoTablas.operacion("INSERT INTO acumuladolotestk (Cidprodu01,Cunidades,lote,Fechae,Ufentrada,Ufsalida,Disponible,Existencia,Cidalmacen,excedente) value (" & dgvMovimientos.Item("idProd1", movimiento).Value & "," & CDbl(dgvMovimientos.Item(sCant, movimiento).Value) & ",'" & dgvMovimientos.Item("lote2", movimiento).Value & "'," & fechaserver.ToString("{^yyyy/MM/dd}") & "," & fechaserver.ToString("{^yyyy/MM/dd}") & "," & fechaserver.ToString("{^yyyy/MM/dd}") & "," & idalmacen & ",0,0,0)")
                         Else
-                            iClsManttoTablas.operacion("INSERT INTO acumuladolotestk (Cidprodu01,Cunidades,lote,Fechae,Ufentrada,Ufsalida,Disponible,Existencia,Cidalmacen,excedente) values (" & dgvMovimientos.Item("idproducto", movimiento).Value & "," & CDbl(dgvMovimientos.Item("Sumas", movimiento).Value) & ",'" & dgvMovimientos.Item("LOTE", movimiento).Value & "','" & fechaserver.ToString("yyyyMMdd") & "','" & fechaserver.ToString("yyyyMMdd") & "','" & fechaserver.ToString("yyyyMMdd") & "'," & idalmacen & ",0,0,0)")
+                            iClsManttoTablas.operacion("INSERT INTO acumuladolotestk (Cidprodu01,Cunidades,lote,Fechae,Ufentrada,Ufsalida,Disponible,Existencia,Cidalmacen,excedente) values (" & dgvMovimientos.Item("idProd1", movimiento).Value & "," & CDbl(dgvMovimientos.Item(sCant, movimiento).Value) & ",'" & dgvMovimientos.Item("lote2", movimiento).Value & "','" & fechaserver.ToString("yyyyMMdd") & "','" & fechaserver.ToString("yyyyMMdd") & "','" & fechaserver.ToString("yyyyMMdd") & "'," & idalmacen & ",0,0,0)")
                         End If
 
                     End If
@@ -63,11 +66,11 @@ Partial Public Class ClsFuncionesSDK
                 Dim planeacion As Double = 0
                 Dim ver As String
                 Dim sPlaneacion As String
-                ver = dgvMovimientos.Item("Descripcion", movimiento).Value
+                ver = dgvMovimientos.Item(If(dgvMovimientos.Columns.Contains("ProductoAuto"), "ProductoAuto", "descrip"), movimiento).Value
                 If OdbConnection.tipoMovimiento = "Entrada" Then
-                    sPlaneacion = iclsDevuelveDts.DevuelveValor("Ent_prod", "planea_produccion", "WHERE Ident=" & dgvMovimientos.Item("In", movimiento).Value, "S")
+                    sPlaneacion = iclsDevuelveDts.DevuelveValor("Ent_prod", "planea_produccion", "WHERE Ident=" & dgvMovimientos.Item("lote2", movimiento).Value, "S")
                 Else
-                    sPlaneacion = iclsDevuelveDts.DevuelveValor("Salida_act", "planea_produccion", "WHERE Ident=" & dgvMovimientos.Item("ClausulaSO", movimiento).Value, "S")
+                    sPlaneacion = iclsDevuelveDts.DevuelveValor("Salida_act", "planea_produccion", "WHERE Ident=" & dgvMovimientos.Item("lote2", movimiento).Value, "S")
 
                 End If
                 If sPlaneacion = "0" Or sPlaneacion = "NULL" Then
@@ -75,15 +78,15 @@ Partial Public Class ClsFuncionesSDK
                 Else
                     planeacion = CDbl(sPlaneacion)
                 End If
-                planeacion = planeacion + CDbl(dgvMovimientos.Item("Campodeseleccion", movimiento).Value)
+                planeacion = planeacion + CDbl(dgvMovimientos.Item(sCant, movimiento).Value)
 
                 If OdbConnection.tipoMovimiento = "Entrada" Then
-                    iClsManttoTablas.operacion("UPDATE planea_produccion SET Ent_prod =" & planeacion & " WHERE Ident =" & dgvMovimientos.Item("id_registro", movimiento).Value)
+                    iClsManttoTablas.operacion("UPDATE planea_produccion SET Ent_prod =" & planeacion & " WHERE Ident =" & dgvMovimientos.Item("lote2", movimiento).Value)
                 Else
-                    iClsManttoTablas.operacion("UPDATE planea_produccion SET Salida_act =" & planeacion & " WHERE Ident =" & dgvMovimientos.Item("Costo", movimiento).Value)
-                    Dim liquidar As Double = iclsDevuelveDts.DevuelveValor("Ent_prod", "planea_produccion", "WHERE Ident =" & dgvMovimientos.Item("SUgerido", movimiento).Value, "I")
+                    iClsManttoTablas.operacion("UPDATE planea_produccion SET Salida_act =" & planeacion & " WHERE Ident =" & dgvMovimientos.Item("lote2", movimiento).Value)
+                    Dim liquidar As Double = iclsDevuelveDts.DevuelveValor("Ent_prod", "planea_produccion", "WHERE Ident =" & dgvMovimientos.Item("lote2", movimiento).Value, "I")
                     If liquidar > 0 Then
-                        iClsManttoTablas.operacion("UPDATE planea_produccion SET Ent_prod =" & liquidar - CDbl(dgvMovimientos.Item("precio", movimiento).Value) & " WHERE Ident =" & dgvMovimientos.Item("It", movimiento).Value)
+                        iClsManttoTablas.operacion("UPDATE planea_produccion SET Ent_prod =" & liquidar - CDbl(dgvMovimientos.Item(sCant, movimiento).Value) & " WHERE Ident =" & dgvMovimientos.Item("lote2", movimiento).Value)
                     End If
                 End If
                 planeacion = 0
@@ -98,8 +101,9 @@ Partial Public Class ClsFuncionesSDK
         Try
             Dim dato As String
             Dim nuevosalida As Double
-            ' The line's planning row (planea_produccion.ident) is where guardarTransaccion keeps the
-            ' movement's lote: lote2 in the finished-goods layout of the lines, Column23 in the raw-material one.
+            ' The line's planning row is where guardarTransaccion keeps the movement's lote: lote2 in the
+            ' finished-goods layout of the lines, Column23 in the raw-material one, whose series mark
+            ' (cseries) 1 names a row of planea_produccion (a first series), else one of planeaseries.
             Dim sIdent As String = If(dgvMovimientos.Columns.Contains("lote2"), "lote2", "Column23")
             For movimiento As Integer = 0 To dgvMovimientos.RowCount - 1
                 Dim partFactor = iclsDevuelveDts.DevuelveValor("factconv", "unidad_conversion", "WHERE Codigop='" & dgvMovimientos.Item("codigo", movimiento).Value.ToString.Trim & "'", "S")
@@ -130,7 +134,7 @@ Partial Public Class ClsFuncionesSDK
                         nuevosalida = 0
                     Next
                 Else
-                    If dgvMovimientos.Columns.Contains("TIPOCONCEPTO") AndAlso Trim(dgvMovimientos.Item("TIPOCONCEPTO", movimiento).Value) = "1" Then
+                    If dgvMovimientos.Columns.Contains("cseries") AndAlso Trim(dgvMovimientos.Item("cseries", movimiento).Value) = "1" Then
                         dato = iclsDevuelveDts.DevuelveValor("Salida_act", "planea_produccion", " WHERE Ident=" & dgvMovimientos.Item(sIdent, movimiento).Value, "S")
                     ElseIf CInt(iclsDevuelveDts.DevuelveValor("seccion", "planea_produccion", " WHERE Ident=" & dgvMovimientos.Item(sIdent, movimiento).Value, "S")) < 0 Then
                         dato = iclsDevuelveDts.DevuelveValor("Salida_act", "planea_produccion", " WHERE Ident=" & dgvMovimientos.Item(sIdent, movimiento).Value, "S")
@@ -149,7 +153,7 @@ Partial Public Class ClsFuncionesSDK
                     Else
                         nuevosalida = nuevosalida + CDbl(dgvMovimientos.Item("cant", movimiento).Value)
                     End If
-                    If dgvMovimientos.Columns.Contains("Costo_no") AndAlso Trim(dgvMovimientos.Item("Costo_no", movimiento).Value) = "1" Then
+                    If dgvMovimientos.Columns.Contains("cseries") AndAlso Trim(dgvMovimientos.Item("cseries", movimiento).Value) = "1" Then
                         iClsManttoTablas.operacion("UPDATE planea_produccion SET Salida_act =" & nuevosalida & " WHERE Ident =" & dgvMovimientos.Item(sIdent, movimiento).Value)
                     Else
                         If CInt(iclsDevuelveDts.DevuelveValor("seccion", "planea_produccion", " WHERE Ident=" & dgvMovimientos.Item(sIdent, movimiento).Value, "S")) < 0 Then

@@ -46,47 +46,47 @@ Partial Public Class FrmAlm05
                 For iProducto = 0 To DgvSalidas.RowCount - 1
                     iCalcula = 0
                     If sTipoSistema = "AdminPAQ" Then
-                        sCampoProducto = iclsDevuelveDts.DevuelveValor("cidprodu01", "mgw10005", "WHERE ccodigop01='" & DgvSalidas.Item("iColCodigoProducto", iProducto).Value & "'", "S")
+                        sCampoProducto = iclsDevuelveDts.DevuelveValor("cidprodu01", "mgw10005", "WHERE ccodigop01='" & DgvSalidas.Item("codigo", iProducto).Value & "'", "S")
                     Else
-                        sCampoProducto = iclsDevuelveDts.DevuelveValor("CIDPRODUCTO", "admProductos", "WHERE CCODIGOPRODUCTO='" & DgvSalidas.Item("iColCodigoProducto", iProducto).Value & "'", "S")
+                        sCampoProducto = iclsDevuelveDts.DevuelveValor("CIDPRODUCTO", "admProductos", "WHERE CCODIGOPRODUCTO='" & DgvSalidas.Item("codigo", iProducto).Value & "'", "S")
                     End If
                     If sTipoSistema = "AdminPAQ" Then
-                        sCampoAlmacen = iclsDevuelveDts.DevuelveValor("cidalmacen", "mgw10003", "WHERE ccodigoa01='" & DgvSalidas.Item("iColCodigoAlmacen", iProducto).Value & "'", "S")
+                        sCampoAlmacen = iclsDevuelveDts.DevuelveValor("cidalmacen", "mgw10003", "WHERE ccodigoa01='" & DgvSalidas.Item("almacen", iProducto).Value & "'", "S")
                     Else
-                        sCampoAlmacen = iclsDevuelveDts.DevuelveValor("cidalmacen", "admAlmacenes", "WHERE ccodigoalmacen='" & DgvSalidas.Item("iColCodigoAlmacen", iProducto).Value & "'", "S")
+                        sCampoAlmacen = iclsDevuelveDts.DevuelveValor("cidalmacen", "admAlmacenes", "WHERE ccodigoalmacen='" & DgvSalidas.Item("almacen", iProducto).Value & "'", "S")
                     End If
-                    sLotePP = iclsDevuelveDts.DevuelveValor("Cunidades", "acumuladolotestk", "WHERE Cidprodu01=" & sCampoProducto & " and Lote='" & DgvSalidas.Item("iColLote", iProducto).Value & "' and Cidalmacen=" & sCampoAlmacen, "S")
+                    sLotePP = iclsDevuelveDts.DevuelveValor("Cunidades", "acumuladolotestk", "WHERE Cidprodu01=" & sCampoProducto & " and Lote='" & DgvSalidas.Item("Column23", iProducto).Value & "' and Cidalmacen=" & sCampoAlmacen, "S")
                     If sLotePP <> "NULL" Then
                         If tipoMovimiento = "Entrada" Then
-                            iCalcula = CDbl(sLotePP) + CDbl(DgvSalidas.Item("iColUnidades", iProducto).Value)
+                            iCalcula = CDbl(sLotePP) + CDbl(DgvSalidas.Item("cant", iProducto).Value)
                         Else
-                            iCalcula = CDbl(sLotePP) - CDbl(DgvSalidas.Item("iColUnidades", iProducto).Value)
+                            iCalcula = CDbl(sLotePP) - CDbl(DgvSalidas.Item("cant", iProducto).Value)
                         End If
-                        If DgvSalidas.Item("iColPartida", iProducto).Value = "" Then
+                        If DgvSalidas.Item("Column4", iProducto).Value = "" Then
                             If sTipoSistema = "AdminPAQ" Then
-                                iclsManttoTablas.operacion("UPDATE acumuladolotestk SET Cunidades=" & iCalcula & ",Ufentrada=" & dtFecha.ToString("{^yyyy/MM/dd}") & "WHERE Cidprodu01=" & sCampoProducto & " and Lote='" & DgvSalidas.Item("iColLote", iProducto).Value & "' and Cidalmacen=" & sCampoAlmacen)
+                                iclsManttoTablas.operacion("UPDATE acumuladolotestk SET Cunidades=" & iCalcula & ",Ufentrada=" & dtFecha.ToString("{^yyyy/MM/dd}") & "WHERE Cidprodu01=" & sCampoProducto & " and Lote='" & DgvSalidas.Item("Column23", iProducto).Value & "' and Cidalmacen=" & sCampoAlmacen)
                             Else
-                                iclsManttoTablas.operacion("UPDATE acumuladolotestk SET Cunidades=" & iCalcula & ",Ufentrada='" & dtFecha.ToString("yyyyMMdd") & "' WHERE Cidprodu01=" & sCampoProducto & " and Lote='" & DgvSalidas.Item("iColLote", iProducto).Value & "' and Cidalmacen=" & sCampoAlmacen)
+                                iclsManttoTablas.operacion("UPDATE acumuladolotestk SET Cunidades=" & iCalcula & ",Ufentrada='" & dtFecha.ToString("yyyyMMdd") & "' WHERE Cidprodu01=" & sCampoProducto & " and Lote='" & DgvSalidas.Item("Column23", iProducto).Value & "' and Cidalmacen=" & sCampoAlmacen)
                             End If
                         Else
                             Dim dReservado As Double = 0
                             Dim dtRservados As DataTable
-                            dtRservados = iclsDevuelveDts.DevuelveDTS("lote,cantidad", "tblreservado", "where idplanea=" & DgvSalidas.Item("iColIdPlanea", iProducto).Value, 0).Tables(0)
+                            dtRservados = iclsDevuelveDts.DevuelveDTS("lote,cantidad", "tblreservado", "where idplanea=" & DgvSalidas.Item("Column23", iProducto).Value, 0).Tables(0)
                             For g = 0 To dtRservados.Rows.Count - 1
                                 iclsManttoTablas.operacion("update acumuladolotestk set  cunidades = cunidades-" & dtRservados(g).Item(1) & " where lote='" & dtRservados(g).Item(0) & "'")
                                 dReservado += CDbl(dtRservados(g).Item(1))
                             Next
-                            iCalcula = CDbl(DgvSalidas.Item("iColCantidad", iProducto).Value) - (CDbl(sLotePP) + dReservado)
+                            iCalcula = CDbl(DgvSalidas.Item("cant", iProducto).Value) - (CDbl(sLotePP) + dReservado)
                             If sTipoSistema = "AdminPAQ" Then
-                                iclsManttoTablas.operacion("UPDATE acumuladolotestk SET Cunidades=" & iCalcula & ",Ufentrada=" & dtFecha.ToString("{^yyyy/MM/dd}") & "WHERE Cidprodu01=" & sCampoProducto & " and Lote='" & DgvSalidas.Item("iColLote", iProducto).Value & "' and Cidalmacen=" & sCampoAlmacen)
+                                iclsManttoTablas.operacion("UPDATE acumuladolotestk SET Cunidades=" & iCalcula & ",Ufentrada=" & dtFecha.ToString("{^yyyy/MM/dd}") & "WHERE Cidprodu01=" & sCampoProducto & " and Lote='" & DgvSalidas.Item("Column23", iProducto).Value & "' and Cidalmacen=" & sCampoAlmacen)
                             Else
-                                iclsManttoTablas.operacion("UPDATE acumuladolotestk SET Cunidades=" & iCalcula & ",Ufentrada='" & dtFecha.ToString("yyyyMMdd") & "' WHERE Cidprodu01=" & sCampoProducto & " and Lote='" & DgvSalidas.Item("iColLote", iProducto).Value & "' and Cidalmacen=" & sCampoAlmacen)
+                                iclsManttoTablas.operacion("UPDATE acumuladolotestk SET Cunidades=" & iCalcula & ",Ufentrada='" & dtFecha.ToString("yyyyMMdd") & "' WHERE Cidprodu01=" & sCampoProducto & " and Lote='" & DgvSalidas.Item("Column23", iProducto).Value & "' and Cidalmacen=" & sCampoAlmacen)
                             End If
                         End If
                     Else
-                        If DgvSalidas.Item("iColPartida", iProducto).Value <> "" Then
+                        If DgvSalidas.Item("Column4", iProducto).Value <> "" Then
                             Dim dtRservados As DataTable
-                            dtRservados = iclsDevuelveDts.DevuelveDTS("lote,cantidad", "tblreservado", "where idplanea=" & DgvSalidas.Item("iColIdPlanea", iProducto).Value, 0).Tables(0)
+                            dtRservados = iclsDevuelveDts.DevuelveDTS("lote,cantidad", "tblreservado", "where idplanea=" & DgvSalidas.Item("Column23", iProducto).Value, 0).Tables(0)
                             For g = 0 To dtRservados.Rows.Count - 1
                                 iclsManttoTablas.operacion("update acumuladolotestk set  cunidades = cunidades-" & dtRservados(g).Item(1) & " where lote='" & dtRservados(g).Item(0) & "' and Cidprodu01=" & sCampoProducto & " and Cidalmacen=" & sCampoAlmacen)
                             Next

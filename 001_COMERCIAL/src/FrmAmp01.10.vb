@@ -118,7 +118,7 @@ Partial Public Class FrmAmp01
                                        FormatNumber(ValExiste, iDecimal, TriState.True, TriState.False, TriState.False), _
                                        FormatNumber("0", iDecimal, TriState.False, TriState.True, TriState.True), _
                                        "", _
-                                       "", _
+                                       NumProdR(i1).Item("Ident").ToString.Trim, _
                                        "N/A", _
                                        NumProdR(i1).Item("seccion").ToString.Trim)
 

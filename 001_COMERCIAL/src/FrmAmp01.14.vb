@@ -425,7 +425,7 @@ Partial Public Class FrmAmp01
                 DgvEntradas.Rows.Add(DgvComponente.Item(0, i).Value, DgvComponente.Item(1, i).Value, _
                                      FormatNumber(DgvComponente.Item(6, i).Value, iDecimal, TriState.True, TriState.False, TriState.True), _
                                      "", CmbOrdPro.Text, TxtCodigo.Text, DgvComponente.Item(3, i).Value, DgvComponente.Item(4, i).Value, _
-                                     "*", DgvComponente.Item(9, i).Value, sSerMov)
+                                     DgvComponente.Item(8, i).Value, DgvComponente.Item(9, i).Value, sSerie)
             End If
         Next
     End Sub

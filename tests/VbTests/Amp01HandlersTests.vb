@@ -105,6 +105,32 @@ Public Class Amp01HandlersTests
         Assert.Equal("RESINA|40|12A01->P|1", String.Join("|", Consulta("SELECT codprod, unidades, ordprod, idunidad FROM transacciomovi").Rows(0).ItemArray.Select(Function(v) Convert.ToString(v).Trim)))
     End Sub
 
+    ' M33002 "Insumos > Salidas" then M33001 "Devoluciones": 40 kg of resin issued to order 12 and
+    ' 15 returned, each saved without a message, leave 25 issued on the resin's planning row.
+    <Fact>
+    Public Sub SalidaYDevolucionLlevanLaSalidaDeLaPlaneacion()
+        Orden12()
+        Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE, CIDALMASUM) VALUES (51, '32', 'Devolucion de produccion', 32, 1)")
+        Dim salida As Object = Nothing
+        For Each paso In {New With {.Menu = "M33002", .Concepto = "33", .Cantidad = "40"}, New With {.Menu = "M33001", .Concepto = "32", .Cantidad = "15"}}
+            AbreComoUsuario(paso.Menu, Sub(f)
+                                           EligeConF3(f, "btnProd", "PED")
+                                           Control(Of CheckBox)(f, "chkPlanea").Checked = True
+                                           EligeConF3(f, "btnMovimiento", paso.Concepto)
+                                           Control(Of ComboBox)(f, "CmbOrdPro").SelectedIndex = 0
+                                           EligeConF3(f, "btnComponente", "TAPA")
+                                           Teclea(Control(Of DataGridView)(f, "DgvComponente"), 6, 0, paso.Cantidad)
+                                           Pulsa(f, "tsbagregar")
+                                           Pulsa(f, "tsbGuardar")
+                                           Espera(Function() Not Cargando(f))
+                                       End Sub, mensajes)
+            If salida Is Nothing Then salida = Consulta("SELECT SALIDA_ACT FROM planea_produccion WHERE codigo = '2'").Rows(0)(0)
+        Next
+        Assert.Empty(mensajes.Where(Function(m) Not m.StartsWith("El documento con folio")))
+        Assert.Equal(40.0, CDbl(salida))
+        Assert.Equal(25.0, CDbl(Consulta("SELECT SALIDA_ACT FROM planea_produccion WHERE codigo = '2'").Rows(0)(0)))
+    End Sub
+
     ' M33002 "Insumos > Salidas": F4 on a listed material controlled by series opens the serial
     ' panel with the serials of the material in its warehouse.
     <Fact>

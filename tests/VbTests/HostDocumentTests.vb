@@ -108,7 +108,7 @@ Public Class HostDocumentTests
 
     ' M37001 "Entradas por devolución": 30 kg of resin given back, spread over orders 12 and 13 by
     ' what each took, are saved as one entry document of the host, a return line for each order;
-    ' order 12's line leaves the exits of its planning line's series.
+    ' order 12's line leaves the exits of its planning line (a first series: planea_produccion).
     <Fact>
     Public Sub EntradaPorDevolucionGuardaElDocumentoDeLasOrdenes()
         Empresa()
@@ -116,7 +116,7 @@ Public Class HostDocumentTests
         Ejecuta("INSERT INTO planea_produccion (codigo, orden, folio, tipodoc, seriedoc, padre, idprodu01, proceso, seccion, subgrupo, grupo, CANTIDAD, TOTALPROD, RESERVADO, SALIDA_ACT, ent_prod, serie, unidad, estado, cancel_vir, bcierrecos, producir) VALUES " &
                 "('1', 12, 'A01', 'P', '', '0', 1, 'INY', 1, '1', 1, 100, 100, 0, 0, 50, 1, 1, 0, 0, 0, 100), ('2', 12, 'A01', 'P', '', '1', 2, 'INY', 3, '1', 1, 250, 250, 0, 0, 100, 1, 1, 0, 0, 0, 0), " &
                 "('1', 13, 'A01', 'P', '', '0', 1, 'INY', 1, '1', 1, 100, 100, 0, 0, 50, 1, 1, 0, 0, 0, 100), ('2', 13, 'A01', 'P', '', '1', 2, 'INY', 3, '1', 1, 250, 250, 0, 0, 200, 1, 1, 0, 0, 0, 0)")
-        Ejecuta("INSERT INTO planeaseries (ident, idprodu01, salida_act) VALUES (2, 2, 30)")
+        Ejecuta("UPDATE planea_produccion SET SALIDA_ACT = 30 WHERE ident = 2")
         Abre("M37001", Sub(f)
                            Control(Of DateTimePicker)(f, "dtpFecha").Value = New Date(2026, 3, 5)
                            Pulsa(f, "tsbBuscar")
@@ -132,12 +132,12 @@ Public Class HostDocumentTests
         Assert.Equal({"RESINA|1|10|1", "RESINA|1|20|1"}, Movimientos(60))
         Assert.Equal("12A01->P|13A01->P", String.Join("|", Consulta("SELECT ordprod FROM transacciomovi ORDER BY consec").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0)).Trim)))
         Assert.Equal(1, CInt(Valor("SELECT edotrans FROM transacciodocto")))
-        Assert.Equal(20, CDbl(Valor("SELECT salida_act FROM planeaseries")))
+        Assert.Equal(20, CDbl(Valor("SELECT salida_act FROM planea_produccion WHERE ident = 2")))
     End Sub
 
     ' M37002 "Consumos": 202 kg of resin spread over orders 12 and 13 by what their host documents
     ' consumed are saved as one exit document of the host, a line for each order; order 12's line
-    ' then leaves the resin's lot of the order and goes to the exits of its planning line's series,
+    ' then leaves the resin's lot of the order and goes to the exits of its planning line,
     ' order 13's, with no lot of its own, takes what was reserved for it from lot L7.
     <Fact>
     Public Sub ConsumoGuardaElDocumentoDeLasOrdenes()
@@ -150,7 +150,7 @@ Public Class HostDocumentTests
         Ejecuta("INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTODE, CIDPRODUCTO, CTEXTOEXTRA1, CUNIDADES) VALUES (1, 33, 2, '12A01->P', 40), (2, 33, 2, '13A01->P', 60)")
         Ejecuta("INSERT INTO acumuladolotestk (cidprodu01, lote, cunidades) VALUES (2, '12A01->P', 100), (2, 'L7', 300)")
         Ejecuta("INSERT INTO tblReservado (lote, cantidad, idplanea, acumulado) VALUES ('L7', 50, 4, '0')")
-        Ejecuta("INSERT INTO planeaseries (ident, idprodu01, salida_act) VALUES (2, 2, 5)")
+        Ejecuta("UPDATE planea_produccion SET SALIDA_ACT = 5 WHERE ident = 2")
         Abre("M37002", Sub(f)
                            Control(Of DateTimePicker)(f, "dtpFecha").Value = New Date(2026, 3, 5)
                            Pulsa(f, "ToolStripButton1")
@@ -166,7 +166,7 @@ Public Class HostDocumentTests
         Assert.Equal({"RESINA|1|80|", "RESINA|1|120|"}, Movimientos(50))
         Assert.Equal(1, CInt(Valor("SELECT edotrans FROM transacciodocto")))
         Assert.Equal("12A01->P|20 L7|250", String.Join(" ", Consulta("SELECT lote, cunidades FROM acumuladolotestk ORDER BY lote").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0)).Trim & "|" & CDbl(r(1)))))
-        Assert.Equal(85, CDbl(Valor("SELECT salida_act FROM planeaseries")))
+        Assert.Equal(85, CDbl(Valor("SELECT salida_act FROM planea_produccion WHERE ident = 2")))
     End Sub
 
     ' M33001 "Insumos > Devoluciones": the materials given back by order 12, two lines as Agregar

@@ -150,6 +150,22 @@ Public Class LotsAndAutomaticMovementsTests
         Assert.Equal({"Salida|1", "Entrada|1"}, Consulta("SELECT tipomov, edotrans FROM transacciodocto ORDER BY iddocto").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString.Trim & "|" & r(1).ToString).ToArray)
     End Sub
 
+    ' M36000, Gen. Mov on order 12's line: no error on the way, and the planning takes both
+    ' movements: the resin's row its exit (250), the caps' row their entry (100), and then the resin
+    ' the 2.5 kg a cap of the 100 entered (sacarMp).
+    <Fact>
+    Public Sub MovimientosEnAutomatico_LlevaSalidaYEntradaALaPlaneacion()
+        OrdenPlaneada()
+        Ejecuta("UPDATE tblconceptostk SET clave = 'A' WHERE ident = 3 AND ctipodoc = 1000")
+        AbreComoUsuario("M36000", Sub(f)
+                                      Dim grid = LineasDeLaOrden(f)
+                                      grid.Rows(0).Cells("colIdComponent").Value = True
+                                      Pulsa(f, "tsbGenera")
+                                  End Sub, mensajes)
+        Assert.Equal({"¡El proceso se realizó de forma exitosa!"}, mensajes.Where(Function(m) Not m.StartsWith("¿")).Select(Function(m) m.Split(Chr(13))(0)).ToArray)
+        Assert.Equal({"1|0|100", "2|250|250"}, Consulta("SELECT codigo, SALIDA_ACT, ent_prod FROM planea_produccion ORDER BY codigo").Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray.Select(Function(v) CDbl(v).ToString))).ToArray)
+    End Sub
+
     ' M36000, Gen. Mov: the line's Mover box ticked as the user does (Space on the cell, which stays
     ' in the cell's edit while the current cell does not move) is moved.
     <Fact>
