@@ -139,7 +139,7 @@ Partial Public Class FrmRpCos01
                         ElseIf rdbCostoSistema.Checked Then   'COSTO DEL SISTEMA
                             Dim sCodigoOri, sCodigoDest, sCodigoDest2 As String
                             sCodigoOri = oConsumos.Rows(j).Item("cidprodu01").ToString.Trim
-                            sCodigoDest = oConsumos.Rows(j).Item("ccodigop01").ToString.Trim
+                            sCodigoDest = oConsumos.Rows(j).Item("cidprodu01").ToString.Trim
                             sCodigoDest2 = ""
                             costoori = Str(dCostoDir(sCodigoOri, sCodigoDest, sCodigoDest2))
                         ElseIf rdbCostoMovimiento.Checked Then   'COSTO DEL MOVIMIENTO

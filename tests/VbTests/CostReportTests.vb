@@ -216,6 +216,23 @@ Public Class CostReportTests
         Assert.Equal("2002|25", String.Join(" ", filas.Select(Function(f) f(3) & "|" & CDbl(f(9)))))
     End Sub
 
+    ' M50172 "Consumos reales vs estimados" valued at the system's cost (Costo del sistema): the
+    ' planned resin is listed at its standard cost (3), read by its product id.
+    <Fact>
+    Public Sub RealVsEstimado_CostoDelSistemaValuaElMaterial()
+        PreparaEmpresa()
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE, CCOSTOESTANDAR, CMETODOCOSTEO) VALUES (2, '2002', 'Resina', 1, 3, 6)",
+                "INSERT INTO planea_produccion (codigo, orden, folio, tipodoc, padre, idprodu01, proceso, seriedoc, seccion, subgrupo, grupo, CANTIDAD, RESERVADO, producir, serie, bcierrecos) VALUES ('2', 12, 'A', 'OP', '1', 2, 'ENS', '', 3, '0', 0, 25, 0, 25, 1, 0)")
+        Dim mensajes As New List(Of String)
+        Dim filas = Reporte("M50172_Click",
+            Sub(forma)
+                TodasLasOrdenes(forma)
+                CType(Busca(forma, "rdbCostoSistema"), RadioButton).Checked = True
+            End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Assert.Equal("2002|25", String.Join(" ", filas.Select(Function(f) f(3) & "|" & CDbl(f(9)))))
+    End Sub
+
     ' M50174 "Insumos faltantes": what is still to be consumed of each planned material, valued at
     ' standard cost: 25 planned, 20 consumed.
     <Fact>
