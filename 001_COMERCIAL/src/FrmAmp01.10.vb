@@ -321,7 +321,7 @@ Partial Public Class FrmAmp01
                                           FormatNumber(ValExiste, iDecimal, TriState.True, TriState.True, TriState.False), _
                                           FormatNumber("0", iDecimal, TriState.False, TriState.True, TriState.True), _
                                           "", _
-                                          "", _
+                                          NumProd(i1).Item("ident").ToString.Trim, _
                                           "N/A", _
                                           NumProd(i1).Item("codigo").ToString.Trim)
                 End If
