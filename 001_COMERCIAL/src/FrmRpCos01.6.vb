@@ -98,7 +98,7 @@ Partial Public Class FrmRpCos01
                             If sTipoSistema = "AdminPAQ" Then
                                 sCantidad = iCLSdevuelveDts.DevuelveValor("sum(cunidades)As total", "mgw10010", "WHERE ctextoex01='" & oDt.Rows(m).Item("ordprod").ToString.Trim & "' and CIMPORTE03 = " & oConsumos.Rows(j).Item("proceso") & " AND cidprodu01=" & oConsumos.Rows(j).Item("cidprodu01") & " AND ciddocum02=33 AND CIMPORTE04 =" & oProd.Rows(r).Item("ident"), "I").Trim
                             Else
-                                sCantidad = iCLSdevuelveDts.DevuelveValor("sum(CUNIDADES)as total", "planea_produccion PP inner join tblplaneamov PM on PP.ident=PM.idplanea inner join  admMovimientos M10 on PM.idmovim=M10.CIDMOVIMIENTO", "WHERE CTEXTOEXTRA1='" & oDt.Rows(m).Item("ordprod").ToString.Trim & "' and CONVERT(varchar(30), CIMPORTEEXTRA3) = '" & oConsumos.Rows(j).Item("proceso").ToString.Trim.Replace("'", "''") & "' AND CIDPRODUCTO=" & oConsumos.Rows(j).Item("cidprodu01") & " AND CIDDOCUMENTODE=33 AND CIMPORTEEXTRA4 =" & oProd.Rows(r).Item("ident") & " and grupo=" & oProd.Rows(r).Item("grupo"), "I").Trim
+                                sCantidad = If(ConsultaParametros.Consulta("SELECT sum(CUNIDADES)as total FROM planea_produccion PP inner join tblplaneamov PM on PP.ident=PM.idplanea inner join  admMovimientos M10 on PM.idmovim=M10.CIDMOVIMIENTO WHERE CTEXTOEXTRA1='" & oDt.Rows(m).Item("ordprod").ToString.Trim & "' and CONVERT(varchar(30), CIMPORTEEXTRA3) = ? AND CIDPRODUCTO=" & oConsumos.Rows(j).Item("cidprodu01") & " AND CIDDOCUMENTODE=33 AND CIMPORTEEXTRA4 =" & oProd.Rows(r).Item("ident") & " and grupo=" & oProd.Rows(r).Item("grupo"), oConsumos.Rows(j).Item("proceso").ToString.Trim).Rows(0).Field(Of Object)(0), "0").ToString.Trim
                             End If
 
 
@@ -106,7 +106,7 @@ Partial Public Class FrmRpCos01
                                 If sTipoSistema = "AdminPAQ" Then
                                     sCantidad = iCLSdevuelveDts.DevuelveValor("sum(cunidades)As total", "mgw10010", "WHERE ctextoex01='" & oDt.Rows(m).Item("ordprod").ToString.Trim & "' and CIMPORTE03 = " & oConsumos.Rows(j).Item("proceso") & " AND cidprodu01=" & oConsumos.Rows(j).Item("cidprodu01") & " AND ciddocum02=33 AND CIMPORTE04 =" & oProd.Rows(r).Item("ident"), "I").Trim
                                 Else
-                                    sCantidad = iCLSdevuelveDts.DevuelveValor("sum(CUNIDADES)as total", "admMovimientos", "WHERE CTEXTOEXTRA1='" & oDt.Rows(m).Item("ordprod").ToString.Trim & "' and CONVERT(varchar(30), CIMPORTEEXTRA3) = '" & oConsumos.Rows(j).Item("proceso").ToString.Trim.Replace("'", "''") & "' AND CIDPRODUCTO=" & oConsumos.Rows(j).Item("CIDPRODUCTO") & " AND CIDDOCUMENTODE=33 AND CIMPORTEEXTRA4 =" & oProd.Rows(r).Item("ident"), "I").Trim
+                                    sCantidad = If(ConsultaParametros.Consulta("SELECT sum(CUNIDADES)as total FROM admMovimientos WHERE CTEXTOEXTRA1='" & oDt.Rows(m).Item("ordprod").ToString.Trim & "' and CONVERT(varchar(30), CIMPORTEEXTRA3) = ? AND CIDPRODUCTO=" & oConsumos.Rows(j).Item("CIDPRODUCTO") & " AND CIDDOCUMENTODE=33 AND CIMPORTEEXTRA4 =" & oProd.Rows(r).Item("ident"), oConsumos.Rows(j).Item("proceso").ToString.Trim).Rows(0).Field(Of Object)(0), "0").ToString.Trim
                                 End If
 
                             End If
@@ -154,12 +154,12 @@ Partial Public Class FrmRpCos01
                                     costoori = CDbl(sImporte) / CDbl(sUnidades)
                                 End If
                             Else
-                                Dim sUnidades As String = iCLSdevuelveDts.DevuelveValor("sum(CUNIDADES)", "admmovimientos", "WHERE CTEXTOEXTRA1='" & oDt.Rows(m).Item("ordprod").ToString.Trim & "' and CONVERT(varchar(30), CIMPORTEEXTRA3) = '" & oConsumos.Rows(j).Item("proceso").ToString.Trim.Replace("'", "''") & "' AND CIDPRODUCTO=" & oConsumos.Rows(j).Item("cidprodu01") & " AND CIDDOCUMENTODE=33", "S")
+                                Dim sUnidades As String = If(ConsultaParametros.Consulta("SELECT sum(CUNIDADES) FROM admmovimientos WHERE CTEXTOEXTRA1='" & oDt.Rows(m).Item("ordprod").ToString.Trim & "' and CONVERT(varchar(30), CIMPORTEEXTRA3) = ? AND CIDPRODUCTO=" & oConsumos.Rows(j).Item("cidprodu01") & " AND CIDDOCUMENTODE=33", oConsumos.Rows(j).Item("proceso").ToString.Trim).Rows(0).Field(Of Object)(0), "NULL").ToString.Trim
                                 If sUnidades = "" Or sUnidades = "NULL" Then sUnidades = "0"
                                 If sUnidades = "0" Then
                                     costoori = "0"
                                 Else
-                                    costoori = iCLSdevuelveDts.DevuelveValor("round(sum(CUNIDADES * CCOSTOCAPTURADO)/sum(CUNIDADES)," & OdbConnection.iDecimalesUnidades & ")", "admmovimientos", "WHERE CTEXTOEXTRA1='" & oDt.Rows(m).Item("ordprod").ToString.Trim & "' and CONVERT(varchar(30), CIMPORTEEXTRA3) = '" & oConsumos.Rows(j).Item("proceso").ToString.Trim.Replace("'", "''") & "' AND CIDPRODUCTO=" & oConsumos.Rows(j).Item("CIDPRODUCTO") & " AND CIDDOCUMENTODE=33", "S")
+                                    costoori = If(ConsultaParametros.Consulta("SELECT round(sum(CUNIDADES * CCOSTOCAPTURADO)/sum(CUNIDADES)," & OdbConnection.iDecimalesUnidades & ") FROM admmovimientos WHERE CTEXTOEXTRA1='" & oDt.Rows(m).Item("ordprod").ToString.Trim & "' and CONVERT(varchar(30), CIMPORTEEXTRA3) = ? AND CIDPRODUCTO=" & oConsumos.Rows(j).Item("CIDPRODUCTO") & " AND CIDDOCUMENTODE=33", oConsumos.Rows(j).Item("proceso").ToString.Trim).Rows(0).Field(Of Object)(0), "NULL").ToString.Trim
 
                                 End If
                             End If
@@ -171,7 +171,7 @@ Partial Public Class FrmRpCos01
                         If sTipoSistema = "AdminPAQ" Then
                             dDevolucion = iCLSdevuelveDts.DevuelveValor("sum(cunidades) devoluciones", "mgw10010", "where ctextoex01='" & oDt.Rows(m).Item("orden").ToString.Trim & "' and CIMPORTE03 = " & oConsumos.Rows(j).Item("cidprodu01") & " and cidprodu01=" & oConsumos.Rows(j).Item("cidprodu01") & " and ciddocum02=32 and ctextoex02='DEV'", "S")
                         Else
-                            dDevolucion = iCLSdevuelveDts.DevuelveValor("sum(cunidades) devoluciones", "admmovimientos", "where ctextoextra1='" & oDt.Rows(m).Item("orden").ToString.Trim & "' and CONVERT(varchar(30), CIMPORTEEXTRA3) = '" & oConsumos.Rows(j).Item("proceso").ToString.Trim.Replace("'", "''") & "' and cidproducto=" & oConsumos.Rows(j).Item("cidprodu01") & " and ciddocumentode=32 and ctextoextra2='DEV'", "S")
+                            dDevolucion = If(ConsultaParametros.Consulta("SELECT sum(cunidades) devoluciones FROM admmovimientos where ctextoextra1='" & oDt.Rows(m).Item("orden").ToString.Trim & "' and CONVERT(varchar(30), CIMPORTEEXTRA3) = ? and cidproducto=" & oConsumos.Rows(j).Item("cidprodu01") & " and ciddocumentode=32 and ctextoextra2='DEV'", oConsumos.Rows(j).Item("proceso").ToString.Trim).Rows(0).Field(Of Object)(0), "NULL").ToString.Trim
                         End If
 
                         If dDevolucion = "NULL" Or dDevolucion = "" Then dDevolucion = "0"
