@@ -143,7 +143,6 @@ Public Class FrmGen07
             If op = 2 Then
                 If ICLSdevuelveDts.DevuelveBand("clave", "tbl00001tk", "WHERE Clave='" & Funciones_Globales.ValidarSQL(txtClave.Text) & "'") = False Then
                     If txtPaterno.Text <> "" And txtMaterno.Text <> "" And txtNombre.Text <> "" And txtClave.Text <> "" Then
-                        If depto > 0 Then
 
                             Dim cAcceso As String = Nothing
                             If OdbConnection.sTipoSistema = "AdminPAQ" Then
@@ -168,10 +167,6 @@ Public Class FrmGen07
                             llenar()
                             limpia()
                             habilitarControl(False)
-                        Else
-                            ICLSLlenaControl.Mensaje(LblInfo, picMsg, "No ha seleccionado ninguna opción")
-                            picMsg.Focus()
-                        End If
                     Else
                         ICLSLlenaControl.Mensaje(LblInfo, picMsg, "Faltan datos obligatorios")
                         picMsg.Focus()
