@@ -22,7 +22,7 @@ CREATE TABLE [dbo].[tbl00001tk](
 	[Seg] [varchar](255) NULL,
 	[Depto_req] [int] NULL
 )
-INSERT INTO tbl00001tk (nombre, paterno, materno, clave, acceso) VALUES ('prueba', 'Usuario', 'de prueba', 'prueba', 0)
+INSERT INTO tbl00001tk (nombre, paterno, materno, clave, acceso, Totalopc, Seguridad) VALUES ('prueba', 'Usuario', 'de prueba', 'prueba', 0, 0, 0)
 -- The add-on's access table in the company (made as the program's script tblaccesostksC makes it), with
 -- the first user's rows as the permissions screen (FrmCng00) saves them with every menu option ticked:
 -- one row a menu item (idacceso = the item's name), operacion 2, edoitem 1.
