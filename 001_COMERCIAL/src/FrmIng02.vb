@@ -170,7 +170,7 @@ Public Class FrmIng02
         iclsLlenaControl.Letras(e, TxtClave)
     End Sub
     Private Sub TxbNombre_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtNombre.KeyPress
-        iclsLlenaControl.Letras(e, TxtNombre, 1)
+        iclsLlenaControl.Letras(e, TxtNombre)
     End Sub
 #End Region
     Private Sub ToolStripButton8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tstSalir.Click
@@ -183,7 +183,7 @@ Public Class FrmIng02
         elimina()
     End Sub
     Private Sub DgvMaquinas_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DgvMaquinas.SelectionChanged
-        If DgvMaquinas.RowCount > 0 Then
+        If DgvMaquinas.CurrentRow IsNot Nothing Then
             TxtClave.Text = DgvMaquinas.Item(0, DgvMaquinas.CurrentRow.Index).Value.ToString.Trim
             TxtNombre.Text = DgvMaquinas.Item(1, DgvMaquinas.CurrentRow.Index).Value.ToString.Trim
             TxtClave.Enabled = False

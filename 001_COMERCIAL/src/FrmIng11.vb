@@ -165,7 +165,7 @@ Public Class FrmIng11
     End Sub
 
     Private Sub txtDescrip_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtDescrip.KeyPress
-        ICLSLlenaControl.Letras(e, txtDescrip, 1)
+        ICLSLlenaControl.Letras(e, txtDescrip)
     End Sub
 
     Private Sub txtValInef_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtValInef.GotFocus
@@ -356,7 +356,7 @@ Public Class FrmIng11
 
 
     Private Sub DgvProceso_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DgvProceso.SelectionChanged
-        If DgvProceso.RowCount > 0 Then
+        If DgvProceso.CurrentRow IsNot Nothing Then
             txtClave.Text = DgvProceso.Item(0, DgvProceso.CurrentRow.Index).Value.ToString.Trim
             txtDescrip.Text = DgvProceso.Item(1, DgvProceso.CurrentRow.Index).Value.ToString.Trim
             ' Drops the trailing "%" added by the query, so "85.00%" becomes "85.00".
