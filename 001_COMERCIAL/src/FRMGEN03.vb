@@ -30,7 +30,7 @@ Public Class FrmGen03
 #Region "Producto"
 
     Private Sub txtCodigoP_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCodigoP.KeyPress
-        ICLSLlenaControl.Letras(e, txtCodigoP, 1)
+        ICLSLlenaControl.Letras(e, txtCodigoP)
     End Sub
 
     Private Sub txtCodigoP_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCodigoP.GotFocus

@@ -69,7 +69,7 @@ Partial Public Class FrmIng13
     End Sub
 
     Private Sub txtCodigoP_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCodigoP.KeyPress
-        ICLSLlenaControl.Letras(e, txtCodigoP, 0)
+        ICLSLlenaControl.Letras(e, txtCodigoP)
     End Sub
 
     Private Sub txtCodigoP_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCodigoP.GotFocus
