@@ -170,7 +170,7 @@ Public Class CLSLlenaControl
                 SendKeys.Send("{TAB}")
             End If
             If caracter.KeyChar = Chr(8) Then
-                SendKeys.Send("{delete}")
+                ' Backspace is left to the box, which deletes the character before the caret itself.
             Else
                 ' When all the text is selected, the box is emptied first, so typing replaces the
                 ' text instead of being blocked by its length.
@@ -198,7 +198,6 @@ Public Class CLSLlenaControl
     Public Sub numeros(ByVal numero As KeyPressEventArgs, ByVal Control As TextBox, Optional ByVal Longitud As Integer = 32767, Optional ByVal nDecimales As Integer = 0)
         Try
             If numero.KeyChar = Chr(8) Then
-                SendKeys.Send("{delete}")
             Else
                 If numero.KeyChar = Chr(13) Then
                     ' Enter is swallowed and turned into a Tab, so focus moves to the next
@@ -264,7 +263,6 @@ Public Class CLSLlenaControl
         Try
 
             If numero.KeyChar = Chr(8) Then
-                SendKeys.Send("{delete}")
             Else
                 If numero.KeyChar = Chr(13) Then
                     numero.Handled = True
@@ -290,7 +288,6 @@ Public Class CLSLlenaControl
                 SendKeys.Send("{TAB}")
             End If
             If numero.KeyChar = Chr(8) Then
-                SendKeys.Send("{delete}")
             Else
                 If Control.SelectedText = Control.Text Then
                     Control.Clear()
@@ -435,10 +432,9 @@ Public Class CLSLlenaControl
             lblMsn.Text = ""
             picMsn.Visible = False
         Else
-            ' A tipoMsn outside 0 to 3 changes only the font and keeps the previous text, color
-            ' and icon.
+            ' A tipoMsn outside 0 to 3 shows as information, as 0 does.
             Select Case tipoMsn
-                Case 0
+                Case 0, Is < 0, Is > 3
                     lblMsn.ForeColor = Color.RoyalBlue
                     lblMsn.Text = sMensaje
                     picMsn.Image = My.Resources.Info
