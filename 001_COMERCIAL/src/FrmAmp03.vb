@@ -405,8 +405,8 @@ Public Class FrmAmp03
     Private Sub tstSalir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tstSalir.Click
         Me.BackgroundWorker1.Dispose()
         Me.BackgroundWorker2.Dispose()
-        MyBase.Dispose()
         Me.Close()
+        MyBase.Dispose()
     End Sub
     
     Private Sub BackgroundWorker2_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker2.DoWork

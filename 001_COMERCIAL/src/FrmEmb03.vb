@@ -194,8 +194,8 @@ Public Class FrmEmb03
         AddHandler e.Control.KeyPress, AddressOf Valid
     End Sub
     Private Sub tstSalir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tstSalir.Click
-        Dispose()
         Me.Close()
+        Dispose()
     End Sub
     Private Sub ToolStrip1_ItemClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles ToolStrip1.ItemClicked
 

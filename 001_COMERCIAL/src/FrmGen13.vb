@@ -25,8 +25,8 @@ Public Class FrmGen13
             BackgroundWorker1.Dispose()
             BackgroundWorker2.Dispose()
             BackgroundWorker3.Dispose()
-            Me.Dispose()
             Me.Close()
+            Me.Dispose()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try

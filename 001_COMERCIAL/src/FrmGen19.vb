@@ -83,8 +83,8 @@ Public Class FrmGen19
     End Sub
 
     Private Sub tsbSalir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbSalir.Click
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
     End Sub
 
     Private Sub FrmGen19_HandleDestroyed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed

@@ -468,8 +468,8 @@ Public Class FrmGen20
     End Sub
 
     Private Sub tsbSalir_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbSalir.Click
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
     End Sub
 End Class
 End Namespace

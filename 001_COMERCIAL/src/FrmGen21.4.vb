@@ -238,8 +238,8 @@ Partial Public Class FrmGen21
 
     End Sub
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
-        Dispose()
         Close()
+        Dispose()
     End Sub
     ''' <summary>
     ''' Exports the activities assigned to the product and operation on screen, as FrmGen20 exports

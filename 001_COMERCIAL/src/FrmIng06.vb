@@ -114,8 +114,8 @@ Public Class FrmIng06
         ICLSLlenaControl.Mensaje(Me.lblMensajes, Me.picMensajes, "", 9)
     End Sub
     Private Sub tstSalir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tstSalir.Click
-        MyBase.Dispose()
         Me.Close()
+        MyBase.Dispose()
     End Sub
     Private Sub tstConsultar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tstConsultar.Click
         FrmIng07.ShowDialog()

@@ -258,8 +258,8 @@ salir:
     End Sub
     Private Sub TstSalir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TstSalir.Click
         Me.BackgroundWorker1.Dispose()
-        MyBase.Dispose()
         Me.Close()
+        MyBase.Dispose()
     End Sub
     Private Sub tstActualizar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tstActualizar.Click
         bandera = 1

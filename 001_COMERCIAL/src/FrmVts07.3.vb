@@ -181,8 +181,8 @@ Partial Public Class FrmVts07
 
     Private Sub tstSalir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbSalir.Click
         Me.BackgroundWorker1.Dispose()
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
 
     End Sub
 #End Region
