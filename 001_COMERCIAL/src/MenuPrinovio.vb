@@ -82,7 +82,7 @@ Public Class MenuPrinovio
             Call ICLSConfiguraControl.InicializaForm(Me, "Accesos Directos")
 
             Call ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Espere un momento... Proceso activo", PMU_Proceso)
-            Call ICLSLlenaControl.BloqueaControl(Me, False)
+            Call ICLSLlenaControl.BloqueaControl(Me, True)
 
             Call Carga_Accesos()
 
@@ -164,9 +164,9 @@ Public Class MenuPrinovio
             Call bandera(bol)
 
             ' If an exception is raised earlier, this message reset and the BloqueaControl(Me,
-            ' True) call are skipped.
+            ' False) call are skipped.
             Call ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "", PMU_EstadoNormal)
-            Call ICLSLlenaControl.BloqueaControl(Me, True)
+            Call ICLSLlenaControl.BloqueaControl(Me, False)
 
         Catch ex As Exception
             Call MessageBox.Show(ex.Message)
