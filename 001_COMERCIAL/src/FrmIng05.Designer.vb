@@ -380,7 +380,7 @@ Partial Class FrmIng05
         Me.Panel2.Controls.Add(Me.Label5)
         Me.Panel2.Controls.Add(Me.txtCProducto)
         Me.Panel2.Controls.Add(Me.Label9)
-        Me.Panel2.Location = New System.Drawing.Point(101, 31)
+        Me.Panel2.Location = New System.Drawing.Point(101, 57)
         Me.Panel2.Name = "Panel2"
         Me.Panel2.Size = New System.Drawing.Size(668, 55)
         Me.Panel2.TabIndex = 39

@@ -83,7 +83,7 @@ Partial Class FrmIng06
         Me.pnlMenu.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.pnlMenu.Controls.Add(Me.tstMenu)
         Me.pnlMenu.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.pnlMenu.Location = New System.Drawing.Point(1, 39)
+        Me.pnlMenu.Location = New System.Drawing.Point(1, 196)
         Me.pnlMenu.Name = "pnlMenu"
         Me.pnlMenu.Size = New System.Drawing.Size(782, 56)
         Me.pnlMenu.TabIndex = 25
