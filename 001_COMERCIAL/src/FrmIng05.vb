@@ -279,8 +279,8 @@ Public Class FrmIng05
     End Sub
 #End Region
     Private Sub tstSalir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tstSalir.Click
-        Dispose()
         Me.Close()
+        Dispose()
     End Sub
     Private Sub cmdF3Molde_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdF3Molde.Click
         If txtNomProducto.Text <> "" Then
@@ -617,6 +617,7 @@ Public Class FrmIng05
     End Sub
     Private Sub tstConsultar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tstConsultar.Click
         FrmIng09.ShowDialog()
+        FrmIng09.Dispose()
     End Sub
     ''' <summary>
     ''' None of the radio handlers test Checked, so each one also runs when its button is being

@@ -451,6 +451,7 @@ Partial Public Class FrmPrincipal
 
     Private Sub M21001_Click(sender As System.Object, e As System.EventArgs) Handles M21001.Click
         FrmIng11.ShowDialog()
+        FrmIng11.Dispose()
     End Sub
 
     Private Sub M21002_Click(sender As System.Object, e As System.EventArgs) Handles M21002.Click
