@@ -185,8 +185,10 @@ Partial Public Class FrmPrincipal
                     End If
                     Dim folderInfo As New DirectoryInfo(ruta)
 
-                    If System.IO.Directory.Exists("C:\Temporal") = False Then
-                        System.IO.Directory.CreateDirectory("C:\Temporal")
+                    ' The copies go to the system's temporary folder, which a drive letter does not name under Mono.
+                    Dim temporal As String = Path.Combine(Path.GetTempPath(), "Temporal")
+                    If System.IO.Directory.Exists(temporal) = False Then
+                        System.IO.Directory.CreateDirectory(temporal)
                     End If
                     For Each file In folderInfo.GetFiles
                         If file.Name.Contains("-") Then
@@ -196,17 +198,17 @@ Partial Public Class FrmPrincipal
                             ' no hyphen are skipped.
                             If file.Name.Substring(0, file.Name.LastIndexOf("-")) = txtCodProd.Text.Trim & "_" & "1" Then
                                 ' CopyTo does not overwrite. A file of the same name already in
-                                ' C:\Temporal raises an IOException, which the Catch shows as a
+                                ' the temporary folder raises an IOException, which the Catch shows as a
                                 ' message.
-                                file.CopyTo("C:\Temporal\" & file.Name)
+                                file.CopyTo(Path.Combine(temporal, file.Name))
                             End If
                         End If
 
                     Next
 
-                    Dim folderInfo2 As New DirectoryInfo("C:\Temporal")
+                    Dim folderInfo2 As New DirectoryInfo(temporal)
 
-                    ' Every file in C:\Temporal is listed, not only the ones copied in this pass.
+                    ' Every file in the temporary folder is listed, not only the ones copied in this pass.
                     For Each file In folderInfo2.GetFiles
                         Dim MyIcon As Icon = SystemIcons.WinLogo
 
@@ -226,7 +228,7 @@ Partial Public Class FrmPrincipal
                         ListView1.Items.Add(li)
                     Next
                     'PARA ELIMINAR LA CARPETA 
-                    Shell("cmd.exe /c rmdir /s /q C:\Temporal", AppWinStyle.Hide, True)
+                    Directory.Delete(temporal, True)
 
                 End If
 
@@ -234,7 +236,7 @@ Partial Public Class FrmPrincipal
 
         Catch ex As Exception
             ' Any error stops the listing and is shown here. The rmdir after the list is then
-            ' skipped, so C:\Temporal keeps its files.
+            ' skipped, so the temporary folder keeps its files.
             MessageBox.Show(ex.Message)
         End Try
     End Sub
@@ -246,10 +248,9 @@ Partial Public Class FrmPrincipal
     Function buscarArchivos()
         Dim ruta As String = PRutaEmpresa & "\Documentos\EstrucProducto\"
 
-        ' The app-directory prefix is added only for "CONTPAQ I COMERCIAL". btnOper1_Click and the
-        ' double-click handler add it for every value other than AdminPAQ, so the paths agree only
-        ' for those two values.
-        If sTipoSistema = "CONTPAQ I COMERCIAL" Then
+        ' The app-directory prefix is added for every value other than AdminPAQ, as btnOper1_Click and
+        ' the double-click handler add it, so the three look in one folder.
+        If sTipoSistema <> "AdminPAQ" Then
             ruta = My.Application.Info.DirectoryPath & "\" & ruta
         End If
 

@@ -1846,6 +1846,8 @@ Partial Class FrmPrincipal
         Me.pnlFichaTec.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.pnlFichaTec.Controls.Add(Me.Panel9)
         Me.pnlFichaTec.Controls.Add(Me.GroupBox3)
+        Me.pnlFichaTec.Location = New System.Drawing.Point(20, 40)
+        Me.pnlFichaTec.Size = New System.Drawing.Size(620, 420)
         Me.pnlFichaTec.Name = "pnlFichaTec"
         Me.pnlFichaTec.Visible = False
         '
@@ -1856,6 +1858,8 @@ Partial Class FrmPrincipal
         Me.Panel9.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.Panel9.Controls.Add(Me.Label11)
         Me.Panel9.Controls.Add(Me.btnAceptar)
+        Me.Panel9.Dock = System.Windows.Forms.DockStyle.Top
+        Me.Panel9.Size = New System.Drawing.Size(618, 30)
         Me.Panel9.Name = "Panel9"
         '
         'Label11
@@ -1863,6 +1867,8 @@ Partial Class FrmPrincipal
         Me.Label11.BackColor = System.Drawing.Color.Transparent
         Me.Label11.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label11.ForeColor = System.Drawing.Color.SteelBlue
+        Me.Label11.Location = New System.Drawing.Point(3, 5)
+        Me.Label11.Size = New System.Drawing.Size(450, 20)
         Me.Label11.Name = "Label11"
         Me.Label11.Text = "Documentos asociados al producto <<Ficha Técnica>>"
         Me.Label11.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -1871,6 +1877,8 @@ Partial Class FrmPrincipal
         '
         Me.btnAceptar.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.btnAceptar.Image = My.Resources.Resources.cross
+        Me.btnAceptar.Location = New System.Drawing.Point(588, 3)
+        Me.btnAceptar.Size = New System.Drawing.Size(26, 24)
         Me.btnAceptar.Name = "btnAceptar"
         Me.btnAceptar.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.btnAceptar.UseVisualStyleBackColor = True
@@ -1885,6 +1893,8 @@ Partial Class FrmPrincipal
         Me.GroupBox3.Controls.Add(Me.Panel2)
         Me.GroupBox3.Controls.Add(Me.Label2)
         Me.GroupBox3.Controls.Add(Me.txtCodProd)
+        Me.GroupBox3.Location = New System.Drawing.Point(6, 36)
+        Me.GroupBox3.Size = New System.Drawing.Size(606, 376)
         Me.GroupBox3.Name = "GroupBox3"
         Me.GroupBox3.TabStop = False
         '
@@ -1894,12 +1904,15 @@ Partial Class FrmPrincipal
         Me.Label4.BackColor = System.Drawing.Color.Transparent
         Me.Label4.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label4.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label4.Location = New System.Drawing.Point(264, 22)
         Me.Label4.Name = "Label4"
         Me.Label4.Text = "Producto"
         '
         'ListView1
         '
         Me.ListView1.LargeImageList = Me.ImageList1
+        Me.ListView1.Location = New System.Drawing.Point(10, 50)
+        Me.ListView1.Size = New System.Drawing.Size(586, 316)
         Me.ListView1.Name = "ListView1"
         Me.ListView1.ShowItemToolTips = True
         Me.ListView1.UseCompatibleStateImageBehavior = False
@@ -1915,6 +1928,8 @@ Partial Class FrmPrincipal
         '
         Me.btnOper1.Image = My.Resources.Resources.magnifier_zoom_actual_equal
         Me.btnOper1.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnOper1.Location = New System.Drawing.Point(206, 15)
+        Me.btnOper1.Size = New System.Drawing.Size(52, 24)
         Me.btnOper1.Name = "btnOper1"
         Me.btnOper1.Text = " F3"
         Me.btnOper1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -1924,6 +1939,8 @@ Partial Class FrmPrincipal
         '
         Me.Panel4.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Panel4.Name = "Panel4"
+        Me.Panel4.Location = New System.Drawing.Point(320, 35)
+        Me.Panel4.Size = New System.Drawing.Size(276, 1)
         '
         'txtDesProd
         '
@@ -1931,12 +1948,16 @@ Partial Class FrmPrincipal
         Me.txtDesProd.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.txtDesProd.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
         Me.txtDesProd.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtDesProd.Location = New System.Drawing.Point(320, 20)
+        Me.txtDesProd.Size = New System.Drawing.Size(276, 13)
         Me.txtDesProd.Name = "txtDesProd"
         '
         'Panel2
         '
         Me.Panel2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Panel2.Name = "Panel2"
+        Me.Panel2.Location = New System.Drawing.Point(60, 35)
+        Me.Panel2.Size = New System.Drawing.Size(140, 1)
         '
         'Label2
         '
@@ -1944,6 +1965,7 @@ Partial Class FrmPrincipal
         Me.Label2.BackColor = System.Drawing.Color.Transparent
         Me.Label2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label2.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Label2.Location = New System.Drawing.Point(10, 22)
         Me.Label2.Name = "Label2"
         Me.Label2.Text = "Código"
         '
@@ -1953,6 +1975,8 @@ Partial Class FrmPrincipal
         Me.txtCodProd.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.txtCodProd.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
         Me.txtCodProd.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtCodProd.Location = New System.Drawing.Point(60, 20)
+        Me.txtCodProd.Size = New System.Drawing.Size(140, 13)
         Me.txtCodProd.Name = "txtCodProd"
         '
         'flpTwitter
