@@ -1,0 +1,193 @@
+Imports System.Reflection
+Imports System.Runtime.InteropServices
+
+''' <summary>
+''' Faults that stopped jobs done by hand (issue 40): a new user, saving work centres, typing and
+''' Backspace in guarded boxes, leaving forms, opening a form again, shortcuts, the documents of a
+''' structure and the status line's messages; each form opened from the main window's menu as the
+''' program opens it, on a company database of the SQL Server stand-in. Runs under Xvfb.
+''' </summary>
+Public Class ScreenFaultsTests
+
+    <DllImport("libX11")>
+    Private Shared Function XOpenDisplay(ByVal nombre As IntPtr) As IntPtr
+    End Function
+    <DllImport("libX11")>
+    Private Shared Function XSetInputFocus(ByVal pantalla As IntPtr, ByVal ventana As IntPtr, ByVal regreso As Integer, ByVal tiempo As IntPtr) As Integer
+    End Function
+    <DllImport("libX11")>
+    Private Shared Function XCloseDisplay(ByVal pantalla As IntPtr) As Integer
+    End Function
+
+    ' Types the key in the box as the user does: its KeyPress runs, and the box takes it unless refused.
+    Private Shared Sub Teclea(ByVal caja As TextBox, ByVal tecla As Char)
+        Dim e As New KeyPressEventArgs(tecla)
+        GetType(Control).GetMethod("OnKeyPress", Privado).Invoke(caja, {e})
+        If Not e.Handled AndAlso tecla <> ChrW(8) Then caja.SelectedText = tecla
+    End Sub
+
+    ' M60001 "Usuarios" (FrmGen07): a new user given its four name fields is saved (Totalopc 0, as
+    ' an update writes it), and clicking the try data's user in the grid shows no error.
+    <Fact>
+    Public Sub Usuarios_GuardaUnUsuarioNuevo()
+        Empresa("Gen")
+        Usuario("t" & Guid.NewGuid().ToString("N").Substring(0, 8))
+        Dim clave As String = "n" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim mensajes As New List(Of String)
+        Dim aviso As String = Nothing
+        Abre("M60001", Sub(f)
+                           Dim rejilla = Control(Of DataGridView)(f, "dgvUsuarios")
+                           rejilla.CurrentCell = rejilla.Rows.Cast(Of DataGridViewRow).First(Function(r) Celda(rejilla, r.Index, "Nombre").Trim = "prueba").Cells("Nombre")
+                           GetType(Control).GetMethod("OnClick", Privado).Invoke(rejilla, {EventArgs.Empty})
+                           Pulsa(f, "ToolStripButton2")
+                           Escribe(f, "txtPaterno", "Lopez")
+                           Escribe(f, "txtMaterno", "Diaz")
+                           Escribe(f, "txtNombre", "Eva")
+                           Escribe(f, "txtClave", clave)
+                           Pulsa(f, "TstEmbarque")
+                           aviso = Busca(f, "LblInfo").Text
+                       End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Assert.Equal("", aviso)
+        Assert.Equal(0, CInt(ConsultaEn("CompacWAdmin", "SELECT Totalopc FROM tbl00001tk WHERE clave='" & clave & "' AND nombre='Eva'").Rows(0)(0)))
+    End Sub
+
+    ' M21003 "Centros de trabajo" (FrmIng02): a new centre is saved with no error, its name whole.
+    <Fact>
+    Public Sub CentrosDeTrabajo_GuardaSinErrorYConElNombreEntero()
+        Empresa("Ing", "maquinas", "planea_produccion", "grupos")
+        Ejecuta("INSERT INTO maquinas (clave, nombre, consumo_kw, precio_kw, linea, estado) VALUES ('M0', 'Prensa', 0, 0, 0, 0)")
+        Dim mensajes As New List(Of String)
+        Abre("M21003", Sub(f)
+                           Pulsa(f, "tstNuevo")
+                           Escribe(f, "TxtClave", "M1")
+                           For Each c As Char In "Inyectora"
+                               Teclea(Control(Of TextBox)(f, "TxtNombre"), c)
+                           Next
+                           Pulsa(f, "tstAgregar")
+                       End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Assert.Equal("INYECTORA", CStr(Valor("SELECT nombre FROM maquinas WHERE clave='M1'")).Trim)
+    End Sub
+
+    ' M21001 "Procesos" (FrmIng11): a description typed key by key is kept whole, and Backspace, with
+    ' the keyboard on the box itself (as the X server gives it to the box without a window manager),
+    ' shows no error and empties nothing.
+    <Fact>
+    Public Sub Procesos_DescripcionEnteraYRetrocesoSinError()
+        Empresa("Ing", "procesos", "moldes", "tblconfiguraciontk")
+        Dim mensajes As New List(Of String)
+        Dim texto As String = Nothing
+        Abre("M21001", Sub(f)
+                           Dim caja = Control(Of TextBox)(f, "txtDescrip")
+                           For Each c As Char In "inyeccion"
+                               Teclea(caja, c)
+                           Next
+                           Dim pantalla As IntPtr = XOpenDisplay(IntPtr.Zero)
+                           XSetInputFocus(pantalla, caja.Handle, 1, IntPtr.Zero)
+                           XCloseDisplay(pantalla)
+                           Teclea(caja, ChrW(8))
+                           Application.DoEvents()
+                           texto = caja.Text
+                       End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Assert.Equal("INYECCION", texto)
+    End Sub
+
+    ' M21006 "Materia prima sustituta" (FrmIng06): Guardar with nothing chosen says why on the message
+    ' line (kinds 4 and 5, the form's refusal and its box's).
+    <Fact>
+    Public Sub MateriaPrimaSustituta_GuardarSinDatosLoDice()
+        Empresa("Ing", "estruc_producto", "cat_sustitutos")
+        Dim aviso As String = Nothing
+        Abre("M21006", Sub(f)
+                           Pulsa(f, "tstGuardar")
+                           aviso = Busca(f, "lblMensajes").Text
+                       End Sub)
+        Assert.NotEqual("", aviso)
+    End Sub
+
+    ' M42002 "Ciclos de producción" (FrmIng05) > Consultar (FrmIng09) three times, and M21001
+    ' "Procesos" (FrmIng11) twice with a Guardar between: each opening shows its rows, with no error.
+    <Fact>
+    Public Sub ConsultaYProcesosAbrenDeNuevo()
+        Empresa("Ing", "estruc_producto", "moldes", "procesos", "moldes_maquina", "maquinas", "tblconfiguraciontk")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO) VALUES (1, 'TAPA', 'Tapa 38 mm', 1)",
+                "INSERT INTO procesos (clave, nombre, V_inef, Merma, Gop, Secuencia) VALUES ('INY', 'Inyección', 3060, 0.05, 1, 1)",
+                "INSERT INTO moldes (cve_molde, codigo_m, nombre, proceso, n_cav, tcambiom, estado) VALUES ('OP1', 'OP1', 'Tapa', 'INY', 4, 0, 1)",
+                "INSERT INTO maquinas (clave, nombre, estado) VALUES ('M1', 'Inyectora', 0)",
+                "INSERT INTO moldes_maquina (idprodu01, cve_molde, cve_maq, nivel_maq, ciclo, p_hora, l_ensamble, ftrabajo, activa, pzas_fabri) VALUES (1, 1, 'M1', 1, 12, 1020, 0, 1, 1, 0)")
+        Dim mensajes As New List(Of String)
+        Dim filas As New List(Of Integer)
+        DesdeMenu("M42002", Sub(f)
+                           For vez = 1 To 3
+                               Conduce(Sub() Pulsa(f, "tstConsultar"),
+                                       Function()
+                                           Dim consulta = Abierta("FrmIng09")
+                                           If consulta Is Nothing OrElse Cargando(consulta) Then Return False
+                                           Application.DoEvents()
+                                           filas.Add(Control(Of DataGridView)(consulta, "dgvMolMaq").RowCount)
+                                           Return True
+                                       End Function,
+                                       Function() CierraMensajes(mensajes))
+                           Next
+                       End Sub, mensajes)
+        Assert.Equal("", String.Join("|", mensajes))
+        For Each clave In {"PIN", Nothing}
+            DesdeMenu("M21001", Sub(f)
+                                    filas.Add(Control(Of DataGridView)(f, "DgvProceso").RowCount)
+                                    If clave Is Nothing Then Return
+                                    Pulsa(f, "ToolStripButton2")
+                                    Escribe(f, "txtClave", clave)
+                                    Escribe(f, "txtDescrip", "Pintura")
+                                    Escribe(f, "txtValInef", "85")
+                                    Escribe(f, "txtmerma", "5")
+                                    Pulsa(f, "TstEmbarque")
+                                End Sub, mensajes)
+        Next
+        Assert.Empty(mensajes)
+        Assert.Equal({1, 1, 1, 1, 2}, filas)
+    End Sub
+
+    ' M60003 "Accesos directos" (MenuPrinovio): once loaded, its controls answer (Salir too).
+    <Fact>
+    Public Sub AccesosDirectos_AbreHabilitado()
+        Empresa("Cfg", "tksmenu", "tblconfiguraciontk", "tblaccesostks")
+        Ejecuta("INSERT INTO tksmenu (idmenu, nombrem, edom, image, nameform, nomm) VALUES (1, 'Clientes', 1, 'clientes', 'FrmGen01', 'M10001')")
+        Dim aem As Object = GetType(COMERCIAL.FrmPrincipal).GetField("aem", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Principal())
+        aem.GetType.GetField("StrRutaDatos").SetValue(aem, Base)
+        Dim apagados As String() = Nothing
+        DesdeMenu("M60003", Sub(f)
+                                apagados = f.Controls.Cast(Of Control).Where(Function(c) Not c.Enabled).Select(Function(c) c.Name).ToArray()
+                            End Sub)
+        Assert.Empty(apagados)
+    End Sub
+
+    ' M21015 "Documentos adjuntos a estructura": the panel shows each of its controls uncovered
+    ' within it, and its Aceptar gives the menu back.
+    <Fact>
+    Public Sub DocumentosAdjuntos_PanelUsableYAceptar()
+        Empresa("Ing", "estruc_producto")
+        Dim ventana = Principal()
+        Dim panel = Control(Of Panel)(ventana, "pnlFichaTec")
+        Dim menu = Control(Of MenuStrip)(ventana, "tsmPrincipal")
+        Opcion(menu.Items, "M21015").PerformClick()
+        Assert.False(menu.Enabled)
+        For Each nombre In {"btnAceptar", "btnOper1", "txtCodProd", "txtDesProd", "ListView1"}
+            Dim c = Busca(panel, nombre)
+            Dim centro As New Point(c.Left + c.Width \ 2, c.Top + c.Height \ 2)
+            ' The topmost control of its parent at its own middle is itself, and that middle lies in the panel.
+            Assert.Same(c, c.Parent.Controls.Cast(Of Control).First(Function(o) o.Bounds.Contains(centro)))
+            Dim dentro As Control = c.Parent
+            While dentro IsNot panel
+                centro.Offset(dentro.Location)
+                Assert.True(dentro.Parent.Controls.Cast(Of Control).First(Function(o) o.Bounds.Contains(centro)) Is dentro, nombre)
+                dentro = dentro.Parent
+            End While
+            Assert.True(New Rectangle(Point.Empty, panel.Size).Contains(centro), nombre)
+        Next
+        ' The main window is not shown here, so the click is raised as the button raises it.
+        GetType(Control).GetMethod("OnClick", Privado).Invoke(Busca(panel, "btnAceptar"), {EventArgs.Empty})
+        Assert.True(menu.Enabled)
+    End Sub
+End Class
