@@ -149,18 +149,35 @@ Public Class ScreenFaultsTests
         Assert.Equal({1, 1, 1, 1, 2}, filas)
     End Sub
 
-    ' M60003 "Accesos directos" (MenuPrinovio): once loaded, its controls answer (Salir too).
+    ' M60003 "Accesos directos" (MenuPrinovio): once loaded, its controls answer (Salir too); it lists
+    ' the catalogue that the company's open puts in tksmenu, and a shortcut chosen there and saved
+    ' shows on the main window's toolbar, whose button opens its screen.
     <Fact>
     Public Sub AccesosDirectos_AbreHabilitado()
         Empresa("Cfg", "tksmenu", "tblconfiguraciontk", "tblaccesostks")
-        Ejecuta("INSERT INTO tksmenu (idmenu, nombrem, edom, image, nameform, nomm) VALUES (1, 'Clientes', 1, 'clientes', 'FrmGen01', 'M10001')")
-        Dim aem As Object = GetType(COMERCIAL.FrmPrincipal).GetField("aem", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Principal())
+        Dim ventana = Principal()
+        Dim aem As Object = GetType(COMERCIAL.FrmPrincipal).GetField("aem", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(ventana)
         aem.GetType.GetField("StrRutaDatos").SetValue(aem, Base)
         Dim apagados As String() = Nothing
         DesdeMenu("M60003", Sub(f)
                                 apagados = f.Controls.Cast(Of Control).Where(Function(c) Not c.Enabled).Select(Function(c) c.Name).ToArray()
+                                Dim disponibles = Control(Of DataGridView)(f, "dgv_dispo")
+                                Pulsa(f, "tstModificar")
+                                disponibles.CurrentCell = disponibles.Rows.Cast(Of DataGridViewRow).First(Function(r) Celda(disponibles, r.Index, 1) = "Estado de Pedidos").Cells(1)
+                                GetType(Control).GetMethod("OnClick", Privado).Invoke(Control(Of PictureBox)(f, "pbagr"), {EventArgs.Empty})
+                                Pulsa(f, "tstGuardar")
                             End Sub)
         Assert.Empty(apagados)
+        Dim acceso = Boton(ventana, "tst1")
+        Assert.True(acceso.Available AndAlso acceso.Enabled)
+        Assert.Equal("Estado de Pedidos", acceso.ToolTipText)
+        Dim mensajes As New List(Of String)
+        Dim pantalla As Form = Nothing
+        Conduce(Sub() acceso.PerformClick(), Function()
+                                                 pantalla = Abierta("FrmGen05")
+                                                 Return pantalla IsNot Nothing
+                                             End Function, Function() CierraMensajes(mensajes))
+        Assert.NotNull(pantalla)
     End Sub
 
     ' M21015 "Documentos adjuntos a estructura": the panel shows each of its controls uncovered
