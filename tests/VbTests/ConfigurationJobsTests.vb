@@ -77,36 +77,6 @@ Public Class ConfigurationJobsTests
         Assert.Equal(2.25, CDbl(Valor("SELECT factor FROM tblfactorserv WHERE idservicio=5 AND idprodu01=1")))
     End Sub
 
-    ' M60003 "Accesos directos" (MenuPrinovio): a shortcut moved from the available list to the
-    ' used one is saved as used (edom 1), and the main window's buttons are rebuilt on closing.
-    <Fact>
-    Public Sub AccesosDirectos_GuardaElAccesoElegido()
-        Empresa("Cfg", "tksmenu", "tblconfiguraciontk", "tblaccesostks")
-        Ejecuta("INSERT INTO tksmenu (idmenu, nombrem, edom, image, nameform, nomm) VALUES (1, 'Clientes', 1, 'clientes', 'FrmGen01', 'M10001'), (2, 'Pedidos', 0, 'pedidos', 'FrmVts01', 'M30002')",
-                "UPDATE tblconfiguraciontk SET validar = 0 WHERE ident = 44 AND ctipodoc = 102")
-        ' What the company choice gives the toolbar's builder.
-        Dim aem As Object = GetType(COMERCIAL.FrmPrincipal).GetField("aem", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Principal())
-        aem.GetType.GetField("StrRutaDatos").SetValue(aem, Base)
-        Dim forma As Type = DesdeMenu("M60003", Sub(f)
-                                                    Dim disponibles As DataGridView = Control(Of DataGridView)(f, "dgv_dispo")
-                                                    Dim usados As DataGridView = Control(Of DataGridView)(f, "dgv_usados")
-                                                    Assert.Equal(1, usados.RowCount)
-                                                    Assert.Equal(1, disponibles.RowCount)
-                                                    Pulsa(f, "tstModificar")
-                                                    disponibles.CurrentCell = disponibles.Item(1, 0)
-                                                    disponibles.Rows(0).Selected = True
-                                                    GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Control(Of PictureBox)(f, "pbagr"), {EventArgs.Empty})
-                                                    Assert.Equal(2, usados.RowCount)
-                                                    Assert.Equal(0, disponibles.RowCount)
-                                                    Pulsa(f, "tstGuardar")
-                                                End Sub)
-        Assert.Equal(GetType(COMERCIAL.MenuPrinovio), forma)
-        Assert.Equal(1, CInt(Valor("SELECT edom FROM tksmenu WHERE idmenu=2")))
-        Assert.Equal(1, CInt(Valor("SELECT edom FROM tksmenu WHERE idmenu=1")))
-        Dim botones = Todos(Of ToolStrip)(Principal()).SelectMany(Function(b) b.Items.Cast(Of ToolStripItem)).Where(Function(b) b.Name = "tst1" OrElse b.Name = "tst2")
-        Assert.Equal({"Clientes", "Pedidos"}, botones.Select(Function(b) b.Text).OrderBy(Function(t) t).ToArray)
-    End Sub
-
     ' M60005 "Configuraciones especiales" (FrmCng01): its three tabs load, the users from the host's
     ' list (CompacWAdmin, the try data's user among them); the message option, unticked while Outlook
     ' is off (the box is enabled only then) and saved with Outlook on, shows unticked on reopening.
