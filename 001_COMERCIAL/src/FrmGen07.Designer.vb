@@ -121,8 +121,8 @@ Partial Class FrmGen07
         Me.GroupBox1.Controls.Add(Me.Label3)
         Me.GroupBox1.Controls.Add(Me.Panel4)
         Me.GroupBox1.Controls.Add(Me.txtMaterno)
-        Me.GroupBox1.Controls.Add(Me.Panel3)
         Me.GroupBox1.Controls.Add(Me.Label2)
+        Me.GroupBox1.Controls.Add(Me.Panel3)
         Me.GroupBox1.Controls.Add(Me.txtPaterno)
         Me.GroupBox1.Controls.Add(Me.Label1)
         Me.GroupBox1.Controls.Add(Me.Panel9)
@@ -189,7 +189,7 @@ Partial Class FrmGen07
         'Label4
         '
         Me.Label4.AutoSize = True
-        Me.Label4.Location = New System.Drawing.Point(733, 42)
+        Me.Label4.Location = New System.Drawing.Point(733, 39)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(42, 13)
         Me.Label4.TabIndex = 0
@@ -217,7 +217,7 @@ Partial Class FrmGen07
         'Label3
         '
         Me.Label3.AutoSize = True
-        Me.Label3.Location = New System.Drawing.Point(21, 128)
+        Me.Label3.Location = New System.Drawing.Point(21, 125)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(82, 13)
         Me.Label3.TabIndex = 0
@@ -282,26 +282,26 @@ Partial Class FrmGen07
         'Panel7
         '
         Me.Panel7.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel7.Location = New System.Drawing.Point(22, 70)
+        Me.Panel7.Location = New System.Drawing.Point(100, 10)
         Me.Panel7.Name = "Panel7"
-        Me.Panel7.Size = New System.Drawing.Size(685, 27)
+        Me.Panel7.Size = New System.Drawing.Size(340, 22)
         Me.Panel7.TabIndex = 21
         '
         'txtCorreo
         '
         Me.txtCorreo.BackColor = System.Drawing.SystemColors.Control
         Me.txtCorreo.BorderStyle = System.Windows.Forms.BorderStyle.None
-        Me.txtCorreo.Location = New System.Drawing.Point(24, 72)
+        Me.txtCorreo.Location = New System.Drawing.Point(103, 14)
         Me.txtCorreo.MaxLength = 50
         Me.txtCorreo.Name = "txtCorreo"
-        Me.txtCorreo.Size = New System.Drawing.Size(527, 14)
+        Me.txtCorreo.Size = New System.Drawing.Size(330, 14)
         Me.txtCorreo.TabIndex = 5
         Me.txtCorreo.Text = "@"
         '
         'Label8
         '
         Me.Label8.AutoSize = True
-        Me.Label8.Location = New System.Drawing.Point(22, 55)
+        Me.Label8.Location = New System.Drawing.Point(4, 10)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(91, 26)
         Me.Label8.TabIndex = 0
@@ -456,6 +456,7 @@ Partial Class FrmGen07
         'ToolStrip1
         '
         Me.ToolStrip1.BackColor = System.Drawing.Color.Transparent
+        Me.ToolStrip1.BackgroundImage = My.Resources.Resources.BarraM
         Me.ToolStrip1.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.ToolStrip1.GripStyle = System.Windows.Forms.ToolStripGripStyle.Hidden
         Me.ToolStrip1.ImageScalingSize = New System.Drawing.Size(32, 47)
@@ -518,20 +519,20 @@ Partial Class FrmGen07
         '
         'GroupBox2
         '
-        Me.GroupBox2.Controls.Add(Me.Panel11)
-        Me.GroupBox2.Controls.Add(Me.chkSSL)
         Me.GroupBox2.Controls.Add(Me.txtPuerto)
+        Me.GroupBox2.Controls.Add(Me.chkSSL)
+        Me.GroupBox2.Controls.Add(Me.Panel11)
         Me.GroupBox2.Controls.Add(Me.Label10)
         Me.GroupBox2.Controls.Add(Me.Label12)
-        Me.GroupBox2.Controls.Add(Me.Panel10)
         Me.GroupBox2.Controls.Add(Me.txtSMTP)
-        Me.GroupBox2.Controls.Add(Me.Panel6)
+        Me.GroupBox2.Controls.Add(Me.Panel10)
         Me.GroupBox2.Controls.Add(Me.txtpassword)
+        Me.GroupBox2.Controls.Add(Me.Panel6)
         Me.GroupBox2.Controls.Add(Me.Label11)
         Me.GroupBox2.Controls.Add(Me.Label5)
-        Me.GroupBox2.Controls.Add(Me.Panel7)
-        Me.GroupBox2.Controls.Add(Me.Label8)
         Me.GroupBox2.Controls.Add(Me.txtCorreo)
+        Me.GroupBox2.Controls.Add(Me.Label8)
+        Me.GroupBox2.Controls.Add(Me.Panel7)
         Me.GroupBox2.Location = New System.Drawing.Point(619, 37)
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(443, 102)
@@ -541,16 +542,16 @@ Partial Class FrmGen07
         'Panel11
         '
         Me.Panel11.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel11.Location = New System.Drawing.Point(220, 71)
+        Me.Panel11.Location = New System.Drawing.Point(248, 72)
         Me.Panel11.Name = "Panel11"
-        Me.Panel11.Size = New System.Drawing.Size(205, 22)
+        Me.Panel11.Size = New System.Drawing.Size(80, 22)
         Me.Panel11.TabIndex = 58
         '
         'chkSSL
         '
         Me.chkSSL.AutoSize = True
         Me.chkSSL.CheckAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.chkSSL.Location = New System.Drawing.Point(391, 78)
+        Me.chkSSL.Location = New System.Drawing.Point(365, 77)
         Me.chkSSL.Name = "chkSSL"
         Me.chkSSL.Size = New System.Drawing.Size(41, 17)
         Me.chkSSL.TabIndex = 7
@@ -561,17 +562,17 @@ Partial Class FrmGen07
         '
         Me.txtPuerto.BackColor = System.Drawing.SystemColors.Control
         Me.txtPuerto.BorderStyle = System.Windows.Forms.BorderStyle.None
-        Me.txtPuerto.Location = New System.Drawing.Point(221, 74)
+        Me.txtPuerto.Location = New System.Drawing.Point(251, 76)
         Me.txtPuerto.MaxLength = 15
         Me.txtPuerto.Name = "txtPuerto"
-        Me.txtPuerto.Size = New System.Drawing.Size(203, 14)
+        Me.txtPuerto.Size = New System.Drawing.Size(74, 14)
         Me.txtPuerto.TabIndex = 6
         Me.txtPuerto.Text = "25"
         '
         'Label10
         '
         Me.Label10.AutoSize = True
-        Me.Label10.Location = New System.Drawing.Point(389, 60)
+        Me.Label10.Location = New System.Drawing.Point(335, 77)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(28, 13)
         Me.Label10.TabIndex = 62
@@ -580,7 +581,7 @@ Partial Class FrmGen07
         'Label12
         '
         Me.Label12.AutoSize = True
-        Me.Label12.Location = New System.Drawing.Point(224, 60)
+        Me.Label12.Location = New System.Drawing.Point(203, 77)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(40, 13)
         Me.Label12.TabIndex = 21
@@ -589,44 +590,44 @@ Partial Class FrmGen07
         'Panel10
         '
         Me.Panel10.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel10.Location = New System.Drawing.Point(22, 70)
+        Me.Panel10.Location = New System.Drawing.Point(50, 72)
         Me.Panel10.Name = "Panel10"
-        Me.Panel10.Size = New System.Drawing.Size(194, 28)
+        Me.Panel10.Size = New System.Drawing.Size(150, 22)
         Me.Panel10.TabIndex = 60
         '
         'txtSMTP
         '
         Me.txtSMTP.BackColor = System.Drawing.SystemColors.Control
         Me.txtSMTP.BorderStyle = System.Windows.Forms.BorderStyle.None
-        Me.txtSMTP.Location = New System.Drawing.Point(24, 73)
+        Me.txtSMTP.Location = New System.Drawing.Point(53, 76)
         Me.txtSMTP.MaxLength = 50
         Me.txtSMTP.Name = "txtSMTP"
-        Me.txtSMTP.Size = New System.Drawing.Size(190, 14)
+        Me.txtSMTP.Size = New System.Drawing.Size(144, 14)
         Me.txtSMTP.TabIndex = 5
         '
         'Panel6
         '
         Me.Panel6.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel6.Location = New System.Drawing.Point(462, 30)
+        Me.Panel6.Location = New System.Drawing.Point(100, 38)
         Me.Panel6.Name = "Panel6"
-        Me.Panel6.Size = New System.Drawing.Size(205, 29)
+        Me.Panel6.Size = New System.Drawing.Size(340, 22)
         Me.Panel6.TabIndex = 57
         '
         'txtpassword
         '
         Me.txtpassword.BackColor = System.Drawing.SystemColors.Control
         Me.txtpassword.BorderStyle = System.Windows.Forms.BorderStyle.None
-        Me.txtpassword.Location = New System.Drawing.Point(23, 31)
+        Me.txtpassword.Location = New System.Drawing.Point(103, 42)
         Me.txtpassword.MaxLength = 40
         Me.txtpassword.Name = "txtpassword"
         Me.txtpassword.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
-        Me.txtpassword.Size = New System.Drawing.Size(434, 14)
+        Me.txtpassword.Size = New System.Drawing.Size(330, 14)
         Me.txtpassword.TabIndex = 4
         '
         'Label11
         '
         Me.Label11.AutoSize = True
-        Me.Label11.Location = New System.Drawing.Point(21, 57)
+        Me.Label11.Location = New System.Drawing.Point(4, 72)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(41, 26)
         Me.Label11.TabIndex = 58
@@ -635,7 +636,7 @@ Partial Class FrmGen07
         'Label5
         '
         Me.Label5.AutoSize = True
-        Me.Label5.Location = New System.Drawing.Point(465, 17)
+        Me.Label5.Location = New System.Drawing.Point(4, 44)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(63, 13)
         Me.Label5.TabIndex = 59

@@ -192,6 +192,7 @@ Partial Class FrmTes01
         'ToolStrip1
         '
         Me.ToolStrip1.BackColor = System.Drawing.Color.Transparent
+        Me.ToolStrip1.BackgroundImage = My.Resources.Resources.BarraM
         Me.ToolStrip1.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
         Me.ToolStrip1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
         Me.ToolStrip1.GripStyle = System.Windows.Forms.ToolStripGripStyle.Hidden
@@ -243,8 +244,8 @@ Partial Class FrmTes01
         Me.GroupBox1.Controls.Add(Me.Label8)
         Me.GroupBox1.Controls.Add(Me.Label7)
         Me.GroupBox1.Controls.Add(Me.Label6)
-        Me.GroupBox1.Controls.Add(Me.Panel12)
         Me.GroupBox1.Controls.Add(Me.TxtRfc)
+        Me.GroupBox1.Controls.Add(Me.Panel12)
         Me.GroupBox1.Controls.Add(Me.Panel11)
         Me.GroupBox1.Controls.Add(Me.TxtNombre)
         Me.GroupBox1.Controls.Add(Me.Panel10)
@@ -305,7 +306,7 @@ Partial Class FrmTes01
         Me.Label6.AutoSize = True
         Me.Label6.BackColor = System.Drawing.SystemColors.Control
         Me.Label6.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.Label6.Location = New System.Drawing.Point(545, 22)
+        Me.Label6.Location = New System.Drawing.Point(420, 22)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(25, 13)
         Me.Label6.TabIndex = 6
@@ -314,9 +315,9 @@ Partial Class FrmTes01
         'Panel12
         '
         Me.Panel12.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel12.Location = New System.Drawing.Point(602, 37)
+        Me.Panel12.Location = New System.Drawing.Point(448, 22)
         Me.Panel12.Name = "Panel12"
-        Me.Panel12.Size = New System.Drawing.Size(48, 19)
+        Me.Panel12.Size = New System.Drawing.Size(204, 17)
         Me.Panel12.TabIndex = 12
         '
         'TxtRfc
@@ -324,9 +325,9 @@ Partial Class FrmTes01
         Me.TxtRfc.BackColor = System.Drawing.SystemColors.Control
         Me.TxtRfc.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.TxtRfc.Enabled = False
-        Me.TxtRfc.Location = New System.Drawing.Point(413, 39)
+        Me.TxtRfc.Location = New System.Drawing.Point(450, 24)
         Me.TxtRfc.Name = "TxtRfc"
-        Me.TxtRfc.Size = New System.Drawing.Size(224, 13)
+        Me.TxtRfc.Size = New System.Drawing.Size(200, 13)
         Me.TxtRfc.TabIndex = 7
         '
         'Panel11
@@ -360,7 +361,7 @@ Partial Class FrmTes01
         Me.TxtCodigo.BackColor = System.Drawing.SystemColors.Control
         Me.TxtCodigo.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.TxtCodigo.Enabled = False
-        Me.TxtCodigo.Location = New System.Drawing.Point(413, 40)
+        Me.TxtCodigo.Location = New System.Drawing.Point(460, 40)
         Me.TxtCodigo.Name = "TxtCodigo"
         Me.TxtCodigo.Size = New System.Drawing.Size(78, 13)
         Me.TxtCodigo.TabIndex = 1
@@ -378,9 +379,9 @@ Partial Class FrmTes01
         Me.TxtFecha.BackColor = System.Drawing.SystemColors.Control
         Me.TxtFecha.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.TxtFecha.Enabled = False
-        Me.TxtFecha.Location = New System.Drawing.Point(-403, 40)
+        Me.TxtFecha.Location = New System.Drawing.Point(580, 40)
         Me.TxtFecha.Name = "TxtFecha"
-        Me.TxtFecha.Size = New System.Drawing.Size(500, 13)
+        Me.TxtFecha.Size = New System.Drawing.Size(70, 13)
         Me.TxtFecha.TabIndex = 0
         '
         'Label5
@@ -399,7 +400,7 @@ Partial Class FrmTes01
         Me.Label4.AutoSize = True
         Me.Label4.BackColor = System.Drawing.SystemColors.Control
         Me.Label4.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.Label4.Location = New System.Drawing.Point(374, 41)
+        Me.Label4.Location = New System.Drawing.Point(415, 41)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(40, 13)
         Me.Label4.TabIndex = 2
@@ -410,7 +411,7 @@ Partial Class FrmTes01
         Me.Label3.AutoSize = True
         Me.Label3.BackColor = System.Drawing.SystemColors.Control
         Me.Label3.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.Label3.Location = New System.Drawing.Point(-362, 41)
+        Me.Label3.Location = New System.Drawing.Point(545, 41)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(34, 13)
         Me.Label3.TabIndex = 0
@@ -440,7 +441,7 @@ Partial Class FrmTes01
         Me.Label18.AutoSize = True
         Me.Label18.BackColor = System.Drawing.Color.Transparent
         Me.Label18.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.Label18.Location = New System.Drawing.Point(54, 150)
+        Me.Label18.Location = New System.Drawing.Point(30, 150)
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(101, 13)
         Me.Label18.TabIndex = 9
@@ -452,7 +453,7 @@ Partial Class FrmTes01
         Me.CmbTipoDoc.DisplayMember = "Descrip"
         Me.CmbTipoDoc.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.CmbTipoDoc.FormattingEnabled = True
-        Me.CmbTipoDoc.Location = New System.Drawing.Point(30, 148)
+        Me.CmbTipoDoc.Location = New System.Drawing.Point(150, 148)
         Me.CmbTipoDoc.Name = "CmbTipoDoc"
         Me.CmbTipoDoc.Size = New System.Drawing.Size(278, 21)
         Me.CmbTipoDoc.TabIndex = 16
@@ -462,7 +463,7 @@ Partial Class FrmTes01
         '
         Me.Label17.AutoSize = True
         Me.Label17.ForeColor = System.Drawing.Color.Navy
-        Me.Label17.Location = New System.Drawing.Point(340, 150)
+        Me.Label17.Location = New System.Drawing.Point(435, 19)
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(104, 13)
         Me.Label17.TabIndex = 15
@@ -472,7 +473,7 @@ Partial Class FrmTes01
         '
         Me.Label16.AutoSize = True
         Me.Label16.ForeColor = System.Drawing.Color.Navy
-        Me.Label16.Location = New System.Drawing.Point(205, 102)
+        Me.Label16.Location = New System.Drawing.Point(210, 13)
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(75, 13)
         Me.Label16.TabIndex = 13
@@ -506,9 +507,9 @@ Partial Class FrmTes01
         Me.Panel8.BackgroundImage = CType(resources.GetObject("Panel8.BackgroundImage"), System.Drawing.Image)
         Me.Panel8.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Tile
         Me.Panel8.Controls.Add(Me.Label9)
-        Me.Panel8.Location = New System.Drawing.Point(126, 8)
+        Me.Panel8.Location = New System.Drawing.Point(126, 30)
         Me.Panel8.Name = "Panel8"
-        Me.Panel8.Size = New System.Drawing.Size(127, 30)
+        Me.Panel8.Size = New System.Drawing.Size(442, 18)
         Me.Panel8.TabIndex = 5
         '
         'Label9
@@ -517,7 +518,7 @@ Partial Class FrmTes01
         Me.Label9.BackColor = System.Drawing.Color.Transparent
         Me.Label9.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label9.ForeColor = System.Drawing.Color.SteelBlue
-        Me.Label9.Location = New System.Drawing.Point(126, 19)
+        Me.Label9.Location = New System.Drawing.Point(150, 1)
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(179, 16)
         Me.Label9.TabIndex = 3
@@ -528,7 +529,7 @@ Partial Class FrmTes01
         Me.GroupBox6.Controls.Add(Me.DgvPedidos)
         Me.GroupBox6.Location = New System.Drawing.Point(126, 48)
         Me.GroupBox6.Name = "GroupBox6"
-        Me.GroupBox6.Size = New System.Drawing.Size(442, 95)
+        Me.GroupBox6.Size = New System.Drawing.Size(300, 95)
         Me.GroupBox6.TabIndex = 6
         Me.GroupBox6.TabStop = False
         '
@@ -571,7 +572,7 @@ Partial Class FrmTes01
         Me.DgvPedidos.RowHeadersDefaultCellStyle = DataGridViewCellStyle2
         Me.DgvPedidos.RowHeadersVisible = False
         Me.DgvPedidos.RowHeadersWidth = 17
-        Me.DgvPedidos.Size = New System.Drawing.Size(433, 77)
+        Me.DgvPedidos.Size = New System.Drawing.Size(291, 77)
         Me.DgvPedidos.TabIndex = 3
         '
         'Column1
@@ -700,9 +701,9 @@ Partial Class FrmTes01
         Me.GroupBox7.Controls.Add(Me.TextBox5)
         Me.GroupBox7.Controls.Add(Me.TextBox2)
         Me.GroupBox7.Enabled = False
-        Me.GroupBox7.Location = New System.Drawing.Point(571, 48)
+        Me.GroupBox7.Location = New System.Drawing.Point(430, 48)
         Me.GroupBox7.Name = "GroupBox7"
-        Me.GroupBox7.Size = New System.Drawing.Size(78, 95)
+        Me.GroupBox7.Size = New System.Drawing.Size(219, 95)
         Me.GroupBox7.TabIndex = 8
         Me.GroupBox7.TabStop = False
         '
@@ -710,7 +711,7 @@ Partial Class FrmTes01
         '
         Me.TxtTotal.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.TxtTotal.Enabled = False
-        Me.TxtTotal.Location = New System.Drawing.Point(26, 41)
+        Me.TxtTotal.Location = New System.Drawing.Point(105, 64)
         Me.TxtTotal.Multiline = True
         Me.TxtTotal.Name = "TxtTotal"
         Me.TxtTotal.Size = New System.Drawing.Size(52, 22)
@@ -721,7 +722,7 @@ Partial Class FrmTes01
         '
         Me.TxtImpuesto.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.TxtImpuesto.Enabled = False
-        Me.TxtImpuesto.Location = New System.Drawing.Point(-15, 14)
+        Me.TxtImpuesto.Location = New System.Drawing.Point(105, 38)
         Me.TxtImpuesto.Multiline = True
         Me.TxtImpuesto.Name = "TxtImpuesto"
         Me.TxtImpuesto.Size = New System.Drawing.Size(92, 15)
@@ -732,7 +733,7 @@ Partial Class FrmTes01
         '
         Me.TxtNeto.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.TxtNeto.Enabled = False
-        Me.TxtNeto.Location = New System.Drawing.Point(26, 88)
+        Me.TxtNeto.Location = New System.Drawing.Point(105, 12)
         Me.TxtNeto.Multiline = True
         Me.TxtNeto.Name = "TxtNeto"
         Me.TxtNeto.Size = New System.Drawing.Size(52, 20)
@@ -743,7 +744,7 @@ Partial Class FrmTes01
         '
         Me.TextBox6.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.TextBox6.Enabled = False
-        Me.TextBox6.Location = New System.Drawing.Point(-17, 60)
+        Me.TextBox6.Location = New System.Drawing.Point(5, 64)
         Me.TextBox6.Multiline = True
         Me.TextBox6.Name = "TextBox6"
         Me.TextBox6.Size = New System.Drawing.Size(95, 24)
@@ -754,7 +755,7 @@ Partial Class FrmTes01
         '
         Me.TextBox5.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.TextBox5.Enabled = False
-        Me.TextBox5.Location = New System.Drawing.Point(-16, 33)
+        Me.TextBox5.Location = New System.Drawing.Point(5, 38)
         Me.TextBox5.Multiline = True
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.Size = New System.Drawing.Size(94, 23)
@@ -765,7 +766,7 @@ Partial Class FrmTes01
         '
         Me.TextBox2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.TextBox2.Enabled = False
-        Me.TextBox2.Location = New System.Drawing.Point(-15, 79)
+        Me.TextBox2.Location = New System.Drawing.Point(5, 12)
         Me.TextBox2.Multiline = True
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(88, 21)
@@ -813,22 +814,22 @@ Partial Class FrmTes01
         '
         Me.Panel3.BackColor = System.Drawing.SystemColors.ControlLightLight
         Me.Panel3.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel3.Controls.Add(Me.Panel13)
         Me.Panel3.Controls.Add(Me.txtDesCon)
+        Me.Panel3.Controls.Add(Me.Panel13)
         Me.Panel3.Controls.Add(Me.Label22)
         Me.Panel3.Controls.Add(Me.Label20)
         Me.Panel3.Controls.Add(Me.Panel2)
         Me.Panel3.Controls.Add(Me.btnConcep)
         Me.Panel3.Controls.Add(Me.txtCodCon)
         Me.Panel3.Controls.Add(Me.Label15)
-        Me.Panel3.Controls.Add(Me.Panel7)
         Me.Panel3.Controls.Add(Me.TxtFechaVen)
-        Me.Panel3.Controls.Add(Me.Panel4)
+        Me.Panel3.Controls.Add(Me.Panel7)
         Me.Panel3.Controls.Add(Me.Txtserie)
-        Me.Panel3.Controls.Add(Me.Panel5)
+        Me.Panel3.Controls.Add(Me.Panel4)
+        Me.Panel3.Controls.Add(Me.TxtNoPedido)
         Me.Panel3.Controls.Add(Me.Label2)
         Me.Panel3.Controls.Add(Me.Button4)
-        Me.Panel3.Controls.Add(Me.TxtNoPedido)
+        Me.Panel3.Controls.Add(Me.Panel5)
         Me.Panel3.Controls.Add(Me.Label21)
         Me.Panel3.Location = New System.Drawing.Point(0, 45)
         Me.Panel3.Name = "Panel3"
@@ -838,9 +839,9 @@ Partial Class FrmTes01
         'Panel13
         '
         Me.Panel13.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel13.Location = New System.Drawing.Point(16, 24)
+        Me.Panel13.Location = New System.Drawing.Point(14, 38)
         Me.Panel13.Name = "Panel13"
-        Me.Panel13.Size = New System.Drawing.Size(196, 19)
+        Me.Panel13.Size = New System.Drawing.Size(200, 21)
         Me.Panel13.TabIndex = 18
         '
         'txtDesCon
@@ -848,9 +849,9 @@ Partial Class FrmTes01
         Me.txtDesCon.BackColor = System.Drawing.SystemColors.ControlLightLight
         Me.txtDesCon.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.txtDesCon.Enabled = False
-        Me.txtDesCon.Location = New System.Drawing.Point(88, 25)
+        Me.txtDesCon.Location = New System.Drawing.Point(16, 40)
         Me.txtDesCon.Name = "txtDesCon"
-        Me.txtDesCon.Size = New System.Drawing.Size(123, 17)
+        Me.txtDesCon.Size = New System.Drawing.Size(196, 17)
         Me.txtDesCon.TabIndex = 31
         '
         'Label22
@@ -858,7 +859,7 @@ Partial Class FrmTes01
         Me.Label22.AutoSize = True
         Me.Label22.BackColor = System.Drawing.SystemColors.ControlLightLight
         Me.Label22.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.Label22.Location = New System.Drawing.Point(15, 7)
+        Me.Label22.Location = New System.Drawing.Point(15, 5)
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(59, 13)
         Me.Label22.TabIndex = 21
@@ -869,7 +870,7 @@ Partial Class FrmTes01
         Me.Label20.AutoSize = True
         Me.Label20.BackColor = System.Drawing.SystemColors.ControlLightLight
         Me.Label20.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.Label20.Location = New System.Drawing.Point(17, 8)
+        Me.Label20.Location = New System.Drawing.Point(95, 3)
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(40, 13)
         Me.Label20.TabIndex = 19
@@ -890,7 +891,7 @@ Partial Class FrmTes01
         Me.btnConcep.ForeColor = System.Drawing.SystemColors.WindowText
         Me.btnConcep.Image = My.Resources.Resources.magnifier_zoom_actual_equal
         Me.btnConcep.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btnConcep.Location = New System.Drawing.Point(155, 39)
+        Me.btnConcep.Location = New System.Drawing.Point(130, 18)
         Me.btnConcep.Name = "btnConcep"
         Me.btnConcep.Size = New System.Drawing.Size(56, 19)
         Me.btnConcep.TabIndex = 20
@@ -902,7 +903,7 @@ Partial Class FrmTes01
         '
         Me.txtCodCon.BackColor = System.Drawing.SystemColors.ControlLightLight
         Me.txtCodCon.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.txtCodCon.Location = New System.Drawing.Point(16, 40)
+        Me.txtCodCon.Location = New System.Drawing.Point(16, 20)
         Me.txtCodCon.Name = "txtCodCon"
         Me.txtCodCon.Size = New System.Drawing.Size(110, 15)
         Me.txtCodCon.TabIndex = 17
@@ -912,7 +913,7 @@ Partial Class FrmTes01
         Me.Label15.AutoSize = True
         Me.Label15.BackColor = System.Drawing.SystemColors.ControlLightLight
         Me.Label15.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.Label15.Location = New System.Drawing.Point(17, 71)
+        Me.Label15.Location = New System.Drawing.Point(125, 65)
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(33, 13)
         Me.Label15.TabIndex = 15
@@ -921,7 +922,7 @@ Partial Class FrmTes01
         'Panel7
         '
         Me.Panel7.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel7.Location = New System.Drawing.Point(70, 84)
+        Me.Panel7.Location = New System.Drawing.Point(78, 112)
         Me.Panel7.Name = "Panel7"
         Me.Panel7.Size = New System.Drawing.Size(85, 19)
         Me.Panel7.TabIndex = 11
@@ -931,7 +932,7 @@ Partial Class FrmTes01
         Me.TxtFechaVen.BackColor = System.Drawing.SystemColors.ControlLightLight
         Me.TxtFechaVen.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.TxtFechaVen.Enabled = False
-        Me.TxtFechaVen.Location = New System.Drawing.Point(72, 85)
+        Me.TxtFechaVen.Location = New System.Drawing.Point(80, 113)
         Me.TxtFechaVen.Name = "TxtFechaVen"
         Me.TxtFechaVen.Size = New System.Drawing.Size(81, 17)
         Me.TxtFechaVen.TabIndex = 2
@@ -939,7 +940,7 @@ Partial Class FrmTes01
         'Panel4
         '
         Me.Panel4.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.Panel4.Location = New System.Drawing.Point(155, 8)
+        Me.Panel4.Location = New System.Drawing.Point(57, 61)
         Me.Panel4.Name = "Panel4"
         Me.Panel4.Size = New System.Drawing.Size(58, 22)
         Me.Panel4.TabIndex = 2
@@ -949,7 +950,7 @@ Partial Class FrmTes01
         Me.Txtserie.BackColor = System.Drawing.SystemColors.ControlLightLight
         Me.Txtserie.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Txtserie.Enabled = False
-        Me.Txtserie.Location = New System.Drawing.Point(158, 9)
+        Me.Txtserie.Location = New System.Drawing.Point(60, 63)
         Me.Txtserie.Name = "Txtserie"
         Me.Txtserie.Size = New System.Drawing.Size(53, 19)
         Me.Txtserie.TabIndex = 2
@@ -957,16 +958,16 @@ Partial Class FrmTes01
         'Panel5
         '
         Me.Panel5.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.Panel5.Location = New System.Drawing.Point(110, 72)
+        Me.Panel5.Location = New System.Drawing.Point(158, 61)
         Me.Panel5.Name = "Panel5"
-        Me.Panel5.Size = New System.Drawing.Size(103, 29)
+        Me.Panel5.Size = New System.Drawing.Size(60, 23)
         Me.Panel5.TabIndex = 4
         '
         'Label2
         '
         Me.Label2.AutoSize = True
         Me.Label2.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.Label2.Location = New System.Drawing.Point(11, 88)
+        Me.Label2.Location = New System.Drawing.Point(11, 115)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(51, 13)
         Me.Label2.TabIndex = 1
@@ -979,7 +980,7 @@ Partial Class FrmTes01
         Me.Button4.ForeColor = System.Drawing.SystemColors.WindowText
         Me.Button4.Image = My.Resources.Resources.magnifier_zoom_actual_equal
         Me.Button4.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.Button4.Location = New System.Drawing.Point(155, 28)
+        Me.Button4.Location = New System.Drawing.Point(160, 86)
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(56, 19)
         Me.Button4.TabIndex = 8
@@ -991,7 +992,7 @@ Partial Class FrmTes01
         '
         Me.TxtNoPedido.BackColor = System.Drawing.SystemColors.ControlLightLight
         Me.TxtNoPedido.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.TxtNoPedido.Location = New System.Drawing.Point(52, 1)
+        Me.TxtNoPedido.Location = New System.Drawing.Point(160, 63)
         Me.TxtNoPedido.Name = "TxtNoPedido"
         Me.TxtNoPedido.Size = New System.Drawing.Size(56, 19)
         Me.TxtNoPedido.TabIndex = 6
@@ -1001,7 +1002,7 @@ Partial Class FrmTes01
         Me.Label21.AutoSize = True
         Me.Label21.BackColor = System.Drawing.SystemColors.ControlLightLight
         Me.Label21.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.Label21.Location = New System.Drawing.Point(118, 12)
+        Me.Label21.Location = New System.Drawing.Point(15, 65)
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(34, 13)
         Me.Label21.TabIndex = 0
@@ -1014,9 +1015,9 @@ Partial Class FrmTes01
         Me.pnlMsg.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.pnlMsg.Controls.Add(Me.PictureBox2)
         Me.pnlMsg.Controls.Add(Me.LblInfo)
-        Me.pnlMsg.Location = New System.Drawing.Point(134, 37)
+        Me.pnlMsg.Location = New System.Drawing.Point(6, 40)
         Me.pnlMsg.Name = "pnlMsg"
-        Me.pnlMsg.Size = New System.Drawing.Size(428, 36)
+        Me.pnlMsg.Size = New System.Drawing.Size(237, 55)
         Me.pnlMsg.TabIndex = 8
         '
         'PictureBox2
@@ -1024,7 +1025,7 @@ Partial Class FrmTes01
         Me.PictureBox2.BackColor = System.Drawing.Color.Transparent
         Me.PictureBox2.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
         Me.PictureBox2.Image = My.Resources.Resources._Error
-        Me.PictureBox2.Location = New System.Drawing.Point(154, 0)
+        Me.PictureBox2.Location = New System.Drawing.Point(5, 10)
         Me.PictureBox2.Name = "PictureBox2"
         Me.PictureBox2.Size = New System.Drawing.Size(49, 36)
         Me.PictureBox2.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
@@ -1037,7 +1038,7 @@ Partial Class FrmTes01
         Me.LblInfo.BackColor = System.Drawing.Color.Transparent
         Me.LblInfo.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(177, Byte))
         Me.LblInfo.ForeColor = System.Drawing.Color.Tomato
-        Me.LblInfo.Location = New System.Drawing.Point(127, 8)
+        Me.LblInfo.Location = New System.Drawing.Point(55, 18)
         Me.LblInfo.Name = "LblInfo"
         Me.LblInfo.Size = New System.Drawing.Size(7, 16)
         Me.LblInfo.TabIndex = 15

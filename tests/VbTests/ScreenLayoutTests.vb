@@ -1,0 +1,120 @@
+''' <summary>
+''' Screens whose designer values hid or covered what their jobs use (issue 42): each opened from
+''' its menu item on a company holding the program's tables, as the user opens it.
+''' </summary>
+Public Class ScreenLayoutTests
+
+    ' A company with every add-on table the company's open makes (the scripts My.Resources.&lt;tabla&gt;C).
+    Private Shared Sub EmpresaCompleta()
+        Prueba.Empresa("Pantallas")
+        Dim recursos As New Resources.ResourceManager("COMERCIAL.Resources", Programa)
+        For Each r As Collections.DictionaryEntry In recursos.GetResourceSet(Globalization.CultureInfo.InvariantCulture, True, True)
+            Dim sql = TryCast(r.Value, String)
+            If sql IsNot Nothing AndAlso sql.TrimStart.StartsWith("CREATE TABLE", StringComparison.OrdinalIgnoreCase) Then
+                Try
+                    Ejecuta(sql)
+                Catch ex As Exception
+                    ' made already by Prueba.Empresa
+                End Try
+            End If
+        Next
+    End Sub
+
+    ' The control's rectangle on the form's client.
+    Private Shared Function EnForma(ByVal c As Control, ByVal f As Form) As Rectangle
+        Return f.RectangleToClient(c.RectangleToScreen(New Rectangle(Point.Empty, c.Size)))
+    End Function
+
+    ' What hides the rectangle r (on the form's client) of the control c or of an item on it: a container
+    ' whose client it leaves, or a shown control above it in the z-order (added before it to the same
+    ' parent, or before one of its containers) that covers more than a line of it; Nothing when none.
+    Private Shared Function Oculta(ByVal nombre As String, ByVal c As Control, ByVal r As Rectangle, ByVal f As Form) As String
+        Dim n As Control = c
+        While n IsNot f
+            Dim padre = n.Parent
+            Dim cliente = New Rectangle(f.PointToClient(padre.PointToScreen(Point.Empty)), padre.ClientSize)
+            If Not cliente.Contains(r) Then Return nombre & " " & r.ToString & " lies outside " & padre.Name & " " & cliente.ToString
+            For Each hermano As Control In padre.Controls
+                If hermano Is n Then Exit For
+                Dim tapa = Rectangle.Intersect(EnForma(hermano, f), r)
+                If hermano.Visible AndAlso tapa.Width > 2 AndAlso tapa.Height > 2 Then Return nombre & " lies under " & hermano.Name
+            Next
+            n = padre
+        End While
+        Return Nothing
+    End Function
+
+    ''' <summary>
+    ''' Each control the screen's job uses, with its label, lies within its containers' clients, under
+    ''' no other control, and every shown button of its toolbar stands on the bar, not in the overflow
+    ''' (a name after ! is a button the user clicks first, for the controls it shows).
+    ''' </summary>
+    <Theory>
+    <InlineData("M44004", "Label21 txtCodigoP Label3 txtNombreP Label4 txtMonto rdbMaq rdbPer Label2 cmbunidad DgvCostos tsMenu")>
+    <InlineData("M10005", "Label1 Label4 mskAcceso chkIng btnConcepto")>
+    <InlineData("M45001", "ToolStrip1 Label12 LblEdo Label11 txtPwd Label74 cmbConceptoCom Label3 dtpFechaPed Label4 TxtCodigo bttnCodigo Label5 TxtNombre Label8 txtMoneda Button2 Label13 txtTipo Label21 Txtserie Label10 txtFolio btnFolio Label16 dtpFechaEnt Label2 dtpfechaVen btnRef DgvCompras Label60 txtTotalProd Label19 txtSub Label70 txtDesc Label18 txtIva Label17 txtTotal")>
+    <InlineData("M60002", "Label8 txtNCliente cmdF3Clientes TreeView1 ToolStrip1")>
+    <InlineData("M10004", "ToolStrip1 Label21 txtCodigoP cmdF3P Label3 txtRuta !ToolStripButton1 ToolStrip5 chk01 chk02 chk03 chk04 chk05 chk06 chk07 chk08 chk09 chk10 chk11 chk12 chk13 chk14 chk15 chk16 Label2")>
+    <InlineData("M21007", "tstMenu Label6 Label9 txtConProducto dgvProductos txtUEstruc Label2 Label1 txtFacConv Label12 txtUAdmin Label10 dgvConversiones")>
+    <InlineData("M44006", "ToolStrip1 Label2 TxtCodigo btnConcepto Label3 txtMonto Label5 TxtUnidMed Button1 Label4 TxtDescrip")>
+    <InlineData("M20003", "ToolStrip1 Label2 txtIdTrans Label6 txtPlacas Label3 txtTrans Label5 CmbEstadoTrans Label4 txtNocircula Label23 dgvTransportes LblInfo")>
+    <InlineData("M60001", "ToolStrip1 Label1 txtPaterno Label2 txtMaterno Label3 txtNombre Label4 txtClave btnConcep Label8 txtCorreo Label5 txtpassword Label11 txtSMTP Label12 txtPuerto Label10 chkSSL chkDesac Label7 dgvUsuarios")>
+    <InlineData("M30001", "ToolStrip1 Label19 txtPwd Label22 txtCodCon btnConcep txtDesCon Label21 Txtserie Label15 TxtNoPedido Button4 Label2 TxtFechaVen Label5 TxtNombre Label6 TxtRfc Label4 TxtCodigo Label3 TxtFecha Label7 TxtDirCli Label12 Label16 Label13 Label17 DgvPedidos TextBox2 TxtNeto TextBox5 TxtImpuesto TextBox6 TxtTotal Label18 CmbTipoDoc")>
+    <InlineData("M10001", "Label21 txtCodigoP cmdF3P Label2 txtNombreP lblLoteB txtLote GrdLotesP lbllote txtELote ToolStrip1")>
+    Public Sub TheScreenShowsTheControlsOfItsJob(ByVal item As String, ByVal controles As String)
+        EmpresaCompleta()
+        Dim fallas As New List(Of String)
+        Abre(item, Sub(f)
+                       Espera(Function() Not Cargando(f))
+                       For Each nombre In controles.Split(" "c)
+                           If nombre.StartsWith("!") Then
+                               Pulsa(f, nombre.Substring(1))
+                               Continue For
+                           End If
+                           Dim c = Busca(f, nombre)
+                           Dim barra = TryCast(c, ToolStrip)
+                           If barra Is Nothing Then
+                               fallas.Add(Oculta(nombre, c, EnForma(c, f), f))
+                           Else
+                               For Each boton As ToolStripItem In barra.Items
+                                   If Not boton.Available OrElse TypeOf boton Is ToolStripSeparator Then Continue For
+                                   If boton.Placement <> ToolStripItemPlacement.Main Then fallas.Add(boton.Name & " is not on " & barra.Name)
+                                   Dim r = boton.Bounds
+                                   r.Offset(EnForma(barra, f).Location)
+                                   fallas.Add(Oculta(boton.Name, barra, Rectangle.Intersect(r, EnForma(barra, f)), f))
+                               Next
+                           End If
+                       Next
+                       If Not Screen.PrimaryScreen.WorkingArea.Contains(f.Bounds) Then fallas.Add(f.Name & " leaves the screen")
+                   End Sub, New List(Of String))
+        fallas.RemoveAll(Function(falla) falla Is Nothing)
+        Assert.True(fallas.Count = 0, String.Join("; ", fallas))
+    End Sub
+
+    ''' <summary>
+    ''' A toolbar over its panel's bar (BackColor Transparent, drawn by the system renderer) lets the
+    ''' bar show: Mono's system renderer clears a bar without a background image to its BackColor,
+    ''' which a surface without alpha, as the screen's, shows black, so its buttons' text could not be read.
+    ''' </summary>
+    <Theory>
+    <InlineData("M30001", "ToolStrip1")>
+    <InlineData("M60001", "ToolStrip1")>
+    <InlineData("M41005", "ToolStrip1")>
+    <InlineData("M42005", "ToolStrip1")>
+    <InlineData("M50021", "ToolStrip6")>
+    <InlineData("M31001", "ToolStrip1")>
+    <InlineData("M45001", "ToolStrip3")>
+    Public Sub TheToolbarDoesNotPaintBlack(ByVal item As String, ByVal barra As String)
+        EmpresaCompleta()
+        Dim pixel As Color
+        Abre(item, Sub(f)
+                       Espera(Function() Not Cargando(f))
+                       Dim tira = Busca(Of ToolStrip)(f, barra)
+                       Using imagen As New Bitmap(tira.Width, tira.Height, Imaging.PixelFormat.Format24bppRgb)
+                           tira.DrawToBitmap(imagen, New Rectangle(Point.Empty, tira.Size))
+                           pixel = imagen.GetPixel(tira.Width - 3, tira.Height \ 2)
+                       End Using
+                   End Sub, New List(Of String))
+        Assert.NotEqual(Color.FromArgb(255, 0, 0, 0), pixel)
+    End Sub
+End Class
