@@ -273,7 +273,7 @@ Partial Class FrmCmp01
         Me.pnlMsg.Controls.Add(Me.lblEstado)
         Me.pnlMsg.Controls.Add(Me.picMensajes)
         Me.pnlMsg.Controls.Add(Me.LblInfo)
-        Me.pnlMsg.Location = New System.Drawing.Point(901, 91)
+        Me.pnlMsg.Location = New System.Drawing.Point(1310, 10)
         Me.pnlMsg.Name = "pnlMsg"
         Me.pnlMsg.Size = New System.Drawing.Size(505, 35)
         Me.pnlMsg.TabIndex = 3
@@ -325,9 +325,9 @@ Partial Class FrmCmp01
         Me.pnlOpciones.Controls.Add(Me.Label12)
         Me.pnlOpciones.Controls.Add(Me.LblEdo)
         Me.pnlOpciones.Controls.Add(Me.ToolStrip1)
-        Me.pnlOpciones.Location = New System.Drawing.Point(1652, 41)
+        Me.pnlOpciones.Location = New System.Drawing.Point(0, 0)
         Me.pnlOpciones.Name = "pnlOpciones"
-        Me.pnlOpciones.Size = New System.Drawing.Size(274, 86)
+        Me.pnlOpciones.Size = New System.Drawing.Size(1300, 62)
         Me.pnlOpciones.TabIndex = 2
         '
         'Label11
@@ -336,7 +336,7 @@ Partial Class FrmCmp01
         Me.Label11.BackColor = System.Drawing.Color.Transparent
         Me.Label11.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label11.ForeColor = System.Drawing.Color.Blue
-        Me.Label11.Location = New System.Drawing.Point(19, 32)
+        Me.Label11.Location = New System.Drawing.Point(919, 32)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(39, 13)
         Me.Label11.TabIndex = 1
@@ -345,7 +345,7 @@ Partial Class FrmCmp01
         'txtPwd
         '
         Me.txtPwd.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.txtPwd.Location = New System.Drawing.Point(79, 28)
+        Me.txtPwd.Location = New System.Drawing.Point(979, 28)
         Me.txtPwd.Name = "txtPwd"
         Me.txtPwd.PasswordChar = Global.Microsoft.VisualBasic.ChrW(94)
         Me.txtPwd.Size = New System.Drawing.Size(84, 20)
@@ -357,7 +357,7 @@ Partial Class FrmCmp01
         Me.Label12.BackColor = System.Drawing.Color.Transparent
         Me.Label12.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label12.ForeColor = System.Drawing.Color.Blue
-        Me.Label12.Location = New System.Drawing.Point(24, 11)
+        Me.Label12.Location = New System.Drawing.Point(924, 11)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(34, 13)
         Me.Label12.TabIndex = 4
@@ -368,7 +368,7 @@ Partial Class FrmCmp01
         Me.LblEdo.BackColor = System.Drawing.Color.Transparent
         Me.LblEdo.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblEdo.ForeColor = System.Drawing.Color.Red
-        Me.LblEdo.Location = New System.Drawing.Point(79, 2)
+        Me.LblEdo.Location = New System.Drawing.Point(979, 2)
         Me.LblEdo.Name = "LblEdo"
         Me.LblEdo.Size = New System.Drawing.Size(187, 23)
         Me.LblEdo.TabIndex = 2
@@ -482,8 +482,8 @@ Partial Class FrmCmp01
         Me.grbEncabezado.Controls.Add(Me.Label74)
         Me.grbEncabezado.Controls.Add(Me.cmbConceptoCom)
         Me.grbEncabezado.Controls.Add(Me.Label13)
-        Me.grbEncabezado.Controls.Add(Me.Panel13)
         Me.grbEncabezado.Controls.Add(Me.txtTipo)
+        Me.grbEncabezado.Controls.Add(Me.Panel13)
         Me.grbEncabezado.Controls.Add(Me.Label8)
         Me.grbEncabezado.Controls.Add(Me.dtpFechaPed)
         Me.grbEncabezado.Controls.Add(Me.bttnCodigo)
@@ -491,12 +491,12 @@ Partial Class FrmCmp01
         Me.grbEncabezado.Controls.Add(Me.Panel3)
         Me.grbEncabezado.Controls.Add(Me.Panel11)
         Me.grbEncabezado.Controls.Add(Me.TxtNombre)
-        Me.grbEncabezado.Controls.Add(Me.Panel10)
         Me.grbEncabezado.Controls.Add(Me.TxtCodigo)
+        Me.grbEncabezado.Controls.Add(Me.Panel10)
         Me.grbEncabezado.Controls.Add(Me.Label5)
         Me.grbEncabezado.Controls.Add(Me.Label4)
         Me.grbEncabezado.Controls.Add(Me.Label3)
-        Me.grbEncabezado.Location = New System.Drawing.Point(1393, 104)
+        Me.grbEncabezado.Location = New System.Drawing.Point(0, 140)
         Me.grbEncabezado.Name = "grbEncabezado"
         Me.grbEncabezado.Size = New System.Drawing.Size(1908, 164)
         Me.grbEncabezado.TabIndex = 11
@@ -509,9 +509,9 @@ Partial Class FrmCmp01
         Me.Button2.ForeColor = System.Drawing.SystemColors.WindowText
         Me.Button2.Image = My.Resources.Resources.magnifier_zoom_actual_equal
         Me.Button2.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.Button2.Location = New System.Drawing.Point(244, 108)
+        Me.Button2.Location = New System.Drawing.Point(205, 93)
         Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(824, 388)
+        Me.Button2.Size = New System.Drawing.Size(48, 22)
         Me.Button2.TabIndex = 78
         Me.Button2.Text = "F3"
         Me.Button2.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -520,7 +520,7 @@ Partial Class FrmCmp01
         'Panel1
         '
         Me.Panel1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel1.Location = New System.Drawing.Point(78, 70)
+        Me.Panel1.Location = New System.Drawing.Point(1400, 200)
         Me.Panel1.Name = "Panel1"
         Me.Panel1.Size = New System.Drawing.Size(421, 510)
         Me.Panel1.TabIndex = 79
@@ -529,7 +529,7 @@ Partial Class FrmCmp01
         '
         Me.txtMoneda.BackColor = System.Drawing.SystemColors.Control
         Me.txtMoneda.BorderStyle = System.Windows.Forms.BorderStyle.None
-        Me.txtMoneda.Location = New System.Drawing.Point(97, 126)
+        Me.txtMoneda.Location = New System.Drawing.Point(70, 95)
         Me.txtMoneda.Name = "txtMoneda"
         Me.txtMoneda.Size = New System.Drawing.Size(129, 17)
         Me.txtMoneda.TabIndex = 7
@@ -539,7 +539,7 @@ Partial Class FrmCmp01
         Me.Label74.AutoSize = True
         Me.Label74.BackColor = System.Drawing.SystemColors.Control
         Me.Label74.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.Label74.Location = New System.Drawing.Point(95, 111)
+        Me.Label74.Location = New System.Drawing.Point(10, 22)
         Me.Label74.Name = "Label74"
         Me.Label74.Size = New System.Drawing.Size(45, 13)
         Me.Label74.TabIndex = 6
@@ -552,7 +552,7 @@ Partial Class FrmCmp01
         Me.cmbConceptoCom.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbConceptoCom.FormattingEnabled = True
         Me.cmbConceptoCom.ItemHeight = 13
-        Me.cmbConceptoCom.Location = New System.Drawing.Point(1595, 43)
+        Me.cmbConceptoCom.Location = New System.Drawing.Point(70, 18)
         Me.cmbConceptoCom.Name = "cmbConceptoCom"
         Me.cmbConceptoCom.Size = New System.Drawing.Size(97, 21)
         Me.cmbConceptoCom.TabIndex = 5
@@ -563,7 +563,7 @@ Partial Class FrmCmp01
         Me.Label13.AutoSize = True
         Me.Label13.BackColor = System.Drawing.SystemColors.Control
         Me.Label13.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.Label13.Location = New System.Drawing.Point(525, 123)
+        Me.Label13.Location = New System.Drawing.Point(525, 100)
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(83, 13)
         Me.Label13.TabIndex = 4
@@ -591,7 +591,7 @@ Partial Class FrmCmp01
         Me.Label8.AutoSize = True
         Me.Label8.BackColor = System.Drawing.SystemColors.Control
         Me.Label8.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.Label8.Location = New System.Drawing.Point(1077, 145)
+        Me.Label8.Location = New System.Drawing.Point(10, 97)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(42, 13)
         Me.Label8.TabIndex = 2
@@ -600,7 +600,7 @@ Partial Class FrmCmp01
         'dtpFechaPed
         '
         Me.dtpFechaPed.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
-        Me.dtpFechaPed.Location = New System.Drawing.Point(1723, 83)
+        Me.dtpFechaPed.Location = New System.Drawing.Point(230, 18)
         Me.dtpFechaPed.Name = "dtpFechaPed"
         Me.dtpFechaPed.Size = New System.Drawing.Size(85, 20)
         Me.dtpFechaPed.TabIndex = 568
@@ -612,9 +612,9 @@ Partial Class FrmCmp01
         Me.bttnCodigo.ForeColor = System.Drawing.SystemColors.WindowText
         Me.bttnCodigo.Image = My.Resources.Resources.magnifier_zoom_actual_equal
         Me.bttnCodigo.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.bttnCodigo.Location = New System.Drawing.Point(340, 22)
+        Me.bttnCodigo.Location = New System.Drawing.Point(340, 52)
         Me.bttnCodigo.Name = "bttnCodigo"
-        Me.bttnCodigo.Size = New System.Drawing.Size(728, 47)
+        Me.bttnCodigo.Size = New System.Drawing.Size(48, 26)
         Me.bttnCodigo.TabIndex = 569
         Me.bttnCodigo.Text = "F3"
         Me.bttnCodigo.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -647,20 +647,20 @@ Partial Class FrmCmp01
         '
         Me.Panel3.BackColor = System.Drawing.SystemColors.ControlLightLight
         Me.Panel3.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel3.Controls.Add(Me.Panel4)
         Me.Panel3.Controls.Add(Me.Txtserie)
+        Me.Panel3.Controls.Add(Me.Panel4)
         Me.Panel3.Controls.Add(Me.Label21)
         Me.Panel3.Controls.Add(Me.Label16)
         Me.Panel3.Controls.Add(Me.dtpFechaEnt)
         Me.Panel3.Controls.Add(Me.dtpfechaVen)
         Me.Panel3.Controls.Add(Me.Label10)
-        Me.Panel3.Controls.Add(Me.Panel5)
+        Me.Panel3.Controls.Add(Me.txtFolio)
         Me.Panel3.Controls.Add(Me.Label2)
         Me.Panel3.Controls.Add(Me.btnFolio)
-        Me.Panel3.Controls.Add(Me.txtFolio)
+        Me.Panel3.Controls.Add(Me.Panel5)
         Me.Panel3.Location = New System.Drawing.Point(1033, 21)
         Me.Panel3.Name = "Panel3"
-        Me.Panel3.Size = New System.Drawing.Size(355, 77)
+        Me.Panel3.Size = New System.Drawing.Size(355, 130)
         Me.Panel3.TabIndex = 25
         '
         'Panel4
@@ -694,7 +694,7 @@ Partial Class FrmCmp01
         'Label16
         '
         Me.Label16.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.Label16.Location = New System.Drawing.Point(1651, 128)
+        Me.Label16.Location = New System.Drawing.Point(5, 78)
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(115, 18)
         Me.Label16.TabIndex = 250
@@ -703,7 +703,7 @@ Partial Class FrmCmp01
         'dtpFechaEnt
         '
         Me.dtpFechaEnt.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
-        Me.dtpFechaEnt.Location = New System.Drawing.Point(1785, 126)
+        Me.dtpFechaEnt.Location = New System.Drawing.Point(125, 76)
         Me.dtpFechaEnt.Name = "dtpFechaEnt"
         Me.dtpFechaEnt.Size = New System.Drawing.Size(108, 20)
         Me.dtpFechaEnt.TabIndex = 16
@@ -711,7 +711,7 @@ Partial Class FrmCmp01
         'dtpfechaVen
         '
         Me.dtpfechaVen.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
-        Me.dtpfechaVen.Location = New System.Drawing.Point(1696, 152)
+        Me.dtpfechaVen.Location = New System.Drawing.Point(160, 101)
         Me.dtpfechaVen.Name = "dtpfechaVen"
         Me.dtpfechaVen.Size = New System.Drawing.Size(85, 20)
         Me.dtpfechaVen.TabIndex = 14
@@ -721,7 +721,7 @@ Partial Class FrmCmp01
         Me.Label10.AutoSize = True
         Me.Label10.BackColor = System.Drawing.SystemColors.ControlLightLight
         Me.Label10.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.Label10.Location = New System.Drawing.Point(1094, 83)
+        Me.Label10.Location = New System.Drawing.Point(80, 20)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(38, 13)
         Me.Label10.TabIndex = 27
@@ -738,7 +738,7 @@ Partial Class FrmCmp01
         'Label2
         '
         Me.Label2.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.Label2.Location = New System.Drawing.Point(179, 130)
+        Me.Label2.Location = New System.Drawing.Point(5, 103)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(149, 19)
         Me.Label2.TabIndex = 15
@@ -751,7 +751,7 @@ Partial Class FrmCmp01
         Me.btnFolio.ForeColor = System.Drawing.SystemColors.WindowText
         Me.btnFolio.Image = My.Resources.Resources.magnifier_zoom_actual_equal
         Me.btnFolio.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.btnFolio.Location = New System.Drawing.Point(960, 78)
+        Me.btnFolio.Location = New System.Drawing.Point(295, 14)
         Me.btnFolio.Name = "btnFolio"
         Me.btnFolio.Size = New System.Drawing.Size(48, 26)
         Me.btnFolio.TabIndex = 551
@@ -783,7 +783,7 @@ Partial Class FrmCmp01
         Me.TxtNombre.BackColor = System.Drawing.SystemColors.Control
         Me.TxtNombre.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.TxtNombre.Enabled = False
-        Me.TxtNombre.Location = New System.Drawing.Point(1568, 88)
+        Me.TxtNombre.Location = New System.Drawing.Point(450, 57)
         Me.TxtNombre.Name = "TxtNombre"
         Me.TxtNombre.Size = New System.Drawing.Size(124, 15)
         Me.TxtNombre.TabIndex = 543
@@ -810,7 +810,7 @@ Partial Class FrmCmp01
         Me.Label5.AutoSize = True
         Me.Label5.BackColor = System.Drawing.SystemColors.Control
         Me.Label5.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.Label5.Location = New System.Drawing.Point(1460, 87)
+        Me.Label5.Location = New System.Drawing.Point(400, 57)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(45, 13)
         Me.Label5.TabIndex = 2
@@ -821,7 +821,7 @@ Partial Class FrmCmp01
         Me.Label4.AutoSize = True
         Me.Label4.BackColor = System.Drawing.SystemColors.Control
         Me.Label4.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.Label4.Location = New System.Drawing.Point(150, 25)
+        Me.Label4.Location = New System.Drawing.Point(40, 57)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(40, 13)
         Me.Label4.TabIndex = 1
@@ -832,7 +832,7 @@ Partial Class FrmCmp01
         Me.Label3.AutoSize = True
         Me.Label3.BackColor = System.Drawing.SystemColors.Control
         Me.Label3.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.Label3.Location = New System.Drawing.Point(236, 15)
+        Me.Label3.Location = New System.Drawing.Point(185, 22)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(42, 13)
         Me.Label3.TabIndex = 0
@@ -845,9 +845,9 @@ Partial Class FrmCmp01
         Me.Button1.ForeColor = System.Drawing.SystemColors.WindowText
         Me.Button1.Image = My.Resources.Resources.magnifier_zoom_actual_equal
         Me.Button1.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.Button1.Location = New System.Drawing.Point(1626, 50)
+        Me.Button1.Location = New System.Drawing.Point(1830, 15)
         Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(941, 49)
+        Me.Button1.Size = New System.Drawing.Size(48, 26)
         Me.Button1.TabIndex = 29
         Me.Button1.Text = "F3"
         Me.Button1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -867,9 +867,9 @@ Partial Class FrmCmp01
         Me.grbDetalle.Controls.Add(Me.Panel8)
         Me.grbDetalle.Controls.Add(Me.DgvCompras)
         Me.grbDetalle.Enabled = False
-        Me.grbDetalle.Location = New System.Drawing.Point(48, 367)
+        Me.grbDetalle.Location = New System.Drawing.Point(0, 310)
         Me.grbDetalle.Name = "grbDetalle"
-        Me.grbDetalle.Size = New System.Drawing.Size(2758, 1779)
+        Me.grbDetalle.Size = New System.Drawing.Size(2190, 800)
         Me.grbDetalle.TabIndex = 1
         Me.grbDetalle.TabStop = False
         '
@@ -877,7 +877,7 @@ Partial Class FrmCmp01
         '
         Me.Label65.AutoSize = True
         Me.Label65.ForeColor = System.Drawing.Color.Red
-        Me.Label65.Location = New System.Drawing.Point(2549, 7)
+        Me.Label65.Location = New System.Drawing.Point(1900, 20)
         Me.Label65.Name = "Label65"
         Me.Label65.Size = New System.Drawing.Size(128, 13)
         Me.Label65.TabIndex = 74
@@ -953,7 +953,7 @@ Partial Class FrmCmp01
         '
         Me.btnRef.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Underline, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.btnRef.Image = My.Resources.Resources.edit_signiture
-        Me.btnRef.Location = New System.Drawing.Point(1383, 114)
+        Me.btnRef.Location = New System.Drawing.Point(1383, 4)
         Me.btnRef.Name = "btnRef"
         Me.btnRef.Size = New System.Drawing.Size(139, 35)
         Me.btnRef.TabIndex = 72
@@ -977,7 +977,7 @@ Partial Class FrmCmp01
         Me.Panel8.BackgroundImage = CType(resources.GetObject("Panel8.BackgroundImage"), System.Drawing.Image)
         Me.Panel8.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.Panel8.Controls.Add(Me.Label9)
-        Me.Panel8.Location = New System.Drawing.Point(672, 66)
+        Me.Panel8.Location = New System.Drawing.Point(672, 0)
         Me.Panel8.Name = "Panel8"
         Me.Panel8.Size = New System.Drawing.Size(1388, 43)
         Me.Panel8.TabIndex = 42
@@ -1020,7 +1020,7 @@ Partial Class FrmCmp01
         DataGridViewCellStyle2.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle2.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
         Me.DgvCompras.DefaultCellStyle = DataGridViewCellStyle2
-        Me.DgvCompras.Location = New System.Drawing.Point(60, 40)
+        Me.DgvCompras.Location = New System.Drawing.Point(60, 45)
         Me.DgvCompras.Name = "DgvCompras"
         DataGridViewCellStyle3.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle3.BackColor = System.Drawing.SystemColors.Control
@@ -1032,7 +1032,7 @@ Partial Class FrmCmp01
         Me.DgvCompras.RowHeadersDefaultCellStyle = DataGridViewCellStyle3
         Me.DgvCompras.RowHeadersVisible = False
         Me.DgvCompras.RowHeadersWidth = 64
-        Me.DgvCompras.Size = New System.Drawing.Size(2354, 1659)
+        Me.DgvCompras.Size = New System.Drawing.Size(2100, 740)
         Me.DgvCompras.TabIndex = 16
         '
         'Ccodigo
@@ -1231,8 +1231,8 @@ Partial Class FrmCmp01
         Me.pnlTotales.Controls.Add(Me.Label73)
         Me.pnlTotales.Controls.Add(Me.Label70)
         Me.pnlTotales.Controls.Add(Me.txtDesc)
-        Me.pnlTotales.Controls.Add(Me.Panel36)
         Me.pnlTotales.Controls.Add(Me.txtTotalProd)
+        Me.pnlTotales.Controls.Add(Me.Panel36)
         Me.pnlTotales.Controls.Add(Me.Label60)
         Me.pnlTotales.Controls.Add(Me.Panel2)
         Me.pnlTotales.Controls.Add(Me.txtTotal)
@@ -1242,7 +1242,7 @@ Partial Class FrmCmp01
         Me.pnlTotales.Controls.Add(Me.Label18)
         Me.pnlTotales.Controls.Add(Me.Label19)
         Me.pnlTotales.Controls.Add(Me.Label71)
-        Me.pnlTotales.Location = New System.Drawing.Point(1642, 2155)
+        Me.pnlTotales.Location = New System.Drawing.Point(1020, 1112)
         Me.pnlTotales.Name = "pnlTotales"
         Me.pnlTotales.Size = New System.Drawing.Size(1164, 185)
         Me.pnlTotales.TabIndex = 30
@@ -1259,7 +1259,7 @@ Partial Class FrmCmp01
         '
         'Label70
         '
-        Me.Label70.Location = New System.Drawing.Point(686, 7)
+        Me.Label70.Location = New System.Drawing.Point(700, 29)
         Me.Label70.Name = "Label70"
         Me.Label70.Size = New System.Drawing.Size(105, 20)
         Me.Label70.TabIndex = 29
@@ -1269,16 +1269,16 @@ Partial Class FrmCmp01
         '
         Me.txtDesc.BackColor = System.Drawing.SystemColors.Control
         Me.txtDesc.Enabled = False
-        Me.txtDesc.Location = New System.Drawing.Point(575, 25)
+        Me.txtDesc.Location = New System.Drawing.Point(856, 27)
         Me.txtDesc.Name = "txtDesc"
-        Me.txtDesc.Size = New System.Drawing.Size(586, 20)
+        Me.txtDesc.Size = New System.Drawing.Size(277, 20)
         Me.txtDesc.TabIndex = 37
         Me.txtDesc.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'Panel36
         '
         Me.Panel36.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel36.Location = New System.Drawing.Point(38, 8)
+        Me.Panel36.Location = New System.Drawing.Point(50, 23)
         Me.Panel36.Name = "Panel36"
         Me.Panel36.Size = New System.Drawing.Size(263, 51)
         Me.Panel36.TabIndex = 60
@@ -1305,7 +1305,7 @@ Partial Class FrmCmp01
         'Panel2
         '
         Me.Panel2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel2.Location = New System.Drawing.Point(1111, 2)
+        Me.Panel2.Location = New System.Drawing.Point(1111, 125)
         Me.Panel2.Name = "Panel2"
         Me.Panel2.Size = New System.Drawing.Size(47, 55)
         Me.Panel2.TabIndex = 63
@@ -1314,7 +1314,7 @@ Partial Class FrmCmp01
         '
         Me.txtTotal.BackColor = System.Drawing.SystemColors.Control
         Me.txtTotal.Enabled = False
-        Me.txtTotal.Location = New System.Drawing.Point(941, 96)
+        Me.txtTotal.Location = New System.Drawing.Point(856, 75)
         Me.txtTotal.Name = "txtTotal"
         Me.txtTotal.Size = New System.Drawing.Size(192, 23)
         Me.txtTotal.TabIndex = 49
@@ -1324,7 +1324,7 @@ Partial Class FrmCmp01
         '
         Me.txtIva.BackColor = System.Drawing.SystemColors.Control
         Me.txtIva.Enabled = False
-        Me.txtIva.Location = New System.Drawing.Point(896, 49)
+        Me.txtIva.Location = New System.Drawing.Point(856, 50)
         Me.txtIva.Name = "txtIva"
         Me.txtIva.Size = New System.Drawing.Size(237, 23)
         Me.txtIva.TabIndex = 36
@@ -1342,7 +1342,7 @@ Partial Class FrmCmp01
         '
         'Label17
         '
-        Me.Label17.Location = New System.Drawing.Point(450, 42)
+        Me.Label17.Location = New System.Drawing.Point(700, 76)
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(127, 26)
         Me.Label17.TabIndex = 19
@@ -1350,7 +1350,7 @@ Partial Class FrmCmp01
         '
         'Label18
         '
-        Me.Label18.Location = New System.Drawing.Point(428, 98)
+        Me.Label18.Location = New System.Drawing.Point(700, 52)
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(149, 19)
         Me.Label18.TabIndex = 665
@@ -1358,7 +1358,7 @@ Partial Class FrmCmp01
         '
         'Label19
         '
-        Me.Label19.Location = New System.Drawing.Point(473, 2)
+        Me.Label19.Location = New System.Drawing.Point(700, 5)
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(104, 22)
         Me.Label19.TabIndex = 12
@@ -1778,7 +1778,7 @@ Partial Class FrmCmp01
         Me.pnlObserv.Controls.Add(Me.Label69)
         Me.pnlObserv.Controls.Add(Me.ToolStrip5)
         Me.pnlObserv.Controls.Add(Me.txtObservDet)
-        Me.pnlObserv.Location = New System.Drawing.Point(2090, 126)
+        Me.pnlObserv.Location = New System.Drawing.Point(1400, 126)
         Me.pnlObserv.Name = "pnlObserv"
         Me.pnlObserv.Size = New System.Drawing.Size(649, 133)
         Me.pnlObserv.TabIndex = 10
@@ -1846,7 +1846,7 @@ Partial Class FrmCmp01
         Me.grpNavegador.Controls.Add(Me.lblContDoctos)
         Me.grpNavegador.Controls.Add(Me.ptbAdelante)
         Me.grpNavegador.Controls.Add(Me.ptbAtras)
-        Me.grpNavegador.Location = New System.Drawing.Point(1393, 25)
+        Me.grpNavegador.Location = New System.Drawing.Point(0, 65)
         Me.grpNavegador.Name = "grpNavegador"
         Me.grpNavegador.Size = New System.Drawing.Size(1923, 74)
         Me.grpNavegador.TabIndex = 543
@@ -1924,7 +1924,7 @@ Partial Class FrmCmp01
         Me.Panel7.Controls.Add(Me.dgvResumen)
         Me.Panel7.Controls.Add(Me.lblGenera)
         Me.Panel7.Controls.Add(Me.Panel9)
-        Me.Panel7.Location = New System.Drawing.Point(1948, 203)
+        Me.Panel7.Location = New System.Drawing.Point(300, 203)
         Me.Panel7.Name = "Panel7"
         Me.Panel7.Size = New System.Drawing.Size(1521, 579)
         Me.Panel7.TabIndex = 586
@@ -1982,6 +1982,7 @@ Partial Class FrmCmp01
         '
         Me.ToolStrip3.AutoSize = True
         Me.ToolStrip3.BackColor = System.Drawing.Color.Transparent
+        Me.ToolStrip3.BackgroundImage = My.Resources.Resources.degradado2
         Me.ToolStrip3.GripStyle = System.Windows.Forms.ToolStripGripStyle.Hidden
         Me.ToolStrip3.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton2, Me.ToolStripSeparator4, Me.ToolStripButton4, Me.ToolStripButton5, Me.ToolStripButton6, Me.ToolStripSeparator5})
         Me.ToolStrip3.Location = New System.Drawing.Point(0, 3)
@@ -2310,7 +2311,7 @@ Partial Class FrmCmp01
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Inherit
-        Me.ClientSize = New System.Drawing.Size(3394, 1538)
+        Me.ClientSize = New System.Drawing.Size(2200, 1300)
         Me.Controls.Add(Me.Panel7)
         Me.Controls.Add(Me.grpNavegador)
         Me.Controls.Add(Me.pnlObserv)
