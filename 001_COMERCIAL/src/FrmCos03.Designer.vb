@@ -99,7 +99,7 @@ Partial Class FrmCos03
         Me.pnlMenu.BackgroundImage = My.Resources.Resources.BarraM
         Me.pnlMenu.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.pnlMenu.Controls.Add(Me.tsMenu)
-        Me.pnlMenu.Location = New System.Drawing.Point(-6, 2)
+        Me.pnlMenu.Location = New System.Drawing.Point(0, 2)
         Me.pnlMenu.Name = "pnlMenu"
         Me.pnlMenu.Size = New System.Drawing.Size(1191, 41)
         Me.pnlMenu.TabIndex = 0
@@ -267,7 +267,7 @@ Partial Class FrmCos03
         '
         Me.grbMO.Controls.Add(Me.cmbProcesos)
         Me.grbMO.Controls.Add(Me.Label1)
-        Me.grbMO.Location = New System.Drawing.Point(-298, 0)
+        Me.grbMO.Location = New System.Drawing.Point(330, 58)
         Me.grbMO.Name = "grbMO"
         Me.grbMO.Size = New System.Drawing.Size(618, 97)
         Me.grbMO.TabIndex = 49
@@ -281,7 +281,7 @@ Partial Class FrmCos03
         Me.cmbProcesos.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbProcesos.FormattingEnabled = True
         Me.cmbProcesos.ItemHeight = 13
-        Me.cmbProcesos.Location = New System.Drawing.Point(145, -358)
+        Me.cmbProcesos.Location = New System.Drawing.Point(145, 37)
         Me.cmbProcesos.Name = "cmbProcesos"
         Me.cmbProcesos.Size = New System.Drawing.Size(161, 21)
         Me.cmbProcesos.TabIndex = 38
@@ -292,7 +292,7 @@ Partial Class FrmCos03
         Me.Label1.AutoSize = True
         Me.Label1.BackColor = System.Drawing.Color.Transparent
         Me.Label1.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.Label1.Location = New System.Drawing.Point(55, -344)
+        Me.Label1.Location = New System.Drawing.Point(55, 40)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(82, 13)
         Me.Label1.TabIndex = 9
@@ -302,7 +302,7 @@ Partial Class FrmCos03
         '
         Me.GroupBox1.Controls.Add(Me.rdbPer)
         Me.GroupBox1.Controls.Add(Me.rdbMaq)
-        Me.GroupBox1.Location = New System.Drawing.Point(-134, -499)
+        Me.GroupBox1.Location = New System.Drawing.Point(330, 5)
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(281, 51)
         Me.GroupBox1.TabIndex = 46
@@ -337,7 +337,7 @@ Partial Class FrmCos03
         Me.cmbunidad.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbunidad.FormattingEnabled = True
         Me.cmbunidad.ItemHeight = 13
-        Me.cmbunidad.Location = New System.Drawing.Point(918, -232)
+        Me.cmbunidad.Location = New System.Drawing.Point(650, 30)
         Me.cmbunidad.Name = "cmbunidad"
         Me.cmbunidad.Size = New System.Drawing.Size(127, 21)
         Me.cmbunidad.TabIndex = 44
@@ -353,13 +353,13 @@ Partial Class FrmCos03
         Me.DgvCostos.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.DgvCostos.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DgvCostos.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column1, Me.Column2, Me.cNombre, Me.Column3, Me.cTipo})
-        Me.DgvCostos.Location = New System.Drawing.Point(-297, -58)
+        Me.DgvCostos.Location = New System.Drawing.Point(10, 160)
         Me.DgvCostos.Name = "DgvCostos"
         Me.DgvCostos.ReadOnly = True
         Me.DgvCostos.RowHeadersVisible = False
         Me.DgvCostos.RowHeadersWidth = 20
         Me.DgvCostos.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.DgvCostos.Size = New System.Drawing.Size(1782, 447)
+        Me.DgvCostos.Size = New System.Drawing.Size(1170, 447)
         Me.DgvCostos.TabIndex = 4
         '
         'Column1
@@ -409,7 +409,7 @@ Partial Class FrmCos03
         Me.Label2.AutoSize = True
         Me.Label2.BackColor = System.Drawing.Color.Transparent
         Me.Label2.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.Label2.Location = New System.Drawing.Point(914, -246)
+        Me.Label2.Location = New System.Drawing.Point(650, 14)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(121, 13)
         Me.Label2.TabIndex = 6
@@ -428,7 +428,7 @@ Partial Class FrmCos03
         Me.txtMonto.BackColor = System.Drawing.SystemColors.ControlLightLight
         Me.txtMonto.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.txtMonto.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.txtMonto.Location = New System.Drawing.Point(-1058, -454)
+        Me.txtMonto.Location = New System.Drawing.Point(110, 63)
         Me.txtMonto.Name = "txtMonto"
         Me.txtMonto.Size = New System.Drawing.Size(187, 20)
         Me.txtMonto.TabIndex = 7
@@ -438,7 +438,7 @@ Partial Class FrmCos03
         Me.Label4.AutoSize = True
         Me.Label4.BackColor = System.Drawing.Color.Transparent
         Me.Label4.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.Label4.Location = New System.Drawing.Point(1044, -469)
+        Me.Label4.Location = New System.Drawing.Point(12, 66)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(45, 13)
         Me.Label4.TabIndex = 7
@@ -456,7 +456,7 @@ Partial Class FrmCos03
         '
         Me.txtNombreP.BackColor = System.Drawing.SystemColors.ControlLightLight
         Me.txtNombreP.BorderStyle = System.Windows.Forms.BorderStyle.None
-        Me.txtNombreP.Location = New System.Drawing.Point(-305, -494)
+        Me.txtNombreP.Location = New System.Drawing.Point(110, 37)
         Me.txtNombreP.Name = "txtNombreP"
         Me.txtNombreP.Size = New System.Drawing.Size(191, 19)
         Me.txtNombreP.TabIndex = 6
@@ -474,7 +474,7 @@ Partial Class FrmCos03
         Me.Label3.AutoSize = True
         Me.Label3.BackColor = System.Drawing.Color.Transparent
         Me.Label3.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.Label3.Location = New System.Drawing.Point(-573, -494)
+        Me.Label3.Location = New System.Drawing.Point(12, 40)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(66, 13)
         Me.Label3.TabIndex = 6
@@ -485,7 +485,7 @@ Partial Class FrmCos03
         Me.txtCodigoP.BackColor = System.Drawing.SystemColors.ControlLightLight
         Me.txtCodigoP.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.txtCodigoP.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.txtCodigoP.Location = New System.Drawing.Point(-304, -514)
+        Me.txtCodigoP.Location = New System.Drawing.Point(110, 11)
         Me.txtCodigoP.Name = "txtCodigoP"
         Me.txtCodigoP.Size = New System.Drawing.Size(191, 20)
         Me.txtCodigoP.TabIndex = 4
@@ -495,7 +495,7 @@ Partial Class FrmCos03
         Me.Label21.AutoSize = True
         Me.Label21.BackColor = System.Drawing.Color.Transparent
         Me.Label21.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.Label21.Location = New System.Drawing.Point(-590, -511)
+        Me.Label21.Location = New System.Drawing.Point(12, 14)
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(38, 13)
         Me.Label21.TabIndex = 0
@@ -506,7 +506,7 @@ Partial Class FrmCos03
         Me.PnlActiva.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.PnlActiva.Controls.Add(Me.dgvActiva)
         Me.PnlActiva.Controls.Add(Me.Panel13)
-        Me.PnlActiva.Location = New System.Drawing.Point(-33, 11)
+        Me.PnlActiva.Location = New System.Drawing.Point(0, 11)
         Me.PnlActiva.Name = "PnlActiva"
         Me.PnlActiva.Size = New System.Drawing.Size(1291, 593)
         Me.PnlActiva.TabIndex = 20
