@@ -81,7 +81,7 @@ Partial Class FrmGen23
         Me.btnConcepto.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.btnConcepto.Location = New System.Drawing.Point(903, 1071)
         Me.btnConcepto.Name = "btnConcepto"
-        Me.btnConcepto.Size = New System.Drawing.Size(41, 20)
+        Me.btnConcepto.Size = New System.Drawing.Size(75, 20)
         Me.btnConcepto.TabIndex = 46
         Me.btnConcepto.Text = "Saldo cero"
         Me.btnConcepto.TextAlign = System.Drawing.ContentAlignment.TopCenter
@@ -103,7 +103,7 @@ Partial Class FrmGen23
         Me.Label1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Label1.Cursor = System.Windows.Forms.Cursors.Help
         Me.Label1.ForeColor = System.Drawing.Color.Brown
-        Me.Label1.Location = New System.Drawing.Point(912, 1309)
+        Me.Label1.Location = New System.Drawing.Point(903, 880)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(373, 101)
         Me.Label1.TabIndex = 51
@@ -113,7 +113,7 @@ Partial Class FrmGen23
         '
         Me.chkIng.AutoSize = True
         Me.chkIng.CheckAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.chkIng.Location = New System.Drawing.Point(2347, 1131)
+        Me.chkIng.Location = New System.Drawing.Point(1160, 1015)
         Me.chkIng.Name = "chkIng"
         Me.chkIng.Size = New System.Drawing.Size(112, 17)
         Me.chkIng.TabIndex = 52
@@ -124,7 +124,7 @@ Partial Class FrmGen23
         '
         Me.mskAcceso.BackColor = System.Drawing.Color.WhiteSmoke
         Me.mskAcceso.BorderStyle = System.Windows.Forms.BorderStyle.None
-        Me.mskAcceso.Location = New System.Drawing.Point(2239, 1113)
+        Me.mskAcceso.Location = New System.Drawing.Point(990, 1016)
         Me.mskAcceso.Name = "mskAcceso"
         Me.mskAcceso.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
         Me.mskAcceso.Size = New System.Drawing.Size(152, 15)
@@ -145,7 +145,7 @@ Partial Class FrmGen23
         Me.Label4.BackColor = System.Drawing.Color.Transparent
         Me.Label4.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label4.ForeColor = System.Drawing.Color.Blue
-        Me.Label4.Location = New System.Drawing.Point(2087, 1103)
+        Me.Label4.Location = New System.Drawing.Point(903, 1018)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(78, 13)
         Me.Label4.TabIndex = 48
