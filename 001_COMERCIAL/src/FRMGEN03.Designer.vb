@@ -116,7 +116,7 @@ Partial Class FrmGen03
         Me.txtNombreP.BackColor = System.Drawing.SystemColors.ControlLightLight
         Me.txtNombreP.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.txtNombreP.Enabled = False
-        Me.txtNombreP.Location = New System.Drawing.Point(153, 218)
+        Me.txtNombreP.Location = New System.Drawing.Point(151, 145)
         Me.txtNombreP.Name = "txtNombreP"
         Me.txtNombreP.Size = New System.Drawing.Size(522, 49)
         Me.txtNombreP.TabIndex = 203
@@ -134,7 +134,7 @@ Partial Class FrmGen03
         Me.Label2.AutoSize = True
         Me.Label2.BackColor = System.Drawing.Color.Transparent
         Me.Label2.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.Label2.Location = New System.Drawing.Point(153, 197)
+        Me.Label2.Location = New System.Drawing.Point(151, 128)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(43, 13)
         Me.Label2.TabIndex = 201
@@ -147,9 +147,9 @@ Partial Class FrmGen03
         Me.cmdF3P.ForeColor = System.Drawing.SystemColors.WindowText
         Me.cmdF3P.Image = My.Resources.Resources.magnifier_zoom_actual_equal
         Me.cmdF3P.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.cmdF3P.Location = New System.Drawing.Point(447, 161)
+        Me.cmdF3P.Location = New System.Drawing.Point(447, 97)
         Me.cmdF3P.Name = "cmdF3P"
-        Me.cmdF3P.Size = New System.Drawing.Size(250, 32)
+        Me.cmdF3P.Size = New System.Drawing.Size(40, 24)
         Me.cmdF3P.TabIndex = 0
         Me.cmdF3P.Text = "F3"
         Me.cmdF3P.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -160,7 +160,7 @@ Partial Class FrmGen03
         Me.txtCodigoP.BackColor = System.Drawing.SystemColors.ControlLightLight
         Me.txtCodigoP.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.txtCodigoP.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.txtCodigoP.Location = New System.Drawing.Point(300, 164)
+        Me.txtCodigoP.Location = New System.Drawing.Point(300, 98)
         Me.txtCodigoP.Name = "txtCodigoP"
         Me.txtCodigoP.Size = New System.Drawing.Size(145, 22)
         Me.txtCodigoP.TabIndex = 203
@@ -170,7 +170,7 @@ Partial Class FrmGen03
         Me.Label21.AutoSize = True
         Me.Label21.BackColor = System.Drawing.Color.Transparent
         Me.Label21.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.Label21.Location = New System.Drawing.Point(151, 165)
+        Me.Label21.Location = New System.Drawing.Point(151, 100)
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(43, 13)
         Me.Label21.TabIndex = 0
@@ -369,7 +369,7 @@ Partial Class FrmGen03
         Me.Panel6.Controls.Add(Me.ToolStrip1)
         Me.Panel6.Location = New System.Drawing.Point(300, 0)
         Me.Panel6.Name = "Panel6"
-        Me.Panel6.Size = New System.Drawing.Size(835, 3)
+        Me.Panel6.Size = New System.Drawing.Size(835, 40)
         Me.Panel6.TabIndex = 31
         '
         'ToolStrip1
@@ -384,7 +384,7 @@ Partial Class FrmGen03
         Me.ToolStrip1.LayoutStyle = System.Windows.Forms.ToolStripLayoutStyle.HorizontalStackWithOverflow
         Me.ToolStrip1.Location = New System.Drawing.Point(0, 0)
         Me.ToolStrip1.Name = "ToolStrip1"
-        Me.ToolStrip1.Size = New System.Drawing.Size(1226, 0)
+        Me.ToolStrip1.Size = New System.Drawing.Size(835, 39)
         Me.ToolStrip1.TabIndex = 1
         Me.ToolStrip1.TabStop = True
         Me.ToolStrip1.Text = "ToolStrip1"
@@ -485,7 +485,7 @@ Partial Class FrmGen03
         '
         Me.lblLoteB.AutoSize = True
         Me.lblLoteB.BackColor = System.Drawing.SystemColors.ControlLight
-        Me.lblLoteB.Location = New System.Drawing.Point(1137, 396)
+        Me.lblLoteB.Location = New System.Drawing.Point(300, 368)
         Me.lblLoteB.Name = "lblLoteB"
         Me.lblLoteB.Size = New System.Drawing.Size(106, 13)
         Me.lblLoteB.TabIndex = 129
@@ -496,7 +496,7 @@ Partial Class FrmGen03
         Me.txtLote.BackColor = System.Drawing.SystemColors.ControlLight
         Me.txtLote.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.txtLote.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.txtLote.Location = New System.Drawing.Point(1148, 435)
+        Me.txtLote.Location = New System.Drawing.Point(410, 364)
         Me.txtLote.Name = "txtLote"
         Me.txtLote.Size = New System.Drawing.Size(88, 22)
         Me.txtLote.TabIndex = 138
