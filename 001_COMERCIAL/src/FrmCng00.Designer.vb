@@ -57,7 +57,7 @@ Partial Class FrmCng00
         Me.pnlMsg.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.pnlMsg.Controls.Add(Me.picMensajes)
         Me.pnlMsg.Controls.Add(Me.lblMensajes)
-        Me.pnlMsg.Location = New System.Drawing.Point(0, 48)
+        Me.pnlMsg.Location = New System.Drawing.Point(0, 76)
         Me.pnlMsg.Name = "pnlMsg"
         Me.pnlMsg.Size = New System.Drawing.Size(579, 34)
         Me.pnlMsg.TabIndex = 15
@@ -87,7 +87,7 @@ Partial Class FrmCng00
         'Panel14
         '
         Me.Panel14.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel14.Location = New System.Drawing.Point(993, 56)
+        Me.Panel14.Location = New System.Drawing.Point(985, 1)
         Me.Panel14.Name = "Panel14"
         Me.Panel14.Size = New System.Drawing.Size(194, 26)
         Me.Panel14.TabIndex = 16
@@ -97,7 +97,7 @@ Partial Class FrmCng00
         Me.Label8.AutoSize = True
         Me.Label8.BackColor = System.Drawing.SystemColors.ControlLightLight
         Me.Label8.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.Label8.Location = New System.Drawing.Point(5, 14)
+        Me.Label8.Location = New System.Drawing.Point(5, 9)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(50, 13)
         Me.Label8.TabIndex = 15
@@ -123,7 +123,7 @@ Partial Class FrmCng00
         Me.txtNCliente.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
         Me.txtNCliente.Location = New System.Drawing.Point(65, 11)
         Me.txtNCliente.Name = "txtNCliente"
-        Me.txtNCliente.Size = New System.Drawing.Size(1122, 13)
+        Me.txtNCliente.Size = New System.Drawing.Size(910, 13)
         Me.txtNCliente.TabIndex = 18
         Me.txtNCliente.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
@@ -131,7 +131,7 @@ Partial Class FrmCng00
         '
         Me.cmdF3Clientes.Image = My.Resources.Resources.magnifier_zoom_actual_equal
         Me.cmdF3Clientes.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.cmdF3Clientes.Location = New System.Drawing.Point(998, 58)
+        Me.cmdF3Clientes.Location = New System.Drawing.Point(990, 3)
         Me.cmdF3Clientes.Name = "cmdF3Clientes"
         Me.cmdF3Clientes.Size = New System.Drawing.Size(190, 23)
         Me.cmdF3Clientes.TabIndex = 16
@@ -226,7 +226,7 @@ Partial Class FrmCng00
         Me.Panel8.BackgroundImage = My.Resources.Resources.pestana
         Me.Panel8.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.Panel8.Controls.Add(Me.Label9)
-        Me.Panel8.Location = New System.Drawing.Point(-175, 7)
+        Me.Panel8.Location = New System.Drawing.Point(800, 7)
         Me.Panel8.Name = "Panel8"
         Me.Panel8.Size = New System.Drawing.Size(495, 21)
         Me.Panel8.TabIndex = 113
@@ -237,7 +237,7 @@ Partial Class FrmCng00
         Me.Label9.BackColor = System.Drawing.Color.Transparent
         Me.Label9.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label9.ForeColor = System.Drawing.Color.SteelBlue
-        Me.Label9.Location = New System.Drawing.Point(1094, 8)
+        Me.Label9.Location = New System.Drawing.Point(300, 2)
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(134, 17)
         Me.Label9.TabIndex = 107
