@@ -71,7 +71,7 @@ Partial Class FrmUti02
         Me.pnlMenu.BackgroundImage = My.Resources.Resources.BarraM
         Me.pnlMenu.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.pnlMenu.Controls.Add(Me.ToolStrip1)
-        Me.pnlMenu.Location = New System.Drawing.Point(214, -17)
+        Me.pnlMenu.Location = New System.Drawing.Point(0, 0)
         Me.pnlMenu.Name = "pnlMenu"
         Me.pnlMenu.Size = New System.Drawing.Size(903, 46)
         Me.pnlMenu.TabIndex = 1
@@ -136,9 +136,9 @@ Partial Class FrmUti02
         Me.pnlMsg.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
         Me.pnlMsg.Controls.Add(Me.lblinfo)
         Me.pnlMsg.Controls.Add(Me.picMensajes)
-        Me.pnlMsg.Location = New System.Drawing.Point(1, -134)
+        Me.pnlMsg.Location = New System.Drawing.Point(1, 48)
         Me.pnlMsg.Name = "pnlMsg"
-        Me.pnlMsg.Size = New System.Drawing.Size(1468, 31)
+        Me.pnlMsg.Size = New System.Drawing.Size(960, 31)
         Me.pnlMsg.TabIndex = 5
         '
         'lblinfo
@@ -174,9 +174,9 @@ Partial Class FrmUti02
         Me.pnlBuscaProd.Controls.Add(Me.cmdF3P)
         Me.pnlBuscaProd.Controls.Add(Me.txtCodigoP)
         Me.pnlBuscaProd.Controls.Add(Me.Label21)
-        Me.pnlBuscaProd.Location = New System.Drawing.Point(1001, -122)
+        Me.pnlBuscaProd.Location = New System.Drawing.Point(10, 85)
         Me.pnlBuscaProd.Name = "pnlBuscaProd"
-        Me.pnlBuscaProd.Size = New System.Drawing.Size(100, 21)
+        Me.pnlBuscaProd.Size = New System.Drawing.Size(940, 200)
         Me.pnlBuscaProd.TabIndex = 6
         '
         'Panel3
@@ -186,9 +186,9 @@ Partial Class FrmUti02
         Me.Panel3.Controls.Add(Me.Label1)
         Me.Panel3.Controls.Add(Me.pgbTablas)
         Me.Panel3.Controls.Add(Me.pgbProceso)
-        Me.Panel3.Location = New System.Drawing.Point(436, 18)
+        Me.Panel3.Location = New System.Drawing.Point(179, 60)
         Me.Panel3.Name = "Panel3"
-        Me.Panel3.Size = New System.Drawing.Size(425, 54)
+        Me.Panel3.Size = New System.Drawing.Size(425, 66)
         Me.Panel3.TabIndex = 10
         '
         'Label1
@@ -212,7 +212,7 @@ Partial Class FrmUti02
         '
         'pgbProceso
         '
-        Me.pgbProceso.Location = New System.Drawing.Point(84, -1)
+        Me.pgbProceso.Location = New System.Drawing.Point(30, 34)
         Me.pgbProceso.Name = "pgbProceso"
         Me.pgbProceso.Size = New System.Drawing.Size(370, 30)
         Me.pgbProceso.TabIndex = 31
@@ -270,9 +270,9 @@ Partial Class FrmUti02
         Me.cmdF3P.ForeColor = System.Drawing.SystemColors.WindowText
         Me.cmdF3P.Image = My.Resources.Resources.magnifier_zoom_actual_equal
         Me.cmdF3P.ImageAlign = System.Drawing.ContentAlignment.TopRight
-        Me.cmdF3P.Location = New System.Drawing.Point(1129, 10)
+        Me.cmdF3P.Location = New System.Drawing.Point(785, 27)
         Me.cmdF3P.Name = "cmdF3P"
-        Me.cmdF3P.Size = New System.Drawing.Size(117, 35)
+        Me.cmdF3P.Size = New System.Drawing.Size(40, 22)
         Me.cmdF3P.TabIndex = 4
         Me.cmdF3P.Text = "F3"
         Me.cmdF3P.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
@@ -285,7 +285,7 @@ Partial Class FrmUti02
         Me.txtCodigoP.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
         Me.txtCodigoP.Location = New System.Drawing.Point(179, 29)
         Me.txtCodigoP.Name = "txtCodigoP"
-        Me.txtCodigoP.Size = New System.Drawing.Size(1067, 20)
+        Me.txtCodigoP.Size = New System.Drawing.Size(600, 20)
         Me.txtCodigoP.TabIndex = 0
         '
         'Label21
@@ -326,9 +326,9 @@ Partial Class FrmUti02
         Me.pnlConfig.Controls.Add(Me.chk01)
         Me.pnlConfig.Controls.Add(Me.ToolStrip5)
         Me.pnlConfig.Controls.Add(Me.Label2)
-        Me.pnlConfig.Location = New System.Drawing.Point(1058, -92)
+        Me.pnlConfig.Location = New System.Drawing.Point(10, 290)
         Me.pnlConfig.Name = "pnlConfig"
-        Me.pnlConfig.Size = New System.Drawing.Size(107, 346)
+        Me.pnlConfig.Size = New System.Drawing.Size(940, 230)
         Me.pnlConfig.TabIndex = 53
         Me.pnlConfig.Visible = False
         '
@@ -337,7 +337,7 @@ Partial Class FrmUti02
         Me.Label6.BackColor = System.Drawing.Color.Transparent
         Me.Label6.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label6.ForeColor = System.Drawing.Color.Red
-        Me.Label6.Location = New System.Drawing.Point(0, 14)
+        Me.Label6.Location = New System.Drawing.Point(0, 45)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(19, 24)
         Me.Label6.TabIndex = 1
@@ -348,7 +348,7 @@ Partial Class FrmUti02
         Me.Label5.BackColor = System.Drawing.Color.Transparent
         Me.Label5.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label5.ForeColor = System.Drawing.Color.Red
-        Me.Label5.Location = New System.Drawing.Point(597, 178)
+        Me.Label5.Location = New System.Drawing.Point(605, 145)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(5, 29)
         Me.Label5.TabIndex = 57
@@ -369,7 +369,7 @@ Partial Class FrmUti02
         '
         Me.chk05.AutoSize = True
         Me.chk05.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.chk05.Location = New System.Drawing.Point(466, 179)
+        Me.chk05.Location = New System.Drawing.Point(20, 145)
         Me.chk05.Name = "chk05"
         Me.chk05.Size = New System.Drawing.Size(124, 17)
         Me.chk05.TabIndex = 18
@@ -380,7 +380,7 @@ Partial Class FrmUti02
         '
         Me.chk04.AutoSize = True
         Me.chk04.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.chk04.Location = New System.Drawing.Point(278, 262)
+        Me.chk04.Location = New System.Drawing.Point(20, 120)
         Me.chk04.Name = "chk04"
         Me.chk04.Size = New System.Drawing.Size(162, 17)
         Me.chk04.TabIndex = 19
@@ -391,7 +391,7 @@ Partial Class FrmUti02
         '
         Me.chk03.AutoSize = True
         Me.chk03.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.chk03.Location = New System.Drawing.Point(468, 299)
+        Me.chk03.Location = New System.Drawing.Point(20, 95)
         Me.chk03.Name = "chk03"
         Me.chk03.Size = New System.Drawing.Size(122, 17)
         Me.chk03.TabIndex = 22
@@ -402,7 +402,7 @@ Partial Class FrmUti02
         '
         Me.chk02.AutoSize = True
         Me.chk02.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.chk02.Location = New System.Drawing.Point(281, 17)
+        Me.chk02.Location = New System.Drawing.Point(20, 70)
         Me.chk02.Name = "chk02"
         Me.chk02.Size = New System.Drawing.Size(98, 17)
         Me.chk02.TabIndex = 23
@@ -413,7 +413,7 @@ Partial Class FrmUti02
         '
         Me.chk16.AutoSize = True
         Me.chk16.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.chk16.Location = New System.Drawing.Point(271, 393)
+        Me.chk16.Location = New System.Drawing.Point(620, 170)
         Me.chk16.Name = "chk16"
         Me.chk16.Size = New System.Drawing.Size(257, 17)
         Me.chk16.TabIndex = 25
@@ -424,7 +424,7 @@ Partial Class FrmUti02
         '
         Me.chk15.AutoSize = True
         Me.chk15.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.chk15.Location = New System.Drawing.Point(624, 338)
+        Me.chk15.Location = New System.Drawing.Point(620, 145)
         Me.chk15.Name = "chk15"
         Me.chk15.Size = New System.Drawing.Size(105, 17)
         Me.chk15.TabIndex = 26
@@ -435,7 +435,7 @@ Partial Class FrmUti02
         '
         Me.chk14.AutoSize = True
         Me.chk14.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.chk14.Location = New System.Drawing.Point(279, 375)
+        Me.chk14.Location = New System.Drawing.Point(620, 120)
         Me.chk14.Name = "chk14"
         Me.chk14.Size = New System.Drawing.Size(135, 17)
         Me.chk14.TabIndex = 27
@@ -446,7 +446,7 @@ Partial Class FrmUti02
         '
         Me.chk13.AutoSize = True
         Me.chk13.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.chk13.Location = New System.Drawing.Point(621, 224)
+        Me.chk13.Location = New System.Drawing.Point(620, 95)
         Me.chk13.Name = "chk13"
         Me.chk13.Size = New System.Drawing.Size(147, 17)
         Me.chk13.TabIndex = 38
@@ -457,7 +457,7 @@ Partial Class FrmUti02
         '
         Me.chk12.AutoSize = True
         Me.chk12.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.chk12.Location = New System.Drawing.Point(917, 132)
+        Me.chk12.Location = New System.Drawing.Point(620, 70)
         Me.chk12.Name = "chk12"
         Me.chk12.Size = New System.Drawing.Size(105, 17)
         Me.chk12.TabIndex = 39
@@ -468,7 +468,7 @@ Partial Class FrmUti02
         '
         Me.chk11.AutoSize = True
         Me.chk11.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.chk11.Location = New System.Drawing.Point(934, 16)
+        Me.chk11.Location = New System.Drawing.Point(620, 45)
         Me.chk11.Name = "chk11"
         Me.chk11.Size = New System.Drawing.Size(88, 17)
         Me.chk11.TabIndex = 40
@@ -479,7 +479,7 @@ Partial Class FrmUti02
         '
         Me.chk10.AutoSize = True
         Me.chk10.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.chk10.Location = New System.Drawing.Point(258, 70)
+        Me.chk10.Location = New System.Drawing.Point(320, 145)
         Me.chk10.Name = "chk10"
         Me.chk10.Size = New System.Drawing.Size(161, 17)
         Me.chk10.TabIndex = 48
@@ -490,7 +490,7 @@ Partial Class FrmUti02
         '
         Me.chk09.AutoSize = True
         Me.chk09.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.chk09.Location = New System.Drawing.Point(19, 104)
+        Me.chk09.Location = New System.Drawing.Point(320, 120)
         Me.chk09.Name = "chk09"
         Me.chk09.Size = New System.Drawing.Size(90, 17)
         Me.chk09.TabIndex = 45
@@ -501,7 +501,7 @@ Partial Class FrmUti02
         '
         Me.chk08.AutoSize = True
         Me.chk08.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.chk08.Location = New System.Drawing.Point(624, 46)
+        Me.chk08.Location = New System.Drawing.Point(320, 95)
         Me.chk08.Name = "chk08"
         Me.chk08.Size = New System.Drawing.Size(71, 17)
         Me.chk08.TabIndex = 55
@@ -512,7 +512,7 @@ Partial Class FrmUti02
         '
         Me.chk07.AutoSize = True
         Me.chk07.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.chk07.Location = New System.Drawing.Point(147, 48)
+        Me.chk07.Location = New System.Drawing.Point(320, 70)
         Me.chk07.Name = "chk07"
         Me.chk07.Size = New System.Drawing.Size(128, 17)
         Me.chk07.TabIndex = 49
@@ -523,7 +523,7 @@ Partial Class FrmUti02
         '
         Me.chk06.AutoSize = True
         Me.chk06.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.chk06.Location = New System.Drawing.Point(147, 153)
+        Me.chk06.Location = New System.Drawing.Point(320, 45)
         Me.chk06.Name = "chk06"
         Me.chk06.Size = New System.Drawing.Size(162, 17)
         Me.chk06.TabIndex = 50
@@ -534,7 +534,7 @@ Partial Class FrmUti02
         '
         Me.chk01.AutoSize = True
         Me.chk01.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.chk01.Location = New System.Drawing.Point(7, 36)
+        Me.chk01.Location = New System.Drawing.Point(20, 45)
         Me.chk01.Name = "chk01"
         Me.chk01.Size = New System.Drawing.Size(68, 17)
         Me.chk01.TabIndex = 56
@@ -603,9 +603,9 @@ Partial Class FrmUti02
         Me.Label8.BackColor = System.Drawing.Color.Transparent
         Me.Label8.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label8.ForeColor = System.Drawing.Color.Red
-        Me.Label8.Location = New System.Drawing.Point(0, 14)
+        Me.Label8.Location = New System.Drawing.Point(0, 70)
         Me.Label8.Name = "Label8"
-        Me.Label8.Size = New System.Drawing.Size(1062, 24)
+        Me.Label8.Size = New System.Drawing.Size(19, 24)
         Me.Label8.TabIndex = 54
         Me.Label8.Text = "*"
         '
