@@ -91,9 +91,9 @@ Partial Class FrmIng08
         Me.pnlMenu.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.pnlMenu.Controls.Add(Me.tstMenu)
         Me.pnlMenu.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.pnlMenu.Location = New System.Drawing.Point(-3, -11)
+        Me.pnlMenu.Location = New System.Drawing.Point(0, 0)
         Me.pnlMenu.Name = "pnlMenu"
-        Me.pnlMenu.Size = New System.Drawing.Size(974, 41)
+        Me.pnlMenu.Size = New System.Drawing.Size(970, 41)
         Me.pnlMenu.TabIndex = 2
         '
         'tstMenu
@@ -155,7 +155,7 @@ Partial Class FrmIng08
         Me.pnlMsg.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.pnlMsg.Controls.Add(Me.picMensajes)
         Me.pnlMsg.Controls.Add(Me.lblMensajes)
-        Me.pnlMsg.Location = New System.Drawing.Point(472, 528)
+        Me.pnlMsg.Location = New System.Drawing.Point(465, 526)
         Me.pnlMsg.Name = "pnlMsg"
         Me.pnlMsg.Size = New System.Drawing.Size(497, 26)
         Me.pnlMsg.TabIndex = 10
@@ -188,7 +188,7 @@ Partial Class FrmIng08
         Me.Label6.BackColor = System.Drawing.Color.Transparent
         Me.Label6.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label6.ForeColor = System.Drawing.Color.Black
-        Me.Label6.Location = New System.Drawing.Point(264, 46)
+        Me.Label6.Location = New System.Drawing.Point(10, 42)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(94, 14)
         Me.Label6.TabIndex = 1
@@ -209,9 +209,9 @@ Partial Class FrmIng08
         Me.Panel6.Controls.Add(Me.Label1)
         Me.Panel6.Controls.Add(Me.Label10)
         Me.Panel6.Controls.Add(Me.Label12)
-        Me.Panel6.Location = New System.Drawing.Point(264, 90)
+        Me.Panel6.Location = New System.Drawing.Point(465, 62)
         Me.Panel6.Name = "Panel6"
-        Me.Panel6.Size = New System.Drawing.Size(708, 66)
+        Me.Panel6.Size = New System.Drawing.Size(500, 100)
         Me.Panel6.TabIndex = 3
         '
         'Panel1
@@ -230,7 +230,7 @@ Partial Class FrmIng08
         Me.txtUEstruc.Location = New System.Drawing.Point(14, 4)
         Me.txtUEstruc.Name = "txtUEstruc"
         Me.txtUEstruc.ReadOnly = True
-        Me.txtUEstruc.Size = New System.Drawing.Size(683, 14)
+        Me.txtUEstruc.Size = New System.Drawing.Size(470, 14)
         Me.txtUEstruc.TabIndex = 105
         Me.txtUEstruc.TabStop = False
         Me.txtUEstruc.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
@@ -258,7 +258,7 @@ Partial Class FrmIng08
         Me.txtUAdmin.BackColor = System.Drawing.SystemColors.Control
         Me.txtUAdmin.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.txtUAdmin.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.txtUAdmin.Location = New System.Drawing.Point(451, 855)
+        Me.txtUAdmin.Location = New System.Drawing.Point(260, 58)
         Me.txtUAdmin.Name = "txtUAdmin"
         Me.txtUAdmin.ReadOnly = True
         Me.txtUAdmin.Size = New System.Drawing.Size(120, 14)
@@ -279,7 +279,7 @@ Partial Class FrmIng08
         Me.txtFacConv.BackColor = System.Drawing.SystemColors.Control
         Me.txtFacConv.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.txtFacConv.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.txtFacConv.Location = New System.Drawing.Point(8, 882)
+        Me.txtFacConv.Location = New System.Drawing.Point(14, 58)
         Me.txtFacConv.Name = "txtFacConv"
         Me.txtFacConv.Size = New System.Drawing.Size(144, 14)
         Me.txtFacConv.TabIndex = 4
@@ -288,7 +288,7 @@ Partial Class FrmIng08
         'Label2
         '
         Me.Label2.AutoSize = True
-        Me.Label2.Location = New System.Drawing.Point(472, 893)
+        Me.Label2.Location = New System.Drawing.Point(14, 20)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(121, 12)
         Me.Label2.TabIndex = 20
@@ -297,7 +297,7 @@ Partial Class FrmIng08
         'Label1
         '
         Me.Label1.AutoSize = True
-        Me.Label1.Location = New System.Drawing.Point(43, 866)
+        Me.Label1.Location = New System.Drawing.Point(14, 42)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(115, 12)
         Me.Label1.TabIndex = 5
@@ -306,7 +306,7 @@ Partial Class FrmIng08
         'Label10
         '
         Me.Label10.AutoSize = True
-        Me.Label10.Location = New System.Drawing.Point(451, 880)
+        Me.Label10.Location = New System.Drawing.Point(260, 74)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(122, 12)
         Me.Label10.TabIndex = 13
@@ -316,7 +316,7 @@ Partial Class FrmIng08
         '
         Me.Label12.AutoSize = True
         Me.Label12.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label12.Location = New System.Drawing.Point(343, 870)
+        Me.Label12.Location = New System.Drawing.Point(180, 58)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(65, 14)
         Me.Label12.TabIndex = 14
@@ -340,14 +340,14 @@ Partial Class FrmIng08
         Me.dgvConversiones.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle3
         Me.dgvConversiones.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgvConversiones.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.codigo, Me.mp, Me.estruc, Me.fac, Me.admin})
-        Me.dgvConversiones.Location = New System.Drawing.Point(-541, 183)
+        Me.dgvConversiones.Location = New System.Drawing.Point(465, 165)
         Me.dgvConversiones.MultiSelect = False
         Me.dgvConversiones.Name = "dgvConversiones"
         Me.dgvConversiones.ReadOnly = True
         Me.dgvConversiones.RowHeadersVisible = False
         Me.dgvConversiones.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.dgvConversiones.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.dgvConversiones.Size = New System.Drawing.Size(1509, 337)
+        Me.dgvConversiones.Size = New System.Drawing.Size(500, 355)
         Me.dgvConversiones.StandardTab = True
         Me.dgvConversiones.TabIndex = 7
         '
@@ -403,9 +403,9 @@ Partial Class FrmIng08
         Me.Panel5.Controls.Add(Me.Panel4)
         Me.Panel5.Controls.Add(Me.Label9)
         Me.Panel5.Controls.Add(Me.txtConProducto)
-        Me.Panel5.Location = New System.Drawing.Point(59, 79)
+        Me.Panel5.Location = New System.Drawing.Point(5, 58)
         Me.Panel5.Name = "Panel5"
-        Me.Panel5.Size = New System.Drawing.Size(197, 33)
+        Me.Panel5.Size = New System.Drawing.Size(450, 33)
         Me.Panel5.TabIndex = 6
         '
         'Panel4
@@ -432,9 +432,9 @@ Partial Class FrmIng08
         Me.txtConProducto.BackColor = System.Drawing.SystemColors.Control
         Me.txtConProducto.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.txtConProducto.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.txtConProducto.Location = New System.Drawing.Point(-541, 28)
+        Me.txtConProducto.Location = New System.Drawing.Point(75, 5)
         Me.txtConProducto.Name = "txtConProducto"
-        Me.txtConProducto.Size = New System.Drawing.Size(682, 19)
+        Me.txtConProducto.Size = New System.Drawing.Size(360, 19)
         Me.txtConProducto.TabIndex = 2
         '
         'dgvProductos
@@ -455,14 +455,14 @@ Partial Class FrmIng08
         Me.dgvProductos.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle4
         Me.dgvProductos.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgvProductos.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.codigop, Me.nombrep})
-        Me.dgvProductos.Location = New System.Drawing.Point(464, 120)
+        Me.dgvProductos.Location = New System.Drawing.Point(5, 120)
         Me.dgvProductos.MultiSelect = False
         Me.dgvProductos.Name = "dgvProductos"
         Me.dgvProductos.ReadOnly = True
         Me.dgvProductos.RowHeadersVisible = False
         Me.dgvProductos.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.dgvProductos.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.dgvProductos.Size = New System.Drawing.Size(547, 395)
+        Me.dgvProductos.Size = New System.Drawing.Size(450, 410)
         Me.dgvProductos.StandardTab = True
         Me.dgvProductos.TabIndex = 5
         '
@@ -494,9 +494,9 @@ Partial Class FrmIng08
         Me.Panel8.BackgroundImage = My.Resources.Resources.pestana
         Me.Panel8.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
         Me.Panel8.Controls.Add(Me.Label3)
-        Me.Panel8.Location = New System.Drawing.Point(-516, 140)
+        Me.Panel8.Location = New System.Drawing.Point(465, 42)
         Me.Panel8.Name = "Panel8"
-        Me.Panel8.Size = New System.Drawing.Size(1106, 17)
+        Me.Panel8.Size = New System.Drawing.Size(500, 17)
         Me.Panel8.TabIndex = 8
         '
         'Label3
@@ -518,9 +518,9 @@ Partial Class FrmIng08
         Me.Panel2.BackgroundImage = My.Resources.Resources.pestana
         Me.Panel2.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.Panel2.Controls.Add(Me.Label4)
-        Me.Panel2.Location = New System.Drawing.Point(-508, 142)
+        Me.Panel2.Location = New System.Drawing.Point(5, 95)
         Me.Panel2.Name = "Panel2"
-        Me.Panel2.Size = New System.Drawing.Size(1523, 23)
+        Me.Panel2.Size = New System.Drawing.Size(450, 23)
         Me.Panel2.TabIndex = 1
         '
         'Label4
