@@ -187,7 +187,7 @@ Partial Class FrmCos07
         'Label3
         '
         Me.Label3.AutoSize = True
-        Me.Label3.Location = New System.Drawing.Point(310, 13)
+        Me.Label3.Location = New System.Drawing.Point(240, 13)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(38, 13)
         Me.Label3.TabIndex = 111
@@ -242,7 +242,7 @@ Partial Class FrmCos07
         'Panel5
         '
         Me.Panel5.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel5.Location = New System.Drawing.Point(11, 10)
+        Me.Panel5.Location = New System.Drawing.Point(70, 10)
         Me.Panel5.Name = "Panel5"
         Me.Panel5.Size = New System.Drawing.Size(126, 21)
         Me.Panel5.TabIndex = 109
@@ -251,7 +251,7 @@ Partial Class FrmCos07
         '
         Me.btnConcepto.Image = My.Resources.Resources.magnifier_zoom_actual_equal
         Me.btnConcepto.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.btnConcepto.Location = New System.Drawing.Point(138, 6)
+        Me.btnConcepto.Location = New System.Drawing.Point(198, 6)
         Me.btnConcepto.Name = "btnConcepto"
         Me.btnConcepto.Size = New System.Drawing.Size(25, 23)
         Me.btnConcepto.TabIndex = 1
@@ -271,7 +271,7 @@ Partial Class FrmCos07
         'Label4
         '
         Me.Label4.AutoSize = True
-        Me.Label4.Location = New System.Drawing.Point(314, 35)
+        Me.Label4.Location = New System.Drawing.Point(300, 37)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(63, 13)
         Me.Label4.TabIndex = 105
@@ -300,16 +300,16 @@ Partial Class FrmCos07
         Me.TxtDescrip.BackColor = System.Drawing.SystemColors.Control
         Me.TxtDescrip.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.TxtDescrip.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtDescrip.Location = New System.Drawing.Point(313, 33)
+        Me.TxtDescrip.Location = New System.Drawing.Point(365, 33)
         Me.TxtDescrip.Name = "TxtDescrip"
-        Me.TxtDescrip.Size = New System.Drawing.Size(239, 21)
+        Me.TxtDescrip.Size = New System.Drawing.Size(187, 21)
         Me.TxtDescrip.TabIndex = 4
         '
         'TxtCodigo
         '
         Me.TxtCodigo.BackColor = System.Drawing.SystemColors.Control
         Me.TxtCodigo.BorderStyle = System.Windows.Forms.BorderStyle.None
-        Me.TxtCodigo.Location = New System.Drawing.Point(11, 12)
+        Me.TxtCodigo.Location = New System.Drawing.Point(71, 12)
         Me.TxtCodigo.Name = "TxtCodigo"
         Me.TxtCodigo.Size = New System.Drawing.Size(125, 13)
         Me.TxtCodigo.TabIndex = 0
