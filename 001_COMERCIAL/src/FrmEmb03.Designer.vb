@@ -179,9 +179,9 @@ Partial Class FrmEmb03
         Me.Panel2.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.Panel2.Controls.Add(Me.picMsg)
         Me.Panel2.Controls.Add(Me.LblInfo)
-        Me.Panel2.Location = New System.Drawing.Point(3, 522)
+        Me.Panel2.Location = New System.Drawing.Point(3, 465)
         Me.Panel2.Name = "Panel2"
-        Me.Panel2.Size = New System.Drawing.Size(1371, 49)
+        Me.Panel2.Size = New System.Drawing.Size(1017, 49)
         Me.Panel2.TabIndex = 83
         '
         'picMsg
@@ -233,7 +233,7 @@ Partial Class FrmEmb03
         Me.GroupBox1.Controls.Add(Me.Label2)
         Me.GroupBox1.Location = New System.Drawing.Point(4, 87)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(1017, 424)
+        Me.GroupBox1.Size = New System.Drawing.Size(1017, 375)
         Me.GroupBox1.TabIndex = 86
         Me.GroupBox1.TabStop = False
         '
@@ -276,7 +276,7 @@ Partial Class FrmEmb03
         Me.CmbEstadoTrans.DisplayMember = "Descrip"
         Me.CmbEstadoTrans.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.CmbEstadoTrans.FormattingEnabled = True
-        Me.CmbEstadoTrans.Location = New System.Drawing.Point(692, 275)
+        Me.CmbEstadoTrans.Location = New System.Drawing.Point(692, 100)
         Me.CmbEstadoTrans.Name = "CmbEstadoTrans"
         Me.CmbEstadoTrans.Size = New System.Drawing.Size(222, 21)
         Me.CmbEstadoTrans.TabIndex = 1
@@ -297,7 +297,7 @@ Partial Class FrmEmb03
         Me.Panel8.BackgroundImage = CType(resources.GetObject("Panel8.BackgroundImage"), System.Drawing.Image)
         Me.Panel8.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
         Me.Panel8.Controls.Add(Me.Label1)
-        Me.Panel8.Location = New System.Drawing.Point(332, 275)
+        Me.Panel8.Location = New System.Drawing.Point(332, 170)
         Me.Panel8.Name = "Panel8"
         Me.Panel8.Size = New System.Drawing.Size(359, 20)
         Me.Panel8.TabIndex = 0
@@ -368,7 +368,7 @@ Partial Class FrmEmb03
         DataGridViewCellStyle2.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle2.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
         Me.dgvTransportes.DefaultCellStyle = DataGridViewCellStyle2
-        Me.dgvTransportes.Location = New System.Drawing.Point(7, 149)
+        Me.dgvTransportes.Location = New System.Drawing.Point(7, 190)
         Me.dgvTransportes.Name = "dgvTransportes"
         Me.dgvTransportes.ReadOnly = True
         DataGridViewCellStyle3.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
@@ -382,7 +382,7 @@ Partial Class FrmEmb03
         Me.dgvTransportes.RowHeadersVisible = False
         Me.dgvTransportes.RowHeadersWidth = 40
         Me.dgvTransportes.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.dgvTransportes.Size = New System.Drawing.Size(1003, 269)
+        Me.dgvTransportes.Size = New System.Drawing.Size(1003, 180)
         Me.dgvTransportes.TabIndex = 13
         '
         'unidad
@@ -668,7 +668,7 @@ Partial Class FrmEmb03
         Me.Label23.AutoSize = True
         Me.Label23.Font = New System.Drawing.Font("Microsoft Sans Serif", 6.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label23.ForeColor = System.Drawing.Color.Red
-        Me.Label23.Location = New System.Drawing.Point(327, 12)
+        Me.Label23.Location = New System.Drawing.Point(670, 150)
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(75, 9)
         Me.Label23.TabIndex = 13
