@@ -374,7 +374,7 @@ Partial Class FrmIng01
         '
         Me.lblunidad.AutoSize = True
         Me.lblunidad.BackColor = System.Drawing.Color.Transparent
-        Me.lblunidad.Location = New System.Drawing.Point(783, 35)
+        Me.lblunidad.Location = New System.Drawing.Point(375, 29)
         Me.lblunidad.Name = "lblunidad"
         Me.lblunidad.Size = New System.Drawing.Size(83, 12)
         Me.lblunidad.TabIndex = 42
@@ -397,7 +397,7 @@ Partial Class FrmIng01
         Me.cboUnidadP.DisplayMember = "CnombreU01"
         Me.cboUnidadP.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboUnidadP.Enabled = False
-        Me.cboUnidadP.Location = New System.Drawing.Point(780, 27)
+        Me.cboUnidadP.Location = New System.Drawing.Point(420, 25)
         Me.cboUnidadP.Name = "cboUnidadP"
         Me.cboUnidadP.Size = New System.Drawing.Size(89, 19)
         Me.cboUnidadP.TabIndex = 22
@@ -445,7 +445,7 @@ Partial Class FrmIng01
         Me.cboProcesos.AutoCompleteSource = System.Windows.Forms.AutoCompleteSource.ListItems
         Me.cboProcesos.DisplayMember = "Nombre"
         Me.cboProcesos.DropDownWidth = 199
-        Me.cboProcesos.Location = New System.Drawing.Point(1020, 534)
+        Me.cboProcesos.Location = New System.Drawing.Point(1010, 528)
         Me.cboProcesos.MaxDropDownItems = 18
         Me.cboProcesos.Name = "cboProcesos"
         Me.cboProcesos.Size = New System.Drawing.Size(159, 20)
@@ -459,7 +459,7 @@ Partial Class FrmIng01
         Me.cmdF3M.ForeColor = System.Drawing.SystemColors.WindowText
         Me.cmdF3M.Image = My.Resources.Resources.magnifier_zoom_actual_equal
         Me.cmdF3M.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.cmdF3M.Location = New System.Drawing.Point(707, 72)
+        Me.cmdF3M.Location = New System.Drawing.Point(705, 110)
         Me.cmdF3M.Name = "cmdF3M"
         Me.cmdF3M.Size = New System.Drawing.Size(29, 23)
         Me.cmdF3M.TabIndex = 7
@@ -508,7 +508,7 @@ Partial Class FrmIng01
         Me.Label4.AutoSize = True
         Me.Label4.BackColor = System.Drawing.Color.Transparent
         Me.Label4.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.Label4.Location = New System.Drawing.Point(498, 108)
+        Me.Label4.Location = New System.Drawing.Point(440, 111)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(41, 12)
         Me.Label4.TabIndex = 20
@@ -528,7 +528,7 @@ Partial Class FrmIng01
         Me.chkDuplicaEstruc.AutoSize = True
         Me.chkDuplicaEstruc.BackColor = System.Drawing.Color.Transparent
         Me.chkDuplicaEstruc.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.chkDuplicaEstruc.Location = New System.Drawing.Point(754, 407)
+        Me.chkDuplicaEstruc.Location = New System.Drawing.Point(754, 578)
         Me.chkDuplicaEstruc.Name = "chkDuplicaEstruc"
         Me.chkDuplicaEstruc.Size = New System.Drawing.Size(141, 19)
         Me.chkDuplicaEstruc.TabIndex = 37
@@ -588,9 +588,9 @@ Partial Class FrmIng01
         Me.pnlBuscaProd.Controls.Add(Me.cmdF3P)
         Me.pnlBuscaProd.Controls.Add(Me.txtCodigoP)
         Me.pnlBuscaProd.Controls.Add(Me.Label21)
-        Me.pnlBuscaProd.Location = New System.Drawing.Point(754, 10)
+        Me.pnlBuscaProd.Location = New System.Drawing.Point(210, 12)
         Me.pnlBuscaProd.Name = "pnlBuscaProd"
-        Me.pnlBuscaProd.Size = New System.Drawing.Size(633, 46)
+        Me.pnlBuscaProd.Size = New System.Drawing.Size(633, 50)
         Me.pnlBuscaProd.TabIndex = 42
         '
         'Label20
@@ -598,7 +598,7 @@ Partial Class FrmIng01
         Me.Label20.AutoSize = True
         Me.Label20.BackColor = System.Drawing.Color.Transparent
         Me.Label20.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.Label20.Location = New System.Drawing.Point(488, 19)
+        Me.Label20.Location = New System.Drawing.Point(375, 6)
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(49, 12)
         Me.Label20.TabIndex = 6
@@ -617,9 +617,9 @@ Partial Class FrmIng01
         Me.txtNombreP.BackColor = System.Drawing.SystemColors.ControlLightLight
         Me.txtNombreP.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.txtNombreP.Enabled = False
-        Me.txtNombreP.Location = New System.Drawing.Point(659, 8)
+        Me.txtNombreP.Location = New System.Drawing.Point(420, 3)
         Me.txtNombreP.Name = "txtNombreP"
-        Me.txtNombreP.Size = New System.Drawing.Size(63, 20)
+        Me.txtNombreP.Size = New System.Drawing.Size(200, 20)
         Me.txtNombreP.TabIndex = 9
         '
         'Panel5
@@ -713,7 +713,7 @@ Partial Class FrmIng01
         Me.Label15.AutoSize = True
         Me.Label15.BackColor = System.Drawing.Color.Transparent
         Me.Label15.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label15.Location = New System.Drawing.Point(498, 538)
+        Me.Label15.Location = New System.Drawing.Point(498, 532)
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(160, 12)
         Me.Label15.TabIndex = 36
@@ -1051,9 +1051,9 @@ Partial Class FrmIng01
         Me.pnlMsg.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
         Me.pnlMsg.Controls.Add(Me.Mensajes)
         Me.pnlMsg.Controls.Add(Me.picMsj)
-        Me.pnlMsg.Location = New System.Drawing.Point(780, 31)
+        Me.pnlMsg.Location = New System.Drawing.Point(790, 31)
         Me.pnlMsg.Name = "pnlMsg"
-        Me.pnlMsg.Size = New System.Drawing.Size(959, 25)
+        Me.pnlMsg.Size = New System.Drawing.Size(389, 25)
         Me.pnlMsg.TabIndex = 26
         '
         'Mensajes
@@ -1083,7 +1083,7 @@ Partial Class FrmIng01
         Me.Panel6.BackgroundImage = My.Resources.Resources.BarraM
         Me.Panel6.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
         Me.Panel6.Controls.Add(Me.tlsMenu)
-        Me.Panel6.Location = New System.Drawing.Point(189, -2)
+        Me.Panel6.Location = New System.Drawing.Point(189, 0)
         Me.Panel6.Name = "Panel6"
         Me.Panel6.Size = New System.Drawing.Size(963, 56)
         Me.Panel6.TabIndex = 25
@@ -1306,7 +1306,7 @@ Partial Class FrmIng01
         Me.Label1.AutoSize = True
         Me.Label1.BackColor = System.Drawing.Color.Transparent
         Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label1.Location = New System.Drawing.Point(32, 0)
+        Me.Label1.Location = New System.Drawing.Point(32, 14)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(115, 12)
         Me.Label1.TabIndex = 0
@@ -1354,7 +1354,7 @@ Partial Class FrmIng01
         Me.Panel1.Controls.Add(Me.pnlBuscaProd)
         Me.Panel1.Location = New System.Drawing.Point(3, 44)
         Me.Panel1.Name = "Panel1"
-        Me.Panel1.Size = New System.Drawing.Size(1354, 560)
+        Me.Panel1.Size = New System.Drawing.Size(1176, 556)
         Me.Panel1.TabIndex = 28
         '
         'Label16
@@ -1509,7 +1509,7 @@ Partial Class FrmIng01
         Me.pnlServicios.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.pnlServicios.Controls.Add(Me.Panel11)
         Me.pnlServicios.Controls.Add(Me.GroupBox1)
-        Me.pnlServicios.Location = New System.Drawing.Point(596, 104)
+        Me.pnlServicios.Location = New System.Drawing.Point(450, 104)
         Me.pnlServicios.Name = "pnlServicios"
         Me.pnlServicios.Size = New System.Drawing.Size(717, 485)
         Me.pnlServicios.TabIndex = 29
@@ -1533,7 +1533,7 @@ Partial Class FrmIng01
         Me.lblServicio.BackColor = System.Drawing.Color.Transparent
         Me.lblServicio.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblServicio.ForeColor = System.Drawing.Color.SteelBlue
-        Me.lblServicio.Location = New System.Drawing.Point(101, 2)
+        Me.lblServicio.Location = New System.Drawing.Point(250, 2)
         Me.lblServicio.Name = "lblServicio"
         Me.lblServicio.Size = New System.Drawing.Size(36, 17)
         Me.lblServicio.TabIndex = 0
@@ -1607,7 +1607,7 @@ Partial Class FrmIng01
         'Panel16
         '
         Me.Panel16.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel16.Location = New System.Drawing.Point(151, 48)
+        Me.Panel16.Location = New System.Drawing.Point(151, 440)
         Me.Panel16.Name = "Panel16"
         Me.Panel16.Size = New System.Drawing.Size(399, 23)
         Me.Panel16.TabIndex = 14
@@ -1615,7 +1615,7 @@ Partial Class FrmIng01
         'Label2
         '
         Me.Label2.AutoSize = True
-        Me.Label2.Location = New System.Drawing.Point(-62, 27)
+        Me.Label2.Location = New System.Drawing.Point(20, 148)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(39, 13)
         Me.Label2.TabIndex = 13
@@ -1625,7 +1625,7 @@ Partial Class FrmIng01
         '
         Me.txtUnidad.BackColor = System.Drawing.SystemColors.Control
         Me.txtUnidad.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.txtUnidad.Location = New System.Drawing.Point(-310, 24)
+        Me.txtUnidad.Location = New System.Drawing.Point(120, 145)
         Me.txtUnidad.Name = "txtUnidad"
         Me.txtUnidad.Size = New System.Drawing.Size(245, 21)
         Me.txtUnidad.TabIndex = 13
@@ -1634,7 +1634,7 @@ Partial Class FrmIng01
         'Panel10
         '
         Me.Panel10.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel10.Location = New System.Drawing.Point(423, 189)
+        Me.Panel10.Location = New System.Drawing.Point(423, 440)
         Me.Panel10.Name = "Panel10"
         Me.Panel10.Size = New System.Drawing.Size(399, 23)
         Me.Panel10.TabIndex = 10
@@ -1642,7 +1642,7 @@ Partial Class FrmIng01
         'Label19
         '
         Me.Label19.AutoSize = True
-        Me.Label19.Location = New System.Drawing.Point(43, 381)
+        Me.Label19.Location = New System.Drawing.Point(20, 178)
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(43, 13)
         Me.Label19.TabIndex = 12
@@ -1652,7 +1652,7 @@ Partial Class FrmIng01
         '
         Me.txtCantidadServ.BackColor = System.Drawing.SystemColors.Control
         Me.txtCantidadServ.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.txtCantidadServ.Location = New System.Drawing.Point(423, 193)
+        Me.txtCantidadServ.Location = New System.Drawing.Point(120, 175)
         Me.txtCantidadServ.Name = "txtCantidadServ"
         Me.txtCantidadServ.Size = New System.Drawing.Size(245, 21)
         Me.txtCantidadServ.TabIndex = 9
@@ -1671,7 +1671,7 @@ Partial Class FrmIng01
         'Panel12
         '
         Me.Panel12.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel12.Location = New System.Drawing.Point(383, 92)
+        Me.Panel12.Location = New System.Drawing.Point(383, 440)
         Me.Panel12.Name = "Panel12"
         Me.Panel12.Size = New System.Drawing.Size(167, 30)
         Me.Panel12.TabIndex = 8
@@ -1679,7 +1679,7 @@ Partial Class FrmIng01
         'Label3
         '
         Me.Label3.AutoSize = True
-        Me.Label3.Location = New System.Drawing.Point(167, 362)
+        Me.Label3.Location = New System.Drawing.Point(20, 208)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(83, 13)
         Me.Label3.TabIndex = 6
@@ -1690,7 +1690,7 @@ Partial Class FrmIng01
         Me.txtMonto.BackColor = System.Drawing.SystemColors.Control
         Me.txtMonto.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.txtMonto.Enabled = False
-        Me.txtMonto.Location = New System.Drawing.Point(423, 233)
+        Me.txtMonto.Location = New System.Drawing.Point(120, 205)
         Me.txtMonto.Name = "txtMonto"
         Me.txtMonto.Size = New System.Drawing.Size(222, 20)
         Me.txtMonto.TabIndex = 10
@@ -1699,7 +1699,7 @@ Partial Class FrmIng01
         'Panel13
         '
         Me.Panel13.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel13.Location = New System.Drawing.Point(-32, 88)
+        Me.Panel13.Location = New System.Drawing.Point(10, 440)
         Me.Panel13.Name = "Panel13"
         Me.Panel13.Size = New System.Drawing.Size(281, 23)
         Me.Panel13.TabIndex = 3
@@ -1724,7 +1724,7 @@ Partial Class FrmIng01
         '
         Me.btnConcepto.Image = My.Resources.Resources.magnifier_zoom_actual_equal
         Me.btnConcepto.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.btnConcepto.Location = New System.Drawing.Point(-43, 217)
+        Me.btnConcepto.Location = New System.Drawing.Point(220, 56)
         Me.btnConcepto.Name = "btnConcepto"
         Me.btnConcepto.Size = New System.Drawing.Size(82, 19)
         Me.btnConcepto.TabIndex = 5
@@ -1735,7 +1735,7 @@ Partial Class FrmIng01
         'Label14
         '
         Me.Label14.AutoSize = True
-        Me.Label14.Location = New System.Drawing.Point(453, 57)
+        Me.Label14.Location = New System.Drawing.Point(20, 118)
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(90, 13)
         Me.Label14.TabIndex = 4
@@ -1744,7 +1744,7 @@ Partial Class FrmIng01
         'Label17
         '
         Me.Label17.AutoSize = True
-        Me.Label17.Location = New System.Drawing.Point(169, 264)
+        Me.Label17.Location = New System.Drawing.Point(20, 88)
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(60, 13)
         Me.Label17.TabIndex = 8
@@ -1753,7 +1753,7 @@ Partial Class FrmIng01
         'Label18
         '
         Me.Label18.AutoSize = True
-        Me.Label18.Location = New System.Drawing.Point(48, 221)
+        Me.Label18.Location = New System.Drawing.Point(20, 58)
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(38, 13)
         Me.Label18.TabIndex = 1
@@ -1764,7 +1764,7 @@ Partial Class FrmIng01
         Me.TxtUnidMed.BackColor = System.Drawing.SystemColors.Control
         Me.TxtUnidMed.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.TxtUnidMed.Enabled = False
-        Me.TxtUnidMed.Location = New System.Drawing.Point(-187, 57)
+        Me.TxtUnidMed.Location = New System.Drawing.Point(120, 115)
         Me.TxtUnidMed.Name = "TxtUnidMed"
         Me.TxtUnidMed.Size = New System.Drawing.Size(222, 20)
         Me.TxtUnidMed.TabIndex = 19
@@ -1775,7 +1775,7 @@ Partial Class FrmIng01
         Me.TxtDescrip.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.TxtDescrip.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
         Me.TxtDescrip.Enabled = False
-        Me.TxtDescrip.Location = New System.Drawing.Point(83, 285)
+        Me.TxtDescrip.Location = New System.Drawing.Point(120, 85)
         Me.TxtDescrip.Name = "TxtDescrip"
         Me.TxtDescrip.Size = New System.Drawing.Size(480, 20)
         Me.TxtDescrip.TabIndex = 11
@@ -1784,7 +1784,7 @@ Partial Class FrmIng01
         '
         Me.txtCodMon.BackColor = System.Drawing.SystemColors.Control
         Me.txtCodMon.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.txtCodMon.Location = New System.Drawing.Point(-187, 24)
+        Me.txtCodMon.Location = New System.Drawing.Point(120, 55)
         Me.txtCodMon.Name = "txtCodMon"
         Me.txtCodMon.Size = New System.Drawing.Size(95, 21)
         Me.txtCodMon.TabIndex = 13
@@ -1793,7 +1793,7 @@ Partial Class FrmIng01
         '
         Me.rdbProduccion.AutoSize = True
         Me.rdbProduccion.Checked = True
-        Me.rdbProduccion.Location = New System.Drawing.Point(-32, 6)
+        Me.rdbProduccion.Location = New System.Drawing.Point(250, 20)
         Me.rdbProduccion.Name = "rdbProduccion"
         Me.rdbProduccion.Size = New System.Drawing.Size(184, 19)
         Me.rdbProduccion.TabIndex = 2
@@ -1804,7 +1804,7 @@ Partial Class FrmIng01
         'rdbComercial
         '
         Me.rdbComercial.AutoSize = True
-        Me.rdbComercial.Location = New System.Drawing.Point(-322, 25)
+        Me.rdbComercial.Location = New System.Drawing.Point(20, 20)
         Me.rdbComercial.Name = "rdbComercial"
         Me.rdbComercial.Size = New System.Drawing.Size(174, 19)
         Me.rdbComercial.TabIndex = 27
@@ -1815,7 +1815,7 @@ Partial Class FrmIng01
         '
         Me.btnServicio.Image = My.Resources.Resources.cards_stack
         Me.btnServicio.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btnServicio.Location = New System.Drawing.Point(1116, 33)
+        Me.btnServicio.Location = New System.Drawing.Point(160, 178)
         Me.btnServicio.Name = "btnServicio"
         Me.btnServicio.Size = New System.Drawing.Size(232, 23)
         Me.btnServicio.TabIndex = 2
@@ -1828,7 +1828,7 @@ Partial Class FrmIng01
         '
         Me.btnServicio2.Image = My.Resources.Resources.cards_stack
         Me.btnServicio2.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.btnServicio2.Location = New System.Drawing.Point(1105, 58)
+        Me.btnServicio2.Location = New System.Drawing.Point(400, 178)
         Me.btnServicio2.Name = "btnServicio2"
         Me.btnServicio2.Size = New System.Drawing.Size(214, 23)
         Me.btnServicio2.TabIndex = 2
@@ -1848,12 +1848,12 @@ Partial Class FrmIng01
         Me.TreeGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.cCodigo, Me.cDescrip})
         Me.TreeGridView1.EditMode = System.Windows.Forms.DataGridViewEditMode.EditOnKeystroke
         Me.TreeGridView1.ImageList = Me.ImageList2
-        Me.TreeGridView1.Location = New System.Drawing.Point(1176, 118)
+        Me.TreeGridView1.Location = New System.Drawing.Point(748, 200)
         Me.TreeGridView1.Name = "TreeGridView1"
         Me.TreeGridView1.RowHeadersVisible = False
         Me.TreeGridView1.RowHeadersWidth = 21
         Me.TreeGridView1.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.AutoSizeToDisplayedHeaders
-        Me.TreeGridView1.Size = New System.Drawing.Size(879, 386)
+        Me.TreeGridView1.Size = New System.Drawing.Size(428, 370)
         Me.TreeGridView1.TabIndex = 41
         '
         'cCodigo
