@@ -244,7 +244,7 @@ Me.SuspendLayout()
 Me.TbCEmb.Controls.Add(Me.TabPage1)
 Me.TbCEmb.Controls.Add(Me.TabPage2)
 Me.TbCEmb.ImageList = Me.ImageList1
-Me.TbCEmb.Location = New System.Drawing.Point(2, 10)
+Me.TbCEmb.Location = New System.Drawing.Point(2, 70)
 Me.TbCEmb.Name = "TbCEmb"
 Me.TbCEmb.SelectedIndex = 0
 Me.TbCEmb.Size = New System.Drawing.Size(976, 480)
@@ -273,14 +273,14 @@ Me.grb03.Controls.Add(Me.Panel4)
 Me.grb03.Controls.Add(Me.DgvDetalle)
 Me.grb03.Location = New System.Drawing.Point(421, 74)
 Me.grb03.Name = "grb03"
-Me.grb03.Size = New System.Drawing.Size(544, 372)
+Me.grb03.Size = New System.Drawing.Size(544, 190)
 Me.grb03.TabIndex = 86
 Me.grb03.TabStop = False
 '
 'Panel2
 '
 Me.Panel2.Controls.Add(Me.Label23)
-Me.Panel2.Location = New System.Drawing.Point(13, 168)
+Me.Panel2.Location = New System.Drawing.Point(13, 150)
 Me.Panel2.Name = "Panel2"
 Me.Panel2.Size = New System.Drawing.Size(520, 30)
 Me.Panel2.TabIndex = 4
@@ -345,7 +345,7 @@ DataGridViewCellStyle11.SelectionBackColor = System.Drawing.SystemColors.Highlig
 DataGridViewCellStyle11.SelectionForeColor = System.Drawing.SystemColors.HighlightText
 DataGridViewCellStyle11.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
 Me.DgvDetalle.DefaultCellStyle = DataGridViewCellStyle11
-Me.DgvDetalle.Location = New System.Drawing.Point(12, 16)
+Me.DgvDetalle.Location = New System.Drawing.Point(12, 38)
 Me.DgvDetalle.Name = "DgvDetalle"
 Me.DgvDetalle.ReadOnly = True
 DataGridViewCellStyle12.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
@@ -359,26 +359,26 @@ Me.DgvDetalle.RowHeadersDefaultCellStyle = DataGridViewCellStyle12
 Me.DgvDetalle.RowHeadersVisible = False
 Me.DgvDetalle.RowHeadersWidth = 25
 Me.DgvDetalle.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-Me.DgvDetalle.Size = New System.Drawing.Size(520, 126)
+Me.DgvDetalle.Size = New System.Drawing.Size(520, 110)
 Me.DgvDetalle.TabIndex = 0
 '
 'grb02
 '
 Me.grb02.Controls.Add(Me.PictureBox1)
 Me.grb02.Controls.Add(Me.Panel8)
-Me.grb02.Controls.Add(Me.Panel11)
 Me.grb02.Controls.Add(Me.txtBusca)
+Me.grb02.Controls.Add(Me.Panel11)
 Me.grb02.Controls.Add(Me.dgvDocumento)
 Me.grb02.Location = New System.Drawing.Point(9, 74)
 Me.grb02.Name = "grb02"
-Me.grb02.Size = New System.Drawing.Size(411, 372)
+Me.grb02.Size = New System.Drawing.Size(411, 190)
 Me.grb02.TabIndex = 85
 Me.grb02.TabStop = False
 '
 'PictureBox1
 '
 Me.PictureBox1.Image = My.Resources.Resources.magnifier_zoom_actual_equal
-Me.PictureBox1.Location = New System.Drawing.Point(77, 60)
+Me.PictureBox1.Location = New System.Drawing.Point(350, 20)
 Me.PictureBox1.Name = "PictureBox1"
 Me.PictureBox1.Size = New System.Drawing.Size(43, 13)
 Me.PictureBox1.TabIndex = 84
@@ -410,7 +410,7 @@ Me.Label9.Text = "Pedidos Pendientes"
 'Panel11
 '
 Me.Panel11.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-Me.Panel11.Location = New System.Drawing.Point(11, 12)
+Me.Panel11.Location = New System.Drawing.Point(11, 40)
 Me.Panel11.Name = "Panel11"
 Me.Panel11.Size = New System.Drawing.Size(373, 20)
 Me.Panel11.TabIndex = 83
@@ -420,7 +420,7 @@ Me.Panel11.TabIndex = 83
 Me.txtBusca.BackColor = System.Drawing.SystemColors.Control
 Me.txtBusca.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
 Me.txtBusca.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-Me.txtBusca.Location = New System.Drawing.Point(12, 12)
+Me.txtBusca.Location = New System.Drawing.Point(12, 40)
 Me.txtBusca.Name = "txtBusca"
 Me.txtBusca.Size = New System.Drawing.Size(371, 15)
 Me.txtBusca.TabIndex = 2
@@ -451,7 +451,7 @@ DataGridViewCellStyle42.SelectionBackColor = System.Drawing.SystemColors.Highlig
 DataGridViewCellStyle42.SelectionForeColor = System.Drawing.SystemColors.HighlightText
 DataGridViewCellStyle42.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
 Me.dgvDocumento.DefaultCellStyle = DataGridViewCellStyle42
-Me.dgvDocumento.Location = New System.Drawing.Point(11, 44)
+Me.dgvDocumento.Location = New System.Drawing.Point(11, 64)
 Me.dgvDocumento.Name = "dgvDocumento"
 Me.dgvDocumento.ReadOnly = True
 DataGridViewCellStyle43.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
@@ -465,7 +465,7 @@ Me.dgvDocumento.RowHeadersDefaultCellStyle = DataGridViewCellStyle43
 Me.dgvDocumento.RowHeadersVisible = False
 Me.dgvDocumento.RowHeadersWidth = 35
 Me.dgvDocumento.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-Me.dgvDocumento.Size = New System.Drawing.Size(393, 308)
+Me.dgvDocumento.Size = New System.Drawing.Size(393, 120)
 Me.dgvDocumento.TabIndex = 5
 '
 'Column1
@@ -527,7 +527,7 @@ Me.cSerie.ReadOnly = True
 'Label13
 '
 Me.Label13.AutoSize = True
-Me.Label13.Location = New System.Drawing.Point(424, 42)
+Me.Label13.Location = New System.Drawing.Point(424, 28)
 Me.Label13.Name = "Label13"
 Me.Label13.Size = New System.Drawing.Size(124, 13)
 Me.Label13.TabIndex = 79
@@ -535,15 +535,15 @@ Me.Label13.Text = "Hoja de Instrucciones"
 '
 'grb05
 '
-Me.grb05.Controls.Add(Me.Panel12)
 Me.grb05.Controls.Add(Me.txtFormaEmp)
+Me.grb05.Controls.Add(Me.Panel12)
 Me.grb05.Controls.Add(Me.Label8)
 Me.grb05.Controls.Add(Me.txtObserv)
-Me.grb05.Controls.Add(Me.Panel7)
 Me.grb05.Controls.Add(Me.txtCantidad)
+Me.grb05.Controls.Add(Me.Panel7)
 Me.grb05.Controls.Add(Me.Label5)
-Me.grb05.Controls.Add(Me.Panel5)
 Me.grb05.Controls.Add(Me.txtPiezaEmp)
+Me.grb05.Controls.Add(Me.Panel5)
 Me.grb05.Controls.Add(Me.Label6)
 Me.grb05.Controls.Add(Me.Label7)
 Me.grb05.Location = New System.Drawing.Point(3, 268)
@@ -576,7 +576,7 @@ Me.txtFormaEmp.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
 Me.Label8.AutoSize = True
 Me.Label8.BackColor = System.Drawing.SystemColors.Control
 Me.Label8.ForeColor = System.Drawing.SystemColors.WindowText
-Me.Label8.Location = New System.Drawing.Point(954, 123)
+Me.Label8.Location = New System.Drawing.Point(160, 127)
 Me.Label8.Name = "Label8"
 Me.Label8.Size = New System.Drawing.Size(0, 13)
 Me.Label8.TabIndex = 16
@@ -694,7 +694,7 @@ DataGridViewCellStyle58.SelectionBackColor = System.Drawing.SystemColors.Highlig
 DataGridViewCellStyle58.SelectionForeColor = System.Drawing.SystemColors.HighlightText
 DataGridViewCellStyle58.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
 Me.dgvLote.DefaultCellStyle = DataGridViewCellStyle58
-Me.dgvLote.Location = New System.Drawing.Point(18, 15)
+Me.dgvLote.Location = New System.Drawing.Point(18, 9)
 Me.dgvLote.Name = "dgvLote"
 Me.dgvLote.ReadOnly = True
 DataGridViewCellStyle59.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
@@ -741,7 +741,7 @@ Me.TextBox6.Visible = False
 'chkMaquila
 '
 Me.chkMaquila.AutoSize = True
-Me.chkMaquila.Location = New System.Drawing.Point(783, 48)
+Me.chkMaquila.Location = New System.Drawing.Point(783, 143)
 Me.chkMaquila.Name = "chkMaquila"
 Me.chkMaquila.Size = New System.Drawing.Size(145, 17)
 Me.chkMaquila.TabIndex = 21
@@ -797,15 +797,15 @@ Me.Label28.Text = "Clientes"
 '
 'GroupBox2
 '
-Me.GroupBox2.Controls.Add(Me.Panel23)
 Me.GroupBox2.Controls.Add(Me.txtFormEmp2)
+Me.GroupBox2.Controls.Add(Me.Panel23)
 Me.GroupBox2.Controls.Add(Me.Label24)
 Me.GroupBox2.Controls.Add(Me.txtObserv2)
-Me.GroupBox2.Controls.Add(Me.Panel24)
 Me.GroupBox2.Controls.Add(Me.txtCantidad2)
+Me.GroupBox2.Controls.Add(Me.Panel24)
 Me.GroupBox2.Controls.Add(Me.Label25)
-Me.GroupBox2.Controls.Add(Me.Panel25)
 Me.GroupBox2.Controls.Add(Me.txtPzaEmp2)
+Me.GroupBox2.Controls.Add(Me.Panel25)
 Me.GroupBox2.Controls.Add(Me.Label26)
 Me.GroupBox2.Controls.Add(Me.Label27)
 Me.GroupBox2.Location = New System.Drawing.Point(10, 337)
@@ -819,7 +819,7 @@ Me.GroupBox2.TabStop = False
 Me.Panel23.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
 Me.Panel23.Location = New System.Drawing.Point(153, 12)
 Me.Panel23.Name = "Panel23"
-Me.Panel23.Size = New System.Drawing.Size(794, 23)
+Me.Panel23.Size = New System.Drawing.Size(780, 21)
 Me.Panel23.TabIndex = 20
 '
 'txtFormEmp2
@@ -829,7 +829,7 @@ Me.txtFormEmp2.BorderStyle = System.Windows.Forms.BorderStyle.None
 Me.txtFormEmp2.Enabled = False
 Me.txtFormEmp2.Location = New System.Drawing.Point(158, 17)
 Me.txtFormEmp2.Name = "txtFormEmp2"
-Me.txtFormEmp2.Size = New System.Drawing.Size(788, 15)
+Me.txtFormEmp2.Size = New System.Drawing.Size(770, 15)
 Me.txtFormEmp2.TabIndex = 18
 Me.txtFormEmp2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
 '
@@ -838,7 +838,7 @@ Me.txtFormEmp2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
 Me.Label24.AutoSize = True
 Me.Label24.BackColor = System.Drawing.SystemColors.Control
 Me.Label24.ForeColor = System.Drawing.SystemColors.WindowText
-Me.Label24.Location = New System.Drawing.Point(6, 50)
+Me.Label24.Location = New System.Drawing.Point(7, 64)
 Me.Label24.Name = "Label24"
 Me.Label24.Size = New System.Drawing.Size(88, 13)
 Me.Label24.TabIndex = 16
@@ -846,25 +846,25 @@ Me.Label24.Text = "Observaciones"
 '
 'txtObserv2
 '
-Me.txtObserv2.Location = New System.Drawing.Point(104, 51)
+Me.txtObserv2.Location = New System.Drawing.Point(158, 60)
 Me.txtObserv2.Multiline = True
 Me.txtObserv2.Name = "txtObserv2"
-Me.txtObserv2.Size = New System.Drawing.Size(728, 50)
+Me.txtObserv2.Size = New System.Drawing.Size(728, 45)
 Me.txtObserv2.TabIndex = 15
 '
 'Panel24
 '
 Me.Panel24.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-Me.Panel24.Location = New System.Drawing.Point(236, 83)
+Me.Panel24.Location = New System.Drawing.Point(535, 35)
 Me.Panel24.Name = "Panel24"
-Me.Panel24.Size = New System.Drawing.Size(160, 24)
+Me.Panel24.Size = New System.Drawing.Size(152, 21)
 Me.Panel24.TabIndex = 14
 '
 'txtCantidad2
 '
 Me.txtCantidad2.BackColor = System.Drawing.SystemColors.Control
 Me.txtCantidad2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-Me.txtCantidad2.Location = New System.Drawing.Point(241, 88)
+Me.txtCantidad2.Location = New System.Drawing.Point(540, 38)
 Me.txtCantidad2.Name = "txtCantidad2"
 Me.txtCantidad2.Size = New System.Drawing.Size(142, 15)
 Me.txtCantidad2.TabIndex = 13
@@ -874,7 +874,7 @@ Me.txtCantidad2.TabIndex = 13
 Me.Label25.AutoSize = True
 Me.Label25.BackColor = System.Drawing.SystemColors.Control
 Me.Label25.ForeColor = System.Drawing.SystemColors.WindowText
-Me.Label25.Location = New System.Drawing.Point(143, 89)
+Me.Label25.Location = New System.Drawing.Point(480, 40)
 Me.Label25.Name = "Label25"
 Me.Label25.Size = New System.Drawing.Size(60, 13)
 Me.Label25.TabIndex = 12
@@ -883,9 +883,9 @@ Me.Label25.Text = "Cantidad"
 'Panel25
 '
 Me.Panel25.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-Me.Panel25.Location = New System.Drawing.Point(111, 51)
+Me.Panel25.Location = New System.Drawing.Point(153, 35)
 Me.Panel25.Name = "Panel25"
-Me.Panel25.Size = New System.Drawing.Size(785, 21)
+Me.Panel25.Size = New System.Drawing.Size(310, 21)
 Me.Panel25.TabIndex = 11
 '
 'txtPzaEmp2
@@ -893,9 +893,9 @@ Me.Panel25.TabIndex = 11
 Me.txtPzaEmp2.BackColor = System.Drawing.SystemColors.Control
 Me.txtPzaEmp2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
 Me.txtPzaEmp2.Enabled = False
-Me.txtPzaEmp2.Location = New System.Drawing.Point(116, 54)
+Me.txtPzaEmp2.Location = New System.Drawing.Point(158, 38)
 Me.txtPzaEmp2.Name = "txtPzaEmp2"
-Me.txtPzaEmp2.Size = New System.Drawing.Size(777, 17)
+Me.txtPzaEmp2.Size = New System.Drawing.Size(300, 17)
 Me.txtPzaEmp2.TabIndex = 1
 Me.txtPzaEmp2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
 '
@@ -904,7 +904,7 @@ Me.txtPzaEmp2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
 Me.Label26.AutoSize = True
 Me.Label26.BackColor = System.Drawing.SystemColors.Control
 Me.Label26.ForeColor = System.Drawing.SystemColors.WindowText
-Me.Label26.Location = New System.Drawing.Point(7, 55)
+Me.Label26.Location = New System.Drawing.Point(7, 40)
 Me.Label26.Name = "Label26"
 Me.Label26.Size = New System.Drawing.Size(99, 13)
 Me.Label26.TabIndex = 8
@@ -1031,9 +1031,9 @@ Me.Panel19.Controls.Add(Me.Panel21)
 Me.Panel19.Controls.Add(Me.btnBuscar2)
 Me.Panel19.Controls.Add(Me.txtProducto)
 Me.Panel19.Controls.Add(Me.Label20)
-Me.Panel19.Location = New System.Drawing.Point(25, 19)
+Me.Panel19.Location = New System.Drawing.Point(25, 2)
 Me.Panel19.Name = "Panel19"
-Me.Panel19.Size = New System.Drawing.Size(924, 99)
+Me.Panel19.Size = New System.Drawing.Size(924, 58)
 Me.Panel19.TabIndex = 24
 '
 'Label19
@@ -1050,7 +1050,7 @@ Me.Label19.Text = "Código"
 'Panel20
 '
 Me.Panel20.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-Me.Panel20.Location = New System.Drawing.Point(107, 13)
+Me.Panel20.Location = New System.Drawing.Point(107, 110)
 Me.Panel20.Name = "Panel20"
 Me.Panel20.Size = New System.Drawing.Size(207, 22)
 Me.Panel20.TabIndex = 3
@@ -1060,7 +1060,7 @@ Me.Panel20.TabIndex = 3
 Me.txtDesProd.BackColor = System.Drawing.SystemColors.Control
 Me.txtDesProd.BorderStyle = System.Windows.Forms.BorderStyle.None
 Me.txtDesProd.Enabled = False
-Me.txtDesProd.Location = New System.Drawing.Point(113, 17)
+Me.txtDesProd.Location = New System.Drawing.Point(111, 38)
 Me.txtDesProd.Name = "txtDesProd"
 Me.txtDesProd.Size = New System.Drawing.Size(736, 15)
 Me.txtDesProd.TabIndex = 21
@@ -1068,7 +1068,7 @@ Me.txtDesProd.TabIndex = 21
 'Panel21
 '
 Me.Panel21.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-Me.Panel21.Location = New System.Drawing.Point(366, 8)
+Me.Panel21.Location = New System.Drawing.Point(366, 110)
 Me.Panel21.Name = "Panel21"
 Me.Panel21.Size = New System.Drawing.Size(83, 23)
 Me.Panel21.TabIndex = 6
@@ -1103,7 +1103,7 @@ Me.txtProducto.TabIndex = 4
 Me.Label20.AutoSize = True
 Me.Label20.BackColor = System.Drawing.SystemColors.Control
 Me.Label20.ForeColor = System.Drawing.SystemColors.WindowText
-Me.Label20.Location = New System.Drawing.Point(352, 37)
+Me.Label20.Location = New System.Drawing.Point(19, 40)
 Me.Label20.Name = "Label20"
 Me.Label20.Size = New System.Drawing.Size(63, 13)
 Me.Label20.TabIndex = 20
@@ -1120,9 +1120,9 @@ Me.Panel13.Controls.Add(Me.Panel18)
 Me.Panel13.Controls.Add(Me.btnBuscar1)
 Me.Panel13.Controls.Add(Me.txtCliente)
 Me.Panel13.Controls.Add(Me.Label18)
-Me.Panel13.Location = New System.Drawing.Point(24, 49)
+Me.Panel13.Location = New System.Drawing.Point(24, 62)
 Me.Panel13.Name = "Panel13"
-Me.Panel13.Size = New System.Drawing.Size(925, 63)
+Me.Panel13.Size = New System.Drawing.Size(925, 58)
 Me.Panel13.TabIndex = 19
 '
 'Label17
@@ -1139,7 +1139,7 @@ Me.Label17.Text = "Código"
 'Panel15
 '
 Me.Panel15.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-Me.Panel15.Location = New System.Drawing.Point(113, 15)
+Me.Panel15.Location = New System.Drawing.Point(113, 110)
 Me.Panel15.Name = "Panel15"
 Me.Panel15.Size = New System.Drawing.Size(207, 22)
 Me.Panel15.TabIndex = 3
@@ -1149,7 +1149,7 @@ Me.Panel15.TabIndex = 3
 Me.txtDesCli.BackColor = System.Drawing.SystemColors.Control
 Me.txtDesCli.BorderStyle = System.Windows.Forms.BorderStyle.None
 Me.txtDesCli.Enabled = False
-Me.txtDesCli.Location = New System.Drawing.Point(119, 19)
+Me.txtDesCli.Location = New System.Drawing.Point(117, 38)
 Me.txtDesCli.Name = "txtDesCli"
 Me.txtDesCli.Size = New System.Drawing.Size(736, 15)
 Me.txtDesCli.TabIndex = 21
@@ -1157,7 +1157,7 @@ Me.txtDesCli.TabIndex = 21
 'Panel18
 '
 Me.Panel18.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-Me.Panel18.Location = New System.Drawing.Point(372, 15)
+Me.Panel18.Location = New System.Drawing.Point(372, 110)
 Me.Panel18.Name = "Panel18"
 Me.Panel18.Size = New System.Drawing.Size(83, 23)
 Me.Panel18.TabIndex = 6
@@ -1192,7 +1192,7 @@ Me.txtCliente.TabIndex = 4
 Me.Label18.AutoSize = True
 Me.Label18.BackColor = System.Drawing.SystemColors.Control
 Me.Label18.ForeColor = System.Drawing.SystemColors.WindowText
-Me.Label18.Location = New System.Drawing.Point(354, 46)
+Me.Label18.Location = New System.Drawing.Point(29, 40)
 Me.Label18.Name = "Label18"
 Me.Label18.Size = New System.Drawing.Size(63, 13)
 Me.Label18.TabIndex = 20
@@ -1229,7 +1229,7 @@ Me.grb01.Controls.Add(Me.Label1)
 Me.grb01.Controls.Add(Me.TxtElabora)
 Me.grb01.Controls.Add(Me.Panel9)
 Me.grb01.Controls.Add(Me.Label3)
-Me.grb01.Location = New System.Drawing.Point(2, 490)
+Me.grb01.Location = New System.Drawing.Point(2, 550)
 Me.grb01.Name = "grb01"
 Me.grb01.Size = New System.Drawing.Size(1166, 100)
 Me.grb01.TabIndex = 18
@@ -1240,7 +1240,7 @@ Me.grb01.TabStop = False
 Me.Label32.BackColor = System.Drawing.SystemColors.Control
 Me.Label32.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
 Me.Label32.ForeColor = System.Drawing.Color.Red
-Me.Label32.Location = New System.Drawing.Point(11, 22)
+Me.Label32.Location = New System.Drawing.Point(0, 11)
 Me.Label32.Name = "Label32"
 Me.Label32.Size = New System.Drawing.Size(20, 14)
 Me.Label32.TabIndex = 79
@@ -1289,7 +1289,7 @@ Me.Panel14.TabIndex = 16
 Me.Label31.BackColor = System.Drawing.SystemColors.Control
 Me.Label31.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
 Me.Label31.ForeColor = System.Drawing.Color.Red
-Me.Label31.Location = New System.Drawing.Point(6, 7)
+Me.Label31.Location = New System.Drawing.Point(0, 17)
 Me.Label31.Name = "Label31"
 Me.Label31.Size = New System.Drawing.Size(20, 15)
 Me.Label31.TabIndex = 81
@@ -1301,7 +1301,7 @@ Me.Label31.TextAlign = System.Drawing.ContentAlignment.MiddleRight
 Me.Label14.BackColor = System.Drawing.SystemColors.Control
 Me.Label14.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
 Me.Label14.ForeColor = System.Drawing.Color.Red
-Me.Label14.Location = New System.Drawing.Point(8, 27)
+Me.Label14.Location = New System.Drawing.Point(0, 42)
 Me.Label14.Name = "Label14"
 Me.Label14.Size = New System.Drawing.Size(20, 14)
 Me.Label14.TabIndex = 79
@@ -1385,7 +1385,7 @@ Me.Label21.Text = "Descripción"
 '
 Me.dtpEmbarques.Location = New System.Drawing.Point(177, 6)
 Me.dtpEmbarques.Name = "dtpEmbarques"
-Me.dtpEmbarques.Size = New System.Drawing.Size(181, 21)
+Me.dtpEmbarques.Size = New System.Drawing.Size(200, 21)
 Me.dtpEmbarques.TabIndex = 13
 '
 'Label2
@@ -1422,7 +1422,7 @@ Me.txtFolio.TabIndex = 1
 Me.Label1.AutoSize = True
 Me.Label1.BackColor = System.Drawing.SystemColors.Control
 Me.Label1.ForeColor = System.Drawing.SystemColors.WindowText
-Me.Label1.Location = New System.Drawing.Point(7, 11)
+Me.Label1.Location = New System.Drawing.Point(20, 11)
 Me.Label1.Name = "Label1"
 Me.Label1.Size = New System.Drawing.Size(31, 13)
 Me.Label1.TabIndex = 7
@@ -1431,7 +1431,7 @@ Me.Label1.Text = "Folio"
 'Panel9
 '
 Me.Panel9.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-Me.Panel9.Location = New System.Drawing.Point(350, 7)
+Me.Panel9.Location = New System.Drawing.Point(430, 7)
 Me.Panel9.Name = "Panel9"
 Me.Panel9.Size = New System.Drawing.Size(182, 16)
 Me.Panel9.TabIndex = 6
@@ -1440,7 +1440,7 @@ Me.Panel9.TabIndex = 6
 '
 Me.TxtElabora.BackColor = System.Drawing.SystemColors.Control
 Me.TxtElabora.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-Me.TxtElabora.Location = New System.Drawing.Point(366, 10)
+Me.TxtElabora.Location = New System.Drawing.Point(433, 10)
 Me.TxtElabora.Name = "TxtElabora"
 Me.TxtElabora.Size = New System.Drawing.Size(156, 14)
 Me.TxtElabora.TabIndex = 15
@@ -1450,7 +1450,7 @@ Me.TxtElabora.TabIndex = 15
 Me.Label3.AutoSize = True
 Me.Label3.BackColor = System.Drawing.SystemColors.Control
 Me.Label3.ForeColor = System.Drawing.SystemColors.WindowText
-Me.Label3.Location = New System.Drawing.Point(325, 11)
+Me.Label3.Location = New System.Drawing.Point(385, 11)
 Me.Label3.Name = "Label3"
 Me.Label3.Size = New System.Drawing.Size(39, 13)
 Me.Label3.TabIndex = 13
@@ -1462,9 +1462,9 @@ Me.grb06.Controls.Add(Me.Label22)
 Me.grb06.Controls.Add(Me.Panel10)
 Me.grb06.Controls.Add(Me.Label15)
 Me.grb06.Controls.Add(Me.dgvEmbarques)
-Me.grb06.Location = New System.Drawing.Point(2, 590)
+Me.grb06.Location = New System.Drawing.Point(2, 650)
 Me.grb06.Name = "grb06"
-Me.grb06.Size = New System.Drawing.Size(945, 475)
+Me.grb06.Size = New System.Drawing.Size(945, 410)
 Me.grb06.TabIndex = 51
 Me.grb06.TabStop = False
 '
@@ -1554,7 +1554,7 @@ Me.dgvEmbarques.RowHeadersVisible = False
 Me.dgvEmbarques.RowHeadersWidth = 40
 Me.dgvEmbarques.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
 Me.dgvEmbarques.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-Me.dgvEmbarques.Size = New System.Drawing.Size(916, 438)
+Me.dgvEmbarques.Size = New System.Drawing.Size(916, 372)
 Me.dgvEmbarques.TabIndex = 13
 '
 'folio
@@ -1725,16 +1725,16 @@ Me.Column33.Visible = False
 '
 'txtInstruccion
 '
-Me.txtInstruccion.Location = New System.Drawing.Point(929, 11)
+Me.txtInstruccion.Location = New System.Drawing.Point(935, 14)
 Me.txtInstruccion.Multiline = True
 Me.txtInstruccion.Name = "txtInstruccion"
-Me.txtInstruccion.Size = New System.Drawing.Size(745, 62)
+Me.txtInstruccion.Size = New System.Drawing.Size(230, 50)
 Me.txtInstruccion.TabIndex = 54
 '
 'Label30
 '
 Me.Label30.AutoSize = True
-Me.Label30.Location = New System.Drawing.Point(926, 2)
+Me.Label30.Location = New System.Drawing.Point(935, 0)
 Me.Label30.Name = "Label30"
 Me.Label30.Size = New System.Drawing.Size(69, 13)
 Me.Label30.TabIndex = 52
@@ -1788,9 +1788,9 @@ Me.Panel1.Controls.Add(Me.Label10)
 Me.Panel1.Controls.Add(Me.txtPwd)
 Me.Panel1.Controls.Add(Me.Panel6)
 Me.Panel1.Controls.Add(Me.ToolStrip1)
-Me.Panel1.Location = New System.Drawing.Point(406, 21)
+Me.Panel1.Location = New System.Drawing.Point(290, 0)
 Me.Panel1.Name = "Panel1"
-Me.Panel1.Size = New System.Drawing.Size(559, 32)
+Me.Panel1.Size = New System.Drawing.Size(640, 64)
 Me.Panel1.TabIndex = 21
 '
 'CmbMotivo
@@ -2018,7 +2018,7 @@ Me.Label33.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.D
 Me.Label33.ForeColor = System.Drawing.Color.Red
 Me.Label33.Location = New System.Drawing.Point(29, 40)
 Me.Label33.Name = "Label33"
-Me.Label33.Size = New System.Drawing.Size(371, 21)
+Me.Label33.Size = New System.Drawing.Size(250, 21)
 Me.Label33.TabIndex = 52
 Me.Label33.Text = "Datos obligatorios"
 Me.Label33.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
