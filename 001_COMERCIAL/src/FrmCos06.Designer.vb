@@ -405,9 +405,9 @@ Partial Class FrmCos06
         Me.pnlMenu.BackgroundImage = My.Resources.Resources.BarraM
         Me.pnlMenu.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.pnlMenu.Controls.Add(Me.ToolStrip1)
-        Me.pnlMenu.Location = New System.Drawing.Point(5, 30)
+        Me.pnlMenu.Location = New System.Drawing.Point(0, 0)
         Me.pnlMenu.Name = "pnlMenu"
-        Me.pnlMenu.Size = New System.Drawing.Size(1280, 46)
+        Me.pnlMenu.Size = New System.Drawing.Size(1280, 66)
         Me.pnlMenu.TabIndex = 1
         '
         'ToolStrip1
@@ -516,9 +516,9 @@ Partial Class FrmCos06
         Me.stackPanel1.Controls.Add(Me.grbInd08)
         Me.stackPanel1.Controls.Add(Me.grbInd09)
         Me.stackPanel1.Controls.Add(Me.grbInd10)
-        Me.stackPanel1.Location = New System.Drawing.Point(5, 125)
+        Me.stackPanel1.Location = New System.Drawing.Point(5, 107)
         Me.stackPanel1.Name = "stackPanel1"
-        Me.stackPanel1.Size = New System.Drawing.Size(1275, 513)
+        Me.stackPanel1.Size = New System.Drawing.Size(1270, 290)
         Me.stackPanel1.TabIndex = 5
         '
         'grbInd01
@@ -1635,9 +1635,9 @@ Partial Class FrmCos06
         Me.stackPanel2.Controls.Add(Me.grbadm08)
         Me.stackPanel2.Controls.Add(Me.grbadm09)
         Me.stackPanel2.Controls.Add(Me.grbadm10)
-        Me.stackPanel2.Location = New System.Drawing.Point(4, 684)
+        Me.stackPanel2.Location = New System.Drawing.Point(4, 437)
         Me.stackPanel2.Name = "stackPanel2"
-        Me.stackPanel2.Size = New System.Drawing.Size(1276, 391)
+        Me.stackPanel2.Size = New System.Drawing.Size(1272, 205)
         Me.stackPanel2.TabIndex = 109
         '
         'grbadm01
@@ -2783,7 +2783,7 @@ Partial Class FrmCos06
         Me.Panel11.BackgroundImage = CType(resources.GetObject("Panel11.BackgroundImage"), System.Drawing.Image)
         Me.Panel11.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.Panel11.Controls.Add(Me.Label9)
-        Me.Panel11.Location = New System.Drawing.Point(-3, 581)
+        Me.Panel11.Location = New System.Drawing.Point(0, 68)
         Me.Panel11.Name = "Panel11"
         Me.Panel11.Size = New System.Drawing.Size(185, 37)
         Me.Panel11.TabIndex = 107
@@ -2805,9 +2805,9 @@ Partial Class FrmCos06
         Me.Panel12.BackgroundImage = CType(resources.GetObject("Panel12.BackgroundImage"), System.Drawing.Image)
         Me.Panel12.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
         Me.Panel12.Controls.Add(Me.Label10)
-        Me.Panel12.Location = New System.Drawing.Point(-1995, -1692)
+        Me.Panel12.Location = New System.Drawing.Point(0, 399)
         Me.Panel12.Name = "Panel12"
-        Me.Panel12.Size = New System.Drawing.Size(3348, 36)
+        Me.Panel12.Size = New System.Drawing.Size(1280, 36)
         Me.Panel12.TabIndex = 108
         '
         'Label10
@@ -2816,7 +2816,7 @@ Partial Class FrmCos06
         Me.Label10.BackColor = System.Drawing.Color.Transparent
         Me.Label10.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label10.ForeColor = System.Drawing.Color.Peru
-        Me.Label10.Location = New System.Drawing.Point(-1928, 11)
+        Me.Label10.Location = New System.Drawing.Point(15, 11)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(192, 15)
         Me.Label10.TabIndex = 13
