@@ -4,9 +4,12 @@
 ''' </summary>
 Public Class ScreenLayoutTests
 
-    ' A company with every add-on table the company's open makes (the scripts My.Resources.&lt;tabla&gt;C).
+    ' A company with every add-on table the company's open makes (the scripts My.Resources.&lt;tabla&gt;C), its
+    ' decimals and its identifier (K, as the try data gives it), which the shipping sheet's folio needs.
     Private Shared Sub EmpresaCompleta()
         Prueba.Empresa("Pantallas")
+        Ejecuta("INSERT INTO admParametros (CDECIMALESUNIDADES, CDECIMALESPRECIOVENTA, CDECIMALESTIPOSCAMBIO) VALUES (2, 2, 2)",
+                "UPDATE tblconceptostk SET clave = 'K' WHERE ident = 3 AND ctipodoc = 1000")
         Dim recursos As New Resources.ResourceManager("COMERCIAL.Resources", Programa)
         For Each r As Collections.DictionaryEntry In recursos.GetResourceSet(Globalization.CultureInfo.InvariantCulture, True, True)
             Dim sql = TryCast(r.Value, String)
@@ -44,10 +47,64 @@ Public Class ScreenLayoutTests
         Return Nothing
     End Function
 
+    ' Checks the named controls of the form f as TheScreenShowsTheControlsOfItsJob tells, adding what hides each.
+    Private Shared Sub Revisa(ByVal f As Form, ByVal nombres As IEnumerable(Of String), ByVal fallas As List(Of String))
+        Espera(Function() Not Cargando(f))
+        Dim resto = nombres.ToList()
+        While resto.Count > 0
+            Dim nombre = resto(0)
+            resto.RemoveAt(0)
+            If nombre.StartsWith("!") Then
+                Dim partes = nombre.Substring(1).Split(":"c)
+                If partes.Length = 1 Then
+                    Pulsa(f, partes(0))
+                    Continue While
+                End If
+                ' The button opens another form modally: its controls are the rest of the list.
+                Dim siguientes = resto.ToList()
+                resto.Clear()
+                Dim vista = False
+                Dim reloj As New Timer With {.Interval = 200}
+                AddHandler reloj.Tick, Sub()
+                                           Dim otra = Abierta(partes(1))
+                                           If otra Is Nothing Then Return
+                                           reloj.Stop()
+                                           vista = True
+                                           Try
+                                               Revisa(otra, siguientes, fallas)
+                                           Catch ex As Exception
+                                               fallas.Add(ex.Message)
+                                           End Try
+                                           otra.Close()
+                                       End Sub
+                reloj.Start()
+                Pulsa(f, partes(0))
+                reloj.Dispose()
+                If Not vista Then fallas.Add(partes(1) & " did not open")
+                Continue While
+            End If
+            Dim c = Busca(f, nombre)
+            Dim barra = TryCast(c, ToolStrip)
+            If barra Is Nothing Then
+                fallas.Add(Oculta(nombre, c, EnForma(c, f), f))
+            Else
+                For Each boton As ToolStripItem In barra.Items
+                    If Not boton.Available OrElse TypeOf boton Is ToolStripSeparator Then Continue For
+                    If boton.Placement <> ToolStripItemPlacement.Main Then fallas.Add(boton.Name & " is not on " & barra.Name)
+                    Dim r = boton.Bounds
+                    r.Offset(EnForma(barra, f).Location)
+                    fallas.Add(Oculta(boton.Name, barra, Rectangle.Intersect(r, EnForma(barra, f)), f))
+                Next
+            End If
+        End While
+        If Not Screen.PrimaryScreen.WorkingArea.Contains(f.Bounds) Then fallas.Add(f.Name & " leaves the screen")
+    End Sub
+
     ''' <summary>
     ''' Each control the screen's job uses, with its label, lies within its containers' clients, under
     ''' no other control, and every shown button of its toolbar stands on the bar, not in the overflow
-    ''' (a name after ! is a button the user clicks first, for the controls it shows).
+    ''' (a name after ! is a button the user clicks first, for the controls it shows; !button:Form a
+    ''' button that opens that form, whose controls follow).
     ''' </summary>
     <Theory>
     <InlineData("M44004", "Label21 txtCodigoP Label3 txtNombreP Label4 txtMonto rdbMaq rdbPer Label2 cmbunidad DgvCostos tsMenu")>
@@ -66,29 +123,40 @@ Public Class ScreenLayoutTests
     Public Sub TheScreenShowsTheControlsOfItsJob(ByVal item As String, ByVal controles As String)
         EmpresaCompleta()
         Dim fallas As New List(Of String)
+        Dim mensajes As New List(Of String)
+        Dim abierta = False
         Abre(item, Sub(f)
-                       Espera(Function() Not Cargando(f))
-                       For Each nombre In controles.Split(" "c)
-                           If nombre.StartsWith("!") Then
-                               Pulsa(f, nombre.Substring(1))
-                               Continue For
-                           End If
-                           Dim c = Busca(f, nombre)
-                           Dim barra = TryCast(c, ToolStrip)
-                           If barra Is Nothing Then
-                               fallas.Add(Oculta(nombre, c, EnForma(c, f), f))
-                           Else
-                               For Each boton As ToolStripItem In barra.Items
-                                   If Not boton.Available OrElse TypeOf boton Is ToolStripSeparator Then Continue For
-                                   If boton.Placement <> ToolStripItemPlacement.Main Then fallas.Add(boton.Name & " is not on " & barra.Name)
-                                   Dim r = boton.Bounds
-                                   r.Offset(EnForma(barra, f).Location)
-                                   fallas.Add(Oculta(boton.Name, barra, Rectangle.Intersect(r, EnForma(barra, f)), f))
-                               Next
-                           End If
-                       Next
-                       If Not Screen.PrimaryScreen.WorkingArea.Contains(f.Bounds) Then fallas.Add(f.Name & " leaves the screen")
-                   End Sub, New List(Of String))
+                       abierta = True
+                       Revisa(f, controles.Split(" "c), fallas)
+                   End Sub, mensajes)
+        Assert.True(abierta, String.Join("; ", mensajes))
+        fallas.RemoveAll(Function(falla) falla Is Nothing)
+        Assert.True(fallas.Count = 0, String.Join("; ", fallas))
+    End Sub
+
+    ''' <summary>
+    ''' The simulator's indirect-cost sheet (FrmCos06, Hoj. Indirecto once a cost is calculated): its toolbar,
+    ''' the indirect and the administration groups with their titles lie inside the form.
+    ''' </summary>
+    <Fact>
+    Public Sub HojaDeIndirectosShowsBothGroups()
+        CostJobsTests.DatosSimulador("Pantallas", 0)
+        Dim fallas As New List(Of String)
+        Dim pedida = False, vista = False
+        Dim hoja = Function(f As Form) As Boolean
+                       If Not pedida Then
+                           pedida = True
+                           f.BeginInvoke(New Action(Sub() Pulsa(f, "TsbGastos")))
+                           Return False
+                       End If
+                       Dim otra = Abierta("FrmCos06")
+                       If otra Is Nothing Then Return False
+                       vista = True
+                       Revisa(otra, "ToolStrip1 Label9 stackPanel1 Label10 stackPanel2".Split(" "c), fallas)
+                       Return True
+                   End Function
+        Dim mensajes = Menu("M44001_Click_1", "FrmCos01", CostJobsTests.Simula(Function(f) True).Concat({hoja}).ToArray())
+        Assert.True(vista, String.Join("; ", mensajes))
         fallas.RemoveAll(Function(falla) falla Is Nothing)
         Assert.True(fallas.Count = 0, String.Join("; ", fallas))
     End Sub
