@@ -134,7 +134,7 @@ Partial Public Class FrmVts01
         Me.GroupBox1.Controls.Add(Me.Label5)
         Me.GroupBox1.Controls.Add(Me.Label4)
         Me.GroupBox1.Controls.Add(Me.Label3)
-        Me.GroupBox1.Location = New System.Drawing.Point(1, 39)
+        Me.GroupBox1.Location = New System.Drawing.Point(1, 66)
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(819, 106)
         Me.GroupBox1.TabIndex = 0
@@ -185,7 +185,7 @@ Partial Public Class FrmVts01
         Me.Label6.AutoSize = True
         Me.Label6.BackColor = System.Drawing.SystemColors.Control
         Me.Label6.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.Label6.Location = New System.Drawing.Point(745, 11)
+        Me.Label6.Location = New System.Drawing.Point(670, 14)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(31, 13)
         Me.Label6.TabIndex = 4
@@ -204,15 +204,15 @@ Partial Public Class FrmVts01
         Me.TxtRfc.BackColor = System.Drawing.SystemColors.Control
         Me.TxtRfc.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.TxtRfc.Enabled = False
-        Me.TxtRfc.Location = New System.Drawing.Point(382, 41)
+        Me.TxtRfc.Location = New System.Drawing.Point(700, 12)
         Me.TxtRfc.Name = "TxtRfc"
-        Me.TxtRfc.Size = New System.Drawing.Size(425, 14)
+        Me.TxtRfc.Size = New System.Drawing.Size(110, 14)
         Me.TxtRfc.TabIndex = 44
         '
         'Panel11
         '
         Me.Panel11.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel11.Location = New System.Drawing.Point(329, 11)
+        Me.Panel11.Location = New System.Drawing.Point(329, 200)
         Me.Panel11.Name = "Panel11"
         Me.Panel11.Size = New System.Drawing.Size(483, 23)
         Me.Panel11.TabIndex = 37
@@ -222,9 +222,9 @@ Partial Public Class FrmVts01
         Me.TxtNombre.BackColor = System.Drawing.SystemColors.Control
         Me.TxtNombre.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.TxtNombre.Enabled = False
-        Me.TxtNombre.Location = New System.Drawing.Point(333, 17)
+        Me.TxtNombre.Location = New System.Drawing.Point(333, 12)
         Me.TxtNombre.Name = "TxtNombre"
-        Me.TxtNombre.Size = New System.Drawing.Size(475, 16)
+        Me.TxtNombre.Size = New System.Drawing.Size(330, 16)
         Me.TxtNombre.TabIndex = 64
         '
         'Panel10
@@ -240,9 +240,9 @@ Partial Public Class FrmVts01
         Me.TxtCodigo.BackColor = System.Drawing.SystemColors.Control
         Me.TxtCodigo.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.TxtCodigo.Enabled = False
-        Me.TxtCodigo.Location = New System.Drawing.Point(4, 41)
+        Me.TxtCodigo.Location = New System.Drawing.Point(180, 12)
         Me.TxtCodigo.Name = "TxtCodigo"
-        Me.TxtCodigo.Size = New System.Drawing.Size(425, 14)
+        Me.TxtCodigo.Size = New System.Drawing.Size(90, 14)
         Me.TxtCodigo.TabIndex = 42
         '
         'Panel9
@@ -258,9 +258,9 @@ Partial Public Class FrmVts01
         Me.TxtFecha.BackColor = System.Drawing.SystemColors.Control
         Me.TxtFecha.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.TxtFecha.Enabled = False
-        Me.TxtFecha.Location = New System.Drawing.Point(2, 17)
+        Me.TxtFecha.Location = New System.Drawing.Point(45, 12)
         Me.TxtFecha.Name = "TxtFecha"
-        Me.TxtFecha.Size = New System.Drawing.Size(327, 16)
+        Me.TxtFecha.Size = New System.Drawing.Size(80, 16)
         Me.TxtFecha.TabIndex = 0
         '
         'Label5
@@ -268,7 +268,7 @@ Partial Public Class FrmVts01
         Me.Label5.AutoSize = True
         Me.Label5.BackColor = System.Drawing.SystemColors.Control
         Me.Label5.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.Label5.Location = New System.Drawing.Point(331, 16)
+        Me.Label5.Location = New System.Drawing.Point(280, 14)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(46, 13)
         Me.Label5.TabIndex = 43
@@ -279,7 +279,7 @@ Partial Public Class FrmVts01
         Me.Label4.AutoSize = True
         Me.Label4.BackColor = System.Drawing.SystemColors.Control
         Me.Label4.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.Label4.Location = New System.Drawing.Point(5, 16)
+        Me.Label4.Location = New System.Drawing.Point(135, 14)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(43, 13)
         Me.Label4.TabIndex = 40
@@ -290,7 +290,7 @@ Partial Public Class FrmVts01
         Me.Label3.AutoSize = True
         Me.Label3.BackColor = System.Drawing.SystemColors.Control
         Me.Label3.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.Label3.Location = New System.Drawing.Point(1, 1)
+        Me.Label3.Location = New System.Drawing.Point(5, 14)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(37, 13)
         Me.Label3.TabIndex = 45
@@ -303,9 +303,9 @@ Partial Public Class FrmVts01
         Me.GroupBox3.Controls.Add(Me.GrpMotivo)
         Me.GroupBox3.Controls.Add(Me.GroupBox7)
         Me.GroupBox3.Controls.Add(Me.Grpetiqueta)
-        Me.GroupBox3.Location = New System.Drawing.Point(1, 150)
+        Me.GroupBox3.Location = New System.Drawing.Point(1, 172)
         Me.GroupBox3.Name = "GroupBox3"
-        Me.GroupBox3.Size = New System.Drawing.Size(819, 384)
+        Me.GroupBox3.Size = New System.Drawing.Size(819, 362)
         Me.GroupBox3.TabIndex = 8
         Me.GroupBox3.TabStop = False
         '
@@ -315,7 +315,7 @@ Partial Public Class FrmVts01
         Me.Panel8.BackgroundImage = CType(resources.GetObject("Panel8.BackgroundImage"), System.Drawing.Image)
         Me.Panel8.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.Panel8.Controls.Add(Me.Label9)
-        Me.Panel8.Location = New System.Drawing.Point(295, -7)
+        Me.Panel8.Location = New System.Drawing.Point(295, 0)
         Me.Panel8.Name = "Panel8"
         Me.Panel8.Size = New System.Drawing.Size(231, 19)
         Me.Panel8.TabIndex = 5
@@ -337,7 +337,7 @@ Partial Public Class FrmVts01
         Me.GroupBox6.Controls.Add(Me.DgvPedidos)
         Me.GroupBox6.Location = New System.Drawing.Point(6, 14)
         Me.GroupBox6.Name = "GroupBox6"
-        Me.GroupBox6.Size = New System.Drawing.Size(807, 224)
+        Me.GroupBox6.Size = New System.Drawing.Size(807, 165)
         Me.GroupBox6.TabIndex = 0
         Me.GroupBox6.TabStop = False
         '
@@ -363,7 +363,7 @@ Partial Public Class FrmVts01
         Me.DgvPedidos.RowHeadersDefaultCellStyle = DataGridViewCellStyle3
         Me.DgvPedidos.RowHeadersVisible = False
         Me.DgvPedidos.RowHeadersWidth = 15
-        Me.DgvPedidos.Size = New System.Drawing.Size(1295, 213)
+        Me.DgvPedidos.Size = New System.Drawing.Size(790, 150)
         Me.DgvPedidos.TabIndex = 1
         '
         'Column1
@@ -481,7 +481,7 @@ Partial Public Class FrmVts01
         Me.GrpMotivo.Controls.Add(Me.CmbMotivo)
         Me.GrpMotivo.Controls.Add(Me.BtnCanPedido)
         Me.GrpMotivo.Controls.Add(Me.BtnSolicitud)
-        Me.GrpMotivo.Location = New System.Drawing.Point(3, 240)
+        Me.GrpMotivo.Location = New System.Drawing.Point(3, 181)
         Me.GrpMotivo.Name = "GrpMotivo"
         Me.GrpMotivo.Size = New System.Drawing.Size(810, 35)
         Me.GrpMotivo.TabIndex = 12
@@ -524,14 +524,14 @@ Partial Public Class FrmVts01
         '
         'GroupBox7
         '
-        Me.GroupBox7.Controls.Add(Me.TxtTotal)
-        Me.GroupBox7.Controls.Add(Me.TxtImpuesto)
-        Me.GroupBox7.Controls.Add(Me.TxtNeto)
         Me.GroupBox7.Controls.Add(Me.TextBox6)
         Me.GroupBox7.Controls.Add(Me.TextBox5)
         Me.GroupBox7.Controls.Add(Me.TextBox2)
+        Me.GroupBox7.Controls.Add(Me.TxtTotal)
+        Me.GroupBox7.Controls.Add(Me.TxtImpuesto)
+        Me.GroupBox7.Controls.Add(Me.TxtNeto)
         Me.GroupBox7.Enabled = False
-        Me.GroupBox7.Location = New System.Drawing.Point(607, 241)
+        Me.GroupBox7.Location = New System.Drawing.Point(607, 218)
         Me.GroupBox7.Name = "GroupBox7"
         Me.GroupBox7.Size = New System.Drawing.Size(206, 143)
         Me.GroupBox7.TabIndex = 3
@@ -607,7 +607,7 @@ Partial Public Class FrmVts01
         '
         Me.Grpetiqueta.Controls.Add(Me.ChkReetiqueta)
         Me.Grpetiqueta.Controls.Add(Me.ChkEtiqueta)
-        Me.Grpetiqueta.Location = New System.Drawing.Point(12, 243)
+        Me.Grpetiqueta.Location = New System.Drawing.Point(12, 218)
         Me.Grpetiqueta.Name = "Grpetiqueta"
         Me.Grpetiqueta.Size = New System.Drawing.Size(557, 133)
         Me.Grpetiqueta.TabIndex = 2
@@ -641,9 +641,9 @@ Partial Public Class FrmVts01
         '
         Me.GroupBox2.Controls.Add(Me.Panel6)
         Me.GroupBox2.Controls.Add(Me.Panel3)
-        Me.GroupBox2.Location = New System.Drawing.Point(1, 545)
+        Me.GroupBox2.Location = New System.Drawing.Point(1, 26)
         Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(819, 10)
+        Me.GroupBox2.Size = New System.Drawing.Size(819, 40)
         Me.GroupBox2.TabIndex = 11
         Me.GroupBox2.TabStop = False
         '
@@ -654,7 +654,7 @@ Partial Public Class FrmVts01
         Me.Panel6.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.Panel6.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Panel6.Controls.Add(Me.Label1)
-        Me.Panel6.Location = New System.Drawing.Point(69, -7)
+        Me.Panel6.Location = New System.Drawing.Point(5, 12)
         Me.Panel6.Name = "Panel6"
         Me.Panel6.Size = New System.Drawing.Size(187, 18)
         Me.Panel6.TabIndex = 3
@@ -684,9 +684,9 @@ Partial Public Class FrmVts01
         Me.Panel3.Controls.Add(Me.Button4)
         Me.Panel3.Controls.Add(Me.TxtNoPedido)
         Me.Panel3.Controls.Add(Me.Label21)
-        Me.Panel3.Location = New System.Drawing.Point(324, -2)
+        Me.Panel3.Location = New System.Drawing.Point(200, 8)
         Me.Panel3.Name = "Panel3"
-        Me.Panel3.Size = New System.Drawing.Size(496, 29)
+        Me.Panel3.Size = New System.Drawing.Size(600, 29)
         Me.Panel3.TabIndex = 0
         '
         'Label10
@@ -694,7 +694,7 @@ Partial Public Class FrmVts01
         Me.Label10.AutoSize = True
         Me.Label10.BackColor = System.Drawing.SystemColors.ControlLightLight
         Me.Label10.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.Label10.Location = New System.Drawing.Point(-2, 4)
+        Me.Label10.Location = New System.Drawing.Point(2, 8)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(36, 13)
         Me.Label10.TabIndex = 44
@@ -713,7 +713,7 @@ Partial Public Class FrmVts01
         Me.TxtFechaVen.BackColor = System.Drawing.SystemColors.ControlLightLight
         Me.TxtFechaVen.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.TxtFechaVen.Enabled = False
-        Me.TxtFechaVen.Location = New System.Drawing.Point(264, -2)
+        Me.TxtFechaVen.Location = New System.Drawing.Point(485, 4)
         Me.TxtFechaVen.Name = "TxtFechaVen"
         Me.TxtFechaVen.Size = New System.Drawing.Size(92, 22)
         Me.TxtFechaVen.TabIndex = 72
@@ -731,7 +731,7 @@ Partial Public Class FrmVts01
         Me.Txtserie.BackColor = System.Drawing.SystemColors.ControlLightLight
         Me.Txtserie.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Txtserie.Enabled = False
-        Me.Txtserie.Location = New System.Drawing.Point(368, 2)
+        Me.Txtserie.Location = New System.Drawing.Point(290, 4)
         Me.Txtserie.Name = "Txtserie"
         Me.Txtserie.Size = New System.Drawing.Size(122, 22)
         Me.Txtserie.TabIndex = 28
@@ -748,7 +748,7 @@ Partial Public Class FrmVts01
         '
         Me.Label2.AutoSize = True
         Me.Label2.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.Label2.Location = New System.Drawing.Point(265, 7)
+        Me.Label2.Location = New System.Drawing.Point(415, 8)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(66, 13)
         Me.Label2.TabIndex = 71
@@ -761,9 +761,9 @@ Partial Public Class FrmVts01
         Me.Button4.ForeColor = System.Drawing.SystemColors.WindowText
         Me.Button4.Image = My.Resources.Resources.magnifier_zoom_actual_equal
         Me.Button4.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.Button4.Location = New System.Drawing.Point(118, 1)
+        Me.Button4.Location = New System.Drawing.Point(212, 5)
         Me.Button4.Name = "Button4"
-        Me.Button4.Size = New System.Drawing.Size(89, 13)
+        Me.Button4.Size = New System.Drawing.Size(40, 20)
         Me.Button4.TabIndex = 1
         Me.Button4.Text = "F3"
         Me.Button4.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -774,7 +774,7 @@ Partial Public Class FrmVts01
         Me.TxtNoPedido.BackColor = System.Drawing.SystemColors.ControlLightLight
         Me.TxtNoPedido.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.TxtNoPedido.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.TxtNoPedido.Location = New System.Drawing.Point(34, -2)
+        Me.TxtNoPedido.Location = New System.Drawing.Point(34, 4)
         Me.TxtNoPedido.Name = "TxtNoPedido"
         Me.TxtNoPedido.Size = New System.Drawing.Size(176, 22)
         Me.TxtNoPedido.TabIndex = 7
@@ -784,7 +784,7 @@ Partial Public Class FrmVts01
         Me.Label21.AutoSize = True
         Me.Label21.BackColor = System.Drawing.SystemColors.ControlLightLight
         Me.Label21.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.Label21.Location = New System.Drawing.Point(0, 10)
+        Me.Label21.Location = New System.Drawing.Point(255, 8)
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(27, 13)
         Me.Label21.TabIndex = 6
@@ -798,7 +798,7 @@ Partial Public Class FrmVts01
         Me.pnlMsg.Controls.Add(Me.CmbTipoDoc)
         Me.pnlMsg.Controls.Add(Me.picMensajes)
         Me.pnlMsg.Controls.Add(Me.LblInfo)
-        Me.pnlMsg.Location = New System.Drawing.Point(1, -6)
+        Me.pnlMsg.Location = New System.Drawing.Point(1, 536)
         Me.pnlMsg.Name = "pnlMsg"
         Me.pnlMsg.Size = New System.Drawing.Size(717, 19)
         Me.pnlMsg.TabIndex = 13
@@ -851,9 +851,9 @@ Partial Public Class FrmVts01
         Me.Panel1.Controls.Add(Me.Label12)
         Me.Panel1.Controls.Add(Me.LblEdo)
         Me.Panel1.Controls.Add(Me.ToolStrip1)
-        Me.Panel1.Location = New System.Drawing.Point(98, -4)
+        Me.Panel1.Location = New System.Drawing.Point(0, 0)
         Me.Panel1.Name = "Panel1"
-        Me.Panel1.Size = New System.Drawing.Size(722, 17)
+        Me.Panel1.Size = New System.Drawing.Size(819, 26)
         Me.Panel1.TabIndex = 12
         '
         'Label11
@@ -862,7 +862,7 @@ Partial Public Class FrmVts01
         Me.Label11.BackColor = System.Drawing.Color.Transparent
         Me.Label11.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label11.ForeColor = System.Drawing.Color.Blue
-        Me.Label11.Location = New System.Drawing.Point(-154, 2)
+        Me.Label11.Location = New System.Drawing.Point(660, 5)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(49, 13)
         Me.Label11.TabIndex = 15
@@ -871,7 +871,7 @@ Partial Public Class FrmVts01
         'Panel14
         '
         Me.Panel14.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel14.Location = New System.Drawing.Point(382, 6)
+        Me.Panel14.Location = New System.Drawing.Point(705, 19)
         Me.Panel14.Name = "Panel14"
         Me.Panel14.Size = New System.Drawing.Size(60, 1)
         Me.Panel14.TabIndex = 12
@@ -880,7 +880,7 @@ Partial Public Class FrmVts01
         '
         Me.txtPwd.BackColor = System.Drawing.Color.FromArgb(CType(CType(172, Byte), Integer), CType(CType(206, Byte), Integer), CType(CType(247, Byte), Integer))
         Me.txtPwd.BorderStyle = System.Windows.Forms.BorderStyle.None
-        Me.txtPwd.Location = New System.Drawing.Point(384, 8)
+        Me.txtPwd.Location = New System.Drawing.Point(705, 4)
         Me.txtPwd.Name = "txtPwd"
         Me.txtPwd.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
         Me.txtPwd.Size = New System.Drawing.Size(56, 14)
@@ -892,7 +892,7 @@ Partial Public Class FrmVts01
         Me.Label12.BackColor = System.Drawing.Color.Transparent
         Me.Label12.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label12.ForeColor = System.Drawing.Color.Blue
-        Me.Label12.Location = New System.Drawing.Point(36, 1)
+        Me.Label12.Location = New System.Drawing.Point(490, 5)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(45, 13)
         Me.Label12.TabIndex = 4
@@ -904,7 +904,7 @@ Partial Public Class FrmVts01
         Me.LblEdo.BackColor = System.Drawing.Color.Transparent
         Me.LblEdo.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblEdo.ForeColor = System.Drawing.Color.Red
-        Me.LblEdo.Location = New System.Drawing.Point(81, 3)
+        Me.LblEdo.Location = New System.Drawing.Point(530, 3)
         Me.LblEdo.Name = "LblEdo"
         Me.LblEdo.Size = New System.Drawing.Size(280, 18)
         Me.LblEdo.TabIndex = 8
