@@ -106,7 +106,7 @@ Partial Class FrmGen03
         'Panel4
         '
         Me.Panel4.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel4.Location = New System.Drawing.Point(151, 216)
+        Me.Panel4.Location = New System.Drawing.Point(151, 230)
         Me.Panel4.Name = "Panel4"
         Me.Panel4.Size = New System.Drawing.Size(526, 54)
         Me.Panel4.TabIndex = 204
@@ -124,7 +124,7 @@ Partial Class FrmGen03
         'Panel5
         '
         Me.Panel5.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel5.Location = New System.Drawing.Point(151, 193)
+        Me.Panel5.Location = New System.Drawing.Point(151, 230)
         Me.Panel5.Name = "Panel5"
         Me.Panel5.Size = New System.Drawing.Size(153, 26)
         Me.Panel5.TabIndex = 202
