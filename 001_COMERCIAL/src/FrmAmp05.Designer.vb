@@ -79,7 +79,7 @@ Partial Class FrmAmp05
         Me.pnlMsg.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.pnlMsg.Controls.Add(Me.picMensajes)
         Me.pnlMsg.Controls.Add(Me.LblInfo)
-        Me.pnlMsg.Location = New System.Drawing.Point(681, 391)
+        Me.pnlMsg.Location = New System.Drawing.Point(5, 390)
         Me.pnlMsg.Name = "pnlMsg"
         Me.pnlMsg.Size = New System.Drawing.Size(440, 25)
         Me.pnlMsg.TabIndex = 17
@@ -115,7 +115,7 @@ Partial Class FrmAmp05
         Me.pnlOpciones.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.pnlOpciones.Controls.Add(Me.lblEstado)
         Me.pnlOpciones.Controls.Add(Me.ToolStrip1)
-        Me.pnlOpciones.Location = New System.Drawing.Point(554, 81)
+        Me.pnlOpciones.Location = New System.Drawing.Point(5, 5)
         Me.pnlOpciones.Name = "pnlOpciones"
         Me.pnlOpciones.Size = New System.Drawing.Size(598, 105)
         Me.pnlOpciones.TabIndex = 16
@@ -233,7 +233,7 @@ Partial Class FrmAmp05
         Me.pnlBuscaProd.Controls.Add(Me.cmdF3P)
         Me.pnlBuscaProd.Controls.Add(Me.txtCodigoP)
         Me.pnlBuscaProd.Controls.Add(Me.Label21)
-        Me.pnlBuscaProd.Location = New System.Drawing.Point(531, 219)
+        Me.pnlBuscaProd.Location = New System.Drawing.Point(5, 140)
         Me.pnlBuscaProd.Name = "pnlBuscaProd"
         Me.pnlBuscaProd.Size = New System.Drawing.Size(620, 28)
         Me.pnlBuscaProd.TabIndex = 21
@@ -241,7 +241,7 @@ Partial Class FrmAmp05
         'Panel4
         '
         Me.Panel4.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel4.Location = New System.Drawing.Point(-20, -4)
+        Me.Panel4.Location = New System.Drawing.Point(-20, 40)
         Me.Panel4.Name = "Panel4"
         Me.Panel4.Size = New System.Drawing.Size(210, 28)
         Me.Panel4.TabIndex = 4
@@ -306,9 +306,9 @@ Partial Class FrmAmp05
         Me.Panel19.BackgroundImage = My.Resources.Resources.pestana
         Me.Panel19.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.Panel19.Controls.Add(Me.Label5)
-        Me.Panel19.Location = New System.Drawing.Point(334, 191)
+        Me.Panel19.Location = New System.Drawing.Point(5, 110)
         Me.Panel19.Name = "Panel19"
-        Me.Panel19.Size = New System.Drawing.Size(791, 28)
+        Me.Panel19.Size = New System.Drawing.Size(1110, 28)
         Me.Panel19.TabIndex = 17
         '
         'Label5
@@ -328,9 +328,9 @@ Partial Class FrmAmp05
         Me.grbDetalle.Controls.Add(Me.Label1)
         Me.grbDetalle.Controls.Add(Me.btnGrid)
         Me.grbDetalle.Controls.Add(Me.DgvPedidos)
-        Me.grbDetalle.Location = New System.Drawing.Point(334, 224)
+        Me.grbDetalle.Location = New System.Drawing.Point(5, 172)
         Me.grbDetalle.Name = "grbDetalle"
-        Me.grbDetalle.Size = New System.Drawing.Size(787, 211)
+        Me.grbDetalle.Size = New System.Drawing.Size(1110, 211)
         Me.grbDetalle.TabIndex = 20
         Me.grbDetalle.TabStop = False
         '
@@ -340,7 +340,7 @@ Partial Class FrmAmp05
         Me.Label1.BackColor = System.Drawing.Color.Transparent
         Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label1.ForeColor = System.Drawing.Color.Red
-        Me.Label1.Location = New System.Drawing.Point(476, 22)
+        Me.Label1.Location = New System.Drawing.Point(476, 0)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(266, 10)
         Me.Label1.TabIndex = 938
@@ -384,7 +384,7 @@ Partial Class FrmAmp05
         DataGridViewCellStyle5.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle5.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.DgvPedidos.DefaultCellStyle = DataGridViewCellStyle5
-        Me.DgvPedidos.Location = New System.Drawing.Point(4, 12)
+        Me.DgvPedidos.Location = New System.Drawing.Point(4, 20)
         Me.DgvPedidos.Name = "DgvPedidos"
         DataGridViewCellStyle6.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle6.BackColor = System.Drawing.SystemColors.Control
@@ -396,7 +396,7 @@ Partial Class FrmAmp05
         Me.DgvPedidos.RowHeadersDefaultCellStyle = DataGridViewCellStyle6
         Me.DgvPedidos.RowHeadersVisible = False
         Me.DgvPedidos.RowHeadersWidth = 50
-        Me.DgvPedidos.Size = New System.Drawing.Size(779, 194)
+        Me.DgvPedidos.Size = New System.Drawing.Size(1100, 186)
         Me.DgvPedidos.TabIndex = 908
         '
         'Ccodigo
