@@ -120,6 +120,7 @@ Public Class ScreenLayoutTests
     <InlineData("M42001", "tlsMenu Label1 lstEstructuras Label21 txtCodigoP cmdF3P Label20 txtNombreP lblunidad cboUnidadP Label4 txtCodigoM cmdF3M txtNombreM Label5 txtNivelOptimo grdContDatos TreeGridView1 chkDuplicaEstruc Label15 cboProcesos btnServicio btnServicio2 !btnServicio ToolStrip1 rdbComercial rdbProduccion Label18 txtCodMon btnConcepto Label17 TxtDescrip Label14 TxtUnidMed Label2 txtUnidad Label19 txtCantidadServ Label3 txtMonto")>
     <InlineData("M32003", "ToolStrip1 Label10 txtPwd CmbMotivo Label11 txtInstruccion dgvLote txtBusca dgvDocumento DgvDetalle Label6 txtPiezaEmp Label7 txtFormaEmp Label5 txtCantidad Label8 txtObserv Label1 txtFolio Label2 dtpEmbarques Label3 TxtElabora Label21 txtNomUni Label16 TxtCodUni btnBusca dgvEmbarques")>
     <InlineData("M31001", "ToolStrip1 Label12 LblEdo Label11 txtPwd Label10 TxtNoPedido Button4 Label21 Txtserie Label2 TxtFechaVen Label3 TxtFecha Label4 TxtCodigo Label5 TxtNombre Label6 TxtRfc Label7 TxtDirCli Label8 TxtDirEnv DgvPedidos BtnCanPedido BtnSolicitud CmbMotivo ChkEtiqueta ChkReetiqueta TextBox2 TextBox5 TextBox6")>
+    <InlineData("M41005", "ToolStrip1 Label5 Label21 txtCodigoP cmdF3P txtNombreP DgvPedidos")>
     <InlineData("M10001", "Label21 txtCodigoP cmdF3P Label2 txtNombreP lblLoteB txtLote GrdLotesP lbllote txtELote ToolStrip1")>
     Public Sub TheScreenShowsTheControlsOfItsJob(ByVal item As String, ByVal controles As String)
         EmpresaCompleta()
