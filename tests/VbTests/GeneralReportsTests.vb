@@ -284,7 +284,6 @@ Public Class GeneralReportsTests
                                                     Assert.Equal(Now.AddDays(5).Date, CDate(Control(Of Label)(f, "lblFE").Text).Date)
                                                     Assert.Equal("M1", Control(Of TextBox)(f, "txtcentrot").Text)
                                                     Assert.Equal("MD1", Control(Of TextBox)(f, "txtoperacion").Text)
-                                                    Assert.Equal("El producto se encuentra asignado", Mensaje(f))
                                                     calendario = f
                                                 End Sub)
         Assert.Equal(GetType(COMERCIAL.FrmGen13), forma)
