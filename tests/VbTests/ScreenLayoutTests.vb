@@ -137,6 +137,25 @@ Public Class ScreenLayoutTests
     End Sub
 
     ''' <summary>
+    ''' Tesorería (M30001): the toolbar lies over none of Acceso, its password box and frame, Estado
+    ''' and the state; under Mono a form shown again (the menu's ShowDialog of the same form) stacks
+    ''' the bar above them, so a bar docked across the panel hid the password box.
+    ''' </summary>
+    <Fact>
+    Public Sub TesoreriaBarLiesOverNoneOfItsPanel()
+        EmpresaCompleta()
+        Dim fallas As New List(Of String)
+        Abre("M30001", Sub(f)
+                           Espera(Function() Not Cargando(f))
+                           Dim barra = EnForma(Busca(f, "ToolStrip1"), f)
+                           For Each nombre In {"Label19", "txtPwd", "Panel14", "Label14", "LblEdo"}
+                               If EnForma(Busca(f, nombre), f).IntersectsWith(barra) Then fallas.Add(nombre & " lies under ToolStrip1")
+                           Next
+                       End Sub, New List(Of String))
+        Assert.True(fallas.Count = 0, String.Join("; ", fallas))
+    End Sub
+
+    ''' <summary>
     ''' The simulator's indirect-cost sheet (FrmCos06, Hoj. Indirecto once a cost is calculated): its toolbar,
     ''' the indirect and the administration groups with their titles lie inside the form.
     ''' </summary>
