@@ -98,7 +98,7 @@ Partial Public Class FrmRpCos01
                             If sTipoSistema = "AdminPAQ" Then
                                 sCantidad = iCLSdevuelveDts.DevuelveValor("sum(cunidades)As total", "mgw10010", "WHERE ctextoex01='" & oDt.Rows(m).Item("ordprod").ToString.Trim & "' and CIMPORTE03 = " & oConsumos.Rows(j).Item("proceso") & " AND cidprodu01=" & oConsumos.Rows(j).Item("cidprodu01") & " AND ciddocum02=33 AND CIMPORTE04 =" & oProd.Rows(r).Item("ident"), "I").Trim
                             Else
-                                sCantidad = If(ConsultaParametros.Consulta("SELECT sum(CUNIDADES)as total FROM planea_produccion PP inner join tblplaneamov PM on PP.ident=PM.idplanea inner join  admMovimientos M10 on PM.idmovim=M10.CIDMOVIMIENTO WHERE CTEXTOEXTRA1='" & oDt.Rows(m).Item("ordprod").ToString.Trim & "' and CONVERT(varchar(30), CIMPORTEEXTRA3) = ? AND CIDPRODUCTO=" & oConsumos.Rows(j).Item("cidprodu01") & " AND CIDDOCUMENTODE=33 AND CIMPORTEEXTRA4 =" & oProd.Rows(r).Item("ident") & " and grupo=" & oProd.Rows(r).Item("grupo"), oConsumos.Rows(j).Item("proceso").ToString.Trim).Rows(0).Field(Of Object)(0), "0").ToString.Trim
+                                sCantidad = ValorDelProceso("SELECT sum(CUNIDADES)as total FROM planea_produccion PP inner join tblplaneamov PM on PP.ident=PM.idplanea inner join  admMovimientos M10 on PM.idmovim=M10.CIDMOVIMIENTO WHERE CTEXTOEXTRA1='" & oDt.Rows(m).Item("ordprod").ToString.Trim & "' and CONVERT(varchar(30), CIMPORTEEXTRA3) = ? AND CIDPRODUCTO=" & oConsumos.Rows(j).Item("cidprodu01") & " AND CIDDOCUMENTODE=33 AND CIMPORTEEXTRA4 =" & oProd.Rows(r).Item("ident") & " and grupo=" & oProd.Rows(r).Item("grupo"), oConsumos.Rows(j).Item("proceso").ToString.Trim, "0")
                             End If
 
 
@@ -106,7 +106,7 @@ Partial Public Class FrmRpCos01
                                 If sTipoSistema = "AdminPAQ" Then
                                     sCantidad = iCLSdevuelveDts.DevuelveValor("sum(cunidades)As total", "mgw10010", "WHERE ctextoex01='" & oDt.Rows(m).Item("ordprod").ToString.Trim & "' and CIMPORTE03 = " & oConsumos.Rows(j).Item("proceso") & " AND cidprodu01=" & oConsumos.Rows(j).Item("cidprodu01") & " AND ciddocum02=33 AND CIMPORTE04 =" & oProd.Rows(r).Item("ident"), "I").Trim
                                 Else
-                                    sCantidad = If(ConsultaParametros.Consulta("SELECT sum(CUNIDADES)as total FROM admMovimientos WHERE CTEXTOEXTRA1='" & oDt.Rows(m).Item("ordprod").ToString.Trim & "' and CONVERT(varchar(30), CIMPORTEEXTRA3) = ? AND CIDPRODUCTO=" & oConsumos.Rows(j).Item("CIDPRODUCTO") & " AND CIDDOCUMENTODE=33 AND CIMPORTEEXTRA4 =" & oProd.Rows(r).Item("ident"), oConsumos.Rows(j).Item("proceso").ToString.Trim).Rows(0).Field(Of Object)(0), "0").ToString.Trim
+                                    sCantidad = ValorDelProceso("SELECT sum(CUNIDADES)as total FROM admMovimientos WHERE CTEXTOEXTRA1='" & oDt.Rows(m).Item("ordprod").ToString.Trim & "' and CONVERT(varchar(30), CIMPORTEEXTRA3) = ? AND CIDPRODUCTO=" & oConsumos.Rows(j).Item("CIDPRODUCTO") & " AND CIDDOCUMENTODE=33 AND CIMPORTEEXTRA4 =" & oProd.Rows(r).Item("ident"), oConsumos.Rows(j).Item("proceso").ToString.Trim, "0")
                                 End If
 
                             End If
@@ -154,12 +154,12 @@ Partial Public Class FrmRpCos01
                                     costoori = CDbl(sImporte) / CDbl(sUnidades)
                                 End If
                             Else
-                                Dim sUnidades As String = If(ConsultaParametros.Consulta("SELECT sum(CUNIDADES) FROM admmovimientos WHERE CTEXTOEXTRA1='" & oDt.Rows(m).Item("ordprod").ToString.Trim & "' and CONVERT(varchar(30), CIMPORTEEXTRA3) = ? AND CIDPRODUCTO=" & oConsumos.Rows(j).Item("cidprodu01") & " AND CIDDOCUMENTODE=33", oConsumos.Rows(j).Item("proceso").ToString.Trim).Rows(0).Field(Of Object)(0), "NULL").ToString.Trim
+                                Dim sUnidades As String = ValorDelProceso("SELECT sum(CUNIDADES) FROM admmovimientos WHERE CTEXTOEXTRA1='" & oDt.Rows(m).Item("ordprod").ToString.Trim & "' and CONVERT(varchar(30), CIMPORTEEXTRA3) = ? AND CIDPRODUCTO=" & oConsumos.Rows(j).Item("cidprodu01") & " AND CIDDOCUMENTODE=33", oConsumos.Rows(j).Item("proceso").ToString.Trim, "NULL")
                                 If sUnidades = "" Or sUnidades = "NULL" Then sUnidades = "0"
                                 If sUnidades = "0" Then
                                     costoori = "0"
                                 Else
-                                    costoori = If(ConsultaParametros.Consulta("SELECT round(sum(CUNIDADES * CCOSTOCAPTURADO)/sum(CUNIDADES)," & OdbConnection.iDecimalesUnidades & ") FROM admmovimientos WHERE CTEXTOEXTRA1='" & oDt.Rows(m).Item("ordprod").ToString.Trim & "' and CONVERT(varchar(30), CIMPORTEEXTRA3) = ? AND CIDPRODUCTO=" & oConsumos.Rows(j).Item("CIDPRODUCTO") & " AND CIDDOCUMENTODE=33", oConsumos.Rows(j).Item("proceso").ToString.Trim).Rows(0).Field(Of Object)(0), "NULL").ToString.Trim
+                                    costoori = ValorDelProceso("SELECT round(sum(CUNIDADES * CCOSTOCAPTURADO)/sum(CUNIDADES)," & OdbConnection.iDecimalesUnidades & ") FROM admmovimientos WHERE CTEXTOEXTRA1='" & oDt.Rows(m).Item("ordprod").ToString.Trim & "' and CONVERT(varchar(30), CIMPORTEEXTRA3) = ? AND CIDPRODUCTO=" & oConsumos.Rows(j).Item("CIDPRODUCTO") & " AND CIDDOCUMENTODE=33", oConsumos.Rows(j).Item("proceso").ToString.Trim, "NULL")
 
                                 End If
                             End If
@@ -171,7 +171,7 @@ Partial Public Class FrmRpCos01
                         If sTipoSistema = "AdminPAQ" Then
                             dDevolucion = iCLSdevuelveDts.DevuelveValor("sum(cunidades) devoluciones", "mgw10010", "where ctextoex01='" & oDt.Rows(m).Item("orden").ToString.Trim & "' and CIMPORTE03 = " & oConsumos.Rows(j).Item("cidprodu01") & " and cidprodu01=" & oConsumos.Rows(j).Item("cidprodu01") & " and ciddocum02=32 and ctextoex02='DEV'", "S")
                         Else
-                            dDevolucion = If(ConsultaParametros.Consulta("SELECT sum(cunidades) devoluciones FROM admmovimientos where ctextoextra1='" & oDt.Rows(m).Item("orden").ToString.Trim & "' and CONVERT(varchar(30), CIMPORTEEXTRA3) = ? and cidproducto=" & oConsumos.Rows(j).Item("cidprodu01") & " and ciddocumentode=32 and ctextoextra2='DEV'", oConsumos.Rows(j).Item("proceso").ToString.Trim).Rows(0).Field(Of Object)(0), "NULL").ToString.Trim
+                            dDevolucion = ValorDelProceso("SELECT sum(cunidades) devoluciones FROM admmovimientos where ctextoextra1='" & oDt.Rows(m).Item("orden").ToString.Trim & "' and CONVERT(varchar(30), CIMPORTEEXTRA3) = ? and cidproducto=" & oConsumos.Rows(j).Item("cidprodu01") & " and ciddocumentode=32 and ctextoextra2='DEV'", oConsumos.Rows(j).Item("proceso").ToString.Trim, "NULL")
                         End If
 
                         If dDevolucion = "NULL" Or dDevolucion = "" Then dDevolucion = "0"
@@ -333,6 +333,13 @@ Partial Public Class FrmRpCos01
 
     End Sub
 
+    ''' <summary>
+    ''' The first value of a query on the SQL company whose ? takes the process key, as DevuelveValor
+    ''' gives it: the trimmed text, or sVacio for an empty sum.
+    ''' </summary>
+    Private Function ValorDelProceso(ByVal sSql As String, ByVal sProceso As String, ByVal sVacio As String) As String
+        Return If(ConsultaParametros.Consulta(sSql, sProceso).Rows(0).Field(Of Object)(0), sVacio).ToString.Trim
+    End Function
 
 End Class
 End Namespace
