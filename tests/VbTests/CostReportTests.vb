@@ -203,17 +203,9 @@ Public Class CostReportTests
         PreparaEmpresa()
         Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE, CCOSTOESTANDAR) VALUES (2, '2002', 'Resina', 1, 3)",
                 "UPDATE planea_produccion SET proceso = 'INY'",
-                "INSERT INTO planea_produccion (codigo, orden, folio, tipodoc, padre, idprodu01, proceso, seriedoc, seccion, subgrupo, grupo, CANTIDAD, RESERVADO, producir, serie, bcierrecos) VALUES ('2', 12, 'A', 'OP', '1', 2, 'INY', '', 3, '0', 0, 25, 0, 25, 1, 0)",
                 "INSERT INTO admDocumentos (CIDDOCUMENTO, CFOLIO, CIDDOCUMENTODE, CFECHA) VALUES (30, 9, 33, '2026-12-08')",
                 "INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTO, CIDDOCUMENTODE, CIDPRODUCTO, CUNIDADES, CCOSTOCAPTURADO, CTEXTOEXTRA1, CIMPORTEEXTRA3, CIMPORTEEXTRA4) VALUES (300, 30, 33, 2, 20, 3, '12A->OP', 0, 1)")
-        Dim mensajes As New List(Of String)
-        Dim filas = Reporte("M50172_Click",
-            Sub(forma)
-                TodasLasOrdenes(forma)
-                CType(Busca(forma, "rdbEstandar"), RadioButton).Checked = True
-            End Sub, mensajes)
-        Assert.Empty(mensajes)
-        Assert.Equal("2002|25", String.Join(" ", filas.Select(Function(f) f(3) & "|" & CDbl(f(9)))))
+        ListaLaResinaPlaneada("INY", "rdbEstandar")
     End Sub
 
     ' M50172 "Consumos reales vs estimados" valued at the system's cost (Costo del sistema): the
@@ -221,13 +213,19 @@ Public Class CostReportTests
     <Fact>
     Public Sub RealVsEstimado_CostoDelSistemaValuaElMaterial()
         PreparaEmpresa()
-        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE, CCOSTOESTANDAR, CMETODOCOSTEO) VALUES (2, '2002', 'Resina', 1, 3, 6)",
-                "INSERT INTO planea_produccion (codigo, orden, folio, tipodoc, padre, idprodu01, proceso, seriedoc, seccion, subgrupo, grupo, CANTIDAD, RESERVADO, producir, serie, bcierrecos) VALUES ('2', 12, 'A', 'OP', '1', 2, 'ENS', '', 3, '0', 0, 25, 0, 25, 1, 0)")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE, CCOSTOESTANDAR, CMETODOCOSTEO) VALUES (2, '2002', 'Resina', 1, 3, 6)")
+        ListaLaResinaPlaneada("ENS", "rdbCostoSistema")
+    End Sub
+
+    ' Plans 25 of the resin (2002) for order 12A under the process and runs the report on every
+    ' order valued by the cost option: no message, and the resin's planned 25 is listed.
+    Private Shared Sub ListaLaResinaPlaneada(ByVal proceso As String, ByVal costo As String)
+        Ejecuta("INSERT INTO planea_produccion (codigo, orden, folio, tipodoc, padre, idprodu01, proceso, seriedoc, seccion, subgrupo, grupo, CANTIDAD, RESERVADO, producir, serie, bcierrecos) VALUES ('2', 12, 'A', 'OP', '1', 2, '" & proceso & "', '', 3, '0', 0, 25, 0, 25, 1, 0)")
         Dim mensajes As New List(Of String)
         Dim filas = Reporte("M50172_Click",
             Sub(forma)
                 TodasLasOrdenes(forma)
-                CType(Busca(forma, "rdbCostoSistema"), RadioButton).Checked = True
+                CType(Busca(forma, costo), RadioButton).Checked = True
             End Sub, mensajes)
         Assert.Empty(mensajes)
         Assert.Equal("2002|25", String.Join(" ", filas.Select(Function(f) f(3) & "|" & CDbl(f(9)))))
