@@ -210,7 +210,8 @@ Public Class CLSLlenaControl
                 If Control.SelectedText = Control.Text Then
                     Control.Clear()
                 End If
-                If Len(Control.Text) > Longitud Then ' condicional para validar los caracteres que introduzca el usuario
+                ' A length of 0 sets no limit on the text (the callers give only the decimals).
+                If Longitud > 0 And Len(Control.Text) > Longitud Then ' condicional para validar los caracteres que introduzca el usuario
                     numero.Handled = True
                 ElseIf InStr("0123456789." & Chr(8), numero.KeyChar) = 0 Then ' condicional para validar los números
                     numero.Handled = True

@@ -113,10 +113,10 @@ Public Class FrmCng00
             End If
 
             ' Checking "Opciones" forces "Salir" on and "Ayuda" off, with its whole subtree, under
-            ' the second root.
+            ' the root.
             If e.Node.Text = "Opciones" Then
                 If e.Node.Checked = True Then
-                    For Each d In TreeView1.Nodes(1).Nodes
+                    For Each d In TreeView1.Nodes(0).Nodes
                         If d.Text = "Salir" Then
                             d.Checked = True
                         End If
@@ -288,10 +288,10 @@ Public Class FrmCng00
                 ICLSLlenaControl.BloqueaControl(Me, False)
                 ICLSConfiguraControl.Permisos(FrmPrincipal.tsmPrincipal, TreeView1, permisos)
 
-                ' A user with no rows starts with these four entries under the second root
+                ' A user with no rows starts with these four entries under the root "Opciones"
                 ' checked.
                 Dim TreeViews As String() = {"Ayuda", "Acerca de...", "Acerca de", "Salir"}
-                For Each dnode As TreeNode In TreeView1.Nodes(1).Nodes
+                For Each dnode As TreeNode In TreeView1.Nodes(0).Nodes
                     Dim i As Integer = 0
                     Do
                         If dnode.Text = TreeViews(i) Then

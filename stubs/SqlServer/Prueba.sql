@@ -18,7 +18,7 @@ CREATE TABLE [dbo].[tbl00001tk](
 	[materno] [varchar](255) NULL,
 	[Totalopc] [float] NULL,
 	[ClaveEncrip] [varchar](255) NULL,
-	[acceso] [int] NULL,
+	[acceso] [bit] NULL,
 	[Seg] [varchar](255) NULL,
 	[Depto_req] [int] NULL
 )

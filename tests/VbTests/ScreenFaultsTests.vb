@@ -207,4 +207,63 @@ Public Class ScreenFaultsTests
         GetType(Control).GetMethod("OnClick", Privado).Invoke(Busca(panel, "btnAceptar"), {EventArgs.Empty})
         Assert.True(menu.Enabled)
     End Sub
+
+    ' M44004 "Montos a indirectos" (FrmCos03): an amount typed key by key, 19200.50, goes in whole
+    ' (its box gives numeros a length of 0) and is saved so.
+    <Fact>
+    Public Sub MontosAIndirectos_MontoTecleadoEntero()
+        Empresa("Cos", "tblcostosgraltk", "tblcostunidmtks", "procesos")
+        Dim mensajes As New List(Of String)
+        Abre("M44004", Sub(f)
+                           Escribe(f, "txtCodigoP", "REN")
+                           Escribe(f, "txtNombreP", "Renta")
+                           For Each c As Char In "19200.50"
+                               Teclea(Control(Of TextBox)(f, "txtMonto"), c)
+                           Next
+                           Control(Of ComboBox)(f, "cmbunidad").SelectedIndex = 3
+                           Pulsa(f, "tstAnalizar")
+                       End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Assert.Equal(19200.5, CDbl(Valor("SELECT Montocosto FROM tblcostosgraltk WHERE Codcosto='REN'")))
+    End Sub
+
+    ' M60002 "Permisos" (FrmCng00): a user with no permissions, picked with F3, shows no error and
+    ' comes with Ayuda and Salir ticked, which Guardar saves.
+    <Fact>
+    Public Sub Permisos_UsuarioSinPermisosTraeAyudaYSalir()
+        Empresa("Cfg", "tblaccesostks")
+        Usuario("s" & Guid.NewGuid().ToString("N").Substring(0, 8))
+        Dim id As String = Principal().Susuario
+        Dim mensajes As New List(Of String)
+        Abre("M60002", Sub(f)
+                           EligeConF3(f, "cmdF3Clientes", id)
+                           Pulsa(f, "tstGuardar")
+                       End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Dim guardados = Consulta("SELECT idacceso FROM tblaccesostks WHERE iduser=" & id).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0)).Trim).ToList()
+        Assert.Contains("M70000", guardados)
+        Assert.Contains("tsmSalir", guardados)
+    End Sub
+
+    ' M60001 "Usuarios" (FrmGen07): a user with access 0, clicked in the grid, shows the Acceso column
+    ' and the Activar/Desactivar box as stored, unticked, and Guardar keeps it at 0.
+    <Fact>
+    Public Sub Usuarios_MuestraYGuardaElAccesoGuardado()
+        Empresa("Gen")
+        Dim clave As String = "a" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Usuario(clave)
+        Dim columna As Object = Nothing, casilla As Boolean = True
+        Abre("M60001", Sub(f)
+                           Dim rejilla = Control(Of DataGridView)(f, "dgvUsuarios")
+                           Dim fila = rejilla.Rows.Cast(Of DataGridViewRow).First(Function(r) Celda(rejilla, r.Index, "cClave2").Trim = clave)
+                           rejilla.CurrentCell = fila.Cells("Paterno")
+                           columna = fila.Cells("acceso").Value
+                           GetType(Control).GetMethod("OnClick", Privado).Invoke(rejilla, {EventArgs.Empty})
+                           casilla = Control(Of CheckBox)(f, "chkDesac").Checked
+                           Pulsa(f, "TstEmbarque")
+                       End Sub)
+        Assert.Equal(False, columna)
+        Assert.False(casilla)
+        Assert.False(CBool(ConsultaEn("CompacWAdmin", "SELECT acceso FROM tbl00001tk WHERE clave='" & clave & "'").Rows(0)(0)))
+    End Sub
 End Class
