@@ -45,9 +45,9 @@ Partial Class FrmGen23
         Me.pnlMsg.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
         Me.pnlMsg.Controls.Add(Me.picMensajes)
         Me.pnlMsg.Controls.Add(Me.LblInfo)
-        Me.pnlMsg.Location = New System.Drawing.Point(3045, 1)
+        Me.pnlMsg.Location = New System.Drawing.Point(903, 800)
         Me.pnlMsg.Name = "pnlMsg"
-        Me.pnlMsg.Size = New System.Drawing.Size(1, 71)
+        Me.pnlMsg.Size = New System.Drawing.Size(480, 71)
         Me.pnlMsg.TabIndex = 7
         '
         'picMensajes

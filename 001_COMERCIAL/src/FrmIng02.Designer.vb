@@ -448,7 +448,7 @@ Partial Class FrmIng02
         Me.Panel2.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.Panel2.Controls.Add(Me.imgInfo)
         Me.Panel2.Controls.Add(Me.LblInfo)
-        Me.Panel2.Location = New System.Drawing.Point(-553, 36)
+        Me.Panel2.Location = New System.Drawing.Point(0, 36)
         Me.Panel2.Name = "Panel2"
         Me.Panel2.Size = New System.Drawing.Size(1353, 25)
         Me.Panel2.TabIndex = 1
@@ -457,7 +457,7 @@ Partial Class FrmIng02
         '
         Me.imgInfo.BackColor = System.Drawing.Color.Transparent
         Me.imgInfo.Image = My.Resources.Resources._Error
-        Me.imgInfo.Location = New System.Drawing.Point(-1087, 5)
+        Me.imgInfo.Location = New System.Drawing.Point(5, 5)
         Me.imgInfo.Name = "imgInfo"
         Me.imgInfo.Size = New System.Drawing.Size(20, 19)
         Me.imgInfo.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
@@ -470,7 +470,7 @@ Partial Class FrmIng02
         Me.LblInfo.BackColor = System.Drawing.Color.Transparent
         Me.LblInfo.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblInfo.ForeColor = System.Drawing.Color.Tomato
-        Me.LblInfo.Location = New System.Drawing.Point(-1065, 8)
+        Me.LblInfo.Location = New System.Drawing.Point(27, 8)
         Me.LblInfo.Name = "LblInfo"
         Me.LblInfo.Size = New System.Drawing.Size(17, 15)
         Me.LblInfo.TabIndex = 0

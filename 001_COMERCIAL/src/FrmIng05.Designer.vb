@@ -173,7 +173,7 @@ Partial Class FrmIng05
         '
         Me.Label6.AutoSize = True
         Me.Label6.BackColor = System.Drawing.Color.Transparent
-        Me.Label6.Location = New System.Drawing.Point(19, 72)
+        Me.Label6.Location = New System.Drawing.Point(19, 197)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(110, 13)
         Me.Label6.TabIndex = 0
@@ -278,7 +278,7 @@ Partial Class FrmIng05
         '
         Me.Label4.AutoSize = True
         Me.Label4.BackColor = System.Drawing.Color.Transparent
-        Me.Label4.Location = New System.Drawing.Point(22, 38)
+        Me.Label4.Location = New System.Drawing.Point(22, 64)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(62, 13)
         Me.Label4.TabIndex = 0
@@ -427,7 +427,7 @@ Partial Class FrmIng05
         '
         Me.Label5.AutoSize = True
         Me.Label5.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.Label5.Location = New System.Drawing.Point(40, 18)
+        Me.Label5.Location = New System.Drawing.Point(40, 27)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(44, 13)
         Me.Label5.TabIndex = 1
@@ -448,7 +448,7 @@ Partial Class FrmIng05
         Me.Label9.AutoSize = True
         Me.Label9.BackColor = System.Drawing.SystemColors.Control
         Me.Label9.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.Label9.Location = New System.Drawing.Point(53, 22)
+        Me.Label9.Location = New System.Drawing.Point(53, 9)
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(40, 13)
         Me.Label9.TabIndex = 0
@@ -544,7 +544,7 @@ Partial Class FrmIng05
         'Label13
         '
         Me.Label13.AutoSize = True
-        Me.Label13.Location = New System.Drawing.Point(303, 54)
+        Me.Label13.Location = New System.Drawing.Point(80, 45)
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(130, 13)
         Me.Label13.TabIndex = 0

@@ -146,9 +146,9 @@ Partial Class FrmIng09
         Me.pnlDatos.Controls.Add(Me.Label7)
         Me.pnlDatos.Controls.Add(Me.Label14)
         Me.pnlDatos.Controls.Add(Me.Label6)
-        Me.pnlDatos.Location = New System.Drawing.Point(-3000, -3000)
+        Me.pnlDatos.Location = New System.Drawing.Point(3, 447)
         Me.pnlDatos.Name = "pnlDatos"
-        Me.pnlDatos.Size = New System.Drawing.Size(30, 30)
+        Me.pnlDatos.Size = New System.Drawing.Size(971, 60)
         Me.pnlDatos.TabIndex = 2
         '
         'Panel22
@@ -164,10 +164,10 @@ Partial Class FrmIng09
         Me.txtNM.BackColor = System.Drawing.SystemColors.Control
         Me.txtNM.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.txtNM.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.txtNM.Location = New System.Drawing.Point(10107, 3903)
+        Me.txtNM.Location = New System.Drawing.Point(650, 8)
         Me.txtNM.Name = "txtNM"
         Me.txtNM.ReadOnly = True
-        Me.txtNM.Size = New System.Drawing.Size(0, 27)
+        Me.txtNM.Size = New System.Drawing.Size(60, 20)
         Me.txtNM.TabIndex = 29
         Me.txtNM.TabStop = False
         Me.txtNM.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
@@ -175,7 +175,7 @@ Partial Class FrmIng09
         'Label17
         '
         Me.Label17.AutoSize = True
-        Me.Label17.Location = New System.Drawing.Point(8859, 3857)
+        Me.Label17.Location = New System.Drawing.Point(580, 8)
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(0, 13)
         Me.Label17.TabIndex = 33
@@ -202,10 +202,10 @@ Partial Class FrmIng09
         Me.txtCMaq.BackColor = System.Drawing.SystemColors.Control
         Me.txtCMaq.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.txtCMaq.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.txtCMaq.Location = New System.Drawing.Point(3944, 4871)
+        Me.txtCMaq.Location = New System.Drawing.Point(107, 34)
         Me.txtCMaq.Name = "txtCMaq"
         Me.txtCMaq.ReadOnly = True
-        Me.txtCMaq.Size = New System.Drawing.Size(51, 27)
+        Me.txtCMaq.Size = New System.Drawing.Size(100, 20)
         Me.txtCMaq.TabIndex = 37
         Me.txtCMaq.TabStop = False
         Me.txtCMaq.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
@@ -215,10 +215,10 @@ Partial Class FrmIng09
         Me.txtMaquina.BackColor = System.Drawing.SystemColors.Control
         Me.txtMaquina.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.txtMaquina.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.txtMaquina.Location = New System.Drawing.Point(1410, 3925)
+        Me.txtMaquina.Location = New System.Drawing.Point(212, 32)
         Me.txtMaquina.Name = "txtMaquina"
         Me.txtMaquina.ReadOnly = True
-        Me.txtMaquina.Size = New System.Drawing.Size(411, 27)
+        Me.txtMaquina.Size = New System.Drawing.Size(350, 20)
         Me.txtMaquina.TabIndex = 36
         Me.txtMaquina.TabStop = False
         '
@@ -243,10 +243,10 @@ Partial Class FrmIng09
         Me.txtCMolde.BackColor = System.Drawing.SystemColors.Control
         Me.txtCMolde.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.txtCMolde.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.txtCMolde.Location = New System.Drawing.Point(6481, 8)
+        Me.txtCMolde.Location = New System.Drawing.Point(107, 6)
         Me.txtCMolde.Name = "txtCMolde"
         Me.txtCMolde.ReadOnly = True
-        Me.txtCMolde.Size = New System.Drawing.Size(113, 13)
+        Me.txtCMolde.Size = New System.Drawing.Size(100, 20)
         Me.txtCMolde.TabIndex = 38
         Me.txtCMolde.TabStop = False
         Me.txtCMolde.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
@@ -256,10 +256,10 @@ Partial Class FrmIng09
         Me.txtMolde.BackColor = System.Drawing.SystemColors.Control
         Me.txtMolde.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.txtMolde.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.txtMolde.Location = New System.Drawing.Point(8308, 3920)
+        Me.txtMolde.Location = New System.Drawing.Point(212, 6)
         Me.txtMolde.Name = "txtMolde"
         Me.txtMolde.ReadOnly = True
-        Me.txtMolde.Size = New System.Drawing.Size(606, 27)
+        Me.txtMolde.Size = New System.Drawing.Size(350, 20)
         Me.txtMolde.TabIndex = 39
         Me.txtMolde.TabStop = False
         '
@@ -277,7 +277,7 @@ Partial Class FrmIng09
         '
         Me.Label7.AutoSize = True
         Me.Label7.BackColor = System.Drawing.SystemColors.Control
-        Me.Label7.Location = New System.Drawing.Point(5527, 3748)
+        Me.Label7.Location = New System.Drawing.Point(6, 34)
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(0, 13)
         Me.Label7.TabIndex = 33
@@ -297,7 +297,7 @@ Partial Class FrmIng09
         '
         Me.Label6.AutoSize = True
         Me.Label6.BackColor = System.Drawing.SystemColors.Control
-        Me.Label6.Location = New System.Drawing.Point(8072, 3912)
+        Me.Label6.Location = New System.Drawing.Point(6, 8)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(71, 13)
         Me.Label6.TabIndex = 32
@@ -316,17 +316,17 @@ Partial Class FrmIng09
         Me.txtProducto.BackColor = System.Drawing.SystemColors.ControlLightLight
         Me.txtProducto.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.txtProducto.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.txtProducto.Location = New System.Drawing.Point(3711, 3976)
+        Me.txtProducto.Location = New System.Drawing.Point(110, 421)
         Me.txtProducto.Name = "txtProducto"
         Me.txtProducto.ReadOnly = True
-        Me.txtProducto.Size = New System.Drawing.Size(74, 27)
+        Me.txtProducto.Size = New System.Drawing.Size(400, 20)
         Me.txtProducto.TabIndex = 2
         Me.txtProducto.TabStop = False
         '
         'Label5
         '
         Me.Label5.AutoSize = True
-        Me.Label5.Location = New System.Drawing.Point(3648, 3993)
+        Me.Label5.Location = New System.Drawing.Point(10, 425)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(0, 13)
         Me.Label5.TabIndex = 0
@@ -336,7 +336,7 @@ Partial Class FrmIng09
         '
         Me.Label10.AutoSize = True
         Me.Label10.BackColor = System.Drawing.SystemColors.Control
-        Me.Label10.Location = New System.Drawing.Point(7450, 3870)
+        Me.Label10.Location = New System.Drawing.Point(420, 12)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(105, 13)
         Me.Label10.TabIndex = 12
@@ -348,10 +348,10 @@ Partial Class FrmIng09
         Me.txtPxH.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.txtPxH.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
         Me.txtPxH.Enabled = False
-        Me.txtPxH.Location = New System.Drawing.Point(10088, 4915)
+        Me.txtPxH.Location = New System.Drawing.Point(540, 10)
         Me.txtPxH.Name = "txtPxH"
         Me.txtPxH.ReadOnly = True
-        Me.txtPxH.Size = New System.Drawing.Size(0, 13)
+        Me.txtPxH.Size = New System.Drawing.Size(90, 20)
         Me.txtPxH.TabIndex = 4
         Me.txtPxH.TabStop = False
         Me.txtPxH.Text = "0"
@@ -379,10 +379,10 @@ Partial Class FrmIng09
         Me.txtCav.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.txtCav.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
         Me.txtCav.Enabled = False
-        Me.txtCav.Location = New System.Drawing.Point(-1702, 5118)
+        Me.txtCav.Location = New System.Drawing.Point(540, 37)
         Me.txtCav.Name = "txtCav"
         Me.txtCav.ReadOnly = True
-        Me.txtCav.Size = New System.Drawing.Size(51, 27)
+        Me.txtCav.Size = New System.Drawing.Size(70, 20)
         Me.txtCav.TabIndex = 2
         Me.txtCav.TabStop = False
         Me.txtCav.Text = "0"
@@ -392,7 +392,7 @@ Partial Class FrmIng09
         '
         Me.Label13.AutoSize = True
         Me.Label13.BackColor = System.Drawing.SystemColors.Control
-        Me.Label13.Location = New System.Drawing.Point(4483, 5176)
+        Me.Label13.Location = New System.Drawing.Point(420, 37)
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 13)
         Me.Label13.TabIndex = 29
@@ -403,7 +403,7 @@ Partial Class FrmIng09
         Me.rdoBajaMolde.AutoSize = True
         Me.rdoBajaMolde.BackColor = System.Drawing.SystemColors.Control
         Me.rdoBajaMolde.Checked = True
-        Me.rdoBajaMolde.Location = New System.Drawing.Point(7584, 5021)
+        Me.rdoBajaMolde.Location = New System.Drawing.Point(10, 6)
         Me.rdoBajaMolde.Name = "rdoBajaMolde"
         Me.rdoBajaMolde.Size = New System.Drawing.Size(0, 17)
         Me.rdoBajaMolde.TabIndex = 0
@@ -415,7 +415,7 @@ Partial Class FrmIng09
         '
         Me.rdoBajaMaq.AutoSize = True
         Me.rdoBajaMaq.BackColor = System.Drawing.SystemColors.Control
-        Me.rdoBajaMaq.Location = New System.Drawing.Point(4977, 5017)
+        Me.rdoBajaMaq.Location = New System.Drawing.Point(220, 6)
         Me.rdoBajaMaq.Name = "rdoBajaMaq"
         Me.rdoBajaMaq.Size = New System.Drawing.Size(7, 17)
         Me.rdoBajaMaq.TabIndex = 1
@@ -426,7 +426,7 @@ Partial Class FrmIng09
         '
         Me.rdoTiempoUser.AutoSize = True
         Me.rdoTiempoUser.BackColor = System.Drawing.SystemColors.Control
-        Me.rdoTiempoUser.Location = New System.Drawing.Point(5279, 4981)
+        Me.rdoTiempoUser.Location = New System.Drawing.Point(10, 60)
         Me.rdoTiempoUser.Name = "rdoTiempoUser"
         Me.rdoTiempoUser.Size = New System.Drawing.Size(0, 17)
         Me.rdoTiempoUser.TabIndex = 44
@@ -438,7 +438,7 @@ Partial Class FrmIng09
         Me.chkLEnsam.AutoSize = True
         Me.chkLEnsam.BackColor = System.Drawing.SystemColors.Control
         Me.chkLEnsam.CheckAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.chkLEnsam.Location = New System.Drawing.Point(5527, 4900)
+        Me.chkLEnsam.Location = New System.Drawing.Point(420, 62)
         Me.chkLEnsam.Name = "chkLEnsam"
         Me.chkLEnsam.Size = New System.Drawing.Size(6, 7)
         Me.chkLEnsam.TabIndex = 17
@@ -448,9 +448,9 @@ Partial Class FrmIng09
         'Panel16
         '
         Me.Panel16.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel16.Location = New System.Drawing.Point(-3925, 4960)
+        Me.Panel16.Location = New System.Drawing.Point(290, 30)
         Me.Panel16.Name = "Panel16"
-        Me.Panel16.Size = New System.Drawing.Size(3, 1)
+        Me.Panel16.Size = New System.Drawing.Size(90, 1)
         Me.Panel16.TabIndex = 27
         '
         'rdoCiclos
@@ -458,7 +458,7 @@ Partial Class FrmIng09
         Me.rdoCiclos.AutoSize = True
         Me.rdoCiclos.BackColor = System.Drawing.SystemColors.Control
         Me.rdoCiclos.Checked = True
-        Me.rdoCiclos.Location = New System.Drawing.Point(-1702, 4984)
+        Me.rdoCiclos.Location = New System.Drawing.Point(10, 10)
         Me.rdoCiclos.Name = "rdoCiclos"
         Me.rdoCiclos.Size = New System.Drawing.Size(37, 17)
         Me.rdoCiclos.TabIndex = 1
@@ -471,9 +471,9 @@ Partial Class FrmIng09
         Me.txtCiclo.BackColor = System.Drawing.SystemColors.Control
         Me.txtCiclo.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.txtCiclo.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.txtCiclo.Location = New System.Drawing.Point(6489, 3980)
+        Me.txtCiclo.Location = New System.Drawing.Point(290, 10)
         Me.txtCiclo.Name = "txtCiclo"
-        Me.txtCiclo.Size = New System.Drawing.Size(33, 20)
+        Me.txtCiclo.Size = New System.Drawing.Size(90, 20)
         Me.txtCiclo.TabIndex = 28
         Me.txtCiclo.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
@@ -481,7 +481,7 @@ Partial Class FrmIng09
         '
         Me.rdoTiempoFijo.AutoSize = True
         Me.rdoTiempoFijo.BackColor = System.Drawing.SystemColors.Control
-        Me.rdoTiempoFijo.Location = New System.Drawing.Point(-5192, 5058)
+        Me.rdoTiempoFijo.Location = New System.Drawing.Point(10, 35)
         Me.rdoTiempoFijo.Name = "rdoTiempoFijo"
         Me.rdoTiempoFijo.Size = New System.Drawing.Size(142, 17)
         Me.rdoTiempoFijo.TabIndex = 45
@@ -492,7 +492,7 @@ Partial Class FrmIng09
         '
         Me.Label12.AutoSize = True
         Me.Label12.BackColor = System.Drawing.SystemColors.Control
-        Me.Label12.Location = New System.Drawing.Point(-5853, 4894)
+        Me.Label12.Location = New System.Drawing.Point(200, 12)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(0, 13)
         Me.Label12.TabIndex = 29
@@ -505,9 +505,9 @@ Partial Class FrmIng09
         Me.Panel5.Controls.Add(Me.Panel4)
         Me.Panel5.Controls.Add(Me.Label9)
         Me.Panel5.Controls.Add(Me.txtDatBuscar)
-        Me.Panel5.Location = New System.Drawing.Point(-2221, 246)
+        Me.Panel5.Location = New System.Drawing.Point(3, 47)
         Me.Panel5.Name = "Panel5"
-        Me.Panel5.Size = New System.Drawing.Size(4427, 307)
+        Me.Panel5.Size = New System.Drawing.Size(400, 34)
         Me.Panel5.TabIndex = 0
         '
         'Panel4
@@ -523,7 +523,7 @@ Partial Class FrmIng09
         Me.Label9.AutoSize = True
         Me.Label9.BackColor = System.Drawing.SystemColors.Control
         Me.Label9.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.Label9.Location = New System.Drawing.Point(3026, 131)
+        Me.Label9.Location = New System.Drawing.Point(8, 10)
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(0, 13)
         Me.Label9.TabIndex = 4
@@ -534,7 +534,7 @@ Partial Class FrmIng09
         Me.txtDatBuscar.BackColor = System.Drawing.SystemColors.Control
         Me.txtDatBuscar.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.txtDatBuscar.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.txtDatBuscar.Location = New System.Drawing.Point(220, 263)
+        Me.txtDatBuscar.Location = New System.Drawing.Point(110, 6)
         Me.txtDatBuscar.Name = "txtDatBuscar"
         Me.txtDatBuscar.Size = New System.Drawing.Size(205, 20)
         Me.txtDatBuscar.TabIndex = 0
@@ -547,15 +547,15 @@ Partial Class FrmIng09
         Me.Panel11.Controls.Add(Me.rdoMaquina)
         Me.Panel11.Controls.Add(Me.rdoProducto)
         Me.Panel11.Controls.Add(Me.rdoMolde)
-        Me.Panel11.Location = New System.Drawing.Point(-3042, 337)
+        Me.Panel11.Location = New System.Drawing.Point(462, 47)
         Me.Panel11.Name = "Panel11"
-        Me.Panel11.Size = New System.Drawing.Size(1661, 88)
+        Me.Panel11.Size = New System.Drawing.Size(512, 34)
         Me.Panel11.TabIndex = 43
         '
         'chkVerDesactivados
         '
         Me.chkVerDesactivados.AutoSize = True
-        Me.chkVerDesactivados.Location = New System.Drawing.Point(4150, 296)
+        Me.chkVerDesactivados.Location = New System.Drawing.Point(345, 8)
         Me.chkVerDesactivados.Name = "chkVerDesactivados"
         Me.chkVerDesactivados.Size = New System.Drawing.Size(0, 17)
         Me.chkVerDesactivados.TabIndex = 4
@@ -566,7 +566,7 @@ Partial Class FrmIng09
         '
         Me.rdoMaquina.AutoSize = True
         Me.rdoMaquina.BackColor = System.Drawing.SystemColors.Control
-        Me.rdoMaquina.Location = New System.Drawing.Point(-1201, 309)
+        Me.rdoMaquina.Location = New System.Drawing.Point(185, 8)
         Me.rdoMaquina.Name = "rdoMaquina"
         Me.rdoMaquina.Size = New System.Drawing.Size(0, 13)
         Me.rdoMaquina.TabIndex = 8
@@ -578,7 +578,7 @@ Partial Class FrmIng09
         Me.rdoProducto.AutoSize = True
         Me.rdoProducto.BackColor = System.Drawing.SystemColors.Control
         Me.rdoProducto.Checked = True
-        Me.rdoProducto.Location = New System.Drawing.Point(49, 350)
+        Me.rdoProducto.Location = New System.Drawing.Point(6, 8)
         Me.rdoProducto.Name = "rdoProducto"
         Me.rdoProducto.Size = New System.Drawing.Size(0, 17)
         Me.rdoProducto.TabIndex = 5
@@ -590,7 +590,7 @@ Partial Class FrmIng09
         '
         Me.rdoMolde.AutoSize = True
         Me.rdoMolde.BackColor = System.Drawing.SystemColors.Control
-        Me.rdoMolde.Location = New System.Drawing.Point(46, 302)
+        Me.rdoMolde.Location = New System.Drawing.Point(90, 8)
         Me.rdoMolde.Name = "rdoMolde"
         Me.rdoMolde.Size = New System.Drawing.Size(0, 17)
         Me.rdoMolde.TabIndex = 2
@@ -601,7 +601,7 @@ Partial Class FrmIng09
         '
         Me.Label8.AutoSize = True
         Me.Label8.BackColor = System.Drawing.Color.Transparent
-        Me.Label8.Location = New System.Drawing.Point(-2201, 214)
+        Me.Label8.Location = New System.Drawing.Point(410, 57)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(0, 13)
         Me.Label8.TabIndex = 36
@@ -625,13 +625,13 @@ Partial Class FrmIng09
         Me.dgvMolMaq.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle1
         Me.dgvMolMaq.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgvMolMaq.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.cprod, Me.nprod, Me.cmol, Me.nmol, Me.cmaq, Me.nmaq, Me.nivel_maq, Me.ciclo, Me.activo})
-        Me.dgvMolMaq.Location = New System.Drawing.Point(3, 44)
+        Me.dgvMolMaq.Location = New System.Drawing.Point(3, 85)
         Me.dgvMolMaq.MultiSelect = False
         Me.dgvMolMaq.Name = "dgvMolMaq"
         Me.dgvMolMaq.ReadOnly = True
         Me.dgvMolMaq.RowHeadersVisible = False
         Me.dgvMolMaq.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.dgvMolMaq.Size = New System.Drawing.Size(6459, 151)
+        Me.dgvMolMaq.Size = New System.Drawing.Size(971, 330)
         Me.dgvMolMaq.StandardTab = True
         Me.dgvMolMaq.TabIndex = 1
         '
@@ -885,16 +885,16 @@ Partial Class FrmIng09
         Me.pnlMsg.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.pnlMsg.Controls.Add(Me.picMensajes)
         Me.pnlMsg.Controls.Add(Me.lblMensajes)
-        Me.pnlMsg.Location = New System.Drawing.Point(-4601, 885)
+        Me.pnlMsg.Location = New System.Drawing.Point(0, 707)
         Me.pnlMsg.Name = "pnlMsg"
-        Me.pnlMsg.Size = New System.Drawing.Size(1000, 20)
+        Me.pnlMsg.Size = New System.Drawing.Size(977, 20)
         Me.pnlMsg.TabIndex = 67
         '
         'picMensajes
         '
         Me.picMensajes.BackColor = System.Drawing.Color.Transparent
         Me.picMensajes.Image = My.Resources.Resources.Info
-        Me.picMensajes.Location = New System.Drawing.Point(5475, 6070)
+        Me.picMensajes.Location = New System.Drawing.Point(4, 4)
         Me.picMensajes.Name = "picMensajes"
         Me.picMensajes.Size = New System.Drawing.Size(12, 12)
         Me.picMensajes.TabIndex = 57
@@ -906,7 +906,7 @@ Partial Class FrmIng09
         Me.lblMensajes.BackColor = System.Drawing.Color.Transparent
         Me.lblMensajes.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblMensajes.ForeColor = System.Drawing.Color.FromArgb(CType(CType(219, Byte), Integer), CType(CType(191, Byte), Integer), CType(CType(191, Byte), Integer))
-        Me.lblMensajes.Location = New System.Drawing.Point(3108, 13)
+        Me.lblMensajes.Location = New System.Drawing.Point(22, 2)
         Me.lblMensajes.Name = "lblMensajes"
         Me.lblMensajes.Size = New System.Drawing.Size(0, 18)
         Me.lblMensajes.TabIndex = 14
@@ -952,16 +952,16 @@ Partial Class FrmIng09
         Me.Panel17.Controls.Add(Me.rdoTiempoFijo)
         Me.Panel17.Controls.Add(Me.rdoCiclos)
         Me.Panel17.Controls.Add(Me.txtCiclo)
-        Me.Panel17.Location = New System.Drawing.Point(3123, -233)
+        Me.Panel17.Location = New System.Drawing.Point(3, 512)
         Me.Panel17.Name = "Panel17"
-        Me.Panel17.Size = New System.Drawing.Size(57, 20)
+        Me.Panel17.Size = New System.Drawing.Size(971, 88)
         Me.Panel17.TabIndex = 30
         '
         'Label18
         '
         Me.Label18.AutoSize = True
         Me.Label18.BackColor = System.Drawing.SystemColors.Control
-        Me.Label18.Location = New System.Drawing.Point(9288, 4886)
+        Me.Label18.Location = New System.Drawing.Point(200, 37)
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(0, 13)
         Me.Label18.TabIndex = 46
@@ -980,9 +980,9 @@ Partial Class FrmIng09
         Me.txtPzaFab.BackColor = System.Drawing.SystemColors.Control
         Me.txtPzaFab.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.txtPzaFab.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.txtPzaFab.Location = New System.Drawing.Point(10302, 4864)
+        Me.txtPzaFab.Location = New System.Drawing.Point(290, 35)
         Me.txtPzaFab.Name = "txtPzaFab"
-        Me.txtPzaFab.Size = New System.Drawing.Size(172, 30)
+        Me.txtPzaFab.Size = New System.Drawing.Size(90, 20)
         Me.txtPzaFab.TabIndex = 39
         Me.txtPzaFab.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
@@ -992,9 +992,9 @@ Partial Class FrmIng09
         Me.Panel24.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Panel24.Controls.Add(Me.rdoBajaMolde)
         Me.Panel24.Controls.Add(Me.rdoBajaMaq)
-        Me.Panel24.Location = New System.Drawing.Point(-1466, 5091)
+        Me.Panel24.Location = New System.Drawing.Point(3, 605)
         Me.Panel24.Name = "Panel24"
-        Me.Panel24.Size = New System.Drawing.Size(9681, 51)
+        Me.Panel24.Size = New System.Drawing.Size(971, 30)
         Me.Panel24.TabIndex = 46
         '
         'DataGridViewTextBoxColumn1

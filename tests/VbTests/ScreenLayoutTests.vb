@@ -208,4 +208,57 @@ Public Class ScreenLayoutTests
                    End Sub, New List(Of String))
         Assert.NotEqual(Color.FromArgb(255, 0, 0, 0), pixel)
     End Sub
+
+    ''' <summary>
+    ''' Issue 46: the message bar of Centros de trabajo (FrmIng02) after Guardar with no clave and of Saldo cero
+    ''' (FrmGen23) after a wrong password, and the labels of Ciclos de producción (FrmIng05) beside their rows,
+    ''' lie within the form and under no other control.
+    ''' </summary>
+    <Theory>
+    <InlineData("M21003", "!tstAgregar LblInfo imgInfo")>
+    <InlineData("M10005", "!btnConcepto LblInfo picMensajes")>
+    <InlineData("M42002", "tstMenu Label4 Label9 Label5 Label6 Label13")>
+    Public Sub TheMessageAndLabelsOfTheScreenShow(ByVal item As String, ByVal controles As String)
+        EmpresaCompleta()
+        ' The signed-in user has a password, which the empty box does not give.
+        Usuario("k" & Guid.NewGuid().ToString("N").Substring(0, 8))
+        Dim fallas As New List(Of String)
+        Abre(item, Sub(f) Revisa(f, controles.Split(" "c), fallas))
+        fallas.RemoveAll(Function(falla) falla Is Nothing)
+        Assert.True(fallas.Count = 0, String.Join("; ", fallas))
+    End Sub
+
+    ''' <summary>
+    ''' Ciclos de producción's Consultar (FrmIng09): the search, its filters, the relation picked and its
+    ''' cycle and the message bar lie on the form; the cycle typed there is saved with its pieces per hour.
+    ''' </summary>
+    <Fact>
+    Public Sub ConsultaDeCiclosGuardaElCicloDesdeLaPantalla()
+        EmpresaCompleta()
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO) VALUES (1, 'TAPA', 'Tapa 38 mm', 1)",
+                "INSERT INTO procesos (clave, nombre, V_inef) VALUES ('INY', 'Inyección', 3060)",
+                "INSERT INTO moldes (cve_molde, codigo_m, nombre, proceso, n_cav, tcambiom, estado) VALUES ('OP1', 'OP1', 'Tapa', 'INY', 4, 0, 1)",
+                "INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, id_molde, proceso, cantidad, n_optimo) VALUES ('0', '1', '11', 1, 1, 'INY', 1, 2)",
+                "INSERT INTO maquinas (clave, nombre, estado) VALUES ('M1', 'Inyectora', 0)",
+                "INSERT INTO moldes_maquina (idprodu01, cve_molde, cve_maq, nivel_maq, ciclo, p_hora, l_ensamble, ftrabajo, pzas_fabri, activa) VALUES (1, '1', 'M1', 1, 12, 1020, 0, 1, 0, 1)")
+        Dim fallas As New List(Of String)
+        Dim mensajes As New List(Of String)
+        DesdeMenu("M42002", Sub(f)
+                                Conduce(Sub() Pulsa(f, "tstConsultar"),
+                                        Function()
+                                            Dim consulta = Abierta("FrmIng09")
+                                            If consulta Is Nothing OrElse Cargando(consulta) Then Return False
+                                            Revisa(consulta, "tstMenu txtDatBuscar rdoProducto rdoMolde rdoMaquina chkVerDesactivados dgvMolMaq txtProducto txtMolde txtMaquina rdoCiclos txtCiclo txtPxH pnlMsg".Split(" "c), fallas)
+                                            Escribe(consulta, "txtCiclo", "15")
+                                            Pulsa(consulta, "tstGuardar")
+                                            Espera(Function() Not Cargando(consulta))
+                                            Return True
+                                        End Function, Function() CierraMensajes(mensajes))
+                            End Sub, mensajes)
+        Assert.True(mensajes.Count = 0, String.Join(" | ", mensajes))
+        fallas.RemoveAll(Function(falla) falla Is Nothing)
+        Assert.True(fallas.Count = 0, String.Join("; ", fallas))
+        ' 3060 / 15 seconds * 4 cavities
+        Assert.Equal({"15", "816"}, Consulta("SELECT ciclo, p_hora FROM moldes_maquina").Rows(0).ItemArray.Select(Function(v) CDec(v).ToString("0.###")).ToArray())
+    End Sub
 End Class
