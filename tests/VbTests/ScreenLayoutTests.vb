@@ -230,7 +230,8 @@ Public Class ScreenLayoutTests
 
     ''' <summary>
     ''' Ciclos de producción's Consultar (FrmIng09): the search, its filters, the relation picked and its
-    ''' cycle and the message bar lie on the form; the cycle typed there is saved with its pieces per hour.
+    ''' cycle and the message bar lie on the form; the cycle typed there for the relation picked is saved with its
+    ''' pieces per hour.
     ''' </summary>
     <Fact>
     Public Sub ConsultaDeCiclosGuardaElCicloDesdeLaPantalla()
@@ -249,6 +250,8 @@ Public Class ScreenLayoutTests
                                             Dim consulta = Abierta("FrmIng09")
                                             If consulta Is Nothing OrElse Cargando(consulta) Then Return False
                                             Revisa(consulta, "tstMenu txtDatBuscar rdoProducto rdoMolde rdoMaquina chkVerDesactivados dgvMolMaq txtProducto txtMolde txtMaquina rdoCiclos txtCiclo txtPxH pnlMsg".Split(" "c), fallas)
+                                            Dim grid = Busca(Of DataGridView)(consulta, "dgvMolMaq")
+                                            grid.CurrentCell = grid.Rows(0).Cells("cprod")
                                             Escribe(consulta, "txtCiclo", "15")
                                             Pulsa(consulta, "tstGuardar")
                                             Espera(Function() Not Cargando(consulta))
