@@ -432,7 +432,7 @@ Partial Class FrmCos01
         '
         Me.TabCostos.Controls.Add(Me.TabPage1)
         Me.TabCostos.Controls.Add(Me.TabPage2)
-        Me.TabCostos.Location = New System.Drawing.Point(0, 110)
+        Me.TabCostos.Location = New System.Drawing.Point(0, 158)
         Me.TabCostos.Name = "TabCostos"
         Me.TabCostos.SelectedIndex = 0
         Me.TabCostos.Size = New System.Drawing.Size(1570, 653)
@@ -1496,9 +1496,9 @@ Partial Class FrmCos01
         Me.GroupBox5.Controls.Add(Me.TextBox7)
         Me.GroupBox5.Controls.Add(Me.txtGastoOp)
         Me.GroupBox5.Controls.Add(Me.txtCostoProd)
-        Me.GroupBox5.Location = New System.Drawing.Point(4, 1)
+        Me.GroupBox5.Location = New System.Drawing.Point(4, 104)
         Me.GroupBox5.Name = "GroupBox5"
-        Me.GroupBox5.Size = New System.Drawing.Size(1301, 85)
+        Me.GroupBox5.Size = New System.Drawing.Size(1301, 50)
         Me.GroupBox5.TabIndex = 145
         Me.GroupBox5.TabStop = False
         '
@@ -1515,12 +1515,11 @@ Partial Class FrmCos01
         'Label16
         '
         Me.Label16.AutoSize = True
-        Me.Label16.Location = New System.Drawing.Point(18, 30)
+        Me.Label16.Location = New System.Drawing.Point(10, 22)
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(74, 13)
         Me.Label16.TabIndex = 20
         Me.Label16.Text = "C. Directo"
-        Me.Label16.Visible = False
         '
         'Label15
         '
@@ -1535,22 +1534,20 @@ Partial Class FrmCos01
         'Label14
         '
         Me.Label14.AutoSize = True
-        Me.Label14.Location = New System.Drawing.Point(409, 45)
+        Me.Label14.Location = New System.Drawing.Point(290, 22)
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(98, 13)
         Me.Label14.TabIndex = 23
         Me.Label14.Text = "G. de Operación"
-        Me.Label14.Visible = False
         '
         'Label13
         '
         Me.Label13.AutoSize = True
-        Me.Label13.Location = New System.Drawing.Point(379, 0)
+        Me.Label13.Location = New System.Drawing.Point(595, 22)
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(105, 13)
         Me.Label13.TabIndex = 22
         Me.Label13.Text = "C. de Producción"
-        Me.Label13.Visible = False
         '
         'TextBox8
         '
@@ -1566,13 +1563,12 @@ Partial Class FrmCos01
         'txtCostoDir
         '
         Me.txtCostoDir.Enabled = False
-        Me.txtCostoDir.Location = New System.Drawing.Point(-68, 18)
+        Me.txtCostoDir.Location = New System.Drawing.Point(95, 18)
         Me.txtCostoDir.Name = "txtCostoDir"
         Me.txtCostoDir.Size = New System.Drawing.Size(170, 23)
         Me.txtCostoDir.TabIndex = 30
         Me.txtCostoDir.Text = "0"
         Me.txtCostoDir.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.txtCostoDir.Visible = False
         '
         'TextBox7
         '
@@ -1588,24 +1584,22 @@ Partial Class FrmCos01
         'txtGastoOp
         '
         Me.txtGastoOp.Enabled = False
-        Me.txtGastoOp.Location = New System.Drawing.Point(353, 62)
+        Me.txtGastoOp.Location = New System.Drawing.Point(400, 18)
         Me.txtGastoOp.Name = "txtGastoOp"
         Me.txtGastoOp.Size = New System.Drawing.Size(170, 21)
         Me.txtGastoOp.TabIndex = 31
         Me.txtGastoOp.Text = "0"
         Me.txtGastoOp.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.txtGastoOp.Visible = False
         '
         'txtCostoProd
         '
         Me.txtCostoProd.Enabled = False
-        Me.txtCostoProd.Location = New System.Drawing.Point(377, 17)
+        Me.txtCostoProd.Location = New System.Drawing.Point(715, 18)
         Me.txtCostoProd.Name = "txtCostoProd"
         Me.txtCostoProd.Size = New System.Drawing.Size(97, 23)
         Me.txtCostoProd.TabIndex = 32
         Me.txtCostoProd.Text = "0"
         Me.txtCostoProd.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.txtCostoProd.Visible = False
         '
         'GroupBox6
         '
@@ -1908,7 +1902,7 @@ Partial Class FrmCos01
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1570, 763)
+        Me.ClientSize = New System.Drawing.Size(1570, 811)
         Me.Controls.Add(Me.DataGridView1)
         Me.Controls.Add(Me.TabCostos)
         Me.Controls.Add(Me.pnlMsg)

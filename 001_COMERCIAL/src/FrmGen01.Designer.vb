@@ -306,7 +306,7 @@ Partial Class FrmGen01
         Me.pnlMenu.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
         Me.pnlMenu.Controls.Add(Me.tstMenu)
         Me.pnlMenu.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.pnlMenu.Location = New System.Drawing.Point(73, 43)
+        Me.pnlMenu.Location = New System.Drawing.Point(73, 0)
         Me.pnlMenu.Name = "pnlMenu"
         Me.pnlMenu.Size = New System.Drawing.Size(792, 52)
         Me.pnlMenu.TabIndex = 1
@@ -442,7 +442,7 @@ Partial Class FrmGen01
         Me.TxtAlm.Location = New System.Drawing.Point(58, 77)
         Me.TxtAlm.Multiline = True
         Me.TxtAlm.Name = "TxtAlm"
-        Me.TxtAlm.Size = New System.Drawing.Size(635, 21)
+        Me.TxtAlm.Size = New System.Drawing.Size(150, 21)
         Me.TxtAlm.TabIndex = 0
         '
         'Panel6
@@ -458,9 +458,9 @@ Partial Class FrmGen01
         Me.txtNombreAlm.BackColor = System.Drawing.SystemColors.Control
         Me.txtNombreAlm.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.txtNombreAlm.Enabled = False
-        Me.txtNombreAlm.Location = New System.Drawing.Point(57, 85)
+        Me.txtNombreAlm.Location = New System.Drawing.Point(215, 77)
         Me.txtNombreAlm.Name = "txtNombreAlm"
-        Me.txtNombreAlm.Size = New System.Drawing.Size(626, 12)
+        Me.txtNombreAlm.Size = New System.Drawing.Size(470, 12)
         Me.txtNombreAlm.TabIndex = 31
         '
         'Codigo

@@ -165,7 +165,7 @@ Partial Class FrmIng04
         Me.GroupBox1.Controls.Add(Me.CmbGrupo)
         Me.GroupBox1.Location = New System.Drawing.Point(423, 70)
         Me.GroupBox1.Name = "GroupBox1"
-        Me.GroupBox1.Size = New System.Drawing.Size(492, 145)
+        Me.GroupBox1.Size = New System.Drawing.Size(492, 222)
         Me.GroupBox1.TabIndex = 39
         Me.GroupBox1.TabStop = False
         '
@@ -314,7 +314,7 @@ Partial Class FrmIng04
         Me.GroupBox2.BackColor = System.Drawing.SystemColors.Control
         Me.GroupBox2.Controls.Add(Me.Panel7)
         Me.GroupBox2.Controls.Add(Me.DgvGrupo)
-        Me.GroupBox2.Location = New System.Drawing.Point(7, 216)
+        Me.GroupBox2.Location = New System.Drawing.Point(7, 294)
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(908, 256)
         Me.GroupBox2.TabIndex = 20
@@ -469,7 +469,7 @@ Partial Class FrmIng04
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(923, 477)
+        Me.ClientSize = New System.Drawing.Size(923, 555)
         Me.Controls.Add(Me.Panel1)
         Me.Controls.Add(Me.Panel2)
         Me.Controls.Add(Me.GroupBox1)

@@ -441,7 +441,7 @@ Partial Class FrmIng21
         Me.Panel5.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Panel5.Location = New System.Drawing.Point(1059, 27)
         Me.Panel5.Name = "Panel5"
-        Me.Panel5.Size = New System.Drawing.Size(40, 1)
+        Me.Panel5.Size = New System.Drawing.Size(40, 23)
         Me.Panel5.TabIndex = 227
         '
         'TxtIdDocto
@@ -476,8 +476,8 @@ Partial Class FrmIng21
         Me.grbEncabezado.Controls.Add(Me.Label3)
         Me.grbEncabezado.Controls.Add(Me.TxtIdProd)
         Me.grbEncabezado.Controls.Add(Me.TxtIdDocto)
-        Me.grbEncabezado.Controls.Add(Me.Panel5)
         Me.grbEncabezado.Controls.Add(Me.TxtTotalMarbetes)
+        Me.grbEncabezado.Controls.Add(Me.Panel5)
         Me.grbEncabezado.Controls.Add(Me.Label10)
         Me.grbEncabezado.Controls.Add(Me.TxtMarbeteFin)
         Me.grbEncabezado.Controls.Add(Me.Panel4)

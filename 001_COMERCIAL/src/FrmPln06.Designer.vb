@@ -213,6 +213,7 @@ Partial Class FrmPln06
         'ToolStrip1
         '
         Me.ToolStrip1.BackColor = System.Drawing.Color.Transparent
+        Me.ToolStrip1.BackgroundImage = My.Resources.BarraM
         Me.ToolStrip1.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
         Me.ToolStrip1.GripStyle = System.Windows.Forms.ToolStripGripStyle.Hidden
         Me.ToolStrip1.ImageScalingSize = New System.Drawing.Size(24, 24)

@@ -698,6 +698,7 @@ Me.lblTitulo.TabIndex = 1
 Me.lblTitulo.Text = "Movimientos por consumo"
 Me.lblTitulo.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
 Me.ToolStrip6.BackColor = System.Drawing.Color.Transparent
+Me.ToolStrip6.BackgroundImage = My.Resources.Resources.degradado2
 Me.ToolStrip6.GripStyle = System.Windows.Forms.ToolStripGripStyle.Hidden
 Me.ToolStrip6.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tsbAceptarMovEnl, Me.tsbCancelarMovEnl, Me.ToolStripSeparator2})
 Me.ToolStrip6.Location = New System.Drawing.Point(5, 28)

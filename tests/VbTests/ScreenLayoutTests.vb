@@ -107,6 +107,8 @@ Public Class ScreenLayoutTests
     ''' button that opens that form, whose controls follow).
     ''' </summary>
     <Theory>
+    <InlineData("M21005", "Label1 CmbGrupo Label4 CmbProceso Label8 dgvMaquinas Label7 DgvGrupo")>
+    <InlineData("M41004", "tstMenu Label5 TxtAlm Button3 txtNombreAlm")>
     <InlineData("M44004", "Label21 txtCodigoP Label3 txtNombreP Label4 txtMonto rdbMaq rdbPer Label2 cmbunidad DgvCostos tsMenu")>
     <InlineData("M10005", "Label1 Label4 mskAcceso chkIng btnConcepto")>
     <InlineData("M45001", "ToolStrip1 Label12 LblEdo Label11 txtPwd Label74 cmbConceptoCom Label3 dtpFechaPed Label4 TxtCodigo bttnCodigo Label5 TxtNombre Label8 txtMoneda Button2 Label13 txtTipo Label21 Txtserie Label10 txtFolio btnFolio Label16 dtpFechaEnt Label2 dtpfechaVen btnRef DgvCompras Label60 txtTotalProd Label19 txtSub Label70 txtDesc Label18 txtIva Label17 txtTotal")>
@@ -188,6 +190,8 @@ Public Class ScreenLayoutTests
     ''' which a surface without alpha, as the screen's, shows black, so its buttons' text could not be read.
     ''' </summary>
     <Theory>
+    <InlineData("M32004", "ToolStrip1")>
+    <InlineData("M50171", "ToolStrip6")>
     <InlineData("M30001", "ToolStrip1")>
     <InlineData("M60001", "ToolStrip1")>
     <InlineData("M41005", "ToolStrip1")>
@@ -207,5 +211,41 @@ Public Class ScreenLayoutTests
                        End Using
                    End Sub, New List(Of String))
         Assert.NotEqual(Color.FromArgb(255, 0, 0, 0), pixel)
+    End Sub
+
+    ''' <summary>
+    ''' The simulator (M44001): once a cost is calculated its totals, direct cost, operating expense and
+    ''' production cost with their captions, show below the cost-basis group, uncovered.
+    ''' </summary>
+    <Fact>
+    Public Sub SimuladorShowsItsTotals()
+        CostJobsTests.DatosSimulador("Pantallas", 0)
+        Dim fallas As New List(Of String)
+        Dim totales = "Label16 txtCostoDir Label14 txtGastoOp Label13 txtCostoProd".Split(" "c)
+        Dim mensajes = Menu("M44001_Click_1", "FrmCos01", CostJobsTests.Simula(
+            Function(f)
+                fallas.AddRange(From nombre In totales Where Not Busca(f, nombre).Visible Select nombre & " is hidden")
+                Revisa(f, totales, fallas)
+                Return True
+            End Function))
+        fallas.RemoveAll(Function(falla) falla Is Nothing)
+        Assert.True(fallas.Count = 0, String.Join("; ", fallas.Concat(mensajes)))
+    End Sub
+
+    ''' <summary>
+    ''' Marbetes (M42005): the Total marbetes box lies within its frame and above it, as the other boxes
+    ''' of its row, where the frame was a line above it.
+    ''' </summary>
+    <Fact>
+    Public Sub MarbetesTotalBoxLiesInItsFrame()
+        EmpresaCompleta()
+        Dim falla As String = Nothing
+        Abre("M42005", Sub(f)
+                           Espera(Function() Not Cargando(f))
+                           Dim caja = Busca(f, "TxtTotalMarbetes"), marco = EnForma(Busca(f, "Panel5"), f)
+                           falla = Oculta(caja.Name, caja, EnForma(caja, f), f)
+                           If Not marco.Contains(EnForma(caja, f)) Then falla = caja.Name & " lies outside its frame " & marco.ToString
+                       End Sub, New List(Of String))
+        Assert.Null(falla)
     End Sub
 End Class
