@@ -50,6 +50,7 @@ Public Class FrmIng04
         Dim idgrupo, idproceso As String
 
         Try
+            dgvMaquinas.EndEdit()
             idgrupo = Trim(CmbGrupo.SelectedValue)
             idproceso = Trim(CmbProceso.SelectedValue)
 

@@ -76,9 +76,10 @@ Public Class EngineeringJobsTests
         Assert.Equal(1, Consulta("SELECT clave FROM maquinas").Rows.Count)
     End Sub
 
-    ' M21005 "Grupos" (FrmIng04): the ticked machine joins the shift and process chosen; then it leaves.
+    ' M21005 "Grupos" (FrmIng04): the machines ticked with the mouse (the last one still in the cell's
+    ' edit) join the shift and process chosen on Guardar; then one leaves.
     <Fact>
-    Public Sub GruposAsignaLaMaquinaMarcadaYLaQuita()
+    Public Sub GruposAsignaLasMaquinasMarcadasConElRatonYQuitaUna()
         Empresa("Ing", "procesos", "tblturnos", "maquinas", "grupos", "moldes_maquina")
         Ejecuta("INSERT INTO procesos (clave, nombre) VALUES ('INY', 'Inyección')")
         Ejecuta("INSERT INTO tblturnos (Nombregrup, Diacomplet, TurnoDiari) VALUES ('5x2', 5, 2)")
@@ -87,16 +88,24 @@ Public Class EngineeringJobsTests
         Dim asignada As System.Data.DataTable = Nothing
         Muestra(forma,
             Sub()
-                Busca(Of DataGridView)(forma, "dgvMaquinas").Rows(1).Cells("seleccionar").Value = True
+                ClicEnCelda(Busca(Of DataGridView)(forma, "dgvMaquinas"), 0, "seleccionar")
+                ClicEnCelda(Busca(Of DataGridView)(forma, "dgvMaquinas"), 1, "seleccionar")
                 Clic(forma, "ToolStripButton6")
-                asignada = Consulta("SELECT Maquina, Proceso FROM grupos")
+                asignada = Consulta("SELECT Maquina, Proceso FROM grupos ORDER BY Maquina")
                 Elige(Busca(Of DataGridView)(forma, "DgvGrupo"), 0)
                 Clic(forma, "ToolStripButton7")
             End Sub, mensajes, DialogResult.Yes)
-        Assert.Equal(1, asignada.Rows.Count)
-        Assert.Equal("M2", CStr(asignada.Rows(0)("Maquina")).Trim())
-        Assert.Equal("INY", CStr(asignada.Rows(0)("Proceso")).Trim())
-        Assert.Equal(0, Consulta("SELECT Maquina FROM grupos").Rows.Count)
+        Assert.Equal({"M1|INY", "M2|INY"}, asignada.Rows.Cast(Of System.Data.DataRow).Select(Function(r) CStr(r(0)).Trim & "|" & CStr(r(1)).Trim).ToArray)
+        Assert.Equal(1, Consulta("SELECT Maquina FROM grupos").Rows.Count)
+    End Sub
+
+    ''' <summary>The user clicks the middle of the cell with the mouse (down, click, up).</summary>
+    Private Shared Sub ClicEnCelda(ByVal grid As DataGridView, ByVal fila As Integer, ByVal columna As String)
+        Dim celda As Drawing.Rectangle = grid.GetCellDisplayRectangle(grid.Columns(columna).Index, fila, False)
+        Dim e As New MouseEventArgs(MouseButtons.Left, 1, celda.X + celda.Width \ 2, celda.Y + celda.Height \ 2, 0)
+        For Each metodo As String In {"OnMouseDown", "OnClick", "OnMouseClick", "OnMouseUp"}
+            GetType(DataGridView).GetMethod(metodo, Privado, Nothing, {If(metodo = "OnClick", GetType(EventArgs), GetType(MouseEventArgs))}, Nothing).Invoke(grid, {e})
+        Next
     End Sub
 
     ' FrmIng04: a machine that still has an operation's cycles (moldes_maquina) stays in its group.
