@@ -39,6 +39,7 @@ Partial Public Class FrmCos01
 
     Private Sub TsbSalir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TsbGastos.Click
         FrmCos06.ShowDialog()
+        FrmCos06.Dispose()
     End Sub
 
     ''' <summary>

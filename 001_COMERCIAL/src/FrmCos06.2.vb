@@ -115,9 +115,11 @@ Partial Public Class FrmCos06
         End If
     End Sub
 
+    ' The dialog result ends the sheet, as Close would; under Mono, Close is refused while the
+    ' simulator (modal too) is the active window, and the simulator then stayed disabled. FrmCos01
+    ' disposes the sheet once its ShowDialog returns.
     Private Sub tstSalir_Click(sender As Object, e As EventArgs) Handles tstSalir.Click
-        Me.Close()
-        Me.Dispose()
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 End Class
 End Namespace

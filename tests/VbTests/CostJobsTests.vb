@@ -1,3 +1,5 @@
+Imports System.Runtime.InteropServices
+
 ''' <summary>
 ''' 001's cost forms and the cost, piecework and process reports, each opened through FrmPrincipal's
 ''' menu handler, against the SQL Server stand-in (SQLSERVER_INSTANCE). Each test makes its own company
@@ -5,6 +7,16 @@
 ''' script, and enters the data the job reads. Runs under Xvfb.
 ''' </summary>
 Public Class CostJobsTests
+    <DllImport("libX11")>
+    Private Shared Function XOpenDisplay(ByVal nombre As IntPtr) As IntPtr
+    End Function
+    <DllImport("libX11")>
+    Private Shared Function XSetInputFocus(ByVal pantalla As IntPtr, ByVal ventana As IntPtr, ByVal regreso As Integer, ByVal tiempo As IntPtr) As Integer
+    End Function
+    <DllImport("libX11")>
+    Private Shared Function XCloseDisplay(ByVal pantalla As IntPtr) As Integer
+    End Function
+
     ' The company's quantities and costs take two decimals.
     Public Sub New()
         Decimales(2, 2)
@@ -549,5 +561,40 @@ Public Class CostJobsTests
         Assert.Equal(0, CInt(Valor("SELECT estado FROM tblConcepGastosPrinovio WHERE Codconcep='LUZ'")))
         ' The concept is back in the catalogue's list.
         Assert.Equal(1, filas)
+    End Sub
+    ' M44001, five times in one opening: Calcular, Exportar, Hoj. Indirecto (FrmCos06) and its Salir; each time the
+    ' simulator answers again, not greyed as while the sheet was open.
+    <Fact>
+    Public Sub SimuladorVuelveTrasCadaHojaDeIndirectos()
+        DatosSimulador("Cj", 0)
+        Dim vueltas = 0
+        Dim griseado = 0
+        Dim mensajes = Menu("M44001_Click_1", "FrmCos01", Simula(Function(f) True).Concat({
+            Function(f As Form)
+                Dim hoja = Abierta("FrmCos06")
+                If hoja IsNot Nothing Then
+                    Clic(hoja, "tstSalir")
+                    Return False
+                End If
+                If Not f.Enabled Then
+                    ' Greyed after the sheet: counted, and given back so that the run can close it.
+                    griseado += 1
+                    f.Enabled = True
+                End If
+                If vueltas = 5 Then Return True
+                vueltas += 1
+                Clic(f, "TsbCalcular")
+                Clic(f, "tsbExporta")
+                ' The window system gives the simulator the keyboard, as a click on it does.
+                Dim pantalla As IntPtr = XOpenDisplay(IntPtr.Zero)
+                XSetInputFocus(pantalla, f.Handle, 1, IntPtr.Zero)
+                XCloseDisplay(pantalla)
+                Espera(Function() Form.ActiveForm Is f, 5)
+                Clic(f, "TsbGastos")
+                Return False
+            End Function}).ToArray())
+        Assert.Empty(mensajes)
+        Assert.Equal(5, vueltas)
+        Assert.Equal(0, griseado)
     End Sub
 End Class
