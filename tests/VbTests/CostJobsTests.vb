@@ -569,6 +569,7 @@ Public Class CostJobsTests
         DatosSimulador("Cj", 0)
         Dim vueltas = 0
         Dim griseado = 0
+        Dim enCurso = False
         Dim mensajes = Menu("M44001_Click_1", "FrmCos01", Simula(Function(f) True).Concat({
             Function(f As Form)
                 Dim hoja = Abierta("FrmCos06")
@@ -581,8 +582,11 @@ Public Class CostJobsTests
                     griseado += 1
                     f.Enabled = True
                 End If
+                ' One round at a time: Espera lets the driver tick meanwhile.
+                If enCurso Then Return False
                 If vueltas = 5 Then Return True
                 vueltas += 1
+                enCurso = True
                 Clic(f, "TsbCalcular")
                 Clic(f, "tsbExporta")
                 ' The window system gives the simulator the keyboard, as a click on it does.
@@ -590,6 +594,7 @@ Public Class CostJobsTests
                 XSetInputFocus(pantalla, f.Handle, 1, IntPtr.Zero)
                 XCloseDisplay(pantalla)
                 Espera(Function() Form.ActiveForm Is f, 5)
+                enCurso = False
                 Clic(f, "TsbGastos")
                 Return False
             End Function}).ToArray())
