@@ -82,12 +82,18 @@ Public Class EngineeringCatalogsTests
         Dim mensajes As New List(Of String)
         Dim vistas As New List(Of Integer)
         Dim activa As Object = Nothing
+        Dim enCurso = False
         DesdeMenu("M42002", Sub(f)
                                 Conduce(Sub() Pulsa(f, "tstConsultar"),
                                         Function()
                                             Dim consulta = Abierta("FrmIng09")
-                                            If consulta Is Nothing OrElse Cargando(consulta) Then Return False
+                                            ' The user waits for the relation listed and the toolbar unlocked, and goes
+                                            ' through the steps once: the clicks let the screen work, and meanwhile the
+                                            ' next tick must not start them over on a half-done list.
+                                            If enCurso OrElse consulta Is Nothing OrElse Cargando(consulta) Then Return False
                                             Dim grid = Busca(Of DataGridView)(consulta, "dgvMolMaq")
+                                            If grid.CurrentRow Is Nothing OrElse Not Busca(Of ToolStrip)(consulta, "tstMenu").Enabled Then Return False
+                                            enCurso = True
                                             Pulsa(consulta, "tstBaja")
                                             vistas.Add(grid.RowCount)
                                             activa = Valor("SELECT activa FROM moldes_maquina")
