@@ -191,6 +191,7 @@ Partial Public Class FrmIng09
     End Sub
 
     Private Sub BackgroundWorker3_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker3.RunWorkerCompleted
+        datosCargados = 0
         CargarDatosMolMaq()
 
         bsDatosMolMaq.DataSource = dtDatosMolMaq
@@ -215,7 +216,7 @@ Partial Public Class FrmIng09
         txtDatBuscar.Text = filtro
 
         ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Proceso terminado... Puede continuar", 0)
-        ICLSLlenaControl.BloqueaControl(Me, True)
+        ICLSLlenaControl.BloqueaControl(Me, False)
     End Sub
 #End Region
 #End Region

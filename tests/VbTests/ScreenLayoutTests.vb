@@ -244,21 +244,33 @@ Public Class ScreenLayoutTests
                 "INSERT INTO moldes_maquina (idprodu01, cve_molde, cve_maq, nivel_maq, ciclo, p_hora, l_ensamble, ftrabajo, pzas_fabri, activa) VALUES (1, '1', 'M1', 1, 12, 1020, 0, 1, 0, 1)")
         Dim fallas As New List(Of String)
         Dim mensajes As New List(Of String)
+        Dim guardado = False, terminado = False
         DesdeMenu("M42002", Sub(f)
                                 Conduce(Sub() Pulsa(f, "tstConsultar"),
                                         Function()
                                             Dim consulta = Abierta("FrmIng09")
                                             If consulta Is Nothing OrElse Cargando(consulta) Then Return False
+                                            If guardado Then
+                                                ' The user waits for the recalculation's "Puede continuar"; then the form is his again.
+                                                If Not Busca(consulta, "lblMensajes").Text.Contains("Puede continuar") Then Return False
+                                                terminado = True
+                                                For Each nombre In {"tstMenu", "dgvMolMaq", "txtDatBuscar"}
+                                                    If Not Busca(consulta, nombre).Enabled Then fallas.Add(nombre & " stays locked after Guardar")
+                                                Next
+                                                If Not consulta.ControlBox Then fallas.Add("FrmIng09 has no close box after Guardar")
+                                                Return True
+                                            End If
+                                            guardado = True
                                             Revisa(consulta, "tstMenu txtDatBuscar rdoProducto rdoMolde rdoMaquina chkVerDesactivados dgvMolMaq txtProducto txtMolde txtMaquina rdoCiclos txtCiclo txtPxH pnlMsg".Split(" "c), fallas)
                                             Dim grid = Busca(Of DataGridView)(consulta, "dgvMolMaq")
                                             grid.CurrentCell = grid.Rows(0).Cells("cprod")
                                             Escribe(consulta, "txtCiclo", "15")
                                             Pulsa(consulta, "tstGuardar")
-                                            Espera(Function() Not Cargando(consulta))
-                                            Return True
+                                            Return False
                                         End Function, Function() CierraMensajes(mensajes))
                             End Sub, mensajes)
         Assert.True(mensajes.Count = 0, String.Join(" | ", mensajes))
+        Assert.True(terminado, "Guardar's recalculation did not end with Puede continuar")
         fallas.RemoveAll(Function(falla) falla Is Nothing)
         Assert.True(fallas.Count = 0, String.Join("; ", fallas))
         ' 3060 / 15 seconds * 4 cavities
