@@ -184,12 +184,12 @@ Partial Class FrmIng05
         Me.Panel10.BackColor = System.Drawing.SystemColors.Control
         Me.Panel10.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Panel10.Controls.Add(Me.cmdF3Maquina)
-        Me.Panel10.Controls.Add(Me.Panel11)
         Me.Panel10.Controls.Add(Me.txtNomMaquina)
-        Me.Panel10.Controls.Add(Me.Panel12)
         Me.Panel10.Controls.Add(Me.Label7)
         Me.Panel10.Controls.Add(Me.txtCMaquina)
         Me.Panel10.Controls.Add(Me.Label8)
+        Me.Panel10.Controls.Add(Me.Panel11)
+        Me.Panel10.Controls.Add(Me.Panel12)
         Me.Panel10.Location = New System.Drawing.Point(-39, 189)
         Me.Panel10.Name = "Panel10"
         Me.Panel10.Size = New System.Drawing.Size(850, 58)
@@ -220,9 +220,9 @@ Partial Class FrmIng05
         Me.txtNomMaquina.BackColor = System.Drawing.SystemColors.Control
         Me.txtNomMaquina.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.txtNomMaquina.Enabled = False
-        Me.txtNomMaquina.Location = New System.Drawing.Point(386, 20)
+        Me.txtNomMaquina.Location = New System.Drawing.Point(612, 20)
         Me.txtNomMaquina.Name = "txtNomMaquina"
-        Me.txtNomMaquina.Size = New System.Drawing.Size(449, 14)
+        Me.txtNomMaquina.Size = New System.Drawing.Size(220, 14)
         Me.txtNomMaquina.TabIndex = 14
         '
         'Panel12
@@ -237,7 +237,7 @@ Partial Class FrmIng05
         '
         Me.Label7.AutoSize = True
         Me.Label7.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.Label7.Location = New System.Drawing.Point(333, 10)
+        Me.Label7.Location = New System.Drawing.Point(612, 4)
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(44, 13)
         Me.Label7.TabIndex = 1
@@ -258,7 +258,7 @@ Partial Class FrmIng05
         Me.Label8.AutoSize = True
         Me.Label8.BackColor = System.Drawing.SystemColors.Control
         Me.Label8.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.Label8.Location = New System.Drawing.Point(301, 19)
+        Me.Label8.Location = New System.Drawing.Point(340, 5)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(40, 13)
         Me.Label8.TabIndex = 0
@@ -289,12 +289,12 @@ Partial Class FrmIng05
         Me.Panel6.BackColor = System.Drawing.SystemColors.Control
         Me.Panel6.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Panel6.Controls.Add(Me.cmdF3Molde)
-        Me.Panel6.Controls.Add(Me.Panel7)
         Me.Panel6.Controls.Add(Me.txtNomMolde)
         Me.Panel6.Controls.Add(Me.Panel8)
         Me.Panel6.Controls.Add(Me.Label2)
         Me.Panel6.Controls.Add(Me.txtCMolde)
         Me.Panel6.Controls.Add(Me.Label3)
+        Me.Panel6.Controls.Add(Me.Panel7)
         Me.Panel6.Location = New System.Drawing.Point(386, 106)
         Me.Panel6.Name = "Panel6"
         Me.Panel6.Size = New System.Drawing.Size(386, 80)
@@ -304,9 +304,9 @@ Partial Class FrmIng05
         '
         Me.cmdF3Molde.Image = My.Resources.Resources.magnifier_zoom_actual_equal
         Me.cmdF3Molde.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.cmdF3Molde.Location = New System.Drawing.Point(152, 36)
+        Me.cmdF3Molde.Location = New System.Drawing.Point(272, 8)
         Me.cmdF3Molde.Name = "cmdF3Molde"
-        Me.cmdF3Molde.Size = New System.Drawing.Size(226, 38)
+        Me.cmdF3Molde.Size = New System.Drawing.Size(104, 38)
         Me.cmdF3Molde.TabIndex = 7
         Me.cmdF3Molde.Text = "F3"
         Me.cmdF3Molde.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -342,7 +342,7 @@ Partial Class FrmIng05
         '
         Me.Label2.AutoSize = True
         Me.Label2.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.Label2.Location = New System.Drawing.Point(6, 15)
+        Me.Label2.Location = New System.Drawing.Point(51, 53)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(44, 13)
         Me.Label2.TabIndex = 5
@@ -374,12 +374,12 @@ Partial Class FrmIng05
         Me.Panel2.BackColor = System.Drawing.SystemColors.Control
         Me.Panel2.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.Panel2.Controls.Add(Me.cmdF3Producto)
-        Me.Panel2.Controls.Add(Me.Panel3)
         Me.Panel2.Controls.Add(Me.txtNomProducto)
         Me.Panel2.Controls.Add(Me.Panel4)
         Me.Panel2.Controls.Add(Me.Label5)
         Me.Panel2.Controls.Add(Me.txtCProducto)
         Me.Panel2.Controls.Add(Me.Label9)
+        Me.Panel2.Controls.Add(Me.Panel3)
         Me.Panel2.Location = New System.Drawing.Point(101, 57)
         Me.Panel2.Name = "Panel2"
         Me.Panel2.Size = New System.Drawing.Size(668, 55)
@@ -412,7 +412,7 @@ Partial Class FrmIng05
         Me.txtNomProducto.Enabled = False
         Me.txtNomProducto.Location = New System.Drawing.Point(119, 20)
         Me.txtNomProducto.Name = "txtNomProducto"
-        Me.txtNomProducto.Size = New System.Drawing.Size(541, 14)
+        Me.txtNomProducto.Size = New System.Drawing.Size(155, 14)
         Me.txtNomProducto.TabIndex = 3
         '
         'Panel4
@@ -492,12 +492,10 @@ Partial Class FrmIng05
         '
         Me.Panel13.BackColor = System.Drawing.SystemColors.Control
         Me.Panel13.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel13.Controls.Add(Me.Panel1)
         Me.Panel13.Controls.Add(Me.txtPiezasFabricar)
         Me.Panel13.Controls.Add(Me.rdoTiempoUser)
         Me.Panel13.Controls.Add(Me.Label13)
         Me.Panel13.Controls.Add(Me.rdoCiclos)
-        Me.Panel13.Controls.Add(Me.Panel16)
         Me.Panel13.Controls.Add(Me.Label12)
         Me.Panel13.Controls.Add(Me.Panel14)
         Me.Panel13.Controls.Add(Me.rdoTiempoFijo)
@@ -505,6 +503,8 @@ Partial Class FrmIng05
         Me.Panel13.Controls.Add(Me.txtCiclo)
         Me.Panel13.Controls.Add(Me.txtPxH)
         Me.Panel13.Controls.Add(Me.Label10)
+        Me.Panel13.Controls.Add(Me.Panel1)
+        Me.Panel13.Controls.Add(Me.Panel16)
         Me.Panel13.Location = New System.Drawing.Point(-39, 247)
         Me.Panel13.Name = "Panel13"
         Me.Panel13.Size = New System.Drawing.Size(850, 404)
@@ -554,7 +554,7 @@ Partial Class FrmIng05
         '
         Me.rdoCiclos.AutoSize = True
         Me.rdoCiclos.Checked = True
-        Me.rdoCiclos.Location = New System.Drawing.Point(6, 9)
+        Me.rdoCiclos.Location = New System.Drawing.Point(106, 9)
         Me.rdoCiclos.Name = "rdoCiclos"
         Me.rdoCiclos.Size = New System.Drawing.Size(198, 17)
         Me.rdoCiclos.TabIndex = 0
@@ -612,7 +612,7 @@ Partial Class FrmIng05
         Me.txtCiclo.BackColor = System.Drawing.SystemColors.Control
         Me.txtCiclo.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.txtCiclo.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.txtCiclo.Location = New System.Drawing.Point(610, 49)
+        Me.txtCiclo.Location = New System.Drawing.Point(547, 17)
         Me.txtCiclo.Name = "txtCiclo"
         Me.txtCiclo.Size = New System.Drawing.Size(80, 20)
         Me.txtCiclo.TabIndex = 5

@@ -217,7 +217,7 @@ Public Class ScreenLayoutTests
     <Theory>
     <InlineData("M21003", "!tstAgregar LblInfo imgInfo")>
     <InlineData("M10005", "!btnConcepto LblInfo picMensajes")>
-    <InlineData("M42002", "tstMenu Label4 Label9 Label5 Label6 Label13")>
+    <InlineData("M42002", "tstMenu Label4 Label9 txtCProducto cmdF3Producto Label5 txtNomProducto Label1 txtCMolde cmdF3Molde txtNomMolde Label6 txtCMaquina cmdF3Maquina txtNomMaquina Label13 rdoCiclos txtCiclo txtPxH")>
     Public Sub TheMessageAndLabelsOfTheScreenShow(ByVal item As String, ByVal controles As String)
         EmpresaCompleta()
         ' The signed-in user has a password, which the empty box does not give.
