@@ -24,7 +24,7 @@ Partial Public Class FrmIng09
                 Dim regAux As Integer = fila
                 Dim mejor_pos, posAdd As Integer
 
-                While fila > 1
+                While fila > 0
                     mejor_pos = 0
                     For i As Integer = 0 To (regAux - 1) Step 1
                         If (DtSet.Tables(0).Rows(i)("nivel_maq") = 0) Then

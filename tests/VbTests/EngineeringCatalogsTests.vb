@@ -111,6 +111,39 @@ Public Class EngineeringCatalogsTests
         Assert.Equal(1, CInt(Valor("SELECT activa FROM moldes_maquina")))
     End Sub
 
+    ' FrmIng09's Recalcular: the relation whose pieces per hour no longer fit its cycle puts its product
+    ' and mould through the re-levelling, where the centre that makes the most pieces an hour is level 1.
+    <Fact>
+    Public Sub RecalcularReordenaLosNivelesDeLosCentros()
+        Empresa("Ing", "estruc_producto", "moldes", "procesos", "moldes_maquina", "maquinas")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO) VALUES (1, 'TAPA', 'Tapa 38 mm', 1)",
+                "INSERT INTO procesos (clave, nombre, V_inef) VALUES ('INY', 'Inyección', 3060)",
+                "INSERT INTO moldes (cve_molde, codigo_m, nombre, proceso, n_cav, tcambiom, estado) VALUES ('OP1', 'OP1', 'Tapa', 'INY', 4, 0, 1)",
+                "INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, id_molde, proceso, cantidad, n_optimo) VALUES ('0', '1', '11', 1, 1, 'INY', 1, 2)",
+                "INSERT INTO maquinas (clave, nombre, estado) VALUES ('M1', 'Inyectora', 0), ('M2', 'Inyectora 2', 0)",
+                "INSERT INTO moldes_maquina (idprodu01, cve_molde, cve_maq, nivel_maq, ciclo, p_hora, l_ensamble, ftrabajo, pzas_fabri, activa) VALUES (1, '1', 'M1', 99, 12, 1020, 0, 1, 0, 1), (1, '1', 'M2', 99, 10, 0, 0, 1, 0, 1)")
+        Dim mensajes As New List(Of String)
+        Dim pulsado = False, terminado = False
+        DesdeMenu("M42002", Sub(f)
+                                Conduce(Sub() Pulsa(f, "tstConsultar"),
+                                        Function()
+                                            Dim consulta = Abierta("FrmIng09")
+                                            If consulta Is Nothing OrElse Cargando(consulta) Then Return False
+                                            If pulsado Then
+                                                terminado = Busca(consulta, "lblMensajes").Text.Contains("Puede continuar")
+                                                Return terminado
+                                            End If
+                                            If Busca(Of DataGridView)(consulta, "dgvMolMaq").CurrentRow Is Nothing Then Return False
+                                            pulsado = True
+                                            Pulsa(consulta, "tstRecalcular")
+                                            Return False
+                                        End Function, Function() CierraMensajes(mensajes))
+                            End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Assert.True(terminado, "Recalcular did not end with Puede continuar")
+        Assert.Equal({"M1 1", "M2 2"}, Consulta("SELECT cve_maq, nivel_maq FROM moldes_maquina ORDER BY cve_maq").Rows.Cast(Of DataRow)().Select(Function(r) Trim(r(0)) & " " & CStr(r(1))).ToArray())
+    End Sub
+
     ' FrmIng09 (FrmIng05's "Consultar"): a relation whose product and mould have an order planned
     ' ahead is kept, with the order named; once the order is cancelled, the relation is deleted.
     <Fact>

@@ -277,8 +277,8 @@ Public Class ScreenLayoutTests
         Assert.True(terminado, "Guardar's recalculation did not end with Puede continuar")
         fallas.RemoveAll(Function(falla) falla Is Nothing)
         Assert.True(fallas.Count = 0, String.Join("; ", fallas))
-        ' 3060 / 15 seconds * 4 cavities
-        Assert.Equal({"15", "816"}, Consulta("SELECT ciclo, p_hora FROM moldes_maquina").Rows(0).ItemArray.Select(Function(v) CDec(v).ToString("0.###")).ToArray())
+        ' 3060 / 15 seconds * 4 cavities, the one centre at level 1
+        Assert.Equal({"15", "816", "1"}, Consulta("SELECT ciclo, p_hora, nivel_maq FROM moldes_maquina").Rows(0).ItemArray.Select(Function(v) CDec(v).ToString("0.###")).ToArray())
     End Sub
 
     ''' <summary>
