@@ -103,8 +103,8 @@ Public Class ScreenLayoutTests
     ''' <summary>
     ''' Each control the screen's job uses, with its label, lies within its containers' clients, under
     ''' no other control, and every shown button of its toolbar stands on the bar, not in the overflow
-    ''' (a name after ! is a button the user clicks first, for the controls it shows; !button:Form a
-    ''' button that opens that form, whose controls follow).
+    ''' (a name after ! is a button the user clicks first, for the controls it shows, such as a message
+    ''' bar; !button:Form a button that opens that form, whose controls follow).
     ''' </summary>
     <Theory>
     <InlineData("M21005", "Label1 CmbGrupo Label4 CmbProceso Label8 dgvMaquinas Label7 DgvGrupo")>
@@ -124,8 +124,13 @@ Public Class ScreenLayoutTests
     <InlineData("M31001", "ToolStrip1 Label12 LblEdo Label11 txtPwd Label10 TxtNoPedido Button4 Label21 Txtserie Label2 TxtFechaVen Label3 TxtFecha Label4 TxtCodigo Label5 TxtNombre Label6 TxtRfc Label7 TxtDirCli Label8 TxtDirEnv DgvPedidos BtnCanPedido BtnSolicitud CmbMotivo ChkEtiqueta ChkReetiqueta TextBox2 TextBox5 TextBox6")>
     <InlineData("M41005", "ToolStrip1 Label5 Label21 txtCodigoP cmdF3P txtNombreP DgvPedidos")>
     <InlineData("M10001", "Label21 txtCodigoP cmdF3P Label2 txtNombreP lblLoteB txtLote GrdLotesP lbllote txtELote ToolStrip1")>
+    <InlineData("M21003", "!tstAgregar LblInfo imgInfo")>
+    <InlineData("M10005", "!btnConcepto LblInfo picMensajes")>
+    <InlineData("M42002", "tstMenu Label4 Label9 txtCProducto cmdF3Producto Label5 txtNomProducto Label1 txtCMolde cmdF3Molde txtNomMolde Label6 txtCMaquina cmdF3Maquina txtNomMaquina Label13 rdoCiclos txtCiclo txtPxH")>
     Public Sub TheScreenShowsTheControlsOfItsJob(ByVal item As String, ByVal controles As String)
         EmpresaCompleta()
+        ' The signed-in user has a password, which Saldo cero's empty box does not give.
+        Usuario("k" & Guid.NewGuid().ToString("N").Substring(0, 8))
         Dim fallas As New List(Of String)
         Dim mensajes As New List(Of String)
         Dim abierta = False
@@ -211,25 +216,6 @@ Public Class ScreenLayoutTests
                        End Using
                    End Sub, New List(Of String))
         Assert.NotEqual(Color.FromArgb(255, 0, 0, 0), pixel)
-    End Sub
-
-    ''' <summary>
-    ''' Issue 46: the message bar of Centros de trabajo (FrmIng02) after Guardar with no clave and of Saldo cero
-    ''' (FrmGen23) after a wrong password, and the labels of Ciclos de producción (FrmIng05) beside their rows,
-    ''' lie within the form and under no other control.
-    ''' </summary>
-    <Theory>
-    <InlineData("M21003", "!tstAgregar LblInfo imgInfo")>
-    <InlineData("M10005", "!btnConcepto LblInfo picMensajes")>
-    <InlineData("M42002", "tstMenu Label4 Label9 txtCProducto cmdF3Producto Label5 txtNomProducto Label1 txtCMolde cmdF3Molde txtNomMolde Label6 txtCMaquina cmdF3Maquina txtNomMaquina Label13 rdoCiclos txtCiclo txtPxH")>
-    Public Sub TheMessageAndLabelsOfTheScreenShow(ByVal item As String, ByVal controles As String)
-        EmpresaCompleta()
-        ' The signed-in user has a password, which the empty box does not give.
-        Usuario("k" & Guid.NewGuid().ToString("N").Substring(0, 8))
-        Dim fallas As New List(Of String)
-        Abre(item, Sub(f) Revisa(f, controles.Split(" "c), fallas))
-        fallas.RemoveAll(Function(falla) falla Is Nothing)
-        Assert.True(fallas.Count = 0, String.Join("; ", fallas))
     End Sub
 
     ''' <summary>
