@@ -1,5 +1,3 @@
-Imports System.Runtime.InteropServices
-
 ''' <summary>
 ''' 001's cost forms and the cost, piecework and process reports, each opened through FrmPrincipal's
 ''' menu handler, against the SQL Server stand-in (SQLSERVER_INSTANCE). Each test makes its own company
@@ -7,15 +5,6 @@ Imports System.Runtime.InteropServices
 ''' script, and enters the data the job reads. Runs under Xvfb.
 ''' </summary>
 Public Class CostJobsTests
-    <DllImport("libX11")>
-    Private Shared Function XOpenDisplay(ByVal nombre As IntPtr) As IntPtr
-    End Function
-    <DllImport("libX11")>
-    Private Shared Function XSetInputFocus(ByVal pantalla As IntPtr, ByVal ventana As IntPtr, ByVal regreso As Integer, ByVal tiempo As IntPtr) As Integer
-    End Function
-    <DllImport("libX11")>
-    Private Shared Function XCloseDisplay(ByVal pantalla As IntPtr) As Integer
-    End Function
 
     ' The company's quantities and costs take two decimals.
     Public Sub New()
@@ -590,9 +579,7 @@ Public Class CostJobsTests
                 Clic(f, "TsbCalcular")
                 Clic(f, "tsbExporta")
                 ' The window system gives the simulator the keyboard, as a click on it does.
-                Dim pantalla As IntPtr = XOpenDisplay(IntPtr.Zero)
-                XSetInputFocus(pantalla, f.Handle, 1, IntPtr.Zero)
-                XCloseDisplay(pantalla)
+                DaElTeclado(f)
                 Espera(Function() Form.ActiveForm Is f, 5)
                 enCurso = False
                 Clic(f, "TsbGastos")

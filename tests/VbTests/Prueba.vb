@@ -1,5 +1,6 @@
 Imports System.Data.SqlClient
 Imports System.Reflection
+Imports System.Runtime.InteropServices
 
 ''' <summary>
 ''' What the test classes share: a fresh company database on the SQL Server stand-in
@@ -501,6 +502,23 @@ Friend Module Prueba
         End Try
         EjecutaEn("CompacWAdmin", "INSERT INTO tbl00001tk (nombre, paterno, materno, clave, acceso, Totalopc, email, Clavec, Servsmtp, Puerto, Seguridad) VALUES ('ANA', 'RUIZ', 'SOTO', '" & clave & "', 0, 0, '', '', '', 25, 0)")
         Principal().Susuario = CStr(ConsultaEn("CompacWAdmin", "SELECT MAX(iduser) FROM tbl00001tk WHERE clave='" & clave & "'").Rows(0)(0))
+    End Sub
+
+    <DllImport("libX11")>
+    Private Function XOpenDisplay(ByVal nombre As IntPtr) As IntPtr
+    End Function
+    <DllImport("libX11")>
+    Private Function XSetInputFocus(ByVal pantalla As IntPtr, ByVal ventana As IntPtr, ByVal regreso As Integer, ByVal tiempo As IntPtr) As Integer
+    End Function
+    <DllImport("libX11")>
+    Private Function XCloseDisplay(ByVal pantalla As IntPtr) As Integer
+    End Function
+
+    ' The X server gives the control's window the keyboard, as a click on it does without a window manager.
+    Friend Sub DaElTeclado(ByVal c As Control)
+        Dim pantalla As IntPtr = XOpenDisplay(IntPtr.Zero)
+        XSetInputFocus(pantalla, c.Handle, 1, IntPtr.Zero)
+        XCloseDisplay(pantalla)
     End Sub
 
     ' The server-address row FechaServer reads, so that it adds none of its own.

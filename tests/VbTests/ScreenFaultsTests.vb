@@ -1,5 +1,4 @@
 Imports System.Reflection
-Imports System.Runtime.InteropServices
 
 ''' <summary>
 ''' Faults that stopped jobs done by hand (issue 40): a new user, saving work centres, typing and
@@ -8,16 +7,6 @@ Imports System.Runtime.InteropServices
 ''' program opens it, on a company database of the SQL Server stand-in. Runs under Xvfb.
 ''' </summary>
 Public Class ScreenFaultsTests
-
-    <DllImport("libX11")>
-    Private Shared Function XOpenDisplay(ByVal nombre As IntPtr) As IntPtr
-    End Function
-    <DllImport("libX11")>
-    Private Shared Function XSetInputFocus(ByVal pantalla As IntPtr, ByVal ventana As IntPtr, ByVal regreso As Integer, ByVal tiempo As IntPtr) As Integer
-    End Function
-    <DllImport("libX11")>
-    Private Shared Function XCloseDisplay(ByVal pantalla As IntPtr) As Integer
-    End Function
 
     ' Types the key in the box as the user does: its KeyPress runs, and the box takes it unless refused.
     Private Shared Sub Teclea(ByVal caja As TextBox, ByVal tecla As Char)
@@ -83,9 +72,7 @@ Public Class ScreenFaultsTests
                            For Each c As Char In "inyeccion"
                                Teclea(caja, c)
                            Next
-                           Dim pantalla As IntPtr = XOpenDisplay(IntPtr.Zero)
-                           XSetInputFocus(pantalla, caja.Handle, 1, IntPtr.Zero)
-                           XCloseDisplay(pantalla)
+                           DaElTeclado(caja)
                            Teclea(caja, ChrW(8))
                            Application.DoEvents()
                            texto = caja.Text
