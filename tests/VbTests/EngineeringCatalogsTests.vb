@@ -8,6 +8,17 @@ Imports System.Reflection
 ''' </summary>
 Public Class EngineeringCatalogsTests
 
+    ' The cap TAPA of operation OP1 (process INY, 3060, 4 cavities) with its structure, the work centres
+    ' given (clave, nombre, estado) and their relations with it (the moldes_maquina rows given).
+    Friend Shared Sub TapaConRelaciones(ByVal maquinas As String, ByVal relaciones As String)
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO) VALUES (1, 'TAPA', 'Tapa 38 mm', 1)",
+                "INSERT INTO procesos (clave, nombre, V_inef) VALUES ('INY', 'Inyección', 3060)",
+                "INSERT INTO moldes (cve_molde, codigo_m, nombre, proceso, n_cav, tcambiom, estado) VALUES ('OP1', 'OP1', 'Tapa', 'INY', 4, 0, 1)",
+                "INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, id_molde, proceso, cantidad, n_optimo) VALUES ('0', '1', '11', 1, 1, 'INY', 1, 2)",
+                "INSERT INTO maquinas (clave, nombre, estado) VALUES " & maquinas,
+                "INSERT INTO moldes_maquina (idprodu01, cve_molde, cve_maq, nivel_maq, ciclo, p_hora, l_ensamble, ftrabajo, pzas_fabri, activa) VALUES " & relaciones)
+    End Sub
+
     ' The user leaves the box (a lookup runs on its LostFocus).
     Private Shared Sub Sale(ByVal caja As Control)
         GetType(Control).GetMethod("OnLostFocus", Privado).Invoke(caja, {EventArgs.Empty})
@@ -73,12 +84,7 @@ Public Class EngineeringCatalogsTests
     <Fact>
     Public Sub RelacionDadaDeBajaSeVeEntreLasDesactivadasYSeActiva()
         Empresa("Ing", "estruc_producto", "moldes", "procesos", "moldes_maquina", "maquinas")
-        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO) VALUES (1, 'TAPA', 'Tapa 38 mm', 1)",
-                "INSERT INTO procesos (clave, nombre, V_inef) VALUES ('INY', 'Inyección', 3060)",
-                "INSERT INTO moldes (cve_molde, codigo_m, nombre, proceso, n_cav, tcambiom, estado) VALUES ('OP1', 'OP1', 'Tapa', 'INY', 4, 0, 1)",
-                "INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, id_molde, proceso, cantidad, n_optimo) VALUES ('0', '1', '11', 1, 1, 'INY', 1, 2)",
-                "INSERT INTO maquinas (clave, nombre, estado) VALUES ('M1', 'Inyectora', 0)",
-                "INSERT INTO moldes_maquina (idprodu01, cve_molde, cve_maq, nivel_maq, ciclo, p_hora, l_ensamble, ftrabajo, pzas_fabri, activa) VALUES (1, '1', 'M1', 1, 12, 1020, 0, 1, 0, 1)")
+        TapaConRelaciones("('M1', 'Inyectora', 0)", "(1, '1', 'M1', 1, 12, 1020, 0, 1, 0, 1)")
         Dim mensajes As New List(Of String)
         Dim vistas As New List(Of Integer)
         Dim activa As Object = Nothing
@@ -116,12 +122,7 @@ Public Class EngineeringCatalogsTests
     <Fact>
     Public Sub RecalcularReordenaLosNivelesDeLosCentros()
         Empresa("Ing", "estruc_producto", "moldes", "procesos", "moldes_maquina", "maquinas")
-        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO) VALUES (1, 'TAPA', 'Tapa 38 mm', 1)",
-                "INSERT INTO procesos (clave, nombre, V_inef) VALUES ('INY', 'Inyección', 3060)",
-                "INSERT INTO moldes (cve_molde, codigo_m, nombre, proceso, n_cav, tcambiom, estado) VALUES ('OP1', 'OP1', 'Tapa', 'INY', 4, 0, 1)",
-                "INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, id_molde, proceso, cantidad, n_optimo) VALUES ('0', '1', '11', 1, 1, 'INY', 1, 2)",
-                "INSERT INTO maquinas (clave, nombre, estado) VALUES ('M1', 'Inyectora', 0), ('M2', 'Inyectora 2', 0)",
-                "INSERT INTO moldes_maquina (idprodu01, cve_molde, cve_maq, nivel_maq, ciclo, p_hora, l_ensamble, ftrabajo, pzas_fabri, activa) VALUES (1, '1', 'M1', 99, 12, 1020, 0, 1, 0, 1), (1, '1', 'M2', 99, 10, 0, 0, 1, 0, 1)")
+        TapaConRelaciones("('M1', 'Inyectora', 0), ('M2', 'Inyectora 2', 0)", "(1, '1', 'M1', 99, 12, 1020, 0, 1, 0, 1), (1, '1', 'M2', 99, 10, 0, 0, 1, 0, 1)")
         Dim mensajes As New List(Of String)
         Dim pulsado = False, terminado = False
         DesdeMenu("M42002", Sub(f)
@@ -149,13 +150,8 @@ Public Class EngineeringCatalogsTests
     <Fact>
     Public Sub RelacionConOrdenPlaneadaSeQuedaYSinEllaSeElimina()
         Empresa("Ing", "estruc_producto", "moldes", "procesos", "moldes_maquina", "maquinas", "planea_produccion", "tblconceptostk")
-        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO) VALUES (1, 'TAPA', 'Tapa 38 mm', 1)",
-                "INSERT INTO procesos (clave, nombre, V_inef) VALUES ('INY', 'Inyección', 3060)",
-                "INSERT INTO moldes (cve_molde, codigo_m, nombre, proceso, n_cav, tcambiom, estado) VALUES ('OP1', 'OP1', 'Tapa', 'INY', 4, 0, 1)",
-                "INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, id_molde, proceso, cantidad, n_optimo) VALUES ('0', '1', '11', 1, 1, 'INY', 1, 2)",
-                "INSERT INTO maquinas (clave, nombre, estado) VALUES ('M1', 'Inyectora', 0), ('M2', 'Inyectora 2', 0)",
-                "INSERT INTO moldes_maquina (idprodu01, cve_molde, cve_maq, nivel_maq, ciclo, p_hora, l_ensamble, ftrabajo, pzas_fabri, activa) VALUES (1, '1', 'M1', 1, 12, 1020, 0, 1, 0, 1), (1, '1', 'M2', 2, 10, 1224, 0, 1, 0, 1)",
-                "INSERT INTO planea_produccion (orden, folio, producto, idprodu01, maquina, seccion, finicial, ffinal, cancel_vir) VALUES (15, 'A', '11', 1, 'M1', 1, '" & Today.AddDays(2).ToString("yyyyMMdd") & "', '" & Today.AddDays(3).ToString("yyyyMMdd") & "', 0)")
+        TapaConRelaciones("('M1', 'Inyectora', 0), ('M2', 'Inyectora 2', 0)", "(1, '1', 'M1', 1, 12, 1020, 0, 1, 0, 1), (1, '1', 'M2', 2, 10, 1224, 0, 1, 0, 1)")
+        Ejecuta("INSERT INTO planea_produccion (orden, folio, producto, idprodu01, maquina, seccion, finicial, ffinal, cancel_vir) VALUES (15, 'A', '11', 1, 'M1', 1, '" & Today.AddDays(2).ToString("yyyyMMdd") & "', '" & Today.AddDays(3).ToString("yyyyMMdd") & "', 0)")
         Dim mensajes As New List(Of String)
         Dim aviso As String = Nothing
         Dim quedan As New List(Of Integer)

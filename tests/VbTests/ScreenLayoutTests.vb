@@ -226,12 +226,7 @@ Public Class ScreenLayoutTests
     <Fact>
     Public Sub ConsultaDeCiclosGuardaElCicloDesdeLaPantalla()
         EmpresaCompleta()
-        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO) VALUES (1, 'TAPA', 'Tapa 38 mm', 1)",
-                "INSERT INTO procesos (clave, nombre, V_inef) VALUES ('INY', 'Inyección', 3060)",
-                "INSERT INTO moldes (cve_molde, codigo_m, nombre, proceso, n_cav, tcambiom, estado) VALUES ('OP1', 'OP1', 'Tapa', 'INY', 4, 0, 1)",
-                "INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, id_molde, proceso, cantidad, n_optimo) VALUES ('0', '1', '11', 1, 1, 'INY', 1, 2)",
-                "INSERT INTO maquinas (clave, nombre, estado) VALUES ('M1', 'Inyectora', 0)",
-                "INSERT INTO moldes_maquina (idprodu01, cve_molde, cve_maq, nivel_maq, ciclo, p_hora, l_ensamble, ftrabajo, pzas_fabri, activa) VALUES (1, '1', 'M1', 1, 12, 1020, 0, 1, 0, 1)")
+        EngineeringCatalogsTests.TapaConRelaciones("('M1', 'Inyectora', 0)", "(1, '1', 'M1', 1, 12, 1020, 0, 1, 0, 1)")
         Dim fallas As New List(Of String)
         Dim mensajes As New List(Of String)
         Dim guardado = False, terminado = False
