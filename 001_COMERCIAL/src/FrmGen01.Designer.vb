@@ -162,7 +162,7 @@ Partial Class FrmGen01
         Me.cmdF3P.ForeColor = System.Drawing.SystemColors.WindowText
         Me.cmdF3P.Image = My.Resources.Resources.magnifier_zoom_actual_equal
         Me.cmdF3P.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.cmdF3P.Location = New System.Drawing.Point(191, 125)
+        Me.cmdF3P.Location = New System.Drawing.Point(112, 125)
         Me.cmdF3P.Name = "cmdF3P"
         Me.cmdF3P.Size = New System.Drawing.Size(73, 23)
         Me.cmdF3P.TabIndex = 520

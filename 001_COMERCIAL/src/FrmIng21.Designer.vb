@@ -509,7 +509,7 @@ Partial Class FrmIng21
         'Panel6
         '
         Me.Panel6.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel6.Location = New System.Drawing.Point(674, 176)
+        Me.Panel6.Location = New System.Drawing.Point(674, 122)
         Me.Panel6.Name = "Panel6"
         Me.Panel6.Size = New System.Drawing.Size(723, 1)
         Me.Panel6.TabIndex = 773
@@ -519,7 +519,7 @@ Partial Class FrmIng21
         Me.txtPendientes.BackColor = System.Drawing.SystemColors.Control
         Me.txtPendientes.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.txtPendientes.Enabled = False
-        Me.txtPendientes.Location = New System.Drawing.Point(678, 177)
+        Me.txtPendientes.Location = New System.Drawing.Point(678, 123)
         Me.txtPendientes.Name = "txtPendientes"
         Me.txtPendientes.Size = New System.Drawing.Size(716, 16)
         Me.txtPendientes.TabIndex = 772
@@ -529,7 +529,7 @@ Partial Class FrmIng21
         Me.Label3.AutoSize = True
         Me.Label3.BackColor = System.Drawing.SystemColors.Control
         Me.Label3.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.Label3.Location = New System.Drawing.Point(601, 179)
+        Me.Label3.Location = New System.Drawing.Point(601, 125)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(74, 13)
         Me.Label3.TabIndex = 771
