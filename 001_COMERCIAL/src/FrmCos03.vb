@@ -126,8 +126,9 @@ Public Class FrmCos03
                 txtCodigoP.Text = DgvCostos.Item(0, DgvCostos.CurrentRow.Index).Value.ToString.Trim
                 txtNombreP.Text = DgvCostos.Item(1, DgvCostos.CurrentRow.Index).Value.ToString.Trim
                 Dim id As String = DgvCostos.Item(3, DgvCostos.CurrentRow.Index).Value.ToString.Trim
-                ' The grid holds only the unit name, so the unit id is looked up by that name.
-                cmbunidad.SelectedValue = IClsDevuelveDts.DevuelveValor("idunidad", "tblcostunidMtks", "WHERE nombre='" & DgvCostos.Item(2, DgvCostos.CurrentRow.Index).Value.ToString.Trim.Replace("'", "''") & "'", "S").Trim
+                ' The grid holds only the unit name, so the unit id is looked up by that name, as
+                ' the number the list's idunidad holds.
+                cmbunidad.SelectedValue = CInt(IClsDevuelveDts.DevuelveValor("idunidad", "tblcostunidMtks", "WHERE nombre='" & DgvCostos.Item(2, DgvCostos.CurrentRow.Index).Value.ToString.Trim.Replace("'", "''") & "'", "S").Trim)
                 ' The amount is shown with two decimals and the regional grouping, for example
                 ' 1234.5 becomes "1,234.50". CDbl on Save parses it back with the same culture.
                 txtMonto.Text = FormatNumber(DgvCostos.Item(3, DgvCostos.CurrentRow.Index).Value, 2, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault).ToString.Trim

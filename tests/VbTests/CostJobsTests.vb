@@ -109,6 +109,8 @@ Public Class CostJobsTests
                 ' The units are made on the first opening: Diario, Semanal, Quincenal, Mensual.
                 CType(Busca(f, "cmbunidad"), ComboBox).SelectedIndex = 3
                 Clic(f, "tstAnalizar")
+                ' Guardar again on the row the grid shows selected keeps its unit.
+                Clic(f, "tstAnalizar")
                 filas = CType(Busca(f, "DgvCostos"), DataGridView)
                 Return True
             End Function)
