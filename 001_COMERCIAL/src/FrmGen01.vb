@@ -8,9 +8,10 @@ Public Class FrmGen01
     Dim idAlmacen As String
     Dim dtLotes As New DataTable
     ''' <summary>
-    ''' Lookups on leaving the code boxes run only while this flag is 0. F3 in the product box sets
-    ''' 0 and any other key sets 1. F3 in the warehouse box sets 2 and any other key sets 0. It
-    ''' starts at 1, so leaving the product box does nothing until one of those keys resets it.
+    ''' Lookups on leaving the code boxes run only while this flag is 0. A key other than F3 in the
+    ''' product or the warehouse box sets 0, so a typed code is looked up; F3 sets 1 in the product
+    ''' box and 2 in the warehouse box, its search having filled the code. It starts at 1, so leaving
+    ''' the product box does nothing until a key is pressed in it.
     ''' </summary>
     Dim BbanderaF3 As Byte = 1
     ''' <summary>
@@ -52,11 +53,11 @@ Public Class FrmGen01
 
     Private Sub txtCodigoP_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtCodigoP.KeyDown
         If e.KeyCode = Keys.F3 Then
-            BbanderaF3 = 0
+            BbanderaF3 = 1
             ICLSLlenaControl.Mensaje(Mensajes, mensaje, "", 3)
             ConProducto()
         Else
-            BbanderaF3 = 1
+            BbanderaF3 = 0
         End If
     End Sub
     Private Sub TxtAlm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtAlm.KeyDown

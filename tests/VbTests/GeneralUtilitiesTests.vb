@@ -55,6 +55,24 @@ Public Class GeneralUtilitiesTests
         Assert.Equal(1.0, CDbl(guardado.Rows(0)("disponible")))
     End Sub
 
+    ' FrmGen01: a product code typed in its box, not picked with F3, is looked up when the box is
+    ' left, so the lot is stored under that product.
+    <Fact>
+    Public Sub CargarInventarioPorLotes_CodigoTecleado()
+        ProductoYAlmacen()
+        DesdeMenu("M41004", Sub(f)
+                                Dim caja As TextBox = Control(Of TextBox)(f, "txtCodigoP")
+                                GetType(Control).GetMethod("OnKeyDown", Privado).Invoke(caja, {New KeyEventArgs(Keys.P)})
+                                caja.Text = "P10"
+                                GetType(Control).GetMethod("OnLostFocus", Privado).Invoke(caja, {EventArgs.Empty})
+                                Assert.Equal("Producto 10", Control(Of TextBox)(f, "txtNombreP").Text)
+                                Elige(f, "Button3", "A3")
+                                Lote(f, "L-01", "2")
+                                Pulsa(f, "tstGravar")
+                            End Sub, New List(Of String), DialogResult.Yes)
+        Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM acumuladolotestk WHERE cidprodu01=10 AND lote='L-01'")))
+    End Sub
+
     ' FrmGen01: a lot without its number or with quantity 0 is not listed, the same product, lot and
     ' warehouse is listed once, a listed lot is removed on Eliminar, and an empty list saves nothing.
     <Fact>
