@@ -79,8 +79,8 @@ Public Class EngineeringCatalogsTests
         Assert.Equal(1, CInt(filas(1)("nivel_maq")))
     End Sub
 
-    ' FrmIng09 (FrmIng05's "Consultar"): the relation given leave goes from the list; "ver
-    ' desactivados" shows it, and activated again it is back among the active ones.
+    ' FrmIng09 (FrmIng05's "Consultar"): the relation, shown ticked as active, given leave goes from
+    ' the list; "ver desactivados" shows it, and activated again it is back among the active ones.
     <Fact>
     Public Sub RelacionDadaDeBajaSeVeEntreLasDesactivadasYSeActiva()
         Empresa("Ing", "estruc_producto", "moldes", "procesos", "moldes_maquina", "maquinas")
@@ -88,6 +88,7 @@ Public Class EngineeringCatalogsTests
         Dim mensajes As New List(Of String)
         Dim vistas As New List(Of Integer)
         Dim activa As Object = Nothing
+        Dim marcada As Object = Nothing
         Dim enCurso = False
         DesdeMenu("M42002", Sub(f)
                                 Conduce(Sub() Pulsa(f, "tstConsultar"),
@@ -100,6 +101,7 @@ Public Class EngineeringCatalogsTests
                                             Dim grid = Busca(Of DataGridView)(consulta, "dgvMolMaq")
                                             If grid.CurrentRow Is Nothing OrElse Not Busca(Of ToolStrip)(consulta, "tstMenu").Enabled Then Return False
                                             enCurso = True
+                                            marcada = grid.CurrentRow.Cells("activo").FormattedValue
                                             Pulsa(consulta, "tstBaja")
                                             vistas.Add(grid.RowCount)
                                             activa = Valor("SELECT activa FROM moldes_maquina")
@@ -112,9 +114,10 @@ Public Class EngineeringCatalogsTests
                                         End Function, Function() CierraMensajes(mensajes))
                             End Sub, mensajes)
         Assert.Empty(mensajes)
-        Assert.Equal(0, CInt(activa))
+        Assert.Equal(True, marcada)
+        Assert.False(CBool(activa))
         Assert.Equal({0, 1, 1}, vistas)
-        Assert.Equal(1, CInt(Valor("SELECT activa FROM moldes_maquina")))
+        Assert.True(CBool(Valor("SELECT activa FROM moldes_maquina")))
     End Sub
 
     ' FrmIng09's Recalcular: the relation whose pieces per hour no longer fit its cycle puts its product
