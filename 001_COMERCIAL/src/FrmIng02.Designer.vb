@@ -77,13 +77,13 @@ Partial Class FrmIng02
         'GroupBox1
         '
         Me.GroupBox1.Controls.Add(Me.Panel4)
-        Me.GroupBox1.Controls.Add(Me.Panel10)
         Me.GroupBox1.Controls.Add(Me.Label5)
         Me.GroupBox1.Controls.Add(Me.Label3)
         Me.GroupBox1.Controls.Add(Me.TxtNombre)
         Me.GroupBox1.Controls.Add(Me.Label2)
         Me.GroupBox1.Controls.Add(Me.TxtClave)
         Me.GroupBox1.Controls.Add(Me.Label1)
+        Me.GroupBox1.Controls.Add(Me.Panel10)
         Me.GroupBox1.Location = New System.Drawing.Point(121, 85)
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(384, 216)
@@ -120,7 +120,7 @@ Partial Class FrmIng02
         Me.Label5.AutoSize = True
         Me.Label5.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label5.ForeColor = System.Drawing.Color.Red
-        Me.Label5.Location = New System.Drawing.Point(-25, 135)
+        Me.Label5.Location = New System.Drawing.Point(14, 135)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(107, 13)
         Me.Label5.TabIndex = 5

@@ -125,6 +125,7 @@ Public Class ScreenLayoutTests
     <InlineData("M31001", "ToolStrip1 Label12 LblEdo Label11 txtPwd Label10 TxtNoPedido Button4 Label21 Txtserie Label2 TxtFechaVen Label3 TxtFecha Label4 TxtCodigo Label5 TxtNombre Label6 TxtRfc Label7 TxtDirCli Label8 TxtDirEnv DgvPedidos BtnCanPedido BtnSolicitud CmbMotivo ChkEtiqueta ChkReetiqueta TextBox2 TextBox5 TextBox6")>
     <InlineData("M41005", "ToolStrip1 Label5 Label21 txtCodigoP cmdF3P txtNombreP DgvPedidos")>
     <InlineData("M10001", "Label21 txtCodigoP cmdF3P Label2 txtNombreP lblLoteB txtLote GrdLotesP lbllote txtELote ToolStrip1")>
+    <InlineData("M21003", "Label1 TxtClave Label2 Label5")>
     <InlineData("M21003", "!tstAgregar LblInfo imgInfo")>
     <InlineData("M10005", "!btnConcepto LblInfo picMensajes")>
     <InlineData("M42002", "tstMenu Label4 Label9 txtCProducto cmdF3Producto Label5 txtNomProducto Label1 txtCMolde cmdF3Molde txtNomMolde Label6 txtCMaquina cmdF3Maquina txtNomMaquina Label13 rdoCiclos txtCiclo txtPxH")>
