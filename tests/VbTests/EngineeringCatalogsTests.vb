@@ -19,6 +19,16 @@ Public Class EngineeringCatalogsTests
                 "INSERT INTO moldes_maquina (idprodu01, cve_molde, cve_maq, nivel_maq, ciclo, p_hora, l_ensamble, ftrabajo, pzas_fabri, activa) VALUES " & relaciones)
     End Sub
 
+    ' FrmIng05's Consultar (f) opens FrmIng09; each tick, once FrmIng09 shows with its list loaded, paso runs on
+    ' it until it returns True. Message boxes are answered with respuesta and their texts kept in mensajes.
+    Friend Shared Sub EnLaConsulta(ByVal f As Form, ByVal paso As Func(Of Form, Boolean), ByVal mensajes As List(Of String), Optional ByVal respuesta As DialogResult = DialogResult.None)
+        Conduce(Sub() Pulsa(f, "tstConsultar"),
+                Function()
+                    Dim consulta = Abierta("FrmIng09")
+                    Return consulta IsNot Nothing AndAlso Not Cargando(consulta) AndAlso paso(consulta)
+                End Function, Function() CierraMensajes(mensajes, respuesta))
+    End Sub
+
     ' The user leaves the box (a lookup runs on its LostFocus).
     Private Shared Sub Sale(ByVal caja As Control)
         GetType(Control).GetMethod("OnLostFocus", Privado).Invoke(caja, {EventArgs.Empty})
@@ -91,13 +101,11 @@ Public Class EngineeringCatalogsTests
         Dim marcada As Object = Nothing
         Dim enCurso = False
         DesdeMenu("M42002", Sub(f)
-                                Conduce(Sub() Pulsa(f, "tstConsultar"),
-                                        Function()
-                                            Dim consulta = Abierta("FrmIng09")
+                                EnLaConsulta(f, Function(consulta)
                                             ' The user waits for the relation listed and the toolbar unlocked, and goes
                                             ' through the steps once: the clicks let the screen work, and meanwhile the
                                             ' next tick must not start them over on a half-done list.
-                                            If enCurso OrElse consulta Is Nothing OrElse Cargando(consulta) Then Return False
+                                            If enCurso Then Return False
                                             Dim grid = Busca(Of DataGridView)(consulta, "dgvMolMaq")
                                             If grid.CurrentRow Is Nothing OrElse Not Busca(Of ToolStrip)(consulta, "tstMenu").Enabled Then Return False
                                             enCurso = True
@@ -111,7 +119,7 @@ Public Class EngineeringCatalogsTests
                                             Busca(Of CheckBox)(consulta, "chkVerDesactivados").Checked = False
                                             vistas.Add(grid.RowCount)
                                             Return True
-                                        End Function, Function() CierraMensajes(mensajes))
+                                        End Function, mensajes)
                             End Sub, mensajes)
         Assert.Empty(mensajes)
         Assert.Equal(True, marcada)
@@ -129,10 +137,7 @@ Public Class EngineeringCatalogsTests
         Dim mensajes As New List(Of String)
         Dim pulsado = False, terminado = False
         DesdeMenu("M42002", Sub(f)
-                                Conduce(Sub() Pulsa(f, "tstConsultar"),
-                                        Function()
-                                            Dim consulta = Abierta("FrmIng09")
-                                            If consulta Is Nothing OrElse Cargando(consulta) Then Return False
+                                EnLaConsulta(f, Function(consulta)
                                             If pulsado Then
                                                 terminado = Busca(consulta, "lblMensajes").Text.Contains("Puede continuar")
                                                 Return terminado
@@ -141,7 +146,7 @@ Public Class EngineeringCatalogsTests
                                             pulsado = True
                                             Pulsa(consulta, "tstRecalcular")
                                             Return False
-                                        End Function, Function() CierraMensajes(mensajes))
+                                        End Function, mensajes)
                             End Sub, mensajes)
         Assert.Empty(mensajes)
         Assert.True(terminado, "Recalcular did not end with Puede continuar")
@@ -164,11 +169,9 @@ Public Class EngineeringCatalogsTests
         Dim cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-MX")
         DesdeMenu("M42002", Sub(f)
-                                Conduce(Sub() Pulsa(f, "tstConsultar"),
-                                        Function()
+                                EnLaConsulta(f, Function(consulta)
                                             ' A step posted while a message box is up waits for the one under way.
-                                            Dim consulta = Abierta("FrmIng09")
-                                            If paso > 0 OrElse consulta Is Nothing OrElse Cargando(consulta) Then Return paso > 1
+                                            If paso > 0 Then Return paso > 1
                                             paso = 1
                                             Dim grid = Busca(Of DataGridView)(consulta, "dgvMolMaq")
                                             Pulsa(consulta, "tstEliminar")
@@ -180,7 +183,7 @@ Public Class EngineeringCatalogsTests
                                             quedan.Add(grid.RowCount)
                                             paso = 2
                                             Return True
-                                        End Function, Function() CierraMensajes(mensajes, DialogResult.Yes))
+                                        End Function, mensajes, DialogResult.Yes)
                             End Sub, mensajes, DialogResult.Yes)
         Threading.Thread.CurrentThread.CurrentCulture = cultura
         Assert.Equal({"¿Desea eliminar este registro?", "¿Desea eliminar este registro?"}, mensajes)

@@ -108,15 +108,11 @@ Public Class ScreenFaultsTests
         Dim filas As New List(Of Integer)
         DesdeMenu("M42002", Sub(f)
                            For vez = 1 To 3
-                               Conduce(Sub() Pulsa(f, "tstConsultar"),
-                                       Function()
-                                           Dim consulta = Abierta("FrmIng09")
-                                           If consulta Is Nothing OrElse Cargando(consulta) Then Return False
+                               EngineeringCatalogsTests.EnLaConsulta(f, Function(consulta)
                                            Application.DoEvents()
                                            filas.Add(Control(Of DataGridView)(consulta, "dgvMolMaq").RowCount)
                                            Return True
-                                       End Function,
-                                       Function() CierraMensajes(mensajes))
+                                       End Function, mensajes)
                            Next
                        End Sub, mensajes)
         Assert.Equal("", String.Join("|", mensajes))

@@ -233,10 +233,7 @@ Public Class ScreenLayoutTests
         Dim mensajes As New List(Of String)
         Dim guardado = False, terminado = False
         DesdeMenu("M42002", Sub(f)
-                                Conduce(Sub() Pulsa(f, "tstConsultar"),
-                                        Function()
-                                            Dim consulta = Abierta("FrmIng09")
-                                            If consulta Is Nothing OrElse Cargando(consulta) Then Return False
+                                EngineeringCatalogsTests.EnLaConsulta(f, Function(consulta)
                                             If guardado Then
                                                 ' The user waits for the recalculation's "Puede continuar"; then the form is his again.
                                                 If Not Busca(consulta, "lblMensajes").Text.Contains("Puede continuar") Then Return False
@@ -254,7 +251,7 @@ Public Class ScreenLayoutTests
                                             Escribe(consulta, "txtCiclo", "15")
                                             Pulsa(consulta, "tstGuardar")
                                             Return False
-                                        End Function, Function() CierraMensajes(mensajes))
+                                        End Function, mensajes)
                             End Sub, mensajes)
         Assert.True(mensajes.Count = 0, String.Join(" | ", mensajes))
         Assert.True(terminado, "Guardar's recalculation did not end with Puede continuar")
