@@ -214,16 +214,16 @@ Partial Class FrmCos03
         Me.pnlMsg.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.pnlMsg.Controls.Add(Me.LblInfo)
         Me.pnlMsg.Controls.Add(Me.picMensajes)
-        Me.pnlMsg.Location = New System.Drawing.Point(1105, -2)
+        Me.pnlMsg.Location = New System.Drawing.Point(570, 2)
         Me.pnlMsg.Name = "pnlMsg"
-        Me.pnlMsg.Size = New System.Drawing.Size(84, 41)
+        Me.pnlMsg.Size = New System.Drawing.Size(84, 36)
         Me.pnlMsg.TabIndex = 1
         '
         'LblInfo
         '
         Me.LblInfo.AutoSize = True
         Me.LblInfo.BackColor = System.Drawing.Color.Transparent
-        Me.LblInfo.Location = New System.Drawing.Point(-4, 39)
+        Me.LblInfo.Location = New System.Drawing.Point(32, 17)
         Me.LblInfo.Name = "LblInfo"
         Me.LblInfo.Size = New System.Drawing.Size(0, 13)
         Me.LblInfo.TabIndex = 8
@@ -676,9 +676,9 @@ Partial Class FrmCos03
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1188, 868)
         Me.Controls.Add(Me.PnlActiva)
+        Me.Controls.Add(Me.pnlMsg)
         Me.Controls.Add(Me.pnlBuscaProd)
         Me.Controls.Add(Me.pnlMenu)
-        Me.Controls.Add(Me.pnlMsg)
         Me.Name = "FrmCos03"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "FrmCos03"

@@ -94,7 +94,6 @@ Public Class FrmCos03
             grbMO.Visible = False
             IClsConfiguraControl.InicializaForm(Me, "Montos a Indirectos")
             cmbProcesos.DataSource = IClsDevuelveDts.DevuelveDTS("Clave,Nombre", "procesos", "", 3).Tables(0)
-            llenarGrid()
             ' Seed the units before binding cmbunidad. cantidadhr assumes 8 hours a day: weekly is
             ' 6 x 8 = 48, fortnightly is 12 x 8 = 96, monthly is 24 x 8 = 192.
             If IClsDevuelveDts.DevuelveValor("COUNT (idunidad)", "tblcostunidMtks", "", "S") = "0" Then
@@ -104,6 +103,7 @@ Public Class FrmCos03
                 IClsManttoTablas.operacion("INSERT INTO tblcostunidmtks(codi,nombre,cantidadhr)VALUES('U004','Mensual',192)")
             End If
             cmbunidad.DataSource = IClsDevuelveDts.DevuelveDTS("idunidad,nombre", "tblcostunidMtks", "", 0).Tables(0)
+            llenarGrid()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try

@@ -114,8 +114,18 @@ Public Class CostJobsTests
                 filas = CType(Busca(f, "DgvCostos"), DataGridView)
                 Return True
             End Function)
+        ' Opened again, the row the grid shows selected shows its unit, and Guardar on it keeps it.
+        Dim unidad = ""
+        mensajes.AddRange(Menu("M44004_Click_1", "FrmCos03",
+            Function(f)
+                unidad = Busca(f, "cmbunidad").Text
+                Clic(f, "tstAnalizar")
+                Return True
+            End Function))
 
         Assert.Empty(mensajes)
+        Assert.Equal("Mensual", unidad)
+        Assert.Equal(4, CInt(Valor("SELECT idunidad FROM tblcostosgraltk WHERE Codcosto='REN'")))
         Assert.Equal(1, filas.RowCount)
         Assert.Equal("Mensual", Celda(filas, 0, 2).Trim())
         Assert.Equal(19200.0, CDbl(Valor("SELECT Montocosto FROM tblcostosgraltk WHERE Codcosto='REN' AND Tipo='M' AND Estado=0")))

@@ -111,6 +111,7 @@ Public Class ScreenLayoutTests
     <InlineData("M41004", "tstMenu Label5 TxtAlm Button3 txtNombreAlm Label21 txtCodigoP cmdF3P")>
     <InlineData("M42005", "Label3 txtPendientes")>
     <InlineData("M44004", "Label21 txtCodigoP Label3 txtNombreP Label4 txtMonto rdbMaq rdbPer Label2 cmbunidad DgvCostos tsMenu")>
+    <InlineData("M44004", "!tstAnalizar LblInfo")>
     <InlineData("M10005", "Label1 Label4 mskAcceso chkIng btnConcepto")>
     <InlineData("M45001", "ToolStrip1 Label12 LblEdo Label11 txtPwd Label74 cmbConceptoCom Label3 dtpFechaPed Label4 TxtCodigo bttnCodigo Label5 TxtNombre Label8 txtMoneda Button2 Label13 txtTipo Label21 Txtserie Label10 txtFolio btnFolio Label16 dtpFechaEnt Label2 dtpfechaVen btnRef DgvCompras Label60 txtTotalProd Label19 txtSub Label70 txtDesc Label18 txtIva Label17 txtTotal")>
     <InlineData("M60002", "Label8 txtNCliente cmdF3Clientes TreeView1 ToolStrip1")>
