@@ -5,7 +5,6 @@
 ''' script, and enters the data the job reads. Runs under Xvfb.
 ''' </summary>
 Public Class CostJobsTests
-
     ' The company's quantities and costs take two decimals.
     Public Sub New()
         Decimales(2, 2)
@@ -563,6 +562,7 @@ Public Class CostJobsTests
         ' The concept is back in the catalogue's list.
         Assert.Equal(1, filas)
     End Sub
+
     ' M44001, five times in one opening: Calcular, Exportar, Hoj. Indirecto (FrmCos06) and its Salir; each time the
     ' simulator answers again, not greyed as while the sheet was open.
     <Fact>
