@@ -30,7 +30,8 @@ namespace ServicioElrorex
             {
                 Console.WriteLine("Ocurrio una exepcion: {0}", CE.Message);
                 WriteToEventLog("Ocurrio una exepcion: " + CE.Message, EventLogEntryType.Error);
-                Console.ReadKey();
+                if (Environment.UserInteractive)
+                    Console.ReadKey();
                 // Abort moves the host to the Closed state without a graceful shutdown, so it
                 // cannot be opened again until OnContinue builds a new one.
                 hospedaje.Abort();
@@ -57,7 +58,8 @@ namespace ServicioElrorex
             {
                 Console.WriteLine("Ocurrio una exepcion: {0}", CE.Message);
                 WriteToEventLog("Ocurrio una exepcion: " + CE.Message, EventLogEntryType.Error);
-                Console.ReadKey();
+                if (Environment.UserInteractive)
+                    Console.ReadKey();
                 hospedaje.Abort();
             }
             catch (Exception CE)
