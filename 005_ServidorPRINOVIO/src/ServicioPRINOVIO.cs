@@ -31,6 +31,7 @@ namespace ServidorPRINOVIO
                 conexionDB.Open();//Abrimos la conexion
                 Console.WriteLine("Conexion abierta.");
                 DbComd = new OleDbCommand("SET ENGINEBEHAVIOR 70", conexionDB);
+                DbComd.ExecuteNonQuery();
                 DbComd.CommandText = "SET EXACT ON";
                 DbComd.ExecuteNonQuery();
                 DbComd.CommandText = "SET ANSI ON";
@@ -82,6 +83,7 @@ namespace ServidorPRINOVIO
                 conexionDB.Open();//Abrimos la conexion
                 Console.WriteLine("Conexion abierta.");
                 OleDbCommand DbComd = new OleDbCommand("SET ENGINEBEHAVIOR 70", conexionDB);
+                DbComd.ExecuteNonQuery();
                 DbComd.CommandText = "SET EXACT ON";
                 DbComd.ExecuteNonQuery();
                 DbComd.CommandText = "SET ANSI ON";
