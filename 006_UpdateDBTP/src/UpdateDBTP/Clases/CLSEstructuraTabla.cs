@@ -39,6 +39,11 @@ namespace UpdateDBTP.Clases
                     MessageBox.Show(ex.Message);
                     BND = ctluylri.ahdafbqh(1103604376);
                 }
+                finally
+                {
+                    if (dataCommand != null) dataCommand.Dispose();
+                    if (OLEDBC != null) OLEDBC.Close();
+                }
                 // BND is a shared static field, so every caller reads the result of the most
                 // recent call.
                 return BND;
@@ -99,6 +104,11 @@ namespace UpdateDBTP.Clases
             {
                 MessageBox.Show(ex.Message);
                 return 9;
+            }
+            finally
+            {
+                if (dataCommand != null) dataCommand.Dispose();
+                if (OLEDBC != null) OLEDBC.Close();
             }
         }
 
