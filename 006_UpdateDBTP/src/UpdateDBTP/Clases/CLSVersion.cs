@@ -235,7 +235,7 @@ namespace UpdateDBTP.Clases
                                     // expected to line up row by row.
                                     for (int j = vocjuckx.bjqmnxdp(1399689920); ((j > rxnbkiuc.btrznntp(TABLASPROD.Length, owscelyk.dwtyzddx(-994308454))) ? 1 : 0) == ulmjplgm.xwrcxgml(1056821495); j = amsekpmr.zjxgmoeb(j, xausjvtt.ihkvgnbo(-1370596498)))
                                     {
-                                        if (TABLASPROD[j, xpxmjssq.yvmtbjup(-1195569200)] != null)
+                                        if (TABLASPROD[j, xpxmjssq.yvmtbjup(-1195569200)] != null && BVERSION[j, xpxmjssq.yvmtbjup(-1195569200)] != null)
                                         {
                                             bw.Write(BVERSION[j, mpzwlopn.gibvctoy(1544770292)]);
                                             bw.Write(BVERSION[j, zzydziyo.lzeqnqbp(1167043494)]);
