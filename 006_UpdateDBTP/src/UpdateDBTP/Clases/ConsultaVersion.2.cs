@@ -70,12 +70,13 @@ namespace UpdateDBTP.Clases
         /// </summary>
         private static int REGISTRA(DataTable TABLAMAYOR, DataTable TABLAMENOR, string[,] ARREGLO, int POSICION, string RUTA)
         {
+            OleDbConnection OLEDBC = null;
             try
             {
                 DataTable EMPRESA = TABLAMAYOR.TableName == ARREGLO[POSICION, 4] ? TABLAMAYOR : TABLAMENOR;
                 DataTable PLANTILLA = EMPRESA == TABLAMAYOR ? TABLAMENOR : TABLAMAYOR;
                 BND = 24;
-                OleDbConnection OLEDBC = new OleDbConnection("Provider=VFPOLEDB.1;Data Source=" + RUTA + ";Mode=Share Deny Read; BackGroundFetch=Yes");
+                OLEDBC = new OleDbConnection("Provider=VFPOLEDB.1;Data Source=" + RUTA + ";Mode=Share Deny Read; BackGroundFetch=Yes");
                 OLEDBC.Open();
                 foreach (DataRow FILA in PLANTILLA.Rows)
                 {
@@ -109,6 +110,10 @@ namespace UpdateDBTP.Clases
             {
                 MessageBox.Show(sms.Message);
                 BND = 25;
+            }
+            finally
+            {
+                if (OLEDBC != null) OLEDBC.Close();
             }
             return BND;
         }
