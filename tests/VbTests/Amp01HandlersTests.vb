@@ -2,7 +2,7 @@ Imports System.Reflection
 
 ''' <summary>
 ''' The jobs of FrmAmp01 (Insumos: raw material issued to and returned from an order) that its
-''' handlers of issue 24 open: the save's background host document, the return-lot panel and the
+''' handlers open: the save's background host document, the return-lot panel and the
 ''' serial panel. Each form is opened from FrmPrincipal's menu (Prueba.DesdeMenu) on a company
 ''' database of its own (SQLSERVER_INSTANCE); runs under Xvfb.
 ''' </summary>

@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>
-''' Jobs of 001's general catalogues, configuration, utilities and treasury (issue 11), each opened
+''' Jobs of 001's general catalogues, configuration, utilities and treasury, each opened
 ''' through the main window's menu as the program does, on a fresh company database of the SQL
 ''' Server stand-in (SQLSERVER_INSTANCE) for each test.
 ''' </summary>

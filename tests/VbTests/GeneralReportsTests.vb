@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 
 ''' <summary>
-''' General queries and reports of 001 (issue 11): stock by lot, order status, pending orders,
+''' General queries and reports of 001: stock by lot, order status, pending orders,
 ''' production log, production calendar, catalogue migration, company change and about, each opened
 ''' through the main window's menu as the program does, on a fresh company database of the SQL
 ''' Server stand-in for each test (Prueba), in the program's users' culture (day first).

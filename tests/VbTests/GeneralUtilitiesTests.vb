@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>
-''' General and utility jobs of 001 (issue 11): inventory lots (FrmGen01), treasury's credit
+''' General and utility jobs of 001: inventory lots (FrmGen01), treasury's credit
 ''' decision (FrmTes01), activity assignment (FrmGen21), the main window's Salir and licence
 ''' registration; each opened through the main window's menu on a fresh company database.
 ''' </summary>

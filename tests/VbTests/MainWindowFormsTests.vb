@@ -2,7 +2,7 @@ Imports System.Data.SqlClient
 Imports System.Reflection
 
 ''' <summary>
-''' Jobs of the main window's general screens (issue 11), each through the form the menu opens, on
+''' Jobs of the main window's general screens, each through the form the menu opens, on
 ''' a company database of the SQL Server stand-in that test.sh starts (SQLSERVER_INSTANCE).
 ''' </summary>
 Public Class MainWindowFormsTests

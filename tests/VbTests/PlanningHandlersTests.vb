@@ -1,5 +1,5 @@
 ''' <summary>
-''' The planning and general jobs opened by the handlers of issue 24: the groupings of
+''' The planning and general jobs opened by their handlers: the groupings of
 ''' production-order lines (FRMPLN05, M80011) saved, opened with F3, edited and deleted, the
 ''' material list's planning, reservation and suspension of an order line (FrmPln01, M32001) and the
 ''' import of assigned activities (FrmGen21, M21011), each form opened from the main window's menu on a fresh company database of the SQL Server stand-in.

@@ -1,6 +1,6 @@
 Imports COMERCIAL
 
-' FrmCmp01's "Requerimientos" when a product has several suppliers (issue 12): the supplier chosen
+' FrmCmp01's "Requerimientos" when a product has several suppliers: the supplier chosen
 ' in the summary is the one whose order the form shows. A fresh company database of the SQL Server
 ' stand-in (Prueba), the form opened as the program opens it.
 Public Class PurchasingChoiceTests

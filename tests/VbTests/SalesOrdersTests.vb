@@ -1,6 +1,6 @@
 Imports COMERCIAL
 
-' Sales and purchasing jobs of 001 (issue 12) not covered by the other sales, shipping and
+' Sales and purchasing jobs of 001 not covered by the other sales, shipping and
 ' purchasing tests: partial deliveries removed and refused (FrmVts03), the customer's price list
 ' (FrmVts05), purchase orders saved through M80010 and made from requirements (FrmCmp01), the
 ' quantities by characteristic (Frmvts09). Each runs on a fresh company database of the SQL Server

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Screens whose designer values hid or covered what their jobs use (issue 42): each opened from
+''' Screens whose designer values hid or covered what their jobs use: each opened from
 ''' its menu item on a company holding the program's tables, as the user opens it.
 ''' </summary>
 Public Class ScreenLayoutTests

@@ -2,7 +2,7 @@ Imports System.Data.SqlClient
 Imports System.Reflection
 
 ''' <summary>
-''' Utilities, lookups and general reports of 001 (issue 11), each opened through the main window's
+''' Utilities, lookups and general reports of 001, each opened through the main window's
 ''' menu as the program does, on a fresh company database of the SQL Server stand-in
 ''' (SQLSERVER_INSTANCE) for each test.
 ''' </summary>
