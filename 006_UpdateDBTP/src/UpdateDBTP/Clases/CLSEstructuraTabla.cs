@@ -31,7 +31,6 @@ namespace UpdateDBTP.Clases
                     OLEDBC.Open();
                     dataCommand = new OleDbCommand(QUERY, OLEDBC);
                     dataCommand.ExecuteNonQuery();
-                    OLEDBC.Close();
                     BND = xpxmjssq.yvmtbjup(-1195569193);
                 }
                 catch (Exception ex)

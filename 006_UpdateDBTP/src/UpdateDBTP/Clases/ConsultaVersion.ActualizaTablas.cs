@@ -104,7 +104,6 @@ namespace UpdateDBTP.Clases
                         BND = 23;
                     }
                 }
-                OLEDBC.Close();
             }
             catch (Exception sms)
             {
