@@ -11,6 +11,7 @@ Public Class CLSArchivo
     Public Function LeerArchivoActualizacion(ByVal StrRutaDatos As String) As Integer
         Dim Archivo As String = StrRutaDatos + "\" + "DEElroRex"
         Dim BANDERA_APLICAR_ACTUALIZACION As Integer = 0
+        x = 0
 
         Dim dir As System.IO.DirectoryInfo
         dir = New System.IO.DirectoryInfo(Archivo)
@@ -23,6 +24,7 @@ Public Class CLSArchivo
                 BANDERA_APLICAR_ACTUALIZACION = 1
                 TK = New System.IO.FileStream(Archivos(0), FileMode.Open)
                 BINARIO = New System.IO.BinaryReader(TK)
+                Try
 
                 While BINARIO.BaseStream.Position < (BINARIO.BaseStream.Length - 1)
 
@@ -34,10 +36,12 @@ Public Class CLSArchivo
                     TABLASARCHIVOCONFIGURACION(x, TablaVersion.V_VersionActual) = BINARIO.ReadString()
                     TABLASARCHIVOCONFIGURACION(x, TablaVersion.V_FechaActualizacion) = BINARIO.ReadString()
 
-                    x = x + 7
+                    x = x + 1
                 End While
 
+                Finally
                 BINARIO.Close()
+                End Try
             End If
         End If
         If CLSVersion.VERIFICAARCHIVOVERSIONTEKNOPROD(
@@ -45,9 +49,9 @@ Public Class CLSArchivo
             Dim FORMA As New UpdateDBTP.FrmCng03
             FORMA.Ruta = StrRutaDatos
             FORMA.ShowDialog()
-            dir.Attributes = FileAttributes.Normal
+            If System.IO.Directory.Exists(Archivo) Then dir.Attributes = FileAttributes.Normal
         Else
-            dir.Attributes = FileAttributes.ReadOnly
+            If System.IO.Directory.Exists(Archivo) Then dir.Attributes = FileAttributes.ReadOnly
         End If
 
         Return FrmCng03.BAND
