@@ -119,7 +119,7 @@ Public Class ClsAEM
             ' The row is removed through CurrentRow, so the selection must not move between
             ' ItemSeleccD and this call.
             dgv_dispo.Rows.Remove(dgv_dispo.CurrentRow)
-            For h = 0 To 7
+            For h = 0 To valores.GetUpperBound(0)
                 If valores(h, 0) = idtema Then
                     valores(h, 2) = "1"
                 End If
@@ -174,7 +174,7 @@ Public Class ClsAEM
             For h = 0 To mu
                 ' The id text is converted to Integer, so column 2 must hold a number.
                 idu = dgv_usados.Item(2, h).Value.ToString
-                For k = 0 To 7
+                For k = 0 To valores.GetUpperBound(0)
                     If valores(k, 0) = idu Then
                         ActualizaDatos(" tksmenu ", " edom ", valores(k, 2), "idmenu=" & idu)
                     End If
