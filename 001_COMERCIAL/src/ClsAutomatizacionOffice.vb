@@ -133,10 +133,9 @@ Partial Public Class ClsAutomatizacionOffice
             ''Cargar las demas columnas
             For i As Integer = 0 To numcolumnasprincipales - 1
                 If dataGrid.Columns(i).Visible = True Then
-                    ' InStr matches substrings. A header contained anywhere in
-                    ' columnasPrincipales, such as "Cant" inside "Cantidad", is treated as a
-                    ' principal column.
-                    If InStr(1, columnasPrincipales, dataGrid.Columns(i).HeaderText) = 0 Then
+                    ' A header equal to one of the trimmed names in columnasPrincipales but the
+                    ' last is treated as a principal column: those are the names placed below.
+                    If EsColumnaPrincipal(arregloColPrin, lenArrPrin, dataGrid.Columns(i).HeaderText) = False Then
                         ' Target column = grid index + 1 + number of principal names − columns
                         ' skipped so far. For example, i = 3 with two principals and one hidden
                         ' column before it gives column 5.
@@ -178,8 +177,8 @@ Partial Public Class ClsAutomatizacionOffice
 
 
             ' ''' Elaboró Revizó
-            oSheet.Cells(dataGrid.RowCount + 18, 3) = "ELABORÓ"
-            oSheet.Cells(dataGrid.RowCount + 13, numcolumnasprincipales - renglondatos + lenArrPrin) = "REVISÓ"
+            oSheet.Cells(dataGrid.RowCount + 23, 3) = "ELABORÓ"
+            oSheet.Cells(dataGrid.RowCount + 23, numcolumnasprincipales - renglondatos + lenArrPrin) = "REVISÓ"
 
             oSheet.Range(oSheet.Cells(5, 1), oSheet.Cells(5, numcolumnasprincipales - renglondatos + lenArrPrin)).Merge(True)
             oSheet.Cells(5, 1) = encabezado
@@ -196,6 +195,7 @@ Partial Public Class ClsAutomatizacionOffice
 
             oSheet.Range(oSheet.Cells(3, 1), oSheet.Cells(4, numcolumnasprincipales - renglondatos + lenArrPrin)).BorderAround(, Excel.XlBorderWeight.xlThin, Excel.XlColorIndex.xlColorIndexAutomatic)
             oSheet.Range(oSheet.Cells(5, 1), oSheet.Cells(4, numcolumnasprincipales - renglondatos + lenArrPrin)).Interior.Color = ColorTranslator.ToOle(Color.FromArgb(0, 0, 0))
+            oSheet.Range(oSheet.Cells(5, 1), oSheet.Cells(4, numcolumnasprincipales - renglondatos + lenArrPrin)).Font.Color = ColorTranslator.ToOle(Color.FromArgb(255, 255, 255))
 
             ' Data rows recount skipped columns from zero. The count is reset again after each row
             ' so every row uses the same column positions.
@@ -206,7 +206,7 @@ Partial Public Class ClsAutomatizacionOffice
                 For j As Integer = 0 To numcolumnasprincipales - 1
                     If dataGrid.Columns(j).Visible = True Then
 
-                        If InStr(1, columnasPrincipales, dataGrid.Columns(j).HeaderText) = 0 Then
+                        If EsColumnaPrincipal(arregloColPrin, lenArrPrin, dataGrid.Columns(j).HeaderText) = False Then
                             If dataGrid.Rows(i).Cells(j).ValueType.ToString = "System.DateTime" Then
                                 If IsDBNull(dataGrid.Rows(i).Cells(j).Value) = False Then
                                     Dim dato As String = CStr(dataGrid.Rows(i).Cells(j).Value)
@@ -257,10 +257,10 @@ Partial Public Class ClsAutomatizacionOffice
                                             ' text format "@" instead of numerocolumnas.
                                             If textoAEscribir.Contains(".") = True Then
                                                 If textoAEscribir.Contains("%") = False Then
-                                                    oSheet.Range(oSheet.Cells(i + 22, j + 1 + lenArrPrin - renglondatos), oSheet.Cells(i + 23, j + 1 + lenArrPrin - renglondatos)).NumberFormat = numerocolumnas
+                                                    oSheet.Range(oSheet.Cells(i + 20, j + 1 + lenArrPrin - renglondatos), oSheet.Cells(i + 20, j + 1 + lenArrPrin - renglondatos)).NumberFormat = numerocolumnas
                                                     oSheet.Range(oSheet.Cells(i + 21, j + 1 + lenArrPrin - renglondatos), oSheet.Cells(i + 22, j + 1 + lenArrPrin - renglondatos)).BorderAround(, Excel.XlBorderWeight.xlThin, Excel.XlColorIndex.xlColorIndexAutomatic)
                                                 Else
-                                                    oSheet.Range(oSheet.Cells(i + 18, j + 1 + lenArrPrin - renglondatos), oSheet.Cells(i + 19, j + 1 + lenArrPrin - renglondatos)).NumberFormat = numerocolumnas & "%"
+                                                    oSheet.Range(oSheet.Cells(i + 20, j + 1 + lenArrPrin - renglondatos), oSheet.Cells(i + 20, j + 1 + lenArrPrin - renglondatos)).NumberFormat = numerocolumnas & "%"
                                                     oSheet.Range(oSheet.Cells(i + 19, j + 1 + lenArrPrin - renglondatos), oSheet.Cells(i + 20, j + 1 + lenArrPrin - renglondatos)).BorderAround(, Excel.XlBorderWeight.xlThin, Excel.XlColorIndex.xlColorIndexAutomatic)
                                                 End If
 
@@ -286,7 +286,7 @@ Partial Public Class ClsAutomatizacionOffice
                                 If dataGrid.Columns(j).HeaderText = Trim(arregloColPrin(k)) Then
                                     If dataGrid.Rows(i).Cells(j).ValueType.ToString = "System.DateTime" Then
                                         If IsDBNull(dataGrid.Rows(i).Cells(j).Value) = False Then
-                                            If dataGrid.Rows(i).Cells(j).Value = "12:00:00 a.m." Then
+                                            If dataGrid.Rows(i).Cells(j).Value.ToString = "12:00:00 a.m." Then
                                                 oSheet.Cells(i + 19, k + 1) = ""
                                                 oSheet.Range(oSheet.Cells(i + 21, k + 1), oSheet.Cells(i + 19, k + 1)).BorderAround(, Excel.XlBorderWeight.xlThin, Excel.XlColorIndex.xlColorIndexAutomatic)
                                             Else
@@ -301,7 +301,7 @@ Partial Public Class ClsAutomatizacionOffice
                                         oSheet.Cells(i + 19, k + 1) = dataGrid.Rows(i).Cells(j).Value
                                         If IsNumeric(dataGrid.Rows(i).Cells(j).Value) Then
                                             If dataGrid.Rows(i).Cells(j).Value.ToString.Contains(".") = True Then
-                                                oSheet.Range(oSheet.Cells(i + 18, k + 1), oSheet.Cells(i + 19, k + 1)).NumberFormat = numerocolumnas
+                                                oSheet.Range(oSheet.Cells(i + 19, k + 1), oSheet.Cells(i + 19, k + 1)).NumberFormat = numerocolumnas
                                                 oSheet.Range(oSheet.Cells(i + 17, k + 1), oSheet.Cells(i + 22, k + 1)).BorderAround(, Excel.XlBorderWeight.xlThin, Excel.XlColorIndex.xlColorIndexAutomatic)
                                             Else
                                                 oSheet.Range(oSheet.Cells(i + 19, k + 1), oSheet.Cells(i + 20, k + 1)).BorderAround(, Excel.XlBorderWeight.xlThin, Excel.XlColorIndex.xlColorIndexAutomatic)
@@ -400,6 +400,7 @@ Partial Public Class ClsAutomatizacionOffice
 
         Catch ex As Exception
             ' Every exception in this method maps to resErrOutlook, whichever route was chosen.
+            OdbConnection.CreaConnection(FrmPrincipal.PRutaEmpresa, sTipoSistema)
             Return eResultado.resErrOutlook
         End Try
 
@@ -484,6 +485,7 @@ Partial Public Class ClsAutomatizacionOffice
         Catch ex As Exception
             ' Assigning to the function name sets the return value to False after the error has
             ' been shown.
+            OdbConnection.CreaConnection(FrmPrincipal.PRutaEmpresa, sTipoSistema)
             CorreoOutlook = False
             MsgBox(ex.Message, MsgBoxStyle.OkOnly)
         End Try
@@ -518,8 +520,7 @@ Partial Public Class ClsAutomatizacionOffice
                 MailBody = MailBody & vbCrLf & vbCrLf & vbCrLf & Trim(dtConvert.Rows(0)("firma").ToString)
             End If
 
-            Dim Mensaje As New System.Net.Mail.MailMessage
-            Dim SmtpMail As New System.Net.Mail.SmtpClient
+            Using Mensaje As New System.Net.Mail.MailMessage, SmtpMail As New System.Net.Mail.SmtpClient
 
             ' This separator has to match the one ObtenerDatos puts between addresses, or the list
             ' below is added as a single address.
@@ -610,9 +611,11 @@ Partial Public Class ClsAutomatizacionOffice
 
             SmtpMail.Send(Mensaje)
             Return True
+            End Using
         Catch ex As Exception
             ' Assigning to the function name sets the return value. Failures here return False
             ' without showing a message.
+            OdbConnection.CreaConnection(FrmPrincipal.PRutaEmpresa, sTipoSistema)
             CorreoDirecto = False
         End Try
     End Function
@@ -644,6 +647,15 @@ Partial Public Class ClsAutomatizacionOffice
             Next
         Next
         Return rutas
+    End Function
+
+    Private Function EsColumnaPrincipal(ByVal arregloColPrin As Array, ByVal lenArrPrin As Integer, ByVal titulo As String) As Boolean
+        For n As Integer = 0 To lenArrPrin - 2
+            If Trim(arregloColPrin(n)) = titulo Then
+                Return True
+            End If
+        Next
+        Return False
     End Function
 
 End Class

@@ -211,7 +211,7 @@ namespace Microsoft.Office.Interop.Excel
             {
                 copiaValores[k.Key - R1, k.Value - C1] = hoja.Leer(k.Key, k.Value);
                 var f = new Dictionary<string, object>();
-                foreach (string clave in new[] { "NumberFormat", "HorizontalAlignment", "MergeCells", "BorderAround", "Font.Bold", "Font.Size", "Font.Name", "Font.ColorIndex", "Interior.Color" })
+                foreach (string clave in new[] { "NumberFormat", "HorizontalAlignment", "MergeCells", "BorderAround", "Font.Bold", "Font.Size", "Font.Name", "Font.ColorIndex", "Font.Color", "Interior.Color" })
                 {
                     object v = hoja.LeerFormato(k.Key, k.Value, clave);
                     if (v != null)
@@ -273,6 +273,12 @@ namespace Microsoft.Office.Interop.Excel
         {
             get { return rango.Formato("Font.ColorIndex") ?? XlColorIndex.xlColorIndexAutomatic; }
             set { rango.Formato("Font.ColorIndex", value); }
+        }
+
+        public object Color
+        {
+            get { return rango.Formato("Font.Color") ?? 0; }
+            set { rango.Formato("Font.Color", value); }
         }
     }
 
