@@ -14,13 +14,15 @@ Public Class ClsCDatCaractValor
             Dim cadSql As String = Nothing
             OdbConnection = COMERCIAL.OdbConnection.getConnection
             OdbConnection.Open()
+            Dim tx As OleDbTransaction = OdbConnection.BeginTransaction()
             Dim cmmd As OleDbCommand
             For i As Integer = 0 To valores.Count - 1 Step 1
                 cadSql = "INSERT INTO prinovioCaract_valor(Cidmodel01,Cidprodu01,valorcarac)" &
                         "VALUES(" & valores(i).cidmodel01_caractvalor & "," & valores(i).cidprodu_caractvalor & ",'" & Replace(CStr(valores(i).valorcarac_caractvalor), "'", "''") & "')"
-                cmmd = New OleDbCommand(cadSql, OdbConnection)
+                cmmd = New OleDbCommand(cadSql, OdbConnection, tx)
                 cmmd.ExecuteNonQuery()
             Next
+            tx.Commit()
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)
@@ -44,7 +46,7 @@ Public Class ClsCDatCaractValor
         Finally
             OdbConnection.Close()
         End Try
-        Return manConstantes.MODIFICACION_FALLIDA
+        Return manConstantes.OPERACION_EXITOSA
     End Function
 #End Region
 
