@@ -17,14 +17,10 @@ Public Class ClsFuncionesAdminPAQ
 
         costo = ICLSdevuelveDts.DevuelveValor(" ccostoes01 ", " mgw10005 ", " WHERE  cidprodu01=" & idprod, "S")
 
-        If margen = False Then
-
-            ' Turns a percentage into a multiplier: a margin of 25 gives 1.25, and times a cost of
-            ' 80 gives 100.
-            margen = (margen / 100) + 1
-            margen = margen * costo
-
-        End If
+        ' Turns a percentage into a multiplier: a margin of 25 gives 1.25, and times a cost of
+        ' 80 gives 100; a margin of 0 gives the cost.
+        margen = (margen / 100) + 1
+        margen = margen * costo
 
         Return margen
 
