@@ -33,8 +33,8 @@ Partial Public Class ClsFuncionesSDK
                                        "afecta,gasto1,gasto2,gasto3,tipomov,edotrans,concep,folio,observdoc) " & _
                                         "VALUES(" & idMod & "," & TipoCambio & ",0.0,0.0,0.0,'10','" & _
                                        CodConcepto & "','" & serieConcepto & "','" & fecha & "','" & codCteProv & _
-                                       "','" & CodAgente & "','" & referencia & "','0',0.0,0.0,0.0,'" & _
-                                       tipoMov & "',0,'" & concepto & "',0,'" & sObserv & "')")
+                                       "','" & CodAgente & "','" & Replace(referencia, "'", "''") & "','0',0.0,0.0,0.0,'" & _
+                                       tipoMov & "',0,'" & concepto & "',0,'" & Replace(sObserv, "'", "''") & "')")
             'obtenemos el documento que acabamos de insertar
             resultado = iclsDevuelveDts.DevuelveValor("TOP 1 iddocto", "transacciodocto", "ORDER BY iddocto desc", "S").Trim
             'Registramos los movimientos que se hicieron en la nota de venta
@@ -168,11 +168,11 @@ Partial Public Class ClsFuncionesSDK
                                            "codprod,codalm,referen,codclasif,ordprod,idprod,idalm,idunidad," & _
                                            "lote,doctoext,series,fechaprod,observmov,loteop,lotepro,lotecom) " & _
                                     "VALUES(" & resultado & "," & noPartida & "," & unidades & "," & _
-                                           precio & "," & costoCaptura & ",'" & CodigoAux & "','" & almacen & _
-                                           "','" & referencia & "','','" & codigoClasificacion & _
-                                           "'," & idProd1 & "," & idAlm1 & "," & idUnidad & ",'" & lote & _
-                                           "','" & DocExt & "','" & sSerie & "','" & fechaProducto.ToString("dd/MM/yyyy") & "','" & _
-                                           observaciones & "','" & loteop & "','" & lotepro & "','" & lotecom & "')")
+                                           precio & "," & costoCaptura & ",'" & Replace(CodigoAux, "'", "''") & "','" & Replace(almacen, "'", "''") & _
+                                           "','" & Replace(referencia, "'", "''") & "','','" & Replace(codigoClasificacion, "'", "''") & _
+                                           "'," & idProd1 & "," & idAlm1 & "," & idUnidad & ",'" & Replace(lote, "'", "''") & _
+                                           "','" & Replace(DocExt, "'", "''") & "','" & sSerie & "','" & fechaProducto.ToString("dd/MM/yyyy") & "','" & _
+                                           Replace(observaciones, "'", "''") & "','" & loteop & "','" & lotepro & "','" & lotecom & "')")
 
 
             Next
