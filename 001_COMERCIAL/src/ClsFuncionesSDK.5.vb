@@ -178,6 +178,7 @@ Partial Public Class ClsFuncionesSDK
         ' The connection stays open until CreateDocument returns and is closed before the lot is
         ' logged.
         sdk_pro.ConnectToDatabase(OdbConnection.rutaSDkPRO)
+        Try
 
         Documento.ModuleID = ModuleID
         Documento.DocumentTypeID = DocumentTypeID
@@ -267,7 +268,9 @@ Partial Public Class ClsFuncionesSDK
 
         sResult = sdk_pro.CreateDocument(DataDocto, DataMovto)
 
-        sdk_pro.DisconnectToDatabase()
+        Finally
+            sdk_pro.DisconnectToDatabase()
+        End Try
 
         ' A positive result is taken as the new document id. Zero or less logs nothing and is
         ' returned unchanged.
