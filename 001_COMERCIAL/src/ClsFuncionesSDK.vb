@@ -230,6 +230,7 @@ Partial Public Class ClsFuncionesSDK
             Else
                 Call falla(numError, "")
             End If
+            Return cadenaError
         End If
         ' Val plus InvariantCulture keeps the numbers free of culture separators in the SQL text.
         ' Val("12abc") gives 12, and a non-numeric value gives 0. Doubling quotes keeps the series
@@ -420,12 +421,14 @@ Partial Public Class ClsFuncionesSDK
 
         '-----------------------------------
         numError = SDK_ADMW.fGuardaMovimiento()
-        SDK_ADMW.fError(numError, Space(14), 458)
+        SDK_ADMW.fError(numError, Space(458), 458)
 
         ' -1280 is the insufficient stock case. The user sees the stock notice first, then the SDK
         ' text, and the document is discarded.
-        If numError = -1280 Then
-            MsgBox("El producto no tiene existencias suficeintes", MsgBoxStyle.Information)
+        If Not numError = 0 Then
+            If numError = -1280 Then
+                MsgBox("El producto no tiene existencias suficeintes", MsgBoxStyle.Information)
+            End If
             Call falla2(numError, "", partida)
         End If
 
