@@ -86,7 +86,7 @@ Partial Public Class ClsFuncionesTK
             dtProdPPKVacios = ICLSdevuelveDts.DevuelveDTS("pp.cantidad_u,p.ccodigop01,INT(p.cidprodu01) as cidprodu01,pp.seccion,pp.proceso,pp.cantidad,pp.bautor,pp.salida_act,pp.reservado", "planea_produccion pp INNER JOIN MGW10005 p ON pp.idprodu01=p.CIDPRODU01",
                                                                   "WHERE pp.padre=(select codigo FROM planea_produccion WHERE RTRIM(LTRIM(STR(orden)))+RTRIM(LTRIM(folio))+'->'+RTRIM(LTRIM(tipodoc))" & sNewOrdProd & "='" & sOrdProdSql _
                                                                   & "' AND idprodu01=" & idProd & " AND proceso='" & sProces & "') AND " _
-                                                                      & "RTRIM(LTRIM(STR(pp.orden)))+RTRIM(LTRIM(pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc))" & sNewOrdProd & "='" & sOrdProdSql & "' and p.CTIPOPRO01 = 3").Tables(0)
+                                                                      & "RTRIM(LTRIM(STR(pp.orden)))+RTRIM(LTRIM(pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc))" & sNewOrdProd & "='" & sOrdProdSql & "' and p.CTIPOPRO01 = 3 and pp.seccion = 7").Tables(0)
             ' Extra expenses (seccion 7) come from tblgextras. Their id and code are aliased to
             ' the product column names so that Merge lines them up with the product rows instead
             ' of adding new columns.
@@ -98,7 +98,7 @@ Partial Public Class ClsFuncionesTK
             dtProdPPKVacios = ICLSdevuelveDts.DevuelveDTS("pp.cantidad_u,p.CCODIGOPRODUCTO,p.CIDPRODUCTO,pp.seccion,pp.proceso,pp.cantidad,pp.bautor,pp.salida_act,pp.reservado", "planea_produccion pp INNER JOIN admProductos p ON pp.idprodu01=p.CIDPRODUCTO",
                                                                   "WHERE pp.padre=(select codigo FROM planea_produccion WHERE RTRIM(LTRIM(STR(orden)))+RTRIM(LTRIM(folio))+'->'+RTRIM(LTRIM(tipodoc))" & sNewOrdProd & "='" & sOrdProdSql _
                                                                   & "' AND idprodu01=" & idProd & " AND proceso='" & sProces & "' and ident=" & iIdent & ") AND " _
-                                                                      & "RTRIM(LTRIM(STR(pp.orden)))+RTRIM(LTRIM(pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc))" & sNewOrdProd & "='" & sOrdProdSql & "' and p.CTIPOPRODUCTO = 3").Tables(0)
+                                                                      & "RTRIM(LTRIM(STR(pp.orden)))+RTRIM(LTRIM(pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc))" & sNewOrdProd & "='" & sOrdProdSql & "' and p.CTIPOPRODUCTO = 3 and pp.seccion = 7").Tables(0)
             dtGastosExtras = ICLSdevuelveDts.DevuelveDTS("pp.cantidad_u,p.codgtoext as CCODIGOPRODUCTO,p.idgtoext as CIDPRODUCTO,pp.seccion,pp.proceso,pp.cantidad,pp.bautor,pp.salida_act,pp.reservado", "planea_produccion pp INNER JOIN tblgextras p ON pp.idprodu01=p.idgtoext",
                                                                  "WHERE pp.padre=(select codigo FROM planea_produccion WHERE RTRIM(LTRIM(STR(orden)))+RTRIM(LTRIM(folio))+'->'+RTRIM(LTRIM(tipodoc))" & sNewOrdProd & "='" & sOrdProdSql _
                                                                  & "' AND idprodu01=" & idProd & " AND proceso='" & sProces & "' and ident=" & iIdent & ") AND " _
@@ -119,6 +119,8 @@ Partial Public Class ClsFuncionesTK
         Dim dCostoUniProd As Double = 0
         Dim sCosto As String
         Dim nFactor As Double
+        Dim sColCodigo As String = If(OdbConnection.sTipoSistema = "AdminPAQ", "ccodigop01", "CCODIGOPRODUCTO")
+        Dim sColId As String = If(OdbConnection.sTipoSistema = "AdminPAQ", "cidprodu01", "CIDPRODUCTO")
         Dim sPadre As String
         If OdbConnection.sTipoSistema = "AdminPAQ" Then
             sPadre = ICLSdevuelveDts.DevuelveValor("padre", "planea_produccion", "WHERE ALLTRIM(STR(orden))+ALLTRIM(folio)+'->'+ALLTRIM(tipodoc)" & sNewOrdProd & "='" & sOrdProdSql & "' AND idprodu01=" & idProd, "S").Trim()
@@ -139,13 +141,13 @@ Partial Public Class ClsFuncionesTK
             ' ENTARIM rows are costed as services and logged in sCostoServ. All other rows are
             ' costed as raw material.
             If dtOrdProd.Rows(i).Item("proceso") = "ENTARIM" Then
-                Dim sClave As String = dtOrdProd.Rows(i).Item("ccodigop01").ToString.Trim
-                If dtOrdProd.Rows(i).Item("ccodigop01").ToString.Trim = "PROD-1" Or dtOrdProd.Rows(i).Item("ccodigop01").ToString.Trim = "PROD-2" Then
+                Dim sClave As String = dtOrdProd.Rows(i).Item(sColCodigo).ToString.Trim
+                If sClave = "PROD-1" Or sClave = "PROD-2" Then
                     ' Inside this block the key is either PROD-1 or PROD-2, so only PROD-1 is
                     ' priced from the latest tblmonext amount.
                     If sClave.Substring(sClave.IndexOf("-") + 1) = "1" Then
                         'Calcular el costo en base al monto de la especificacion de la tabla gastos extras (cosde ya de por si es unitario)
-                        Dim sMonto As String = ICLSdevuelveDts.DevuelveValor("top 1 monto", "tblmonext", "where idgtoext=" & dtOrdProd.Rows(i).Item("cidprodu01") & " order by idMonto desc", "S").Trim()
+                        Dim sMonto As String = ICLSdevuelveDts.DevuelveValor("top 1 monto", "tblmonext", "where idgtoext=" & dtOrdProd.Rows(i).Item(sColId) & " order by idMonto desc", "S").Trim()
                         ' The text "NULL" is taken to mean no amount is recorded, so the cost
                         ' becomes 0.
                         If sMonto = "NULL" Then sMonto = "0"
@@ -158,7 +160,7 @@ Partial Public Class ClsFuncionesTK
                     End If
                     ' "P:" entries are keyed by product code and "A:" entries by process. Both are
                     ' appended to sCostoServ, which is never cleared here.
-                    sCostoServ &= "P:" & dtOrdProd.Rows(i).Item("ccodigop01") & "=" & dCostoUniProd & ","
+                    sCostoServ &= "P:" & dtOrdProd.Rows(i).Item(sColCodigo) & "=" & dCostoUniProd & ","
                     dCostoTotalProd += dCostoUniProd
                 Else
                     ' When the key has no '-', IndexOf returns -1 and Substring(0) compares the
@@ -167,7 +169,7 @@ Partial Public Class ClsFuncionesTK
                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
                             sCosto = ICLSdevuelveDts.DevuelveValor("CCOSTOES01", "mgw10005", "WHERE cidprodu01=" & dtOrdProd.Rows(i).Item("cidprodu01"), "S").Trim()
                         ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
-                            sCosto = ICLSdevuelveDts.DevuelveValor("CCOSTOESTANDAR", "admProductos", "where CIDPRODUCTO=" & dtOrdProd.Rows(i).Item("cidprodu01"), "S").Trim()
+                            sCosto = ICLSdevuelveDts.DevuelveValor("CCOSTOESTANDAR", "admProductos", "where CIDPRODUCTO=" & dtOrdProd.Rows(i).Item(sColId), "S").Trim()
                         Else
                             sCosto = 0
                         End If
@@ -189,8 +191,8 @@ Partial Public Class ClsFuncionesTK
                 ' the product SDK.
                 If OdbConnection.sTipoSistema = "AdminPAQ" Or OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
                     'Costear MP
-                    Dim sCcodigo As String = dtOrdProd.Rows(i).Item("ccodigop01").ToString.Trim
-                    Dim sCodigoProducto As String = dtOrdProd.Rows(i).Item("cidprodu01").ToString.Trim
+                    Dim sCcodigo As String = dtOrdProd.Rows(i).Item(sColCodigo).ToString.Trim
+                    Dim sCodigoProducto As String = dtOrdProd.Rows(i).Item(sColId).ToString.Trim
                     Dim sCostoPromedio As String
                     sCostoPromedio = "CostoProm"
 
@@ -207,7 +209,7 @@ Partial Public Class ClsFuncionesTK
                 End If
 
                 'Buscar factores de conversion de unidad del producto
-                Dim sfactConv As String = ICLSdevuelveDts.DevuelveValor("factconv", "unidad_conversion", "WHERE cidprodu01=" & dtOrdProd.Rows(i).Item("cidprodu01"), "S").Trim
+                Dim sfactConv As String = ICLSdevuelveDts.DevuelveValor("factconv", "unidad_conversion", "WHERE cidprodu01=" & dtOrdProd.Rows(i).Item(sColId), "S").Trim
                 ' The text "NULL" means no conversion row exists, so the cost is scaled by
                 ' quantity only. For example, cost 10, factor 0.5 and dPrec 4 give 20.
                 If sfactConv <> "NULL" Then
@@ -241,12 +243,14 @@ Partial Public Class ClsFuncionesTK
             dCostoGI = dTotalMO
             dCostoTotal += dTotalMO
             'MANO DE OBRA ADMON
-            sProces = "procesos.clave='" & dtProcesosOrigen.Rows(1).Item("proceso").ToString.Trim & "'"
-            bEntS = 2
-            dCant = 1
-            dTotalMO = costoProd(sProces, bEntS, dCant, OdbConnection.iDecimalesCostos)
-            dCostoGA = dTotalMO
-            dCostoTotal += dTotalMO
+            If dtProcesosOrigen.Rows.Count > 1 Then
+                sProces = "procesos.clave='" & dtProcesosOrigen.Rows(1).Item("proceso").ToString.Trim & "'"
+                bEntS = 2
+                dCant = 1
+                dTotalMO = costoProd(sProces, bEntS, dCant, OdbConnection.iDecimalesCostos)
+                dCostoGA = dTotalMO
+                dCostoTotal += dTotalMO
+            End If
         End If
         ' The subtraction runs before the concatenation because & binds looser than -. The labour
         ' amounts stay in this figure because they are added only to dCostoTotal. For example, a
