@@ -29,9 +29,9 @@ Partial Public Class ClsFuncionesTK
 
         If sTipoCosteo = "17" Or sTipoCosteo = "9" Then
             If Trim(OdbConnection.sTipoSistema) = "AdminPAQ" Then
-                sCostoDir = Me.ICLSdevuelveDts.DevuelveValor("AVG(CCOSTO) as promedio", "MGw10025 inner join tblcapamov on MGW10025 .CIDCAPA=tblcapamov.cidcapa", "where CIDPRODU01=" & sIdProd + " and ordprod='" & sOrdProd & "'", "S").Trim
+                sCostoDir = Me.ICLSdevuelveDts.DevuelveValor("AVG(CCOSTO) as promedio", "MGw10025 inner join tblcapamov on MGW10025 .CIDCAPA=tblcapamov.cidcapa", "where CIDPRODU01=" & sIdProd + " and ordprod='" & sOrdProd.Replace("'", "''") & "'", "S").Trim
             Else
-                sCostoDir = Me.ICLSdevuelveDts.DevuelveValor("AVG(CCOSTO) as promedio", "admCapasProducto inner join tblcapamov on admCapasProducto.CIDCAPA=tblcapamov.cidcapa", "where CIDPRODUCTO=" & sIdProd + " and ordprod='" & sOrdProd & "'", "S").Trim
+                sCostoDir = Me.ICLSdevuelveDts.DevuelveValor("AVG(CCOSTO) as promedio", "admCapasProducto inner join tblcapamov on admCapasProducto.CIDCAPA=tblcapamov.cidcapa", "where CIDPRODUCTO=" & sIdProd + " and ordprod='" & sOrdProd.Replace("'", "''") & "'", "S").Trim
             End If
         ElseIf sTipoCosteo = "4" Then
             If Trim(OdbConnection.sTipoSistema) = "AdminPAQ" Then
@@ -63,16 +63,16 @@ Partial Public Class ClsFuncionesTK
                     Dim iCidAlm As Integer
                     Dim sCodAlm As String
                     If sCosTipo = ("") Then
-                        iCidAlm = CInt(Me.ICLSdevuelveDts.DevuelveValor("valor", "tblconfiguraciontk", "WHERE ident=48 AND ctipodoc=102", "S"))
+                        iCidAlm = Val(Me.ICLSdevuelveDts.DevuelveValor("valor", "tblconfiguraciontk", "WHERE ident=48 AND ctipodoc=102", "S"))
                         If iCidAlm = 0 Then
                             MsgBox("Debes de configurar el almacén para obtener el costo promedio por almacén")
                             Return 0
                         End If
                     Else
                         If Trim(OdbConnection.sTipoSistema) = "AdminPAQ" Then
-                            sCidAlm = Me.ICLSdevuelveDts.DevuelveValor("cidalmacen", "mgw10010", "WHERE ctextoex01='" & sOrdProd & "' and cidprodu01=" & sIdProd & " AND ciddocum02=33", "S")
+                            sCidAlm = Me.ICLSdevuelveDts.DevuelveValor("cidalmacen", "mgw10010", "WHERE ctextoex01='" & sOrdProd.Replace("'", "''") & "' and cidprodu01=" & sIdProd & " AND ciddocum02=33", "S")
                         Else
-                            sCidAlm = Me.ICLSdevuelveDts.DevuelveValor("cidalmacen", "admMovimientos", "where ctextoextra1='" & sOrdProd & "' and cidproducto=" & sIdProd & " AND ciddocumentode=33", "S")
+                            sCidAlm = Me.ICLSdevuelveDts.DevuelveValor("cidalmacen", "admMovimientos", "where ctextoextra1='" & sOrdProd.Replace("'", "''") & "' and cidproducto=" & sIdProd & " AND ciddocumentode=33", "S")
                         End If
 
                         If sCidAlm = "NULL" Then
