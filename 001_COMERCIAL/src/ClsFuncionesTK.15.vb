@@ -33,7 +33,7 @@ Partial Public Class ClsFuncionesTK
                 Dim sCodigoSAT As String = dtDatos(fila)(colCodigoSAT).ToString.Trim
                 If sCodigoSAT <> "" Or sCodigoSAT <> "NULL" Then
                     ' Skips codes already in the list, so the IN clause holds each code once.
-                    Dim bln As Boolean = sCodigos.IndexOf(sCodigoSAT) = -1
+                    Dim bln As Boolean = ("," + sCodigos).IndexOf(",'" + sCodigoSAT.Replace("'", "''") + "',") = -1
                     If bln Then
                         sCodigos += "'" + sCodigoSAT.Replace("'", "''") + "',"
                     End If
