@@ -42,7 +42,7 @@ Partial Public Class ClsFuncionesTK
         Dim sCSALIDAS As String
         Dim sIdProducto As String
 
-        If CfiltroAlmacen = "NULL" Or IsNothing(CfiltroAlmacen) Then CfiltroAlmacen = "0"
+        If CfiltroAlmacen = "NULL" Or CfiltroAlmacen = "0" Or IsNothing(CfiltroAlmacen) Then CfiltroAlmacen = "1=1"
 
         sIdProducto = Long.Parse(Trim(SCIDPRODU01), NumberStyles.Integer, CultureInfo.InvariantCulture).ToString(CultureInfo.InvariantCulture)
 
