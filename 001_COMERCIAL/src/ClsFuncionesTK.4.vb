@@ -81,8 +81,8 @@ Partial Public Class ClsFuncionesTK
                 If ace <= contax Then
                     Do
                         ' Only types 1, 2 and 4 that are not yet exploded get expanded. Child rows
-                        ' are imported with EXPLOSION already True, so the loop steps past them
-                        ' without expanding them.
+                        ' are imported with EXPLOSION False, so the loop expands them when it
+                        ' reaches them.
                         If (Trim(tablaEstruc.Rows(ace).Item("Comp_mt")) = "1" Or Trim(tablaEstruc.Rows(ace).Item("Comp_mt")) = "2" Or Trim(tablaEstruc.Rows(ace).Item("Comp_mt")) = "4") And tablaEstruc.Rows(ace).Item("Explosion").ToString <> "True" Then
 
                             ' Type 4 rows do not use up a suffix number. Suffixes count the
@@ -233,7 +233,7 @@ Partial Public Class ClsFuncionesTK
                                             rowHL_what_UR_doing.Item("PADRE") = cod
                                             rowHL_what_UR_doing.Item("CANTIDAD_U") = rowHL_what_UR_doing.Item("CANTIDAD")
                                             rowHL_what_UR_doing.Item("PASA_EXP") = False
-                                            rowHL_what_UR_doing.Item("EXPLOSION") = True
+                                            rowHL_what_UR_doing.Item("EXPLOSION") = False
                                             rowHL_what_UR_doing.Item("SALIDA_ACT") = "0"
                                             rowHL_what_UR_doing.Item("IDENT") = "0"
 
