@@ -129,7 +129,6 @@ Partial Public Class ClsFuncionesTK
                             MessageBox.Show("El producto: " & cNombreProducto & vbCr & "No tiene un proceso asignado")
                         End If
                     End If
-                    i += 1
                     If dtEstruc.Rows.Count = i Then
                         Continue For
                     End If
