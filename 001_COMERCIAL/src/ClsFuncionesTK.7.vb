@@ -59,8 +59,11 @@ Partial Public Class ClsFuncionesTK
                         If bNL_C = 1 And bNL_F = 2 Then
 
                             sHoras_Turno = ICLSdevuelveDts.DevuelveValor("Horat" & I, "TBLTURNOS", " WHERE IDTURNO=" & iIDTURNO, "S")
+                            If sHoras_Turno = "NULL" Then
+                                sHoras_Turno = 0
+                            End If
 
-                            dHoras_Totales = dHoras_Totales + ICLSdevuelveDts.DevuelveValor("Horat" & I, "TBLTURNOS", " WHERE IDTURNO=" & iIDTURNO, "S")
+                            dHoras_Totales = dHoras_Totales + sHoras_Turno
                             iTurnos_Totales = I
                             iTurno_Inicio = iTurno_Inicio + 1
 
