@@ -18,7 +18,7 @@ Partial Public Class ClsFuncionesTK
         Dim sProceso As String = Trim(Mid(sL_Ensamble_Ser, 18, 3))
         Dim TablaTemp As DataTable
         If OdbConnection.sTipoSistema = "AdminPAQ" Then
-            TablaTemp = ICLSdevuelveDts.DevuelveDTS("IDENT, ORDEN, FOLIO, SERIE, IDPRODU01, PROCESO, SECCION, PADRE, CODIGO, PRODUCTO, FINICIAL, FFINAL, TINICIAL, TFINAL, MAQUINA, MOLDE, CANCEL_VIR, DIAS, TURNOS, TURNO_EX, DURHORAS, HORAS_EXT, BNOLABORAL, BMANTO, RECNO() AS NO_REG, IdTurno", "PLANEA_PRODUCCION", " WHERE ((FINICIAL BETWEEN " & FechaInicialP.ToString("{^yyyy/MM/dd}") & " AND " & dtFecha_InicialB.ToString("{^yyyy/MM/dd}") & ") OR (FFINAL BETWEEN " & FechaInicialP.ToString("{^yyyy/MM/dd}") & " AND " & dtFecha_InicialB.ToString("{^yyyy/MM/dd}") & ")) AND (MAQUINA ='" & Maquina_Con & "' OR substr(alltrim(MOLDE),1,11) = '" & Molde_Con & "') AND PROCESO = '" & sProceso & "' AND CANCEL_VIR=.F. AND STATORD=0 ORDER BY FINICIAL ASC, MAQUINA ASC, MOLDE ASC").Tables(0)
+            TablaTemp = ICLSdevuelveDts.DevuelveDTS("IDENT, ORDEN, FOLIO, SERIE, IDPRODU01, PROCESO, SECCION, PADRE, CODIGO, PRODUCTO, FINICIAL, FFINAL, TINICIAL, TFINAL, MAQUINA, MOLDE, CANCEL_VIR, DIAS, TURNOS, TURNO_EX, DURHORAS, HORAS_EXT, BNOLABORAL, BMANTO, RECNO() AS NO_REG, IdTurno", "PLANEA_PRODUCCION", " WHERE ((FINICIAL BETWEEN " & FechaInicialP.ToString("{^yyyy/MM/dd}") & " AND " & dtFecha_InicialB.ToString("{^yyyy/MM/dd}") & ") OR (FFINAL BETWEEN " & FechaInicialP.ToString("{^yyyy/MM/dd}") & " AND " & dtFecha_InicialB.ToString("{^yyyy/MM/dd}") & ")) AND (MAQUINA ='" & Maquina_Con & "' OR substr(alltrim(MOLDE),1,14) = '" & Molde_Con & "') AND PROCESO = '" & sProceso & "' AND CANCEL_VIR=.F. AND STATORD=0 ORDER BY FINICIAL ASC, MAQUINA ASC, MOLDE ASC").Tables(0)
         Else
             TablaTemp = ICLSdevuelveDts.DevuelveDTS("IDENT, ORDEN, FOLIO, SERIE, IDPRODU01, PROCESO, SECCION, PADRE, CODIGO, PRODUCTO, FINICIAL, FFINAL, TINICIAL, TFINAL, MAQUINA, MOLDE, CANCEL_VIR, DIAS, TURNOS, TURNO_EX, DURHORAS, HORAS_EXT, BNOLABORAL, BMANTO,ROW_NUMBER() over(order by TURNOS) AS NO_REG, IdTurno", "PLANEA_PRODUCCION", " WHERE ((FINICIAL BETWEEN '" & FechaInicialP.ToString("yyyy/MM/dd") & "' AND '" & dtFecha_InicialB.ToString("yyyy/MM/dd") & "') OR (FFINAL BETWEEN '" & FechaInicialP.ToString("yyyy/MM/dd") & "' AND '" & dtFecha_InicialB.ToString("yyyy/MM/dd") & "')) AND (MAQUINA ='" & Maquina_Con & "' OR MOLDE = '" & Molde_Con & "') AND PROCESO = '" & sProceso & "' AND CANCEL_VIR=0 AND STATORD=0 ORDER BY FINICIAL ASC, MAQUINA ASC, MOLDE ASC").Tables(0)
         End If
@@ -221,7 +221,7 @@ Partial Public Class ClsFuncionesTK
                                             row_.Item("RevisadoT") = 0
                                             row_.Item("RevisadoMM") = 0
                                             ORDENMOV.Rows.Add(row_)
-                                            CAN_BOOL = 0
+                                            CAN_BOOL = 1
                                             SCAN_ON = 5
                                         Else
                                             Return "11"
