@@ -137,12 +137,15 @@ Partial Public Class ClsFuncionesTK
                         ' sets flag 1 and stops asking.
                         If tbfinicial.Rows.Count < 1 Then
                             For iIndex_P = 0 To ORDENMOV.Rows.Count - 1
-                                Dim dtFechaPadreP As DateTime = ORDENMOV.Rows(iIndex).Item("Fecha_Ini")
+                                If Trim(ORDENMOV.Rows(iIndex_P).Item("Codigo")) = Trim(cpadre) Then
+                                    Dim dtFechaPadreP As DateTime = ORDENMOV.Rows(iIndex_P).Item("Fecha_Ini")
 
-                                If MessageBox.Show("La Orden: " & Trim(iNFolio) & FOLIO & " Serie: " & ISerie & " Inicia en la Fecha: " & daFECHAINI.ToString("dd/MM/yyyy") & Chr(13) & " La fecha del padre del Componente " & BUSMAPADRE & " es menor: " & dtFechaPadreP.ToString("dd/MM/yyyy") & Chr(13) & " ¿ Desea Continuar ? ", "Atención", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Asterisk, MessageBoxDefaultButton.Button1) = DialogResult.Yes Then
-                                Else
-                                    bbandera_P = 1
-                                    Exit For
+                                    If MessageBox.Show("La Orden: " & Trim(iNFolio) & FOLIO & " Serie: " & ISerie & " Inicia en la Fecha: " & daFECHAINI.ToString("dd/MM/yyyy") & Chr(13) & " La fecha del padre del Componente " & BUSMAPADRE & " es menor: " & dtFechaPadreP.ToString("dd/MM/yyyy") & Chr(13) & " ¿ Desea Continuar ? ", "Atención", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Asterisk, MessageBoxDefaultButton.Button1) = DialogResult.Yes Then
+                                        Exit For
+                                    Else
+                                        bbandera_P = 1
+                                        Exit For
+                                    End If
                                 End If
                             Next
                         End If
@@ -165,6 +168,7 @@ Partial Public Class ClsFuncionesTK
                                 ' Here the default button is No, unlike the parent warning. Any
                                 ' answer other than Yes sets flag 5.
                                 If MessageBox.Show("En la Orden: " & Trim(iNFolio) & FOLIO & " Serie: " & ISerie & " La fecha del hijo del Componente " & BUSMAPADRE & " es mayor: " & dtFechHijo.ToString("dd/MM/yyyy") & Chr(13) & " ¿ Desea Continuar ? ", "Atención", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Asterisk, MessageBoxDefaultButton.Button2) = DialogResult.Yes Then
+                                    Exit For
                                 Else
                                     bbandera_P = 5
                                     Exit For
@@ -209,9 +213,8 @@ Partial Public Class ClsFuncionesTK
             Dim MS As New System.IO.MemoryStream
             ' RawFormat keeps the image's own encoding.
             pImagen.Save(MS, pImagen.RawFormat)
-            ' GetBuffer returns the stream's internal array, which can be longer than the written
-            ' bytes.
-            bResultado = MS.GetBuffer
+            ' ToArray returns only the written bytes.
+            bResultado = MS.ToArray
             MS.Close()
         End If
         Return bResultado
