@@ -82,7 +82,7 @@ Public Class ClsGeneraTablas
         strTablas(36) = "tblconceptostk.*"
         strTablas(37) = "tblconfiguraciontk.*"
         strTablas(38) = "tblcostosetks.*"
-        strTablas(39) = "tblcostosgraltk."
+        strTablas(39) = "tblcostosgraltk.*"
         strTablas(40) = "tblcostunidmtks.*"
         strTablas(41) = "tbldetallecostostk.*"
         strTablas(42) = "tblmaxmintk.*"
@@ -118,10 +118,10 @@ Public Class ClsGeneraTablas
             Dim resultData As String = results(index)
             ArrEncontradas.Add(resultData)
         Next
-        ' The upper bound is 61 - 1 - 3 = 57, so only indices 0 to 57 are checked. Entries 58 to
-        ' 60 (tblmovcostos, tblcapamov, tblReservado) are never compared and never appended. An
-        ' entry added at the end of strTablas falls outside this range unless the bound changes.
-        For iteml As Integer = 0 To strTablas.Length - 1 - 3
+        ' The upper bound is 61 - 1 = 60, so every index 0 to 60 is checked, including
+        ' tblmovcostos, tblcapamov and tblReservado. An entry added at the end of strTablas is
+        ' covered as well.
+        For iteml As Integer = 0 To strTablas.Length - 1
             Dim bndExiste As Byte = 0
             For Each item In ArrEncontradas
                 ' This is a whole-string comparison. Under the default binary Option Compare it is
