@@ -57,7 +57,7 @@ Public Class ClsInfoCW
     Sub CompSistema()
 
         Try
-            strcadprog = infcw(5, "AdminPAQ")
+            strcadprog = infcw(1, "AdminPAQ")
             ' An empty result means the registry lookup returned nothing, and the companies form
             ' is closed.
             If strcadprog = "" Then
