@@ -88,8 +88,10 @@ Public Class ClsManttoTablas
 
         Catch ex As EndpointNotFoundException
             MessageBox.Show(ex.Message)
+            Throw
         Catch ex As FaultException(Of ErrorPRINOVIO)
             MessageBox.Show(ex.Detail.Mensaje)
+            Throw
         Finally
 
             cn?.Close()
