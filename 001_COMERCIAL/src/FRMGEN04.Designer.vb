@@ -291,7 +291,7 @@ Partial Class FrmGen04
         '
         Me.Label1.AutoSize = True
         Me.Label1.BackColor = System.Drawing.Color.Transparent
-        Me.Label1.Location = New System.Drawing.Point(187, 96)
+        Me.Label1.Location = New System.Drawing.Point(6, 6)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(44, 13)
         Me.Label1.TabIndex = 1
