@@ -62,7 +62,7 @@ Public Class FrmGen04
     Private Const cConsulta1ComWhere As String = "WHERE CCODIGOPRODUCTO ='{0}' and CSTATUSPRODUCTO=1 AND CTIPOPRODUCTO=1"
     Private Const cConsulta1ProSelect As String = "ProductName Cnombrep01, ProductID Cidprodu01"
     Private Const cConsulta1ProFrom As String = "orgProduct"
-    Private Const cConsulta1ProWhere As String = "ProductKey ='{0}' and ProductKey=1 AND ProductKey=1"
+    Private Const cConsulta1ProWhere As String = "WHERE ProductKey ='{0}' and ProductTypeID = 2 AND (DiscontinuedOn IS NULL or DiscontinuedOn >= getdate())"
     Private vConsulta1Select As String
     Private vConsulta1From As String
     Private vConsulta1Where As String
@@ -189,7 +189,7 @@ Public Class FrmGen04
                 OdbConnection.GCampo2 = "ProductName"
                 OdbConnection.GCampo3 = "ProductID"
                 OdbConnection.Gtabla = cConsulta1ProFrom
-                OdbConnection.GCondicion = "Where ProductTypeID = 2 and DiscontinuedOn IS NULL or DiscontinuedOn >= getdate() and "
+                OdbConnection.GCondicion = "Where ProductTypeID = 2 and (DiscontinuedOn IS NULL or DiscontinuedOn >= getdate()) and "
             End If
 
             ' The search form returns its choice through shared fields. An empty description means
@@ -265,9 +265,10 @@ Public Class FrmGen04
             ' nonzero units, not the full set added above.
             FiltrarExistencias(eTipoDeFiltro.TfConDisponibilidad)
         End If
-        txtELote.Text = FormatNumber(iTotalLote, OdbConnection.iDecimalesUnidades, TriState.False, TriState.UseDefault, TriState.True)
+        txtELote.Text = FormatNumber(iTotalLote, OdbConnection.iDecimalesUnidades, TriState.True, TriState.True, TriState.False)
         txtETotal.Text = FormatNumber(Existencias, OdbConnection.iDecimalesUnidades, TriState.True, TriState.True, TriState.False)
 
+        ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "", MSG_SIN_ERROR)
         ' Lot stock and total stock are compared as formatted text, rounded to iDecimalesUnidades
         ' decimals, so smaller differences are not flagged.
         If txtELote.Text <> txtETotal.Text Then
@@ -284,7 +285,6 @@ Public Class FrmGen04
             ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "", MSG_DEFAULT)
         End If
 
-        ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "", MSG_SIN_ERROR)
         ICLSLlenaControl.BloqueaControl(Me, False)
 
         BbanderaF3 = 0
@@ -300,9 +300,8 @@ Public Class FrmGen04
         Try
 
             Dim subFiltro As String
-            ' CInt throws when idProd is empty or not numeric. The catch then leaves dtLotes,
-            ' Existencias and iTotalLote unchanged, and the completion handler redraws the
-            ' previous product.
+            ' CInt throws when idProd is empty or not numeric. The catch then empties dtLotes and
+            ' zeroes Existencias and iTotalLote, so the completion handler shows no lots.
             Dim IpIdProducto As Integer = CInt(idProd)
             If OdbConnection.sTipoSistema = "AdminPAQ" Or OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
                 subFiltro = ICLSLlenaControl.obtieneCampos(vConsulta3Select, vConsulta3From, vConsulta3Where)
@@ -331,6 +330,9 @@ Public Class FrmGen04
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            dtLotes.Clear()
+            Existencias = CERO
+            iTotalLote = CERO
         End Try
     End Sub
 
@@ -445,9 +447,13 @@ Public Class FrmGen04
     End Sub
 
     Private Sub BackgroundWorker2_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker2.RunWorkerCompleted
-        ' Marks the saved rows Unchanged, so the next save does not write them again.
-        dtLotes.AcceptChanges()
-        ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Proceso terminado... Puede continuar", MSG_Servicio_Guardado)
+        If e.Error Is Nothing Then
+            ' Marks the saved rows Unchanged, so the next save does not write them again.
+            dtLotes.AcceptChanges()
+            ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Proceso terminado... Puede continuar", MSG_Servicio_Guardado)
+        Else
+            ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, e.Error.Message, MSG_WARNING)
+        End If
         ICLSLlenaControl.BloqueaControl(Me, False)
         ' The password is cleared after every save, so the next change needs it typed again.
         mskAcceso.Text = ""
@@ -470,6 +476,7 @@ Public Class FrmGen04
             Next
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            Throw
         End Try
     End Sub
 
