@@ -121,7 +121,7 @@ Public Class FrmIng08
 
             ' The aliases match the designer columns' DataPropertyName, so those five columns are
             ' reused. UIDESTRUC, UIDADMIN and IDENT are added after them in this order, which
-            ' makes IDENT the eighth grid column. The delete reads it by that position.
+            ' makes IDENT the eighth grid column. The delete reads it by name from the current row.
             dts = Me.ICLSDevuelveDts.DevuelveDTS("CODIGOP AS codigo, NOMBREP AS mp, UENOM AS estruc, UANOM AS admin, FACTCONV AS fac, UIDESTRUC, UIDADMIN, IDENT", "UNIDAD_CONVERSION", "ORDER BY codigo", 0)
             Me.bsConversiones.DataSource = dts.Tables(0)
         Catch ex As Exception
@@ -173,7 +173,7 @@ Public Class FrmIng08
 
                     ' The row is deleted from the table first. If operacion throws, the catch is
                     ' reached before the grid row is removed, so the grid still shows it.
-                    Me.ICLSManttoTablas.operacion("DELETE FROM UNIDAD_CONVERSION WHERE IDENT=" & Trim(Me.dgvConversiones.SelectedCells(7).Value))
+                    Me.ICLSManttoTablas.operacion("DELETE FROM UNIDAD_CONVERSION WHERE IDENT=" & Trim(Me.dgvConversiones.CurrentRow.Cells("IDENT").Value))
 
                     Me.dgvConversiones.Rows.Remove(Me.dgvConversiones.CurrentRow)
 
@@ -270,6 +270,8 @@ Public Class FrmIng08
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            'DESBLOQUEA LOS CONTROLES DEL FORMULARIO
+            Me.ICLSLlenaControl.BloqueaControl(Me, False)
         End Try
 
 
