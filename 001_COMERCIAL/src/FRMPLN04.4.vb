@@ -241,7 +241,7 @@ Partial Public Class FRMPLN04
     Private Sub setFolios()
         For Each rw As DataGridViewRow In dgvPedidos.Rows
             If folios.Contains(rw.Cells(0).Value.ToString) Then
-                rw.Cells(5).Value = CBool(1)
+                rw.Cells(3).Value = CBool(1)
             End If
         Next
     End Sub
