@@ -19,8 +19,10 @@ Public Class FormD
 
     Friend Declare Function GlobalLock Lib "kernel32.dll" (ByVal handle As IntPtr) As IntPtr
     Friend Declare Function GlobalFree Lib "kernel32.dll" (ByVal handle As IntPtr) As IntPtr
+    Friend Declare Function GlobalUnlock Lib "kernel32.dll" (ByVal handle As IntPtr) As Boolean
 
     Public strTmpFile As String
+    Dim strTmpScan As String
     Public imgStatus As Boolean
     Dim strImagen, strTitulo As String
     Dim intStatus As Integer
@@ -48,6 +50,7 @@ Public Class FormD
         RNumber = Strings.Right("0000" & rnd.Next(100, 9999), 4)
         pathString = System.IO.Path.GetTempPath()
         strTmpFile = pathString & RNumber & "_prinovio.JPG"
+        strTmpScan = strTmpFile
 
         'Recupera la ruta y archivo de la imagen
         strImagen = Ruta & Archivo
@@ -66,8 +69,8 @@ Public Class FormD
     End Function
 
     ''' <summary>
-    ''' Installed only while a scan is running. Every branch returns True, so each message is
-    ''' consumed after going to the TWAIN source, which is why the form stays disabled meanwhile.
+    ''' Installed only while a scan is running. Messages the TWAIN source does not claim return
+    ''' False and go on to the application; the others are consumed after going to the source.
     ''' </summary>
     Public Function PreFilterMessage(ByRef m As Message) As Boolean Implements IMessageFilter.PreFilterMessage
         Dim cmd As TwainCommand = tw.PassMessage(m)
@@ -81,7 +84,7 @@ Public Class FormD
                 tw.CloseSrc()
                 Call ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "No se ha encontrado algún escaner instalado.", 3)
             End If
-            Return True
+            Return False
         Else
             If cmd = TwainCommand.Null Then
                 'trap a cancel here (if the ADF setting is on and the user cancels -
@@ -141,6 +144,7 @@ Public Class FormD
     Private Sub adquirir()
         Try
             ' Any file at strTmpFile is deleted before a new acquisition.
+            strTmpFile = strTmpScan
             If strTmpFile > "" Then
                 If File.Exists(strTmpFile) Then
                     File.Delete(strTmpFile)
@@ -170,19 +174,21 @@ Public Class FormD
             If File.Exists(strTmpFile) Then
                 Call ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Guardando Imagen.", 1)
                 If String.IsNullOrEmpty(strNombre) Then
-                    strImagen = strImagen & strTmpFile.Substring(strTmpFile.LastIndexOf("."))
-                    File.Copy(strTmpFile, strImagen, True)
+                    Dim strDestino As String = strImagen & strTmpFile.Substring(strTmpFile.LastIndexOf("."))
+                    File.Copy(strTmpFile, strDestino, True)
+                    strImagen = strDestino
                 Else
-                    strImagen = strImagen & "." & strNombre
-                    File.Copy(strTmpFile, strImagen, False)
+                    Dim strDestino As String = strImagen & "." & strNombre
+                    File.Copy(strTmpFile, strDestino, False)
+                    strImagen = strDestino
                 End If
+                ' Keeps only the file name, for example "C:\Docs\A12.JPG" gives "A12.JPG".
+                strNombre = strImagen.Substring(strImagen.LastIndexOf("\") + 1)
                 ' Disposing closes the dialog, so ShowDialog in showdialog1 returns.
                 Me.Dispose()
             Else
                 Call ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "No se ha seleccionado imagen para guardar.", 5)
             End If
-            ' Keeps only the file name, for example "C:\Docs\A12.JPG" gives "A12.JPG".
-            strNombre = strImagen.Substring(strImagen.LastIndexOf("\") + 1)
 
         Catch ex As Exception
             Call ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Error al guardar la imagen: " & ex.Message, 0)
@@ -192,8 +198,13 @@ Public Class FormD
     Private Sub imgGuardar(ByVal dibhandp As IntPtr, ByRef strImagen As String)
         Dim pMem As IntPtr = dibhandp
         Dim pBmp As IntPtr = GlobalLock(pMem)
-        Dim pPixel As IntPtr = GetPixelInfo(pBmp)
-        Gdip.imgGdrImg(strImagen, pBmp, pPixel)
+        Try
+            Dim pPixel As IntPtr = GetPixelInfo(pBmp)
+            Gdip.imgGdrImg(strImagen, pBmp, pPixel)
+        Finally
+            GlobalUnlock(pMem)
+            GlobalFree(pMem)
+        End Try
     End Sub
 
     ' Imgage Size: H = (biBitCount * biWidth + 31) / 32 * 4 * biHeight
@@ -235,7 +246,7 @@ Public Class FormD
     End Function
 
     Private Sub Terminar()
-        If strTmpFile.IndexOf(System.IO.Path.GetTempPath) > 0 Then
+        If strTmpFile.IndexOf(System.IO.Path.GetTempPath) = 0 Then
             File.Delete(strTmpFile)
         End If
         ' Cleared so the caller gets an empty name on cancel.
@@ -262,13 +273,16 @@ Public Class FormD
                 If File.Exists(strarchOriginal) Then
                     ' Text after the last dot, for example "scan.tif" gives "tif".
                     Dim strExtension As String = strarchOriginal.Substring(strarchOriginal.LastIndexOf(".") + 1)
-                    If "TIFF,TIF,TGA,GIF,PNG,JPG,JPEG,BMP,PCX,EPS,PICT,DNG,CDR".IndexOf(strExtension.ToUpper) > -1 Then
+                    If ",TIFF,TIF,TGA,GIF,PNG,JPG,JPEG,BMP,PCX,EPS,PICT,DNG,CDR,".IndexOf("," & strExtension.ToUpper & ",") > -1 Then
                         If Me.chbPreVista.Checked = True Then
 
                             Dim fs As FileStream = New FileStream(strarchOriginal, FileMode.Open, FileAccess.Read)
-                            picImagen.Image = Bitmap.FromStream(fs)
-                            fs.Close()
-                            fs.Dispose()
+                            Try
+                                picImagen.Image = Bitmap.FromStream(fs)
+                            Finally
+                                fs.Close()
+                                fs.Dispose()
+                            End Try
                         Else
                             picImagen.Image = My.Resources.Msg01
                         End If
