@@ -12,6 +12,7 @@ Public Class FrmAlm03
     Private ValAnt As Double
     Private ValNue As Double
     Private cantidad As Double
+    Private rcAjuste As Long
 
     Private Sub FrmApt03_HandleDestroyed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.HandleDestroyed
         BackgroundWorker1.Dispose()
@@ -271,9 +272,9 @@ Public Class FrmAlm03
                     strCe = iclsDevuelveDts.DevuelveValor("Clave", "tblconceptostk", "WHERE ident=3 AND Ctipodoc=1000", "S").Trim()
                     Dim strdevuel As String
                     If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                        strdevuel = iclsDevuelveDts.DevuelveValor("ctextoex01", "mgw10010", "WHERE Ciddocum01=" & idDocto & "AND ctextoex01 like '%" & TextoSql(strCe) & "%' OR ctextoex01 like '%X%'", "S").Trim
+                        strdevuel = iclsDevuelveDts.DevuelveValor("ctextoex01", "mgw10010", "WHERE Ciddocum01=" & idDocto & " AND (ctextoex01 like '%" & TextoSql(strCe) & "%' OR ctextoex01 like '%X%')", "S").Trim
                     Else
-                        strdevuel = iclsDevuelveDts.DevuelveValor("CTEXTOEXTRA1", "admDocumentos", "WHERE CIDDOCUMENTO=" & idDocto & "AND CTEXTOEXTRA1 like '%" & TextoSql(strCe) & "%' OR CTEXTOEXTRA1 like '%X%'", "S").Trim
+                        strdevuel = iclsDevuelveDts.DevuelveValor("CTEXTOEXTRA1", "admDocumentos", "WHERE CIDDOCUMENTO=" & idDocto & " AND (CTEXTOEXTRA1 like '%" & TextoSql(strCe) & "%' OR CTEXTOEXTRA1 like '%X%')", "S").Trim
                     End If
                     ' The code treats the text "NULL" as no match. A document with no matching
                     ' extra text is refused as administrative.
@@ -423,8 +424,13 @@ Public Class FrmAlm03
 
             Existenciasproduc = existeAlmacen
             ' The lot balance and the warehouse stock both move by the same amount. With a lot of
-            ' 12, a warehouse of 5 and a line edited from 10 to 7, they become 9 and 2.
-            cantidad = ValNue - ValAnt
+            ' 12, a warehouse of 5 and an entry line edited from 10 to 7, they become 9 and 2.
+            ' An exit line moves them the other way.
+            If tipo = "S" Then
+                cantidad = ValAnt - ValNue
+            Else
+                cantidad = ValNue - ValAnt
+            End If
             salidavalor = salidavalor + cantidad
             Existenciasproduc = Existenciasproduc + cantidad
             ' Either balance going below zero refuses the change and returns 0. Edited to 0 with a
@@ -489,12 +495,14 @@ Public Class FrmAlm03
         End If
         ' Only the result of the last SDK call decides whether the local tables are adjusted. A
         ' failed lookup or edit shows the error and leaves them alone.
+        rcAjuste = rc
         If rc = 0 Then
             Dim parte() As String
+            DgvMovAlmacen.Item(9, posAct).Value = DgvMovAlmacen.Item(3, posAct).Value
             ' The expression reads as (existenciaLote < 0) = 0, which is True only when the new
             ' lot balance is zero or more. A negative balance leaves the lot row unchanged.
             If existenciaLote < 0 = 0 Then
-                iclsManttoTablas.operacion("UPDATE acumuladolotestk SET Cunidades=" & existenciaLote & " WHERE Cidprodu01=" & NumeroSql(DgvMovAlmacen.Item("idProd1", posAct).Value) & " AND Lote='" & TextoSql(DgvMovAlmacen.Item(4, posAct).Value) & "' AND CidAlmacen=" & NumeroSql(DgvMovAlmacen.Item("idAlm1", posAct).Value))
+                iclsManttoTablas.operacion("UPDATE acumuladolotestk SET Cunidades=" & existenciaLote & " WHERE Cidprodu01=" & NumeroSql(DgvMovAlmacen.Item("idProd1", posAct).Value) & " AND Lote='" & TextoSql(LoteRenglon(posAct)) & "' AND CidAlmacen=" & NumeroSql(DgvMovAlmacen.Item("idAlm1", posAct).Value))
             End If
             parte = New String(3) {}
             parte = Split(DgvMovAlmacen.Item(10, posAct).Value, "-")
@@ -563,23 +571,23 @@ Public Class FrmAlm03
                     For c = 0 To DgvMovAlmacen.RowCount - 1
                         ValNue = DgvMovAlmacen.Item(3, c).Value
                         ValAnt = DgvMovAlmacen.Item(9, c).Value
-                        ' Column 9 still holds the quantity as loaded, so only rows whose quantity
+                        ' Column 9 holds the quantity as loaded or last saved, so only rows whose quantity
                         ' cell differs from it are written. ValNue and ValAnt are set first
                         ' because movimientoPT and movimientoMP read these fields, not parameters.
                         If DgvMovAlmacen.Item(3, c).Value <> DgvMovAlmacen.Item(9, c).Value Then
                             If OdbConnection.tipoMovimiento = "EntradaPT" Then
                                 ' Finished-goods rows check both the lot balance and the order
-                                ' total. Only the lot result decides whether the write happens.
+                                ' total. Both results must be above 0 for the write to happen.
                                 totalentra = movimientoPT("E", c)
                                 totalEntra2 = movimientoMP("E", c)
-                                If totalentra > 0 Then
+                                If totalentra > 0 And totalEntra2 > 0 Then
                                     modificacion(ValNue, totalentra, totalEntra2, 10, c, 0)
                                 End If
 
                             ElseIf OdbConnection.tipoMovimiento = "salidaPT" Then
                                 totalentra = movimientoPT("S", c)
                                 totalEntra2 = movimientoMP("S", c)
-                                If totalentra > 0 Then
+                                If totalentra > 0 And totalEntra2 > 0 Then
                                     modificacion(ValNue, totalentra, totalEntra2, 14, c, 0)
                                 End If
 
@@ -612,6 +620,7 @@ Public Class FrmAlm03
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            tsbAceptar.Enabled = True
             Exit Sub
         End Try
 
@@ -647,7 +656,11 @@ Public Class FrmAlm03
                 ' With value 0 and operation 0, the movement's units are first set to 0 through
                 ' the SDK and the totals are adjusted. Only then is the movement row deleted
                 ' directly.
+                rcAjuste = 0
                 ajustePrinovio(strPosRen, 0)
+                If rcAjuste <> 0 Then
+                    Exit Sub
+                End If
                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
                     iclsManttoTablas.operacion("DELETE FROM MGW10010 WHERE Cidmovim01=" & NumeroSql(DgvMovAlmacen.Item("idmov", DgvMovAlmacen.CurrentRow.Index).Value))
                 Else
@@ -670,7 +683,7 @@ Public Class FrmAlm03
         Dim concep() As String
         concep = New String(1) {}
         ' The code treats the text "NULL" as no lot row, which counts as a balance of 0.
-        dtsAcumul = iclsDevuelveDts.DevuelveValor("Cunidades", "acumuladolotestk", "WHERE Cidprodu01=" & NumeroSql(DgvMovAlmacen.Item("idProd1", posRen).Value) & " AND Lote='" & TextoSql(DgvMovAlmacen.Item(4, posRen).Value) & "' AND CidAlmacen=" & NumeroSql(DgvMovAlmacen.Item("idAlm1", posRen).Value), "S")
+        dtsAcumul = iclsDevuelveDts.DevuelveValor("Cunidades", "acumuladolotestk", "WHERE Cidprodu01=" & NumeroSql(DgvMovAlmacen.Item("idProd1", posRen).Value) & " AND Lote='" & TextoSql(LoteRenglon(posRen)) & "' AND CidAlmacen=" & NumeroSql(DgvMovAlmacen.Item("idAlm1", posRen).Value), "S")
         If dtsAcumul = "NULL" Then
             cantAlm = 0
         Else
@@ -690,8 +703,8 @@ Public Class FrmAlm03
             modificacion(0, cantAlm, cantprod, 10, posRen, bOperacion)
         ElseIf OdbConnection.tipoMovimiento = "salidaPT" Then
             cantAlm = cantAlm + DgvMovAlmacen.Item(3, posRen).Value
-            cantprod = iclsDevuelveDts.DevuelveValor("Ent_prod", "planea_produccion", "WHERE Ident=" & NumeroSql(concep(1)), "S")
-            cantprod = cantprod + DgvMovAlmacen.Item(3, posRen).Value
+            cantprod = iclsDevuelveDts.DevuelveValor("Salida_act", "planea_produccion", "WHERE Ident=" & NumeroSql(concep(1)), "S")
+            cantprod = cantprod - DgvMovAlmacen.Item(3, posRen).Value
             modificacion(0, cantAlm, cantprod, 14, posRen, bOperacion)
         ElseIf OdbConnection.tipoMovimiento = "EntradaMP" Then
             If concep(0) = 1 Then
@@ -788,6 +801,7 @@ Public Class FrmAlm03
     End Sub
 
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbBorrar.Click
+        Dim sdkIniciado As Boolean = False
         Try
             If DgvMovAlmacen.RowCount > 0 Then
                 Dim tr As System.Text.UTF8Encoding
@@ -812,6 +826,7 @@ Public Class FrmAlm03
                 End If
                 If MsgBox("Realmente deseas borrar el documento", 36 + 256) = 6 Then
                     iclsFuncionesSDK.iniciaSDK()
+                    sdkIniciado = True
                     ' ReDim gives buffers of 30 and 20 bytes. UTF-8 bytes are copied in and the
                     ' rest stay zero. A concept code longer than 30 bytes makes GetBytes throw.
                     ReDim aLlave.aCodConcepto(29)
@@ -849,6 +864,7 @@ Public Class FrmAlm03
                     txtOrdP.Text = ""
                     dtpModif.Value = Now
                     iclsFuncionesSDK.terminaSDK()
+                    sdkIniciado = False
                 End If
             Else
                 iclsLlenaControl.Mensaje(LblInfo, picMsg, "No se ha cargado ningun documento", 17)
@@ -856,6 +872,9 @@ Public Class FrmAlm03
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            If sdkIniciado Then
+                iclsFuncionesSDK.terminaSDK()
+            End If
         End Try
 
     End Sub
@@ -891,6 +910,7 @@ Public Class FrmAlm03
         Dim validar As TextBox
         ' Every grid column is a text box column, so the cast holds for any cell edit.
         validar = CType(e.Control, TextBox)
+        RemoveHandler validar.KeyPress, AddressOf validar_Keypress
         AddHandler validar.KeyPress, AddressOf validar_Keypress
     End Sub
 
@@ -927,6 +947,12 @@ Public Class FrmAlm03
         ' gives "12", "1,5" gives "1" and "abc" gives "0". The invariant culture keeps a dot as
         ' the decimal separator.
         Return Val(Convert.ToString(valor)).ToString(System.Globalization.CultureInfo.InvariantCulture)
+    End Function
+
+    Private Function LoteRenglon(ByVal iPos As Integer) As String
+        ' Column 4 is the lot text, then "-->", then the amount.
+        Dim texto As String = Convert.ToString(DgvMovAlmacen.Item(4, iPos).Value)
+        Return Mid(texto, 1, texto.IndexOf("--"))
     End Function
 
 
