@@ -5,6 +5,7 @@ Partial Public Class FrmAlm05
     Private Sub tsbagregar_Click(sender As System.Object, e As System.EventArgs) Handles tsbExisten.Click
         Dim oledbDr As DataTable
         Dim bSatisfactorio As Integer
+        Dim bFaltante As Integer = 0
 
         Try
             Dim colordef As Color
@@ -31,7 +32,7 @@ Partial Public Class FrmAlm05
                         ordendp = "''"
                     End If
 
-                    For i As Integer = dgvComponente.RowCount - 1 To 1 Step -1
+                    For i As Integer = dgvComponente.RowCount - 1 To 0 Step -1
                         bSatisfactorio = 0
                         dgvComponente.Rows(i).Selected = True
 
@@ -46,7 +47,7 @@ Partial Public Class FrmAlm05
                         Dim validarcantidad As Boolean = (iclsDevuelveDts.DevuelveValor("validar", "tblconfiguraciontk", "where ident=44 and ctipodoc=102", "S").Trim())
 
                         Dim valcat As String, txt As String
-                        If validarcantidad = 1 Then
+                        If validarcantidad Then
                             valcat = "pp.cantidad"
                         Else
                             valcat = "pp.totalprod"
@@ -78,14 +79,14 @@ Partial Public Class FrmAlm05
                                 ' settings. When the lookup returns the text "NULL", the warehouse
                                 ' selected on screen is used instead. The result is a filter such
                                 ' as "cidalmacen=3".
-                                silmacen = iclsDevuelveDts.DevuelveValor("ALM.cidalmacen", "MGW10003 ALM INNER JOIN MGW10016 MYM ON ALM.cidalmacen=MYM.cidalmacen", "WHERE MYM.cidprodu01=" & oledbDr(j)(10).ToString.Trim, "S").Trim
+                                silmacen = iclsDevuelveDts.DevuelveValor("ALM.cidalmacen", "MGW10003 ALM INNER JOIN MGW10016 MYM ON ALM.cidalmacen=MYM.cidalmacen", "WHERE MYM.cidprodu01=" & oledbDr(j)(2).ToString.Trim, "S").Trim
                                 If silmacen = "NULL" Then
                                     silmacen = "cidalmacen=" & idAlmacenS
                                 Else
                                     silmacen = "cidalmacen=" & silmacen
                                 End If
                             Else
-                                silmacen = iclsDevuelveDts.DevuelveValor("AL.CIDALMACEN", "admAlmacenes AL inner join admMaximosMinimos MM on AL.CIDALMACEN=MM.CIDALMACEN", "where MM.CIDPRODUCTO=" & oledbDr(j)(0).ToString.Trim, "S").Trim
+                                silmacen = iclsDevuelveDts.DevuelveValor("AL.CIDALMACEN", "admAlmacenes AL inner join admMaximosMinimos MM on AL.CIDALMACEN=MM.CIDALMACEN", "where MM.CIDPRODUCTO=" & oledbDr(j)(2).ToString.Trim, "S").Trim
                                 If silmacen = "NULL" Then
                                     silmacen = "cidalmacen=" & idAlmacenS
                                 Else
@@ -94,20 +95,20 @@ Partial Public Class FrmAlm05
                             End If
 
                             If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                                txt = iclsDevuelveDts.DevuelveValor("Cabrevia01", "MGW10026 INNER JOIN Mgw10005 ON MGW10026.Cidunidad=Mgw10005.Cidunida01", "WHERE Cidprodu01=" & oledbDr(j)(3).ToString.Trim, "S").Trim
+                                txt = iclsDevuelveDts.DevuelveValor("Cabrevia01", "MGW10026 INNER JOIN Mgw10005 ON MGW10026.Cidunidad=Mgw10005.Cidunida01", "WHERE Cidprodu01=" & oledbDr(j)(2).ToString.Trim, "S").Trim
                             Else
-                                txt = iclsDevuelveDts.DevuelveValor("CABREVIATURA", "admUnidadesMedidaPeso INNER JOIN admProductos ON admUnidadesMedidaPeso.Cidunidad=admProductos.CIDUNIDADBASE", "WHERE Cidproducto=" & oledbDr(j)(0).ToString.Trim, "S").Trim
+                                txt = iclsDevuelveDts.DevuelveValor("CABREVIATURA", "admUnidadesMedidaPeso INNER JOIN admProductos ON admUnidadesMedidaPeso.Cidunidad=admProductos.CIDUNIDADBASE", "WHERE Cidproducto=" & oledbDr(j)(2).ToString.Trim, "S").Trim
                             End If
 
 
                             Dim existencias As Double = 0.0
                             ' FormatNumber rounds to the configured unit decimals before the value
                             ' is stored back as a Double.
-                            existencias = FormatNumber(iclsFuncionesTk.ExistenciasAdmin(oledbDr(j)(1).ToString.Trim, silmacen), OdbConnection.iDecimalesUnidades)
+                            existencias = FormatNumber(iclsFuncionesTk.ExistenciasAdmin(oledbDr(j)(2).ToString.Trim, silmacen), OdbConnection.iDecimalesUnidades)
                             ' When the base unit abbreviation differs from the unit in the query
                             ' row, stock is divided by factconv, so 24 units with factor 12 gives
                             ' 2. If no factor is found ("NULL"), stock stays unconverted.
-                            If txt <> oledbDr(j)(6).ToString.Trim Then
+                            If txt <> oledbDr(j)(5).ToString.Trim Then
                                 Dim rcf As String = iclsDevuelveDts.DevuelveValor("factconv", "unidad_conversion", "WHERE Codigop='" & LiteralSql(oledbDr(j)(7).ToString.Trim) & "'", "S")
                                 If rcf <> "NULL" Then
                                     Dim validar As Double = FormatNumber(1 / rcf * existencias, OdbConnection.iDecimalesUnidades)
@@ -117,24 +118,24 @@ Partial Public Class FrmAlm05
 
                             ' Once any line of this component is short, the flag stays 1 until the
                             ' next component resets it.
-                            If existencias < CDbl(oledbDr(j)(5)) Then
+                            If existencias < CDbl(oledbDr(j)(3)) Then
                                 bSatisfactorio = 1
                             Else
                                 colordef = colorrojo
                             End If
 
                             Dim strexistencia As String = Str(existencias)
-                            dgvExistencias.Rows.Add(oledbDr(j)(0), oledbDr(j)(3), FormatNumber(strexistencia, OdbConnection.iDecimalesUnidades), FormatNumber(CDbl(oledbDr(j)(5)) * CDbl(dgvComponente.Item(4, i).Value), OdbConnection.iDecimalesUnidades))
+                            dgvExistencias.Rows.Add(oledbDr(j)(0), oledbDr(j)(3), FormatNumber(strexistencia, OdbConnection.iDecimalesUnidades), FormatNumber(CDbl(oledbDr(j)(3)) * CDbl(dgvComponente.Item(4, i).Value), OdbConnection.iDecimalesUnidades))
 
                             Dim jx As Integer
                             If band = 0 Then
                                 jx = dgvExistencias.RowCount - 1
                             Else
-                                jx = dgvExistencias.RowCount - 2
+                                jx = dgvExistencias.RowCount - 1
                                 band = 0
                             End If
 
-                            If CDbl(dgvExistencias.Item(3, jx).Value) < CDbl(dgvExistencias.Item(4, jx).Value) Then
+                            If CDbl(dgvExistencias.Item(2, jx).Value) < CDbl(dgvExistencias.Item(3, jx).Value) Then
                                 dgvExistencias.Rows(jx).DefaultCellStyle.BackColor = Color.Red
                             Else
                                 dgvExistencias.Rows(jx).DefaultCellStyle.BackColor = colorrojo
@@ -144,9 +145,9 @@ Partial Public Class FrmAlm05
                             'obtener la lista de sustitutos
                             Dim dtSustitutos As DataTable
                             If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                                dtSustitutos = iclsDevuelveDts.DevuelveDTS("CCODIGOP01,CNOMBREP01,idprodh", "sustitucionmulti SM inner join MGW10005 PT on SM.idprodh=PT.CIDPRODU01", "where SM.idprodp=" & oledbDr(j)(0)).Tables(0)
+                                dtSustitutos = iclsDevuelveDts.DevuelveDTS("CCODIGOP01,CNOMBREP01,idprodh", "sustitucionmulti SM inner join MGW10005 PT on SM.idprodh=PT.CIDPRODU01", "where SM.idprodp=" & oledbDr(j)(2)).Tables(0)
                             Else
-                                dtSustitutos = iclsDevuelveDts.DevuelveDTS("CCODIGOPRODUCTO,CNOMBREPRODUCTO,idprodh", "sustitucionmulti SM inner join admProductos PT on SM.idprodh=PT.CIDPRODUCTO", "where SM.idprodp=" & oledbDr(j)(0)).Tables(0)
+                                dtSustitutos = iclsDevuelveDts.DevuelveDTS("CCODIGOPRODUCTO,CNOMBREPRODUCTO,idprodh", "sustitucionmulti SM inner join admProductos PT on SM.idprodh=PT.CIDPRODUCTO", "where SM.idprodp=" & oledbDr(j)(2)).Tables(0)
                             End If
 
 
@@ -157,7 +158,7 @@ Partial Public Class FrmAlm05
                                 ' The two extra cells hold the parent product from the query row
                                 ' and the component row index, linking each substitute to the line
                                 ' it can replace.
-                                Me.dgvExistencias.Rows.Add(dtSustitutos(k)(0), dtSustitutos(k)(1), FormatNumber(existencias, OdbConnection.iDecimalesUnidades), FormatNumber(CDbl(oledbDr(j)(3)) * CDbl(dgvComponente.Item(2, i).Value), OdbConnection.iDecimalesUnidades), oledbDr(j)(1), i)
+                                Me.dgvExistencias.Rows.Add(dtSustitutos(k)(0), dtSustitutos(k)(1), FormatNumber(existencias, OdbConnection.iDecimalesUnidades), FormatNumber(CDbl(oledbDr(j)(3)) * CDbl(dgvComponente.Item(4, i).Value), OdbConnection.iDecimalesUnidades), oledbDr(j)(1), i)
                                 'colorear
                                 Me.dgvExistencias.Rows(dgvExistencias.RowCount - 1).DefaultCellStyle.BackColor = Color.SkyBlue
                                 band = 1
@@ -171,12 +172,13 @@ Partial Public Class FrmAlm05
                             dgvComponente.Item(7, i).Value = My.Resources.tick
                         Else
                             dgvComponente.Item(6, i).Value = My.Resources.cross
+                            bFaltante = 1
                         End If
 
                     Next
 
                     'Mostrar resultado final
-                    If bSatisfactorio = 0 Then
+                    If bFaltante = 0 Then
                         Me.plnExist.Visible = True
                         Me.lblExist.Visible = False
                     Else
