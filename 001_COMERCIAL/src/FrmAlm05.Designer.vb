@@ -1116,7 +1116,7 @@ Partial Class FrmAlm05
         DataGridViewCellStyle13.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
         DataGridViewCellStyle13.Format = "N3"
         DataGridViewCellStyle13.NullValue = Nothing
-        Me.AlmacenAuto.DefaultCellStyle = DataGridViewCellStyle13
+        Me.AlmacenAuto.DefaultCellStyle = DataGridViewCellStyle14
         Me.AlmacenAuto.HeaderText = "Almacén"
         Me.AlmacenAuto.Name = "AlmacenAuto"
         Me.AlmacenAuto.ReadOnly = True
@@ -1125,7 +1125,7 @@ Partial Class FrmAlm05
         'CantAuto
         '
         DataGridViewCellStyle14.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
-        Me.CantAuto.DefaultCellStyle = DataGridViewCellStyle14
+        Me.CantAuto.DefaultCellStyle = DataGridViewCellStyle13
         Me.CantAuto.HeaderText = "Cantidad"
         Me.CantAuto.Name = "CantAuto"
         Me.CantAuto.ReadOnly = True
