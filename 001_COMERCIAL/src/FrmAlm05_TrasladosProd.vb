@@ -25,11 +25,14 @@ Partial Public Class FrmAlm05
 
             iId = CInt(iclsDevuelveDts.DevuelveValor("TOP 1 iddocto", "transacciodocto", "ORDER BY iddocto desc", "S").Trim)
             iclsFuncionesSDK.iniciaSDK()
-            iIdMovimiento = iclsFuncionesSDK.documentoAltonivel(fecha.ToString("MM/dd/yyyy"), sCodConSalidas, Me.DgvEntradas, "Produccion", _
-                                                                             2, "(Ninguno)", "", _
-                                                                             1, 1, 0, "", 0, 1, _
-                                                                              iId, 1, "", 1)
-            iclsFuncionesSDK.terminaSDK()
+            Try
+                iIdMovimiento = iclsFuncionesSDK.documentoAltonivel(fecha.ToString("MM/dd/yyyy"), sCodConSalidas, Me.DgvEntradas, "Produccion", _
+                                                                                 2, "(Ninguno)", "", _
+                                                                                 1, 1, 0, "", 0, 1, _
+                                                                                  iId, 1, "", 1)
+            Finally
+                iclsFuncionesSDK.terminaSDK()
+            End Try
 
             If iIdMovimiento = 0 Then 'se inserto sin problemas
                 If lstCapas.Count > 0 Then
@@ -77,7 +80,7 @@ Partial Public Class FrmAlm05
                             Else
                                 EntOUtProducto = EntOUtProducto - CDbl(sCodCaracterisitica(4))
                             End If
-                            iclsManttoTablas.operacion("UPDATE admMovimientos SET cimporteextra3=" & EntOUtProducto & " WHERE cidproducto=" & idProductoCaracteristica & "AND cidmovimiento=(select cidmovim01 FROM planea_produccion WHERE ident=" & strIdent & ")")
+                            iclsManttoTablas.operacion("UPDATE admMovimientos SET cimporteextra3=" & EntOUtProducto & " WHERE cidproducto=" & idProductoCaracteristica & "AND cidmovtoowner=(select cidmovim01 FROM planea_produccion WHERE ident=" & strIdent & ")")
                         End If
 
 
