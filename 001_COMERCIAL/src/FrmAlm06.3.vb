@@ -87,7 +87,7 @@ Partial Public Class FrmAlm06
                         ' dgvDestino.
                         dtsmateriaPrima = iclsDevuelveDts.DevuelveDTS("ccodigop01,M5.cnombrep01,cidprodu01", "planea_produccion PP INNER JOIN mgw10005 M5 on PP.idprodu01=M5.cidprodu01", "WHERE IIF(seriedoc='',RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)),RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc+'_'+seriedoc))) in(" & foliosMP & ") and  BETWEEN(seccion,3,6) group by CCODIGOP01,M5.CNOMBREP01,cidprodu01", 8).Tables(0)
                     Else
-                        dtsmateriaPrima = iclsDevuelveDts.DevuelveDTS("CCODIGOPRODUCTO,CNOMBREPRODUCTO,cidproducto", "planea_produccion PP inner join admProductos M5 on PP.idprodu01=M5.CIDPRODUCTO", "where CASE WHEN (seriedoc='' or seriedoc=NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc+'_'+seriedoc)) END in(" & foliosMP & ") and seccion between 3 and 6 group by CCODIGOPRODUCTO,CNOMBREPRODUCTO,cidproducto", 7).Tables(0)
+                        dtsmateriaPrima = iclsDevuelveDts.DevuelveDTS("CCODIGOPRODUCTO,CNOMBREPRODUCTO,cidproducto", "planea_produccion PP inner join admProductos M5 on PP.idprodu01=M5.CIDPRODUCTO", "where CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc+'_'+seriedoc)) END in(" & foliosMP & ") and seccion between 3 and 6 group by CCODIGOPRODUCTO,CNOMBREPRODUCTO,cidproducto", 7).Tables(0)
                     End If
                 Else
                     MsgBox("Son demasiados folios para el filtro")
