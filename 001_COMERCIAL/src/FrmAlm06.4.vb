@@ -43,7 +43,7 @@ Partial Public Class FrmAlm06
 
             ' Column 11 must already hold the stock from a material edit. CDbl throws on
             ' non-numeric text such as an empty string.
-            If CDbl(dgvMateriaPrima.Item(7, e.RowIndex).Value) >= CDbl(dgvMateriaPrima.Item(11, e.RowIndex).Value) Then
+            If CDbl(dgvMateriaPrima.Item(7, e.RowIndex).Value) < CDbl(dgvMateriaPrima.Item(11, e.RowIndex).Value) Then
 
                 dgvMateriaPrima.Item(12, e.RowIndex).Value = FormatNumber(dgvMateriaPrima.Item(8, e.RowIndex).Value, iDecimalesUnidades, TriState.True, TriState.False, TriState.UseDefault)
 
