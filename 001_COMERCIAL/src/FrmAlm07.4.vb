@@ -17,7 +17,7 @@ Partial Public Class FrmAlm07
                 cantidadTotal += CDbl(dgvTotales(2, i).Value)
                 cantidadConsumida += CDbl(dgvTotales(3, i).Value)
             Next
-            If cantidadTotal < cantidadTotal Then
+            If cantidadConsumida > cantidadTotal Then
                 MsgBox("La cantidad a distribuir es mayor a la cantidad consumida", MsgBoxStyle.ApplicationModal)
                 Exit Sub
             End If
@@ -84,7 +84,7 @@ Partial Public Class FrmAlm07
                                     Dim dtsReservado As DataTable = iclsDevuelveDts.DevuelveDTS("lote,acumulado", "tblreservado", "where idplanea=" & DgvEntradas.Item(11, k).Value, 0).Tables(0)
                                     For ka As Integer = 0 To dtsReservado.Rows.Count - 1
                                         Dim acumulado As Double = CDbl(dtsReservado(ka).Item(1)) - CDbl(DgvEntradas.Item(3, k).Value)
-                                        iclsManttoTablas.operacion("update acumuladolotestk set  cunidades = cunidades-" & CStr(acumulado) & " where lote='" & dtsReservado(ka).Item(0) & "'")
+                                        iclsManttoTablas.operacion("update acumuladolotestk set  cunidades = cunidades-" & CStr(acumulado) & " where lote='" & dtsReservado(ka).Item(0) & "' and Cidprodu01=" & idPro)
                                         iclsManttoTablas.operacion("Update tblreservado set acumulado=acumulado-" & acumulado & " WHERE idplanea=" & DgvEntradas.Item(11, k).Value)
                                         cantidadReservada += CDbl(dtsReservado(ka).Item(1))
                                     Next
@@ -107,6 +107,7 @@ Partial Public Class FrmAlm07
                     ElseIf lIdreturnSDK = 50002 Or lIdreturnSDK = 2 Then
                         If MsgBox("Deseas realizar nuevamente la operación de guardar....", MsgBoxStyle.YesNo) = 6 Then
                             tsbGuardar.Enabled = True
+                            Exit Sub
                         Else
                             nuevo()
                         End If
