@@ -252,7 +252,6 @@ Partial Public Class FrmAmp01
                     If sTipoSistema = "AdminPAQ" Then
                         SucUni = iclsDevuelveDts.DevuelveDTS("cidunida01,unidad", "planeaseries INNER JOIN mgw10005 ON planeaseries.idprodu01 = mgw10005.cidprodu01", "WHERE ident=" & CLng(DgvComponente.Item(10, e.RowIndex).Value), 1).Tables(0)
                     Else
-                        sTipoSistema = "LORLEREL I COMERCIAL"
                         SucUni = iclsDevuelveDts.DevuelveDTS("CIDUNIDADBASE,unidad", "planeaseries INNER JOIN admProductos ON planeaseries.idprodu01 = admProductos.cidproducto", "WHERE ident=" & CLng(DgvComponente.Item(18, e.RowIndex).Value), 32).Tables(0)
                     End If
                 End If
@@ -261,7 +260,7 @@ Partial Public Class FrmAmp01
                 ' The unit id from the product and the unit stored on the planning row are
                 ' compared. When they differ, stock is converted using factconv for the product
                 ' code in column 0.
-                If SucUni(0)(0) <> SucUni(0)(1) Then
+                If SucUni.Rows(0)(0) <> SucUni.Rows(0)(1) Then
                     Dim sFactCon As String = iclsDevuelveDts.DevuelveValor("factconv", "unidad_conversion", "WHERE Codigop='" & TextoSql(DgvComponente.Item(0, e.RowIndex).Value) & "'", "S")
                     'evaluamos si el factor es null
                     If sFactCon <> "NULL" Then
@@ -280,6 +279,10 @@ Partial Public Class FrmAmp01
                                 Dim iRes As Decimal = iclsDevuelveDts.DevuelveValor("UC.factconv",
                                                                              "sustitucionmulti SM inner join mgw10005 M05 on SM.idprodh=M05.CIDPRODU01 inner join unidad_conversion UC on SM.idprodp=UC.cidprodu01",
                                                                              "where CCODIGOP01='" & TextoSql(DgvComponente.Item(0, e.RowIndex).Value) & "'", "I")
+                                If iRes > 0 Then
+                                    Dim dRes As Decimal = FormatNumber(inttotas / iRes, iDecimalesUnidades, TriState.True)
+                                    inttotas = dRes
+                                End If
 
                             Else
 
@@ -310,7 +313,7 @@ Partial Public Class FrmAmp01
 
                             Dim iRes As Double = iclsDevuelveDts.DevuelveValor("UC.factconv",
                                                                          "sustitucionmulti SM inner join mgw10005 M05 on SM.idprodh=M05.CIDPRODU01 inner join unidad_conversion UC on SM.idprodp=UC.cidprodu01",
-                                                                         "where CCODIGOP01='" & TextoSql(DgvComponente.Item(2, e.RowIndex).Value) & "'", "I")
+                                                                         "where CCODIGOP01='" & TextoSql(DgvComponente.Item(0, e.RowIndex).Value) & "'", "I")
 
                             If iRes > 0 Then
                                 Dim dRes As Double = FormatNumber(1 / iRes * inttotas, iDecimal, TriState.False)
