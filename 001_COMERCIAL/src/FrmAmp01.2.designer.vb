@@ -392,9 +392,9 @@ Partial Class FrmAmp01
         '
         Me.txtMpCant.BackColor = System.Drawing.Color.WhiteSmoke
         Me.txtMpCant.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.txtMpCant.Location = New System.Drawing.Point(14, 97)
+        Me.txtMpCant.Location = New System.Drawing.Point(61, 74)
         Me.txtMpCant.Name = "txtMpCant"
-        Me.txtMpCant.Size = New System.Drawing.Size(293, 28)
+        Me.txtMpCant.Size = New System.Drawing.Size(256, 20)
         Me.txtMpCant.TabIndex = 3
         Me.txtMpCant.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
@@ -417,9 +417,9 @@ Partial Class FrmAmp01
         Me.cmbAlmMp.DisplayMember = "lote"
         Me.cmbAlmMp.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.cmbAlmMp.FormattingEnabled = True
-        Me.cmbAlmMp.Location = New System.Drawing.Point(13, 13)
+        Me.cmbAlmMp.Location = New System.Drawing.Point(13, 48)
         Me.cmbAlmMp.Name = "cmbAlmMp"
-        Me.cmbAlmMp.Size = New System.Drawing.Size(305, 21)
+        Me.cmbAlmMp.Size = New System.Drawing.Size(135, 21)
         Me.cmbAlmMp.TabIndex = 2
         '
         'txtMpExis
