@@ -43,7 +43,7 @@ Partial Public Class FrmAmp01
                     ' The third system does not join on series and never adds a series suffix. Its
                     ' document rows are limited to the company in OdbConnection.iIdEmpresa.
                     dtOrdProd = iclsDevuelveDts.DevuelveDTS("LTRIM(RTRIM(STR(PP.orden)+PP.folio))+'->'+LTRIM(RTRIM(PP.tipodoc)) as lote",
-                                                            "Planea_Produccion PP INNER JOIN docDocument doc ON PP.orden = doc.DocumentID INNER JOIN seguimiento ON PP.orden = seguimiento.cfolio",
+                                                            "Planea_Produccion PP INNER JOIN docDocument doc ON PP.orden = doc.DocumentID INNER JOIN seguimiento ON (PP.orden = seguimiento.cfolio and cast(SUBSTRING(PP.folio,2,2) as int)=seguimiento.PARTIDA)",
                                                             "WHERE PP.padre='0' AND PP.serie=1 AND PP.Cancel_vir=0 AND doc.DocumentTypeID = 40 AND " &
                                                             "doc.CancelledOn is NULL AND doc.StatusDeliveryID = 3 AND " &
                                                             "seguimiento.estado>=21 AND PP.tipodoc='P' AND PP.tipodoc=seguimiento.tipodoc AND PP.bcierrecos=0 AND " &
@@ -59,13 +59,13 @@ Partial Public Class FrmAmp01
                     dtOrdProd2 = iclsDevuelveDts.DevuelveDTS("CASE WHEN (seriedoc=NULL or seriedoc='') THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+LTRIM(RTRIM(pp.tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+LTRIM(RTRIM(pp.tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END as lote", "Planea_Produccion PP inner join seguimiento S on (PP.orden=S.cfolio and  PP.tipodoc=s.tipodoc and PP.SERIEDOC=s.SERIE and cast(SUBSTRING(pp.folio,2,2) as int)=s.PARTIDA)", "WHERE PP.tipodoc='OP' and padre='0' AND pp.serie=1 and (s.estado=21 or s.estado=22) AND Cancel_vir=0 and bcierrecos=0").Tables(0)
                 Else
                     dtOrdProd = iclsDevuelveDts.DevuelveDTS("LTRIM(RTRIM(STR(PP.orden)+PP.folio))+'->'+LTRIM(RTRIM(PP.tipodoc)) as lote",
-                                                            "Planea_Produccion PP INNER JOIN docDocument doc ON PP.orden = doc.DocumentID INNER JOIN seguimiento ON PP.orden = seguimiento.cfolio",
+                                                            "Planea_Produccion PP INNER JOIN docDocument doc ON PP.orden = doc.DocumentID INNER JOIN seguimiento ON (PP.orden = seguimiento.cfolio and cast(SUBSTRING(PP.folio,2,2) as int)=seguimiento.PARTIDA)",
                                                             "WHERE PP.padre='0' AND PP.serie=1 AND PP.Cancel_vir=0 AND doc.DocumentTypeID = 40 AND " &
                                                             "doc.CancelledOn is NULL AND doc.StatusDeliveryID = 3 AND " &
                                                             "seguimiento.estado<>22 AND PP.tipodoc='P' AND PP.tipodoc=seguimiento.tipodoc AND PP.bcierrecos=0 AND " &
                                                             "doc.OwnedBusinessEntityID = " & OdbConnection.iIdEmpresa & " order by PP.orden").Tables(0)
                     dtOrdProd2 = iclsDevuelveDts.DevuelveDTS("RTRIM(LTRIM(STR(orden)+folio))+'->'+LTRIM(RTRIM(pp.tipodoc)) as lote",
-                                                             "Planea_Produccion PP inner join seguimiento S on (PP.tipodoc=s.tipodoc and PP.SERIEDOC=s.SERIE)",
+                                                             "Planea_Produccion PP inner join seguimiento S on (PP.orden = s.cfolio and PP.tipodoc=s.tipodoc and PP.SERIEDOC=s.SERIE and cast(SUBSTRING(pp.folio,2,2) as int)=s.PARTIDA)",
                                                              "WHERE PP.tipodoc='OP' and padre='0' AND pp.serie=1 and s.estado<>22 AND Cancel_vir=0 and bcierrecos=0").Tables(0)
                 End If
             End If
