@@ -19,7 +19,7 @@ Partial Public Class FrmAmp01
                     Dim sTipoProductos As String
 
                     If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                        sTipoProductos = iclsDevuelveDts.DevuelveValor("CCONTROL01", "mgw10005", "where CCODIGOP01='" & Replace(CStr(DgvComponente.Item(1, DgvComponente.CurrentRow.Index).Value), "'", "''") & "'", "S").Trim
+                        sTipoProductos = iclsDevuelveDts.DevuelveValor("CCONTROL01", "mgw10005", "where CCODIGOP01='" & Replace(CStr(DgvComponente.Item(0, DgvComponente.CurrentRow.Index).Value), "'", "''") & "'", "S").Trim
 
 
                     ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
@@ -105,7 +105,7 @@ Partial Public Class FrmAmp01
                                     Exit Sub
                                 End If
 
-                                If DgvComponente.Item(9, DgvComponente.CurrentRow.Index).Value <> "" Then
+                                If DgvComponente.Item(9, DgvComponente.CurrentRow.Index).Value = "" Then
                                     MsgBox("Debes de introducir una cantidad", MsgBoxStyle.Information)
                                     Exit Sub
 
@@ -173,7 +173,7 @@ Partial Public Class FrmAmp01
                                 pnlDevLotes.Location = New Point(X + 110, r.Y + 59)
                                 sTipoCapa = "PEDIMENTOS"
                                 lblDevCapas.Text = "Asignación de Pedimentos"
-                                pnlDevLotes.Visible = False
+                                pnlDevLotes.Visible = True
                             End If
                             grbDetalle.Enabled = True
                             grbMovMp.Enabled = True
@@ -212,7 +212,7 @@ Partial Public Class FrmAmp01
 
                         Else
 
-                            cCantidadSalida = CDbl(iclsDevuelveDts.DevuelveValor("Salida_act", "planea_produccion", "WHERE ident=" & DgvComponente.Item(12, DgvComponente.CurrentRow.Index).Value, "S").Trim())
+                            cCantidadSalida = CDbl(iclsDevuelveDts.DevuelveValor("Salida_act", "planea_produccion", "WHERE ident=" & DgvComponente.Item(2, DgvComponente.CurrentRow.Index).Value, "S").Trim())
                             If cCantidadSalida < DgvComponente.Item(7, DgvComponente.CurrentRow.Index).Value Then
                                 DgvComponente.Item(14, DgvComponente.CurrentRow.Index).Value = DgvComponente.Item(10, DgvComponente.CurrentRow.Index).Value - cCantidadSalida
                             Else
