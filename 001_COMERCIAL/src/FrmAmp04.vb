@@ -70,7 +70,7 @@ Public Class FrmAmp04
                 dsDatos = ICLSDevuelveDts.DevuelveDTS("M5.CCODIGOP01 AS codigo, M5.CNOMBREP01 AS nombre, PP.totalprod as totalprod, PP.producir as producir, PP.bautor, PP.seccion,  PP.serie, IIF(PP.seriedoc='',ALLTRIM(STR(PP.ORDEN))+ALLTRIM(PP.FOLIO)+'->'+PP.Tipodoc,ALLTRIM(STR(PP.ORDEN))+ALLTRIM(PP.FOLIO+'->'+PP.Tipodoc+'_'+PP.seriedoc)) AS orden_prod, PP.ident, PP.FINICIAL, PP.FFINAL, PP.MAQUINA, PP.MOLDE, PP.padre, PP.codigo AS codPad, PP.cancel_vir, ALLTRIM(M5.CCODIGOP01)+'  |  '+ALLTRIM(M5.CNOMBREP01)  + ' | ' + ALLTRIM(STR(PP.serie)) AS cmb_producto, Seg.ESTADO,  1 as tabla, PP.totalprod - PP.salida_Act as saldo,PP.tipodoc", "PLANEA_PRODUCCION PP LEFT JOIN SEGUIMIENTO Seg ON (PP.ORDEN = Seg.CFOLIO and PP.tipodoc=Seg.tipodoc and PP.SERIEDOC=Seg.SERIE and VAL(SUBSTR(PP.folio,2,2))=Seg.partida) LEFT JOIN MGW10005 M5 ON M5.CIDPRODU01 = PP.IDPRODU01", "WHERE PP.cancel_vir != .T. AND seccion <= 6 ORDER BY cfolio", 0)
             Else
                 If OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
-                    dsDatos = ICLSDevuelveDts.DevuelveDTS("M5.CCODIGOPRODUCTO AS codigo, M5.CNOMBREPRODUCTO AS nombre,PP.totalprod as totalprod, PP.producir as producir, PP.bautor, PP.seccion,  PP.serie,CASE WHEN (PP.seriedoc='' or PP.seriedoc=NULL) THEN RTRIM(LTRIM(STR(PP.ORDEN)))+RTRIM(LTRIM(PP.FOLIO)+'->'+PP.Tipodoc) ELSE RTRIM(LTRIM(STR(PP.ORDEN)))+RTRIM(LTRIM(PP.FOLIO)+'->'+PP.Tipodoc+'_'+PP.seriedoc) END AS orden_prod, PP.ident,PP.FINICIAL, PP.FFINAL, PP.MAQUINA, PP.MOLDE, PP.padre, PP.codigo AS codPad, PP.cancel_vir, RTRIM(LTRIM(M5.CCODIGOPRODUCTO))+'  |  '+RTRIM(LTRIM(M5.CNOMBREPRODUCTO))  + ' | ' + RTRIM(LTRIM(STR(PP.serie))) AS cmb_producto, Seg.ESTADO,  1 as tabla, PP.totalprod - PP.salida_Act as saldo,PP.tipodoc", "PLANEA_PRODUCCION PP LEFT JOIN SEGUIMIENTO Seg ON (PP.ORDEN = Seg.CFOLIO and PP.tipodoc=Seg.tipodoc and PP.SERIEDOC=Seg.SERIE and cast(SUBSTRING(pp.folio,2,2) as int)=Seg.PARTIDA) LEFT JOIN admProductos M5 ON M5.CIDPRODUCTO = PP.IDPRODU01", "WHERE PP.cancel_vir!=1 AND seccion<=6 ORDER BY cfolio", 0)
+                    dsDatos = ICLSDevuelveDts.DevuelveDTS("M5.CCODIGOPRODUCTO AS codigo, M5.CNOMBREPRODUCTO AS nombre,PP.totalprod as totalprod, PP.producir as producir, PP.bautor, PP.seccion,  PP.serie,CASE WHEN (PP.seriedoc='' or PP.seriedoc IS NULL) THEN RTRIM(LTRIM(STR(PP.ORDEN)))+RTRIM(LTRIM(PP.FOLIO)+'->'+PP.Tipodoc) ELSE RTRIM(LTRIM(STR(PP.ORDEN)))+RTRIM(LTRIM(PP.FOLIO)+'->'+PP.Tipodoc+'_'+PP.seriedoc) END AS orden_prod, PP.ident,PP.FINICIAL, PP.FFINAL, PP.MAQUINA, PP.MOLDE, PP.padre, PP.codigo AS codPad, PP.cancel_vir, RTRIM(LTRIM(M5.CCODIGOPRODUCTO))+'  |  '+RTRIM(LTRIM(M5.CNOMBREPRODUCTO))  + ' | ' + RTRIM(LTRIM(STR(PP.serie))) AS cmb_producto, Seg.ESTADO,  1 as tabla, PP.totalprod - PP.salida_Act as saldo,PP.tipodoc", "PLANEA_PRODUCCION PP LEFT JOIN SEGUIMIENTO Seg ON (PP.ORDEN = Seg.CFOLIO and PP.tipodoc=Seg.tipodoc and PP.SERIEDOC=Seg.SERIE and cast(SUBSTRING(pp.folio,2,2) as int)=Seg.PARTIDA) LEFT JOIN admProductos M5 ON M5.CIDPRODUCTO = PP.IDPRODU01", "WHERE PP.cancel_vir!=1 AND seccion<=6 ORDER BY cfolio", 0)
                 Else
                     dsDatos = ICLSDevuelveDts.DevuelveDTS("M5.ProductKey AS codigo, M5.ProductName AS nombre,PP.totalprod as totalprod, PP.producir as producir, PP.bautor, PP.seccion,  PP.serie, RTRIM(LTRIM(STR(PP.ORDEN)))+RTRIM(LTRIM(PP.FOLIO)+'->'+PP.Tipodoc) AS orden_prod, PP.ident,PP.FINICIAL, PP.FFINAL, PP.MAQUINA, PP.MOLDE, PP.padre, PP.codigo AS codPad, PP.cancel_vir, RTRIM(LTRIM(M5.ProductKey))+'  |  '+RTRIM(LTRIM(M5.ProductName))  + ' | ' + RTRIM(LTRIM(STR(PP.serie))) AS cmb_producto, Seg.ESTADO,  1 as tabla, PP.totalprod - PP.salida_Act as saldo,PP.tipodoc", "PLANEA_PRODUCCION PP LEFT JOIN SEGUIMIENTO Seg ON (PP.ORDEN = Seg.CFOLIO and PP.tipodoc=Seg.tipodoc) LEFT JOIN orgProduct M5 ON M5.ProductID = PP.IDPRODU01", "WHERE PP.cancel_vir!=1 AND seccion<=6 ORDER BY cfolio", 0)
                 End If
@@ -96,7 +96,7 @@ Public Class FrmAmp04
                                                             "WHERE (seg.estado=21 or seg.estado=22) and PP.cancel_vir!=.T. AND seccion<=6 group by folio,ORDEN,pp.Tipodoc,PP.seriedoc order by folio", 0).Tables(0)
             Else
                 If OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
-                    dtOrdenesProd = ICLSDevuelveDts.DevuelveDTS("CASE WHEN (seriedoc='' or seriedoc=NULL) THEN RTRIM(LTRIM(STR(PP.ORDEN)))+RTRIM(LTRIM(PP.FOLIO)+'->'+PP.Tipodoc) ELSE RTRIM(LTRIM(STR(PP.ORDEN)))+RTRIM(LTRIM(PP.FOLIO)+'->'+PP.Tipodoc+'_'+PP.seriedoc) END AS orden_prod," &
+                    dtOrdenesProd = ICLSDevuelveDts.DevuelveDTS("CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN RTRIM(LTRIM(STR(PP.ORDEN)))+RTRIM(LTRIM(PP.FOLIO)+'->'+PP.Tipodoc) ELSE RTRIM(LTRIM(STR(PP.ORDEN)))+RTRIM(LTRIM(PP.FOLIO)+'->'+PP.Tipodoc+'_'+PP.seriedoc) END AS orden_prod," &
                                                             "folio," &
                                                             "ORDEN,pp.Tipodoc",
                                                             "PLANEA_PRODUCCION PP LEFT JOIN SEGUIMIENTO Seg ON (PP.ORDEN = Seg.CFOLIO and PP.tipodoc=Seg.tipodoc) LEFT JOIN admProductos M5 ON M5.CIDPRODUCTO = PP.IDPRODU01",
@@ -301,13 +301,13 @@ Public Class FrmAmp04
                     Dim dttPlaneaSeries As DataTable
 
                     If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                        dttPlaneaSeries = ICLSDevuelveDts.DevuelveDTS("M5.CCODIGOP01 AS codigo, M5.CNOMBREP01 AS nombre, PS.totalprod as totalprod, PS.totalprod as producir, PS.bautor, PS.seccion,  PP.serie, ALLTRIM(STR(PP.ORDEN))+ALLTRIM(PP.FOLIO) AS orden_prod, PS.ident, PS.FINICIAL, PS.FFINAL, ' ' as MAQUINA, PP.MOLDE, PS.padre, PS.codigo AS codPad, PP.cancel_vir, ALLTRIM(M5.CCODIGOP01)+'  |  '+ALLTRIM(M5.CNOMBREP01)  + ' | ' + ALLTRIM(STR(PP.serie)) AS cmb_producto, Seg.ESTADO,  2 as tabla, PS.totalprod - PS.salida_Act as saldo",
+                        dttPlaneaSeries = ICLSDevuelveDts.DevuelveDTS("M5.CCODIGOP01 AS codigo, M5.CNOMBREP01 AS nombre, PS.totalprod as totalprod, PS.totalprod as producir, PS.bautor, PS.seccion,  PP.serie, IIF(PP.seriedoc='',ALLTRIM(STR(PP.ORDEN))+ALLTRIM(PP.FOLIO)+'->'+PP.Tipodoc,ALLTRIM(STR(PP.ORDEN))+ALLTRIM(PP.FOLIO+'->'+PP.Tipodoc+'_'+PP.seriedoc)) AS orden_prod, PS.ident, PS.FINICIAL, PS.FFINAL, ' ' as MAQUINA, PP.MOLDE, PS.padre, PS.codigo AS codPad, PP.cancel_vir, ALLTRIM(M5.CCODIGOP01)+'  |  '+ALLTRIM(M5.CNOMBREP01)  + ' | ' + ALLTRIM(STR(PP.serie)) AS cmb_producto, Seg.ESTADO,  2 as tabla, PS.totalprod - PS.salida_Act as saldo",
                                                           "PLANEASERIES PS INNER JOIN  PLANEA_PRODUCCION PP ON PP.ident = PS.identpp LEFT JOIN SEGUIMIENTO Seg ON PP.ORDEN = Seg.CFOLIO LEFT JOIN MGW10005 M5 ON M5.CIDPRODU01 = PS.IDPRODU01",
                                                           "WHERE PP.cancel_vir != .T. AND PS.seccion <= 6 ORDER BY M5.CCODIGOP01", 0).Tables(0)
                     Else
-                        dttPlaneaSeries = ICLSDevuelveDts.DevuelveDTS("M5.CCODIGOPRODUCTO AS codigo, M5.CNOMBREPRODUCTO AS nombre,PS.totalprod as totalprod,PS.totalprod as producir,PS.bautor,PS.seccion,PP.serie,RTRIM(LTRIM(STR(PP.ORDEN)))+RTRIM(LTRIM(PP.FOLIO)) AS orden_prod,PS.ident,PS.FINICIAL,PS.FFINAL,' ' as MAQUINA,PP.MOLDE,PS.padre,PS.codigo AS codPad,PP.cancel_vir,RTRIM(LTRIM(M5.CCODIGOPRODUCTO))+'  |  '+RTRIM(LTRIM(M5.CNOMBREPRODUCTO))  + ' | ' + RTRIM(LTRIM(STR(PP.serie))) AS cmb_producto,Seg.ESTADO,2 as tabla,PS.totalprod - PS.salida_Act as saldo",
+                        dttPlaneaSeries = ICLSDevuelveDts.DevuelveDTS("M5.CCODIGOPRODUCTO AS codigo, M5.CNOMBREPRODUCTO AS nombre,PS.totalprod as totalprod,PS.totalprod as producir,PS.bautor,PS.seccion,PP.serie,CASE WHEN (PP.seriedoc='' or PP.seriedoc IS NULL) THEN RTRIM(LTRIM(STR(PP.ORDEN)))+RTRIM(LTRIM(PP.FOLIO)+'->'+PP.Tipodoc) ELSE RTRIM(LTRIM(STR(PP.ORDEN)))+RTRIM(LTRIM(PP.FOLIO)+'->'+PP.Tipodoc+'_'+PP.seriedoc) END AS orden_prod,PS.ident,PS.FINICIAL,PS.FFINAL,' ' as MAQUINA,PP.MOLDE,PS.padre,PS.codigo AS codPad,PP.cancel_vir,RTRIM(LTRIM(M5.CCODIGOPRODUCTO))+'  |  '+RTRIM(LTRIM(M5.CNOMBREPRODUCTO))  + ' | ' + RTRIM(LTRIM(STR(PP.serie))) AS cmb_producto,Seg.ESTADO,2 as tabla,PS.totalprod - PS.salida_Act as saldo",
                                                           "PLANEASERIES PS INNER JOIN  PLANEA_PRODUCCION PP ON PP.ident = PS.identpp LEFT JOIN SEGUIMIENTO Seg ON PP.ORDEN = Seg.CFOLIO LEFT JOIN admProductos M5 ON M5.CIDPRODUCTO = PS.IDPRODU01",
-                                                          "WHERE PP.cancel_vir != 0 AND PS.seccion <= 6 ORDER BY M5.CCODIGOPRODUCTO", 0).Tables(0)
+                                                          "WHERE PP.cancel_vir != 1 AND PS.seccion <= 6 ORDER BY M5.CCODIGOPRODUCTO", 0).Tables(0)
 
                     End If
 
@@ -444,13 +444,13 @@ Public Class FrmAmp04
                     ' #12:00:00 AM# means no authorisation has been recorded yet, so the check
                     ' always runs.
                     If ICLSLlenaControl.CurrentTime = #12:00:00 AM# Or ICLSLlenaControl.CurrentTime.AddMinutes(dmin) < ICLSLlenaControl.FechaServer Then
-                        ' bpass is True when the previous save also went through the check. The
-                        ' box is then emptied, so the text typed for that earlier save is never
-                        ' passed to AutorizaProceso again.
-                        If bpass = True Then
+                        ' bpass is True when the previous save also went through the check. After
+                        ' a check that succeeds the box is emptied, so the text typed for that
+                        ' save is never passed to AutorizaProceso again.
+                        dwRespuesta = ICLSLlenaControl.AutorizaProceso(mskAcceso.Text, 1)
+                        If dwRespuesta = 0 Then
                             mskAcceso.Text = ""
                         End If
-                        dwRespuesta = ICLSLlenaControl.AutorizaProceso(mskAcceso.Text, 1)
                         bpass = True
                     Else
                         dwRespuesta = 0
@@ -557,7 +557,7 @@ Public Class FrmAmp04
                 ' below reports it.
                 Dim dr() As DataRow = dtDatosProduccion.Select("ident = " & identProducto)
                 dr(0)("bautor") = True
-                ICLSManttoTablas.operacion("UPDATE PLANEA_PRODUCCION SET bautor =" & dato & " WHERE ident = " & identProducto)
+                ICLSManttoTablas.operacion("UPDATE PLANEA_PRODUCCION SET bautor =" & If(OdbConnection.sTipoSistema = "AdminPAQ", ".T.", "1") & " WHERE ident = " & identProducto)
             Else
                 Dim dr2() As DataRow = dtDatosProduccion.Select("ident = " & identProducto)
                 dr2(0)("bautor") = False
