@@ -41,7 +41,7 @@ Partial Public Class FrmApt01
             If bLote Then
                 sCapas = dgvCapas.Item(C01.Index, 1).Value & "," & dgvCapas.Item(cLoteProd.Index, 1).Value & "," & dgvCapas.Item(cLoteComer.Index, 1).Value
             Else
-                sCapas = dgvCapas.Item(C01.Index, 1).Value & "," & dgvCapas.Item(C01.Index, 2).Value & "," & ""
+                sCapas = dgvCapas.Item(C01.Index, 1).Value & "," & dgvCapas.Item(C01.Index, 1).Value & "," & ""
             End If
 
             lstCapas.Add(New clsCapas With {.sNumeroLote = sCapas, .sFechaFabricacion = dgvCapas.Item(C02.Index, 0).Value, .sFechaCaducidad = dgvCapas.Item(C03.Index, 0).Value, .dUnidades = dgvCapas.Item(C05.Index, 1).Value, .sCodigoP = TxtProd.Text, .sCodigoA = TxtAlm.Text, .iIdCapas = 1, .sOrdProd = CmbOrdPro.Text.Trim})
@@ -82,7 +82,7 @@ Partial Public Class FrmApt01
     End Sub
 
     Private Sub dtpfechaMov_ValueChanged(sender As Object, e As EventArgs) Handles dtpfechaMov.ValueChanged
-        TxtFecha.Text = FormatDateTime(dtpfechaMov.Value, DateFormat.ShortTime)
+        TxtFecha.Text = FormatDateTime(dtpfechaMov.Value, DateFormat.ShortDate)
     End Sub
 
     Private Sub txtCanSerie_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtCanSerie.KeyPress
@@ -153,18 +153,20 @@ Partial Public Class FrmApt01
                     ' 1, folio 25, tipodoc OP and series A give "125->OP_A".
                     dtDeta = iclsDevuelveDts.DevuelveDTS("CCODIGOP01,mgw10005.CNOMBREP01,cantidad,ent_prod", "planea_produccion inner join mgw10005 on planea_produccion.idprodu01=mgw10005.CIDPRODU01", "where IIF(SERIEDOC='' or SERIEDOC=NULL,LTRIM(rtrim( str(orden)))+ RTRIM(LTRIM(folio))+'->'+RTRIM(LTRIM(tipodoc)),RTRIM(LTRIM(str(orden)))+ RTRIM(LTRIM(folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc))) = '" & CmbOrdPro.Text.Trim.Replace("'", "''") & "' and padre='0'", 0).Tables(0)
                 Else
-                    dtDeta = iclsDevuelveDts.DevuelveDTS("CCODIGOPRODUCTO,admProductos.CNOMBREPRODUCTO,cantidad,ent_prod", "planea_produccion inner join admProductos on planea_produccion.idprodu01=admProductos.CIDPRODUCTO", "where case when SERIEDOC='' or SERIEDOC=NULL then LTRIM(rtrim( str(orden)))+ RTRIM(LTRIM(folio))+'->'+RTRIM(LTRIM(tipodoc)) else RTRIM(LTRIM(str(orden)))+ RTRIM(LTRIM(folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) end = '" & CmbOrdPro.Text.Trim.Replace("'", "''") & "' and padre='0'", 1).Tables(0)
+                    dtDeta = iclsDevuelveDts.DevuelveDTS("CCODIGOPRODUCTO,admProductos.CNOMBREPRODUCTO,cantidad,ent_prod", "planea_produccion inner join admProductos on planea_produccion.idprodu01=admProductos.CIDPRODUCTO", "where case when SERIEDOC='' or SERIEDOC IS NULL then LTRIM(rtrim( str(orden)))+ RTRIM(LTRIM(folio))+'->'+RTRIM(LTRIM(tipodoc)) else RTRIM(LTRIM(str(orden)))+ RTRIM(LTRIM(folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) end = '" & CmbOrdPro.Text.Trim.Replace("'", "''") & "' and padre='0'", 1).Tables(0)
                 End If
             Else
                 If sTipoSistema = "AdminPAQ" Then
                     dtDeta = iclsDevuelveDts.DevuelveDTS("CCODIGOP01,mgw10005.CNOMBREP01,salida_act,ent_prod", "planea_produccion inner join mgw10005 on planea_produccion.idprodu01=mgw10005.CIDPRODU01", "where IIF(SERIEDOC='' or SERIEDOC=NULL,LTRIM(rtrim( str(orden)))+ RTRIM(LTRIM(folio))+'->'+RTRIM(LTRIM(tipodoc)),RTRIM(LTRIM(str(orden)))+ RTRIM(LTRIM(folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc))) = '" & CmbOrdPro.Text.Trim.Replace("'", "''") & "' and ccodigop01='" & TxtProd.Text.Replace("'", "''") & "'", 0).Tables(0)
                 Else
-                    dtDeta = iclsDevuelveDts.DevuelveDTS("CCODIGOPRODUCTO,admProductos.CNOMBREPRODUCTO,salida_act,ent_prod", "planea_produccion inner join admProductos on planea_produccion.idprodu01=admProductos.CIDPRODUCTO", "where case when SERIEDOC='' or SERIEDOC=NULL then LTRIM(rtrim( str(orden)))+ RTRIM(LTRIM(folio))+'->'+RTRIM(LTRIM(tipodoc)) else RTRIM(LTRIM(str(orden)))+ RTRIM(LTRIM(folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) end = '" & CmbOrdPro.Text.Trim.Replace("'", "''") & "' and ccodigoproducto='" & TxtProd.Text.Replace("'", "''") & "'", 1).Tables(0)
+                    dtDeta = iclsDevuelveDts.DevuelveDTS("CCODIGOPRODUCTO,admProductos.CNOMBREPRODUCTO,salida_act,ent_prod", "planea_produccion inner join admProductos on planea_produccion.idprodu01=admProductos.CIDPRODUCTO", "where case when SERIEDOC='' or SERIEDOC IS NULL then LTRIM(rtrim( str(orden)))+ RTRIM(LTRIM(folio))+'->'+RTRIM(LTRIM(tipodoc)) else RTRIM(LTRIM(str(orden)))+ RTRIM(LTRIM(folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) end = '" & CmbOrdPro.Text.Trim.Replace("'", "''") & "' and ccodigoproducto='" & TxtProd.Text.Replace("'", "''") & "'", 1).Tables(0)
                 End If
             End If
-            ' Only the first returned row becomes the root node. An empty result throws here, and
-            ' this method has no Try.
-            AgregarNodo(3, dtDeta(0)(0), dtDeta(0)(1), dtDeta(0)(2), dtDeta(0)(3), sTipo)
+            ' Only the first returned row becomes the root node. An empty result leaves the tree
+            ' empty.
+            If dtDeta.Rows.Count > 0 Then
+                AgregarNodo(3, dtDeta(0)(0), dtDeta(0)(1), dtDeta(0)(2), dtDeta(0)(3), sTipo)
+            End If
 
         Else
             btnSegui.Text = ">>"
