@@ -31,7 +31,6 @@ Partial Public Class FrmApt01
     ''' </summary>
     Private Sub recursiveHijo(ByRef codigoP As String, ByRef padreHijo As String, ByRef nodoP As AdvancedDataGridView.TreeGridNode, ByVal sTipo As String)
         Dim nodohijo As New AdvancedDataGridView.TreeGridNode
-        Dim Fuenteoriginal As New Font(TreeGridView1.DefaultCellStyle.Font, FontStyle.Regular)
 
         Dim dtEstrcPrd As DataTable
         ' The two branches differ only in dialect: IIF and mgw10005 columns for AdminPAQ, CASE and
@@ -42,11 +41,11 @@ Partial Public Class FrmApt01
             ' ent_prod. For example, totalprod 100 and ent_prod 30 give entregado 70.
             dtEstrcPrd = iclsDevuelveDts.DevuelveDTS("EP.padre,EP.codigo,EP.producto,EP.idprodu01,Ccodigop01,M05.Cnombrep01,EP.Comp_mt,EP.Cantidad,EP.Id_Molde,EP.Rh,comp_mt,EP.Proceso,EP.n_optimo,EP.nombre,totalprod,salida_act,totalprod-salida_act saldo,ent_prod,totalprod-ent_prod entregado", _
                                                 "ESTRUC_PRODUCTO as EP INNER JOIN mgw10005 M05 ON EP.idprodu01=M05.cidprodu01 INNER JOIN planea_produccion PP ON EP.codigo=PP.codigo", _
-                                                "WHERE EP.padre='" & codigoP.Replace("'", "''") & "' AND IIF(SERIEDOC='' or SERIEDOC=NULL,LTRIM(rtrim( str(orden)))+ RTRIM(LTRIM(folio))+'->'+RTRIM(LTRIM(tipodoc)),str(orden)+ RTRIM(LTRIM(folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)))='" & CmbOrdPro.Text.Trim.Replace("'", "''") & "'", 1).Tables("DTS")
+                                                "WHERE EP.padre='" & codigoP.Replace("'", "''") & "' AND IIF(SERIEDOC='' or SERIEDOC=NULL,LTRIM(rtrim( str(orden)))+ RTRIM(LTRIM(folio))+'->'+RTRIM(LTRIM(tipodoc)),LTRIM(rtrim( str(orden)))+ RTRIM(LTRIM(folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)))='" & CmbOrdPro.Text.Trim.Replace("'", "''") & "'", 1).Tables("DTS")
         Else
             dtEstrcPrd = iclsDevuelveDts.DevuelveDTS("EP.padre,EP.codigo,EP.producto,EP.idprodu01,CCODIGOPRODUCTO,M05.CNOMBREPRODUCTO,EP.Comp_mt,EP.Cantidad,EP.Id_Molde,EP.Rh,comp_mt,EP.Proceso,EP.n_optimo,EP.nombre,totalprod,salida_act,totalprod-salida_act saldo,ent_prod,totalprod-ent_prod entregado", _
                                                 "ESTRUC_PRODUCTO as EP INNER JOIN admproductos M05 ON EP.idprodu01=M05.cidproducto INNER JOIN planea_produccion PP ON EP.codigo=PP.codigo", _
-                                                "WHERE EP.padre='" & codigoP.Replace("'", "''") & "' and case when SERIEDOC='' or SERIEDOC=NULL then LTRIM(rtrim( str(orden)))+ RTRIM(LTRIM(folio))+'->'+RTRIM(LTRIM(tipodoc)) else str(orden)+ RTRIM(LTRIM(folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) end = '" & CmbOrdPro.Text.Trim.Replace("'", "''") & "'", 1).Tables("DTS")
+                                                "WHERE EP.padre='" & codigoP.Replace("'", "''") & "' and case when SERIEDOC='' or SERIEDOC IS NULL then LTRIM(rtrim( str(orden)))+ RTRIM(LTRIM(folio))+'->'+RTRIM(LTRIM(tipodoc)) else LTRIM(rtrim( str(orden)))+ RTRIM(LTRIM(folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) end = '" & CmbOrdPro.Text.Trim.Replace("'", "''") & "'", 1).Tables("DTS")
         End If
 
 
@@ -54,6 +53,7 @@ Partial Public Class FrmApt01
             Dim codigoh As String = dtEstrcPrd.Rows(Io).Item("codigo")
             Dim numProceso As String
             Dim proceBd As String
+            nodohijo = Nothing
 
             Dim sCantidad As String = dtEstrcPrd.Rows(Io).Item("Cantidad").ToString.Trim
             If sCantidad.Contains("E") Then
@@ -83,7 +83,7 @@ Partial Public Class FrmApt01
                     nodohijo = nodoP.Nodes.Add(dtEstrcPrd.Rows(Io).Item("codigo").ToString.Trim, dtEstrcPrd.Rows(Io).Item("nombre").ToString.Trim, FormatNumber(dtEstrcPrd.Rows(Io).Item("totalprod"), OdbConnection.iDecimalesUnidades, TriState.UseDefault, TriState.UseDefault, TriState.False), FormatNumber(dtEstrcPrd.Rows(Io).Item("entregado"), OdbConnection.iDecimalesUnidades, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault), FormatNumber(dtEstrcPrd.Rows(Io).Item("saldo"), OdbConnection.iDecimalesUnidades, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault))
                 End If
             Else
-                nodohijo = nodoP.Nodes.Add(dtEstrcPrd.Rows(Io).Item("codigo").ToString.Trim, dtEstrcPrd.Rows(Io).Item("producto").ToString.Trim, FormatNumber(dtEstrcPrd.Rows(Io).Item("totalprod"), OdbConnection.iDecimalesUnidades, TriState.False, TriState.UseDefault, TriState.UseDefault), FormatNumber(dtEstrcPrd.Rows(Io).Item("totalprod"), OdbConnection.iDecimalesUnidades, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault), FormatNumber(dtEstrcPrd.Rows(Io).Item("entregado"), OdbConnection.iDecimalesUnidades, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault))
+                nodohijo = nodoP.Nodes.Add(dtEstrcPrd.Rows(Io).Item("codigo").ToString.Trim, dtEstrcPrd.Rows(Io).Item("producto").ToString.Trim, FormatNumber(dtEstrcPrd.Rows(Io).Item("totalprod"), OdbConnection.iDecimalesUnidades, TriState.False, TriState.UseDefault, TriState.UseDefault), FormatNumber(dtEstrcPrd.Rows(Io).Item("entregado"), OdbConnection.iDecimalesUnidades, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault), FormatNumber(dtEstrcPrd.Rows(Io).Item("saldo"), OdbConnection.iDecimalesUnidades, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault))
             End If
             numProceso = dtEstrcPrd.Rows(Io).Item("N_Optimo").ToString.Trim
 
@@ -95,7 +95,7 @@ Partial Public Class FrmApt01
                 proceBd = numProceso
             End If
 
-            nodohijo.ImageIndex = proceBd
+            If nodohijo IsNot Nothing Then nodohijo.ImageIndex = proceBd
 
             If sTipo = "General" Then
                 If dtEstrcPrd.Rows(Io).Item("proceso").ToString.Trim = "4" Or dtEstrcPrd.Rows(Io).Item("N_Optimo").ToString.Trim = "2" Or dtEstrcPrd.Rows(Io).Item("Rh").ToString.Trim = "1" Then
