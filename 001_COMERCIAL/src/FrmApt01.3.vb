@@ -124,6 +124,12 @@ Partial Public Class FrmApt01
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwMovimientos.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            iclsLlenaControl.Mensaje(LblInfo, PicMsg,
+            "", 0)
+            MessageBox.Show(e.Error.Message)
+            Exit Sub
+        End If
 
         ' Undoes the lock applied during Load now that the lookup tables are filled; the wait
         ' message is cleared with it.
