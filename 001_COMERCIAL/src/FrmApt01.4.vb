@@ -10,7 +10,7 @@ Partial Public Class FrmApt01
                 dtMovimientos = iclsDevuelveDts.DevuelveDTS("IIF(seriedoc='',ALLTRIM(STR(orden))+ALLTRIM(folio + '->' + tipodoc),ALLTRIM(STR(orden))+ALLTRIM(folio) + '->' + ALLTRIM(tipodoc)+'_'+ALLTRIM(seriedoc)) as codigo,M.Ccodigop01,M.Cnombrep01,M.Cidprodu01,U.Cnombreu01,P.Ident",
                 "Planea_Produccion as P INNER JOIN MGW10005 as M ON P.Idprodu01=M.Cidprodu01 INNER JOIN Mgw10026 as U ON M.Cidunida01=U.Cidunidad", "WHERE seccion=1 OR seccion=2", 0).Tables(0)
             ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
-                dtMovimientos = iclsDevuelveDts.DevuelveDTS("CASE WHEN (seriedoc='' or seriedoc=NULL) THEN RTRIM(LTRIM(STR(orden)+folio+'->'+tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END as codigo,M.CCODIGOPRODUCTO,M.CNOMBREPRODUCTO,M.CIDPRODUCTO,U.CNOMBREUNIDAD,P.Ident",
+                dtMovimientos = iclsDevuelveDts.DevuelveDTS("CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN RTRIM(LTRIM(STR(orden)+folio+'->'+tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END as codigo,M.CCODIGOPRODUCTO,M.CNOMBREPRODUCTO,M.CIDPRODUCTO,U.CNOMBREUNIDAD,P.Ident",
                 "Planea_Produccion as P INNER JOIN admProductos as M ON P.Idprodu01=M.CIDPRODUCTO INNER JOIN admUnidadesMedidaPeso as U ON M.CIDUNIDADBASE=U.Cidunidad", "WHERE seccion=1 OR seccion=2", 0).Tables(0)
             Else
                 dtMovimientos = iclsDevuelveDts.DevuelveDTS("RTRIM(LTRIM(STR(PP.orden)+PP.folio))+'->'+PP.tipodoc as codigo,OP.ProductKey,OP.ProductName,OP.ProductID,OP.unit,PP.Ident",
@@ -21,7 +21,7 @@ Partial Public Class FrmApt01
                 dtOrdProd = iclsDevuelveDts.DevuelveDTS("IIF(seriedoc='',allTRIM(STR(orden)) + allTRIM(folio) + '->' + tipodoc,allTRIM(STR(orden)) + allTRIM(folio) + '->' + ALLTRI(tipodoc)+'_'+ALLTRIM(seriedoc)) as lote",
                 "Planea_Produccion INNER JOIN Mgw10008 ON (Planea_Produccion.orden =Mgw10008.cfolio and Planea_Produccion.seriedoc =Mgw10008.cseriedo01)", "WHERE padre='0' AND estado=0 AND Cancel_vir=.F. and mgw10008.cidconce01=" & sIdConcep & " AND mgw10008.ccancelado =0 AND serie=1 AND (mgw10008.cunidade01 >= 0 OR  mgw10008.cimporte02=1) and tipodoc='P' and bcierrecos=.F.", 0).Tables(0)
             ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
-                dtOrdProd = iclsDevuelveDts.DevuelveDTS("CASE WHEN (seriedoc='' or seriedoc=NULL) THEN RTRIM(LTRIM(STR(orden)+folio+'->'+tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END as lote",
+                dtOrdProd = iclsDevuelveDts.DevuelveDTS("CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN RTRIM(LTRIM(STR(orden)+folio+'->'+tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END as lote",
                 "Planea_Produccion INNER JOIN admDocumentos ON (Planea_Produccion.orden=admDocumentos.cfolio and Planea_Produccion.seriedoc=admDocumentos.CSERIEDOCUMENTO)", "WHERE padre='0' AND estado=0 AND Cancel_vir=0 and admDocumentos.CIDCONCEPTODOCUMENTO=" & sIdConcep & " AND admDocumentos.ccancelado =0 AND serie=1 AND (admDocumentos.CUNIDADESPENDIENTES >= 0 OR  admDocumentos.CIMPORTEEXTRA2=1) and tipodoc='P' and bcierrecos=0", 0).Tables(0)
             Else
                 dtOrdProd = iclsDevuelveDts.DevuelveDTS("RTRIM(LTRIM(STR(PP.orden)+PP.folio))+'->'+PP.tipodoc as lote", "Planea_Produccion PP INNER JOIN docDocument D ON PP.orden =D.DocumentID",
@@ -33,7 +33,7 @@ Partial Public Class FrmApt01
                 dtLote = iclsDevuelveDts.DevuelveDTS("IIF(seriedoc='',allTRIM(STR(orden)) + allTRIM(Planea_Produccion.folio) + '->' + ALLTRIM(tipodoc),allTRIM(STR(orden)) + allTRIM(Planea_Produccion.folio + '->' + tipodoc+'_'+seriedoc)) as lote ",
                 "Planea_Produccion INNER JOIN transacciodocto ON (Planea_Produccion.orden=transacciodocto.folio and Planea_Produccion.seriedoc=transacciodocto.serie)", "WHERE tipodoc='OP' and afecta='0' and padre='0' AND Planea_Produccion.serie=1 AND Cancel_vir=.F. and bcierrecos=.F.", 0).Tables(0)
             Else
-                dtLote = iclsDevuelveDts.DevuelveDTS("CASE WHEN (seriedoc='' or seriedoc=NULL) THEN RTRIM(LTRIM(STR(orden)+Planea_Produccion.folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+Planea_Produccion.folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END as lote",
+                dtLote = iclsDevuelveDts.DevuelveDTS("CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN RTRIM(LTRIM(STR(orden)+Planea_Produccion.folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+Planea_Produccion.folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END as lote",
                 "Planea_Produccion INNER JOIN transacciodocto ON (Planea_Produccion.orden=transacciodocto.folio and Planea_Produccion.seriedoc=transacciodocto.serie)", "WHERE tipodoc='OP' and afecta='0'  and padre='0' AND Planea_Produccion.serie=1 AND Cancel_vir=0 and bcierrecos=0", 0).Tables(0)
             End If
             Dim i As Integer
@@ -66,7 +66,7 @@ Partial Public Class FrmApt01
                     PicMsg.Focus()
                     Exit Sub
                 End If
-            ElseIf iclsDevuelveDts.DevuelveValor("sum(producir)", "planea_produccion", "WHERE CASE WHEN (seriedoc='' or seriedoc=NULL) THEN LTRIM(RTRIM(str(orden)))+LTRIM(RTRIM(folio))+'->'+LTRIM(RTRIM(tipodoc)) ELSE LTRIM(RTRIM(str(orden)))+LTRIM(RTRIM(folio))+'->'+LTRIM(RTRIM(tipodoc))+'_'+LTRIM(RTRIM(seriedoc)) END='" & _
+            ElseIf iclsDevuelveDts.DevuelveValor("sum(producir)", "planea_produccion", "WHERE CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN LTRIM(RTRIM(str(orden)))+LTRIM(RTRIM(folio))+'->'+LTRIM(RTRIM(tipodoc)) ELSE LTRIM(RTRIM(str(orden)))+LTRIM(RTRIM(folio))+'->'+LTRIM(RTRIM(tipodoc))+'_'+LTRIM(RTRIM(seriedoc)) END='" & _
             CmbOrdPro.Text.Trim.Replace("'", "''") & "'", "I") = "0" Then
                 iclsLlenaControl.Mensaje(LblInfo, PicMsg, "No se ha planeado ningún componente de la orden de producción", itwErr)
                 PicMsg.Focus()
