@@ -84,14 +84,14 @@ Partial Public Class FrmApt01
                                 Dim dt As DataTable
                                 dt = iclsDevuelveDts.DevuelveDTS("serie,proceso,producir,pxhora,Finicial,Tinicial,maquina,molde,diacomplet,turnodiari,Horaini,Diaadi,Turnoadi,tblturnos.Idturno,Ent_prod,bnolaboral,Durhoras,Ffinal,Tfinal,Horas_ext,producir", "planea_produccion INNER JOIN tblturnos ON planea_produccion.idturno =tblturnos.idturno", "WHERE RTRIM(LTRIM(STR(orden)))+RTRIM(LTRIM(folio)) + '->' + RTRIM(LTRIM(tipodoc))+RTRIM(LTRIM(" & cant & "))='" & CmbOrdPro.Text.Trim & "' and Idprodu01=" & idprod & " AND serie=" & txtSerie.Text, 0).Tables(0)
                                 Dim ind As Integer = 19
-                                Dim shora As String = dt.AsEnumerable.ElementAtOrDefault(0).Item(4)
+                                Dim shora As String = dt.AsEnumerable.ElementAtOrDefault(0).Item(10)
                                 shora = shora.Replace(".", ":")
                                 Dim fdiah As DateTime = CDate(FormatDateTime(Now, DateFormat.ShortDate) & " " & shora)
                                 Dim tempdia As DateTime = fdiah
                                 Dim ahora As DateTime = Now
                                 Dim hrst As Double
                                 For x = 1 To 19
-                                    hrst = iclsDevuelveDts.DevuelveValor("Horat" & x, "tblturnos", "WHERE idturno=" & dt.AsEnumerable.ElementAtOrDefault(0).Item(2), "S")
+                                    hrst = iclsDevuelveDts.DevuelveValor("Horat" & x, "tblturnos", "WHERE idturno=" & dt.AsEnumerable.ElementAtOrDefault(0).Item(13), "S")
                                     tempdia = tempdia.AddHours(hrst)
                                     If ahora < tempdia Then
                                         ind = x
@@ -109,7 +109,6 @@ Partial Public Class FrmApt01
                                 Dim ft1 As String = dt.AsEnumerable.ElementAtOrDefault(0).Item(15)
                                 Dim dt1 As Double = dt.AsEnumerable.ElementAtOrDefault(0).Item(16)
                                 Dim ffin As String = iClsFuncionesTK.Verifica_Tiempos(df, actp, diasact, incpt, six, dae, sefos, fp1, ft1, dt1, Now, ind)
-                                ffin = 0
                                 Dim capa As Double = iclsDevuelveDts.DevuelveValor("valor", "tblconfiguraciontk", "WHERE ctipodoc=101 AND ident=31", "S")
                                 Dim caplo As Double = dt.AsEnumerable.ElementAtOrDefault(0).Item(2) / dt.AsEnumerable.ElementAtOrDefault(0).Item(13)
                                 Dim cantlib As Double
@@ -123,14 +122,14 @@ Partial Public Class FrmApt01
                                     drorptar.sOrdenProd = CmbOrdPro.Text
                                     drorptar.sCodigProd = TxtProd.Text
                                     drorptar.sDescrProd = txtDescrip.Text
-                                    drorptar.sCodigoMaq = dt.AsEnumerable.ElementAtOrDefault(0).Item(3)
-                                    drorptar.sDescriMaq = iclsDevuelveDts.DevuelveValor("Nombre", "maquinas", "WHERE clave='" & dt.AsEnumerable.ElementAtOrDefault(0).Item(14) & "'", "S")
+                                    drorptar.sCodigoMaq = dt.AsEnumerable.ElementAtOrDefault(0).Item(6)
+                                    drorptar.sDescriMaq = iclsDevuelveDts.DevuelveValor("Nombre", "maquinas", "WHERE clave='" & dt.AsEnumerable.ElementAtOrDefault(0).Item(6) & "'", "S")
                                     drorptar.sFechaInic = dt.AsEnumerable.ElementAtOrDefault(0).Item(4)
                                     drorptar.sTurnoInic = dt.AsEnumerable.ElementAtOrDefault(0).Item(5)
-                                    drorptar.sFechaFin = dt.AsEnumerable.ElementAtOrDefault(0).Item(4)
+                                    drorptar.sFechaFin = dt.AsEnumerable.ElementAtOrDefault(0).Item(17)
                                     drorptar.sTurnoFin = dt.AsEnumerable.ElementAtOrDefault(0).Item(18)
                                     drorptar.dCantidad = txtCant.Text
-                                    drorptar.dCantIngre = dt.AsEnumerable.ElementAtOrDefault(0).Item(18)
+                                    drorptar.dCantIngre = dt.AsEnumerable.ElementAtOrDefault(0).Item(14)
                                     drorptar.dCantTotal = dt.AsEnumerable.ElementAtOrDefault(0).Item(2)
                                     drorptar.sFechaMovi = TxtFecha.Text
                                     drorptar.sSerie = Me.txtSerie.Text
@@ -139,20 +138,20 @@ Partial Public Class FrmApt01
                                     ldatos.Add(drorptar)
                                 End If
 
-                                If CDbl(dt.AsEnumerable.ElementAtOrDefault(0).Item(13)) + CDbl(txtCant.Text) < txtCantProd.Text Then
+                                If CDbl(dt.AsEnumerable.ElementAtOrDefault(0).Item(14)) + CDbl(txtCant.Text) < txtCantProd.Text Then
                                     Dim drcambtur As New datosCorreo
                                     drcambtur.sOrdenProd = CmbOrdPro.Text
                                     drcambtur.sCodigProd = TxtProd.Text
                                     drcambtur.sDescrProd = txtDescrip.Text
-                                    drcambtur.sCodigoMaq = dt.AsEnumerable.ElementAtOrDefault(0).Item(20)
-                                    drcambtur.sDescriMaq = iclsDevuelveDts.DevuelveValor("Nombre", "maquinas", "WHERE clave='" & dt.AsEnumerable.ElementAtOrDefault(0).Item(5) & "'", "S")
+                                    drcambtur.sCodigoMaq = dt.AsEnumerable.ElementAtOrDefault(0).Item(6)
+                                    drcambtur.sDescriMaq = iclsDevuelveDts.DevuelveValor("Nombre", "maquinas", "WHERE clave='" & dt.AsEnumerable.ElementAtOrDefault(0).Item(6) & "'", "S")
                                     drcambtur.sFechaInic = dt.AsEnumerable.ElementAtOrDefault(0).Item(4)
-                                    drcambtur.sTurnoInic = dt.AsEnumerable.ElementAtOrDefault(0).Item(16)
-                                    drcambtur.sFechaFin = dt.AsEnumerable.ElementAtOrDefault(0).Item(20)
+                                    drcambtur.sTurnoInic = dt.AsEnumerable.ElementAtOrDefault(0).Item(5)
+                                    drcambtur.sFechaFin = dt.AsEnumerable.ElementAtOrDefault(0).Item(17)
                                     drcambtur.sTurnoFin = dt.AsEnumerable.ElementAtOrDefault(0).Item(18)
                                     drcambtur.dCantidad = txtCant.Text
                                     drcambtur.dCantIngre = dt.AsEnumerable.ElementAtOrDefault(0).Item(14)
-                                    drcambtur.dCantTotal = dt.AsEnumerable.ElementAtOrDefault(0).Item(4)
+                                    drcambtur.dCantTotal = dt.AsEnumerable.ElementAtOrDefault(0).Item(2)
                                     drcambtur.sFechaMovi = TxtFecha.Text
                                     drcambtur.sSerie = Me.txtSerie.Text
                                     drcambtur.sEstatus = "CM"
@@ -270,7 +269,7 @@ Partial Public Class FrmApt01
                         For i = 0 To DgvEntradas.RowCount - 1
                             desc = txtDescrip.Text
                             desc = desc.Substring(desc.IndexOf(">") + 2)
-                            If TxtProd.Text = DgvEntradas.Item(8, i).Value And CmbOrdPro.Text.Trim = DgvEntradas.Item(10, i).Value And txtSerie.Text = DgvEntradas.Item(5, i).Value And DgvEntradas.Item(6, i).Value = desc Then
+                            If TxtProd.Text = DgvEntradas.Item(0, i).Value And CmbOrdPro.Text.Trim = DgvEntradas.Item(9, i).Value And txtSerie.Text = DgvEntradas.Item(7, i).Value And DgvEntradas.Item(6, i).Value = desc Then
                                 DgvEntradas.Item(3, i).Value = FormatNumber(CDbl(DgvEntradas.Item(3, i).Value) + CDbl(txtCant.Text), 2, TriState.UseDefault, TriState.True, TriState.False)
                                 limpiaCampos()
                                 Return
