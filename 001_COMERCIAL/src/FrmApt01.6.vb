@@ -49,7 +49,12 @@ Partial Public Class FrmApt01
         If query.Count > 0 Then
             ' The status comes back as text and is converted to Double. A non-numeric value throws
             ' and is reported by the caller's handler. Only status 1 lets the product be used.
-            Dim status As Double = iclsDevuelveDts.DevuelveValor("Cstatusp01", "mgw10005", "WHERE Ccodigop01='" & TxtProd.Text.Replace("'", "''") & "'", "S").Trim
+            Dim status As Double
+            If OdbConnection.sTipoSistema = "AdminPAQ" Then
+                status = iclsDevuelveDts.DevuelveValor("Cstatusp01", "mgw10005", "WHERE Ccodigop01='" & TxtProd.Text.Replace("'", "''") & "'", "S").Trim
+            Else
+                status = iclsDevuelveDts.DevuelveValor("CSTATUSPRODUCTO", "admProductos", "WHERE CCODIGOPRODUCTO='" & TxtProd.Text.Replace("'", "''") & "'", "S").Trim
+            End If
             If status = 1 Then
 
                 Dim dt As DataTable = query.CopyToDataTable
