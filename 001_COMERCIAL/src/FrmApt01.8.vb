@@ -15,8 +15,8 @@ Partial Public Class FrmApt01
         Dim DtsCapas As New DataTable
         'Llenar DataGridView de Capas
         Try
-            ' Integer.Parse throws on a non-numeric product id. The Catch below catches it before
-            ' the grid is cleared, so the grid keeps its earlier rows.
+            ' Integer.Parse throws on a non-numeric product id. The Catch below catches it and
+            ' clears the grid, so no earlier rows remain.
             If stipo = "LOTES" And OdbConnection.tipoMovimiento = "Salida" Then
                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
                     'SQL 2005/AdminPAQ
@@ -72,6 +72,7 @@ Partial Public Class FrmApt01
         Catch ex As Exception
             ' Errors are only shown, never rethrown, so the caller cannot tell a failed fill from
             ' an empty one.
+            dgvCapasDev.Rows.Clear()
             MessageBox.Show(ex.Message)
         End Try
     End Sub
