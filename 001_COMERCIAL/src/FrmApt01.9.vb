@@ -17,16 +17,16 @@ Partial Public Class FrmApt01
                     PicMsg.Focus()
                 End If
             End If
-            If dgvCapas(C05.Index, 0).Value = 0 Then
-                iclsLlenaControl.Mensaje(LblInfo, PicMsg, "La cantidad no puede ser cero")
-                PicMsg.Focus()
-            ElseIf dgvCapas(C05.Index, 0).Value = "" Then
+            If Convert.ToString(dgvCapas(C05.Index, 0).Value) = "" Then
                 iclsLlenaControl.Mensaje(LblInfo, PicMsg, "Debe introducir cantidad")
+                PicMsg.Focus()
+            ElseIf dgvCapas(C05.Index, 0).Value = 0 Then
+                iclsLlenaControl.Mensaje(LblInfo, PicMsg, "La cantidad no puede ser cero")
                 PicMsg.Focus()
             Else
                 ' A quantity below the planned one needs a supervisor password. An equal or
                 ' greater quantity goes straight to agregar2.
-                If dgvCapas(C05.Index, 0).Value < txtCantProd.Text Then
+                If CDbl(dgvCapas(C05.Index, 0).Value) < CDbl(txtCantProd.Text) Then
                     If txtPwd.Text <> "" Then
                         ' A result of 1 means authorized and 2 means the user lacks the privilege.
                         ' Any other value is reported as a wrong password.
@@ -47,7 +47,7 @@ Partial Public Class FrmApt01
                         iclsLlenaControl.Mensaje(LblInfo, PicMsg, "Introduzca la contraseña")
                         PicMsg.Focus()
                     End If
-                ElseIf Not dgvCapas(C05.Index, 0).Value < txtCantProd.Text Then
+                ElseIf Not CDbl(dgvCapas(C05.Index, 0).Value) < CDbl(txtCantProd.Text) Then
                     agregar2()
                 End If
             End If
