@@ -22,7 +22,7 @@ Partial Public Class FrmCmp01
                 columna = DgvCompras.CurrentCell.ColumnIndex
                 ubicarCelda(DgvCompras.CurrentCell.ColumnIndex, DgvCompras.CurrentRow.Index)
                 If e.KeyValue = Keys.Down And columna = Cprecio.Index Then
-                    If DgvCompras.CurrentRow.Index > 0 Then
+                    If DgvCompras.CurrentRow.Index > 0 AndAlso DgvCompras.CurrentRow.Index + 1 < DgvCompras.RowCount Then
                         DgvCompras(Cprecio.Index, DgvCompras.CurrentRow.Index).Style.Alignment = DataGridViewContentAlignment.NotSet
                         DgvCompras(Cprecio.Index, DgvCompras.CurrentRow.Index + 1).Style.Alignment = DataGridViewContentAlignment.MiddleRight
                     End If
@@ -50,9 +50,11 @@ Partial Public Class FrmCmp01
                     End If
                 End If
                 If columna = Calmacen.Index Then
-                    ' Assumes a row exists above the current one. The right alignment of the price
-                    ' cell moves from the previous row to the current one.
-                    DgvCompras(Cprecio.Index, DgvCompras.CurrentRow.Index - 1).Style.Alignment = DataGridViewContentAlignment.NotSet
+                    ' The right alignment of the price cell moves from the previous row, when one
+                    ' exists, to the current one.
+                    If DgvCompras.CurrentRow.Index > 0 Then
+                        DgvCompras(Cprecio.Index, DgvCompras.CurrentRow.Index - 1).Style.Alignment = DataGridViewContentAlignment.NotSet
+                    End If
                     DgvCompras(Cprecio.Index, DgvCompras.CurrentRow.Index).Style.Alignment = DataGridViewContentAlignment.MiddleRight
                 End If
             ElseIf (e.KeyCode = Keys.F1) Then
@@ -203,7 +205,7 @@ Partial Public Class FrmCmp01
         ' Valor 5 and a 3-day difference, the warning is shown.
         If ICLSdevuelveDts.DevuelveValor("Validar", "tblconfiguraciontk", "WHERE ident = 14", "S") = True Then
             Dim fecha As String = ICLSdevuelveDts.DevuelveValor("Valor", "tblconfiguraciontk", "WHERE ident = 14", "S")
-            If CDbl(fecha) <> 0 Or fecha <> "NULL" Then
+            If fecha <> "NULL" AndAlso CDbl(fecha) <> 0 Then
                 Dim diferencia As Integer = DateDiff(DateInterval.Day, dtpFechaPed.Value, dtpFechaProd.Value)
                 If diferencia < fecha Then
                     ICLSLlenaControl.Mensaje(LblInfo, picMensajes, "No cuenta con los " & CInt(fecha) & " días de producción", Keys.F7)
@@ -212,6 +214,8 @@ Partial Public Class FrmCmp01
                 Else
                     DgvCompras(Cfechaext.Index, DgvCompras.CurrentRow.Index).Value = FormatDateTime(dtpFechaProd.Value, DateFormat.LongDate)
                 End If
+            Else
+                DgvCompras(Cfechaext.Index, DgvCompras.CurrentRow.Index).Value = FormatDateTime(dtpFechaProd.Value, DateFormat.LongDate)
             End If
         Else
             DgvCompras(Cfechaext.Index, DgvCompras.CurrentRow.Index).Value = FormatDateTime(dtpFechaProd.Value, DateFormat.LongDate)
