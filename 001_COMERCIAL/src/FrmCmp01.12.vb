@@ -16,7 +16,7 @@ Partial Public Class FrmCmp01
             Dim mRespuesta As Integer
             Dim conversor_a_utf8 As New System.Text.UTF8Encoding()
             Dim mFolio As Double = 0
-            ' Currency 1 unless the AdminPAQ lookup below replaces it.
+            ' Currency 1 unless the lookup below replaces it.
             Dim Moneda As Integer = 1
             Dim mTipoCambio As Double
             Dim vAfecta As Integer = 0
@@ -24,7 +24,7 @@ Partial Public Class FrmCmp01
             If OdbConnection.sTipoSistema = "AdminPAQ" Then
                 Moneda = CInt(ICLSdevuelveDts.DevuelveValor("CIDMONEDA2", "mgw10002", "WHERE Ccodigoc01='" & Replace(TxtCodigo.Text, "'", "''") & "'", "S"))
             Else
-                ICLSdevuelveDts.DevuelveValor("CIDMONEDA2", "admClientes", "WHERE CCODIGOCLIENTE='" & Replace(TxtCodigo.Text, "'", "''") & "'", "S")
+                Moneda = CInt(ICLSdevuelveDts.DevuelveValor("CIDMONEDA2", "admClientes", "WHERE CCODIGOCLIENTE='" & Replace(TxtCodigo.Text, "'", "''") & "'", "S"))
 
             End If
 
@@ -111,6 +111,8 @@ Partial Public Class FrmCmp01
                     mDocto.aCodigoCteProv = TxtCodigo.Text
                     mDocto.aSistemaOrigen = 205
                     mDocto.aAfecta = 0
+                    mDocto.aNumMoneda = Moneda
+                    mDocto.aTipoCambio = mTipoCambio
 
                     mRespuesta = SDK_ADMW.fAltaDocumento(mIdDocumento, mDocto)
 
@@ -120,6 +122,9 @@ Partial Public Class FrmCmp01
                 If mRespuesta = 0 Then
 
                     Dim mIDMOVIMIENT As Integer = 0
+                    If OdbConnection.sTipoSistema <> "AdminPAQ" Then
+                        mFolio = ICLSdevuelveDts.DevuelveValor("CFOLIO", "admDocumentos", "WHERE CIDDOCUMENTO=" & mIdDocumento, "S")
+                    End If
                     For i As Integer = 0 To DgvCompras.RowCount - 1
                         ' A cell holding Nothing compares equal to "" here, so such rows are
                         ' skipped too.
@@ -212,10 +217,10 @@ Partial Public Class FrmCmp01
                                 End If
 
 
-                                ' Drops the last character of the first discount cell, so "10%"
-                                ' becomes "10". An empty cell makes Substring throw, after the
-                                ' document and this line's movement already exist.
-                                Dim cadena As String = DgvCompras.Item(Cdescuento1.Index, i).Value.ToString.Substring(0, Len(DgvCompras.Item(Cdescuento1.Index, i).Value) - 1)
+                                ' Drops a trailing "%" from the first discount cell, so "10%"
+                                ' becomes "10". An empty cell counts as 0.
+                                Dim cadena As String = Convert.ToString(DgvCompras.Item(Cdescuento1.Index, i).Value).Trim.TrimEnd("%"c)
+                                If cadena = "" Then cadena = "0"
                                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
                                     ' The second discount column is written as the discount amount
                                     ' and the first as its percentage. The invariant culture keeps
@@ -263,13 +268,13 @@ Partial Public Class FrmCmp01
 
                             ' Cpendiente starts equal to the total, so the whole amount is
                             ' outstanding.
-                            IClsManttoTablas.operacion("UPDATE Mgw10008 SET Ctextoex01='" & Replace(txtExt1.Text, "'", "''") & "',Cobserva01='" & Replace(txtobserv.Text, "'", "''") & "',Ctextoex03='" & Replace(txtExt3.Text, "'", "''") & "',Cimporte01=" & CDbl(txtImp1.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",Cimporte02=" & CDbl(txtImp2.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",Cimporte03=" & CDbl(txtImp3.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",Cimpuesto1=" & CDbl(txtIva.Text) & ",Ctotal=" & CDbl(txtTotal.Text) & ",Cpendiente=" & CDbl(txtTotal.Text) & ",Cfechave01={^" & mFechaVen.ToString("MM/dd/yyyy") & "} WHERE Ciddocum01=" & mIdDocumento)
+                            IClsManttoTablas.operacion("UPDATE Mgw10008 SET Ctextoex01='" & Replace(txtExt1.Text, "'", "''") & "',Cobserva01='" & Replace(txtobserv.Text, "'", "''") & "',Ctextoex03='" & Replace(txtExt3.Text, "'", "''") & "',Cimporte01=" & CDbl(txtImp1.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",Cimporte02=" & CDbl(txtImp2.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",Cimporte03=" & CDbl(txtImp3.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",Cimpuesto1=" & CDbl(txtIva.Text) & ",Ctotal=" & CDbl(txtTotal.Text) & ",Cpendiente=" & CDbl(txtTotal.Text) & ",Cfechave01={^" & mFechaVen.ToString("yyyy'/'MM'/'dd") & "} WHERE Ciddocum01=" & mIdDocumento)
                         Else
                             IClsManttoTablas.operacion("UPDATE admDocumentos SET CTEXTOEXTRA1='" & Replace(txtExt1.Text, "'", "''") & "',COBSERVACIONES='" & Replace(txtobserv.Text, "'", "''") & "',CTEXTOEXTRA3='" & Replace(txtExt3.Text, "'", "''") & "',CIMPORTEEXTRA1=" & CDbl(txtImp1.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",CIMPORTEEXTRA2=" & CDbl(txtImp2.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",CIMPORTEEXTRA3=" & CDbl(txtImp3.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",CIMPUESTO1=" & CDbl(txtIva.Text) & ",CTOTAL=" & CDbl(txtTotal.Text) & ",CPENDIENTE=" & CDbl(txtTotal.Text) & ",CFECHAVENCIMIENTO='" & mFechaVen.ToString("yyyy/MM/dd") & "' WHERE CIDDOCUMENTO=" & mIdDocumento)
                         End If
 
                         ' Only for this system name is the folio re-read from admDocumentos.
-                        ' Otherwise it is the AdminPAQ value from fSiguienteFolio, or 0.
+                        ' Otherwise it is the AdminPAQ value from fSiguienteFolio, or the one read before the lines.
                         If OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
                             mFolio = ICLSdevuelveDts.DevuelveValor("CFOLIO", "admDocumentos", "WHERE CIDDOCUMENTO=" & mIdDocumento, "S")
                         End If

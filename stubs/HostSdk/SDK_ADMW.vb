@@ -258,6 +258,7 @@ Public Module SDK_ADMW
             d("CSERIEDOCUMENTO") = serie
             d("CFOLIO") = folio
             d("CFECHA") = Fecha(aDocumento.aFecha)
+            d("CFECHAENTREGARECEPCION") = Fecha("")
             Dim cliente As DataRow = Busca("admClientes", "CCODIGOCLIENTE", aDocumento.aCodigoCteProv)
             d("CIDCLIENTEPROVEEDOR") = If(Campo(cliente, "CIDCLIENTEPROVEEDOR"), 0)
             d("CRAZONSOCIAL") = Campo(cliente, "CRAZONSOCIAL")
@@ -401,6 +402,7 @@ Public Module SDK_ADMW
             m("CTOTAL") = neto
             m("CREFERENCIA") = Texto(aMovimiento.aReferencia)
             m("CFECHA") = Campo(documento, "CFECHA")
+            m("CFECHAEXTRA") = Fecha("")
             m("CAFECTAEXISTENCIA") = AfectaExistencia(Campo(documento, "CIDDOCUMENTODE"))
             m("CIDMOVTOOWNER") = 0
             m("CMOVTOOCULTO") = 0

@@ -206,6 +206,7 @@ Public Class PurchasingFormsTests
         lineas.Rows(0).Cells("Cfechaext").Value = "2026-12-20"
         Using vigia = Cierra(mensajes, DialogResult.OK)
             CType(Busca(f, "ToolStrip1"), ToolStrip).Items("tsbGuardar").PerformClick()
+            Espera(Function() Not Cargando(f))
         End Using
         f.Close()
         Assert.Equal({"El documento: 1 se cargo correctamente"}, mensajes.ToArray)
