@@ -33,9 +33,9 @@ Namespace COMERCIAL
                     If DgvCompras(CidMov.Index, Contador).Value = "" And DgvCompras(Ccodigo.Index, Contador).Value <> "" Then
                         codart = Trim(DgvCompras(Ccodigo.Index, Contador).Value)
                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                            NumArt = ICLSdevuelveDts.DevuelveValor("Ccostoes01", "Mgw10005", "WHERE Ccodigop01 = '" & Trim(DgvCompras(Ccodigo.Index, Contador).Value) & "'", "S")
+                            NumArt = ICLSdevuelveDts.DevuelveValor("Ccostoes01", "Mgw10005", "WHERE Ccodigop01 = '" & codart.Replace("'", "''") & "'", "S")
                         Else
-                            NumArt = ICLSdevuelveDts.DevuelveValor("CCOSTOESTANDAR ", "admProductos", "WHERE CCODIGOPRODUCTO  = '" & Trim(DgvCompras(Ccodigo.Index, Contador).Value) & "'", "S")
+                            NumArt = ICLSdevuelveDts.DevuelveValor("CCOSTOESTANDAR ", "admProductos", "WHERE CCODIGOPRODUCTO  = '" & codart.Replace("'", "''") & "'", "S")
                         End If
                         Dim Movimiento As New SDK_ADMW.tMovimiento
                         Dim cod_almac As String = DgvCompras(Calmacen.Index, Contador).Value
@@ -60,7 +60,11 @@ Namespace COMERCIAL
                                 res = SDK_ADMW.fEditarMovimiento()
                                 Dim fechaext As Date = DgvCompras(Cfechaext.Index, Contador).Value
                                 Dim fechaexart As Date = ICLSLlenaControl.FechaServer()
-                                res = SDK_ADMW.fSetDatoMovimiento("Cfechaex01", fechaext.ToString("MM/dd/yyyy"))
+                                If OdbConnection.sTipoSistema = "AdminPAQ" Then
+                                    res = SDK_ADMW.fSetDatoMovimiento("Cfechaex01", fechaext.ToString("MM/dd/yyyy"))
+                                Else
+                                    res = SDK_ADMW.fSetDatoMovimiento("CFECHAEXTRA", fechaext.ToString("MM/dd/yyyy"))
+                                End If
                                 res = SDK_ADMW.fGuardaMovimiento()
                                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
                                     IClsManttoTablas.operacion("INSERT INTO fecha_cliente(Cfolio,Cidmovim01,Cfechaex01,Nummovfc,Fechaplan,Movplan,Tipo)value(" & folio & "," & iCuentaMov & "," & fechaext.ToString("{^yyyy/MM/dd}") & ",0," & fechaexart.ToString("{^yyyy/MM/dd}") & ",0,.F.)")
@@ -91,7 +95,10 @@ Namespace COMERCIAL
                     Else
                         If DgvCompras(Ccodigo.Index, Contador).Value <> "" Then
                             Dim conse As Integer = CInt(DgvCompras(CidMov.Index, Contador).Value)
-                            Dim fechaExtra As Date = DgvCompras(Cfechaext.Index, Contador).Value
+                            Dim fechaExtra As Date
+                            If DgvCompras(Cfechaext.Index, Contador).Value <> "" Then
+                                fechaExtra = DgvCompras(Cfechaext.Index, Contador).Value
+                            End If
                             Dim folioprov As Integer = CInt(txtFolio.Text)
                             Dim catxc As String = cmbConceptoCom.SelectedValue.ToString().Trim()
                             Dim situacemb As String = ""
@@ -115,10 +122,12 @@ Namespace COMERCIAL
                                     MensajeError(res)
                                 End If
 
-                                If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                                    res = SDK_ADMW.fSetDatoMovimiento("Cfechaex01", fechaExtra.ToString("MM/dd/yyyy"))
-                                Else
-                                    res = SDK_ADMW.fSetDatoMovimiento("CFECHAEXTRA", fechaExtra.ToString("MM/dd/yyyy"))
+                                If DgvCompras(Cfechaext.Index, Contador).Value <> "" Then
+                                    If OdbConnection.sTipoSistema = "AdminPAQ" Then
+                                        res = SDK_ADMW.fSetDatoMovimiento("Cfechaex01", fechaExtra.ToString("MM/dd/yyyy"))
+                                    Else
+                                        res = SDK_ADMW.fSetDatoMovimiento("CFECHAEXTRA", fechaExtra.ToString("MM/dd/yyyy"))
+                                    End If
                                 End If
 
                                 If res <> 0 Then
@@ -220,9 +229,9 @@ Namespace COMERCIAL
                     Dim CImporte2 As Byte = 0
 
                     If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                        IClsManttoTablas.operacion("UPDATE Mgw10008 SET Creferen01='" & txtRef.Text & "',Ctextoex01='" & txtExt1.Text & "',Ctextoex02='" & txtExt2.Text & "',Cobserva01=" & obserdocto & ",Ctextoex03='" & txtExt3.Text & "',CIMPORTE01=" & txtImp1.Text & ",CIMPORTE02=" & CImporte2 & ",CIMPORTE03=" & txtImp3.Text & ",CIMPUESTO1=" & CDbl(txtIva.Text) & ",CTOTAL=" & CDbl(txtTotal.Text) & ",CPENDIENTE=" & CDbl(txtTotal.Text) & ",Cfechave01={^" & fechavenc.ToString("yyyy/MM/dd") & "},Cfechaen01={^" & fechaentrecepcion.ToString("yyyy/MM/dd") & "} WHERE Ciddocum01=" & idDoc)
+                        IClsManttoTablas.operacion("UPDATE Mgw10008 SET Creferen01='" & txtRef.Text.Replace("'", "''") & "',Ctextoex01='" & txtExt1.Text.Replace("'", "''") & "',Ctextoex02='" & txtExt2.Text.Replace("'", "''") & "',Cobserva01=" & obserdocto & ",Ctextoex03='" & txtExt3.Text.Replace("'", "''") & "',CIMPORTE01=" & txtImp1.Text & ",CIMPORTE02=" & CImporte2 & ",CIMPORTE03=" & txtImp3.Text & ",CIMPUESTO1=" & CDbl(txtIva.Text) & ",CTOTAL=" & CDbl(txtTotal.Text) & ",CPENDIENTE=" & CDbl(txtTotal.Text) & ",Cfechave01={^" & fechavenc.ToString("yyyy/MM/dd") & "},Cfechaen01={^" & fechaentrecepcion.ToString("yyyy/MM/dd") & "} WHERE Ciddocum01=" & idDoc)
                     Else
-                        IClsManttoTablas.operacion("UPDATE admDocumentos SET CREFERENCIA='" & txtRef.Text & "',CTEXTOEXTRA1='" & txtExt1.Text & "',CTEXTOEXTRA2='" & txtExt2.Text & "',COBSERVACIONES=" & obserdocto & ",CTEXTOEXTRA3='" & txtExt3.Text & "',CIMPORTEEXTRA1=" & txtImp1.Text & ",CIMPORTEEXTRA2=" & CImporte2 & ",CIMPORTEEXTRA3=" & txtImp3.Text & ",Cimpuesto1=" & CDbl(txtIva.Text) & ",Ctotal=" & CDbl(txtTotal.Text) & ",Cpendiente=" & CDbl(txtTotal.Text) & ",CFECHAVENCIMIENTO='" & fechavenc.ToString("yyyyMMdd") & "',CFECHAENTREGARECEPCION='" & fechaentrecepcion.ToString("yyyyMMdd") & "' WHERE CIDDOCUMENTO=" & idDoc)
+                        IClsManttoTablas.operacion("UPDATE admDocumentos SET CREFERENCIA='" & txtRef.Text.Replace("'", "''") & "',CTEXTOEXTRA1='" & txtExt1.Text.Replace("'", "''") & "',CTEXTOEXTRA2='" & txtExt2.Text.Replace("'", "''") & "',COBSERVACIONES=" & obserdocto & ",CTEXTOEXTRA3='" & txtExt3.Text.Replace("'", "''") & "',CIMPORTEEXTRA1=" & txtImp1.Text & ",CIMPORTEEXTRA2=" & CImporte2 & ",CIMPORTEEXTRA3=" & txtImp3.Text & ",Cimpuesto1=" & CDbl(txtIva.Text) & ",Ctotal=" & CDbl(txtTotal.Text) & ",Cpendiente=" & CDbl(txtTotal.Text) & ",CFECHAVENCIMIENTO='" & fechavenc.ToString("yyyyMMdd") & "',CFECHAENTREGARECEPCION='" & fechaentrecepcion.ToString("yyyyMMdd") & "' WHERE CIDDOCUMENTO=" & idDoc)
                     End If
                 End If
 
@@ -235,6 +244,11 @@ Namespace COMERCIAL
 
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
+                If OdbConnection.sTipoSistema = "AdminPAQ" Then
+                    IClsManttoTablas.operacion("UPDATE Mgw10000 SET Cimpuesto1=" & iva)
+                Else
+                    IClsManttoTablas.operacion("UPDATE admParametros SET CIMPUESTO1=" & iva)
+                End If
             End Try
         End Sub
 
