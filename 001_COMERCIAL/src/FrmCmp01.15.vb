@@ -96,6 +96,12 @@ Partial Public Class FrmCmp01
 
                     If Resultado = 0 Then
                         Resultado = fBorraDocumento()
+                        If Resultado > 0 Then
+                            MensajeError(Resultado)
+                            iClsFuncionesSDK.terminaSDK()
+                            txtPwd.Text = ""
+                            Exit Sub
+                        End If
                     Else
                         MensajeError(Resultado)
                     End If
@@ -186,7 +192,7 @@ Partial Public Class FrmCmp01
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 #End Region
