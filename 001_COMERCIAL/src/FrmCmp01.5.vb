@@ -111,12 +111,12 @@ Partial Public Class FrmCmp01
             If Dts(0)(4) = 1 Then
 
                 Cneto.Visible = True
-                Cneto.Visible = True
+                Cneto.ReadOnly = False
                 ultimaCol = Cneto.Index
             ElseIf Dts(0)(4) = 2 Then
 
                 Cneto.Visible = True
-                Cneto.Visible = True
+                Cneto.ReadOnly = True
                 ultimaCol = Cneto.Index
 
 
@@ -139,11 +139,11 @@ Partial Public Class FrmCmp01
 
             If Dts(0)(6) = 1 Then
                 CReferencia.Visible = True
-                CReferencia.Visible = True
+                CReferencia.ReadOnly = False
                 ultimaCol = CReferencia.Index
             ElseIf Dts(0)(6) = 2 Then
                 CReferencia.Visible = True
-                CReferencia.Visible = False
+                CReferencia.ReadOnly = True
                 ultimaCol = CReferencia.Index
 
 
