@@ -73,6 +73,10 @@ Partial Public Class FrmCmp01
             ' The message is cleared and the form unlocked before llenar, so an error in llenar is
             ' shown with the form already usable.
             ICLSLlenaControl.BloqueaControl(Me, False)
+            If e.Error IsNot Nothing Then
+                MessageBox.Show(e.Error.Message)
+                Exit Sub
+            End If
             llenar()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
