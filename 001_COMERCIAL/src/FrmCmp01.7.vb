@@ -4,8 +4,8 @@ Namespace COMERCIAL
 Partial Public Class FrmCmp01
 
     ''' <summary>
-    ''' Fills the header from row 0. The grid is filled from every row only when the table has more
-    ''' than one row. With no rows, only limpiar runs.
+    ''' Fills the header from row 0. The grid is filled from every row whenever the table has at
+    ''' least one row. With no rows, only limpiar runs.
     ''' </summary>
     Private Sub llenar()
         limpiar()
@@ -68,7 +68,7 @@ Partial Public Class FrmCmp01
 
             txtTotalProd.Text = FormatNumber(dtPedido.Rows(0).Item(14), decCantidad, TriState.False, TriState.True, TriState.UseDefault)
 
-            If dtPedido.Rows.Count > 1 Then
+            If dtPedido.Rows.Count > 0 Then
                 DgvCompras.Rows.Add(dtPedido.Rows.Count)
                 For i As Integer = 0 To dtPedido.Rows.Count - 1
                     DgvCompras.Item(Ccodigo.Index, i).Value = dtPedido.Rows(i).Item(28).ToString.Trim
