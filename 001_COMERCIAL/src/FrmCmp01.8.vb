@@ -154,7 +154,7 @@ Partial Public Class FrmCmp01
             DgvCompras.Item(Cprecio.Index, DgvCompras.CurrentRow.Index).Style.Alignment = DataGridViewContentAlignment.TopRight
         ElseIf col1 = Ccantidad.Index Then
             ' The product's CBANCARA flag decides the quantity button: only "1" places it on the
-            ' cell; otherwise it is just made visible where it last was.
+            ' cell; otherwise it is hidden.
             Dim bProducto As String = Nothing
             If OdbConnection.sTipoSistema = "AdminPAQ" Then
                 ' Apostrophes in the product code are doubled so they stay inside the SQL string
@@ -168,7 +168,7 @@ Partial Public Class FrmCmp01
                     ponerboton()
                 End If
             Else
-                btnGrid.Visible = True
+                btnGrid.Visible = False
             End If
         ElseIf col1 = Cfechaext.Index Then
             If Cfechaext.ReadOnly = 0 Then
