@@ -182,7 +182,7 @@ Partial Public Class FrmCmp01
 
                     'TERMINA EL PRECIO DE COMPRA.
 
-                    idProducto = dtsTablePrd(0)(3).ToString.Trim
+                    idProducto = dtsTablePrd(0)(4).ToString.Trim
                 Else
                     ' The rest of the row stays as typed, and the message area takes focus.
                     ICLSLlenaControl.Mensaje(LblInfo, picMensajes, "El código de producto no existe!!!", 3)
@@ -198,13 +198,13 @@ Partial Public Class FrmCmp01
 
             Dim DesPrv As String
             If sTipoSistema = "AdminPAQ" Then
-                ICLSdevuelveDts.DevuelveValor("cdescuen02", "mgw10002", "WHERE cidclien01=" & idcliente, "S")
+                dtsprove = ICLSdevuelveDts.DevuelveValor("cdescuen02", "mgw10002", "WHERE cidclien01=" & idcliente, "S")
             Else
-                ICLSdevuelveDts.DevuelveValor("CDESCUENTOMOVTO", "admClientes", "WHERE CIDCLIENTEPROVEEDOR=" & idcliente, "S")
+                dtsprove = ICLSdevuelveDts.DevuelveValor("CDESCUENTOMOVTO", "admClientes", "WHERE CIDCLIENTEPROVEEDOR=" & idcliente, "S")
             End If
 
 
-            If dtsprove = 0 Then
+            If dtsprove = "NULL" OrElse dtsprove = 0 Then
                 DgvCompras.Item(Cdescuento1.Index, rowI).Value = "0.00%"
                 DgvCompras.Item(Cdescuento2.Index, rowI).Value = "0.00"
             Else
@@ -221,7 +221,7 @@ Partial Public Class FrmCmp01
                 ' selected in cmbConceptoCom.
                 DesPrv = ICLSdevuelveDts.DevuelveValor("Ccodigoa01", "mgw10006 INNER JOIN mgw10003 ON mgw10006.cidalmasum = mgw10003.cidalmacen", "WHERE ccodigoc01='" & EscaparComillasSql(cmbConceptoCom.SelectedValue.ToString.Trim) & "'", "S").Trim
             Else
-                DesPrv = ICLSdevuelveDts.DevuelveValor("CCODIGOALMACEN", "admConceptos INNER JOIN admAlmacenes ON admConceptos.CIDALMASUM=admAlmacenes.cidalmacen", "WHERE CCODIGOALMACEN='" & EscaparComillasSql(cmbConceptoCom.SelectedValue.ToString.Trim) & "'", "S").Trim
+                DesPrv = ICLSdevuelveDts.DevuelveValor("CCODIGOALMACEN", "admConceptos INNER JOIN admAlmacenes ON admConceptos.CIDALMASUM=admAlmacenes.cidalmacen", "WHERE admConceptos.CCODIGOCONCEPTO='" & EscaparComillasSql(cmbConceptoCom.SelectedValue.ToString.Trim) & "'", "S").Trim
             End If
             ' With no warehouse found, the row shows "(Ninguno)" instead of the text "NULL".
             If DesPrv = "NULL" Then
