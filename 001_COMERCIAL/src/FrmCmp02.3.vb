@@ -54,7 +54,7 @@ Partial Public Class FrmCmp02
             cmbAlmacen.Items.Add(MiDr("cnombrea01").ToString().Trim())
         Next
         ' Defaults to the first warehouse, so the query must return at least one row.
-        cmbAlmacen.Text = dttAlmacen(0)("cnombrea01").ToString().Trim()
+        cmbAlmacen.Text = dttAlmacen.Rows(0)("cnombrea01").ToString().Trim()
     End Sub
 
 #Region "Button's"
