@@ -12,8 +12,12 @@ Partial Public Class FrmCmp02
             dttMateriasPrimas.DefaultView.Sort = "Orden,ident"
             dgvMateriasPrimas.DataSource = dttMateriasPrimas
             ' Resetting the select-all box after a reload raises CheckedChanged, which rebuilds
-            ' the summary from the new rows.
-            cbSelectTodos.Checked = 0
+            ' the summary from the new rows. If the box is already clear, the summary is rebuilt here.
+            If cbSelectTodos.Checked Then
+                cbSelectTodos.Checked = 0
+            Else
+                fillResumen()
+            End If
             ICLSLlenaControl.TrimDataGridView(dgvMateriasPrimas)
             ICLSLlenaControl.Mensaje(lblMensajes, picMensajes)
         Catch ex As Exception
@@ -29,7 +33,7 @@ Partial Public Class FrmCmp02
         Try
             ' Only clicks in the Sel column are handled. The toggle is done here by hand, then the
             ' summary and the select-all box are refreshed from the new values.
-            If (e.ColumnIndex = dgvMateriasPrimas.Columns("Sel").Index And e.RowIndex > 0) Then
+            If (e.ColumnIndex = dgvMateriasPrimas.Columns("Sel").Index And e.RowIndex >= 0) Then
                 If (dgvMateriasPrimas.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = CheckState.Checked) Then
                     dgvMateriasPrimas.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = CheckState.Unchecked
                 ElseIf (dgvMateriasPrimas.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = CheckState.Unchecked) Then
@@ -136,8 +140,8 @@ Partial Public Class FrmCmp02
                         ' If the product has no max/min record for this warehouse, both limits
                         ' count as 0.
                         If dttMaxMin.Rows.Count > 0 Then
-                            MaxFriendly = dttMaxMin(0).Item(0)
-                            MinFriendly = dttMaxMin(0).Item(1)
+                            MaxFriendly = dttMaxMin.Rows(0).Item(0)
+                            MinFriendly = dttMaxMin.Rows(0).Item(1)
                         Else
                             MaxFriendly = "0"
                             MinFriendly = "0"
