@@ -76,6 +76,8 @@ Public Class FrmCng00
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+        Finally
+            OdbConnection.CreaConnection(rutactual, OdbConnection.sTipoSistema)
         End Try
     End Sub
 
@@ -124,7 +126,7 @@ Public Class FrmCng00
                             d.Checked = False
                             d.Collapse()
                             VerificaNodosHijos(d.Nodes, True)
-                            MarcarDesmarcarSubNodos(d.Nodes, True)
+                            MarcarDesmarcarSubNodos(d.Nodes, False)
                         End If
                     Next
                 End If
