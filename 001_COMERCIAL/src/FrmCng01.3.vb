@@ -27,6 +27,7 @@ Partial Public Class FrmCng01
         dttUsuarios.Columns.Remove("autoproces")
         Exit Sub
 ErrHandler:
+        Call CreaConnection(rutactual, OdbConnection.sTipoSistema)
         MessageBox.Show(Err.Description)
     End Sub
 
@@ -288,7 +289,7 @@ ErrHandler:
     Private Sub dgvUsuarios_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvUsuarios.LostFocus
         If datCargados = 6 Then
             If dgvUsuarios.RowCount > 0 Then
-                dgvUsuarios.CurrentCell = dgvUsuarios.Item("usuario", 2)
+                dgvUsuarios.CurrentCell = dgvUsuarios.Item("usuario", Math.Min(2, dgvUsuarios.RowCount - 1))
                 AgregarCodigos()
             End If
         End If
