@@ -8,8 +8,8 @@ Partial Public Class FrmCng01
         dgvSubopera.Enabled = True
 
         If dgvSubopera.RowCount > 0 Then
-            ' Clone copies the columns without the rows.
-            Dim datSubopera As DataTable = dttSubopera.Clone
+            ' Copy copies the columns and the rows.
+            Dim datSubopera As DataTable = dttSubopera.Copy
             dgvSubopera.DataSource = datSubopera
             ' These columns are hidden rather than removed because dgvSubopera_SelectionChanged
             ' reads them.
@@ -225,15 +225,14 @@ Partial Public Class FrmCng01
                     dgvAutorProcesos.Rows(i).Cells("autoproces").Value = "False"
                 Next
             Else
-                ' A process is shown as granted when the summed value modulo ten times its valor
-                ' is at least its valor. For example, with a sum of 5 and a valor of 4, 5 Mod 40 =
-                ' 5, which is at least 4, so the box is ticked. CInt throws if the stored value is
-                ' not numeric.
+                ' A process is shown as granted when the summed value has its valor bit set. For
+                ' example, with a sum of 5 and a valor of 4, 5 And 4 = 4, so the box is ticked.
+                ' CInt throws if the stored value is not numeric.
                 For i = 0 To dgvAutorProcesos.RowCount - 1
                     Dim valor As Integer = CInt(dgvAutorProcesos.Rows(i).Cells("valor").Value)
                     Dim digito As Double = (valor * 10)
                     Dim resultado As Integer
-                    resultado = CInt(AutorProces) Mod (digito)
+                    resultado = CInt(AutorProces) And valor
                     If resultado >= valor Then
                         dgvAutorProcesos.Rows(i).Cells("autoproces").Value = "True"
                     Else
