@@ -63,6 +63,11 @@ Public Class FrmCng02
     End Sub
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Dim dirIpserver As Array
+        If dttDatosServer Is Nothing Then
+            ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "")
+            ICLSLlenaControl.BloqueaControl(Me, False)
+            Exit Sub
+        End If
         dirIpserver = Trim(dttDatosServer.Rows(0)("clave")).Split(":")
         If dirIpserver(0) = "" Then
             txtIPServidor.Text = ""
@@ -115,6 +120,7 @@ Public Class FrmCng02
                 fechaServidor = dtFecha
             End If
         Catch ex As Exception
+            fechaServidor = ""
 
         End Try
 
