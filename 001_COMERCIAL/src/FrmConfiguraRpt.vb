@@ -73,13 +73,14 @@ Public Class FrmConfiguraRpt
             End If
             If rdbFecha.Checked = True And cmbTransporte.Text = "TODOS" Then
                 sWhere = "where doc_embarque.fecha >=" + Fecha01 + " and doc_embarque.fecha<=" + Fecha02 + " ORDER BY doc_embarque.folio"
-            ElseIf rdbFolio.Checked = True And cmbTransporte.Text = "TODO" Then
-                sWhere = "where doc_embarque.folio >=" + cmbFolio.Text + " and doc_embarque.fecha<=" + cmbFolio2.Text + " ORDER BY doc_embarque.folio"
+            ElseIf rdbFolio.Checked = True And cmbTransporte.Text = "TODOS" Then
+                sWhere = "where doc_embarque.folio >=" + cmbFolio.Text + " and doc_embarque.folio<=" + cmbFolio2.Text + " ORDER BY doc_embarque.folio"
             ElseIf rdbFecha.Checked = True And cmbTransporte.Text <> "TODOS" Then
                 sWhere = "where doc_embarque.fecha >=" + Fecha01 + " and doc_embarque.fecha<=" + Fecha02 + " ORDER BY doc_embarque.folio"
                 sUnidad = cmbTransporte.Text
-            ElseIf rdbFolio.Checked = True And cmbTransporte.Text <> "TODO" Then
+            ElseIf rdbFolio.Checked = True And cmbTransporte.Text <> "TODOS" Then
                 sWhere = "where doc_embarque.folio >=" + cmbFolio.Text + " and doc_embarque.folio<=" + cmbFolio2.Text + " ORDER BY doc_embarque.folio"
+                sUnidad = cmbTransporte.Text
             End If
 
             dtsFolio = ICLSdevuelveDts.DevuelveDTS(sCampos, sFrom, sWhere, 3).Tables(0)
