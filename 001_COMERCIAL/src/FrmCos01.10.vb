@@ -40,7 +40,7 @@ Partial Public Class FrmCos01
 
                 ' Only a positive cost is kept. Any other numeric value is shown as zero at the
                 ' same precision.
-                If sPromd <> "NULL" And sPromd > 0 Then
+                If sPromd <> "NULL" AndAlso sPromd > 0 Then
                     sCosto = FormatNumber(sPromd, iDecimal, TriState.False, TriState.True, TriState.False)
                 Else
                     sCosto = FormatNumber("0", iDecimal, TriState.True, TriState.False, TriState.False)
@@ -54,7 +54,7 @@ Partial Public Class FrmCos01
                 Else
                     sUltimo = ICLSdevuelveDts.DevuelveValor("CULTIMOCOSTOH", "admCostosHistoricos", "WHERE CIDPRODUCTO=" & Val(sIdProd) & " AND cidalmacen=0 AND CFECHACOSTOH<='" & dfechaCos.ToString("yyyyMMdd") & "' order BY CFECHACOSTOH desc", "S").Trim
                 End If
-                If sUltimo <> "NULL" And sUltimo > 0 Then
+                If sUltimo <> "NULL" AndAlso sUltimo > 0 Then
                     sCosto = FormatNumber(sUltimo, iDecimal, TriState.False, TriState.False, TriState.True)
                 Else
                     sCosto = FormatNumber("0", iDecimal, TriState.True, TriState.True, TriState.True)
@@ -202,9 +202,9 @@ Partial Public Class FrmCos01
 
     Private Sub CmbOrdPro_SelectedValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbOrdPro.SelectedValueChanged
         Dim text As String = CmbOrdPro.Text.Trim
-        ' Drops the first three characters to get the order number, e.g. "ABC125" gives "125".
-        ' Text shorter than three characters makes Mid throw.
-        text = Mid(text, 4, Len(text) - 3)
+        ' Drops the folio letter after the order number, e.g. "125K" gives "125". Empty text
+        ' gives an empty order number.
+        If text <> "" Then text = Mid(text, 1, Len(text) - 1)
 
         If sTipoSistema = "AdminPAQ" Then
             ' The end combo lists only orders numbered above the start, so a range always runs
