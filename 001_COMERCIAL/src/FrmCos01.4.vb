@@ -33,7 +33,7 @@ Partial Public Class FrmCos01
             dtEstructraProd = IClsFuncionesTK.EstructuraProducto(idProd, txtCantidad.Text, porvariable)
 
             ' Return codes: 0 means the grids were filled, 1 means the product has no structure
-            ' rows, and 2 means Costos reported a failure.
+            ' rows or a step raised an error, and 2 means Costos reported a failure.
             llenarGrids = 0
 
             If dtEstructraProd.Rows.Count = 0 Then
@@ -154,6 +154,7 @@ Partial Public Class FrmCos01
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            llenarGrids = 1
         End Try
     End Function
 
