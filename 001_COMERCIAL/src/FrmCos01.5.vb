@@ -70,9 +70,9 @@ Partial Public Class FrmCos01
 
             'encabezado
             encabezado(DgvComponentes, intcolExcel, Hoja, lblComponentes.Text, 20)
-            altoRengCuerpo = 0
             ' Body rows start directly under the header written at row 3.
             renExcel = 4
+            altoRengCuerpo = renExcel
             ' Stops one row before the grid's last row.
             For t = 0 To DgvComponentes.RowCount - 2
                 intcolExcel = 1
@@ -175,7 +175,7 @@ Partial Public Class FrmCos01
             Hoja.Range(Hoja.Cells(renExcel + 1, 4), Hoja.Cells(renExcel + 2, 5)).BorderAround(, Microsoft.Office.Interop.Excel.XlBorderWeight.xlThin, Microsoft.Office.Interop.Excel.XlColorIndex.xlColorIndexNone)
             Hoja.Range(Hoja.Cells(renExcel + 1, 6), Hoja.Cells(renExcel + 2, 7)).Interior.Color = System.Drawing.ColorTranslator.ToWin32(System.Drawing.Color.SteelBlue)
             Hoja.Range(Hoja.Cells(renExcel + 1, 5), Hoja.Cells(renExcel + 2, 10)).Font.Size = 11
-            Hoja.Range(Hoja.Cells(renExcel + 3, 2), Hoja.Cells(renExcel + 4, 4)).Font.Bold = True
+            Hoja.Range(Hoja.Cells(renExcel + 1, 2), Hoja.Cells(renExcel + 2, 4)).Font.Bold = True
             'fin segundo costo
             Hoja.Cells(renExcel + 1, 4) = "Costo de Producción"
             Hoja.Rows(renExcel + 2).Font.ColorIndex = 22
