@@ -14,7 +14,7 @@ Partial Public Class FrmCos01
             If cad1 <> "" Then
                 ' The Contains test runs on the whole text built so far, so a key repeated in
                 ' listaProc is added only once.
-                If cad1.Contains(IClsFuncionesTK._listaProc(i).DcveProceso) = True Then
+                If cad1.Contains("procesos.clave='" + IClsFuncionesTK._listaProc(i).DcveProceso.Replace("'", "''") + "'") = True Then
                 Else
                     ' Quotes are doubled so the key stays a valid SQL string literal.
                     cad1 = cad1 + "procesos.clave='" + IClsFuncionesTK._listaProc(i).DcveProceso.Replace("'", "''") + "' OR "
