@@ -48,7 +48,9 @@ Partial Public Class FrmCos01
                         formula = "=C" & renExcel & "*E" & renExcel
                     ElseIf dgvGrid.Item(0, i).Value <> "" Then
                         ' The formula is set only when the row's first cell is non-empty.
-                        formula = "=C" & renExcel & "*D" & renExcel & "*" & dgvGrid.Item(2, i).Value
+                        formula = "=C" & renExcel & "*D" & renExcel & "*" & If(colunid = 1, cunid, dgvGrid.Item(2, i).Value)
+                    Else
+                        formula = ""
                     End If
                     Hoja.Cells(renExcel, colExcel) = formula
                     Hoja.Range(Hoja.Cells(renExcel, colExcel), Hoja.Cells(renExcel, colExcel)).BorderAround(, Excel.XlBorderWeight.xlThin, Excel.XlColorIndex.xlColorIndexAutomatic)
