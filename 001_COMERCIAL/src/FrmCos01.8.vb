@@ -77,7 +77,7 @@ Partial Public Class FrmCos01
                     sNumOPf = CmbOrd2.Text.Trim
                     ' The start text is cut with Mid and Val keeps only the leading digits, so
                     ' anything after the number is dropped. Text with no leading digit becomes 0.
-                    sNumOPi = Mid(sNumOPi, 4, Len(sNumOPi) - 2)
+                    sNumOPi = Mid(sNumOPi, 1, Len(sNumOPi) - 1)
                     sNumOPf = Mid(sNumOPf, 1, Len(sNumOPf) - 1)
                     ' The invariant culture keeps a dot as the decimal separator, so the number
                     ' drops into the SQL text the same way in every regional setting.
@@ -222,10 +222,10 @@ Partial Public Class FrmCos01
                 ' For each process, only the first matching cost row counts.
                 For j As Integer = 0 To dtIdProcesos.Rows.Count - 1
                     If dtIdProcesos(j)(2).ToString.Trim = IClsFuncionesTK._listaProc(x).DcveProceso Then
-                        dHrBase = IClsFuncionesTK._listaProc(n).Dprod_hr
+                        dHrBase = IClsFuncionesTK._listaProc(x).Dprod_hr
                         ' Hours equal the quantity divided by output per hour, e.g. 500 units at
                         ' 250 per hour gives 2 hours.
-                        dManoObra = FormatNumber(txtCantidad.Text * 1 / IClsFuncionesTK._listaProc(n).Dprod_hr, txtDecimal.Text)
+                        dManoObra = FormatNumber(txtCantidad.Text * 1 / IClsFuncionesTK._listaProc(x).Dprod_hr, txtDecimal.Text)
                         ' When column 7 is 0, the hourly rate is derived as percentage/100 ×
                         ' amount / Factor / hours per unit. For example, 50% of 1200 with factor 2
                         ' and 150 hours gives 2 per hour. Otherwise the amount itself is used as
