@@ -7,7 +7,7 @@ Partial Public Class FrmCos01
         Dim sMetodoCos As String
         ' Both a product code and a nonzero computed cost are required before the standard cost is
         ' touched.
-        If txtCodigoP.Text <> "" And txtCostoProd.Text <> 0 Then
+        If txtCodigoP.Text <> "" AndAlso txtCostoProd.Text <> "" AndAlso txtCostoProd.Text <> 0 Then
             If OdbConnection.sTipoSistema = "AdminPAQ" Then
                 ' AdminPAQ and the other system keep products in differently named tables and
                 ' columns, so each query is built twice.
@@ -18,12 +18,12 @@ Partial Public Class FrmCos01
 
             ' Only a costing method of 7 lets the cost be written; any other value, including an
             ' empty one for a missing product, shows the standard-costing message instead.
-            If sMetodoCos = 7 Then
+            If sMetodoCos = "7" Then
                 dEstadarp = txtCostoProd.Text
                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                    Me.IClsManttoTablas.operacion("UPDATE mgw10005 SET Ccostoes01=" & dEstadarp & "WHERE Ccodigop01='" & Replace(txtCodigoP.Text, "'", "''") & "'")
+                    Me.IClsManttoTablas.operacion("UPDATE mgw10005 SET Ccostoes01=" & dEstadarp.ToString(System.Globalization.CultureInfo.InvariantCulture) & " WHERE Ccodigop01='" & Replace(txtCodigoP.Text, "'", "''") & "'")
                 Else
-                    Me.IClsManttoTablas.operacion("UPDATE admProductos SET CCOSTOESTANDAR=" & dEstadarp & "WHERE CCODIGOPRODUCTO='" & Replace(txtCodigoP.Text, "'", "''") & "'")
+                    Me.IClsManttoTablas.operacion("UPDATE admProductos SET CCOSTOESTANDAR=" & dEstadarp.ToString(System.Globalization.CultureInfo.InvariantCulture) & " WHERE CCODIGOPRODUCTO='" & Replace(txtCodigoP.Text, "'", "''") & "'")
                 End If
             Else
                 Me.ICLSLlenaControl.Mensaje(LblInfo, picMensajes, "No tiene configurado el método de costeo estandar... Favor de hacer esa configuración en AdminPaq", 2)
