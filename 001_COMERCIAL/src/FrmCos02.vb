@@ -90,8 +90,8 @@ Public Class FrmCos02
                 TEC = ICLSdevuelveDts.DevuelveValor("CCODIGOPRODUCTO", "admProductos", "WHERE CCODIGOPRODUCTO='" & sCodigo & "'", "S").Trim
             End If
 
-            ' "NULL" means no product has this code, and the name, id and unit are left as they
-            ' were.
+            ' "NULL" means no product has this code; the name and unit are left as they were
+            ' and the id is cleared.
             If TEC <> "NULL" Then
                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
                     txtNombreP.Text = ICLSdevuelveDts.DevuelveValor("Cnombrep01", "Mgw10005", "WHERE Ccodigop01='" & sCodigo & "'", "S").Trim
@@ -112,6 +112,7 @@ Public Class FrmCos02
                 End If
 
             Else
+                idProd = 0
                 ICLSLlenaControl.Mensaje(lblinfo, picMensajes, "El código de producto no existe", 5)
                 picMensajes.Focus()
             End If
@@ -129,7 +130,7 @@ Public Class FrmCos02
     Private Sub tstAnalizar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tstAnalizar.Click
         Try
             ' The zero check is on the text only, so the cost must differ from the literal "0".
-            If txtCodigoP.Text <> "" And txtCantidad.Text <> "0" Then
+            If txtCodigoP.Text <> "" And txtCantidad.Text <> "0" And idProd <> 0 Then
 
                 Dim Monto As String
                 Dim auxdate As Date
