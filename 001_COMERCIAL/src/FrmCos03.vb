@@ -16,6 +16,7 @@ Public Class FrmCos03
     ''' txtCodigoP.
     ''' </summary>
     Public operacion As String = "Nuevo"
+    Private codigoOriginal As String = ""
 
     Private Sub tstFormula_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tstFormula.Click
         operacion = "Nuevo"
@@ -67,7 +68,7 @@ Public Class FrmCos03
                     End If
                 Else
                     IClsManttoTablas.operacion("UPDATE tblcostosgraltk SET codcosto='" & txtCodigoP.Text.Replace("'", "''") & "',Nomcosto='" & txtNombreP.Text.Replace("'", "''") & _
-                                                "',montocosto=" & CDbl(txtMonto.Text) & ",idunidad=" & cmbunidad.SelectedValue & ",Tipo='" & tipo & "' WHERE Codcosto='" & txtCodigoP.Text.Replace("'", "''") & "'")
+                                                "',montocosto=" & CDbl(txtMonto.Text) & ",idunidad=" & cmbunidad.SelectedValue & ",Tipo='" & tipo & "' WHERE Codcosto='" & codigoOriginal.Replace("'", "''") & "'")
 
                 End If
                 llenarGrid()
@@ -124,6 +125,7 @@ Public Class FrmCos03
                 ' Cells are read by index in designer column order: 0 code, 1 description, 2 unit
                 ' name, 3 amount, 4 tipo. Reordering the columns breaks these reads.
                 txtCodigoP.Text = DgvCostos.Item(0, DgvCostos.CurrentRow.Index).Value.ToString.Trim
+                codigoOriginal = txtCodigoP.Text
                 txtNombreP.Text = DgvCostos.Item(1, DgvCostos.CurrentRow.Index).Value.ToString.Trim
                 Dim id As String = DgvCostos.Item(3, DgvCostos.CurrentRow.Index).Value.ToString.Trim
                 ' The grid holds only the unit name, so the unit id is looked up by that name, as
