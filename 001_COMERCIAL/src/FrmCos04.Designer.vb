@@ -389,9 +389,9 @@ Partial Class FrmCos04
         '
         Me.Ccant.DataPropertyName = "cantidad"
         Me.Ccant.HeaderText = "Cant. Elementos"
-        Me.Ccant.MinimumWidth = 500
+        Me.Ccant.MinimumWidth = 5
         Me.Ccant.Name = "Ccant"
-        Me.Ccant.Width = 500
+        Me.Ccant.Width = 80
         '
         'Cfactor
         '
