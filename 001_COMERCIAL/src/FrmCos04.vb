@@ -31,11 +31,12 @@ Public Class FrmCos04
                     txtMonto.Text = FormatNumber(IClsDevuelveDts.DevuelveValor("Montocosto", "tblcostosgraltk", "WHERE idcosto=" & cmbGastos.SelectedValue, "S").Trim)
                     'calcular la división del factor por la cantidad de elementos
                     For I = 0 To DgvdetalleCostos.RowCount - 1
-                        ' Only rows with Factor 0 get a calculated factor: percentage share of the
+                        ' Only rows with Factor 0 and a non-zero element count get a calculated
+                        ' factor: percentage share of the
                         ' amount, per element, per hour. For example, 25% of 1000 over 5 elements
                         ' and 200 hours gives 250 / 5 / 200 = 0.25. The result is shown in the
                         ' grid but not saved.
-                        If DgvdetalleCostos("Cfactor", I).Value = 0 Then
+                        If DgvdetalleCostos("Cfactor", I).Value = 0 AndAlso CDbl(DgvdetalleCostos("Ccant", I).Value) <> 0 Then
                             Dim horasP As Double = IClsDevuelveDts.DevuelveValor("cantidadhr", "tblcostunidmtks INNER JOIN tblcostosgraltk ON tblcostunidmtks.idunidad = tblcostosgraltk.idunidad", "WHERE idcosto=" & cmbGastos.SelectedValue, "S").Trim
                             Dim div As Double = DgvdetalleCostos("Cporcentaje", I).Value / 100
                             div = div * CDbl(txtMonto.Text)
@@ -171,13 +172,13 @@ Public Class FrmCos04
         ' Index 2 is Cporcentaje. Edits to the other editable columns stay in the grid only and
         ' are lost on the next reload.
         If e.ColumnIndex = 2 Then
-            If suma() <= 100 Then
+            If total() <= 100 Then
                 ' The process id is found by its display name, because the grid holds no ids.
                 Dim idproceso As String = IClsDevuelveDts.DevuelveValor("id_pross", "procesos", "WHERE nombre='" & Convert.ToString(DgvdetalleCostos("Cproceso", e.RowIndex).Value).Replace("'", "''") & "'", "S").Trim
-                ' The row is matched on process and concept only, so every row of this process
-                ' under the selected concept takes the new percentage, whatever its expense
-                ' centre.
-                IClsManttoTablas.operacion("UPDATE tbldetalleCostostk SET Porcentaje=" & Numero(DgvdetalleCostos(e.ColumnIndex, e.RowIndex).Value) & "  WHERE idproceso=" & idproceso & " AND idcosto=" & cmbGastos.SelectedValue)
+                Dim idconcepto As String = IClsDevuelveDts.DevuelveValor("idConcepto", "tblConcepGastosPrinovio", "WHERE Nomconcep='" & Convert.ToString(DgvdetalleCostos("Cgasto", e.RowIndex).Value).Replace("'", "''") & "'", "S").Trim
+                ' The row is matched on process, concept and expense centre, so only the
+                ' edited row takes the new percentage.
+                IClsManttoTablas.operacion("UPDATE tbldetalleCostostk SET Porcentaje=" & Numero(DgvdetalleCostos(e.ColumnIndex, e.RowIndex).Value) & "  WHERE idproceso=" & idproceso & " AND idcosto=" & cmbGastos.SelectedValue & " AND idconcepto=" & idconcepto)
                 txtTotal.Text = suma()
             Else
                 ICLSLlenaControl.Mensaje(LblInfo, picMensajes, "La cantidaad introducida sobrepasa el 100%", 23)
@@ -193,9 +194,10 @@ Public Class FrmCos04
             If DgvdetalleCostos.RowCount > 0 Then
                 If MsgBox("Desea eliminar el registro seleccionado", MsgBoxStyle.YesNo) = vbYes Then
                     Dim idproceso As String = IClsDevuelveDts.DevuelveValor("id_pross", "procesos", "WHERE nombre='" & Convert.ToString(DgvdetalleCostos("Cproceso", DgvdetalleCostos.CurrentRow.Index).Value).Replace("'", "''") & "'", "S").Trim
-                    ' As with the update, every row of this process under the selected concept is
-                    ' deleted, not only the selected one.
-                    IClsManttoTablas.operacion("DELETE FROM tbldetalleCostostk WHERE idproceso=" & idproceso & " AND idcosto=" & cmbGastos.SelectedValue)
+                    Dim idconcepto As String = IClsDevuelveDts.DevuelveValor("idConcepto", "tblConcepGastosPrinovio", "WHERE Nomconcep='" & Convert.ToString(DgvdetalleCostos("Cgasto", DgvdetalleCostos.CurrentRow.Index).Value).Replace("'", "''") & "'", "S").Trim
+                    ' As with the update, the row is matched on process, concept and expense
+                    ' centre, so only the selected one is deleted.
+                    IClsManttoTablas.operacion("DELETE FROM tbldetalleCostostk WHERE idproceso=" & idproceso & " AND idcosto=" & cmbGastos.SelectedValue & " AND idconcepto=" & idconcepto)
                     llenarGrid()
                 End If
             Else
