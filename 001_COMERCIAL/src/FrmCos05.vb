@@ -123,7 +123,7 @@ Public Class FrmCos05
                 ' goes ahead only in that case.
                 siExiste = CDbl(ICLSdevuelveDts.DevuelveValor("count(Codconcep)", "tblConcepGastosPrinovio INNER JOIN tbldetallecostostk ON tblConcepGastosPrinovio.idconcepto = tbldetallecostostk.idconcepto", "WHERE Codconcep= '" & Replace(txtCodConcep.Text, "'", "''") & "'", "S").Trim) = 0
                 If siExiste Then
-                    IClsManttoTablas.operacion("DELETE FROM tblConcepGastosPrinovio WHERE Codconcep='" & Replace(dgvConcepto.Item(0, dgvConcepto.CurrentRow.Index).Value.ToString, "'", "''") & "'")
+                    IClsManttoTablas.operacion("DELETE FROM tblConcepGastosPrinovio WHERE Codconcep='" & Replace(txtCodConcep.Text, "'", "''") & "'")
                     llenaGrid()
                 Else
                     ICLSLlenaControl.Mensaje(Me.LblInfo, Me.picMensajes, "No se puede eliminar el registro seleccionado, ya que tiene datos asociados", 3)
@@ -146,7 +146,7 @@ Public Class FrmCos05
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
         If Not txtCodConcep.Text = "" Then
             If MsgBox("Deseas dar de baja este registro", MsgBoxStyle.YesNo) = 6 Then
-                IClsManttoTablas.operacion("UPDATE tblConcepGastosPrinovio SET Estado=1 WHERE Codconcep='" & Replace(dgvConcepto.Item(0, dgvConcepto.CurrentRow.Index).Value.ToString, "'", "''") & "'")
+                IClsManttoTablas.operacion("UPDATE tblConcepGastosPrinovio SET Estado=1 WHERE Codconcep='" & Replace(txtCodConcep.Text, "'", "''") & "'")
                 llenaGrid()
                 ' At least one concept is now deactivated, so the Activar button must be
                 ' reachable.
