@@ -73,6 +73,7 @@ Public Class FrmCos07
                     ' The new row's id is taken as the highest idgtoext, so this assumes no other
                     ' row is inserted between the two statements.
                     iIdTransac = iCLSdevuelveDts.DevuelveValor("max(idgtoext)", "tblgextras", "", "S")
+                    sOperacion = "Actualiza"
 
                     Dim iIdGasto As Integer = CInt(iCLSdevuelveDts.DevuelveValor("idgtoext", "tblgextras", "WHERE codgtoext='" & TxtCodigo.Text.Replace("'", "''") & "'", "S"))
 
@@ -131,7 +132,7 @@ Public Class FrmCos07
         If TxtCodigo.Text <> "" Then
             ' 4 + 256 is Yes/No with the second button (No) as default. A result of 6 is Yes.
             If MsgBox("¿Deseas eliminar la información seleccionada?", 4 + 256) = 6 Then
-                iClsManttoTablas.operacion("DELETE FROM tblgextras WHERE idgtoext=" & iIdTransac)
+                iClsManttoTablas.operacion("DELETE FROM tblgextras WHERE idgtoext=" & iIdTransac & " AND codgtoext='" & TxtCodigo.Text.Replace("'", "''") & "'")
                 nuevo()
                 iCLSLlenaControl.Mensaje(LblInfo, PicMsg, "El registro se eliminó correctamente", 3)
                 LblInfo.Focus()
