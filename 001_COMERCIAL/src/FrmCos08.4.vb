@@ -13,11 +13,13 @@ Partial Public Class FrmCos08
             Tipo = iCLSdevuelveDts.DevuelveValor("clave", "tblconceptostk", "WHERE ident=3 AND ctipodoc=1000", "S").Trim
             FolioInicio = cmbFolioInicio.Text
             FolioFin = cmbFolioFin.Text
-            ' Both folio combos are cut here for every selection mode, so each must hold the Tipo
+            ' In folio mode both folio combos are cut here, so each must hold the Tipo
             ' code or Substring throws and the Catch shows the error. For example, "12" followed
             ' by Tipo leaves "12".
-            FolioInicio = FolioInicio.Substring(0, FolioInicio.IndexOf(Tipo))
-            FolioFin = FolioFin.Substring(0, FolioFin.IndexOf(Tipo))
+            If rdbFolio.Checked Then
+                FolioInicio = FolioInicio.Substring(0, FolioInicio.IndexOf(Tipo))
+                FolioFin = FolioFin.Substring(0, FolioFin.IndexOf(Tipo))
+            End If
 
             ' Without an amount the form is restored and left before any query runs.
             If txtImporte.Text = "" Then
@@ -73,7 +75,7 @@ Partial Public Class FrmCos08
                 ' exists.
                 dtMovimientos = iCLSdevuelveDts.DevuelveDTS("IIF(seriedoc='',ALLTRIM(STR(orden)+folio)+'->'+ALLTRIM(tipodoc),ALLTRIM(STR(orden)+folio)+'->'+ALLTRIM(tipodoc)+'_'+ALLTRIM(seriedoc)) as folio,ent_prod,ccodigop01,mgw10005.cnombrep01,mgw10005.cidprodu01", "planea_produccion inner join mgw10005 on planea_produccion.idprodu01=mgw10005.cidprodu01", sql).Tables(0)
             Else
-                dtMovimientos = iCLSdevuelveDts.DevuelveDTS("CASE WHEN (seriedoc='' or seriedoc=NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)))+RTRIM(LTRIM(folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END as folio,ent_prod,CCODIGOPRODUCTO,M5.CNOMBREPRODUCTO,M5.CIDPRODUCTO", "planea_produccion inner join admProductos M5 on planea_produccion.idprodu01=M5.CIDPRODUCTO", sql).Tables(0)
+                dtMovimientos = iCLSdevuelveDts.DevuelveDTS("CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)))+RTRIM(LTRIM(folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END as folio,ent_prod,CCODIGOPRODUCTO,M5.CNOMBREPRODUCTO,M5.CIDPRODUCTO", "planea_produccion inner join admProductos M5 on planea_produccion.idprodu01=M5.CIDPRODUCTO", sql).Tables(0)
             End If
             ' Clearing first keeps repeated runs from stacking rows.
             dgvProrrateo.Rows.Clear()
@@ -85,9 +87,9 @@ Partial Public Class FrmCos08
                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
                     ' The ORDER BY on cfolio desc puts the highest folio in row 0, and that row
                     ' supplies the unit cost.
-                    dtCostos = iCLSdevuelveDts.DevuelveDTS("cidmovim01,CCOSTOCA01,mgw10008.ciddocum01,cfolio,CUNIDADES", "mgw10008 INNER JOIN mgw10010 ON mgw10008.ciddocum01=mgw10010.ciddocum01", "WHERE mgw10010.ctextoex01='" & dtMovimientos(i)(0).ToString.Trim.Replace("'", "''") & "' AND mgw10008.ciddocum02=32 AND cidprodu01=" & dtMovimientos(i)(2) & " ORDER BY cfolio desc").Tables(0)
+                    dtCostos = iCLSdevuelveDts.DevuelveDTS("cidmovim01,CCOSTOCA01,mgw10008.ciddocum01,cfolio,CUNIDADES", "mgw10008 INNER JOIN mgw10010 ON mgw10008.ciddocum01=mgw10010.ciddocum01", "WHERE mgw10010.ctextoex01='" & dtMovimientos(i)(0).ToString.Trim.Replace("'", "''") & "' AND mgw10008.ciddocum02=32 AND cidprodu01=" & dtMovimientos(i)(4) & " ORDER BY cfolio desc").Tables(0)
                 Else
-                    dtCostos = iCLSdevuelveDts.DevuelveDTS("CIDMOVIMIENTO,CCOSTOCAPTURADO,M8.CIDDOCUMENTO,cfolio,CUNIDADES", "admDocumentos M8 INNER JOIN admMovimientos M10 ON M8.CIDDOCUMENTO=M10.CIDDOCUMENTO", "WHERE M10.CTEXTOEXTRA1 ='" & dtMovimientos(i)(0).ToString.Trim.Replace("'", "''") & "' AND M8.CIDDOCUMENTODE=32 AND CIDPRODUCTO=" & dtMovimientos(i)(2) & " ORDER BY cfolio desc").Tables(0)
+                    dtCostos = iCLSdevuelveDts.DevuelveDTS("CIDMOVIMIENTO,CCOSTOCAPTURADO,M8.CIDDOCUMENTO,cfolio,CUNIDADES", "admDocumentos M8 INNER JOIN admMovimientos M10 ON M8.CIDDOCUMENTO=M10.CIDDOCUMENTO", "WHERE M10.CTEXTOEXTRA1 ='" & dtMovimientos(i)(0).ToString.Trim.Replace("'", "''") & "' AND M8.CIDDOCUMENTODE=32 AND CIDPRODUCTO=" & dtMovimientos(i)(4) & " ORDER BY cfolio desc").Tables(0)
                 End If
 
                 partidas = Nothing
