@@ -17,7 +17,7 @@ Partial Public Class FrmCos08
 
             iIdDocto = 0
             'VALIDACIONES
-            tsbGuardar.Enabled = False
+            If dFolio = 0 Then Exit Sub
             If TxtCodigo.Text = "" Then
                 iCLSLlenaControl.Mensaje(LblInfo, PicMsg, "Favor de Introducir el Código de servicio!!!", 2)
                 LblInfo.Focus()
@@ -38,6 +38,12 @@ Partial Public Class FrmCos08
                 LblInfo.Focus()
                 Exit Sub
             End If
+            If txtImporte.Text = "" Then
+                iCLSLlenaControl.Mensaje(LblInfo, PicMsg, "Favor de Introducir el Importe!!!", 2)
+                LblInfo.Focus()
+                Exit Sub
+            End If
+            tsbGuardar.Enabled = False
 
             'OPERACION
             'creo el documdo
@@ -80,7 +86,7 @@ Partial Public Class FrmCos08
             'Actualizo costo en via catalo y en el prorrateo
             Dim sFolio, sFoliRelac As String
             sFoliRelac = iCLSdevuelveDts.DevuelveValor("TOP 1 folio", "tblprorrateoop", "GROUP BY folio ORDER BY folio DESC", "S").Trim
-            If sFoliRelac = "NULL" Then sFoliRelac = 1
+            If sFoliRelac = "NULL" Or sFoliRelac = "" Then sFoliRelac = 0
             sFoliRelac = CInt(sFoliRelac) + 1
             Dim sIdMov, dCostoReal As String
             For i = 0 To dgvProrrateo.RowCount - 2
@@ -129,6 +135,7 @@ Partial Public Class FrmCos08
                     iClsManttoTablas.operacion("UPDATE tblmovcostos SET costo=" & CDbl(dCostoReal) & " WHERE ordprod='" & dgvProrrateo.Item(11, i).Value & "' and idprodu01=" & sIdProdM & " and tipo='MN'")
                 Else
                     MensajeError(lResVal)
+                    iclsFuncionesSDK.terminaSDK()
                     Exit Sub
                 End If
                 iclsFuncionesSDK.terminaSDK()
@@ -247,9 +254,9 @@ Partial Public Class FrmCos08
             Dim sFolio As String = cmbFolioInicio.Text
             sFolio = sFolio.Substring(0, sFolio.IndexOf(sSerieDoc))
             If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                Me.cmbFolioFin.DataSource = iCLSdevuelveDts.DevuelveDTS("IIF(seriedoc='',RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)),RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc+'_'+seriedoc))) as folio", "planea_produccion", "WHERE seccion=1 AND orden>=" & sFolio & " AND padre='0' and ent_prod>0", 0).Tables(0)
+                Me.cmbFolioFin.DataSource = iCLSdevuelveDts.DevuelveDTS("IIF(seriedoc='',RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)),RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc))) as folio", "planea_produccion", "WHERE seccion=1 AND orden>=" & sFolio & " AND padre='0' and ent_prod>0", 0).Tables(0)
             Else
-                Me.cmbFolioFin.DataSource = iCLSdevuelveDts.DevuelveDTS("CASE WHEN (seriedoc='' or seriedoc=NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc+'_'+seriedoc)) END as folio", "planea_produccion", "WHERE seccion=1 AND orden>=" & sFolio & " AND padre='0' and ent_prod>0", 1).Tables(0)
+                Me.cmbFolioFin.DataSource = iCLSdevuelveDts.DevuelveDTS("CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END as folio", "planea_produccion", "WHERE seccion=1 AND orden>=" & sFolio & " AND padre='0' and ent_prod>0", 1).Tables(0)
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message)
