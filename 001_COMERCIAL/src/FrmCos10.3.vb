@@ -80,9 +80,9 @@ Partial Public Class FrmCos10
             If OdbConnection.sTipoSistema = "AdminPAQ" Then
                 ' The end list only offers top-level orders (padre='0') with ent_prod>0 whose
                 ' order is at or after the start folio.
-                cmbFolioFin.DataSource = iCLSdevuelveDts.DevuelveDTS("IIF(seriedoc='',RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)),RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc+'_'+seriedoc))) as folio", "planea_produccion", "WHERE seccion=1 AND orden>=" & esfolio & " AND padre='0' and ent_prod>0", 0).Tables(0)
+                cmbFolioFin.DataSource = iCLSdevuelveDts.DevuelveDTS("IIF(seriedoc='',RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)),RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc))) as folio", "planea_produccion", "WHERE seccion=1 AND orden>=" & esfolio & " AND padre='0' and ent_prod>0", 0).Tables(0)
             Else
-                cmbFolioFin.DataSource = iCLSdevuelveDts.DevuelveDTS("CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc+'_'+seriedoc)) END as folio", "planea_produccion", "WHERE seccion=1 AND orden>=" & esfolio & " AND padre='0' and ent_prod>0", 0).Tables(0)
+                cmbFolioFin.DataSource = iCLSdevuelveDts.DevuelveDTS("CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END as folio", "planea_produccion", "WHERE seccion=1 AND orden>=" & esfolio & " AND padre='0' and ent_prod>0", 0).Tables(0)
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message)
@@ -91,10 +91,10 @@ Partial Public Class FrmCos10
 
     End Sub
     Private Sub Valid(ByVal sender As Object, ByVal e As KeyPressEventArgs)
-        ' Only column 2 is filtered. It accepts digits, backspace and the period, and other
+        ' Only columns 2 and 3 are filtered. They accept digits, backspace and the period, and other
         ' columns take any key.
         Select Case dgvServicios.CurrentCell.ColumnIndex
-            Case 2
+            Case 2, 3
                 If Char.IsDigit(CChar(e.KeyChar)) = True Or e.KeyChar = Chr(Keys.Back) _
                 Or CStr(e.KeyChar) = "." Then
                     e.Handled = False
