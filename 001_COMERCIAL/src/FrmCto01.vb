@@ -96,7 +96,9 @@ Partial Public Class FrmCto01
 
         ' The pickers raise ValueChanged while Load sets their dates. This flag stops those early
         ' events from searching before the data exists.
-        datCargados = 1
+        If Not dttDatosSalMaterial Is Nothing Then
+            datCargados = 1
+        End If
     End Sub
 
     Private Sub txtOP_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtOP.KeyPress
@@ -107,8 +109,14 @@ Partial Public Class FrmCto01
     End Sub
 
     Private Sub txtOP_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtOP.LostFocus
-        ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "", 105)
-        BuscarXOP()
+        If datCargados = 1 Then
+            ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "", 105)
+            If txtOP.Text.Trim <> "" Then
+                BuscarXOP()
+            Else
+                BuscarXFecha()
+            End If
+        End If
     End Sub
 
     Private Sub BuscarXOP()
@@ -190,9 +198,9 @@ Partial Public Class FrmCto01
                     dttDatosFiltrados(dttDatosFiltrados.Rows.Count - 1)("CostoTotAct") = rowsXRangoFechas(i)("salida_act") * rowsXRangoFechas(i)("ccostoes01")
 
                     Dim dttHijos As New DataTable
-                    ' Children are looked up by exact equality with the typed text, while parents
+                    ' Children are looked up by the parent's own order number, while parents
                     ' were matched with LIKE.
-                    dttHijos = ObtenerPadresEHijosXOP(ordenprod, Trim(rowsXRangoFechas(i)("codigoPP")))
+                    dttHijos = ObtenerPadresEHijosXOP(Trim(rowsXRangoFechas(i)("orden_prod")), Trim(rowsXRangoFechas(i)("codigoPP")))
 
                     If dttHijos.Rows.Count > 0 Then
                         For Each rowHijo As DataRow In dttHijos.Rows
