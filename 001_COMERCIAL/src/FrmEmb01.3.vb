@@ -73,7 +73,7 @@ Partial Public Class FrmEmb01
                     ' series stay apart.
                     dtEmbarque = Me.IClsDevuelveDts.DevuelveDTS("M8.cfolio,Crazonso01,M8.Ciddocum01,M8.Ctextoex01,M8.Cidclien01,'P' tipodocto,cseriedo01", "Mgw10008 as M8 INNER JOIN Seguimiento as S ON (M8.cfolio=S.cfolio and M8.cseriedo01=s.serie)", "WHERE M8.Ciddocum02 = 2 AND (S.Estado = 10 OR S.Estado =22) AND cunidade01>0 and s.observacio<>99 and s.tipodoc='P'", 0).Tables(0)
                 Else
-                    dtEmbarque = Me.IClsDevuelveDts.DevuelveDTS("M8.cfolio,Crazonso01,M8.Ciddocum01,M8.Ctextoex01,M8.Cidclien01,'P' tipodocto,cseriedo01", "Mgw10008 as M8 INNER JOIN Seguimiento as S ON (M8.cfolio=S.cfolio and M8.cseriedo01=s.serie)", "WHERE M8.Ciddocum02 = 2 AND (S.Estado=10 OR S.Estado=22 OR S.Estado=21) AND cunidade01>0 and s.observacio<>99 and s.tipodoc='P'", 5).Tables(5)
+                    dtEmbarque = Me.IClsDevuelveDts.DevuelveDTS("M8.cfolio,Crazonso01,M8.Ciddocum01,M8.Ctextoex01,M8.Cidclien01,'P' tipodocto,cseriedo01", "Mgw10008 as M8 INNER JOIN Seguimiento as S ON (M8.cfolio=S.cfolio and M8.cseriedo01=s.serie)", "WHERE M8.Ciddocum02 = 2 AND (S.Estado=10 OR S.Estado=22 OR S.Estado=21) AND cunidade01>0 and s.observacio<>99 and s.tipodoc='P'", 5).Tables(0)
                 End If
             Else
                 campo = "M8.cfolio,M10.CIDPRODUCTO as CIDPRODU01,M10.CUNIDADES,M10.CUNIDADESPENDIENTES as Cunidade03,M10.CFECHAEXTRA as CFECHAEX01,M10.CIDMOVIMIENTO as cidmovim01,M10.CIMPORTEEXTRA2 as Cimporte02,'P' tipodoc,cseriedocumento as cseriedo01"
