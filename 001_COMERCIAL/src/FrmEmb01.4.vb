@@ -35,7 +35,7 @@ Partial Public Class FrmEmb01
                                              AndAlso pedido.Field(Of String)("Cfolio") = folioPedido
                                          Order By pedido("cidmovim01") Ascending
 
-                        i = 1
+                        i = 0
                         Me.DgvDetalle.Rows.Clear()
 
                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
