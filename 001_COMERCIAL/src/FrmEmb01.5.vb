@@ -3,10 +3,10 @@ Partial Public Class FrmEmb01
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Adds one line to dgvEmbarques. When banderaAgregar is 1, the line comes from the current
-    ''' order detail and lot rows. Any other value takes it from the typed customer, the product and
-    ''' dgvLote2. Every check exits before a row is added, so a refused line leaves the grid as it
-    ''' was.
+    ''' Adds one line to dgvEmbarques. When banderaAgregar is 0 (the tab "Embarques con pedido"), the
+    ''' line comes from the current order detail and lot rows. Any other value takes it from the
+    ''' typed customer, the product and dgvLote2. Every check exits before a row is added, so a
+    ''' refused line leaves the grid as it was.
     ''' </summary>
     Private Sub tstAgregar_Click(sender As System.Object, e As System.EventArgs) Handles tstAgregar.Click
         TrueobqlLibras.PruebaDeLicencia()
@@ -68,7 +68,7 @@ Partial Public Class FrmEmb01
             ' The checkbox is read once here, before the customer path resets it.
             Dim AgregaMaquila As Boolean = chkMaquila.Checked
 
-            If banderaAgregar = 1 Then
+            If banderaAgregar = 0 Then
                 If txtCantidad.Text <> "" And CDbl(txtCantidad.Text) > 0 Then
                     If CDbl(dgvLote.Item(7, dgvLote.CurrentRow.Index).Value) < CDbl(txtCantidad.Text) Then
                         Call IClsLlenaControl.Mensaje(LblInfo, picMsg, "La cantidad es mayor a las existencias", 2)
@@ -204,8 +204,8 @@ Partial Public Class FrmEmb01
                     Exit Sub
                 End If
 
-                ' Only the exact text "0.00", the value left by the reset below, is caught here.
-                If txtCantidad2.Text = "0.00" Then
+                ' Any quantity equal to zero, including the "0.00" left by the reset below, is caught here.
+                If CDbl(txtCantidad2.Text) = 0 Then
                     MsgBox("La cantidad debe de ser mayor a 0")
                     Exit Sub
 
@@ -237,7 +237,7 @@ Partial Public Class FrmEmb01
                             If AgregaMaquila = True Then
                                 dgvEmbarques.Rows(bandera).Cells(8).Value = "C/M"
                             Else
-                                dgvEmbarques.Rows(bandera).Cells(2).Value = "S/M"
+                                dgvEmbarques.Rows(bandera).Cells(8).Value = "S/M"
                             End If
 
                             dgvEmbarques.Rows(bandera).Cells(10).Value = txtObserv2.Text
