@@ -115,28 +115,28 @@ Partial Public Class FrmEmb01
                         IClsManttoTablas.operacion(
                            "INSERT INTO doc_embarque (Folio,Fecha,Unidad,Elaboro,Instruccio,Estatus)" +
                            "VALUES (" + txtFolio.Text + ",{^" + dfecha.ToString("yyyy-MM-dd") + "}," + Me.TxtCodUni.Text +
-                           ",'" + Me.TxtElabora.Text + "','" + Me.txtInstruccion.Text + "',0" + ")")
+                           ",'" + Me.TxtElabora.Text.Replace("'", "''") + "','" + Me.txtInstruccion.Text.Replace("'", "''") + "',0" + ")")
                     Else
                         IClsManttoTablas.operacion(
                            "INSERT INTO doc_embarque (Folio,Fecha,Unidad,Elaboro,Instruccio,Estatus)" +
                            "VALUES (" + txtFolio.Text + ",'" + dfecha.ToString("yyyyMMdd") + "'," + Me.TxtCodUni.Text +
-                           ",'" + Me.TxtElabora.Text + "','" + Me.txtInstruccion.Text + "',0" + ")")
+                           ",'" + Me.TxtElabora.Text.Replace("'", "''") + "','" + Me.txtInstruccion.Text.Replace("'", "''") + "',0" + ")")
                     End If
 
-                    fin = 1
+                    fin = 0
                 Else
 
                     If OdbConnection.sTipoSistema = "AdminPAQ" Then
                         IClsManttoTablas.operacion(
                            "UPDATE doc_embarque SET Fecha = {^" + dfecha.ToString("yyyy-MM-dd") + "}," +
-                           "Unidad = " + Me.TxtCodUni.Text + ",Elaboro='" + Me.TxtElabora.Text + "'," +
-                           "Instruccio='" + Me.txtInstruccion.Text + "',Estatus=" + CStr(status) +
+                           "Unidad = " + Me.TxtCodUni.Text + ",Elaboro='" + Me.TxtElabora.Text.Replace("'", "''") + "'," +
+                           "Instruccio='" + Me.txtInstruccion.Text.Replace("'", "''") + "',Estatus=" + CStr(status) +
                            " WHERE Folio =" + txtFolio.Text)
                     Else
                         IClsManttoTablas.operacion(
                            "UPDATE doc_embarque SET Fecha = '" + dfecha.ToString("yyyyMMdd") + "'," +
-                           "Unidad = " + Me.TxtCodUni.Text + ",Elaboro='" + Me.TxtElabora.Text + "'," +
-                           "Instruccio='" + Me.txtInstruccion.Text + "',Estatus=" + CStr(status) +
+                           "Unidad = " + Me.TxtCodUni.Text + ",Elaboro='" + Me.TxtElabora.Text.Replace("'", "''") + "'," +
+                           "Instruccio='" + Me.txtInstruccion.Text.Replace("'", "''") + "',Estatus=" + CStr(status) +
                            " WHERE Folio =" + txtFolio.Text)
                     End If
 
@@ -163,16 +163,16 @@ Partial Public Class FrmEmb01
 
                     IClsManttoTablas.operacion(
                         "INSERT INTO Mov_embarque(folio,empresa,pedido,encabezado,idclien01,crazonso01,pedidocli,cidprodu01,cnombrep01,lote,op,cantidad,formaemp,piezasemp,observacio,movorigen,statusemb,tipoemb,Partida,Smaquila,Cfechae,Cidalmacen,Movfinal,Identpar) VALUES (" &
-                        dgvEmbarques.Rows(x).Cells(16).Value & ",''," & dgvEmbarques.Rows(x).Cells(20).Value & ",''," & dgvEmbarques.Rows(x).Cells(1).Value & ",'" & dgvEmbarques.Rows(x).Cells(5).Value & "','" &
-                        dgvEmbarques.Rows(x).Cells(27).Value & "'," & dgvEmbarques.Rows(x).Cells(6).Value & ",'" & dgvEmbarques.Rows(x).Cells(13).Value & "','" & dgvEmbarques.Rows(x).Cells(6).Value & "',''," & CDbl(dgvEmbarques.Rows(x).Cells(21).Value) & ",'" & dgvEmbarques.Rows(x).Cells(36).Value & "'," &
+                        dgvEmbarques.Rows(x).Cells(16).Value & ",''," & dgvEmbarques.Rows(x).Cells(20).Value & ",''," & dgvEmbarques.Rows(x).Cells(1).Value & ",'" & Convert.ToString(dgvEmbarques.Rows(x).Cells(5).Value).Replace("'", "''") & "','" &
+                        dgvEmbarques.Rows(x).Cells(27).Value & "'," & dgvEmbarques.Rows(x).Cells(2).Value & ",'" & dgvEmbarques.Rows(x).Cells(13).Value & "','" & dgvEmbarques.Rows(x).Cells(6).Value & "',''," & CDbl(dgvEmbarques.Rows(x).Cells(21).Value) & ",'" & dgvEmbarques.Rows(x).Cells(36).Value & "'," &
                         dgvEmbarques.Rows(x).Cells(12).Value & ",'" & dgvEmbarques.Rows(x).Cells(21).Value & "'," &
                         dgvEmbarques.Rows(x).Cells(28).Value & ",0," & dgvEmbarques.Rows(x).Cells(19).Value & ",'" & dgvEmbarques.Rows(x).Cells(9).Value & "'," &
                         dgvEmbarques.Rows(x).Cells(17).Value & "," & StrTer & "," & dgvEmbarques.Rows(x).Cells(18).Value & ",0," &
                         dgvEmbarques.Rows(x).Cells(39).Value & ")")
                     If dgvEmbarques.Rows(x).Cells(43).Value <> 0 Then
-                        IClsManttoTablas.operacion("UPDATE log_entregas_parciales SET Embarque = 1 WHERE ident=" & dgvEmbarques.Rows(x).Cells(48).Value)
+                        IClsManttoTablas.operacion("UPDATE log_entregas_parciales SET Embarque = 1 WHERE ident=" & dgvEmbarques.Rows(x).Cells(39).Value)
                         'Cantidadr vs resta
-                        Dim cantLog As Double = IClsDevuelveDts.DevuelveValor("Cantidadr", "log_entregas_parciales", "WHERE ident=" & dgvEmbarques.Rows(x).Cells(23).Value, "S")
+                        Dim cantLog As Double = IClsDevuelveDts.DevuelveValor("Cantidadr", "log_entregas_parciales", "WHERE ident=" & dgvEmbarques.Rows(x).Cells(39).Value, "S")
                         Dim restaDlt As Double = cantLog - dgvEmbarques.Rows(x).Cells(35).Value
                         IClsManttoTablas.operacion("UPDATE log_entregas_parciales set Cantidadr =" & restaDlt & "WHERE ident=" & dgvEmbarques.Rows(x).Cells(39).Value)
 
@@ -187,7 +187,7 @@ Partial Public Class FrmEmb01
                     End If
                     Dim restaDml As Double = dgvEmbarques.Rows(x).Cells(10).Value
                     Dim restaTot As Double = cantActDec - restaDml
-                    IClsManttoTablas.operacion("UPDATE acumuladolotestk SET Cunidades = " & CStr(restaTot) & " WHERE Cidprodu01=" & dgvEmbarques.Rows(x).Cells(3).Value & "AND Lote='" & dgvEmbarques.Rows(x).Cells(14).Value & "' AND Cidalmacen=" & dgvEmbarques.Rows(x).Cells(15).Value)
+                    IClsManttoTablas.operacion("UPDATE acumuladolotestk SET Cunidades = " & CStr(restaTot) & " WHERE Cidprodu01=" & dgvEmbarques.Rows(x).Cells(2).Value & " AND Lote='" & dgvEmbarques.Rows(x).Cells(6).Value & "' AND Cidalmacen=" & dgvEmbarques.Rows(x).Cells(14).Value)
 
                 Next
 
