@@ -179,7 +179,7 @@ Partial Public Class FrmEmb01
         If MsgBox("Realmente deseas borrar el embarque seleccionado", vbYesNo) = MsgBoxResult.Yes Then
 
             For k = 0 To dgvEmbarques.RowCount - 1
-                Dim valorExistencia As String = IClsDevuelveDts.DevuelveValor("Cunidades", "acumuladolotestk", "WHERE Cidprodu01=" & Trim(dgvEmbarques.Rows(k).Cells(0).Value) & "AND Lote='" & Trim(dgvEmbarques.Rows(k).Cells(2).Value).Replace("'", "''") & "' AND Cidalmacen=" & Trim(dgvEmbarques.Rows(k).Cells(2).Value), "S")
+                Dim valorExistencia As String = IClsDevuelveDts.DevuelveValor("Cunidades", "acumuladolotestk", "WHERE Cidprodu01=" & Trim(dgvEmbarques.Rows(k).Cells(13).Value) & "AND Lote='" & Trim(dgvEmbarques.Rows(k).Cells(2).Value).Replace("'", "''") & "' AND Cidalmacen=" & Trim(dgvEmbarques.Rows(k).Cells(23).Value), "S")
                 Dim existencia As Double
 
                 If valorExistencia <> "NULL" Then
@@ -192,13 +192,13 @@ Partial Public Class FrmEmb01
 
                 existencia += cantidadE
 
-                IClsManttoTablas.operacion("UPDATE acumuladolotestk SET Cunidades = " & existencia & " WHERE Cidprodu01=" & Trim(dgvEmbarques.Rows(k).Cells(3).Value) & "AND Lote='" & Trim(dgvEmbarques.Rows(k).Cells(4).Value).Replace("'", "''") & "' AND Cidalmacen=" & Trim(dgvEmbarques.Rows(k).Cells(6).Value))
+                IClsManttoTablas.operacion("UPDATE acumuladolotestk SET Cunidades = " & existencia.ToString(CultureInfo.InvariantCulture) & " WHERE Cidprodu01=" & Trim(dgvEmbarques.Rows(k).Cells(13).Value) & "AND Lote='" & Trim(dgvEmbarques.Rows(k).Cells(2).Value).Replace("'", "''") & "' AND Cidalmacen=" & Trim(dgvEmbarques.Rows(k).Cells(23).Value))
 
                 If dgvEmbarques.Rows(k).Cells(8).Value <> 0 Then
                     Dim ingresos As Double = IClsDevuelveDts.DevuelveValor("Cantidadr", "log_entregas_parciales", "WHERE ident=" & dgvEmbarques.Rows(k).Cells(7).Value, "S")
                     Dim sumatoria As Double = ingresos + dgvEmbarques.Rows(k).Cells(8).Value
 
-                    IClsManttoTablas.operacion("UPDATE log_entregas_parciales set Cantidadr =" & sumatoria & "WHERE ident=" & dgvEmbarques.Rows(k).Cells(9).Value)
+                    IClsManttoTablas.operacion("UPDATE log_entregas_parciales set Cantidadr =" & sumatoria.ToString(CultureInfo.InvariantCulture) & "WHERE ident=" & dgvEmbarques.Rows(k).Cells(9).Value)
                 End If
             Next
 
