@@ -62,13 +62,13 @@ Public Class FrmEmb03
                 If txtNocircula.Text <= 7 And txtNocircula.Text >= 1 Then
                     If operacion = "alta" Then
                         If ICLSdevuelveDts.DevuelveValor("unidad", "cat_unidades", "WHERE unidad=" & Me.txtIdTrans.Text, "S").ToString = "NULL" Then
-                            IClsManttoTablas.operacion("INSERT INTO cat_unidades(Unidad,Nombre,Placas,Nocircula,Estado)Values(" & txtIdTrans.Text & ",'" & txtTrans.Text & "','" & txtPlacas.Text & "'," & txtNocircula.Text & "," & CmbEstadoTrans.SelectedValue & ")")
+                            IClsManttoTablas.operacion("INSERT INTO cat_unidades(Unidad,Nombre,Placas,Nocircula,Estado)Values(" & txtIdTrans.Text & ",'" & txtTrans.Text.Replace("'", "''") & "','" & txtPlacas.Text.Replace("'", "''") & "'," & txtNocircula.Text & "," & CmbEstadoTrans.SelectedValue & ")")
                         Else
                             MsgBox("El Id Transporte ya existe")
                         End If
                     Else
-                        Dim est As String = ICLSdevuelveDts.DevuelveValor("Ident", "tblconceptostk", "WHERE Descrip ='" & dgvTransportes.Item("estado", dgvTransportes.CurrentRow.Index).Value & "' and ctipodoc=30", "S")
-                        If dgvTransportes.CurrentCell.ColumnIndex = 4 Then
+                        Dim est As String = Convert.ToString(CmbEstadoTrans.SelectedValue)
+                        If est <> "" Then
                             If est = 2 Or est = 4 Or est = 5 Then
                                 Dim fecha As Date = ICLSLlenaControl.FechaServer
                                 If UnidadConEmbarques(fecha) Then
@@ -84,13 +84,13 @@ Public Class FrmEmb03
                                     ICLSLlenaControl.Mensaje(LblInfo, picMsg, msg)
                                     Me.picMsg.Focus()
                                     est = 0
-                                    dgvTransportes.Item("estado", dgvTransportes.CurrentRow.Index).Value = anterior
+                                    CmbEstadoTrans.Text = dgvTransportes.Item("estado", dgvTransportes.CurrentRow.Index).Value.ToString.Trim
                                     Exit Sub
                                 End If
                             End If
 
                         End If
-                        IClsManttoTablas.operacion("UPDATE cat_unidades SET Nombre='" & txtTrans.Text & "',Placas='" & txtPlacas.Text & "',Nocircula=" & txtNocircula.Text & ",Estado=" & CmbEstadoTrans.SelectedValue & " WHERE Unidad=" & dgvTransportes.Item("unidad", dgvTransportes.CurrentRow.Index).Value)
+                        IClsManttoTablas.operacion("UPDATE cat_unidades SET Nombre='" & txtTrans.Text.Replace("'", "''") & "',Placas='" & txtPlacas.Text.Replace("'", "''") & "',Nocircula=" & txtNocircula.Text & ",Estado=" & CmbEstadoTrans.SelectedValue & " WHERE Unidad=" & dgvTransportes.Item("unidad", dgvTransportes.CurrentRow.Index).Value)
                     End If
                     Call llenar()
                 Else

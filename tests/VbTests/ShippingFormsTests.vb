@@ -160,12 +160,12 @@ Public Class ShippingFormsTests
         End Using
     End Sub
 
-    ' A unit in maintenance with a shipment from today on is not changed: the state cell picked and
+    ' A unit with a shipment from today on is not put into maintenance: the new state picked and
     ' saved, the form tells why and the unit keeps its state.
     <Fact>
     Public Sub UnidadesDeTransporte_UnidadConEmbarquePendienteNoCambiaDeEstado()
         Empresa("EmbPendiente")
-        Ejecuta("INSERT INTO cat_unidades (unidad, Nombre, Placas, Nocircula, Estado) VALUES (7, 'TORTON', 'ABC123', 3, 2)")
+        Ejecuta("INSERT INTO cat_unidades (unidad, Nombre, Placas, Nocircula, Estado) VALUES (7, 'TORTON', 'ABC123', 3, 1)")
         Ejecuta("INSERT INTO doc_embarque (folio, unidad, estatus, Fecha) VALUES (41, 7, 0, '" & Date.Today.AddDays(1).ToString("yyyyMMdd") & "')")
         Dim mensajes As New List(Of String)
         Dim aviso As String
@@ -173,14 +173,14 @@ Public Class ShippingFormsTests
             f.Show()
             Dim lista As DataGridView = Control(Of DataGridView)(f, "dgvTransportes")
             lista.CurrentCell = lista.Rows(0).Cells("estado")
-            Control(Of ComboBox)(f, "CmbEstadoTrans").SelectedValue = 1
+            Control(Of ComboBox)(f, "CmbEstadoTrans").SelectedValue = 2
             Boton(f, "TstEmbarque").PerformClick()
             aviso = Control(Of Label)(f, "LblInfo").Text
             f.Close()
         End Using
         Assert.Empty(mensajes)
         Assert.Equal("La unidad tiene embarque pendientes por surtir, no se puede programar para mantenimiento", aviso)
-        Assert.Equal(2, CInt(Valor("SELECT Estado FROM cat_unidades WHERE unidad=7")))
+        Assert.Equal(1, CInt(Valor("SELECT Estado FROM cat_unidades WHERE unidad=7")))
     End Sub
 
 End Class
