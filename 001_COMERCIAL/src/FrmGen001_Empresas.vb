@@ -55,6 +55,7 @@ Public Class FrmGen001_Empresas
     Private Sub GrdEmpresas_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles GrdEmpresas.Click
         ' Shows the current row's data path in the status bar and its backup path in the hidden
         ' Label1.
+        If GrdEmpresas.CurrentRow Is Nothing Then Exit Sub
         Mensajes.Text = GrdEmpresas.CurrentRow.Cells("CrutaDatos").Value
         Label1.Text = GrdEmpresas.CurrentRow.Cells("Crutares01").Value
     End Sub
@@ -121,16 +122,16 @@ Public Class FrmGen001_Empresas
             If OdbConnection.sTipoSistema = "AdminPAQ" Then
 
                 ' This path is where 32-bit programs' keys sit on 64-bit Windows. The key is
-                ' opened for writing.
-                Dim ubicacionClave As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Wow6432Node\Computación en Acción, SA CV\LORLEREL I PRODUCCION", True)
+                ' opened read-only.
+                Dim ubicacionClave As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Wow6432Node\Computación en Acción, SA CV\LORLEREL I PRODUCCION", False)
                 ' Si estamos en una version de 32 bits, esta clave no existe
                 If ubicacionClave Is Nothing Then
-                    ubicacionClave = Registry.LocalMachine.OpenSubKey("SOFTWARE\Computación en Acción, SA CV\LORLEREL I PRODUCCION", True)
+                    ubicacionClave = Registry.LocalMachine.OpenSubKey("SOFTWARE\Computación en Acción, SA CV\LORLEREL I PRODUCCION", False)
                 End If
 
                 Dim versionMultiEmp As String = Nothing
                 If ubicacionClave IsNot Nothing Then
-                    versionMultiEmp = ubicacionClave.GetValue("TIPOINSTALACION").ToString
+                    versionMultiEmp = CStr(ubicacionClave.GetValue("TIPOINSTALACION"))
                     ubicacionClave.Close()
                 End If
 
