@@ -244,6 +244,7 @@ Partial Class FrmGen002_Busquedas
         Me.BackColor = System.Drawing.SystemColors.ControlLight
         Me.ClientSize = New System.Drawing.Size(696, 465)
         Me.ControlBox = False
+        Me.Controls.Add(Me.ToolStrip1)
         Me.Controls.Add(Me.Panel10)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.KeyPreview = True
