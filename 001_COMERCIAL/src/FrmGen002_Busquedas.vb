@@ -123,12 +123,12 @@ Public Class FrmGen002_Busquedas
     End Sub
     Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BuscaDat.TextChanged
         Dim comandobusca As String = " DISTINC " & OdbConnection.GCampo1 & " As Codigo, upper(" & OdbConnection.GCampo2 & ") As Descripcion"
-        Dim dteurekamigo As String = "*" + BuscaDat.Text + "*"
+        Dim dteurekamigo As String = "*" + UCase(BuscaDat.Text).Replace("[", "[[]").Replace("?", "[?]").Replace("#", "[#]").Replace("*", "[*]") + "*"
 
         
         Try
             Dim filteredRows = From catalog In dt _
-                              Where UCase(catalog.Item("Codigo")) Like dteurekamigo Or UCase(catalog.Item("Descripcion")) Like dteurekamigo
+                              Where UCase(Convert.ToString(catalog.Item("Codigo"))) Like dteurekamigo Or UCase(Convert.ToString(catalog.Item("Descripcion"))) Like dteurekamigo
 
             ContieneDat.DataSource = If(filteredRows.Any, filteredRows.CopyToDataTable, dt.Clone)
         Catch ex As Exception
@@ -140,12 +140,12 @@ Public Class FrmGen002_Busquedas
     Private Sub SeleccionaRegistro()
         Try
             If ContieneDat.Rows.Count >= 1 Then
-                Dim Campo1 As String = ContieneDat.CurrentRow.Cells(0).Value
+                Dim Campo1 As String = Convert.ToString(ContieneDat.CurrentRow.Cells(0).Value)
                 If (Trim(Campo1) <> "" And Campo1 <> ".NULL.") Then 'validar
                     If sTipoSistema = "AdminPAQ" Then
                         GCodigo = ContieneDat.CurrentRow.Cells(0).Value
                         GDescripcion = ContieneDat.CurrentRow.Cells(1).Value
-                        Gidentificador = ContieneDat.CurrentRow.Cells(2).Value
+                        If ContieneDat.CurrentRow.Cells.Count > 2 Then Gidentificador = ContieneDat.CurrentRow.Cells(2).Value
                     Else
                         If ContieneDat.CurrentRow.Cells(0).Value IsNot System.DBNull.Value Then
                             GCodigo = ContieneDat.CurrentRow.Cells(0).Value
@@ -153,7 +153,7 @@ Public Class FrmGen002_Busquedas
                         If ContieneDat.CurrentRow.Cells(1).Value IsNot System.DBNull.Value Then
                             GDescripcion = ContieneDat.CurrentRow.Cells(1).Value
                         End If
-                        If ContieneDat.CurrentRow.Cells(2).Value IsNot System.DBNull.Value Then
+                        If ContieneDat.CurrentRow.Cells.Count > 2 AndAlso ContieneDat.CurrentRow.Cells(2).Value IsNot System.DBNull.Value Then
                             Gidentificador = ContieneDat.CurrentRow.Cells(2).Value
                         End If
                     End If
