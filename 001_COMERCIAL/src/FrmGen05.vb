@@ -105,8 +105,8 @@ Public Class FrmGen05
                 ' The adm* columns are aliased to the short AdminPAQ names so the grid
                 ' DataPropertyNames and the rest of this form work the same on both systems.
                 ds = ICLSDevuelveDts.DevuelveDTS("M8.CFOLIO,M2.CCODIGOCLIENTE CCODIGOC01,M8.CRAZONSOCIAL CRAZONSO01,M5.CCODIGOPRODUCTO CCODIGOP01,M5.CNOMBREPRODUCTO CNOMBREP01,seg.DEPTO,Ctk.clave,Seg.FECHA,M5.CIMPORTEEXTRA1 CIMPORTE01,M10.CFECHAEXTRA CFECHAEX01,M10.CUNIDADES,M10.CUNIDADESPENDIENTES CUNIDADE03,Seg.ESTADO,M8.CFECHA,M10.CIDMOVIMIENTO CIDMOVIM01,M2.CIDCLIENTEPROVEEDOR CIDCLIEN01,M5.CIDPRODUCTO CIDPRODU01,M8.CTEXTOEXTRA1 ORDEN_CLI,M8.CIDCONCEPTODOCUMENTO CIDCONCE01,M10.CIMPORTEEXTRA2 cimporte02, M8.CTOTALUNIDADES CTOTALUN01, M8.CUNIDADESPENDIENTES CUNIDADE01",
-                                                "admProductos M5 INNER JOIN admMovimientos M10 ON M5.CIDPRODUCTO=M10.CIDPRODUCTO AND M5.CIDPRODUCTO != 0 AND M10.CUNIDADESPENDIENTES > (M10.CUNIDADES * 0.01) LEFT JOIN admDocumentos M8 ON M8.CIDDOCUMENTO = M10.CIDDOCUMENTO AND M8.CIDDOCUMENTODE = 2 AND M8.CCANCELADO = 0 AND M8.CUNIDADESPENDIENTES > 0.01 INNER JOIN admClientes M2 ON M2.CIDCLIENTEPROVEEDOR = M8.CIDCLIENTEPROVEEDOR  LEFT JOIN seguimiento Seg ON M8.CFOLIO = Seg.CFOLIO LEFT JOIN tblconceptostk Ctk ON Ctk.ident = Seg.ESTADO AND Ctk.ctipodoc = 10",
-                                                "where tipodoc='P' ORDER BY Seg.CFOLIO ASC", 0)
+                                                "admProductos M5 INNER JOIN admMovimientos M10 ON M5.CIDPRODUCTO=M10.CIDPRODUCTO AND M5.CIDPRODUCTO != 0 AND M10.CUNIDADESPENDIENTES > (M10.CUNIDADES * 0.01) LEFT JOIN admDocumentos M8 ON M8.CIDDOCUMENTO = M10.CIDDOCUMENTO AND M8.CIDDOCUMENTODE = 2 AND M8.CCANCELADO = 0 AND M8.CUNIDADESPENDIENTES > 0.01 INNER JOIN admClientes M2 ON M2.CIDCLIENTEPROVEEDOR = M8.CIDCLIENTEPROVEEDOR  LEFT JOIN seguimiento Seg ON M8.CFOLIO = Seg.CFOLIO AND Seg.tipodoc='P' LEFT JOIN tblconceptostk Ctk ON Ctk.ident = Seg.ESTADO AND Ctk.ctipodoc = 10",
+                                                "ORDER BY Seg.CFOLIO ASC", 0)
 
             End If
             dtDatos = ds.Tables(0)
@@ -171,6 +171,9 @@ Public Class FrmGen05
     ''' </summary>
     Private Sub BuscarEntParciales(ByRef dtEmbarques As DataTable, rw As DataRow, ByRef fecha As String, folio As String, idmov As String, Optional tipBusca As Byte = 0)
         Try
+            Dim tmpFila As DataTable = rw.Table.Clone
+            tmpFila.ImportRow(rw)
+            rw = tmpFila.Rows(0)
             Dim dw As DataRow()
             If tipBusca = 2 Then
                 dw = dtEntParciales.Select("FECHANUE <= '" & fecha & "' AND FPEDIDO = " & folio & " AND IDMOV = " & idmov)
