@@ -123,13 +123,13 @@ Public Class FrmGen06
 
                 If IO.Directory.Exists(StrCadRuta) = False Then
                     IO.Directory.CreateDirectory(StrCadRuta)
-                    If IO.File.Exists(StrCadRuta & "\VFPOLEDBSetup.msi") = False Then
-                        Dim Buffer() As Byte = My.Resources.VFPOLEDBSetup
-                        Dim stream As New IO.FileStream(StrCadRuta & "\VFPOLEDBSetup.msi", IO.FileMode.Create, IO.FileAccess.Write)
-                        stream.Write(Buffer, 0, Buffer.Length)
-                        stream.Flush()
-                        stream.Close()
-                    End If
+                End If
+                If IO.File.Exists(StrCadRuta & "\VFPOLEDBSetup.msi") = False Then
+                    Dim Buffer() As Byte = My.Resources.VFPOLEDBSetup
+                    Dim stream As New IO.FileStream(StrCadRuta & "\VFPOLEDBSetup.msi", IO.FileMode.Create, IO.FileAccess.Write)
+                    stream.Write(Buffer, 0, Buffer.Length)
+                    stream.Flush()
+                    stream.Close()
                 End If
                 Dim aFileStream As System.IO.FileStream
                 aFileStream = IO.File.Create("C:/TemporalPRINOVIO/OLEDB.bat")
@@ -183,7 +183,7 @@ Public Class FrmGen06
     End Sub
 
     Private Sub txtClave2_TextChanged(sender As Object, e As EventArgs) Handles txtClave2.TextChanged
-        txtClave2.Text = "system"
+        txtClave2.Text = txtClave.Text
     End Sub
 
     Private Sub btnConcep_MouseUp(sender As Object, e As MouseEventArgs) Handles btnConcep.MouseUp
