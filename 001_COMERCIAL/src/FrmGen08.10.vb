@@ -42,14 +42,16 @@ Partial Public Class FrmGen08
             Exit Sub
         End If
 
-        ' While the text holds fewer than four characters, every key that reaches this point is
-        ' swallowed.
-        If Len(Me.txtIdEmpresa.Text) < 4 Then
+        ' Backspace is always let through so the text can be corrected.
+        If e.KeyChar = Chr(8) Then Exit Sub
+
+        ' Once the text holds four characters, every key that reaches this point is swallowed.
+        If Len(Me.txtIdEmpresa.Text) >= 4 Then
             e.Handled = True
             Exit Sub
         End If
 
-        ' From four characters on, letters are accepted in upper case and every other key is
+        ' Below four characters, letters are accepted in upper case and every other key is
         ' discarded.
         If Char.IsLetter(e.KeyChar) Then
             e.KeyChar = Char.ToUpper(e.KeyChar)
