@@ -476,7 +476,7 @@ Partial Public Class FrmGen08
         ' back.
         If e.ColumnIndex = 1 Then
 
-            If Me.dgvCatIngenieria(0, e.RowIndex).Value = 0 Then
+            If Me.dgvCatIngenieria(2, e.RowIndex).Value = 0 Then
 
                 Me.dgvCatIngenieria(1, e.RowIndex).Value = My.Resources.tick
                 Me.dgvCatIngenieria(2, e.RowIndex).Value = "1"
