@@ -72,6 +72,15 @@ Public Class WarehouseMovementsTests
         Assert.Equal(2, CInt(movi("idalm")))
     End Sub
 
+    ' M34005: an observation typed with an apostrophe (a name) is kept with the line of the pending entry.
+    <Fact>
+    Public Sub EntradaAdministrativaGuardaLaObservacionConApostrofo()
+        Empresa()
+        ConceptoDeEntrada()
+        Abre("M34005", Sub(f) CapturaYGuarda(f, {"codigo", "TAPA"}, {"cant", "5"}, {"almacen", "2"}, {"cObserv1", "Para O'Brien"}), mensajes)
+        Assert.Equal("Para O'Brien", Convert.ToString(Valor("SELECT observmov FROM transacciomovi")).Trim)
+    End Sub
+
     ' M41006 "Subproductos": the by-product typed with its order is kept as a pending entry of that order.
     <Fact>
     Public Sub SubproductoGuardaLaEntradaConSuOrden()
