@@ -60,9 +60,8 @@ Partial Public Class FrmGen22
 
             pImagen.Save(ms, System.Drawing.Imaging.ImageFormat.Png)
 
-            ' GetBuffer returns the stream's whole internal array, which can be longer than the
-            ' PNG data written.
-            bResultado = ms.GetBuffer()
+            ' ToArray returns only the PNG data written.
+            bResultado = ms.ToArray()
 
             ms.Close()
         End If
