@@ -50,7 +50,9 @@ Partial Public Class FrmRpCos01
 
                 Case Dm_PromPond
                     Dim iTConfGastos As Integer
-                    iTConfGastos = CInt(iCLSdevuelveDts.DevuelveValor("valor", "tblconfiguraciontk", "WHERE ident=48 AND ctipodoc=102", "S"))
+                    Dim sTConfGastos As String = iCLSdevuelveDts.DevuelveValor("valor", "tblconfiguraciontk", "WHERE ident=48 AND ctipodoc=102", "S")
+                    If sTConfGastos = "NULL" Then sTConfGastos = "-1"
+                    iTConfGastos = CInt(sTConfGastos)
                     If iTConfGastos = -1 Then
                         MsgBox("Debes de configurar el almacén para obtener el costo promedio por almacén", MsgBoxStyle.OkOnly)
                         Return 0
