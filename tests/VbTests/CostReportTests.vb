@@ -274,4 +274,28 @@ Public Class CostReportTests
         Assert.Equal(2, CInt(estructura.Rows(1)("idprodu01")))
         Assert.Equal(250.0, CDbl(estructura.Rows(1)("cantidad")))
     End Sub
+
+    ' The bill of materials (ClsFuncionesTK.EstructuraProducto, which costing and planning run) of
+    ' a product whose component has a structure of its own: 100 shirts take 2 sleeves each, a
+    ' sleeve 2.5 of cloth, so the cloth of the component's structure is listed too.
+    <Fact>
+    Public Sub EstructuraDeProducto_ExplotaLaEstructuraDelComponente()
+        PreparaEmpresa()
+        Const Campos As String = "INSERT INTO Estruc_Producto (padre,codigo,producto,idprodu01,id_molde,nombre,lineas,rh,comp_mt,unidad,cantidad,proceso,n_optimo,peso_u,peso_c,rango,RetirarMP) VALUES "
+        Ejecuta(Campos & "('0', '1', '1001', 1, 0, 'Playera', 1, 2, '1', 1, 1, 'ENS', 1, 0, 0, 0, 0)",
+                Campos & "('1', '2', '1001', 2, 0, 'Manga', 1, 0, '1', 1, 2, 'ENS', 1, 0, 0, 0, 0)",
+                Campos & "('0', '3', '1002', 2, 0, 'Manga', 1, 2, '1', 1, 1, 'ENS', 1, 0, 0, 0, 0)",
+                Campos & "('3', '4', '1002', 3, 0, 'Tela', 1, 0, '3', 1, 2.5, 'ENS', 1, 0, 0, 0, 0)")
+        Dim mensajes As New List(Of String)
+        Dim reloj As New Timer With {.Interval = 300}
+        AddHandler reloj.Tick, Sub() CierraMensajes(mensajes)
+        reloj.Start()
+        Dim estructura = New COMERCIAL.ClsFuncionesTK().EstructuraProducto(1, 100.0)
+        reloj.Stop()
+        Assert.Empty(mensajes)
+        Assert.Equal(3, estructura.Rows.Count)
+        Assert.Equal(3, CInt(estructura.Rows(2)("idprodu01")))
+        Assert.Equal(500.0, CDbl(estructura.Rows(2)("cantidad")))
+    End Sub
+
 End Class
