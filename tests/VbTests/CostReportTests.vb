@@ -298,4 +298,16 @@ Public Class CostReportTests
         Assert.Equal(500.0, CDbl(estructura.Rows(2)("cantidad")))
     End Sub
 
+    ' The standard cost of an order's product (ClsFuncionesTK.dCostoEst, which the finished goods
+    ' entry shows) on the host system: its resin, 2.5 a piece at a standard cost of 4, costs 10.
+    <Fact>
+    Public Sub CostoEstandar_CuestaLaMateriaPrimaDeLaOrden()
+        PreparaEmpresa()
+        Ejecuta(Script("moldesC"),
+                "INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE, CCOSTOESTANDAR, CMETODOCOSTEO, CTIPOPRODUCTO) VALUES (2, '2002', 'Resina', 1, 4, 7, 1)",
+                "INSERT INTO planea_produccion (codigo, orden, folio, tipodoc, padre, idprodu01, proceso, seriedoc, seccion, subgrupo, grupo, CANTIDAD, CANTIDAD_U, RESERVADO, producir, serie, bcierrecos) VALUES ('2', 12, 'A', 'OP', '1', 2, 'ENS', '', 3, '1', 0, 25, 2.5, 0, 25, 1, 0)")
+        Dim gastosI, gastosA As Double
+        Dim costo = New COMERCIAL.ClsFuncionesTK().dCostoEst(1, "12A->OP", "ENS", gastosI, gastosA, "", "", 0, 1, 0)
+        Assert.Equal(10.0, costo)
+    End Sub
 End Class
