@@ -22,7 +22,7 @@ Partial Public Class ClsFuncionesTK
             ' Keeps the per-unit quantity before CANTIDAD is scaled below.
             dtsBasculas.Rows(iFilasXagregar)("CANTIDAD_U") = dtsBasculas.Rows(iFilasXagregar)("CANTIDAD")
             dtsBasculas.Rows(iFilasXagregar)("PASA_EXP") = CBool(False)
-            dtsBasculas.Rows(iFilasXagregar)("EXPLOSION") = CBool(True)
+            dtsBasculas.Rows(iFilasXagregar)("EXPLOSION") = CBool(False)
             dtsBasculas.Rows(iFilasXagregar)("SALIDA_ACT") = "0"
             dtsBasculas.Rows(iFilasXagregar)("IDENT") = "0"
             dtsBasculas.Rows(iFilasXagregar)("SUFIJO") = SUFIJO_C
