@@ -275,11 +275,22 @@ Public Class CostReportTests
         Assert.Equal(250.0, CDbl(estructura.Rows(1)("cantidad")))
     End Sub
 
+    ' The same explosion of a product whose component has a structure of its own: 100 shirts take
+    ' 2 sleeves each, a sleeve 2.5 of cloth, so the cloth of the component's structure is listed too.
+    <Fact>
+    Public Sub ExplosionDeEstructura_ExplotaLaEstructuraDelComponente()
+        ExplotaLaEstructuraDelComponente(Function(funciones) funciones.EstructuraProductoRecursiva(1, 100.0))
+    End Sub
+
     ' The bill of materials (ClsFuncionesTK.EstructuraProducto, which costing and planning run) of
-    ' a product whose component has a structure of its own: 100 shirts take 2 sleeves each, a
-    ' sleeve 2.5 of cloth, so the cloth of the component's structure is listed too.
+    ' the same product.
     <Fact>
     Public Sub EstructuraDeProducto_ExplotaLaEstructuraDelComponente()
+        ExplotaLaEstructuraDelComponente(Function(funciones) funciones.EstructuraProducto(1, 100.0))
+    End Sub
+
+    ''' <summary>Runs the explosion given on 100 shirts whose sleeve has a structure of its own: the sleeve's cloth is listed.</summary>
+    Private Sub ExplotaLaEstructuraDelComponente(ByVal explosion As Func(Of COMERCIAL.ClsFuncionesTK, DataTable))
         PreparaEmpresa()
         Const Campos As String = "INSERT INTO Estruc_Producto (padre,codigo,producto,idprodu01,id_molde,nombre,lineas,rh,comp_mt,unidad,cantidad,proceso,n_optimo,peso_u,peso_c,rango,RetirarMP) VALUES "
         Ejecuta(Campos & "('0', '1', '1001', 1, 0, 'Playera', 1, 2, '1', 1, 1, 'ENS', 1, 0, 0, 0, 0)",
@@ -290,7 +301,7 @@ Public Class CostReportTests
         Dim reloj As New Timer With {.Interval = 300}
         AddHandler reloj.Tick, Sub() CierraMensajes(mensajes)
         reloj.Start()
-        Dim estructura = New COMERCIAL.ClsFuncionesTK().EstructuraProducto(1, 100.0)
+        Dim estructura As DataTable = explosion(New COMERCIAL.ClsFuncionesTK())
         reloj.Stop()
         Assert.Empty(mensajes)
         Assert.Equal(3, estructura.Rows.Count)
