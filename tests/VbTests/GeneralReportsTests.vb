@@ -357,6 +357,20 @@ Public Class GeneralReportsTests
         Assert.True(visible)
     End Sub
 
+    ' The host company's backup list that the company's open keeps (ClsGeneraTablas.GenereArchivoRespaldo):
+    ' every table of the program goes into ADMINRESP.dat, the last ones of the list too.
+    <Fact>
+    Public Sub Empresas_ListaDeRespaldoTieneTodasLasTablas()
+        Dim carpeta As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(carpeta)
+        IO.File.WriteAllText(IO.Path.Combine(carpeta, "ADMINRESP.dat"), "")
+        Call New COMERCIAL.ClsGeneraTablas().GenereArchivoRespaldo(carpeta)
+        Dim lineas = IO.File.ReadAllLines(IO.Path.Combine(carpeta, "ADMINRESP.dat"))
+        IO.Directory.Delete(carpeta, True)
+        Assert.Contains("tblcostosgraltk.*", lineas)
+        Assert.Contains("tblReservado.*", lineas)
+    End Sub
+
     ' M70001 "Acerca de..." (FrmGen17): the program's version.
     <Fact>
     Public Sub AcercaDe_MuestraLaVersion()
