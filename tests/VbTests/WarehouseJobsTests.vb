@@ -188,6 +188,28 @@ Public Class WarehouseJobsTests
         Assert.Equal(7.0, CDbl(Consulta("SELECT ent_prod FROM planea_produccion WHERE codigo = '1'").Rows(0)(0)))
     End Sub
 
+    ' Two changes saved one after the other (10 to 7, then 5): each moves the order's delivered
+    ' total and the lot's balance from the last saved quantity.
+    <Fact>
+    Public Sub ModificaDosVecesLaEntradaDesdeLoUltimoGuardado()
+        EmpresaElegida()
+        EntradaDelMes()
+        Dim forma = NuevaForma("FrmAlm03")
+        Muestra(forma,
+            Sub()
+                Espera(Function() Busca(Of TextBox)(forma, "txtOrdP").Enabled)
+                AbreEntrada(forma)
+                Dim grid = Busca(Of DataGridView)(forma, "DgvMovAlmacen")
+                grid.Item(3, 0).Value = "7"
+                Clic(forma, "tsbAceptar")
+                grid.Item(3, 0).Value = "5"
+                Clic(forma, "tsbAceptar")
+            End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Assert.Equal(5.0, CDbl(Consulta("SELECT ent_prod FROM planea_produccion WHERE codigo = '1'").Rows(0)(0)))
+        Assert.Equal(5.0, CDbl(Consulta("SELECT cunidades FROM acumuladolotestk WHERE lote = '12A01->P'").Rows(0)(0)))
+    End Sub
+
     ' A change that would leave the lot below zero is refused, and nothing is written.
     <Fact>
     Public Sub NoModificaUnaEntradaSiElLoteQuedaNegativo()
