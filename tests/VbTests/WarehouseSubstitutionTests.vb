@@ -119,6 +119,20 @@ Public Class WarehouseSubstitutionTests
         Assert.Equal({"RESINA|2", "PIGMENTO|3"}, materiales.ToArray)
     End Sub
 
+    ' M37002: Buscar pressed again lists each open order once in the start-folio list.
+    <Fact>
+    Public Sub ConsumosListaCadaOrdenUnaVezAlVolverACargar()
+        Consumos()
+        Dim folios As New List(Of String)
+        DesdeMenu("M37002", Sub(f)
+                                Pulsa(f, "ToolStripButton1")
+                                Pulsa(f, "ToolStripButton1")
+                                For Each o In Control(Of ComboBox)(f, "cmbFolioInicio").Items : folios.Add(o.ToString) : Next
+                            End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Assert.Equal({"12A01->P", "13A01->P"}, folios.ToArray)
+    End Sub
+
     ' The orders 12 to 13 chosen by folio, 202 kg of their raw material typed and Aceptar; the
     ' materials listed (code|warehouse) are added to materiales.
     Private Shared Sub Reparte(ByVal f As Form, ByVal materiales As List(Of String))
