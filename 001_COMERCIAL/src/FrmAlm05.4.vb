@@ -73,7 +73,7 @@ Partial Public Class FrmAlm05
                             Dim dtRservados As DataTable
                             dtRservados = iclsDevuelveDts.DevuelveDTS("lote,cantidad", "tblreservado", "where idplanea=" & DgvSalidas.Item("Column23", iProducto).Value, 0).Tables(0)
                             For g = 0 To dtRservados.Rows.Count - 1
-                                iclsManttoTablas.operacion("update acumuladolotestk set  cunidades = cunidades-" & dtRservados(g).Item(1) & " where lote='" & dtRservados(g).Item(0) & "'")
+                                iclsManttoTablas.operacion("update acumuladolotestk set  cunidades = cunidades-" & dtRservados(g).Item(1) & " where lote='" & dtRservados(g).Item(0) & "' and Cidprodu01=" & sCampoProducto)
                                 dReservado += CDbl(dtRservados(g).Item(1))
                             Next
                             iCalcula = CDbl(DgvSalidas.Item("cant", iProducto).Value) - (CDbl(sLotePP) + dReservado)
