@@ -96,7 +96,7 @@ Partial Public Class FrmAlm06
                                     Dim dtAcumulado As DataTable = iclsDevuelveDts.DevuelveDTS("lote,acumulado", "tblreservado", "where idplanea=" & DgvEntradas.Item(m_siIDPlanea, i).Value, 0).Tables(0)
                                     For j = 0 To dtAcumulado.Rows.Count - 1
                                         Dim nCantidadRestar As Double = dtAcumulado(j)(1) - DgvEntradas.Item(cant.Index, i).Value
-                                        iclsManttoTablas.operacion("update acumuladolotestk set  cunidades = cunidades-" & nCantidadRestar & " where lote='" & dtAcumulado(j)(0) & "'")
+                                        iclsManttoTablas.operacion("update acumuladolotestk set  cunidades = cunidades-" & nCantidadRestar & " where lote='" & dtAcumulado(j)(0) & "' and Cidprodu01=" & cidProducto)
                                         iclsManttoTablas.operacion("Update tblreservado set acumulado=acumulado-" & nCantidadRestar & " WHERE idplanea=" & DgvEntradas.Item(m_siIDPlanea, i).Value)
                                         nCantidadAcumulado += dtAcumulado(j)(1)
                                     Next
