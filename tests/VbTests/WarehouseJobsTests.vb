@@ -210,6 +210,34 @@ Public Class WarehouseJobsTests
         Assert.Equal(5.0, CDbl(Consulta("SELECT cunidades FROM acumuladolotestk WHERE lote = '12A01->P'").Rows(0)(0)))
     End Sub
 
+    ' An exit of 4 caps of order 12 deleted: the 4 go back to the lot and off the order's exit total.
+    <Fact>
+    Public Sub EliminaUnaSalidaDeProductoTerminadoYLaDevuelveAlLoteYALaOrden()
+        EmpresaElegida()
+        EntradaDelMes()
+        Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE) VALUES (61, '33', 'Salida de produccion', 33)")
+        Ejecuta("INSERT INTO admDocumentos (CIDDOCUMENTO, CIDCONCEPTODOCUMENTO, CIDDOCUMENTODE, CFOLIO, CFECHA) VALUES (6, 61, 33, 8, '" & Date.Today.ToString("yyyyMMdd") & "')")
+        Ejecuta("INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTO, CIDDOCUMENTODE, CIDPRODUCTO, CIDALMACEN, CUNIDADES, CTEXTOEXTRA1, CTEXTOEXTRA2, CIMPORTEEXTRA3) VALUES (10, 6, 33, 1, 2, 4, '12A01->P', '1', 1)")
+        Ejecuta("UPDATE acumuladolotestk SET cunidades = 6", "UPDATE planea_produccion SET salida_act = 4 WHERE codigo = '1'")
+        Dim forma = NuevaForma("FrmAlm03")
+        Muestra(forma,
+            Sub()
+                Espera(Function() Busca(Of TextBox)(forma, "txtOrdP").Enabled)
+                Busca(Of ComboBox)(forma, "cmbTipo").SelectedIndex = 1
+                Odb.GetField("tipoMovimiento").SetValue(Nothing, "salidaPT")
+                Campo(forma, "idMov1", "61")
+                Busca(Of TextBox)(forma, "txtOrdP").Text = "8"
+                Llama(forma, "txtOrdP_LostFocus", forma, EventArgs.Empty)
+                Dim grid = Busca(Of DataGridView)(forma, "DgvMovAlmacen")
+                grid.CurrentCell = grid.Item(0, 0)
+                Llama(forma, "tsbEliminar_Click", forma, EventArgs.Empty)
+            End Sub, mensajes, DialogResult.Yes)
+        Assert.Equal({"Deseas eliminar la partida seleccionada"}, mensajes.ToArray)
+        Assert.Equal(0, Consulta("SELECT * FROM admMovimientos WHERE CIDMOVIMIENTO = 10").Rows.Count)
+        Assert.Equal(0.0, CDbl(Consulta("SELECT salida_act FROM planea_produccion WHERE codigo = '1'").Rows(0)(0)))
+        Assert.Equal(10.0, CDbl(Consulta("SELECT cunidades FROM acumuladolotestk WHERE lote = '12A01->P'").Rows(0)(0)))
+    End Sub
+
     ' A change that would leave the lot below zero is refused, and nothing is written.
     <Fact>
     Public Sub NoModificaUnaEntradaSiElLoteQuedaNegativo()
