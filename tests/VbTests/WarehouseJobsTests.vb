@@ -134,6 +134,8 @@ Public Class WarehouseJobsTests
         Assert.Equal("Proceso terminado... Puede continuar", aviso)
         Assert.True(CBool(Consulta("SELECT bautor FROM planea_produccion WHERE ident = 3").Rows(0)(0)))
         Assert.False(CBool(Consulta("SELECT bautor FROM planea_produccion WHERE ident = 2").Rows(0)(0)))
+        ' the product whose materials were authorized is marked too
+        Assert.True(CBool(Consulta("SELECT bautor FROM planea_produccion WHERE ident = 1").Rows(0)(0)))
     End Sub
 
     ''' <summary>
