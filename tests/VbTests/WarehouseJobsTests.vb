@@ -335,4 +335,32 @@ Public Class WarehouseJobsTests
         Assert.False(CBool(Consulta("SELECT bautor FROM planea_produccion WHERE ident = 3").Rows(0)(0)))
     End Sub
 
+    ' A later save, once the last authorization has gone stale, takes the key typed for it.
+    <Fact>
+    Public Sub AutorizacionDeExcedentesAceptaLaClaveDelSiguienteGuardado()
+        EmpresaElegida()
+        Pigmento()
+        Dim clave = ClaveAutorizada()
+        Dim forma = NuevaForma("FrmAmp04")
+        Dim aviso As String = Nothing
+        Muestra(forma,
+            Sub()
+                EligeOrdenYProducto(forma)
+                Dim grid = Busca(Of DataGridView)(forma, "dgvAutoMP")
+                Dim etiqueta = Busca(Of Label)(forma, "lblMensajes")
+                For Each fila In {1, 0}
+                    grid.Rows(fila).Cells("bautor").Value = True
+                    Busca(Of MaskedTextBox)(forma, "mskAcceso").Text = clave
+                    ' the previous authorization an hour old
+                    CType(forma.GetType().GetField("ICLSLlenaControl", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(forma), COMERCIAL.CLSLlenaControl).Autorizationdate = Now.AddHours(-1)
+                    etiqueta.Text = ""
+                    Clic(forma, "tstGuardar")
+                    Espera(Function() etiqueta.Text.StartsWith("Proceso terminado") OrElse etiqueta.Text.StartsWith("Se necesita"))
+                    aviso = etiqueta.Text
+                Next
+            End Sub, mensajes)
+        Assert.Equal("Proceso terminado... Puede continuar", aviso)
+        Assert.True(CBool(Consulta("SELECT bautor FROM planea_produccion WHERE ident = 2").Rows(0)(0)))
+    End Sub
+
 End Class
