@@ -601,4 +601,25 @@ Public Class CostJobsTests
         Assert.Equal(5, vueltas)
         Assert.Equal(0, griseado)
     End Sub
+
+    ' M44005: Supr on one row of a process deletes that row alone; the same process under another
+    ' cost centre keeps its row.
+    <Fact>
+    Public Sub ProrrateoEliminaSoloElRenglonElegido()
+        DatosProrrateo()
+        Ejecuta("INSERT INTO tblConcepGastosPrinovio (Codconcep, Nomconcep, tipogasto, estado) VALUES ('ADM', 'Administración', 1, 0)",
+                "INSERT INTO tbldetallecostostk (idcosto, idproceso, porcentaje, idconcepto, Cantidad, Factor) VALUES (1, 1, 30, 1, 2, 0)",
+                "INSERT INTO tbldetallecostostk (idcosto, idproceso, porcentaje, idconcepto, Cantidad, Factor) VALUES (1, 1, 20, 2, 2, 0)")
+        Dim mensajes As New List(Of String)
+        DesdeMenu("M44005",
+            Sub(f)
+                Dim grid = Control(Of DataGridView)(f, "DgvdetalleCostos")
+                grid.CurrentCell = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("Cgasto").Value).Trim() = "Indirectos").Cells("Cproceso")
+                Llama(f, "DgvdetalleCostos_KeyDown", grid, New KeyEventArgs(Keys.Delete))
+            End Sub, mensajes, DialogResult.Yes)
+
+        Assert.Equal({"Desea eliminar el registro seleccionado"}, mensajes)
+        Assert.Equal(2, CInt(Valor("SELECT idconcepto FROM tbldetallecostostk")))
+    End Sub
+
 End Class
