@@ -622,4 +622,22 @@ Public Class CostJobsTests
         Assert.Equal(2, CInt(Valor("SELECT idconcepto FROM tbldetallecostostk")))
     End Sub
 
+    ' M44006: after an expense is loaded, a new code typed in its place leaves nothing to delete; the
+    ' loaded expense stays.
+    <Fact>
+    Public Sub GastoExtraNuevoNoEliminaElAnterior()
+        Empresa("Cj", "tblgextras", "tblmonext")
+        Ejecuta("INSERT INTO tblgextras (codgtoext, nomgtoext, iunigtoext) VALUES ('FLE', 'Fletes', 0)")
+        Dim mensajes As New List(Of String)
+        DesdeMenu("M44006",
+            Sub(f)
+                Escribe(f, "TxtCodigo", "FLE")
+                Llama(f, "TxtCodigo_LostFocus", f, EventArgs.Empty)
+                Escribe(f, "TxtCodigo", "EMB")
+                Llama(f, "TxtCodigo_LostFocus", f, EventArgs.Empty)
+                Clic(f, "tsbEliminar")
+            End Sub, mensajes, DialogResult.Yes)
+
+        Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM tblgextras WHERE codgtoext='FLE'")))
+    End Sub
 End Class
