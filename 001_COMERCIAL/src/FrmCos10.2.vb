@@ -123,7 +123,7 @@ Partial Public Class FrmCos10
                 Else
                     ' Same label built with CASE instead of IIF for the non-AdminPAQ system; the
                     ' filter keeps only open production orders, ordered by orden.
-                    dtMovimientos = iCLSdevuelveDts.DevuelveDTS("CASE WHEN (seriedoc='' or seriedoc=NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END as folio,ident",
+                    dtMovimientos = iCLSdevuelveDts.DevuelveDTS("CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END as folio,ident",
                                                             "planea_produccion",
                                                             "WHERE seccion=1 AND padre='0' and ent_prod>0 and bcierrecos=0 order by orden", 0).Tables(0)
                 End If
@@ -131,6 +131,7 @@ Partial Public Class FrmCos10
                 '----Limpia datagrid antes de cargar nuevamente
                 dgvDestino.Rows.Clear()
                 dgvFuente.Rows.Clear()
+                cmbFolioInicio.Items.Clear()
 
                 '---------Verificar si existen movimientos en la planeacion para poder cargar el combo de folioInicio y folioFin
                 If (dtMovimientos.Rows.Count > 0) Then
@@ -143,11 +144,11 @@ Partial Public Class FrmCos10
                     cmbFolioInicio.Text = dtMovimientos(0)(0).ToString.Trim()
 
                     If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                        cmbFolioFin.DataSource = iCLSdevuelveDts.DevuelveDTS("IIF(seriedoc='',RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)),RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc+'_'+seriedoc))) as folio",
+                        cmbFolioFin.DataSource = iCLSdevuelveDts.DevuelveDTS("IIF(seriedoc='',RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)),RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc))) as folio",
                                                                 "planea_produccion",
                                                                 "WHERE seccion=1 AND padre='0' and ent_prod>0 and bcierrecos=0", CInt(eMtoTabla.Zero)).Tables(0)
                     Else
-                        cmbFolioFin.DataSource = iCLSdevuelveDts.DevuelveDTS("CASE WHEN (seriedoc='' or seriedoc=NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END as folio",
+                        cmbFolioFin.DataSource = iCLSdevuelveDts.DevuelveDTS("CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END as folio",
                                                           "planea_produccion",
                                                           "WHERE seccion=1 AND padre='0' and ent_prod>0 and bcierrecos=0", 0).Tables(0)
                     End If
