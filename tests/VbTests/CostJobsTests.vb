@@ -640,4 +640,24 @@ Public Class CostJobsTests
 
         Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM tblgextras WHERE codgtoext='FLE'")))
     End Sub
+
+    ' M44004: the code of the cost the grid shows selected, changed and saved, renames that cost.
+    <Fact>
+    Public Sub MontoAIndirectoCambiaElCodigo()
+        Empresa("Cj", "tblcostosgraltk", "tblcostunidmtks", "procesos")
+        Dim mensajes = Menu("M44004_Click_1", "FrmCos03",
+            Function(f)
+                Escribe(f, "txtCodigoP", "REN")
+                Escribe(f, "txtNombreP", "Renta")
+                Escribe(f, "txtMonto", "19200")
+                CType(Busca(f, "cmbunidad"), ComboBox).SelectedIndex = 3
+                Clic(f, "tstAnalizar")
+                Escribe(f, "txtCodigoP", "RNT")
+                Clic(f, "tstAnalizar")
+                Return True
+            End Function)
+
+        Assert.Empty(mensajes)
+        Assert.Equal("RNT", CStr(Valor("SELECT Codcosto FROM tblcostosgraltk")).Trim())
+    End Sub
 End Class
