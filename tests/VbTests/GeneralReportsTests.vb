@@ -160,6 +160,19 @@ Public Class GeneralReportsTests
         Assert.Equal(GetType(COMERCIAL.FrmGen05), forma)
     End Sub
 
+    ' FrmGen05: an order with no tracking row yet is listed under Ventas.
+    <Fact>
+    Public Sub EstadoDePedidos_PedidoSinSeguimientoEnVentas()
+        Pedidos("seguimiento", "tblconceptostk", "log_entregas_parciales")
+        Ejecuta("DELETE FROM seguimiento WHERE cfolio = 102")
+        DesdeMenu("M50003", Sub(f)
+                                Espera(Function() Control(Of RadioButton)(f, "rbDA").Checked)
+                                Control(Of RadioButton)(f, "rdoFVentas").Checked = True
+                                Llama(f, "rdoFVentas_Click", f, EventArgs.Empty)
+                                Assert.Equal({"102"}, Columna(Control(Of DataGridView)(f, "dgvReporte"), "CFOLIO").ToArray)
+                            End Sub)
+    End Sub
+
     ' FrmGen05 by folio: the order's status history; a folio with none says so.
     <Fact>
     Public Sub EstadoDePedidos_HistoriaDelFolio()
