@@ -180,7 +180,7 @@ Partial Public Class ClsFuncionesSDK
                                 Else
                                 End If
                             Else
-                                Dim numplaneas = iclsDevuelveDts.DevuelveValor("pp.seccion", "planea_produccion pp INNER JOIN admProductos p ON pp.idprodu01 = p.cidproducto ", "WHERE CASE WHEN (pp.seriedoc='' or pp.seriedoc=NULL) THEN RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc)) ELSE RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc))+'_'+RTRIM(LTRIM(pp.seriedoc)) END = '" & lote & "' and p.ccodigoproducto ='" & rosenBird & "'", "I")
+                                Dim numplaneas = iclsDevuelveDts.DevuelveValor("pp.seccion", "planea_produccion pp INNER JOIN admProductos p ON pp.idprodu01 = p.cidproducto ", "WHERE CASE WHEN (pp.seriedoc='' or pp.seriedoc IS NULL) THEN RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc)) ELSE RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc))+'_'+RTRIM(LTRIM(pp.seriedoc)) END = '" & lote & "' and p.ccodigoproducto ='" & rosenBird & "'", "I")
                                 If numplaneas > 2 Then
                                     Dim costoProm As Double = 0
                                     For Each iclsC In OdbConnection.lstCapas

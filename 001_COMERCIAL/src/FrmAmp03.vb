@@ -45,7 +45,7 @@ Public Class FrmAmp03
                                                   "WHERE (Seg.ESTADO = 21 OR Seg.ESTADO = 22) AND (EMPTY(PP.PADRE) OR PP.PADRE='0') " _
                                                   & "ORDER BY orden, folio", 0)
             Else
-                dsP = ICLSDevuelveDts.DevuelveDTS("CASE WHEN (PP.seriedoc='' or PP.seriedoc=NULL) " _
+                dsP = ICLSDevuelveDts.DevuelveDTS("CASE WHEN (PP.seriedoc='' or PP.seriedoc IS NULL) " _
                                                   & "THEN RTRIM(LTRIM(STR(PP.orden)))+RTRIM(LTRIM(PP.folio+'->'+PP.tipodoc)) " _
                                                   & "ELSE RTRIM(LTRIM(STR(PP.orden)))+RTRIM(LTRIM(PP.folio+'->'+PP.tipodoc+'_'+PP.seriedoc)) " _
                                                   & "END AS Codigo," _

@@ -27,7 +27,7 @@ Partial Public Class FrmCmp02
             ' '0'. Here the join also matches partida to characters 2-3 of folio, e.g. folio "X05"
             ' gives partida 5. The display text must match the expression used later to find the
             ' last ident.
-            CmbOrdProdIni.DataSource = ICLSdevuelveDTS.DevuelveDTS("CASE WHEN (seriedoc='' or seriedoc=NULL) THEN LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc)) ELSE LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc+'_'+seriedoc)) END orden,ident", "planea_produccion inner join seguimiento on (planea_produccion.orden=seguimiento.cfolio and planea_produccion.tipodoc=seguimiento.tipodoc and planea_produccion.SERIEDOC=seguimiento.SERIE and CAST(SUBSTRING(planea_produccion.folio,2,2) as int)=seguimiento.partida )", "where seguimiento.estado>=21 and bcierrecos=0 and padre='0'").Tables(0)
+            CmbOrdProdIni.DataSource = ICLSdevuelveDTS.DevuelveDTS("CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc)) ELSE LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc+'_'+seriedoc)) END orden,ident", "planea_produccion inner join seguimiento on (planea_produccion.orden=seguimiento.cfolio and planea_produccion.tipodoc=seguimiento.tipodoc and planea_produccion.SERIEDOC=seguimiento.SERIE and CAST(SUBSTRING(planea_produccion.folio,2,2) as int)=seguimiento.partida )", "where seguimiento.estado>=21 and bcierrecos=0 and padre='0'").Tables(0)
         End If
 
         'Procesos Maquilas
@@ -79,7 +79,7 @@ Partial Public Class FrmCmp02
                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
                     iIdentFin = ICLSdevuelveDTS.DevuelveValor("MAX(ident)", "planea_produccion", "where IIF(seriedoc='',LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc)),LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc+'_'+seriedoc)))='" + CmbOrdProdIni.Text.Replace("'", "''") + "' and seccion<=2", "S")
                 Else
-                    iIdentFin = ICLSdevuelveDTS.DevuelveValor("max(ident)", "planea_produccion", "where CASE WHEN (seriedoc='' or seriedoc=NULL) THEN LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc)) ELSE LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc+'_'+seriedoc)) END = '" + CmbOrdProdIni.Text.Replace("'", "''") + "' and seccion<=2", "S")
+                    iIdentFin = ICLSdevuelveDTS.DevuelveValor("max(ident)", "planea_produccion", "where CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc)) ELSE LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc+'_'+seriedoc)) END = '" + CmbOrdProdIni.Text.Replace("'", "''") + "' and seccion<=2", "S")
                 End If
             End If
 

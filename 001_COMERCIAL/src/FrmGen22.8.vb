@@ -110,7 +110,7 @@ Partial Public Class FrmGen22
         '------------------------------------------------------------------------
         'busco una produccion de datamov---PRODUCCION: Folio=CODIGO+Padre
         '------------------------------------------------------------------------
-        GCampo1 = "CASE WHEN (seriedoc=NULL or seriedoc='') THEN LTRIM(RTRIM(STR(orden)+pp.folio))+'->'+RTRIM(LTRIM(PP.tipodoc)) ELSE LTRIM(RTRIM(STR(orden)+pp.folio))+'->'+RTRIM(LTRIM(PP.tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END"
+        GCampo1 = "CASE WHEN (seriedoc IS NULL or seriedoc='') THEN LTRIM(RTRIM(STR(orden)+pp.folio))+'->'+RTRIM(LTRIM(PP.tipodoc)) ELSE LTRIM(RTRIM(STR(orden)+pp.folio))+'->'+RTRIM(LTRIM(PP.tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END"
         GCampo2 = "cnombrep01"
         GCampo3 = "ident"
         Gtabla = "planea_produccion PP "

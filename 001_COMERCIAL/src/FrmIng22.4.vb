@@ -102,7 +102,7 @@ Partial Public Class FrmIng22
                                                  "planea_produccion pp inner join seguimiento s on pp.orden = s.cfolio and pp.SERIEDOC = s.SERIE INNER JOIN tblconceptostk ON s.estado = tblconceptostk.ident",
                                                  "WHERE pp.seccion=1 AND pp.padre='0' AND s.estado >= 22 and pp.cancel_vir = 0 and pp.bcierrecos = 0 order by pp.ident", 1).Tables(0)
                 Else
-                    dtoptemp = iClsDevuelveDts.DevuelveDTS("distinct CASE WHEN (pp.seriedoc='' or pp.seriedoc=NULL) THEN RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc)) ELSE RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc))+'_'+RTRIM(LTRIM(pp.seriedoc)) END as Codigo," & _
+                    dtoptemp = iClsDevuelveDts.DevuelveDTS("distinct CASE WHEN (pp.seriedoc='' or pp.seriedoc IS NULL) THEN RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc)) ELSE RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc))+'_'+RTRIM(LTRIM(pp.seriedoc)) END as Codigo," & _
                                              " pp.cnombrep01 as Descripcion, pp.ident as Identificador",
                                                  "planea_produccion pp inner join seguimiento s on pp.orden = s.cfolio and pp.SERIEDOC = s.SERIE INNER JOIN tblconceptostk ON s.estado = tblconceptostk.ident",
                                                  "WHERE pp.seccion=1 AND pp.padre='0' AND s.estado >= 22 and pp.cancel_vir = 0 and pp.bcierrecos = 0 order by pp.ident", 2).Tables(0)
@@ -114,7 +114,7 @@ Partial Public Class FrmIng22
                                                  "planea_produccion pp inner join seguimiento s on pp.orden = s.cfolio and pp.SERIEDOC = s.SERIE INNER JOIN tblconceptostk ON s.estado = tblconceptostk.ident INNER jOIN tblCupones c on pp.ident = c.Id_docto",
                                                  "WHERE pp.seccion=1 AND pp.padre='0' AND s.estado >= 22 and pp.cancel_vir = 0 and pp.bcierrecos = 0 and c.Estatus <> 0 order by pp.ident", 3).Tables(0)
                 Else
-                    dtoptemp = iClsDevuelveDts.DevuelveDTS("distinct CASE WHEN (pp.seriedoc='' or pp.seriedoc=NULL) THEN RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc)) ELSE RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc))+'_'+RTRIM(LTRIM(pp.seriedoc)) END as Codigo," & _
+                    dtoptemp = iClsDevuelveDts.DevuelveDTS("distinct CASE WHEN (pp.seriedoc='' or pp.seriedoc IS NULL) THEN RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc)) ELSE RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc))+'_'+RTRIM(LTRIM(pp.seriedoc)) END as Codigo," & _
                                              " pp.cnombrep01 as Descripcion, pp.ident as Identificador",
                                                  "planea_produccion pp inner join seguimiento s on pp.orden = s.cfolio and pp.SERIEDOC = s.SERIE INNER JOIN tblconceptostk ON s.estado = tblconceptostk.ident INNER jOIN tblCupones c on pp.ident = c.Id_docto",
                                                  "WHERE pp.seccion=1 AND pp.padre='0' AND s.estado >= 22 and pp.cancel_vir = 0 and pp.bcierrecos = 0 and c.Estatus <> 0 order by pp.ident", 4).Tables(0)

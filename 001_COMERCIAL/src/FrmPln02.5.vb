@@ -25,7 +25,7 @@ Partial Public Class FrmPln02
                                                       "where padre='0' and s.estado=" & iEstadoComp & " and pp.serie=1 and partida=VAL(SUBSTR(folio,2))",
                                                       CByte(LOTE + PARTIDA)).Tables([CSTR])
             Else
-                dtDatos = ICLSDevuelveDts.DevuelveDTS("CASE WHEN (seriedoc=NULL or SERIEDOC='')  THEN LTRIM(RTRIM(str(orden)+folio+'->'+PP.tipodoc)) ELSE L" +
+                dtDatos = ICLSDevuelveDts.DevuelveDTS("CASE WHEN (seriedoc IS NULL or SERIEDOC='')  THEN LTRIM(RTRIM(str(orden)+folio+'->'+PP.tipodoc)) ELSE L" +
                                                       "TRIM(RTRIM(str(orden)))+RTRIM(LTRIM(folio))+'->'+RTRIM(LTRIM(PP.tipodoc))+'_'+RTRIM(LTRIM(seriedoc))" +
                                                       " END as LOTE,cfechaex01,padre,S.estado,CIDMOVIM01,CANCEL_VIR,CODIGO,ORDEN,FOLIO,IDENT,SERIEDOC",
                                                       "seguimiento S inner join planea_produccion PP on (S.cfolio=PP.orden and s.tipodoc=pp.tipodoc and s." +

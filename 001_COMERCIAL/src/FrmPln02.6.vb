@@ -52,7 +52,7 @@ Partial Public Class FrmPln02
                     ' and process on rows that are not cancelled.
                     cSerie_Docto = ICLSDevuelveDts.DevuelveValor("SUM(PRODUCIR)", "planea_produccion", "WHERE IIF(seriedoc='',RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)),RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)))='" & LiteralSql(cboOrdenP.Text.Trim) & "' AND IDPRODU01=" & iIDPRODUCTO & " AND CANCEL_VIR =" & sCANCEL_VIR & " AND proceso='" & LiteralSql(sProceso) & "'", "S")
                 Else
-                    cSerie_Docto = ICLSDevuelveDts.DevuelveValor("SUM(PRODUCIR)", "planea_produccion", "where CASE WHEN (seriedoc='' or seriedoc=NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END " & "='" & LiteralSql(cboOrdenP.Text.Trim) & "' AND IDPRODU01=" & iIDPRODUCTO & " AND CANCEL_VIR =" & sCANCEL_VIR & " AND proceso='" & LiteralSql(sProceso) & "'", "S")
+                    cSerie_Docto = ICLSDevuelveDts.DevuelveValor("SUM(PRODUCIR)", "planea_produccion", "where CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END " & "='" & LiteralSql(cboOrdenP.Text.Trim) & "' AND IDPRODU01=" & iIDPRODUCTO & " AND CANCEL_VIR =" & sCANCEL_VIR & " AND proceso='" & LiteralSql(sProceso) & "'", "S")
 
                 End If
                 ' SUM gives NULL when no planned rows match. It is turned into 0 so that CDbl

@@ -34,7 +34,7 @@ Partial Public Class FrmRpCos01
 
             Else
 
-                ordprod = "CASE WHEN (seriedoc='' or seriedoc=NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END as ordprod"
+                ordprod = "CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END as ordprod"
                 tblOrdenes = "planea_produccion"
                 cdatosOrdenes = "Where " & CdatoS
 
@@ -66,7 +66,7 @@ Partial Public Class FrmRpCos01
 
             Else
 
-                sCondicion = "Where CASE WHEN (seriedoc='' or seriedoc=NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) end" & CdatoS
+                sCondicion = "Where CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) end" & CdatoS
 
             End If
 
@@ -102,10 +102,10 @@ Partial Public Class FrmRpCos01
 
                 If sTipoSistema = "LORLEREL I COMERCIAL" Then
 
-                    sCondicion = sCondicion & " AND seccion<=2 and admMovimientos.ciddocumentode=32 order by CASE WHEN (seriedoc='' or seriedoc=NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END"
+                    sCondicion = sCondicion & " AND seccion<=2 and admMovimientos.ciddocumentode=32 order by CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END"
 
-                    dt = iCLSdevuelveDts.DevuelveDTS("distinct CASE WHEN (seriedoc='' or seriedoc=NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END as ordprod,ccodigoproducto,admproductos.cnombreproducto,cabreviatura,admproductos.cidproducto,reservado," + producir + "," + cclavesat + ",admUnidadesMedidaPeso.cclaveint,admProductos.ccontrolexistencia,admProductos.cidunixml,seriedoc,'' as cobservamov, serie",
-                                            "planea_produccion inner join admproductos on planea_produccion.idprodu01=admproductos.cidproducto INNER JOIN admunidadesmedidapeso ON admProductos.cidunidadbase=admUnidadesMedidaPeso.cidunidad left JOIN admMovimientos ON (/*planea_produccion.idprodu01=admMovimientos.cidproducto AND*/ CASE WHEN (seriedoc='' or seriedoc=NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END=admMovimientos.ctextoextra1) INNER JOIN tblmovcostos ON admMovimientos.CIDMOVIMIENTO = tblmovcostos.idmovim and admMovimientos.CIDPRODUCTO = tblmovcostos.idprodu01 and tblmovcostos.TIPO <> 'DV'",
+                    dt = iCLSdevuelveDts.DevuelveDTS("distinct CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END as ordprod,ccodigoproducto,admproductos.cnombreproducto,cabreviatura,admproductos.cidproducto,reservado," + producir + "," + cclavesat + ",admUnidadesMedidaPeso.cclaveint,admProductos.ccontrolexistencia,admProductos.cidunixml,seriedoc,'' as cobservamov, serie",
+                                            "planea_produccion inner join admproductos on planea_produccion.idprodu01=admproductos.cidproducto INNER JOIN admunidadesmedidapeso ON admProductos.cidunidadbase=admUnidadesMedidaPeso.cidunidad left JOIN admMovimientos ON (/*planea_produccion.idprodu01=admMovimientos.cidproducto AND*/ CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END=admMovimientos.ctextoextra1) INNER JOIN tblmovcostos ON admMovimientos.CIDMOVIMIENTO = tblmovcostos.idmovim and admMovimientos.CIDPRODUCTO = tblmovcostos.idprodu01 and tblmovcostos.TIPO <> 'DV'",
                                             sCondicion, 0).Tables(0)
 
                     If validaAnexo = True Then

@@ -32,7 +32,7 @@ Partial Public Class FrmRpCos01
                 End If
                 Dts = iCLSdevuelveDts.DevuelveDTS(sCampos, sTablas, sCondicion).Tables(0)
             Else
-                Dts = iCLSdevuelveDts.DevuelveDTS("orden,tipodoc,proceso,procesos.nombre,codigo,folio,ccodigoproducto,cnombreproducto,seriedoc, CASE WHEN (seriedoc='' or seriedoc=NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) " _
+                Dts = iCLSdevuelveDts.DevuelveDTS("orden,tipodoc,proceso,procesos.nombre,codigo,folio,ccodigoproducto,cnombreproducto,seriedoc, CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) " _
                    & "ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END as folioop", "planea_produccion INNER JOIN procesos on planea_produccion.proceso=procesos.clave INNER JOIN admproductos on planea_produccion.idprodu01=admproductos.cidproducto", _
                 sCondicion & " and padre='0' order by orden").Tables(0)
             End If
@@ -60,16 +60,16 @@ Partial Public Class FrmRpCos01
                         End If
                     Else
                         If dtnr(c1).Item("seccion").ToString.Trim = 1 Then
-                            dt = iCLSdevuelveDts.DevuelveDTS("distinct CASE WHEN (seriedoc='' or seriedoc=NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) " _
+                            dt = iCLSdevuelveDts.DevuelveDTS("distinct CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) " _
                             & "ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END as ordprod,ccodigoproducto,ccodigoproducto as CCODIGOP01,planea_produccion.orden,admproductos.cnombreproducto,cantidad,cabreviatura,admproductos.cidproducto,seriedoc,'' as cobservamov, serie, reservado", "planea_produccion left join admproductos on planea_produccion.idprodu01=admproductos.cidproducto " _
                             & "left JOIN admunidadesmedidapeso ON admProductos.cidunidadbase=admUnidadesMedidaPeso.cidunidad " _
-                            & "left JOIN admMovimientos ON (/*planea_produccion.idprodu01=admMovimientos.cidproducto AND*/ CASE WHEN (seriedoc='' or seriedoc=NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) " _
+                            & "left JOIN admMovimientos ON (/*planea_produccion.idprodu01=admMovimientos.cidproducto AND*/ CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) " _
                             & "ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END=admMovimientos.ctextoextra1) and admMovimientos.CIMPORTEEXTRA3 = " & dtnr(c1).Item("ident") & " and admMovimientos.Ciddocumentode=33 and ident=SUBSTRING( admMovimientos.CTEXTOEXTRA2,PATINDEX('%-%',admMovimientos.CTEXTOEXTRA2)+1,LEN(admMovimientos.CTEXTOEXTRA2))",
                             "WHERE padre='" & dtnr(c1).Item("cidprodu01") & "' AND orden=" & Dts(c).Item("orden") & " AND tipodoc='" & Dts(c).Item("tipodoc") & "' AND folio='" & Dts(c).Item("folio").ToString.Trim & "' and seccion<7 and /*admMovimientos.CIMPORTEEXTRA4 = " & dtnr(c1).Item("ident") & " and*/ seriedoc='" & Dts(c).Item("seriedoc").ToString.Trim & "' and planea_produccion.proceso <> 'MA-3'").Tables(0)
                         Else
-                            dt = iCLSdevuelveDts.DevuelveDTS("distinct CASE WHEN (seriedoc='' or seriedoc=NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) " _
+                            dt = iCLSdevuelveDts.DevuelveDTS("distinct CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) " _
                             & "ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END as ordprod,ccodigoproducto,ccodigoproducto as CCODIGOP01,planea_produccion.orden,admproductos.cnombreproducto,planeaseries.cantidad,cabreviatura,admproductos.cidproducto,seriedoc,'' as cobservamov, serie, reservado",
-                            "planea_produccion left join planeaseries on planea_produccion.ident = planeaseries.identpp left JOIN admProductos ON planeaseries.idprodu01 = admProductos.cidProducto left join admUnidadesMedidaPeso on admProductos.CIDUNIDADBASE=admUnidadesMedidaPeso.CIDUNIDAD left JOIN admMovimientos ON (CASE WHEN (seriedoc='' or seriedoc=NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) " _
+                            "planea_produccion left join planeaseries on planea_produccion.ident = planeaseries.identpp left JOIN admProductos ON planeaseries.idprodu01 = admProductos.cidProducto left join admUnidadesMedidaPeso on admProductos.CIDUNIDADBASE=admUnidadesMedidaPeso.CIDUNIDAD left JOIN admMovimientos ON (CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) " _
                     & "ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END=admMovimientos.ctextoextra1) and admMovimientos.CIMPORTEEXTRA3 = " & dtnr(c1).Item("cidprodu01") & " and admMovimientos.Ciddocumentode=33",
                             "where planeaseries.identpp = " & dtnr(c1).Item("ident") & " and planeaseries.padre = '" & dtnr(c1).Item("cidprodu01") & "' and planeaseries.seccion<7 and planea_produccion.proceso <> 'MA-3'").Tables(0)
                         End If

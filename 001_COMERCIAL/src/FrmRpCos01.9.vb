@@ -34,9 +34,9 @@ Partial Public Class FrmRpCos01
                 dtsServ = iCLSdevuelveDts.DevuelveDTS(muestra, ordpro, scondicion, 0).Tables(0)
             Else
                 If rdbFecha.Checked = True Then
-                    dtsServ = iCLSdevuelveDts.DevuelveDTS("CASE WHEN (seriedoc='' or seriedoc=NULL) THEN RTRIM(LTRIM(STR(orden)+planea_produccion.folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+planea_produccion.folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END as ordprod,CASE WHEN bcierrecos=1 THEN 'Cerrada' ELSE'Abierta'END as estatus", "planea_produccion INNER JOIN transacciodocto td on planea_produccion.orden = td.folio", " WHERE planea_produccion.seccion<=2 AND td.concep = 'OP' and planea_produccion.padre='0' and CONVERT(date,td.fecha,103) between '" & fechai.ToString("yyyyMMdd") & "' and '" & fechaf.ToString("yyyyMMdd") & "'", 1).Tables(0)
+                    dtsServ = iCLSdevuelveDts.DevuelveDTS("CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN RTRIM(LTRIM(STR(orden)+planea_produccion.folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+planea_produccion.folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END as ordprod,CASE WHEN bcierrecos=1 THEN 'Cerrada' ELSE'Abierta'END as estatus", "planea_produccion INNER JOIN transacciodocto td on planea_produccion.orden = td.folio", " WHERE planea_produccion.seccion<=2 AND td.concep = 'OP' and planea_produccion.padre='0' and CONVERT(date,td.fecha,103) between '" & fechai.ToString("yyyyMMdd") & "' and '" & fechaf.ToString("yyyyMMdd") & "'", 1).Tables(0)
                 Else
-                    dtsServ = iCLSdevuelveDts.DevuelveDTS("CASE WHEN (seriedoc='' or seriedoc=NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END as ordprod,CASE WHEN bcierrecos=1 THEN 'Cerrada' ELSE'Abierta'END as estatus", "planea_produccion", scondicion & " AND padre='0' order by orden", 0).Tables(0)
+                    dtsServ = iCLSdevuelveDts.DevuelveDTS("CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END as ordprod,CASE WHEN bcierrecos=1 THEN 'Cerrada' ELSE'Abierta'END as estatus", "planea_produccion", scondicion & " AND padre='0' order by orden", 0).Tables(0)
                 End If
             End If
 
@@ -49,7 +49,7 @@ Partial Public Class FrmRpCos01
                 Else
                     producto = "costo,tblmovcostos.idprodu01,tblmovcostos.cantidad,tipo,concepto,cfolio,seriedoc,'' as cobserva01,iddocto, format(CONVERT(date, fecha, 101), 'dd/MM/yyyy') as fecha,CIDMOVIMIENTO"
                     prodmovs = "tblmovcostos inner join admDocumentos on tblmovcostos.iddocto=admDocumentos.ciddocumento inner join admMovimientos on tblmovcostos.idmovim=admMovimientos.CIDMOVIMIENTO " &
-                        "inner join planea_produccion ON (planea_produccion.idprodu01=admMovimientos.cidproducto AND CASE WHEN (seriedoc='' or seriedoc=NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END=admMovimientos.ctextoextra1)"
+                        "inner join planea_produccion ON (planea_produccion.idprodu01=admMovimientos.cidproducto AND CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END=admMovimientos.ctextoextra1)"
                     dtsMovimientos = iCLSdevuelveDts.DevuelveDTS(producto, prodmovs, "where ordprod='" & dtsServ.Rows(i).Item("ordprod") & "' group by costo,tblmovcostos.idprodu01,tblmovcostos.cantidad,tipo,concepto,cfolio,seriedoc,iddocto,fecha,CIDMOVIMIENTO order by CIDMOVIMIENTO,TIPO", 0).Tables(0)
                 End If
 

@@ -234,7 +234,7 @@ Partial Public Class FrmRptIng22
         If OdbConnection.sTipoSistema = "AdminPAQ" Then
             dtBusqueda = iCLSdevuelveDts.DevuelveDTS("distinct IIF(pp.seriedoc='',RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc)),RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc))+'_'+RTRIM(LTRIM(pp.seriedoc))) as Codigo, pp.cnombrep01 as Descripcion, pp.ident as Identificador", "planea_produccion pp", "where pp.seccion=1 AND pp.padre='0' order by pp.ident asc", 0).Tables(0)
         Else
-            dtBusqueda = iCLSdevuelveDts.DevuelveDTS("distinct CASE WHEN (pp.seriedoc='' or pp.seriedoc=NULL) THEN RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc)) ELSE RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc))+'_'+RTRIM(LTRIM(pp.seriedoc)) END as Codigo, pp.cnombrep01 as Descripcion, pp.ident as Identificador", "planea_produccion pp", "where pp.seccion=1 AND pp.padre='0' order by pp.ident asc", 0).Tables(0)
+            dtBusqueda = iCLSdevuelveDts.DevuelveDTS("distinct CASE WHEN (pp.seriedoc='' or pp.seriedoc IS NULL) THEN RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc)) ELSE RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc))+'_'+RTRIM(LTRIM(pp.seriedoc)) END as Codigo, pp.cnombrep01 as Descripcion, pp.ident as Identificador", "planea_produccion pp", "where pp.seccion=1 AND pp.padre='0' order by pp.ident asc", 0).Tables(0)
         End If
         ' The dialog's choice comes back through the shared GCodigo and Gidentificador fields of
         ' FrmGen002_Busquedas. It has to be read right after BuscaF3 returns, before another
@@ -274,7 +274,7 @@ Partial Public Class FrmRptIng22
         If OdbConnection.sTipoSistema = "AdminPAQ" Then
             dtBusqueda = iCLSdevuelveDts.DevuelveDTS("distinct IIF(pp.seriedoc='',RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc)),RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc))+'_'+RTRIM(LTRIM(pp.seriedoc))) as Codigo, pp.cnombrep01 as Descripcion, pp.ident as Identificador", "planea_produccion pp", "where pp.seccion=1 AND pp.padre='0' order by pp.ident asc", 1).Tables(0)
         Else
-            dtBusqueda = iCLSdevuelveDts.DevuelveDTS("distinct CASE WHEN (pp.seriedoc='' or pp.seriedoc=NULL) THEN RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc)) ELSE RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc))+'_'+RTRIM(LTRIM(pp.seriedoc)) END as Codigo, pp.cnombrep01 as Descripcion, pp.ident as Identificador", "planea_produccion pp", "where pp.seccion=1 AND pp.padre='0' order by pp.ident asc", 0).Tables(0)
+            dtBusqueda = iCLSdevuelveDts.DevuelveDTS("distinct CASE WHEN (pp.seriedoc='' or pp.seriedoc IS NULL) THEN RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc)) ELSE RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc))+'_'+RTRIM(LTRIM(pp.seriedoc)) END as Codigo, pp.cnombrep01 as Descripcion, pp.ident as Identificador", "planea_produccion pp", "where pp.seccion=1 AND pp.padre='0' order by pp.ident asc", 0).Tables(0)
         End If
         ICLSConfiguraControl.BuscaF3(txtFolioFin, 0, 1, dtBusqueda)
         variableT = Trim(FrmGen002_Busquedas.GCodigo)

@@ -34,7 +34,7 @@ Public Class FrmUti01
                     ' Sections up to 2 form the received side.
                     dtME = iCLSdevuelveDts.DevuelveDTS("IIF(seriedoc='',RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)),RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc+'_'+seriedoc))),idprodu01,ent_prod,ident", "planea_produccion", "WHERE orden=" & dt(x).Item(0) & " AND tipodoc='" & dt(x).Item(1) & "' AND seccion<=2", 0).Tables(0)
                 Else
-                    dtME = iCLSdevuelveDts.DevuelveDTS("CASE WHEN (seriedoc=NULL or seriedoc='') THEN LTRIM(RTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE LTRIM(RTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END,idprodu01,ent_prod,ident", "planea_produccion", "WHERE orden=" & dt(x).Item(0) & " AND tipodoc='" & dt(x).Item(1) & "' AND seccion<=2", 0).Tables(0)
+                    dtME = iCLSdevuelveDts.DevuelveDTS("CASE WHEN (seriedoc IS NULL or seriedoc='') THEN LTRIM(RTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE LTRIM(RTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END,idprodu01,ent_prod,ident", "planea_produccion", "WHERE orden=" & dt(x).Item(0) & " AND tipodoc='" & dt(x).Item(1) & "' AND seccion<=2", 0).Tables(0)
                 End If
                 For y As Integer = 0 To dtME.Rows.Count - 1
                     Dim sEnt As String
@@ -72,7 +72,7 @@ Public Class FrmUti01
                     ' Issued side: units of document type 33 are compared against salida_act.
                     dtME = iCLSdevuelveDts.DevuelveDTS("IIF(seriedoc='',RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)),RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc+'_'+seriedoc))),idprodu01,salida_act,ident", "planea_produccion", "WHERE orden=" & dt(x).Item(0) & " AND tipodoc='" & dt(x).Item(1) & "' AND seccion>=3", 0).Tables(0)
                 Else
-                    dtME = iCLSdevuelveDts.DevuelveDTS("CASE WHEN (seriedoc=NULL or seriedoc='') THEN LTRIM(RTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE LTRIM(RTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END,idprodu01,salida_act,ident", "planea_produccion", "WHERE orden=" & dt(x).Item(0) & " AND tipodoc='" & dt(x).Item(1) & "' AND seccion>=1", 0).Tables(0)
+                    dtME = iCLSdevuelveDts.DevuelveDTS("CASE WHEN (seriedoc IS NULL or seriedoc='') THEN LTRIM(RTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE LTRIM(RTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END,idprodu01,salida_act,ident", "planea_produccion", "WHERE orden=" & dt(x).Item(0) & " AND tipodoc='" & dt(x).Item(1) & "' AND seccion>=1", 0).Tables(0)
                 End If
                 For y As Integer = 0 To dtME.Rows.Count - 1
 

@@ -56,7 +56,7 @@ Partial Public Class frmCos09
             ' stay the same everywhere.
             dtwtmp = iCLSdevuelveDts.DevuelveDTS("IIF(seriedoc='',RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)),RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc+'_'+seriedoc))) as folio,ident", "planea_produccion", "WHERE seccion=1 AND padre='0' and bcierrecos=" & cierre & " order by ident", eTipoBase.Comercial).Tables(0)
         Else
-            dtwtmp = iCLSdevuelveDts.DevuelveDTS("CASE WHEN (seriedoc='' or seriedoc=NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc+'_'+seriedoc)) END as folio,ident", "planea_produccion", "WHERE seccion=1 AND padre='0' and bcierrecos=" & cierre & " order by ident", eTipoBase.Comercial).Tables(0)
+            dtwtmp = iCLSdevuelveDts.DevuelveDTS("CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc+'_'+seriedoc)) END as folio,ident", "planea_produccion", "WHERE seccion=1 AND padre='0' and bcierrecos=" & cierre & " order by ident", eTipoBase.Comercial).Tables(0)
         End If
 
         ' The destination list is cleared too, so a reload drops any orders picked earlier.
@@ -150,7 +150,7 @@ Partial Public Class frmCos09
                 Me.cmbFolioFin.DataSource = iCLSdevuelveDts.DevuelveDTS("IIF(seriedoc='',RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)),RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc+'_'+seriedoc))) as folio", "planea_produccion", "WHERE seccion=1 AND ident>=" & presin & " AND padre='0' and bcierrecos=" & cierre & " order by ident", eTipoBase.Comercial).Tables(0)
 
             Else
-                Me.cmbFolioFin.DataSource = iCLSdevuelveDts.DevuelveDTS("CASE WHEN (seriedoc='' or seriedoc=NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc+'_'+seriedoc)) END as folio", "planea_produccion", "WHERE seccion=1 AND ident>=" & presin & " AND padre='0' and bcierrecos=" & cierre & " order by ident", eTipoBase.Comercial).Tables(0)
+                Me.cmbFolioFin.DataSource = iCLSdevuelveDts.DevuelveDTS("CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc+'_'+seriedoc)) END as folio", "planea_produccion", "WHERE seccion=1 AND ident>=" & presin & " AND padre='0' and bcierrecos=" & cierre & " order by ident", eTipoBase.Comercial).Tables(0)
             End If
 
         Catch ex As Exception
@@ -264,7 +264,7 @@ Partial Public Class frmCos09
                         iClsManttoTablas.operacion("UPDATE planea_produccion SET bcierrecos=" & padre & " WHERE IIF(seriedoc='',LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc)),LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc+'_'+seriedoc)))='" + lstFolios(criterio).Replace("'", "''") + "'")
                     Else
                         padre = "0"
-                        iClsManttoTablas.operacion("UPDATE planea_produccion SET bcierrecos=" & padre & " WHERE CASE WHEN (seriedoc='' or seriedoc=NULL) THEN LTRIM(RTRIM(str(orden)+folio+'->'+RTRIM(LTRIM(planea_produccion.tipodoc)))) ELSE LTRIM(RTRIM(str(orden)+folio+'->'+RTRIM(LTRIM(planea_produccion.tipodoc))+'_'+seriedoc)) END='" + lstFolios(criterio).Replace("'", "''") + "'")
+                        iClsManttoTablas.operacion("UPDATE planea_produccion SET bcierrecos=" & padre & " WHERE CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN LTRIM(RTRIM(str(orden)+folio+'->'+RTRIM(LTRIM(planea_produccion.tipodoc)))) ELSE LTRIM(RTRIM(str(orden)+folio+'->'+RTRIM(LTRIM(planea_produccion.tipodoc))+'_'+seriedoc)) END='" + lstFolios(criterio).Replace("'", "''") + "'")
                     End If
 
                 Next criterio

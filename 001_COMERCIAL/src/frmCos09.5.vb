@@ -29,7 +29,7 @@ Partial Public Class frmCos09
             If OdbConnection.sTipoSistema = "AdminPAQ" Then
                 recibetb = iCLSdevuelveDts.DevuelveDTS("IIF(seriedoc='',RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)),RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc+'_'+seriedoc))) as folio", "planea_produccion", "WHERE seccion=1 AND padre='0' and bcierrecos=" & coincidir & " order by orden", CInt(eTipoBase.Comercial)).Tables(0)
             Else
-                recibetb = iCLSdevuelveDts.DevuelveDTS("CASE WHEN (seriedoc='' or seriedoc=NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc+'_'+seriedoc)) END as folio", "planea_produccion", "WHERE seccion=1 AND padre='0' and bcierrecos=" & coincidir & " order by orden", CInt(eTipoBase.Comercial)).Tables(0)
+                recibetb = iCLSdevuelveDts.DevuelveDTS("CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc+'_'+seriedoc)) END as folio", "planea_produccion", "WHERE seccion=1 AND padre='0' and bcierrecos=" & coincidir & " order by orden", CInt(eTipoBase.Comercial)).Tables(0)
             End If
 
             If recibetb.Rows.Count > 0 Then
