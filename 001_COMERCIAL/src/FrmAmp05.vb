@@ -210,7 +210,7 @@ Public Class FrmAmp05
                 Dim renglon As Integer = DgvPedidos.CurrentRow.Index
 
                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                    dt1 = (iClsDevuelveDts.DevuelveDTS("M5.Ccodigop01,M5.Cnombrep01,M26.Cnombreu01,M5.Cprecio1,M5.Cidprodu01", "mgw10005 as M5 INNER JOIN Mgw10026 as M26 ON M5.Cidunida01=M26.Cidunidad", "WHERE Ccodigop01='" & Replace(sCodProd, "'", "''") & "'", 0)).Tables(1)
+                    dt1 = (iClsDevuelveDts.DevuelveDTS("M5.Ccodigop01,M5.Cnombrep01,M26.Cnombreu01,M5.Cprecio1,M5.Cidprodu01", "mgw10005 as M5 INNER JOIN Mgw10026 as M26 ON M5.Cidunida01=M26.Cidunidad", "WHERE Ccodigop01='" & Replace(sCodProd, "'", "''") & "'", 0)).Tables(0)
                 Else
                     dt1 = (iClsDevuelveDts.DevuelveDTS("M5.CCODIGOPRODUCTO,M5.CNOMBREPRODUCTO,M26.CNOMBREUNIDAD,M5.Cprecio1,M5.CIDPRODUCTO", "admProductos as M5 INNER JOIN admUnidadesMedidaPeso as M26 ON M5.CIDUNIDADBASE=M26.Cidunidad", "WHERE CCODIGOPRODUCTO='" & Replace(sCodProd, "'", "''") & "'", 0)).Tables(0)
                 End If

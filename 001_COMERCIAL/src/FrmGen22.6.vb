@@ -217,7 +217,7 @@ Partial Public Class FrmGen22
             If OdbConnection.sTipoSistema = "AdminPAQ" Then
                 If iCLSdevuelveDts.DevuelveValor("CBANCARA01", "planea_produccion inner join mgw10005 on planea_produccion.idprodu01=mgw10005.CIDPRODU01", "where cidmovim01=" & dttFrm03(0).Item(5).ToString.Trim & " and padre='0'", "S").Trim = "1" Then
                     If dttFrm03(0).Item(3).ToString.Trim = "P" Then
-                        dttfrm05_1 = iCLSdevuelveDts.DevuelveDTS("CVALORCA01 + ' = ' + ltrim(str(CUNIDADES))", "mgw10010 inner join MGW10004 on mgw10010.CIDPRODU01=Mgw10004.cidprodu01 inner join MGW10022 on MGW10004.cidvalor01=MGW10022.cidvalor01", "where CIDMOVTO02=" & dttFrm03(0).Item(5).ToString.Trim).Tables(1)
+                        dttfrm05_1 = iCLSdevuelveDts.DevuelveDTS("CVALORCA01 + ' = ' + ltrim(str(CUNIDADES))", "mgw10010 inner join MGW10004 on mgw10010.CIDPRODU01=Mgw10004.cidprodu01 inner join MGW10022 on MGW10004.cidvalor01=MGW10022.cidvalor01", "where CIDMOVTO02=" & dttFrm03(0).Item(5).ToString.Trim).Tables(0)
                     End If
                 End If
             Else

@@ -178,7 +178,7 @@ Public Class Frmvts09
                 End If
 
                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                    RecepCent = IClsDevuelveDts.DevuelveDTS("cidmovim01", "mgw10010", "WHERE ciddocum02=32 AND ctextoex01='" & Replace(Label2.Text, "'", "''") & "' and cidprodu01=(select cidprodu01 from mgw10005 WHERE ccodigop01='" & Replace(Label1.Text, "'", "''") & "')", 0).Tables(12)
+                    RecepCent = IClsDevuelveDts.DevuelveDTS("cidmovim01", "mgw10010", "WHERE ciddocum02=32 AND ctextoex01='" & Replace(Label2.Text, "'", "''") & "' and cidprodu01=(select cidprodu01 from mgw10005 WHERE ccodigop01='" & Replace(Label1.Text, "'", "''") & "')", 0).Tables(0)
                 Else
                     RecepCent = IClsDevuelveDts.DevuelveDTS("cidmovimiento", "admMovimientos", "WHERE ciddocumentode=32 AND ctextoextra1='" & Replace(Label2.Text, "'", "''") & "' and cidproducto=(select cidproducto from admproductos WHERE ccodigoproducto='" & Replace(Label1.Text, "'", "''") & "')", 5).Tables(0)
 
