@@ -74,6 +74,21 @@ Public Class PurchasingFormsTests
         f.Close()
     End Sub
 
+    ' FrmCmp01: an order of one line, loaded by its folio, shows that line.
+    <Fact>
+    Public Sub OrdenDeCompra_ConsultaLaOrdenDeUnaLinea()
+        Empresa("CmpUnaLinea")
+        Orden(1, 5, "2026-12-01", 1, 10, 20)
+        Dim f As New FrmCmp01()
+        f.Show()
+        Busca(f, "txtFolio").Text = "5"
+        Dispara(Busca(f, "txtFolio"), "LostFocus")
+        Espera(Function() Busca(f, "TxtCodigo").Text <> "")
+        Dim lineas = CType(Busca(f, "DgvCompras"), DataGridView)
+        Assert.Equal("MP-01", CStr(lineas.Rows(0).Cells("Ccodigo").Value))
+        f.Close()
+    End Sub
+
     ' FrmCmp01's "Nuevo": after an order was shown, the form is cleared for a new order with the
     ' concept's next folio.
     <Fact>
