@@ -130,6 +130,18 @@ Public Class GeneralReportsTests
                             End Sub)
     End Sub
 
+    ' FrmGen04 with no warehouses configured (concept 1 missing, as in the try data): the total stock
+    ' counts every warehouse, so it agrees with the lots.
+    <Fact>
+    Public Sub ExistenciasDeProducto_SinAlmacenesConfiguradosCuentaTodos()
+        Lotes(5)
+        Ejecuta("DELETE FROM tblconceptostk WHERE ident=1 AND ctipodoc=1000")
+        DesdeMenu("M50001", Sub(f)
+                                ConsultaLotes(f)
+                                Assert.False(Control(Of TextBox)(f, "txtETotal").Visible)
+                            End Sub)
+    End Sub
+
     ''' <summary>Order 101 (10 units of P7, 5 pending) in planning, order 102 (4 units) in sales.</summary>
     Private Shared Sub Pedidos(ByVal ParamArray tablas() As String)
         Compania(tablas)
