@@ -246,8 +246,9 @@ Public Class FormD
     End Function
 
     Private Sub Terminar()
-        If strTmpFile.IndexOf(System.IO.Path.GetTempPath) = 0 Then
-            File.Delete(strTmpFile)
+        ' Only the form's own scan file is deleted; an imported file is the user's.
+        If File.Exists(strTmpScan) Then
+            File.Delete(strTmpScan)
         End If
         ' Cleared so the caller gets an empty name on cancel.
         strNombre = ""
