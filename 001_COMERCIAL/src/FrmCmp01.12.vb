@@ -122,9 +122,6 @@ Partial Public Class FrmCmp01
                 If mRespuesta = 0 Then
 
                     Dim mIDMOVIMIENT As Integer = 0
-                    If OdbConnection.sTipoSistema <> "AdminPAQ" Then
-                        mFolio = ICLSdevuelveDts.DevuelveValor("CFOLIO", "admDocumentos", "WHERE CIDDOCUMENTO=" & mIdDocumento, "S")
-                    End If
                     For i As Integer = 0 To DgvCompras.RowCount - 1
                         ' A cell holding Nothing compares equal to "" here, so such rows are
                         ' skipped too.
@@ -274,7 +271,7 @@ Partial Public Class FrmCmp01
                         End If
 
                         ' Only for this system name is the folio re-read from admDocumentos.
-                        ' Otherwise it is the AdminPAQ value from fSiguienteFolio, or the one read before the lines.
+                        ' Otherwise it is the AdminPAQ value from fSiguienteFolio, or 0.
                         If OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
                             mFolio = ICLSdevuelveDts.DevuelveValor("CFOLIO", "admDocumentos", "WHERE CIDDOCUMENTO=" & mIdDocumento, "S")
                         End If
