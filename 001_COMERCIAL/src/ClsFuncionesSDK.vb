@@ -423,8 +423,8 @@ Partial Public Class ClsFuncionesSDK
         numError = SDK_ADMW.fGuardaMovimiento()
         SDK_ADMW.fError(numError, Space(458), 458)
 
-        ' -1280 is the insufficient stock case. The user sees the stock notice first, then the SDK
-        ' text, and the document is discarded.
+        ' Any error shows the SDK text and discards the document. -1280, the insufficient stock
+        ' case, shows the stock notice first.
         If Not numError = 0 Then
             If numError = -1280 Then
                 MsgBox("El producto no tiene existencias suficeintes", MsgBoxStyle.Information)

@@ -140,12 +140,8 @@ Partial Public Class ClsFuncionesTK
                                 If Trim(ORDENMOV.Rows(iIndex_P).Item("Codigo")) = Trim(cpadre) Then
                                     Dim dtFechaPadreP As DateTime = ORDENMOV.Rows(iIndex_P).Item("Fecha_Ini")
 
-                                    If MessageBox.Show("La Orden: " & Trim(iNFolio) & FOLIO & " Serie: " & ISerie & " Inicia en la Fecha: " & daFECHAINI.ToString("dd/MM/yyyy") & Chr(13) & " La fecha del padre del Componente " & BUSMAPADRE & " es menor: " & dtFechaPadreP.ToString("dd/MM/yyyy") & Chr(13) & " ¿ Desea Continuar ? ", "Atención", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Asterisk, MessageBoxDefaultButton.Button1) = DialogResult.Yes Then
-                                        Exit For
-                                    Else
-                                        bbandera_P = 1
-                                        Exit For
-                                    End If
+                                    If MessageBox.Show("La Orden: " & Trim(iNFolio) & FOLIO & " Serie: " & ISerie & " Inicia en la Fecha: " & daFECHAINI.ToString("dd/MM/yyyy") & Chr(13) & " La fecha del padre del Componente " & BUSMAPADRE & " es menor: " & dtFechaPadreP.ToString("dd/MM/yyyy") & Chr(13) & " ¿ Desea Continuar ? ", "Atención", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Asterisk, MessageBoxDefaultButton.Button1) <> DialogResult.Yes Then bbandera_P = 1
+                                    Exit For
                                 End If
                             Next
                         End If
@@ -167,12 +163,8 @@ Partial Public Class ClsFuncionesTK
 
                                 ' Here the default button is No, unlike the parent warning. Any
                                 ' answer other than Yes sets flag 5.
-                                If MessageBox.Show("En la Orden: " & Trim(iNFolio) & FOLIO & " Serie: " & ISerie & " La fecha del hijo del Componente " & BUSMAPADRE & " es mayor: " & dtFechHijo.ToString("dd/MM/yyyy") & Chr(13) & " ¿ Desea Continuar ? ", "Atención", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Asterisk, MessageBoxDefaultButton.Button2) = DialogResult.Yes Then
-                                    Exit For
-                                Else
-                                    bbandera_P = 5
-                                    Exit For
-                                End If
+                                If MessageBox.Show("En la Orden: " & Trim(iNFolio) & FOLIO & " Serie: " & ISerie & " La fecha del hijo del Componente " & BUSMAPADRE & " es mayor: " & dtFechHijo.ToString("dd/MM/yyyy") & Chr(13) & " ¿ Desea Continuar ? ", "Atención", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Asterisk, MessageBoxDefaultButton.Button2) <> DialogResult.Yes Then bbandera_P = 5
+                                Exit For
                             Next
                         End If
 

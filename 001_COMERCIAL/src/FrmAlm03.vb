@@ -413,11 +413,9 @@ Public Class FrmAlm03
 
 
             salidavalor = 0
-            strdevuelvep = DgvMovAlmacen.Item(4, iPos).Value
-            ' Column 4 is built as the lot text, then "-->", then the amount, so the text before
-            ' the first "--" is the lot. If there is no "--", Mid gets a length of -1 and throws.
-            ' The Catch then shows the message and the function returns 0.
-            strdevuelvep = Mid(strdevuelvep, 1, strdevuelvep.IndexOf("--"))
+            ' If column 4 has no "--", LoteRenglon throws. The Catch then shows the message and the
+            ' function returns 0.
+            strdevuelvep = LoteRenglon(iPos)
             salidavalor = iclsDevuelveDts.DevuelveValor("Cunidades", "acumuladolotestk", "WHERE Cidprodu01=" & NumeroSql(DgvMovAlmacen.Item("idProd1", iPos).Value) & " AND Lote='" & TextoSql(strdevuelvep) & "' AND CidAlmacen=" & NumeroSql(DgvMovAlmacen.Item("idAlm1", iPos).Value), "S")
 
             existeAlmacen = iclsFuncionesTk.ExistenciasAdmin(DgvMovAlmacen.Item("idProd1", iPos).Value, "cidalmacen=" & NumeroSql(DgvMovAlmacen.Item("idAlm1", iPos).Value))

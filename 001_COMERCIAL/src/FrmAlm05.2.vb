@@ -70,7 +70,6 @@ Partial Public Class FrmAlm05
                             codigoupprod = iclsDevuelveDts.DevuelveValor("Ccodigoalmacen", "admAlmacenes", "WHERE Cidalmacen =" & idAlmacenS, "S").Trim
                         End If
 
-                        Dim band As Boolean = 0
                         For j As Integer = 0 To oledbDr.Rows.Count - 1
 
                             txt = ""
@@ -127,13 +126,7 @@ Partial Public Class FrmAlm05
                             Dim strexistencia As String = Str(existencias)
                             dgvExistencias.Rows.Add(oledbDr(j)(0), oledbDr(j)(3), FormatNumber(strexistencia, OdbConnection.iDecimalesUnidades), FormatNumber(CDbl(oledbDr(j)(3)) * CDbl(dgvComponente.Item(4, i).Value), OdbConnection.iDecimalesUnidades))
 
-                            Dim jx As Integer
-                            If band = 0 Then
-                                jx = dgvExistencias.RowCount - 1
-                            Else
-                                jx = dgvExistencias.RowCount - 1
-                                band = 0
-                            End If
+                            Dim jx As Integer = dgvExistencias.RowCount - 1
 
                             If CDbl(dgvExistencias.Item(2, jx).Value) < CDbl(dgvExistencias.Item(3, jx).Value) Then
                                 dgvExistencias.Rows(jx).DefaultCellStyle.BackColor = Color.Red
@@ -161,7 +154,6 @@ Partial Public Class FrmAlm05
                                 Me.dgvExistencias.Rows.Add(dtSustitutos(k)(0), dtSustitutos(k)(1), FormatNumber(existencias, OdbConnection.iDecimalesUnidades), FormatNumber(CDbl(oledbDr(j)(3)) * CDbl(dgvComponente.Item(4, i).Value), OdbConnection.iDecimalesUnidades), oledbDr(j)(1), i)
                                 'colorear
                                 Me.dgvExistencias.Rows(dgvExistencias.RowCount - 1).DefaultCellStyle.BackColor = Color.SkyBlue
-                                band = 1
                             Next
 
                         Next 'fin de que hay productos de la inversa

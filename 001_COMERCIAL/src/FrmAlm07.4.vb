@@ -108,8 +108,6 @@ Partial Public Class FrmAlm07
                         If MsgBox("Deseas realizar nuevamente la operación de guardar....", MsgBoxStyle.YesNo) = 6 Then
                             tsbGuardar.Enabled = True
                             Exit Sub
-                        Else
-                            nuevo()
                         End If
                     End If
 

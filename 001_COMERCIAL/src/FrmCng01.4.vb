@@ -230,7 +230,6 @@ Partial Public Class FrmCng01
                 ' CInt throws if the stored value is not numeric.
                 For i = 0 To dgvAutorProcesos.RowCount - 1
                     Dim valor As Integer = CInt(dgvAutorProcesos.Rows(i).Cells("valor").Value)
-                    Dim digito As Double = (valor * 10)
                     Dim resultado As Integer
                     resultado = CInt(AutorProces) And valor
                     If resultado >= valor Then

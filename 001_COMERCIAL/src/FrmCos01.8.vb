@@ -216,7 +216,6 @@ Partial Public Class FrmCos01
                                                         "AND tblConcepGastosPrinovio.Codconcep ='" & _
                                                         dtConceptos(i)(0).ToString.Trim.Replace("'", "''") & "'", 2).Tables(0)
             dCostoConcepto = 0
-            Dim n As Integer = 0
             For x As Integer = 0 To IClsFuncionesTK.listaProc.Count - 1
                 dManoObra = 0
                 ' For each process, only the first matching cost row counts.
@@ -242,7 +241,6 @@ Partial Public Class FrmCos01
                         ' This concept's cost for the process is rate × hours, e.g. 2 × 2 = 4.
                         dCostoProdHr = dCostoDirHr * dManoObra
                         dCostoConcepto += dCostoProdHr
-                        n += 1
                         Exit For
                     End If
                 Next
