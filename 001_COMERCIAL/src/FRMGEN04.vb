@@ -268,7 +268,6 @@ Public Class FrmGen04
         txtELote.Text = FormatNumber(iTotalLote, OdbConnection.iDecimalesUnidades, TriState.True, TriState.True, TriState.False)
         txtETotal.Text = FormatNumber(Existencias, OdbConnection.iDecimalesUnidades, TriState.True, TriState.True, TriState.False)
 
-        ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "", MSG_SIN_ERROR)
         ' Lot stock and total stock are compared as formatted text, rounded to iDecimalesUnidades
         ' decimals, so smaller differences are not flagged.
         If txtELote.Text <> txtETotal.Text Then

@@ -11,7 +11,6 @@ Public Class FrmAmp04
     Dim rutactual As String
     Dim rutatemp As String
     Dim dmin As Decimal = 0.30
-    Dim bpass As Boolean = False
     Dim componentes As New Dictionary(Of Integer, Boolean)
 
     Private Sub FRMAMP04_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -444,20 +443,17 @@ Public Class FrmAmp04
                     ' #12:00:00 AM# means no authorisation has been recorded yet, so the check
                     ' always runs.
                     If ICLSLlenaControl.CurrentTime = #12:00:00 AM# Or ICLSLlenaControl.CurrentTime.AddMinutes(dmin) < ICLSLlenaControl.FechaServer Then
-                        ' bpass is True when the previous save also went through the check. After
-                        ' a check that succeeds the box is emptied, so the text typed for that
-                        ' save is never passed to AutorizaProceso again.
+                        ' After a check that succeeds the box is emptied, so the text typed for
+                        ' that save is never passed to AutorizaProceso again.
                         dwRespuesta = ICLSLlenaControl.AutorizaProceso(mskAcceso.Text, 1)
                         If dwRespuesta = 0 Then
                             mskAcceso.Text = ""
                         End If
-                        bpass = True
                     Else
                         dwRespuesta = 0
                         ' Restarts the 18-second window from the server time on every save that
                         ' skipped the check.
                         ICLSLlenaControl.Autorizationdate = ICLSLlenaControl.FechaServer()
-                        bpass = False
                     End If
 
                     ' The codes map to the messages below: 0 proceed, 1 no privilege, 2 wrong
