@@ -9,6 +9,9 @@ runner=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')x
 rm -rf TestResults && mkdir -p TestResults/runner
 # The C# tests host the PRINOVIO service in the runner's process: the runner gets the runtime
 # setting of the service's host (004's App.config), which outlives Mono's missing OLE DB.
+# The VB tests run in it too: a dialog of 001 shown with ShowDialog and never disposed is finalized
+# by Mono's WinForms, which lays out its owner, whose fonts the finalizer may have freed first; the
+# GDI+ error in the finalizer thread must not end the runner after the last test.
 cp "$runner"/* TestResults/runner/
 sed -i 's#<runtime>#<runtime><legacyUnhandledExceptionPolicy enabled="1" />#' TestResults/runner/xunit.console.exe.config
 # The SQL Server stand-in (stubs/SqlServer) on 127.0.0.1,14330 with a fresh data folder and the login
@@ -21,7 +24,7 @@ for _ in $(seq 1 100); do (exec 3<>/dev/tcp/127.0.0.1/14330) 2>/dev/null && brea
 export SQLSERVER_INSTANCE="127.0.0.1,14330"
 status=0
 # A window left open by a failing job must not hold the run: each runner has a time limit.
-timeout 1500 mono "$runner/xunit.console.exe" tests/VbTests/bin/Debug/VbTests.dll -parallel none -noappdomain -xml TestResults/VbTests.xml || status=1
+timeout 1500 mono TestResults/runner/xunit.console.exe tests/VbTests/bin/Debug/VbTests.dll -parallel none -noappdomain -xml TestResults/VbTests.xml || status=1
 timeout 900 mono TestResults/runner/xunit.console.exe tests/CsTests/bin/Debug/CsTests.dll -parallel none -xml TestResults/CsTests.xml || status=1
 python3 - <<'PY'
 import glob, xml.etree.ElementTree as ET
