@@ -10,6 +10,8 @@ Partial Public Class FrmAmp01
     Private Sub recursiveHijo(ByRef codigoP As String, ByRef padreHijo As String, ByRef nodoP As AdvancedDataGridView.TreeGridNode, ByVal sTipo As String)
         Dim nodoH As New AdvancedDataGridView.TreeGridNode
         Dim dtsProPadre As DataTable
+        Dim sColCodigo As String = If(sTipoSistema = "AdminPAQ", "ccodigop01", "CCODIGOPRODUCTO")
+        Dim sColNombre As String = If(sTipoSistema = "AdminPAQ", "cnombrep01", "CNOMBREPRODUCTO")
         If sTipoSistema = "AdminPAQ" Then
             ' The order filter rebuilds the combo text from orden, folio, tipodoc and an optional
             ' "_seriedoc" suffix. For example, orden 12, folio A7, tipodoc OP and no series match
@@ -42,12 +44,12 @@ Partial Public Class FrmAmp01
                     ' With TriState.True for all three flags, a negative saldo from over-issuing
                     ' shows in parentheses. For example, -1234.5 at two decimals gives
                     ' "(1,234.50)".
-                    nodoH = nodoP.Nodes.Add(dtsProPadre.Rows(i).Item(If(sTipoSistema = "AdminPAQ", "ccodigop01", "CCODIGOPRODUCTO")).ToString.Trim, dtsProPadre.Rows(i).Item(If(sTipoSistema = "AdminPAQ", "cnombrep01", "CNOMBREPRODUCTO")).ToString.Trim, FormatNumber(dtsProPadre.Rows(i).Item("Totalprod"), iDecimalesUnidades, TriState.True, TriState.True, TriState.True), FormatNumber(dtsProPadre.Rows(i).Item("Salida_act"), iDecimalesUnidades, TriState.True, TriState.True, TriState.True), FormatNumber(dtsProPadre.Rows(i).Item("saldo"), iDecimalesUnidades, TriState.True, TriState.True, TriState.True))
+                    nodoH = nodoP.Nodes.Add(dtsProPadre.Rows(i).Item(sColCodigo).ToString.Trim, dtsProPadre.Rows(i).Item(sColNombre).ToString.Trim, FormatNumber(dtsProPadre.Rows(i).Item("Totalprod"), iDecimalesUnidades, TriState.True, TriState.True, TriState.True), FormatNumber(dtsProPadre.Rows(i).Item("Salida_act"), iDecimalesUnidades, TriState.True, TriState.True, TriState.True), FormatNumber(dtsProPadre.Rows(i).Item("saldo"), iDecimalesUnidades, TriState.True, TriState.True, TriState.True))
                 Else
-                    nodoH = nodoP.Nodes.Add(dtsProPadre.Rows(i).Item(If(sTipoSistema = "AdminPAQ", "ccodigop01", "CCODIGOPRODUCTO")).ToString.Trim, dtsProPadre.Rows(i).Item(If(sTipoSistema = "AdminPAQ", "cnombrep01", "CNOMBREPRODUCTO")).ToString.Trim, FormatNumber(dtsProPadre.Rows(i).Item("totalprod"), iDecimalesUnidades, TriState.True, TriState.True, TriState.True), FormatNumber(dtsProPadre.Rows(i).Item("salida_act"), iDecimalesUnidades, TriState.True, TriState.True, TriState.True), FormatNumber(dtsProPadre.Rows(i).Item("saldo"), iDecimalesUnidades, TriState.True, TriState.True, TriState.True))
+                    nodoH = nodoP.Nodes.Add(dtsProPadre.Rows(i).Item(sColCodigo).ToString.Trim, dtsProPadre.Rows(i).Item(sColNombre).ToString.Trim, FormatNumber(dtsProPadre.Rows(i).Item("totalprod"), iDecimalesUnidades, TriState.True, TriState.True, TriState.True), FormatNumber(dtsProPadre.Rows(i).Item("salida_act"), iDecimalesUnidades, TriState.True, TriState.True, TriState.True), FormatNumber(dtsProPadre.Rows(i).Item("saldo"), iDecimalesUnidades, TriState.True, TriState.True, TriState.True))
                 End If
             Else
-                nodoH = nodoP.Nodes.Add(dtsProPadre.Rows(i).Item(If(sTipoSistema = "AdminPAQ", "ccodigop01", "CCODIGOPRODUCTO")).ToString.Trim, dtsProPadre.Rows(i).Item(If(sTipoSistema = "AdminPAQ", "cnombrep01", "CNOMBREPRODUCTO")).ToString.Trim, FormatNumber(dtsProPadre.Rows(i).Item("totalprod"), iDecimalesUnidades, TriState.True, TriState.True, TriState.True), FormatNumber(dtsProPadre.Rows(i).Item("salida_act"), iDecimalesUnidades, TriState.True, TriState.True, TriState.True), FormatNumber(dtsProPadre.Rows(i).Item("saldo"), iDecimalesUnidades, TriState.True, TriState.True, TriState.True))
+                nodoH = nodoP.Nodes.Add(dtsProPadre.Rows(i).Item(sColCodigo).ToString.Trim, dtsProPadre.Rows(i).Item(sColNombre).ToString.Trim, FormatNumber(dtsProPadre.Rows(i).Item("totalprod"), iDecimalesUnidades, TriState.True, TriState.True, TriState.True), FormatNumber(dtsProPadre.Rows(i).Item("salida_act"), iDecimalesUnidades, TriState.True, TriState.True, TriState.True), FormatNumber(dtsProPadre.Rows(i).Item("saldo"), iDecimalesUnidades, TriState.True, TriState.True, TriState.True))
             End If
             Dim sPro As String = dtsProPadre.Rows(i).Item("producto").ToString.Trim
             Dim iPro As Integer
