@@ -298,11 +298,10 @@ Public Class CostReportTests
                 Campos & "('0', '3', '1002', 2, 0, 'Manga', 1, 2, '1', 1, 1, 'ENS', 1, 0, 0, 0, 0)",
                 Campos & "('3', '4', '1002', 3, 0, 'Tela', 1, 0, '3', 1, 2.5, 'ENS', 1, 0, 0, 0, 0)")
         Dim mensajes As New List(Of String)
-        Dim reloj As New Timer With {.Interval = 300}
-        AddHandler reloj.Tick, Sub() CierraMensajes(mensajes)
-        reloj.Start()
-        Dim estructura As DataTable = explosion(New COMERCIAL.ClsFuncionesTK())
-        reloj.Stop()
+        Dim estructura As DataTable
+        Using vigia = Cierra(mensajes)
+            estructura = explosion(New COMERCIAL.ClsFuncionesTK())
+        End Using
         Assert.Empty(mensajes)
         Assert.Equal(3, estructura.Rows.Count)
         Assert.Equal(3, CInt(estructura.Rows(2)("idprodu01")))
