@@ -90,7 +90,7 @@ Partial Public Class FrmGen08
                 End If
         End Select
 
-        If MessageBox.Show("¿Desea eliminar el registro seleccionado?", "Advertencia", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
+        If idMensaje <> 0 AndAlso MessageBox.Show("¿Desea eliminar el registro seleccionado?", "Advertencia", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
             EliminarRegistrosSeleccionados(idMensaje)
         End If
     End Sub
@@ -193,7 +193,7 @@ Partial Public Class FrmGen08
                                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
                                     SqlEvdlborable = ICLSDevuelveDts.DevuelveBand(" * ", "planea_produccion", "WHERE BETWEEN({^" & sFecha & "},finicial,ffinal) AND bnolaboral=.T.")
                                 Else
-                                    SqlEvdlborable = ICLSDevuelveDts.DevuelveBand(" * ", "planea_produccion", "WHERE BETWEEN('" & sFecha & "',finicial,ffinal) AND bnolaboral=1")
+                                    SqlEvdlborable = ICLSDevuelveDts.DevuelveBand(" * ", "planea_produccion", "WHERE '" & sFecha & "' BETWEEN finicial AND ffinal AND bnolaboral=1")
                                 End If
                                 If SqlEvdlborable = 1 Then
                                     BalanceI += 1
@@ -228,7 +228,7 @@ Partial Public Class FrmGen08
 
     Private Sub txtCS_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtCS.KeyDown
         Try
-            BuscaF3()
+            If e.KeyCode = System.Windows.Forms.Keys.F3 Then BuscaF3()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
