@@ -205,8 +205,9 @@ Partial Public Class FrmGen08
                 dttablanoseusa = ICLSDevuelveDts.DevuelveDTS("CCODIGOCONCEPTO,CNOMBRECONCEPTO,CIDCONCEPTODOCUMENTO", "admConceptos", "where CIDDOCUMENTODE=32 and CCODIGOCONCEPTO in ('" + varprod + "')", 0).Tables(0)
             End If
 
-            ' Only the delivery grid is cleared. The return grid below receives the same rows.
+            ' The delivery and return grids are cleared. Both receive the same rows.
             Me.dgvEntregas.Rows.Clear()
+            Me.dgvDevoluciones.Rows.Clear()
             For index As Integer = 0 To dttablanoseusa.Rows.Count - 1 Step 1
                 Me.dgvEntregas.Rows.Add(dttablanoseusa(index)(0).ToString.Trim,
                                         dttablanoseusa(index)(1).ToString.Trim,
@@ -237,6 +238,7 @@ Partial Public Class FrmGen08
                 dttablanoseusa = ICLSDevuelveDts.DevuelveDTS("CCODIGOCONCEPTO,CNOMBRECONCEPTO,CIDCONCEPTODOCUMENTO", "admConceptos", "where CIDDOCUMENTODE=33 and CCODIGOCONCEPTO in ('" + varprod + "')", 8).Tables(0)
             End If
 
+            Me.dgvConsumos.Rows.Clear()
             For index As Integer = 0 To dttablanoseusa.Rows.Count - 1 Step 1
                 Me.dgvConsumos.Rows.Add(dttablanoseusa(index)(0).ToString.Trim,
                                         dttablanoseusa(index)(1).ToString.Trim,
