@@ -57,7 +57,7 @@ Namespace COMERCIAL
                     End If
                 ElseIf dr.Item("ident") = 44 Then
                     Dim val As Boolean = dr.Item("validar")
-                    If val = True Then : rdbAutomatico.Checked = True : rdbManual.Checked = False : rdbEntTotal.Checked = True
+                    If val = True Then : rdbAutomatico.Checked = True : rdbManual.Checked = False : rdbEntTotal.Checked = False
                     End If
                 ElseIf dr.Item("ident") = 47 Then
                     Dim val As Boolean = dr.Item("validar")
@@ -210,16 +210,16 @@ Namespace COMERCIAL
 
 
         ''' <summary>
-        ''' Needs dtCStock to have at least four rows, because rows 0, 1 and 3 are read. Any failure
+        ''' Reads the first row of dtCStock. Any failure
         ''' is only shown in a message box.
         ''' </summary>
         Private Sub LlenaClienteStock()
             Try
                 If ACStock = 1 Then
                     txtCS.Text = dtCStock.Rows(0).Item(0).ToString
-                    txtNCS.Text = dtCStock.Rows(1).Item(1).ToString
+                    txtNCS.Text = dtCStock.Rows(0).Item(1).ToString
                     IDClienteStock = dtCStock.Rows(0).Item(0).ToString
-                    ValorTxtCS = dtCStock.Rows(3).Item(2).ToString
+                    ValorTxtCS = dtCStock.Rows(0).Item(2).ToString
                     BCStock = ValorTxtCS
                 End If
             Catch ex As Exception
