@@ -14,7 +14,8 @@ Partial Public Class FrmGen08
             For Each ROW As DataRow In dtCatVentas.Rows
                 If ROW.RowState = DataRowState.Added Then
                     Dim ident As Int16 = 0
-                    ident = ICLSDevuelveDts.DevuelveValor("MAX(ident)", "tblconceptostk", "WHERE ctipodoc = 40", "S")
+                    Dim str As String = ICLSDevuelveDts.DevuelveValor("MAX(ident)", "tblconceptostk", "WHERE ctipodoc = 40", "S").Trim
+                    If str <> "" AndAlso str <> "NULL" Then ident = CType(str, Int16)
                     ' VALUES is positional, so the six values must follow the column order of
                     ' tblconceptostk.
                     ICLSManttoTablas.operacion("INSERT INTO tblconceptostk VALUES(" & ident + 1 & ", 'V', '" & _
@@ -103,7 +104,8 @@ Partial Public Class FrmGen08
             For Each ROW As DataRow In dtCatTesoreria.Rows
                 If ROW.RowState = DataRowState.Added Then
                     Dim ident As Int16 = 0
-                    ident = ICLSDevuelveDts.DevuelveValor("MAX(ident)", "tblconceptostk", "WHERE clave = 'T' AND ctipodoc = 40", "S")
+                    Dim str As String = ICLSDevuelveDts.DevuelveValor("MAX(ident)", "tblconceptostk", "WHERE ctipodoc = 40", "S").Trim
+                    If str <> "" AndAlso str <> "NULL" Then ident = CType(str, Int16)
                     ICLSManttoTablas.operacion("INSERT INTO tblconceptostk VALUES(" & ident + 1 & ", 'T', '" & _
                     ROW("descrip").ToString.Replace("'", "''") & "', 'Tesoreria', 40, 0)")
                 End If
@@ -273,7 +275,7 @@ Partial Public Class FrmGen08
             End If
             ICLSManttoTablas.operacion("UPDATE tblconfiguraciontk SET validar=" & sCad & "WHERE ident=49 and ctipodoc=101")
 
-            If TxtFolCupones.Text <> "" AndAlso TxtFolCupones.Text > TxtUltFolCupones.Text Then
+            If TxtFolCupones.Text <> "" Then
                 ' The folio is written only when it is numerically greater than the last folio
                 ' used. An empty last folio counts as 0, so "5" against "" is saved.
                 If CInt(IIf(TxtFolCupones.Text.Trim = "", "1", TxtFolCupones.Text.Trim)) > CInt(IIf(TxtUltFolCupones.Text.Trim = "", 0, TxtUltFolCupones.Text.Trim)) Then
