@@ -230,6 +230,7 @@ Partial Public Class FrmGen08
             End If
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -301,15 +302,15 @@ Partial Public Class FrmGen08
 
     Private Sub BackgroundWorker5_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker5.RunWorkerCompleted
 
-        If cajaCheckGrid = 2 Then
+        If cajaCheckGrid = 1 Then
             For i2 As Integer = 0 To dgvCatAConcep.Rows.Count - 1 Step 1
                 If i2 = dgvCatAConcep.CurrentRow.Index Then
                     dgvCatAConcep.Rows(i2).Cells("ACselec").Value = False
                     dttCatAConcep.Rows(i2).Item("selec") = "False"
                 Else
-                    dgvCatAConcep.CurrentRow.Cells("ACselec").Value = True
+                    dgvCatAConcep.Rows(i2).Cells("ACselec").Value = True
                     dgvCatAConcep.CurrentRow.Cells("ACselec").Value = False
-                    dttCatAConcep.Rows(dgvCatAConcep.CurrentRow.Index).Item("selec") = "True"
+                    dttCatAConcep.Rows(i2).Item("selec") = "True"
                 End If
             Next
             AgregarCodigos()
