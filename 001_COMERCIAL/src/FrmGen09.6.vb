@@ -9,9 +9,8 @@ Partial Public Class FrmGen09
             If rdoProdMaq.Checked = True Then
 
                 ' A row matches when its start or its end falls inside the range. A job that
-                ' starts before the range and ends after it matches neither test, so it is left
-                ' out.
-                filtro = "((fecha_ini >= '" & dtpFechaIniProd.Text & "' AND fecha_ini <= '" & dtpFechaFinProd.Text & "') OR (fecha_fin >= '" & dtpFechaIniProd.Text & "' AND fecha_fin <= '" & dtpFechaFinProd.Text & "')) AND maquina <> '' AND molde <> '' AND (seccion = 1 OR seccion = 2) AND statord = 0 AND cancel_vir <> True"
+                ' starts before the range and ends after it is matched by the third test.
+                filtro = "((fecha_ini >= '" & dtpFechaIniProd.Text & "' AND fecha_ini <= '" & dtpFechaFinProd.Text & "') OR (fecha_fin >= '" & dtpFechaIniProd.Text & "' AND fecha_fin <= '" & dtpFechaFinProd.Text & "') OR (fecha_ini <= '" & dtpFechaIniProd.Text & "' AND fecha_fin >= '" & dtpFechaFinProd.Text & "')) AND maquina <> '' AND molde <> '' AND (seccion = 1 OR seccion = 2) AND statord = 0 AND cancel_vir <> True"
                 ' Checked is compared to 0, so the process condition is added only when "all
                 ' processes" is unchecked.
                 If chkTodosProcesos.Checked = 0 Then
@@ -20,7 +19,7 @@ Partial Public Class FrmGen09
             End If
             If rdoProdMol.Checked = True Then
 
-                filtro = "((fecha_ini >= '" & dtpFechaIniProd.Text & "' AND fecha_ini <= '" & dtpFechaFinProd.Text & "') OR (fecha_fin >= '" & dtpFechaIniProd.Text & "' AND fecha_fin <= '" & dtpFechaFinProd.Text & "')) AND maquina <> '' AND molde <> '' AND (seccion = 1 OR seccion = 2) AND statord = 0 AND cancel_vir <> True"
+                filtro = "((fecha_ini >= '" & dtpFechaIniProd.Text & "' AND fecha_ini <= '" & dtpFechaFinProd.Text & "') OR (fecha_fin >= '" & dtpFechaIniProd.Text & "' AND fecha_fin <= '" & dtpFechaFinProd.Text & "') OR (fecha_ini <= '" & dtpFechaIniProd.Text & "' AND fecha_fin >= '" & dtpFechaFinProd.Text & "')) AND maquina <> '' AND molde <> '' AND (seccion = 1 OR seccion = 2) AND statord = 0 AND cancel_vir <> True"
                 If chkTodosProcesos.Checked = 0 Then
                     filtro = filtro & " AND proceso = '" & Trim(cmbProcesos.SelectedValue) & "'"
                 End If
@@ -38,7 +37,7 @@ Partial Public Class FrmGen09
 
                 ' Materials mode ignores machine, mold, statord and process. It keeps section 1
                 ' and 2 rows whose Turno_Manto is empty.
-                filtro = "((fecha_ini >= '" & dtpFechaIniProd.Text & "' AND fecha_ini <= '" & dtpFechaFinProd.Text & "') OR (fecha_fin >= '" & dtpFechaIniProd.Text & "' AND fecha_fin <= '" & dtpFechaFinProd.Text & "')) AND cancel_vir <> True AND (seccion = 1 OR seccion = 2)AND Turno_Manto Is Null "
+                filtro = "((fecha_ini >= '" & dtpFechaIniProd.Text & "' AND fecha_ini <= '" & dtpFechaFinProd.Text & "') OR (fecha_fin >= '" & dtpFechaIniProd.Text & "' AND fecha_fin <= '" & dtpFechaFinProd.Text & "') OR (fecha_ini <= '" & dtpFechaIniProd.Text & "' AND fecha_fin >= '" & dtpFechaFinProd.Text & "')) AND cancel_vir <> True AND (seccion = 1 OR seccion = 2)AND Turno_Manto Is Null "
             End If
 
             Call ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Espere un momento... Proceso activo", TipoMensaje.msgError)
@@ -240,7 +239,7 @@ Partial Public Class FrmGen09
 
             If rdoProdMaq.Checked = True Then
                 ' Columns(name) throws if the bound table lacks that column. The exception skips
-                ' the rest of the layout and the unlock below.
+                ' the rest of the layout.
                 dgvReporteProd.Columns("cancel_vir").Visible = False
                 dgvReporteProd.Columns("intercalado").Visible = False
                 dgvReporteProd.Columns("ident").Visible = False
@@ -331,6 +330,7 @@ Partial Public Class FrmGen09
             TabControl1.Focus()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            Call ICLSLlenaControl.BloqueaControl(Me, False)
         End Try
 
     End Sub
