@@ -342,7 +342,7 @@ Partial Class FrmGen10
         Me.txtCCliente.BackColor = System.Drawing.SystemColors.Control
         Me.txtCCliente.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.txtCCliente.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.txtCCliente.Location = New System.Drawing.Point(514, 6)
+        Me.txtCCliente.Location = New System.Drawing.Point(176, 6)
         Me.txtCCliente.Name = "txtCCliente"
         Me.txtCCliente.Size = New System.Drawing.Size(102, 22)
         Me.txtCCliente.TabIndex = 0
