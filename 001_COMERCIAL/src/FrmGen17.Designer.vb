@@ -58,7 +58,7 @@ Partial Class FrmGen17
         Me.lblFecha.BackColor = System.Drawing.Color.Transparent
         Me.lblFecha.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblFecha.ForeColor = System.Drawing.SystemColors.ControlLightLight
-        Me.lblFecha.Location = New System.Drawing.Point(17, 532)
+        Me.lblFecha.Location = New System.Drawing.Point(17, 271)
         Me.lblFecha.Name = "lblFecha"
         Me.lblFecha.Size = New System.Drawing.Size(0, 18)
         Me.lblFecha.TabIndex = 2
