@@ -18,8 +18,8 @@ Public Class FrmGen18
     End Sub
 
     Private Sub lblAdmin_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblAdmin.MouseLeave
-        If bSelecAdmin = True Then
-            lblAdmin.Location = New Point(13, 30)
+        lblAdmin.Location = New Point(13, 30)
+        If bSelecAdmin = False Then
             lblAdmin.Image = My.Resources.btnAdmin
         End If
     End Sub
@@ -40,8 +40,8 @@ Public Class FrmGen18
     End Sub
 
     Private Sub lblComer_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblComer.MouseLeave
-        If bSelecComer = True Then
-            lblComer.Location = New Point(145, 31)
+        lblComer.Location = New Point(145, 31)
+        If bSelecComer = False Then
             lblComer.Image = My.Resources.btnComer
         End If
     End Sub
@@ -68,6 +68,7 @@ Public Class FrmGen18
             key = Registry.ClassesRoot.CreateSubKey(".xlns\xl360sys", RegistryKeyPermissionCheck.ReadWriteSubTree)
             key.SetValue("tipoSys", OdbConnection.sTipoSistema)
         End If
+        key.Close()
         Me.Close()
     End Sub
 
