@@ -154,6 +154,8 @@ Public Class FrmGen19
     Private Sub txtCodOper_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCodOper.LostFocus
 
         If txtCodOper.Text <> "" Then
+            DgvOperarios.Rows.Clear()
+            DgvOperarios.Rows.Add()
             txtNomOper.Text = iCLSdevuelveDts.DevuelveValor("nomoper", "tbloperarios", "WHERE codoper='" & sqlTexto(txtCodOper.Text) & "'", "S")
             If txtNomOper.Text = "NULL" Then
                 txtNomOper.Text = ""
@@ -327,10 +329,10 @@ Public Class FrmGen19
     Private Sub DgvOperarios_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DgvOperarios.KeyUp
         If e.KeyCode = 46 Then
             If MsgBox("Deseas eliminar el registro seleccionado", vbQuestion + vbYesNo) = vbYes Then
-                If DgvOperarios.Item(1, DgvOperarios.CurrentRow.Index).Value.ToString > "" And DgvOperarios.Item(2, DgvOperarios.CurrentRow.Index).Value.ToString > "" Then
+                If Convert.ToString(DgvOperarios.Item(1, DgvOperarios.CurrentRow.Index).Value) > "" And Convert.ToString(DgvOperarios.Item(2, DgvOperarios.CurrentRow.Index).Value) > "" Then
                     iClsManttoTablas.operacion("delete from tbloperarios where idproces=" & DgvOperarios.Item(2, DgvOperarios.CurrentRow.Index).Value & " and idoperario=" & DgvOperarios.Item(3, DgvOperarios.CurrentRow.Index).Value)
                 End If
-                DgvOperarios.Rows.Remove(DgvOperarios.CurrentRow)
+                If Not DgvOperarios.CurrentRow.IsNewRow Then DgvOperarios.Rows.Remove(DgvOperarios.CurrentRow)
                 iCLSLlenaControl.Mensaje(LblInfo, PicMsg, "La transacción se realizó de forma exitosa....", 1)
                 PicMsg.Focus()
             End If
