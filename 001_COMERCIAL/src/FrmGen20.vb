@@ -32,7 +32,7 @@ Public Class FrmGen20
         txtNomActiv.Text = ""
         txtCosto.Text = ""
         txtMinutos.Text = ""
-        rbProductivo.Checked = False
+        rbProductivo.Checked = True
 
         sOperacion = "Nuevo"
         txtCodActiv.Focus()
@@ -41,7 +41,7 @@ Public Class FrmGen20
 
     Private Sub tsbEliminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbEliminar.Click
         Try
-            If txtCodActiv.Text <> "" Then
+            If txtCodActiv.Text <> "" And sOperacion = "Modifica" Then
                 iClsManttoTablas.operacion("Delete from tblactividades where idactivid=" & sIdAct)
                 iCLSLlenaControl.Mensaje(LblInfo, PicMsg, "El registro solicitado se eliminó de forma correcta", CLSLlenaControl.OK)
                 PicMsg.Focus()
@@ -153,6 +153,8 @@ Public Class FrmGen20
             Dim val As String = iCLSdevuelveDts.DevuelveValor("tipo_act", "tblactividades", "WHERE idactivid=" & sIdAct & "", "S")
             If val = 1 Then
                 rbProductivo.Checked = True
+            ElseIf val = 3 Then
+                rbExtraordinario.Checked = True
             Else
                 rbImproductivo.Checked = True
             End If
@@ -228,6 +230,8 @@ Public Class FrmGen20
 
                 If DgvActividades.Item("tipo_act", DgvActividades.CurrentRow.Index).Value = 1 Then
                     rbProductivo.Checked = True
+                ElseIf DgvActividades.Item("tipo_act", DgvActividades.CurrentRow.Index).Value = 3 Then
+                    rbExtraordinario.Checked = True
                 Else
                     rbImproductivo.Checked = True
                 End If
@@ -298,6 +302,7 @@ Public Class FrmGen20
                 Dim app As New Excel.Application()   '-----> Objeto EXCEL
                 Dim book As Excel.Workbook = app.Workbooks.Open(pathFile) '-----> Objeto Libro de Excel
                 Dim hoja As Excel.Worksheet = book.Worksheets(1) '-----> Con la propiedad Worksheets accedemos a la hoja de excel.
+                Try
 
                 Dim filas As Integer = 4 '-----> Fila inicial para leer datos
                 Dim columnas As Integer = 1
@@ -364,7 +369,11 @@ Public Class FrmGen20
                                 End If
                             Next
 
-                            iCodProceso = iCLSdevuelveDts.DevuelveValor("id_pross", "procesos", "where nombre = '" & EscapaComillas(cadena(5)) & "'", "S")
+                            If cadena(4) = "I" Or cadena(4) = "i" Or cadena(4) = "E" Or cadena(4) = "e" Then
+                                iCodProceso = "0"
+                            Else
+                                iCodProceso = iCLSdevuelveDts.DevuelveValor("id_pross", "procesos", "where nombre = '" & EscapaComillas(cadena(5)) & "'", "S")
+                            End If
 
                             If iCodProceso <> "NULL" Then
                                 Dim itipoact As Integer
@@ -402,7 +411,9 @@ Public Class FrmGen20
 
                 DgvActividades.Update()
                 DgvActividades.Refresh()
+                Finally
                 app.Visible = False
+                book.Close(False)
                 app.Quit()
 
                 GC.Collect()
@@ -411,6 +422,7 @@ Public Class FrmGen20
                 System.Runtime.InteropServices.Marshal.FinalReleaseComObject(app)
                 System.Runtime.InteropServices.Marshal.FinalReleaseComObject(book)
                 System.Runtime.InteropServices.Marshal.FinalReleaseComObject(hoja)
+                End Try
                 iCLSLlenaControl.Mensaje(LblInfo, PicMsg, "Datos cargados y guardados", CLSLlenaControl.Information)
 
             End If
@@ -424,24 +436,25 @@ Public Class FrmGen20
     End Sub
 
     Private Function validaExistenciaExcel(ByVal actividad As String) As Boolean
-        Dim bValida As Boolean
+        Dim bValida As Boolean = True
         Dim iIndex As Integer = 2
-        Dim iCount As Integer = DgvActividades.Rows.Count - 1
+        Dim iCount As Integer = DgvActividades.Rows.Count
 
         iIndex = 0
+        validaExistencia = False
         While iIndex < iCount
-            If actividad = DgvActividades.Item(0, iIndex).Value.ToString().Trim() Then
+            If Not DgvActividades.Rows(iIndex).IsNewRow AndAlso actividad = DgvActividades.Item(0, iIndex).Value.ToString().Trim() Then
                 bValida = False
                 Exit While
             Else
                 bValida = True
-                Dim iVieneDeEseIva As String = iCLSdevuelveDts.DevuelveValor("*", "tblActividades", "where codactiv='" & EscapaComillas(actividad) & "'", "S")
-                If iVieneDeEseIva <> "" Then
-                    validaExistencia = False
-                End If
             End If
             iIndex = iIndex + 1
         End While
+        If bValida = True Then
+            Dim iVieneDeEseIva As String = iCLSdevuelveDts.DevuelveValor("*", "tblActividades", "where codactiv='" & EscapaComillas(actividad) & "'", "S")
+            validaExistencia = (iVieneDeEseIva.Trim <> "NULL")
+        End If
 
         validaExistenciaExcel = bValida
     End Function

@@ -107,6 +107,11 @@ namespace Microsoft.Office.Interop.Excel
             libros.Clear();
         }
 
+        internal void Remove(Workbook libro)
+        {
+            libros.Remove(libro);
+        }
+
         public IEnumerator GetEnumerator()
         {
             return libros.GetEnumerator();
@@ -127,6 +132,12 @@ namespace Microsoft.Office.Interop.Excel
         public string Name { get; }
 
         public Sheets Worksheets { get; }
+
+        // Closing, with or without saving, takes the workbook out of the application's list.
+        public void Close([Optional] object SaveChanges)
+        {
+            Application.Workbooks.Remove(this);
+        }
 
         // What Excel shows when it becomes visible is written to the temporary folder.
         internal void Show()
