@@ -143,11 +143,11 @@ Partial Public Class FrmGen21
                         ' rows start at 0.
                         dgvAsignacion.Item(4, dgvAsignacion.CurrentRow.Index).Value = "0"
                         dgvAsignacion.Item(8, dgvAsignacion.CurrentRow.Index).Value = idOperacion
-                        dgvAsignacion.Item(9, dgvAsignacion.CurrentRow.Index).Value = array(3)
+                        dgvAsignacion.Item(9, dgvAsignacion.CurrentRow.Index).Value = array(2)
                         dgvAsignacion.Item(7, dgvAsignacion.CurrentRow.Index).Value = "0"
                         dgvAsignacion.Item(6, dgvAsignacion.CurrentRow.Index).Value = idProduc
 
-                        Dim dt As DataTable = iCLSdevuelveDts.DevuelveDTS("MINACTIV,COSTACTIV,nombre", "tblActividades ACT inner join procesos PRO on ACT.IDPROCE=PRO.id_pross", "where idactivid=" & array(0), 4).Tables(0)
+                        Dim dt As DataTable = iCLSdevuelveDts.DevuelveDTS("MINACTIV,COSTACTIV,nombre", "tblActividades ACT inner join procesos PRO on ACT.IDPROCE=PRO.id_pross", "where idactivid=" & Val(array(2)), 4).Tables(0)
                         ' If the activity has no process, columns 6 and 7 keep the defaults set
                         ' just above.
                         If dt.Rows.Count > 0 Then
@@ -300,13 +300,13 @@ Partial Public Class FrmGen21
 
     Private Sub dgvAsignacion_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvAsignacion.CellEndEdit
 
-        ' Every edited cell, whatever its column, is checked against column 11 (the sequence) of
-        ' the other data rows. On a duplicate the cell is cleared.
+        ' An edited sequence cell (column 11) is checked against column 11 of the other data
+        ' rows. On a duplicate the cell is cleared.
         Dim valor As String = dgvAsignacion.Item(dgvAsignacion.CurrentCell.ColumnIndex, dgvAsignacion.CurrentCell.RowIndex).Value
         For i As Integer = 0 To dgvAsignacion.RowCount - 2 Step 1
             If i = dgvAsignacion.CurrentCell.RowIndex Then
             Else
-                If valor = dgvAsignacion.Item(11, i).Value Then
+                If e.ColumnIndex = 11 AndAlso valor = dgvAsignacion.Item(11, i).Value Then
                     iCLSLlenaControl.Mensaje(LblInfo, PicMsg, "El número de secuencia ya existe en la colección", 3)
                     PicMsg.Focus()
                     dgvAsignacion.Item(dgvAsignacion.CurrentCell.ColumnIndex, dgvAsignacion.CurrentCell.RowIndex).Value = ""
