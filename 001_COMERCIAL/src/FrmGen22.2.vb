@@ -116,10 +116,14 @@ Partial Public Class FrmGen22
 
                                 Dim finalBM As New Bitmap(bm.Width, bm.Height)
                                 ' Clear it with a white background
-                                Dim g As Drawing.Graphics = Drawing.Graphics.FromImage(finalBM)
-                                g.FillRectangle(New SolidBrush(Color.White), 0, 0, bm.Width, bm.Height)
-                                g.DrawImage(bm, 0, 0)
+                                Using g As Drawing.Graphics = Drawing.Graphics.FromImage(finalBM), brFondo As New SolidBrush(Color.White)
+                                    g.FillRectangle(brFondo, 0, 0, bm.Width, bm.Height)
+                                    g.DrawImage(bm, 0, 0)
+                                End Using
+                                bm.Dispose()
+                                Dim imgAnterior As Drawing.Image = picCodigo.Image
                                 picCodigo.Image = finalBM
+                                If imgAnterior IsNot Nothing Then imgAnterior.Dispose()
 
                                 ' C.I. activities pass 1 in place of minactiv.
                                 If tblActividades(0)(11).ToString.Trim = "C.I." Then
