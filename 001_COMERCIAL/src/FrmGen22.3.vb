@@ -118,6 +118,7 @@ Partial Public Class FrmGen22
                         Dim sIdActi As String = iCLSdevuelveDts.DevuelveValor("Id_act", "tblCupones", "where id=" & dgvAsignacion.Item(8, i).Value.ToString.Trim, "S").Trim
                         iClsManttoTablas.operacion("insert into tblcapturaoper(folio,idoperador,idmolde,idactivida,porceprod,totalpza,fecha,cupones,fechatra,jornamin,comidmin,horajor,horacap,cancela,horajorf,cost_act,minu_act)values(" & txtFolio.Text & "," & iIdOper & "," & idOperacion & "," & sIdActi & "," & CDbl(txtPorcenProd.Text) & "," & CDbl(txtTotPza.Text) & "," & sFechaMov & "," & dgvAsignacion.Item(2, i).Value.ToString.Trim & "," & sFechaLab & "," & CDbl(txtMinJornadas.Text) & "," & CDbl(txtMinComida.Text) & ",'" & sHentrada & "','" & dgvAsignacion.Item(3, i).Value.ToString.Trim & "'," & sTipComp & ",'" & sHsalida & "'," & dgvAsignacion.Item(6, i).Value.ToString.Trim & "," & dgvAsignacion.Item(12, i).Value.ToString.Trim & ")")
                         dgvAsignacion.Item(7, i).Value = "1"
+                        dgvAsignacion.Item(9, i).Value = "1"
                     Else
                         iClsManttoTablas.operacion("UPDATE tblcapturaoper set fechatra =" & sFechaLab & ",jornamin=" & CDbl(txtMinJornadas.Text) & ",comidmin=" & CDbl(txtMinComida.Text) & ",horajor='" & sHentrada & "',horajorf='" & sHsalida & "' WHERE ident=" & dgvAsignacion.Item(11, i).Value.ToString.Trim)
                     End If
