@@ -25,7 +25,7 @@ Partial Public Class FrmGen22
         If análisis = "NULL" Then
             ' The new ident is the current maximum plus one.
             Dim iidentx As String = iCLSdevuelveDts.DevuelveValor("max (ident)+1", "tblconfiguraciontk", "", "S").Trim
-            iClsManttoTablas.operacion("insert into tblconfiguraciontk(ident,valor,descrip,validar,ctipodoc) values(" & iidentx & "," & sMinJornadas & ",'Total de minutos por Jornadas',0,663)")
+            iClsManttoTablas.operacion("insert into tblconfiguraciontk(ident,valor,descrip,validar,ctipodoc) values(" & iidentx & "," & sMinJornadas & ",'" & sDia(dtpFechaLab.Value.DayOfWeek) & "',0,663)")
             MsgBox("El registro se guardo de forma correcta")
         Else
             ' This updates every row with ctipodoc 663, whatever its descrip.
@@ -46,6 +46,7 @@ Partial Public Class FrmGen22
         If iCLSdevuelveDts.DevuelveValor("estado", "tblcalendario", "where CONVERT(date,diafin,103)>=CONVERT (date, '" & fechax.ToString("dd/MM/yyyy") & "',103) and convert(date,diaini,103) <= CONVERT(date,'" & fechax.ToString("dd/MM/yyyy") & "',103)", "S").Trim = "F" Then
             MsgBox("Esta fecha se encuentra en periodo de semana cerrada, Favor de abrir la semana para poder utilizar esta fecha")
             dtpFechaLab.Value = Now
+            Exit Sub
         End If
 
         txtMinComida.Text = iCLSdevuelveDts.DevuelveValor("valor", "tblconfiguraciontk", "where ctipodoc=661 and descrip='" & sDia(i) & "'", "S").Trim
