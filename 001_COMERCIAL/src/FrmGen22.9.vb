@@ -75,9 +75,8 @@ Partial Public Class FrmGen22
         ' triggers the warning.
         If iCLSdevuelveDts.DevuelveValor("estado", "tblcalendario", "where CONVERT(date,diafin,103)>=CONVERT (date, '" & ifecha.ToString("dd/MM/yyyy") & "',103) and convert(date,diaini,103) <= CONVERT(date,'" & ifecha.ToString("dd/MM/yyyy") & "',103)", "S").Trim = "F" Then
             MsgBox("Esta fecha se encuentra en periodo de semana cerrada, Favor de abrir la semana para poder utilizar esta fecha", MsgBoxStyle.Information)
-            ' Only the grid's current cell is reset to the previous date. The picker keeps its new
-            ' value.
-            Me.dgvAsignacion.Item(Me.dgvAsignacion.CurrentCell.ColumnIndex, Me.dgvAsignacion.CurrentCell.RowIndex).Value = sFechaLab
+            ' The picker is reset to the previous date.
+            dtpFechaProd.Value = CDate(sFechaLab)
         End If
     End Sub
 End Class
