@@ -45,6 +45,7 @@ Public Class FrmGen24
                 Call ICLSLlenaControl.Mensaje(LblInfo, picMensajes, "El calendario de semanas no se puede modificar hasta el proximo año", ID_MsjAdvertencia)
 
                 Dim dtSemanas = Me.ICLSDevuelveDts.DevuelveDTS("numsemana,diaini,diafin,anio", "tblcalendario").Tables(0)
+                dtSemanas.DefaultView.RowFilter = "anio = " & txtYear.Text
 
                 Me.dgvSemanas.DataSource = dtSemanas
 
@@ -59,11 +60,11 @@ Public Class FrmGen24
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles btnGuardarSemanas.Click
 
         Dim result As Integer = MessageBox.Show("Esta información ya no podrá ser modificada", "¡Importante!", MessageBoxButtons.OKCancel, MessageBoxIcon.Warning)
-        ' If it is OK - ABORT the action
+        ' If it is Cancel - ABORT the action
 
-        If result = DialogResult.OK Then
+        If result = DialogResult.Cancel Then
 
-        ElseIf result = DialogResult.Cancel Then
+        ElseIf result = DialogResult.OK Then
 
             btnGenerar.Enabled = True
             btnGuardarSemanas.Enabled = False
