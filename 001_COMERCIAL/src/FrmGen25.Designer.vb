@@ -156,7 +156,7 @@ Partial Class FrmGen25
         '
         Me.PicMsg.BackColor = System.Drawing.Color.Transparent
         Me.PicMsg.Image = My.Resources.Resources.Info
-        Me.PicMsg.Location = New System.Drawing.Point(0, 377)
+        Me.PicMsg.Location = New System.Drawing.Point(0, 2)
         Me.PicMsg.Name = "PicMsg"
         Me.PicMsg.Size = New System.Drawing.Size(16, 18)
         Me.PicMsg.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
@@ -169,7 +169,7 @@ Partial Class FrmGen25
         Me.LblInfo.BackColor = System.Drawing.Color.Transparent
         Me.LblInfo.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.LblInfo.ForeColor = System.Drawing.Color.Tomato
-        Me.LblInfo.Location = New System.Drawing.Point(14, 378)
+        Me.LblInfo.Location = New System.Drawing.Point(14, 3)
         Me.LblInfo.Name = "LblInfo"
         Me.LblInfo.Size = New System.Drawing.Size(14, 16)
         Me.LblInfo.TabIndex = 0
