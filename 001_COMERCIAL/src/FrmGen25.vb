@@ -54,9 +54,12 @@ Public Class FrmGen25
                         PicMsg.Focus()
                         sOperacion = "Nuevo"
                     End If
-                Else
+                ElseIf iCLSdevuelveDts.DevuelveValor("codigo", "tblDepartamentos", "WHERE codigo='" & txtCodDepto.Text.Replace("'", "''") & "' AND id<>" & sIdDepto, "S").Trim = "NULL" Then
                     iClsManttoTablas.operacion("UPDATE tbldepartamentos SET codigo='" & txtCodDepto.Text.Replace("'", "''") & "',nombre='" & txtNomDepto.Text.Replace("'", "''") & "',responsab='" & txtRespDepto.Text.Replace("'", "''") & "' WHERE id=" & sIdDepto)
                     iCLSLlenaControl.Mensaje(LblInfo, PicMsg, "El registro fue actualizado!!!", eRutinas.iAtencion)
+                    PicMsg.Focus()
+                Else
+                    iCLSLlenaControl.Mensaje(LblInfo, PicMsg, "El código de Departamento ya existe!!", eRutinas.iConf)
                     PicMsg.Focus()
                 End If
                 Call llenaGrid()
@@ -99,7 +102,7 @@ Public Class FrmGen25
     End Sub
     Private Sub tsbEliminar_Click(sender As Object, e As EventArgs) Handles tsbEliminar.Click
         Try
-            If txtCodDepto.Text <> "" Then
+            If txtCodDepto.Text <> "" And sOperacion = "Modifica" Then
                 If MsgBox("Deseas eliminar el registro seleccionado", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                     ' Refused while any unproductive-time concept still points at this department.
                     If iCLSdevuelveDts.DevuelveValor("id_depto", "tblConceptos_Improductivos", "WHERE id_depto=" & sIdDepto, "S") = "NULL" Then
