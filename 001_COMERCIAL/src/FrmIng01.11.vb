@@ -226,6 +226,7 @@ Partial Public Class FrmIng01
                             titulo_(i).Visible = False
                             titulo_(i).Text = ""
                             txtBox_(i).Visible = False
+                            lblIgual_(i).Visible = False
                         Next
 
                         For i = 0 To sFormulas.Length - 1 Step 1
@@ -246,6 +247,7 @@ Partial Public Class FrmIng01
                                 If buscaValor(sDato) = 0 Then
 
                                     titulo_(y).Visible = True
+                                    lblIgual_(y).Visible = True
                                     titulo_(y).Text = sDato
                                     txtBox_(y).Visible = True
                                     txtBox_(y).Text = FormatNumber(0, OdbConnection.iDecimalesUnidades)
@@ -390,7 +392,7 @@ Partial Public Class FrmIng01
 
             activa_desactiva(True)
 
-            pnlValores.Visible = True
+            pnlValores.Visible = False
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
