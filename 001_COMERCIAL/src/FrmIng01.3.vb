@@ -262,19 +262,25 @@ Partial Public Class FrmIng01
                     If ICLSDevuelveDTs.DevuelveValor("cidunida01", "mgw10005", "WHERE ccodigop01='" & txtCodigoP.Text.Replace("'", "''") & "'", "I") = 0 Then
                         If ICLSDevuelveDTs.DevuelveValor("ccontrol01", "mgw10005", "where ccodigop01='" & txtCodigoP.Text.Replace("'", "''") & "'", "I").Trim <> 4 Then
                             MsgBox("El producto no cuenta con unidad de medida")
-                            txtCodigo.Text = ""
+                            txtCodigoP.Text = ""
+                            Exit Sub
+                        End If
+                    End If
+                ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
+                    ' Comercial is checked against admProductos; the system that searches
+                    ' orgProduct is checked against its unit in engRefCombo.
+                    If ICLSDevuelveDTs.DevuelveValor("CIDUNIDADBASE", "admProductos", "WHERE CCODIGOPRODUCTO='" & txtCodigoP.Text.Replace("'", "''") & "'", "I") = 0 Then
+                        If ICLSDevuelveDTs.DevuelveValor("CCONTROLEXISTENCIA", "admProductos", "where CCODIGOPRODUCTO='" & txtCodigoP.Text.Replace("'", "''") & "'", "I").Trim <> 4 Then
+                            MsgBox("El producto no cuenta con unidad de medida")
+                            txtCodigoP.Text = ""
                             Exit Sub
                         End If
                     End If
                 Else
-                    ' Every system other than AdminPAQ is checked against admProductos here,
-                    ' including the one that searches orgProduct.
-                    If ICLSDevuelveDTs.DevuelveValor("CIDUNIDADBASE", "admProductos", "WHERE CCODIGOPRODUCTO='" & txtCodigoP.Text.Replace("'", "''") & "'", "I") = 0 Then
-                        If ICLSDevuelveDTs.DevuelveValor("CCONTROLEXISTENCIA", "admProductos", "where CCODIGOPRODUCTO='" & txtCodigoP.Text.Replace("'", "''") & "'", "I").Trim <> 4 Then
-                            MsgBox("El producto no cuenta con unidad de medida")
-                            txtCodigo.Text = ""
-                            Exit Sub
-                        End If
+                    If ICLSDevuelveDTs.DevuelveValor("ComboID", "orgProduct inner join engRefCombo on orgProduct.Unit=engRefCombo.ItemValue", "where CboGroupName='ProductUnits' and ProductKey='" & txtCodigoP.Text.Replace("'", "''") & "'", "I") = 0 Then
+                        MsgBox("El producto no cuenta con unidad de medida")
+                        txtCodigoP.Text = ""
+                        Exit Sub
                     End If
                 End If
                 txtNombreP.Text = My.Forms.FrmGen002_Busquedas.GDescripcion
@@ -366,16 +372,16 @@ Partial Public Class FrmIng01
                 Dim i As Integer
                 For i = 0 To lstEstructuras.Items.Count - 1
                     lstEstructuras.ValueMember = "ID_MOLDE"
-                    ' The built text is one "id_molde<>x OR " piece per list item, to keep moulds
+                    ' The built text is one "id_molde<>x AND " piece per list item, to keep moulds
                     ' already in the structure out of the search.
-                    condM = condM + "id_molde<>" + Trim(CStr(lstEstructuras.SelectedValue)) + " OR "
+                    condM = condM + "id_molde<>" + Trim(CStr(System.ComponentModel.TypeDescriptor.GetProperties(lstEstructuras.Items(i)).Find(lstEstructuras.ValueMember, True).GetValue(lstEstructuras.Items(i)))) + " AND "
                 Next
             End If
 
-            ' Drops the trailing " OR " (4 chars), e.g. "id_molde<>5 OR id_molde<>8 OR " becomes
-            ' "id_molde<>5 OR id_molde<>8". In VB an empty string equals Nothing, so an empty list
+            ' Drops the trailing " AND " (5 chars), e.g. "id_molde<>5 AND id_molde<>8 AND " becomes
+            ' "id_molde<>5 AND id_molde<>8". In VB an empty string equals Nothing, so an empty list
             ' skips this and the next test.
-            If condM <> Nothing Then condM = condM.Substring(0, condM.Length - 4)
+            If condM <> Nothing Then condM = condM.Substring(0, condM.Length - 5)
 
 
             Dim seleccion As String = Trim(CStr(cboProcesos.SelectedValue))
