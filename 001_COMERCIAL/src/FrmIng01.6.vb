@@ -71,7 +71,7 @@ Partial Public Class FrmIng01
                             If sTipoSistema = "AdminPAQ" Then
                                 ICLSManttoTablas.operacion("INSERT INTO log_estruc (Producto,Producto_p,Fecha,Usuario,Movimiento,Nivel,Padre,Codigo) VALUES ('" & MP & "','" & ProductoP & "'," & Fecha.ToString("{^yyyy/MM/dd HH:mm:ss}") & "," & "'" & Usuario & "','Eliminación'," & GNivel & ",'" & Padre & "','" & scodigo & "')")
                             Else
-                                ICLSManttoTablas.operacion("INSERT INTO log_estruc (Producto,Producto_p,Fecha,Usuario,Movimiento,Nivel,Padre,Codigo) VALUES ('" & MP & "','" & ProductoP & "','" & Fecha.ToString("yyyy/MM/dd") & "'," & "'" & Usuario & "','Eliminación'," & GNivel & ",'" & Padre & "','" & Trim(txtCodigo.Text) & "')")
+                                ICLSManttoTablas.operacion("INSERT INTO log_estruc (Producto,Producto_p,Fecha,Usuario,Movimiento,Nivel,Padre,Codigo) VALUES ('" & MP & "','" & ProductoP & "','" & Fecha.ToString("yyyy/MM/dd") & "'," & "'" & Usuario & "','Eliminación'," & GNivel & ",'" & Padre & "','" & scodigo & "')")
                             End If
                         End If
 
@@ -175,11 +175,11 @@ Partial Public Class FrmIng01
             txtIdMolde.Text = ""
 
             If sTipoSistema = "AdminPAQ" Then
-                dsDatos = ICLSdevuelveDts.DevuelveDTS("Cnombrep01, Cidprodu01", "MGW10005", " WHERE Ccodigop01 ='" & txtCodigoP.Text & "' and CSTATUSP01=1 AND CTIPOPRO01=1")
+                dsDatos = ICLSdevuelveDts.DevuelveDTS("Cnombrep01, Cidprodu01", "MGW10005", " WHERE Ccodigop01 ='" & txtCodigoP.Text.Replace("'", "''") & "' and CSTATUSP01=1 AND CTIPOPRO01=1")
             ElseIf sTipoSistema = "LORLEREL I COMERCIAL" Then
-                dsDatos = ICLSdevuelveDts.DevuelveDTS("CNOMBREPRODUCTO Cnombrep01,CIDPRODUCTO Cidprodu01", "admProductos", " WHERE CCODIGOPRODUCTO ='" & txtCodigoP.Text & "' and CSTATUSPRODUCTO=1 AND CTIPOPRODUCTO=1", 0)
+                dsDatos = ICLSdevuelveDts.DevuelveDTS("CNOMBREPRODUCTO Cnombrep01,CIDPRODUCTO Cidprodu01", "admProductos", " WHERE CCODIGOPRODUCTO ='" & txtCodigoP.Text.Replace("'", "''") & "' and CSTATUSPRODUCTO=1 AND CTIPOPRODUCTO=1", 0)
             Else
-                dsDatos = ICLSdevuelveDts.DevuelveDTS("ProductName Cnombrep01,ProductID Cidprodu01", "orgProduct", " WHERE ProductName ='" & txtCodigoP.Text & "' and ProductTypeID<>4", 0)
+                dsDatos = ICLSdevuelveDts.DevuelveDTS("ProductName Cnombrep01,ProductID Cidprodu01", "orgProduct", " WHERE ProductName ='" & txtCodigoP.Text.Replace("'", "''") & "' and ProductTypeID<>4", 0)
             End If
 
             DtProducto = dsDatos.Tables(0)
@@ -205,7 +205,7 @@ Partial Public Class FrmIng01
             Dim dsDatos As DataSet
             Dim DtProducto As New DataTable
             Dim ContCuantos As Integer
-            dsDatos = ICLSdevuelveDts.DevuelveDTS("Codigo_M, Nombre, id_Molde, cve_molde", "Moldes", " WHERE Codigo_M ='" & txtCodigoM.Text & "'")
+            dsDatos = ICLSdevuelveDts.DevuelveDTS("Codigo_M, Nombre, id_Molde, cve_molde", "Moldes", " WHERE Codigo_M ='" & txtCodigoM.Text.Replace("'", "''") & "'")
             DtProducto = dsDatos.Tables(0)
             ContCuantos = DtProducto.Rows.Count
             If ContCuantos < 1 = False Then
@@ -229,7 +229,7 @@ Partial Public Class FrmIng01
             dsDatos = ICLSdevuelveDts.DevuelveDTS("Codigo_M, Nombre, cve_molde", "Moldes", " WHERE id_Molde =" & txtIdMolde.Text, 0)
             DtProducto = dsDatos.Tables(0)
             ContCuantos = DtProducto.Rows.Count
-            If ContCuantos < 1 = True Then
+            If ContCuantos < 1 = False Then
                 For Each adoRegistro In DtProducto.Rows
                     txtCodigoM.Text = adoRegistro.Item("codigo_m")
                     txtNombreM.Text = adoRegistro.Item("nombre")
