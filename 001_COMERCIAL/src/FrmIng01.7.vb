@@ -7,11 +7,11 @@ Partial Public Class FrmIng01
             Dim dsArticulos As DataSet
             Dim dtArticulos As New DataTable
             If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                dsArticulos = ICLSdevuelveDts.DevuelveDTS("Cnombrep01, Cidprodu01", "MGW10005", " WHERE Ccodigop01 ='" & TxtCodigoMP.Text & "' and CSTATUSP01=1 AND CTIPOPRO01=1", 0)
+                dsArticulos = ICLSdevuelveDts.DevuelveDTS("Cnombrep01, Cidprodu01", "MGW10005", " WHERE Ccodigop01 ='" & TxtCodigoMP.Text.Replace("'", "''") & "' and CSTATUSP01=1 AND CTIPOPRO01=1", 0)
             ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
-                dsArticulos = ICLSdevuelveDts.DevuelveDTS("CNOMBREPRODUCTO,CIDPRODUCTO", "admProductos", " WHERE CCODIGOPRODUCTO ='" & TxtCodigoMP.Text & "' and CSTATUSPRODUCTO=1 AND CTIPOPRODUCTO=1", 0)
+                dsArticulos = ICLSdevuelveDts.DevuelveDTS("CNOMBREPRODUCTO,CIDPRODUCTO", "admProductos", " WHERE CCODIGOPRODUCTO ='" & TxtCodigoMP.Text.Replace("'", "''") & "' and CSTATUSPRODUCTO=1 AND CTIPOPRODUCTO=1", 0)
             Else
-                dsArticulos = ICLSdevuelveDts.DevuelveDTS("ProductName,ProductID", "orgProduct", " WHERE ProductName ='" & TxtCodigoMP.Text & "' and ProductTypeID<>4", 0)
+                dsArticulos = ICLSdevuelveDts.DevuelveDTS("ProductName,ProductID", "orgProduct", " WHERE ProductName ='" & TxtCodigoMP.Text.Replace("'", "''") & "' and ProductTypeID<>4", 0)
             End If
             dtArticulos = dsArticulos.Tables(0)
             If dtArticulos.Rows.Count >= 1 Then
