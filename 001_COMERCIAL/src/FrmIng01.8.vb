@@ -33,7 +33,7 @@ Partial Public Class FrmIng01
 
                     ' Both checks run only inside this condition; when it fails, the line is added
                     ' without either of them.
-                    If CBool(otbllPar.Trim) = 1 Then
+                    If CBool(otbllPar.Trim) Then
                         '2 ahora si buscamos retirarnos el ident antes de comparar MP con la Mp a agregar y buscar repeticiones en el mismo documento
                         'LA ESTRUCTURA NO SE PUEDE AGREGAR LA MISMA MP/PROD PADRE E HIJO EN SU ESTRUCTURA DE PRODUCCION
                         If TxtCodigoMP.Text = txtCodigoP.Text Then
