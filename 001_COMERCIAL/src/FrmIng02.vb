@@ -35,6 +35,7 @@ Public Class FrmIng02
 
 #Region "Eventos DGV"
     Private Sub DgvMaquinas_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DgvMaquinas.KeyDown
+        If DgvMaquinas.CurrentRow Is Nothing Then Exit Sub
         iclsManttoTablas.clave = DgvMaquinas.Item(0, DgvMaquinas.CurrentRow.Index).Value
         If e.KeyCode = Keys.Delete And DgvMaquinas.CurrentCell.ColumnIndex > 0 Then
             If DgvMaquinas.RowCount > 0 Then
@@ -59,16 +60,16 @@ Public Class FrmIng02
                 Dim Band As Boolean
                 Dim Question As String
                 Dim sClave As String
-                sClave = Trim(DgvMaquinas.Item(0, DgvMaquinas.CurrentRow.Index).Value)
+                sClave = Trim(DgvMaquinas.Item(0, DgvMaquinas.CurrentRow.Index).Value).Replace("'", "''")
                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
                     Question = ICLSdevuelveDts.DevuelveBand("maquina", "planea_produccion", "WHERE maquina ='" & sClave & "' AND BETWEEN({^" & iclsLlenaControl.FechaServer.ToString("yyyy/MM/dd") & "},Finicial,Ffinal)")
                 Else
-                    Question = ICLSdevuelveDts.DevuelveBand("maquina", "planea_produccion", "WHERE maquina ='" & sClave & "' AND Finicial='" & iclsLlenaControl.FechaServer.ToString("yyyy/MM/dd") & "' or Ffinal='" & iclsLlenaControl.FechaServer.ToString("yyyy/MM/dd") & "'")
+                    Question = ICLSdevuelveDts.DevuelveBand("maquina", "planea_produccion", "WHERE maquina ='" & sClave & "' AND (Finicial<='" & iclsLlenaControl.FechaServer.ToString("yyyy/MM/dd") & "' and Ffinal>='" & iclsLlenaControl.FechaServer.ToString("yyyy/MM/dd") & "')")
                 End If
                 If Question = 1 Then
                     MsgBox("No se puede eliminar el centro de trabajo, ya que tiene producción asignada", MsgBoxStyle.OkOnly)
                 Else
-                    Band = ICLSdevuelveDts.DevuelveBand("Maquina", "Grupos", "WHERE Maquina='" & DgvMaquinas.Item(0, DgvMaquinas.CurrentRow.Index).Value & "'")
+                    Band = ICLSdevuelveDts.DevuelveBand("Maquina", "Grupos", "WHERE Maquina='" & sClave & "'")
                     If Band = True Then
                         MsgBox("No se puede eliminar este centro de trabajo, ya que tiene ciclos asignados", MsgBoxStyle.OkOnly)
                     Else
@@ -97,11 +98,11 @@ Public Class FrmIng02
                 If MsgBox("Deseas dar de baja el centro de trabajo seleccionado", MsgBoxStyle.YesNoCancel) = vbYes Then
                     Dim sClave As String
                     Dim Question As String
-                    sClave = DgvMaquinas.Item(0, DgvMaquinas.CurrentRow.Index).Value.ToString.Trim
+                    sClave = DgvMaquinas.Item(0, DgvMaquinas.CurrentRow.Index).Value.ToString.Trim.Replace("'", "''")
                     If OdbConnection.sTipoSistema = "AdminPAQ" Then
                         Question = ICLSdevuelveDts.DevuelveBand("maquina", "planea_produccion", "WHERE maquina ='" & sClave & "' AND BETWEEN({^" & iclsLlenaControl.FechaServer.ToString("yyyy-MM-dd") & "},Finicial,Ffinal)")
                     Else
-                        Question = ICLSdevuelveDts.DevuelveBand("maquina", "planea_produccion", "WHERE maquina ='" & sClave & "' AND (Finicial>='" & iclsLlenaControl.FechaServer.ToString("yyyyMMdd") & "' and Ffinal<='" & iclsLlenaControl.FechaServer.ToString("yyyyMMdd") & "')")
+                        Question = ICLSdevuelveDts.DevuelveBand("maquina", "planea_produccion", "WHERE maquina ='" & sClave & "' AND (Finicial<='" & iclsLlenaControl.FechaServer.ToString("yyyyMMdd") & "' and Ffinal>='" & iclsLlenaControl.FechaServer.ToString("yyyyMMdd") & "')")
                     End If
                     If Question = 1 Then
                         MsgBox("No se puede dar de baja este centro de trabajo, ya que tiene producción asignada", MsgBoxStyle.OkOnly)
@@ -135,10 +136,10 @@ Public Class FrmIng02
             If operacion = "alta" Then
                 If TxtClave.Text.Trim <> "" Then
 
-                    If ICLSdevuelveDts.DevuelveValor("*", "Maquinas", "WHERE clave ='" & TxtClave.Text & "'", "S") = "NULL" Then
+                    If ICLSdevuelveDts.DevuelveValor("*", "Maquinas", "WHERE clave ='" & TxtClave.Text.Replace("'", "''") & "'", "S") = "NULL" Then
                         iclsManttoTablas.clave = TxtClave.Text
                         iclsManttoTablas.nombre = TxtNombre.Text
-                        iclsManttoTablas.operacion("INSERT INTO maquinas (clave,nombre,consumo_kw,precio_kw,linea,estado) VALUES ('" & iclsManttoTablas.clave & "','" & iclsManttoTablas.nombre & "',0,0,0,0)")
+                        iclsManttoTablas.operacion("INSERT INTO maquinas (clave,nombre,consumo_kw,precio_kw,linea,estado) VALUES ('" & iclsManttoTablas.clave.ToString.Replace("'", "''") & "','" & iclsManttoTablas.nombre.ToString.Replace("'", "''") & "',0,0,0,0)")
                         Call Me.llenagrid()
                         iclsLlenaControl.limpiarControl(Me)
                         Call llenagrid()
@@ -151,7 +152,7 @@ Public Class FrmIng02
                     imgInfo.Focus()
                 End If
             ElseIf operacion = "modificacion" Then
-                iclsManttoTablas.operacion("UPDATE maquinas SET nombre='" & TxtNombre.Text & "',consumo_kw=0 ,precio_kw= 0 ,linea=0 WHERE clave = '" & TxtClave.Text & "'")
+                iclsManttoTablas.operacion("UPDATE maquinas SET nombre='" & TxtNombre.Text.Replace("'", "''") & "',consumo_kw=0 ,precio_kw= 0 ,linea=0 WHERE clave = '" & TxtClave.Text.Replace("'", "''") & "'")
                 llenagrid()
             End If
         Catch ex As Exception
@@ -205,7 +206,7 @@ Public Class FrmIng02
 
     Private Sub tsbActiva_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbActiva.Click
         Dim sClave As String
-        sClave = DgvMaquinas.Item(0, DgvMaquinas.CurrentRow.Index).Value.ToString.Trim
+        sClave = DgvMaquinas.Item(0, DgvMaquinas.CurrentRow.Index).Value.ToString.Trim.Replace("'", "''")
         iclsManttoTablas.operacion("UPDATE maquinas SET Estado=0 WHERE clave = '" & sClave & "'")
 
         Call llenagrid()
