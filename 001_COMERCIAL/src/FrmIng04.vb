@@ -131,11 +131,12 @@ Public Class FrmIng04
     End Sub
     'ELIMINAR
     Private Sub elimina()
+        If DgvGrupo.CurrentRow Is Nothing Then Exit Sub
         If MsgBox("Desea eliminar la celda seleccionada", MsgBoxStyle.YesNo, "LORLEREL i® Producción") = vbYes Then
             If ICLSdevuelveDts.DevuelveBand("Cve_maq", "Moldes_maquina", " WHERE Cve_maq = '" & Replace(Trim(DgvGrupo.Item(3, DgvGrupo.CurrentRow.Index).Value), "'", "''") & "'") = 1 Then
                 MsgBox("Para eliminar el centro de trabajo del grupo de trabajo., Primero se debe de eliminar la relación operacion centros de trabajo")
             Else
-                IClsManttoTablas.Gmaquinas = ICLSdevuelveDts.DevuelveValor("clave", "maquinas", "WHERE nombre ='" & Replace(Trim(DgvGrupo.Item(4, DgvGrupo.CurrentRow.Index).Value), "'", "''") & "'", "S")
+                IClsManttoTablas.Gmaquinas = Trim(DgvGrupo.Item(3, DgvGrupo.CurrentRow.Index).Value & "")
                 IClsManttoTablas.operacion("DELETE FROM grupos WHERE maquina = '" & Replace(IClsManttoTablas.Gmaquinas, "'", "''") & "'")
                 DgvGrupo.Rows.RemoveAt(DgvGrupo.CurrentCell.RowIndex)
             End If
