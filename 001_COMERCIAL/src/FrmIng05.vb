@@ -62,11 +62,11 @@ Public Class FrmIng05
                 If txtCProducto.Text <> "" Then
                     Dim dts As New DataSet
                     If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                        dts = ICLSDevuelveDts.DevuelveDTS("DISTINC M5.cnombrep01 AS nombre, EP.idprodu01 AS EPid", "mgw10005 M5 INNER JOIN estruc_producto EP ON M5.cidprodu01 = EP.idprodu01 AND M5.ccodigop01 = '" & Replace(txtCProducto.Text, "'", "''") & "'", "WHERE M5.cstatusp01=1 AND EP.padre='0' OR EP.padre=''", 0)
+                        dts = ICLSDevuelveDts.DevuelveDTS("DISTINC M5.cnombrep01 AS nombre, EP.idprodu01 AS EPid", "mgw10005 M5 INNER JOIN estruc_producto EP ON M5.cidprodu01 = EP.idprodu01 AND M5.ccodigop01 = '" & Replace(txtCProducto.Text, "'", "''") & "'", "WHERE M5.cstatusp01=1 AND (EP.padre='0' OR EP.padre='')", 0)
                     ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
-                        dts = ICLSDevuelveDts.DevuelveDTS("DISTINCT M5.CNOMBREPRODUCTO AS nombre, EP.idprodu01 AS EPid", "admProductos M5 INNER JOIN estruc_producto EP ON M5.CIDPRODUCTO = EP.idprodu01 AND M5.CCODIGOPRODUCTO = '" & Replace(txtCProducto.Text, "'", "''") & "'", "WHERE M5.CSTATUSPRODUCTO=1 AND EP.padre='0' OR EP.padre=''", 0)
+                        dts = ICLSDevuelveDts.DevuelveDTS("DISTINCT M5.CNOMBREPRODUCTO AS nombre, EP.idprodu01 AS EPid", "admProductos M5 INNER JOIN estruc_producto EP ON M5.CIDPRODUCTO = EP.idprodu01 AND M5.CCODIGOPRODUCTO = '" & Replace(txtCProducto.Text, "'", "''") & "'", "WHERE M5.CSTATUSPRODUCTO=1 AND (EP.padre='0' OR EP.padre='')", 0)
                     Else
-                        dts = ICLSDevuelveDts.DevuelveDTS("DISTINCT M5.ProductName AS nombre, EP.idprodu01 AS EPid", "orgProduct M5 INNER JOIN estruc_producto EP ON M5.ProductID = EP.idprodu01 AND M5.ProductKey = '" & Replace(txtCProducto.Text, "'", "''") & "'", "WHERE (M5.DiscontinuedOn IS NULL or M5.DiscontinuedOn >= GETDATE()) AND EP.padre='0' OR EP.padre=''", 0)
+                        dts = ICLSDevuelveDts.DevuelveDTS("DISTINCT M5.ProductName AS nombre, EP.idprodu01 AS EPid", "orgProduct M5 INNER JOIN estruc_producto EP ON M5.ProductID = EP.idprodu01 AND M5.ProductKey = '" & Replace(txtCProducto.Text, "'", "''") & "'", "WHERE (M5.DiscontinuedOn IS NULL or M5.DiscontinuedOn >= GETDATE()) AND (EP.padre='0' OR EP.padre='')", 0)
                     End If
                     If dts.Tables(0).Rows.Count > 0 Then
                         IDpro = dts.Tables(0).Rows(0).Item("EPid").ToString()
@@ -115,9 +115,9 @@ Public Class FrmIng05
                 If txtNomProducto.Text <> "" Then
                     Dim dts As New DataSet
                     If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                        dts = ICLSDevuelveDts.DevuelveDTS("DISTINC M.nombre AS nombre, M.proceso AS MOLid", "moldes M INNER JOIN estruc_producto EP ON M.id_molde = EP.id_molde AND EP.idprodu01 = " & IDpro, "WHERE M.codigo_m = '" & Replace(txtCMolde.Text, "'", "''") & "' AND M.estado = 1 OR M.estado = 3", 0)
+                        dts = ICLSDevuelveDts.DevuelveDTS("DISTINC M.nombre AS nombre, M.proceso AS MOLid", "moldes M INNER JOIN estruc_producto EP ON M.id_molde = EP.id_molde AND EP.idprodu01 = " & IDpro, "WHERE M.codigo_m = '" & Replace(txtCMolde.Text, "'", "''") & "' AND (M.estado = 1 OR M.estado = 3)", 0)
                     Else
-                        dts = ICLSDevuelveDts.DevuelveDTS("DISTINCT M.nombre AS nombre, M.proceso AS MOLid", "moldes M INNER JOIN estruc_producto EP ON M.id_molde = EP.id_molde AND EP.idprodu01 = " & IDpro, "WHERE M.codigo_m = '" & Replace(txtCMolde.Text, "'", "''") & "' AND M.estado = 1 OR M.estado = 3", 0)
+                        dts = ICLSDevuelveDts.DevuelveDTS("DISTINCT M.nombre AS nombre, M.proceso AS MOLid", "moldes M INNER JOIN estruc_producto EP ON M.id_molde = EP.id_molde AND EP.idprodu01 = " & IDpro, "WHERE M.codigo_m = '" & Replace(txtCMolde.Text, "'", "''") & "' AND (M.estado = 1 OR M.estado = 3)", 0)
                     End If
                     If dts.Tables(0).Rows.Count > 0 Then
                         proceso = Trim(dts.Tables(0).Rows(0).Item("MOLid").ToString())
@@ -221,19 +221,19 @@ Public Class FrmIng05
                 OdbConnection.GCampo2 = "M5.cnombrep01"
                 OdbConnection.GCampo3 = "EP.idprodu01"
                 OdbConnection.Gtabla = "mgw10005 M5 INNER JOIN estruc_producto EP ON M5.cidprodu01 = EP.idprodu01"
-                OdbConnection.GCondicion = "WHERE M5.cstatusp01=1 AND EP.padre = '0' OR EP.padre = '' AND"
+                OdbConnection.GCondicion = "WHERE M5.cstatusp01=1 AND (EP.padre = '0' OR EP.padre = '') AND"
             ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
                 OdbConnection.GCampo1 = "M5.CCODIGOPRODUCTO"
                 OdbConnection.GCampo2 = "M5.CNOMBREPRODUCTO"
                 OdbConnection.GCampo3 = "EP.idprodu01"
                 OdbConnection.Gtabla = "admProductos M5 INNER JOIN estruc_producto EP ON M5.CIDPRODUCTO = EP.idprodu01"
-                OdbConnection.GCondicion = "WHERE M5.CSTATUSPRODUCTO=1 AND EP.padre = '0' OR EP.padre = '' AND"
+                OdbConnection.GCondicion = "WHERE M5.CSTATUSPRODUCTO=1 AND (EP.padre = '0' OR EP.padre = '') AND"
             Else
                 OdbConnection.GCampo1 = "M5.ProductKey"
                 OdbConnection.GCampo2 = "M5.ProductName"
                 OdbConnection.GCampo3 = "EP.idprodu01"
                 OdbConnection.Gtabla = "orgProduct M5 INNER JOIN estruc_producto EP ON M5.ProductID = EP.idprodu01"
-                OdbConnection.GCondicion = "WHERE (M5.DiscontinuedOn IS NULL or M5.DiscontinuedOn >= GETDATE()) and EP.padre = '0' OR EP.padre = '' AND"
+                OdbConnection.GCondicion = "WHERE (M5.DiscontinuedOn IS NULL or M5.DiscontinuedOn >= GETDATE()) and (EP.padre = '0' OR EP.padre = '') AND"
             End If
             ICLSConfiguraControl.BuscaF3(txtCProducto, 0, 0, Nothing)
             txtCProducto.Text = Trim(FrmGen002_Busquedas.GCodigo)
@@ -249,7 +249,7 @@ Public Class FrmIng05
             OdbConnection.GCampo2 = "M.nombre"
             OdbConnection.GCampo3 = "M.proceso"
             OdbConnection.Gtabla = "moldes M INNER JOIN estruc_producto EP ON M.id_molde = EP.id_molde AND EP.idprodu01 = " & IDpro
-            OdbConnection.GCondicion = "WHERE M.estado = 1 OR M.estado = 3 AND"
+            OdbConnection.GCondicion = "WHERE (M.estado = 1 OR M.estado = 3) AND"
             ICLSConfiguraControl.BuscaF3(txtCMolde, 0, 0, Nothing)
             txtCMolde.Text = Trim(FrmGen002_Busquedas.GCodigo)
             txtNomMolde.Text = Trim(FrmGen002_Busquedas.GDescripcion)
@@ -303,7 +303,7 @@ Public Class FrmIng05
             ' This local v_inef is a String and hides the Decimal field of the same name. Inside
             ' this method the field is reached only as Me.v_inef.
             Dim consulta, v_inef As String
-            consulta = ICLSDevuelveDts.DevuelveValor("M.n_cav", "moldes M INNER JOIN estruc_producto EP ON M.id_molde = EP.id_molde AND EP.idprodu01 = " & IDpro, "WHERE M.codigo_m = '" & Replace(txtCMolde.Text, "'", "''") & "' AND M.estado = 1 OR M.estado = 3", "S")
+            consulta = ICLSDevuelveDts.DevuelveValor("M.n_cav", "moldes M INNER JOIN estruc_producto EP ON M.id_molde = EP.id_molde AND EP.idprodu01 = " & IDpro, "WHERE M.codigo_m = '" & Replace(txtCMolde.Text, "'", "''") & "' AND (M.estado = 1 OR M.estado = 3)", "S")
             ' An empty or "NULL" answer stores Nothing, which for a Decimal is 0. A missing cavity
             ' count or value therefore later yields a rate of 0 rather than an error.
             If consulta = "NULL" Or consulta = "" Then
@@ -329,6 +329,7 @@ Public Class FrmIng05
         ' on either.
         If txtCiclo.Text <> "" And txtCiclo.Text.Trim <> "." And rdoTiempoUser.Checked = False Then
             If rdoTiempoFijo.Checked = True Then
+                txtPiezasFabricar_TextChanged(sender, e)
             Else
                 ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "", 2)
                 ' Values of zero or less get a warning only. The rate box keeps whatever it held
@@ -370,8 +371,8 @@ Public Class FrmIng05
         ICLSLlenaControl.numeros(e, txtPiezasFabricar, True, 2)
     End Sub
     Private Sub txtPiezasFabricar_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPiezasFabricar.TextChanged
-        ' Recomputes only in batch mode. In that mode txtCiclo_TextChanged does nothing, so the
-        ' rate refreshes only when the piece count changes.
+        ' Recomputes only in batch mode. In that mode txtCiclo_TextChanged calls this handler, so
+        ' the rate refreshes when either the duration or the piece count changes.
         If txtCiclo.Text <> "" And txtCiclo.Text.Trim <> "." And txtPiezasFabricar.Text <> "" And txtPiezasFabricar.Text.Trim <> "." And rdoCiclos.Checked = False And rdoTiempoUser.Checked = False Then
             ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "", 2)
             If CType(txtCiclo.Text, Decimal) > 0 And CType(txtPiezasFabricar.Text, Decimal) > 0 And rdoTiempoFijo.Checked = True Then
