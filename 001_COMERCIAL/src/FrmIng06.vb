@@ -91,7 +91,7 @@ Public Class FrmIng06
             End If
             ' Fields are not cleared after saving. Focus goes back to the raw material so the next
             ' rule can start from there.
-            ICLSManttoTablas.operacion("INSERT INTO cat_sustitutos VALUES (" & Me.IDpro & ", " & Me.IDmp & ", " & Me.IDsus & ", " & dfactor & ")")
+            ICLSManttoTablas.operacion("INSERT INTO cat_sustitutos VALUES (" & Me.IDpro & ", " & Me.IDmp & ", " & Me.IDsus & ", " & dfactor.ToString(System.Globalization.CultureInfo.InvariantCulture) & ")")
             ICLSLlenaControl.Mensaje(Me.lblMensajes, Me.picMensajes, "Proceso terminado... Puede continuar", 8)
             Me.txtCMPrima.Focus()
 
@@ -188,12 +188,14 @@ Public Class FrmIng06
                         Else
                             stmp = Trim(ICLSDevuelveDts.DevuelveValor("EP.idprodu01", "admProductos M5 INNER JOIN estruc_producto EP ON M5.CIDPRODUCTO=EP.idprodu01", "WHERE EP.comp_mt>'2' AND M5.CTIPOPRODUCTO=1 AND M5.CSTATUSPRODUCTO=1 AND M5.CCODIGOPRODUCTO='" & Replace(txtCMPrima.Text, "'", "''") & "'", "S"))
                         End If
-                        ' Both ids start as the raw material's id. IDsus keeps that value until a
-                        ' substitute is looked up, so ChecarMezcla below tests the raw material
-                        ' itself for comp_mt='4'.
+                        ' IDsus holds the raw material's id only while ChecarMezcla runs, so it
+                        ' tests the raw material itself for comp_mt='4'. The previous IDsus is
+                        ' kept afterwards.
                         Me.IDmp = stmp
+                        Dim sSus As String = Me.IDsus
                         Me.IDsus = stmp
                         ChecarMezcla()
+                        Me.IDsus = sSus
                     End If
                 Else
                     txtNomMPrima.Text = ""
@@ -236,8 +238,10 @@ Public Class FrmIng06
             Me.txtCMPrima.Text = FrmGen002_Busquedas.GCodigo.Trim
             Me.txtNomMPrima.Text = FrmGen002_Busquedas.GDescripcion.Trim
             Me.IDmp = FrmGen002_Busquedas.Gidentificador.Trim
+            Dim sSus As String = Me.IDsus
             Me.IDsus = Me.IDmp
             ChecarMezcla()
+            Me.IDsus = sSus
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
@@ -288,7 +292,11 @@ Public Class FrmIng06
                     Else
                         Me.txtNomSustituto.Text = UCase(sNom)
                         Dim stmp As String = ""
-                        stmp = Trim(ICLSDevuelveDts.DevuelveValor("M5.CIDPRODUCTO", "admProductos M5", "WHERE M5.CCODIGOPRODUCTO='" & Replace(Trim(txtCSustituto.Text), "'", "''") & "' ", "S"))
+                        If OdbConnection.sTipoSistema = "AdminPAQ" Then
+                            stmp = Trim(ICLSDevuelveDts.DevuelveValor("M5.cidprodu01", "mgw10005 M5", "WHERE M5.ccodigop01='" & Replace(Trim(txtCSustituto.Text), "'", "''") & "' ", "S"))
+                        Else
+                            stmp = Trim(ICLSDevuelveDts.DevuelveValor("M5.CIDPRODUCTO", "admProductos M5", "WHERE M5.CCODIGOPRODUCTO='" & Replace(Trim(txtCSustituto.Text), "'", "''") & "' ", "S"))
+                        End If
                         Me.IDsus = stmp
                     End If
                 Else
