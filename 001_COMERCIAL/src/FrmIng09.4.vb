@@ -165,7 +165,7 @@ Partial Public Class FrmIng09
                          Trim(Me.dgvMolMaq.SelectedRows(0).Cells("v_inef").Value.ToString), _
                          Me.dgvMolMaq.SelectedRows(0).Cells("ftrabajo").Value.ToString, _
                          CBool(Me.dgvMolMaq.SelectedRows(0).Cells("activo").Value), _
-                         CStr(dgvMolMaq.CurrentRow.Cells("pzas_fabri").Value))
+                         CStr(Me.dgvMolMaq.SelectedRows(0).Cells("pzas_fabri").Value))
 
         Else
             ' Empty names send MostrarDatos into its branch that disables the panel.
@@ -195,10 +195,15 @@ Partial Public Class FrmIng09
 
         Try
             ' Clearing the search box fires txtDatBuscar_TextChanged, so FiltrarDatos runs first;
-            ' RemoveFilter then drops whatever filter it set.
+            ' the filter it set is then replaced by the active-only filter, or removed when
+            ' deactivated rows are shown.
             txtDatBuscar.Text = ""
             datosCargados = 0
-            bs.RemoveFilter()
+            If chkVerDesactivados.Checked Then
+                bs.RemoveFilter()
+            Else
+                bs.Filter = "activo=True"
+            End If
             rdoBajaMolde.Checked = False
 
             If dgvMolMaq.Rows.Count > 0 Then
