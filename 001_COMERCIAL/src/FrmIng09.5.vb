@@ -16,6 +16,8 @@ Partial Public Class FrmIng09
                         ICLSLlenaControl.BloqueaControl(Me, True)
                         ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Espere un momento... Proceso activo", 1)
                         Dim dtFechaAct As Date = ICLSLlenaControl.FechaServer.Date
+                        Dim sFechaVfp As String = dtFechaAct.ToString("yyyy-MM-dd", System.Globalization.CultureInfo.InvariantCulture)
+                        Dim sFechaSql As String = dtFechaAct.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture)
                         If rdoBajaMolde.Checked = True Then
 
                             Dim sCveProdu As String = ""
@@ -24,11 +26,11 @@ Partial Public Class FrmIng09
                             If OdbConnection.sTipoSistema = "AdminPAQ" Then
                                 dsDatos = ICLSDevuelveDts.DevuelveDTS("orden, folio, finicial, ffinal", _
                                "planea_produccion ", _
-                               "WHERE producto = '" & sCveProdu & "' AND seccion <= 2 AND ((finicial >= {^" & dtFechaAct & "} AND finicial != {}) OR (ffinal >= {^" & dtFechaAct & "} AND ffinal != {})) AND cancel_vir = .F.", 0)
+                               "WHERE producto = '" & sCveProdu & "' AND seccion <= 2 AND ((finicial >= {^" & sFechaVfp & "} AND finicial != {}) OR (ffinal >= {^" & sFechaVfp & "} AND ffinal != {})) AND cancel_vir = .F.", 0)
                             Else
                                 dsDatos = ICLSDevuelveDts.DevuelveDTS("orden, folio, finicial, ffinal", _
                                "planea_produccion ", _
-                               "WHERE producto = '" & sCveProdu & "' AND seccion <= 2 AND ((finicial >= '" & dtFechaAct & "' AND finicial IS NOT NULL) OR (ffinal >= '" & dtFechaAct & "' AND ffinal IS NOT NULL)) AND cancel_vir = 0", 0)
+                               "WHERE producto = '" & sCveProdu & "' AND seccion <= 2 AND ((finicial >= '" & sFechaSql & "' AND finicial IS NOT NULL) OR (ffinal >= '" & sFechaSql & "' AND ffinal IS NOT NULL)) AND cancel_vir = 0", 0)
                             End If
 
                         Else
@@ -36,11 +38,11 @@ Partial Public Class FrmIng09
                             If OdbConnection.sTipoSistema = "AdminPAQ" Then
                                 dsDatos = ICLSDevuelveDts.DevuelveDTS("orden, folio, finicial, ffinal", _
                                         "planea_produccion ", _
-                                        "WHERE idprodu01 = " & Trim(dgvMolMaq.CurrentRow.Cells("idprodu01").Value) & " AND maquina = '" & Trim(dgvMolMaq.CurrentRow.Cells("cve_maq").Value) & "' AND seccion <= 2 AND ((finicial >= {^" & dtFechaAct & "} AND finicial != {}) OR (ffinal >= {^" & dtFechaAct & "} AND ffinal != {})) AND cancel_vir = .F.", 0)
+                                        "WHERE idprodu01 = " & Trim(dgvMolMaq.CurrentRow.Cells("idprodu01").Value) & " AND maquina = '" & Trim(dgvMolMaq.CurrentRow.Cells("cve_maq").Value) & "' AND seccion <= 2 AND ((finicial >= {^" & sFechaVfp & "} AND finicial != {}) OR (ffinal >= {^" & sFechaVfp & "} AND ffinal != {})) AND cancel_vir = .F.", 0)
                             Else
                                 dsDatos = ICLSDevuelveDts.DevuelveDTS("orden, folio, finicial, ffinal", _
                                      "planea_produccion ", _
-                                     "WHERE idprodu01 = " & Trim(dgvMolMaq.CurrentRow.Cells("idprodu01").Value) & " AND maquina = '" & Trim(dgvMolMaq.CurrentRow.Cells("cve_maq").Value) & "' AND seccion <= 2 AND ((finicial >= '" & dtFechaAct & "' AND finicial != '1/1/1900') OR (ffinal >= '" & dtFechaAct & "' AND ffinal IS NOT NULL)) AND cancel_vir = 0", 0)
+                                     "WHERE idprodu01 = " & Trim(dgvMolMaq.CurrentRow.Cells("idprodu01").Value) & " AND maquina = '" & Trim(dgvMolMaq.CurrentRow.Cells("cve_maq").Value) & "' AND seccion <= 2 AND ((finicial >= '" & sFechaSql & "' AND finicial != '1/1/1900') OR (ffinal >= '" & sFechaSql & "' AND ffinal IS NOT NULL)) AND cancel_vir = 0", 0)
                             End If
 
 
@@ -48,8 +50,10 @@ Partial Public Class FrmIng09
 
                         If dsDatos.Tables(0).Rows.Count > 0 Then
                             For Each mRow As DataRow In dsDatos.Tables(0).Rows
-                                Dim sFechaInic As String = mRow.Item("finicial")
-                                Dim sFechaFinal As String = mRow.Item("ffinal")
+                                Dim sFechaInic As String = ""
+                                Dim sFechaFinal As String = ""
+                                If Not IsDBNull(mRow.Item("finicial")) Then sFechaInic = mRow.Item("finicial")
+                                If Not IsDBNull(mRow.Item("ffinal")) Then sFechaFinal = mRow.Item("ffinal")
                                 If sFechaInic = "12:00:00 a.m." Then
                                     sFechaInic = ""
                                 End If
@@ -80,6 +84,8 @@ Partial Public Class FrmIng09
                 End If
             End If
         Catch ex As Exception
+            ICLSLlenaControl.BloqueaControl(Me, False)
+            datosCargados = 1
             MessageBox.Show(ex.Message)
         End Try
     End Sub
