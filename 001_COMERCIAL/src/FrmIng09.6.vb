@@ -31,8 +31,8 @@ Partial Public Class FrmIng09
                     sTiempoX = txtPxH.Text.Split(".")
 
                     If sTiempoX(0).Length > 7 Then
-                        ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Error en la duración, solo se permiten 7 digitos en la parte entera.", My.Resources.marca)
-                        Me.txtCiclo.Focus()
+                        ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Error en las piezas por hora, solo se permiten 7 digitos en la parte entera.", My.Resources.marca)
+                        Me.txtPxH.Focus()
                     Else
 
                         Dim sldM As String = ""
@@ -153,11 +153,12 @@ Partial Public Class FrmIng09
                         ''////////////////////////////////////////////////////// Actualiza en pantalla
                         dgvMolMaq.CurrentRow.Cells("ciclo").Value = Trim(txtCiclo.Text)
                         dgvMolMaq.CurrentRow.Cells("l_ensamble").Value = chkLEnsam.Checked
+                        dgvMolMaq.CurrentRow.Cells("p_hora").Value = Trim(txtPxH.Text)
+                        dgvMolMaq.CurrentRow.Cells("pzas_fabri").Value = Trim(txtPzaFab.Text)
 
                         ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Proceso terminado... Puede continuar", My.Resources.palomita)
-                    End If
 
-                    If dgvMolMaq.CurrentRow.Cells("ftrabajo").Value = 2 Then
+                    ElseIf dgvMolMaq.CurrentRow.Cells("ftrabajo").Value = 1 Then
 
                         Dim nTrabajo As Integer = 0
                         ''////////////////////////////////////////////////// DEVUELVE LOS REGISTROS QUE CORRESPONDAN AL MTTO DE LA MAQUINA A DIAR,AL MOLDE, NIVEL ///////////////////////////////////////////////////
@@ -307,11 +308,10 @@ Partial Public Class FrmIng09
 
                         ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Proceso terminado... Puede continuar", My.Resources.palomita)
 
-                    End If
 
                     ''/////////////// FIN LUZ ENSAMBLE FIJO
 
-                    If dgvMolMaq.CurrentRow.Cells("ftrabajo").Value = 1 Then
+                    ElseIf dgvMolMaq.CurrentRow.Cells("ftrabajo").Value = 1 Then
 
                         Dim nTrabajo As Integer = 0
                         ''////////////////////////////////////////////////// DEVUELVE LOS REGISTROS QUE CORRESPONDAN AL MTTO DE LA MAQUINA A DIAR,AL MOLDE , NIVEL ///////////////////////////////////////////////////
