@@ -58,10 +58,10 @@ Public Class FrmIng11
 
                 gop = 0
                 If chkGenera.Checked = True Then
-                    ' The form saves 2 when checked and 1 when not. The grid handler writes 0 or
+                    ' The form saves 2 when checked and 0 when not. The grid handler writes 0 or
                     ' 2.
                     gop = 2
-                Else : gop = 1
+                Else : gop = 0
                 End If
 
                 ' The text is converted to a number for this comparison. Non-numeric input throws
@@ -121,9 +121,9 @@ Public Class FrmIng11
         Dim sFol As String
         Dim cont As Integer
 
-        ' The next number is the moldes row count plus one. With 9 rows the result is OP10,
-        ' "OPERACION 10" and "OP0-000-000-10". With 3 rows it is OP04.
-        cont = CInt(ICLSdevuelveDts.DevuelveValor("COUNT(id_molde)", "moldes", "", "I"))
+        ' The next number is the highest moldes id plus one. With 9 as highest id the result is
+        ' OP10, "OPERACION 10" and "OP0-000-000-10". With 3 it is OP04.
+        cont = CInt(ICLSdevuelveDts.DevuelveValor("ISNULL(MAX(id_molde),0)", "moldes", "", "I"))
 
         'Para codigo_m
         cont = cont + 1
