@@ -265,7 +265,7 @@ Public Class FrmIng12
             OdbConnection.GCampo2 = "CRAZONSO01"
             OdbConnection.GCampo3 = "CIDCLIEN01"
             OdbConnection.Gtabla = "mgw10002"
-            OdbConnection.GCondicion = "WHERE CTIPOCLI01 = 1 OR CTIPOCLI01 = 2 AND"
+            OdbConnection.GCondicion = "WHERE (CTIPOCLI01 = 1 OR CTIPOCLI01 = 2) AND"
             ICLSConfiguraControl.BuscaF3(txtCCliente, CLSConfiguraControl.cTextoMC, 0, Nothing)
             txtCCliente.Text = Trim(FrmGen002_Busquedas.GCodigo)
             txtNomCliente.Text = Trim(FrmGen002_Busquedas.GDescripcion)
@@ -286,7 +286,7 @@ Public Class FrmIng12
 
     End Sub
     Private Sub dgvListaClientes_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvListaClientes.SelectionChanged
-        If datCargados = 1 Then
+        If datCargados = 1 AndAlso dgvListaClientes.CurrentRow IsNot Nothing Then
 
             MostrarDatosLista(dgvListaClientes.CurrentRow.Cells("carta_a").Value, dgvListaClientes.CurrentRow.Cells("revision").Value, dgvListaClientes.CurrentRow.Cells("fecha_ca").Value)
         End If
@@ -384,6 +384,7 @@ Public Class FrmIng12
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            Throw
         End Try
     End Sub
 
@@ -392,7 +393,9 @@ Public Class FrmIng12
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
-        dtLista.AcceptChanges()
+        If e.Error Is Nothing Then
+            dtLista.AcceptChanges()
+        End If
         ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Proceso terminado... Puede continuar", CLSLlenaControl.cMensajeOK)
         ICLSLlenaControl.BloqueaControl(Me, False)
     End Sub
