@@ -11,7 +11,7 @@ Partial Public Class FrmIng13
 
             If BbanderaF3 = 1 Then
                 If Trim(txtCodigoP.Text) <> "" Then
-                    If (BbanderaF3 = 2) Then
+                    If (BbanderaF3 <> 2) Then
                         DevuelveIdProducto()
                         If txtNombreP.Text = "NULL" Or txtNombreP.Text = "" Then
                             Call ICLSLlenaControl.Mensaje(Mensajes, Mensaje, "Registro no encontrado", 1)
@@ -101,7 +101,7 @@ Partial Public Class FrmIng13
                 OdbConnection.GCampo2 = "ProductName"
                 OdbConnection.GCampo3 = "ProductID"
                 OdbConnection.Gtabla = "estruc_producto inner join orgProduct on estruc_producto.idprodu01=orgProduct.ProductID"
-                OdbConnection.GCondicion = "Where padre='0' and ProductTypeID=2 AND DiscontinuedOn is null or DiscontinuedOn > GETDATE() and "
+                OdbConnection.GCondicion = "Where padre='0' and ProductTypeID=2 AND (DiscontinuedOn is null or DiscontinuedOn > GETDATE()) and "
             End If
 
 
@@ -195,7 +195,7 @@ Partial Public Class FrmIng13
                             d1 = 0
                         End If
                     Else
-                        If idd > -1 Then
+                        If ctd > -1 Then
                             d1 = FormatNumber(d1 + tgvListaMat.Item("cCostoTot", idd).Value, iDecimalesUnidades, TriState.True, TriState.True, TriState.False)
                             tgvListaMat.Item("cCostoUni", ctd).Value = FormatNumber(d1, iDecimalesUnidades, TriState.True, TriState.True, TriState.True)
                         End If
@@ -226,9 +226,9 @@ Partial Public Class FrmIng13
 
                             d2 = 0
                             For ctd = 0 To tabla.Rows.Count - 1
-                                ' The scan starts one row above the last row, so the bottom row is
-                                ' never matched.
-                                hd = tgvListaMat.Rows.Count - 2
+                                ' The scan starts at the last row, so the bottom row is matched
+                                ' too.
+                                hd = tgvListaMat.Rows.Count - 1
                                 For iuni = hd To 0 Step -1
                                     If tabla(ctd)(0) = tgvListaMat.Item("cCodProd", iuni).Value Then
                                         d2 = d2 + tgvListaMat.Item("cCostoUni", iuni).Value
