@@ -92,6 +92,7 @@ Namespace COMERCIAL
 
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
+                ICLSLlenaControl.BloqueaControl(Me, Bloquear = 0)
             End Try
         End Sub
 
