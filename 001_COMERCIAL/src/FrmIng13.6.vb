@@ -105,8 +105,10 @@ Partial Public Class FrmIng13
             ' child row.
             If (OdbConnection.sTipoSistema = "AdminPAQ") Then
                 sCodPadreP = ICLSDevuelveDts.DevuelveValor("M5.CCODIGOP01", "ESTRUC_PRODUCTO as EP INNER JOIN MGW10005 as M5 ON EP.idprodu01=M5.CIDPRODU01", "where EP.codigo = '" & Replace(codigoP, "'", "''") & "' and EP.padre = '0' and EP.n_optimo = 1", "S").Trim
-            Else
+            ElseIf (OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL") Then
                 sCodPadreP = ICLSDevuelveDts.DevuelveValor("M5.CCODIGOPRODUCTO", "ESTRUC_PRODUCTO as EP INNER JOIN admProductos as M5 ON EP.idprodu01=M5.CIDPRODUCTO", "where EP.codigo = '" & Replace(codigoP, "'", "''") & "' and EP.padre = '0' and EP.n_optimo = 1", "S").Trim
+            Else
+                sCodPadreP = ICLSDevuelveDts.DevuelveValor("M5.ProductKey", "ESTRUC_PRODUCTO as EP INNER JOIN orgProduct as M5 ON EP.idprodu01=M5.ProductID", "where EP.codigo = '" & Replace(codigoP, "'", "''") & "' and EP.padre = '0' and EP.n_optimo = 1", "S").Trim
             End If
 
             ' COM-2 and PROD-2 rows always get a quantity of 1. Children of the top product are
@@ -137,7 +139,7 @@ Partial Public Class FrmIng13
 
             Dim iTipoComponente As String
             ' The tree image index is the component type number.
-            iTipoComponente = CInt(dsEstrucHijo(fila).Item("comp_mt").ToString.Trim)
+            iTipoComponente = dsEstrucHijo(fila).Item("comp_mt").ToString.Trim
             Dim iTipoImagen As Integer
             If iTipoComponente = "" Then
                 iTipoImagen = 3
@@ -149,18 +151,19 @@ Partial Public Class FrmIng13
             ' nHijo is iRen - 1.
             iRen = iRen + 1
 
-            ' dCanPadre takes this child's scaled quantity so that its own children multiply by
+            ' This child's scaled quantity is passed down so that its own children multiply by
             ' it. The recursion follows the child's optimal root structure.
             If (dsEstrucHijo(fila).Item("comp_mt").ToString.Trim = "4" Or dsEstrucHijo(fila).Item("comp_mt").ToString.Trim = "2" Or dsEstrucHijo(fila).Item("comp_mt").ToString.Trim = "1") Then
-                dCanPadre = dCanPadreHijo
+                Dim dCanNieto As Double = dCanPadreHijo
                 Dim sCodHijo As String = ICLSDevuelveDts.DevuelveValor("codigo", "ESTRUC_PRODUCTO", "WHERE Idprodu01=" & Trim(dsEstrucHijo(fila).Item("cidproducto")) & " and N_Optimo=1  and padre='0'", "S").Trim
                 nHijo.Expand()
                 iRenPadre = iRen - 1
+                Dim iRenHijo As Integer = iRenPadre
                 Dim sPHijo As String = dsEstrucHijo(fila).Item("ccodigoprod").ToString.Trim()
-                recursiveHijo(sCodHijo, sPHijo, dCanPadre, nHijo)
-                ' This level's running total goes into the first column of row iRenPadre and into
+                recursiveHijo(sCodHijo, sPHijo, dCanNieto, nHijo)
+                ' This level's running total goes into the first column of row iRenHijo and into
                 ' the form-wide dCostoComp.
-                Me.tgvListaMat(0, iRenPadre).Value = FormatNumber(dCostoTotHijo, OdbConnection.iDecimalesUnidades, TriState.True, TriState.False, TriState.False)
+                Me.tgvListaMat(0, iRenHijo).Value = FormatNumber(dCostoTotHijo, OdbConnection.iDecimalesUnidades, TriState.True, TriState.False, TriState.False)
                 dCostoComp += dCostoTotHijo
             End If
         Next
