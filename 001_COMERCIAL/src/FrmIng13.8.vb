@@ -66,8 +66,8 @@ Partial Public Class FrmIng13
                             ' This system type has no extra amount, so the grid gets an empty
                             ' string in that column.
                             sImporteExtra = ""
-                            sUnidadBase = ICLSDevuelveDts.DevuelveValor("er.ComboID", "engRefCombo er inner join orgProduct op on er.ItemValue = op.Unit", "WHERE op.ProductID=" & dttEstrucProducto(ipos).Item("ProductTypeID"), "S").Trim
-                            sfact_conv = ICLSDevuelveDts.DevuelveValor("FactConv", "orgProduct LEFT JOIN UNIDAD_CONVERSION ON orgProduct.ProductID=UNIDAD_CONVERSION.CIDPRODU01", " Where ProductTypeID=2 and DiscontinuedOn is null or DiscontinuedOn > GETDATE() and ProductID=" & dttEstrucProducto(ipos).Item("ProductID"), "S").Trim
+                            sUnidadBase = ICLSDevuelveDts.DevuelveValor("er.ComboID", "engRefCombo er inner join orgProduct op on er.ItemValue = op.Unit", "WHERE op.ProductID=" & dttEstrucProducto(ipos).Item("ProductID"), "S").Trim
+                            sfact_conv = ICLSDevuelveDts.DevuelveValor("FactConv", "orgProduct LEFT JOIN UNIDAD_CONVERSION ON orgProduct.ProductID=UNIDAD_CONVERSION.CIDPRODU01", " Where ProductTypeID=2 and (DiscontinuedOn is null or DiscontinuedOn > GETDATE()) and ProductID=" & dttEstrucProducto(ipos).Item("ProductID"), "S").Trim
                         End If
                     End If
                     ' dCantidad is declared outside the loop, so it is reset for every row.
@@ -94,7 +94,7 @@ Partial Public Class FrmIng13
                         If OdbConnection.sTipoSistema = "RalvoTor" Then
                             abrevia = ICLSDevuelveDts.DevuelveValor("um.CABREVIA01", "mgw10026 um inner join unidad_conversion uc on uc.uidestruc = um.CIDUNIDAD", "where uc.cidprodu01 = " & dttEstrucProducto(ipos).Item("IDRELSTRUC").ToString.Trim, "S")
                         Else
-                            abrevia = ICLSDevuelveDts.DevuelveValor("um.CABREVIATURA", "admUnidadesMedidaPeso um inner join unidad_conversion uc on uc.uidestruc = um.CIDUNIDAD", "where uc.cidprodu01 = " & dttEstrucProducto(ipos).Item("ProductTypeID").ToString.Trim, "S")
+                            abrevia = ICLSDevuelveDts.DevuelveValor("um.CABREVIATURA", "admUnidadesMedidaPeso um inner join unidad_conversion uc on uc.uidestruc = um.CIDUNIDAD", "where uc.cidprodu01 = " & dttEstrucProducto(ipos).Item("IDRELSTRUC").ToString.Trim, "S")
                         End If
                         ' The unit shows as base/conversion, for example "kg" and "box" give
                         ' "kg/box".
