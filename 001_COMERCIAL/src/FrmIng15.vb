@@ -75,7 +75,7 @@ Public Class FrmIng15
                                                                "PLANEA_PRODUCCION PP LEFT JOIN SEGUIMIENTO Seg " & _
                                                                "ON PP.ORDEN = Seg.CFOLIO INNER JOIN admProductos M5 " & _
                                                                "ON M5.CIDPRODUCTO = PP.IDPRODU01", _
-                                                               "WHERE PP.cancel_vir != 0 ORDER BY M5.CCODIGOPRODUCTO", 8).Tables(0)
+                                                               "WHERE PP.cancel_vir = 0 ORDER BY M5.CCODIGOPRODUCTO", 8).Tables(0)
 
 
             End If
@@ -120,6 +120,9 @@ Public Class FrmIng15
         CargarEstructura(dttDatosEstructura, cmbEstructura)
         ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Proceso terminado... Puede continuar", 3)
         ICLSLlenaControl.BloqueaControl(Me, False)
+        ' A list whose table failed to load stays disabled, so Enter never reaches a missing table.
+        cmbProduccion.Enabled = dttDatosProduccion IsNot Nothing
+        cmbEstructura.Enabled = dttDatosEstructura IsNot Nothing
         cmbEstructura.Focus()
     End Sub
 
