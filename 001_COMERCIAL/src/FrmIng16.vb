@@ -36,7 +36,7 @@ Public Class FrmIng16
             ' An open cell edit has not been committed to the grid yet, so saving now would miss
             ' the value being typed.
             If DgvComponente.IsCurrentCellInEditMode Then
-                MsgBox("No se concluido de dar de alta toda la informacion", 2)
+                MsgBox("No se concluido de dar de alta toda la informacion", MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
 
@@ -49,6 +49,7 @@ Public Class FrmIng16
             objE_caract.Codigo_caracteristicas = Me.TxtCodigo.Text.Trim
             objE_caract.Descrip_Caracteristica = Me.txtDescrip.Text.Trim
             objE_caract.Orden_Caracteristicas = 0
+            valores.Clear()
 
             For i As Integer = 0 To Me.DgvComponente.RowCount - 1
                 ' A row is sent only if its short text is filled and column 3 is not "1".
@@ -58,7 +59,7 @@ Public Class FrmIng16
                 If cond = True Then
                     Dim ent As New ClsEnt_ValorCaracteristicas
                     ent.DescripCor_ValorCaracteristicas = Me.DgvComponente(0, i).Value.ToString.Trim
-                    ent.DescripLarg_ValorCaracteristicas = Me.DgvComponente(1, i).Value.ToString.Trim
+                    ent.DescripLarg_ValorCaracteristicas = Convert.ToString(Me.DgvComponente(1, i).Value).Trim
                     valores.Add(ent)
                 End If
             Next i
@@ -73,6 +74,8 @@ Public Class FrmIng16
                 If cond2 = True Then
                     objE_caract.IdCaract_Caracteristica = idCaract
                     objD_caract.actualiza(objE_caract, mensaje, valores)
+                    ICLSLlenacontrol.Mensaje(LblInfo, PictureBox2, mensaje, 3)
+                    llenarGrid(idCaract)
                 End If
             End If
         Catch ex As Exception
@@ -111,7 +114,7 @@ Public Class FrmIng16
         Try
             Dim str As String = Me.DgvComponente(1, Me.DgvComponente.CurrentRow.Index).Value
             If str > "" Then
-                If estatus = 5 Then
+                If estatus = 4 And Me.DgvComponente(3, Me.DgvComponente.CurrentRow.Index).Value = "1" Then
                     Dim x As New ClsEnt_ValorCaracteristicas
                     x.DescripCor_ValorCaracteristicas = Me.DgvComponente(0, Me.DgvComponente.CurrentRow.Index).Value
                     x.DescripLarg_ValorCaracteristicas = Me.DgvComponente(1, Me.DgvComponente.CurrentRow.Index).Value
@@ -136,7 +139,7 @@ Public Class FrmIng16
             ' description column. Key 46, the Delete key, removes the row from any other column.
             If DgvComponente.CurrentCell.ColumnIndex = 1 And (e.KeyCode = 13 Or e.KeyValue = 188) Then
                 Dim str As String = Me.DgvComponente(1, Me.DgvComponente.CurrentRow.Index).Value
-                If str = "" Then
+                If str <> "" Then
                     ICLSLlenacontrol.Mensaje(LblInfo, PictureBox2, "", 1)
 
                     If Me.DgvComponente.CurrentRow.Index = Me.DgvComponente.RowCount - 2 Then
@@ -230,6 +233,7 @@ Public Class FrmIng16
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btncaract.Click
         limpiar()
+        estatus = 0
         caracteristicas()
         totalCol = DgvComponente.RowCount - 2
     End Sub
@@ -268,6 +272,7 @@ Public Class FrmIng16
         Try
             Dim DtsPedido As DataTable
             DtsPedido = ICLSdevuelveDts.DevuelveDTS("Descripcor,Descriplar,idvalor", "tksvalorcaracteristicas", "Where Idcaract=" & gIdentificador, 0).Tables(0)
+            Me.DgvComponente.Rows.Clear()
             valores.Clear()
             For row As Integer = 0 To DtsPedido.Rows.Count - 1
                 ' Rows are added one at a time, so row index row and the table row stay in step.
