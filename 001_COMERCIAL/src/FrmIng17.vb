@@ -24,6 +24,15 @@ Public Class FrmIng17
     Private Function TextoSql(ByVal valor As Object) As String
         Return Convert.ToString(valor).Replace("'", "''")
     End Function
+
+    ''' <summary>
+    ''' Returns a variant name without its row-number suffix, the text from its last dash on.
+    ''' </summary>
+    Private Function SinSufijo(ByVal nombre As Object) As String
+        Dim texto As String = Convert.ToString(nombre)
+        If texto.LastIndexOf("-") < 0 Then Return texto
+        Return texto.Substring(0, texto.LastIndexOf("-"))
+    End Function
 #Region "Load"
     Private Sub FrmAltaProd_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
@@ -262,7 +271,7 @@ Public Class FrmIng17
             Dim inicio As Integer = 0
             Dim fin As Integer = DgvValores.ColumnCount - ((ColumHeader.Length / 2) + 2)
             Dim inicioWhile As Integer = DgvValores.ColumnCount - ((ColumHeader.Length / 2) + 2)
-            For i = inicioWhile To DgvValores.ColumnCount - 3
+            For i = inicioWhile To DgvValores.ColumnCount - 4
                 If DgvValores(i, DgvValores.CurrentRow.Index).Value <> "" Then
                     name = name & "-" & DgvValores(i, DgvValores.CurrentRow.Index).Value
                     filaRef = ColumHeader(inicio, 1)
@@ -357,9 +366,9 @@ Public Class FrmIng17
 
 
                     For i = 0 To DgvValores.RowCount - 2
-                        ' Keeps the name up to one character past its last dash before the new
+                        ' Keeps the name up to and including its last dash before the new
                         ' number is appended.
-                        Dim valor As String = Mid(DgvValores(0, i).Value, 1, DgvValores(0, i).Value.ToString.LastIndexOf("-") + 2)
+                        Dim valor As String = Mid(DgvValores(0, i).Value, 1, DgvValores(0, i).Value.ToString.LastIndexOf("-") + 1)
 
                         If i + 1 < 10 Then
                             valor = valor & "0" & i + 1
@@ -471,7 +480,7 @@ Public Class FrmIng17
                 NumCol = arr1.Length - 1
 
 
-                ReDim ColumHeader(NumCol + 1, 2)
+                If j = 0 Then ReDim ColumHeader(NumCol + 1, 2)
 
                 ' Columns are built only from the first saved variant, so every row is read
                 ' against the first variant's characteristics.
@@ -502,7 +511,7 @@ Public Class FrmIng17
                         acumula = acumula + TblValor.Rows.Count
 
                         ColumHeader(j1, 0) = acumula
-                        ColumHeader(j1, 1) = DgvCaracteristicas("Ccodigo", i).Value
+                        ColumHeader(j1, 1) = CInt(car.Trim())
                         For Each drow As DataRow In TblValor.Rows
 
                             Dim Col As New DataGridViewImageColumn
@@ -596,7 +605,7 @@ Public Class FrmIng17
                 Dim inicio As Integer = 1
                 Dim inicioWhile As Integer = DgvValores.ColumnCount - (NumCol + 4)
                 For i = 0 To arr2.Length - 1
-                    car2 = Mid(arr2(i), arr2(i).LastIndexOf("-") + 10)
+                    car2 = Mid(arr2(i), arr2(i).LastIndexOf("-") + 2)
                     Dim idCaracteristica As String = Mid(arr2(i), 1, arr2(i).LastIndexOf("-"))
                     ' Matching is by header text alone, so the saved value ticks the first column,
                     ' in any characteristic, whose short description equals it.
@@ -646,14 +655,14 @@ Public Class FrmIng17
         Try
             If DgvValores.RowCount > 0 Then
 
-                ' Compares the last row's name, from its sixth character on, with every earlier
+                ' Compares the last row's name, without its row-number suffix, with every earlier
                 ' row. A match stops the add.
-                Dim RegMod As String = Mid(DgvValores(0, DgvValores.RowCount - 1).Value, 6, Len(DgvValores(0, DgvValores.RowCount - 1).Value) - 1)
+                Dim RegMod As String = SinSufijo(DgvValores(0, DgvValores.RowCount - 1).Value)
 
 
                 For i = 0 To DgvValores.RowCount - 2
 
-                    If RegMod = Mid(DgvValores(0, i).Value, 6, Len(DgvValores(0, i).Value) - 1) Then
+                    If RegMod = SinSufijo(DgvValores(0, i).Value) Then
                         ICLSLlenacontrol.Mensaje(LblInfo, PictureBox2, "Ya existe código de producto... intenta otra combinación", mensajeUsuario.Alerta)
                         Return
                     End If
@@ -662,7 +671,8 @@ Public Class FrmIng17
                 Dim ink As Integer = 1
                 ' Checks the last row's hidden per-characteristic columns. ink starts at 1 because
                 ' header column 0 is the description.
-                For i As Integer = DgvValores.ColumnCount - 1 - (ColumHeader.Length / 2) To DgvValores.ColumnCount - 5
+                Dim inicioCar As Integer = DgvValores.ColumnCount - ((ColumHeader.Length / 2) + 2)
+                For i As Integer = inicioCar To inicioCar + ColumHeader.GetLength(0) - 1
                     Dim valor As String = DgvValores(i, DgvValores.RowCount - 1).Value
                     If DgvValores(i, DgvValores.RowCount - 1).Value = "" Then
                         ICLSLlenacontrol.Mensaje(LblInfo, PictureBox2, "Falta seleccionar un valor de la caracteristica " & dgvEncabezado.Columns(ink).HeaderText, mensajeUsuario.Omision)
@@ -741,11 +751,11 @@ Public Class FrmIng17
 
     Private Sub tsbGuardar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbGuardar.Click
         If DgvValores.RowCount > 0 Then
-            ' Same duplicate check as insertaColumna, but from the second character on.
-            Dim RegMod As String = Mid(DgvValores(0, DgvValores.RowCount - 1).Value, 2, Len(DgvValores(0, DgvValores.RowCount - 1).Value) - 1)
+            ' Same duplicate check as insertaColumna, on the names without their row-number suffix.
+            Dim RegMod As String = SinSufijo(DgvValores(0, DgvValores.RowCount - 1).Value)
 
             For i = 0 To DgvValores.RowCount - 2
-                If RegMod = Mid(DgvValores(0, i).Value, 2, Len(DgvValores(0, i).Value) - 1) Then
+                If RegMod = SinSufijo(DgvValores(0, i).Value) Then
                     ICLSLlenacontrol.Mensaje(LblInfo, PictureBox2, "Ya existe código de producto... intenta otra combinación", mensajeUsuario.Error)
                     Return
                 End If
@@ -753,7 +763,8 @@ Public Class FrmIng17
             Next
 
             Dim ink As Integer = 1
-            For i As Integer = DgvValores.ColumnCount - 1 - (ColumHeader.Length / 2) To DgvValores.ColumnCount - 5
+            Dim inicioCar As Integer = DgvValores.ColumnCount - ((ColumHeader.Length / 2) + 2)
+            For i As Integer = inicioCar To inicioCar + ColumHeader.GetLength(0) - 1
                 Dim valor As String = DgvValores(i, DgvValores.RowCount - 1).Value
                 If DgvValores(i, DgvValores.RowCount - 1).Value = "" Then
                     ICLSLlenacontrol.Mensaje(LblInfo, PictureBox2, "Falta seleccionar un valor de la caracteristica " & dgvEncabezado.Columns(ink).HeaderText, mensajeUsuario.Omision)
@@ -765,11 +776,13 @@ Public Class FrmIng17
 
             ' Rows before iPosIni came from desplegar, so only rows added since then are created.
             ' iPosIni is 0 when nothing was loaded.
+            Dim hayError As Boolean = False
+            productoModelo.Clear()
             For i = iPosIni To DgvValores.RowCount - 1
 
                 Dim separador As String = Nothing
 
-                If DgvValores(DgvValores.ColumnCount - 12, i).Value <> "" Then
+                If DgvValores(DgvValores.ColumnCount - 3, i).Value <> "" Then
 
                     ' The code suffix follows the row position, as the name suffix does. Model
                     ' "CAM" gives "CAM-01" for row 0 and "CAM-12" for row 11.
@@ -780,7 +793,7 @@ Public Class FrmIng17
                     End If
                     Dim unidad As String = iclsDevuelveDts.DevuelveValor("Cidunida01", "Mgw10005", "WHERE Ccodigop01='" & TextoSql(TxtCodigo.Text.Trim) & "'", "S")
 
-                    ' 0 means saved. On any other code the row is skipped and no link record is
+                    ' 0 means saved. On any other code the error is shown and no link record is
                     ' made. Tax is passed as "0" and the unit is copied from the model.
                     Dim ret As Integer = AltaProd(TxtCodigo.Text & separador, DgvValores(0, i).Value, "" & 0, unidad)
                     If ret = 0 Then
@@ -789,8 +802,11 @@ Public Class FrmIng17
                         ' exist from AltaProd.
                         icls.cidmodel01_caractvalor = iclsDevuelveDts.DevuelveValor("Cidprodu01", "Mgw10005", "WHERE Ccodigop01='" & TextoSql(TxtCodigo.Text) & "'", "S")
                         icls.cidprodu_caractvalor = iclsDevuelveDts.DevuelveValor("Cidprodu01", "Mgw10005", "WHERE Ccodigop01='" & TextoSql(TxtCodigo.Text & separador) & "'", "S")
-                        icls.valorcarac_caractvalor = DgvValores(DgvValores.ColumnCount - 1, i).Value
+                        icls.valorcarac_caractvalor = DgvValores(DgvValores.ColumnCount - 3, i).Value
                         productoModelo.Add(icls)
+                    Else
+                        Call MensajeError(ret)
+                        hayError = True
 
                     End If
 
@@ -799,9 +815,11 @@ Public Class FrmIng17
 
             Dim iclsCDatCaractValor As New ClsCDatCaractValor
             ' All collected links are written in one call after the loop. The success message
-            ' shows whether or not any product was created.
+            ' shows only when every product was created.
             iclsCDatCaractValor.agregarValor(productoModelo)
-            ICLSLlenacontrol.Mensaje(LblInfo, PictureBox2, "Operación satisfactoria", mensajeUsuario.correcto)
+            If Not hayError Then
+                ICLSLlenacontrol.Mensaje(LblInfo, PictureBox2, "Operación satisfactoria", mensajeUsuario.correcto)
+            End If
         Else
 
             ICLSLlenacontrol.Mensaje(LblInfo, PictureBox2, "No existe ningún elemento para guardar", mensajeUsuario.Alerta)
