@@ -273,7 +273,7 @@ Partial Class FrmIng18
         '
         Me.cmdF3Molde.Image = My.Resources.Resources.magnifier_zoom_actual_equal
         Me.cmdF3Molde.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.cmdF3Molde.Location = New System.Drawing.Point(1302, 6)
+        Me.cmdF3Molde.Location = New System.Drawing.Point(314, 6)
         Me.cmdF3Molde.Name = "cmdF3Molde"
         Me.cmdF3Molde.Size = New System.Drawing.Size(35, 17)
         Me.cmdF3Molde.TabIndex = 39
@@ -380,7 +380,7 @@ Partial Class FrmIng18
         '
         Me.cmdF3Productos.Image = My.Resources.Resources.magnifier_zoom_actual_equal
         Me.cmdF3Productos.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
-        Me.cmdF3Productos.Location = New System.Drawing.Point(1336, 67)
+        Me.cmdF3Productos.Location = New System.Drawing.Point(382, 67)
         Me.cmdF3Productos.Name = "cmdF3Productos"
         Me.cmdF3Productos.Size = New System.Drawing.Size(35, 17)
         Me.cmdF3Productos.TabIndex = 39
