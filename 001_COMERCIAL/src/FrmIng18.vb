@@ -57,9 +57,10 @@ Public Class FrmIng18
                         txtBusquedaMolde.Text = Trim(UCase(dttMoldes.Rows(0)("cve_molde").ToString))
                         txtNombreMolde.Text = Trim(UCase(dttMoldes.Rows(0)("nombre").ToString))
                         idMolde = Trim(UCase(dttMoldes.Rows(0)("id_molde").ToString))
-                        ' Changing mold discards products added but not yet saved, before the grid
-                        ' is reloaded for the new mold.
+                        ' Changing mold discards products added or removed but not yet saved, before
+                        ' the grid is reloaded for the new mold.
                         ltProductos.Clear()
+                        ltDeletedProductos.Clear()
 
                         getMoldeProductos(Trim(UCase(dttMoldes.Rows(0)("id_molde").ToString)))
                     Else
@@ -93,6 +94,7 @@ Public Class FrmIng18
                 txtNombreMolde.Text = Descrip
                 idMolde = Trim(FrmGen002_Busquedas.Gidentificador)
                 ltProductos.Clear()
+                ltDeletedProductos.Clear()
                 getMoldeProductos(idMolde)
             End If
 
@@ -272,6 +274,9 @@ Public Class FrmIng18
             ' refused, 3 rows insert the pending links and set integrador=1, and 0 rows set
             ' integrador=0.
             If dgvMoldeProductos.RowCount >= 3 Or dgvMoldeProductos.RowCount = 0 Then
+                For Each prodid As Integer In ltDeletedProductos
+                    ICLSManttoTablas.operacion("Delete from moldeintegrador where Idprodu01=" & prodid & " and Id_molde=" & idMolde)
+                Next
                 For Each prodid As Integer In ltProductos
                     ICLSManttoTablas.operacion("INSERT INTO moldeintegrador (Idprodu01,Id_molde) VALUES (" & prodid & ", " & idMolde & ")")
                 Next
@@ -311,16 +316,15 @@ Public Class FrmIng18
         End If
 
         ' A product still pending is only dropped from the insert list. Any other product is
-        ' recorded in ltDeletedProductos and also deleted below.
+        ' recorded in ltDeletedProductos and deleted when Guardar succeeds.
         If ltProductos.Contains(idprodu) Then
             ltProductos.RemoveAt(ltProductos.FindIndex(Function(produc) produc = CInt(idprodu)))
         Else
             ltDeletedProductos.Add(idprodu)
         End If
         dgvMoldeProductos.Rows.RemoveAt(dgvMoldeProductos.SelectedRows(0).Index)
-        ' The link row is deleted from moldeintegrador right away, not at save time. Guardar then
-        ' only inserts pending ids and resets the integrador flag.
-        ICLSManttoTablas.operacion("Delete from moldeintegrador where Idprodu01=" & CInt(idprodu) & " and Id_molde=" & idMolde)
+        ' The link row is deleted from moldeintegrador at save time, together with the inserts of
+        ' pending ids and the reset of the integrador flag.
 
         If dgvMoldeProductos.RowCount = 0 Then
             tsbCancelar.Enabled = False
