@@ -61,6 +61,7 @@ Public Class FrmIng19
             End If
             dtDatosMolMaq = dtsDatosMolMaq.Tables(0)
         Catch ex As Exception
+            If dtDatosMolMaq Is Nothing Then dtDatosMolMaq = New DataTable
             MessageBox.Show(ex.Message)
         End Try
     End Sub
