@@ -232,9 +232,13 @@ Public Class FrmIng21
             If MsgBox("Deseas eliminar el registro seleccionado", MsgBoxStyle.YesNo) = vbYes Then
                 IClsManttoTablas.operacion("DELETE FROM tblMarbetes WHERE ID=" & CLng(TxtIdMarbete.Text.Trim))
                 ICLSLlenaControl.Mensaje(LblInfo, picMensajes, "Eliminado correctamente", Tipo_Mensaje.Exito)
-                ' The grid is reloaded from the database after the delete, then the inputs are
-                ' cleared.
+                ' The grid and the pending count are reloaded from the database after the
+                ' delete, then the inputs are cleared and the next save is an insert.
+                TxtIdMarbete.Clear()
                 llenar()
+                Dim marbetesRestantes As Integer = iClsDevuelveDts.DevuelveValor("sum(marb_total) as sumaMarbetes ", "tblMarbetes ", "where id_docto= " & CLng(TxtIdDocto.Text.Trim), "I").Trim
+                Pendientes = CInt(TxtTotalProducir.Text.Trim) - marbetesRestantes
+                txtPendientes.Text = Pendientes.ToString
                 limpiar()
             End If
         Else
@@ -246,8 +250,9 @@ Public Class FrmIng21
         Try
             ' An order, a product and both range ends are required before any write.
             If TxtIdDocto.Text > "" And TxtIdProd.Text > "" And TxtMarbeteInicio.Text > "" And TxtMarbeteFin.Text > "" Then
-                ' The new range may not exceed the pending count shown for the order.
-                If CDbl(txtPendientes.Text) >= CDbl(TxtTotalMarbetes.Text) Then
+                ' The new range may not exceed the pending count shown for the order, plus the
+                ' old total of the range being edited.
+                If CDbl(txtPendientes.Text) + If(TxtIdMarbete.Text = "", 0, CDbl(iClsDevuelveDts.DevuelveValor("marb_total", "tblMarbetes", "where id = " & CLng(TxtIdMarbete.Text.Trim), "I").Trim)) >= CDbl(TxtTotalMarbetes.Text) Then
                     ' Rejects ranges whose end comes before their start.
                     If Convert.ToDouble(TxtTotalMarbetes.Text) > 0 Then
                         Dim mkeyFecha As String = Date.Now.ToShortDateString
@@ -263,9 +268,12 @@ Public Class FrmIng21
                             IClsManttoTablas.operacion("UPDATE tblMarbetes set marb_ini = " & CLng(TxtMarbeteInicio.Text.Trim) & ", marb_fin = " & CLng(TxtMarbeteFin.Text.Trim) & ", marb_total = " & CLng(TxtTotalMarbetes.Text.Trim) & ", observac = '" & txtObservOp.Text.Trim.Replace("'", "''") & "' where id = " & CLng(TxtIdMarbete.Text.Trim))
                             ICLSLlenaControl.Mensaje(LblInfo, picMensajes, "Actualizado correctamente", Tipo_Mensaje.Modificado)
                         End If
-                        ' Reloads the saved ranges for the order, then clears the inputs for the
-                        ' next entry.
+                        ' Reloads the saved ranges and the pending count for the order, then clears
+                        ' the inputs for the next entry.
                         llenar()
+                        Dim marbetesRestantes As Integer = iClsDevuelveDts.DevuelveValor("sum(marb_total) as sumaMarbetes ", "tblMarbetes ", "where id_docto= " & CLng(TxtIdDocto.Text.Trim), "I").Trim
+                        Pendientes = CInt(TxtTotalProducir.Text.Trim) - marbetesRestantes
+                        txtPendientes.Text = Pendientes.ToString
                         limpiar()
                     Else
                         ICLSLlenaControl.Mensaje(LblInfo, picMensajes, "Datos incorrectos el total de marbetes no puede ser negativo o 0", Tipo_Mensaje.Error_base)
