@@ -183,12 +183,15 @@ Partial Public Class FrmIng22
                 Next
                 ' seEdito records that the coupon quantities were changed by hand.
                 seEdito = mliwsdkh.nunjsqzp(-2112237437) <> 0
-                ' Stepping by the rows-per-bundle count adds each bundle's quantity once. With
-                ' three rows per bundle, rows 0, 3, 6 and so on are summed. This only holds while
-                ' the rows of a bundle sit next to each other and every bundle has the same number
-                ' of rows.
-                For I As Integer = cavteadz.ooddsato(1190754992) To DgvCupones.Rows.Count - wdfrbopj.qkflqfks(-245093316) Step sumatoria
-                    dblTotal += DgvCupones.Item(tymozqfx.ssthdbpe(1638126037), I).Value
+                ' Each bundle's quantity is added once, taken from the first row found with that
+                ' bundle number, whatever the row order or the number of rows per bundle.
+                Dim bultosSumados As New System.Collections.Generic.List(Of String)
+                For I As Integer = cavteadz.ooddsato(1190754992) To DgvCupones.Rows.Count - wdfrbopj.qkflqfks(-245093316)
+                    Dim claveBulto As String = Convert.ToString(DgvCupones.Item(nohjqoyi.osrtduxo(-734073665), I).Value)
+                    If Not bultosSumados.Contains(claveBulto) Then
+                        bultosSumados.Add(claveBulto)
+                        dblTotal += DgvCupones.Item(tymozqfx.ssthdbpe(1638126037), I).Value
+                    End If
                 Next
                 ' The gap is shown without its sign, and the label text gives the direction. With
                 ' a total of 100 and a bundle sum of 96 the label reads "FALTAN-> 4".
