@@ -3,6 +3,7 @@ Imports System.Text
 Imports System.Drawing.Imaging
 Imports System.Data.SqlClient
 Imports System.Globalization
+Imports System.Collections.Generic
 
 Namespace COMERCIAL
 Partial Public Class FrmIng22
@@ -94,6 +95,7 @@ Partial Public Class FrmIng22
                         DT.Merge(DT2)
 
                         DT.DefaultView.Sort = "codigo_de_barras asc"
+                        DT = DT.DefaultView.ToTable()
 
                         Dim dbConexion As New OleDb.OleDbConnection
                         Dim cmd As OleDb.OleDbCommand
@@ -101,6 +103,7 @@ Partial Public Class FrmIng22
                         dbConexion = New OleDb.OleDbConnection("Provider=VFPOLEDB.1;Data Source=\\tsclient\C\cuponprod;mode=share deny Read;BackGroudFetch=Yes")
 
                         dbConexion.Open()
+                        Try
                         ' The shared table is emptied first, so it holds only this run's rows. A
                         ' failure later leaves it partly filled.
                         cmd = New OleDb.OleDbCommand("delete from cupon", dbConexion)
@@ -215,15 +218,20 @@ Partial Public Class FrmIng22
                             cmd.ExecuteNonQuery()
 
                         Next
-                        dbConexion.Close()
+                        Finally
+                            dbConexion.Close()
+                        End Try
                         ' This shows before the print counts and log entries are updated below.
                         MsgBox("El proceso concluyo de froma correcta!!!", MsgBoxStyle.Exclamation)
 
                         'Actualizamos la impresión de cada etiqueta seleccionada 
                         Dim CadReimp As String = ""
+                        Dim filasImp As New List(Of Integer)
                         For cont = 0 To DgvCupones.SelectedCells.Count - 1
                             _celda = DgvCupones.SelectedCells(cont).RowIndex
                             z = _celda.ToString
+                            If filasImp.Contains(z) Then Continue For
+                            filasImp.Add(z)
                             'verificamos si ya se realizo una impresión anterior
                             CadReimp = iClsDevuelveDts.DevuelveValor("max(impreso) + 1", "tblCupones", "where Cod_barra = " & ValorNumerico(DgvCupones("cod_barra", z).Value) & " and Estatus = 1", "S")
 
