@@ -23,10 +23,13 @@ Partial Public Class FrmIng22
                 If txtPwd.Text = claveUser Then
                     If MsgBox("Deseas cancelar los cupones seleccionados", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                         Dim CONTADOR As Integer
+                        Dim filasProcesadas As New System.Collections.Generic.List(Of Integer)
                         For CONTADOR = 0 To DgvCupones.SelectedCells.Count - 1
                             ' The row is taken from each selected cell, so a coupon is processed
                             ' whenever any of its cells is selected.
                             Dim FILA As Integer = CType(DgvCupones.SelectedCells.Item(CONTADOR).RowIndex, Integer)
+                            If filasProcesadas.Contains(FILA) Then Continue For
+                            filasProcesadas.Add(FILA)
                             id_act = FILA.ToString
                             cod_barra = DgvCupones.Rows(id_act).Cells("cod_barra").Value
 
@@ -45,7 +48,7 @@ Partial Public Class FrmIng22
                                 ' The log values come from the grid row, which must still hold the
                                 ' pre-cancellation data, so this runs before llenar_grid.
                                 Generar_Bitacora(CInt(TxtIdDocto.Text.Trim), TxtFolio.Text.Trim, IdUser, CInt(DgvCupones("id_act", id_act).Value), CInt(DgvCupones("cod_barra", id_act).Value), CInt(DgvCupones("id_cupon", id_act).Value), "CANCELACIÓN DE CUPÓN", CInt(DgvCupones("id_proceso", id_act).Value), CInt(DgvCupones("id_conimp", id_act).Value))
-                                band = 0
+                                If band <> 18 Then band = 0
                             Else
                                 band = 18
                             End If
@@ -160,7 +163,7 @@ Partial Public Class FrmIng22
 
     Private Sub DgvCupones_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DgvCupones.CellClick
         ' Only clicks in column index 15 record that cell's value and the row position.
-        If e.ColumnIndex = 15 Then
+        If e.ColumnIndex = 15 AndAlso e.RowIndex >= 0 Then
             iNumBulto = DgvCupones.Item(e.ColumnIndex, e.RowIndex).Value
             iPosAct = e.RowIndex
         End If
