@@ -43,8 +43,11 @@ Partial Public Class FrmIng22
                 RutaConfiguraciones = Ruta
             End If
             OdbConnection.CreaConnection(RutaConfiguraciones, OdbConnection.sTipoSistema)
-            claveUser = iClsDevuelveDts.DevuelveValor("clave", "tbl00001tk", "where iduser=" & IdUser, "S").Trim
-            OdbConnection.CreaConnection(Ruta, OdbConnection.sTipoSistema)
+            Try
+                claveUser = iClsDevuelveDts.DevuelveValor("clave", "tbl00001tk", "where iduser=" & IdUser, "S").Trim
+            Finally
+                OdbConnection.CreaConnection(Ruta, OdbConnection.sTipoSistema)
+            End Try
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
