@@ -81,21 +81,21 @@ Public Class FrmIng23
             If TxtCodigo.Text <> "" Then
 
                 If sOperacion = "Nuevo" Then
-                    iClsManttoTablas.operacion("INSERT INTO tblnombreformula(nombre)values('" & TxtCodigo.Text & "')")
+                    iClsManttoTablas.operacion("INSERT INTO tblnombreformula(nombre)values('" & TextoSql(TxtCodigo.Text) & "')")
                 Else
                 End If
-                iIdNombreForm = iCLSdevuelveDts.DevuelveValor("idnomform", "tblnombreformula", "where nombre='" & TxtCodigo.Text & "'", "I")
+                iIdNombreForm = iCLSdevuelveDts.DevuelveValor("idnomform", "tblnombreformula", "where nombre='" & TextoSql(TxtCodigo.Text) & "'", "I")
 
                 For x As Integer = 0 To dgvValores.RowCount - 1
                     'Valores
                     If dgvValores.Item(0, x).Value <> "" Then
                         If dgvValores.Item(2, x).Value = "0" Then
                             'insert
-                            iClsManttoTablas.operacion("INSERT INTO tblValorFormula(idnomform,nombre,valor)values('" & iIdNombreForm & "','" & dgvValores.Item(0, x).Value & "'," & dgvValores.Item(1, x).Value & ")")
+                            iClsManttoTablas.operacion("INSERT INTO tblValorFormula(idnomform,nombre,valor)values('" & iIdNombreForm & "','" & TextoSql(dgvValores.Item(0, x).Value) & "'," & NumeroSql(dgvValores.Item(1, x).Value) & ")")
                         Else
                             'update
 
-                            iClsManttoTablas.operacion("update tblValorFormula set nombre='" & dgvValores.Item(0, x).Value & "',valor=" & dgvValores.Item(1, x).Value & " where idvalor=" & dgvValores.Item(2, x).Value)
+                            iClsManttoTablas.operacion("update tblValorFormula set nombre='" & TextoSql(dgvValores.Item(0, x).Value) & "',valor=" & NumeroSql(dgvValores.Item(1, x).Value) & " where idvalor=" & dgvValores.Item(2, x).Value)
                         End If
                     End If
 
@@ -107,10 +107,10 @@ Public Class FrmIng23
                     If DgvFormulas.Item(0, x).Value <> "" Then
                         If DgvFormulas.Item(1, x).Value = "0" Then
                             'insert
-                            iClsManttoTablas.operacion("INSERT INTO tblFormulas(idnomform,formula)values('" & iIdNombreForm & "','" & DgvFormulas.Item(0, x).Value & "')")
+                            iClsManttoTablas.operacion("INSERT INTO tblFormulas(idnomform,formula)values('" & iIdNombreForm & "','" & TextoSql(DgvFormulas.Item(0, x).Value) & "')")
                         Else
 
-                            If aFormulaAnt(x).CompareTo(DgvFormulas.Item(0, x).Value) <> 0 Then
+                            If Convert.ToString(DgvFormulas.Rows(x).Tag).CompareTo(DgvFormulas.Item(0, x).Value) <> 0 Then
 
                                 Dim stemp As String
                                 Dim stemp2 As String
@@ -122,19 +122,19 @@ Public Class FrmIng23
                                 stemp2 = stemp2.Replace("]", stemp3)
 
                                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                                    iClsManttoTablas.operacion("update estruc_producto set formula='" & stemp & ":" & stemp2 & "' where SUBSTR(FORMULA,1," & stemp.Length & ")='" & stemp & "'")
+                                    iClsManttoTablas.operacion("update estruc_producto set formula='" & stemp & ":" & TextoSql(stemp2) & "' where SUBSTR(FORMULA,1," & stemp.Length + 1 & ")='" & stemp & ":'")
                                 Else
-                                    iClsManttoTablas.operacion("update estruc_producto set formula='" & stemp & ":" & stemp2 & "' where SUBSTRING(FORMULA,1," & stemp.Length & ")='" & stemp & "'")
+                                    iClsManttoTablas.operacion("update estruc_producto set formula='" & stemp & ":" & TextoSql(stemp2) & "' where SUBSTRING(FORMULA,1," & stemp.Length + 1 & ")='" & stemp & ":'")
                                 End If
 
-                                iClsManttoTablas.operacion("update tblFormulas set formula='" & DgvFormulas.Item(0, x).Value & "' where idformula=" & DgvFormulas.Item(1, x).Value)
+                                iClsManttoTablas.operacion("update tblFormulas set formula='" & TextoSql(DgvFormulas.Item(0, x).Value) & "' where idformula=" & DgvFormulas.Item(1, x).Value)
 
                             End If
                         End If
                     End If
 
                 Next
-                desplegar(iCLSdevuelveDts.DevuelveValor("idnomform", "tblnombreformula", "where nombre='" & TxtCodigo.Text & "'", "S").Trim)
+                desplegar(iCLSdevuelveDts.DevuelveValor("idnomform", "tblnombreformula", "where nombre='" & TextoSql(TxtCodigo.Text) & "'", "S").Trim)
                 MsgBox("La transacción se realizó de forma correcta")
             Else
                 ICLSLlenaControl.Mensaje(Me.LblInfo, Me.picMensajes, "Faltan datos por introducir", 0)
@@ -162,7 +162,8 @@ Public Class FrmIng23
             DgvFormulas.Rows.Clear()
             ReDim aFormulaAnt(dtFormula.Rows.Count - 1)
             For g As Integer = 0 To dtFormula.Rows.Count - 1
-                DgvFormulas.Rows.Add(dtFormula(g).Item(0).ToString.Trim, dtFormula(g).Item(1))
+                Dim iFila As Integer = DgvFormulas.Rows.Add(dtFormula(g).Item(0).ToString.Trim, dtFormula(g).Item(1))
+                DgvFormulas.Rows(iFila).Tag = dtFormula(g).Item(0).ToString.Trim
                 aFormulaAnt(g) = dtFormula(g).Item(0).ToString.Trim
             Next
             sOperacion = "Actualiza"
@@ -227,7 +228,7 @@ Public Class FrmIng23
                     Dim iIdformula As Integer
                     iIdformula = DgvFormulas.Item(1, DgvFormulas.CurrentRow.Index).Value
 
-                    If iCLSdevuelveDts.DevuelveValor("FORMULA", "estruc_producto", "where SUBSTRING(FORMULA,1," & iIdformula.ToString.Length & ")=" & DgvFormulas.Item(1, DgvFormulas.CurrentRow.Index).Value, "S") = "NULL" Then
+                    If iCLSdevuelveDts.DevuelveValor("FORMULA", "estruc_producto", "where SUBSTRING(FORMULA,1," & iIdformula.ToString.Length + 1 & ")='" & DgvFormulas.Item(1, DgvFormulas.CurrentRow.Index).Value & ":'", "S") = "NULL" Then
                         iClsManttoTablas.operacion("delete from tblformulas where idformula=" & DgvFormulas.Item(1, DgvFormulas.CurrentRow.Index).Value)
                         'borrar
                         DgvFormulas.Rows.RemoveAt(DgvFormulas.CurrentRow.Index)
@@ -253,7 +254,7 @@ Public Class FrmIng23
                 If MsgBox("Deseas eliminar todas las fórmulas de la colección", MsgBoxStyle.YesNo) = 6 Then
                     'Verificar que fórmula que ya se estuvieran utilizando no se puedan borrar
 
-                    sNomForm = iCLSdevuelveDts.DevuelveValor("idnomform", "tblnombreformula", "where nombre='" & TxtCodigo.Text & "'", "S")
+                    sNomForm = iCLSdevuelveDts.DevuelveValor("idnomform", "tblnombreformula", "where nombre='" & TextoSql(TxtCodigo.Text) & "'", "S")
 
                     If sNomForm <> "NULL" Then
 
@@ -261,7 +262,7 @@ Public Class FrmIng23
                         Dim stemp As String
                         Dim sFormula As String
 
-                        dtFormula = iCLSdevuelveDts.DevuelveDTS("FR.idformula", "tblnombreformula NFR inner join tblFormulas FR on NFR.idnomform=fr.idnomform", "where nombre='" & TxtCodigo.Text & "'", 0).Tables(0)
+                        dtFormula = iCLSdevuelveDts.DevuelveDTS("FR.idformula", "tblnombreformula NFR inner join tblFormulas FR on NFR.idnomform=fr.idnomform", "where nombre='" & TextoSql(TxtCodigo.Text) & "'", 0).Tables(0)
 
                         Dim bEli As Boolean = True
 
@@ -270,9 +271,9 @@ Public Class FrmIng23
                             stemp = dtFormula(g).Item(0)
 
                             If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                                sFormula = iCLSdevuelveDts.DevuelveValor("FORMULA", "estruc_producto", "where SUBSTR(FORMULA,1," & stemp.Length & ") = '" & dtFormula(g).Item(0) & "'", "S")
+                                sFormula = iCLSdevuelveDts.DevuelveValor("FORMULA", "estruc_producto", "where SUBSTR(FORMULA,1," & stemp.Length + 1 & ") = '" & dtFormula(g).Item(0) & ":'", "S")
                             Else
-                                sFormula = iCLSdevuelveDts.DevuelveValor("FORMULA", "estruc_producto", "where SUBSTRING(FORMULA,1," & stemp.Length & ") = '" & dtFormula(g).Item(0) & "'", "S")
+                                sFormula = iCLSdevuelveDts.DevuelveValor("FORMULA", "estruc_producto", "where SUBSTRING(FORMULA,1," & stemp.Length + 1 & ") = '" & dtFormula(g).Item(0) & ":'", "S")
                             End If
                             If sFormula <> "NULL" Then
                                 bEli = False
@@ -320,7 +321,7 @@ Public Class FrmIng23
             If TxtCodigo.Text <> "" Then
                 Dim iNombre As String
 
-                iNombre = iCLSdevuelveDts.DevuelveValor("idnomform", "tblnombreformula", "WHERE nombre='" & TxtCodigo.Text & "'", "S")
+                iNombre = iCLSdevuelveDts.DevuelveValor("idnomform", "tblnombreformula", "WHERE nombre='" & TextoSql(TxtCodigo.Text) & "'", "S")
 
                 If iNombre <> "NULL" Then
                     desplegar(iNombre)
@@ -365,7 +366,7 @@ Public Class FrmIng23
                         Dim bResult As Boolean
                         sFor = DgvFormulas.Item(0, k).Value
 
-                        bResult = sFor.Contains(sValor)
+                        bResult = sFor IsNot Nothing AndAlso sFor.Contains("[" & sValor & "]")
                         If bResult Then
                             MsgBox("No se puede eliminar las variable seleccionada, ya que está asignada a una fórmula")
                             Exit Sub
@@ -397,7 +398,9 @@ Public Class FrmIng23
             Else
                 iRow = dgvValores.HitTest(e.X, e.Y).RowIndex
 
-                dgvValores.DoDragDrop(CType(iRow, Object), DragDropEffects.All)
+                If iRow >= 0 Then
+                    dgvValores.DoDragDrop(CType(iRow, Object), DragDropEffects.All)
+                End If
 
             End If
 
@@ -538,6 +541,14 @@ Public Class FrmIng23
     End Function
 
 
+    Private Function TextoSql(ByVal v As Object) As String
+        Return Convert.ToString(v).Replace("'", "''")
+    End Function
+
+    Private Function NumeroSql(ByVal v As Object) As String
+        Return Double.Parse(Convert.ToString(v), System.Globalization.NumberStyles.Float, System.Globalization.CultureInfo.InvariantCulture).ToString("R", System.Globalization.CultureInfo.InvariantCulture)
+    End Function
+
     Private Sub dgvValores_CellBeginEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles dgvValores.CellBeginEdit
         sValorAnt = dgvValores.Rows.Item(dgvValores.CurrentRow.Index).Cells(0).Value
     End Sub
@@ -550,7 +561,7 @@ Public Class FrmIng23
                 Dim sFormula As String = CStr(DgvFormulas.Rows.Item(j).Cells(0).Value)
                 If sFormula <> "" Then
 
-                    sFormula = sFormula.Replace(sValorAnt, sValorNue)
+                    sFormula = sFormula.Replace("[" & sValorAnt & "]", "[" & sValorNue & "]")
                     DgvFormulas.Rows.Item(j).Cells(0).Value = sFormula
                 End If
 
