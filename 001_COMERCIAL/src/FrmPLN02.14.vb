@@ -110,22 +110,22 @@ Partial Public Class FrmPln02
 
                     ' Matching files are copied here only so they can be listed and given icons.
                     ' The double-click handler opens them from the company folder instead.
-                    If Directory.Exists("C:\Temporal") = False Then Directory.CreateDirectory("C:\Temporal")
+                    Dim tmpRuta As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+                    If Directory.Exists(tmpRuta) = False Then Directory.CreateDirectory(tmpRuta)
                     For Each Lista In directory_Info.GetFiles()
                         If Lista.Name.Contains("-") Then
                             ' A file matches when its name up to the last "-" equals the product
                             ' code plus "_1". For example, "ABC_1-plano.pdf" matches code "ABC".
                             If Lista.Name.Substring(0, Lista.Name.LastIndexOf("-")) = Trim(grdPartidas.CurrentRow.Cells("CCODIGOP01").Value & "_1") = True Then
-                                ' CopyTo does not overwrite, so a file left over in C:\Temporal
-                                ' from an earlier run makes this throw.
-                                Lista.CopyTo("C:\Temporal\" + Lista.Name)
+                                ' CopyTo does not overwrite; the folder is new for each listing.
+                                Lista.CopyTo(Path.Combine(tmpRuta, Lista.Name))
                             End If
                         End If
                     Next
 
-                    Dim tmpDirectory As New DirectoryInfo("C:\Temporal")
+                    Dim tmpDirectory As New DirectoryInfo(tmpRuta)
                     Dim Item As System.IO.FileSystemInfo
-                    Dim icono As New System.Drawing.Icon(SystemIcons.WinLogo, 16, 24)
+                    Dim icono As System.Drawing.Icon = SystemIcons.WinLogo
                     Dim lvi As ListViewItem
                     For Each Item In tmpDirectory.GetFiles
                         icono = SystemIcons.WinLogo
@@ -136,6 +136,7 @@ Partial Public Class FrmPln02
                         If ImageList1.Images.ContainsKey(Item.Extension) = False Then
                             icono = System.Drawing.Icon.ExtractAssociatedIcon(Item.FullName)
                             ImageList1.Images.Add(Item.Extension, icono)
+                            icono.Dispose()
                         End If
 
                         lvi.ImageKey = Item.Extension
@@ -143,7 +144,7 @@ Partial Public Class FrmPln02
                     Next
                     ' Shell returns without waiting, so the folder may still exist when the next
                     ' listing runs.
-                    Shell("cmd.exe /c rmdir /s /q C:\Temporal", AppWinStyle.Hide)
+                    Shell("cmd.exe /c rmdir /s /q """ & tmpRuta & """", AppWinStyle.Hide)
                 End If
             End If
         Catch ex As Exception
@@ -192,6 +193,9 @@ Partial Public Class FrmPln02
     Private Sub ListView3_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListView3.MouseDoubleClick
         Try
             Dim s As String = FrmPrincipal.PRutaEmpresa + "\Documentos\EstrucProducto\" & ListView3.SelectedItems(0).Text
+            If OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
+                s = My.Application.Info.DirectoryPath + s
+            End If
             Process.Start(s)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
