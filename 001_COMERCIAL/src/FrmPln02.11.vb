@@ -185,7 +185,7 @@ Partial Public Class FrmPln02
                                 Join Productos In dttProductos On OrdenProd("IDPRODU01") Equals Productos("CIDPRODU01")
                                 Join UMEDIDA In DTTM26 On OrdenProd("UNIDAD") Equals UMEDIDA("CIDUNIDAD")
                                 Where OrdenProd("FOLIO") = prfolio And OrdenProd("SERIE") = sSerieDoc And OrdenProd("PADRE") = prcvemasterMP
-                                Order By "IDENT"
+                                Order By OrdenProd("IDENT")
                                 Select Col1 = Trim(Productos("CCODIGOP01")), Col2 = Trim(Productos("CNOMBREP01")), Col3 = UMEDIDA("CNOMBREU01"),
                                        Col4 = OrdenProd("SECCION"), Col5 = Format(CDbl(OrdenProd("CANTIDAD")) * intCantaProducir, "0.0000")
                                 Distinct
