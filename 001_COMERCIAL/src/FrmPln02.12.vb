@@ -233,6 +233,7 @@ Partial Public Class FrmPln02
             'Seleccion de Orden/Producto a imprimir
             If SelOrden() = False Then Return
 
+            cboOrdenP.ValueMember = "LOTE"
             strFiltroOC = Trim(cboOrdenP.SelectedValue)
             ' Same concept extraction as the requirements report: the text after the last ">" of
             ' the selected lot.
