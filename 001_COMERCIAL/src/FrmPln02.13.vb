@@ -18,7 +18,7 @@ Partial Public Class FrmPln02
         Dim lnFechaI As Date
         Dim lnCantidadP As Double
         Dim lnIdGTurnos As Integer
-        Dim lnTUOrig As Integer
+        Dim lnTUOrig As Double
         Dim lnTMCamM As Integer
         Try
 
@@ -39,7 +39,7 @@ Partial Public Class FrmPln02
                 End If
             Else
                 If CDbl(txtProducir.Text) < CDbl(txtCantidadP.Text) Then
-                    If MessageBox.Show("La cantidad a programar es mayor a la cantidad requerida, deseas ajustar a la cantidad requerida?", "Atención", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button3) = vbYes Then
+                    If MessageBox.Show("La cantidad a programar es mayor a la cantidad requerida, deseas ajustar a la cantidad requerida?", "Atención", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2) = vbYes Then
                         txtCantidadP.Text = FormatNumber(CDbl(txtProducir.Text), iDecimalesUnidades, TriState.False, TriState.False, TriState.False)
                     End If
                 End If
