@@ -76,9 +76,9 @@ Partial Public Class FrmPln02
             End If
             Dim dts As New DataTable
             ' Reloads the grid and total after the write so both reflect what is now stored.
-            dts = ICLSDevuelveDts.DevuelveDTS("TM.Fecha, tm.Horas, tc.Descrip, tm.ident, tm.identpp, tm.identtc, tm.tipo", "tiempome tm inner join tblconceptostk tc on tm.identtc=tc.ident", " where tm.tipo = 1 and (tc.ctipodoc=70 and tm.identpp=" & grdPartidas.CurrentRow.Cells("IDENT").Value & ")", 2).Tables(0)
+            dts = ICLSDevuelveDts.DevuelveDTS("TM.Fecha, tm.Horas, tc.Descrip, tm.ident, tm.identpp, tm.identtc, tm.tipo", "tiempome tm inner join tblconceptostk tc on tm.identtc=tc.ident", " where tm.tipo = " & bTiempoME & " and (tc.ctipodoc=" & If(bTiempoME = 1, 70, 72) & " and tm.identpp=" & grdPartidas.CurrentRow.Cells("IDENT").Value & ")", 2).Tables(0)
             dgvTiemposMuertos.DataSource = dts
-            Dim total As Double = ICLSDevuelveDts.DevuelveValor("sum(horas) as Horas", "tiempome tm", "Where tm.tipo = 1 and tm.identpp=" & grdPartidas.CurrentRow.Cells("IDENT").Value, "D")
+            Dim total As Double = ICLSDevuelveDts.DevuelveValor("sum(horas) as Horas", "tiempome tm", "Where tm.tipo = " & bTiempoME & " and tm.identpp=" & grdPartidas.CurrentRow.Cells("IDENT").Value, "D")
             txtTotalTME.Text = FormatNumber(total, iDecimalesUnidades,,,)
         End If
         ' The entry box is reset after every save attempt, even when nothing was written.
@@ -97,9 +97,9 @@ Partial Public Class FrmPln02
             If MessageBox.Show("Desea eliminar el tiempo muerto?", "Atención", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Yes Then
                 IClsManttoTablas.operacion("DELETE FROM tiempome WHERE ident=" & identtm)
                 Dim dts As New DataTable
-                dts = ICLSDevuelveDts.DevuelveDTS("TM.Fecha, tm.Horas, tc.Descrip, tm.ident, tm.identpp, tm.identtc, tm.tipo", "tiempome tm inner join tblconceptostk tc on tm.identtc=tc.ident", " where tm.tipo = 1 and (tc.ctipodoc=70 and tm.identpp=" & grdPartidas.CurrentRow.Cells("IDENT").Value & ")", 2).Tables(0)
+                dts = ICLSDevuelveDts.DevuelveDTS("TM.Fecha, tm.Horas, tc.Descrip, tm.ident, tm.identpp, tm.identtc, tm.tipo", "tiempome tm inner join tblconceptostk tc on tm.identtc=tc.ident", " where tm.tipo = " & bTiempoME & " and (tc.ctipodoc=" & If(bTiempoME = 1, 70, 72) & " and tm.identpp=" & grdPartidas.CurrentRow.Cells("IDENT").Value & ")", 2).Tables(0)
                 dgvTiemposMuertos.DataSource = dts
-                Dim total As String = ICLSDevuelveDts.DevuelveValor("sum(horas) as Horas", "tiempome tm", "Where tm.tipo = 1 and tm.identpp=" & grdPartidas.CurrentRow.Cells("IDENT").Value, "I")
+                Dim total As String = ICLSDevuelveDts.DevuelveValor("sum(horas) as Horas", "tiempome tm", "Where tm.tipo = " & bTiempoME & " and tm.identpp=" & grdPartidas.CurrentRow.Cells("IDENT").Value, "I")
                 If total = "" Or total = "NULL" Then
                     total = "0.00"
                 End If
@@ -109,7 +109,7 @@ Partial Public Class FrmPln02
     End Sub
 
     Private Sub tstSalirTM_Click(sender As Object, e As EventArgs) Handles tstSalirTM.Click
-        If txtTotalTME.Text > txtTMuerto.Text Then
+        If CDbl(txtTotalTME.Text) > CDbl(txtTMuerto.Text) Then
             ' Only downtime copies the panel total into the form and saves the plan. Closing the
             ' overtime panel leaves the form unchanged.
             If bTiempoME = 1 Then
