@@ -76,10 +76,10 @@ Partial Public Class FrmPln02
                                     ' Saved so later rows can walk one grid row up per iteration.
                                     pos_aux = Me.grdPartidas.CurrentRow.Index
 
-                                    ' Style 1 is OK/Cancel. OK returns 1 and ends after this
-                                    ' component only. Cancel continues the loop with the remaining
+                                    ' Style 1 is OK/Cancel. Cancel ends after this component
+                                    ' only. OK returns 1 and continues the loop with the remaining
                                     ' rows.
-                                    If MsgBox("Deseas reprogramar los componentes superiores al componente seleccionado", 1) = 1 Then
+                                    If MsgBox("Deseas reprogramar los componentes superiores al componente seleccionado", 1) <> 1 Then
 
                                         MsgBox("El proceso terminó de forma satisfactoria!!!", 64)
 
