@@ -31,7 +31,7 @@ Partial Public Class FrmPln02
                                                       "seguimiento S inner join planea_produccion PP on (S.cfolio=PP.orden and s.tipodoc=pp.tipodoc and s." +
                                                       "SERIE=pp.SERIEDOC)", _
                                                       "where padre='0' and s.estado=" & iEstadoComp & " and pp.serie=1 and partida=convert(numeric,SUBSTRIN" +
-                                                      "G(folio,2,2))",
+                                                      "G(folio,2,LEN(folio)))",
                                                       CByte(LOTE + PARTIDA)).Tables([CSTR])
             End If
             cboOrdenP.DataSource = dtDatos
@@ -85,10 +85,10 @@ Partial Public Class FrmPln02
 
             sVarianteFolio = Trim(cboOrdenP.SelectedValue)
 
-            ' With a series suffix only the two characters after ">" are kept; otherwise the whole
+            ' With a series suffix only the text between ">" and "_" is kept; otherwise the whole
             ' tipodoc is. For example, "7A01->P" gives "P".
             If sVarianteFolio.Contains("_") Then
-                sVarianteFolio = sVarianteFolio.Substring(sVarianteFolio.IndexOf(">") + 1, 2).Trim
+                sVarianteFolio = sVarianteFolio.Substring(sVarianteFolio.IndexOf(">") + 1, sVarianteFolio.IndexOf("_", sVarianteFolio.IndexOf(">")) - sVarianteFolio.IndexOf(">") - 1).Trim
             Else
                 sVarianteFolio = sVarianteFolio.Substring(sVarianteFolio.IndexOf(">") + 1).Trim
             End If
@@ -146,7 +146,7 @@ Partial Public Class FrmPln02
 
                     sClaveT = sLote
                     ' Skips the "->" so only the tipodoc remains, e.g. "P" from "12K000045->P".
-                    sClaveT = sClaveT.Substring(sClaveT.IndexOf(">") + 2)
+                    sClaveT = sClaveT.Substring(sClaveT.IndexOf(">") + 1)
 
                     dttSDvlt = ICLSDevuelveDts.DevuelveDTS("Clave, Ident",
                              "tblconceptostk TC inner join seguimiento S on TC.ident=S.estado",
@@ -251,8 +251,8 @@ Partial Public Class FrmPln02
 
                     txtSufijo.Text = "0"
 
-                    ' The last grid row is not checked.
-                    For iRow = 0 To grdPartidas.RowCount - 2
+                    ' Every grid row is checked.
+                    For iRow = 0 To grdPartidas.RowCount - 1
                         If sTipoSistema = "AdminPAQ" Then
                             ' Here an unscheduled line has both dates showing 30/12/1899. The test
                             ' compares display text, so it depends on the date format. Such lines
