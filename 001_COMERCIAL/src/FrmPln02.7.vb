@@ -100,6 +100,8 @@ Inicio:
             ' Both an empty result and the text NULL count as no Product/Mold/Machine relation.
             If Ppieza = "" Or Ppieza = "NULL" Then
                 ICLSLlenaControl.Mensaje(Mensajes, Mensaje, "No se ha creado la relación Producto/Molde/Maquina ...", MsgBoxStyle.Information)
+                txtpxHora.Text = ""
+                txtCantidadP.Enabled = 0
                 Exit Sub
             Else
                 txtpxHora.Text = CDbl(Ppieza)
