@@ -60,7 +60,7 @@ Partial Public Class FrmPln02
                     CARGARFOLIOS(ESTADO_NINGUNO)
                     cboOrdenP.Text = BOrden
                     SeleccionaOrden()
-                    If grdPartidas.RowCount > ReglonSelec Then
+                    If grdPartidas.RowCount <= ReglonSelec AndAlso ReglonSelec > 0 Then
                         ReglonSelec = ReglonSelec - 1
                     End If
                     grdPartidas.CurrentCell = grdPartidas.Item(0, ReglonSelec)
@@ -155,7 +155,7 @@ Partial Public Class FrmPln02
             IdProducto = grdPartidas.CurrentRow.Cells("IDPRODU01").Value
 
             'Validmos que no se esten pasando de las unidades del pedido
-            Dim TotProducir As String = ICLSDevuelveDts.DevuelveValor("SUM(PRODUCIR)", "planea_produccion", "where ORDEN=" & NumOrden & " AND RTRIM(LTRIM(FOLIO))='" & NumFolio & "' AND IDPRODU01=" & IdProducto & "AND CANCEL_VIR=" & CANCEL_VIR, "S")
+            Dim TotProducir As String = ICLSDevuelveDts.DevuelveValor("SUM(PRODUCIR)", "planea_produccion", "where ORDEN=" & NumOrden & " AND RTRIM(LTRIM(FOLIO))='" & NumFolio & "' AND IDPRODU01=" & IdProducto & " AND CANCEL_VIR=" & CANCEL_VIR, "S")
             If TotProducir = "" Or TotProducir = "NULL" Then
                 TotProducir = "0"
             End If
