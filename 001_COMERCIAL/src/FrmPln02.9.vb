@@ -76,10 +76,9 @@ Partial Public Class FrmPln02
                     If ValidaUsuario(Trim(mskAcceso.Text)) = True Then
                         Dim idmotivS As Integer = Me.CboMotivoS.SelectedValue
                         Dim bndSuspen As Short = cEstadoPed
-                        ' Lote is re-read with a wider segment (offset 4, six characters), and
-                        ' this value, not the earlier one, drives the log, the state re-read and
-                        ' the cost updates.
-                        Lote = sLote.Substring(sLote.IndexOf(IdCOnceptoOP) + 4, 6)
+                        ' Lote is re-read from the same segment used above, and this value
+                        ' drives the log, the state re-read and the cost updates.
+                        Lote = sLote.Substring(sLote.IndexOf(IdCOnceptoOP) + 3, 3)
                         IClsManttoTablas.mtoSeguimientoLog(nOrden, cEstadoPed, ESTADO_SUSPENDIDO, idmotivS, "", ".F.", ".F.", Cod, Me.txtSerieDoc.Text, Lote)
                         'Establece lote en cero de la op.
                         IClsManttoTablas.operacion("update seguimiento set explo=0 where cfolio=" & nOrden & " and tipodoc='" & Cod.Replace("'", "''") & "' and SERIE='" & sSerie.Replace("'", "''") & "' and tipodoc='" & Cod.Replace("'", "''") & "'")
@@ -92,10 +91,10 @@ Partial Public Class FrmPln02
                             ' column names are used for the same movement lookup.
                             If OdbConnection.sTipoSistema = "AdminPAQ" Then
                                 'Establecer costo en cero de los productos que no son producidos.
-                                IClsManttoTablas.operacion("update mgw10010 set cimporte01=0 where cidmovim01=" & ICLSDevuelveDts.DevuelveValor("M10.cidmovim01", "mgw10008 M08 inner join mgw10010 M10 on M08.ciddocum01=M10.ciddocum01 inner join mgw10006 M06 on M06.cidconce01=m08.cidconce01", "where CFOLIO=" & nOrden & "and CSERIEDO01='" & sSerie.Replace("'", "''") & "' and M06.CCODIGOC01='" & Me.txtCodConcep.Text.Replace("'", "''") & "' and M10.CNUMEROM01=" & (Lote * 10), "I"))
+                                IClsManttoTablas.operacion("update mgw10010 set cimporte01=0 where cidmovim01=" & ICLSDevuelveDts.DevuelveValor("M10.cidmovim01", "mgw10008 M08 inner join mgw10010 M10 on M08.ciddocum01=M10.ciddocum01 inner join mgw10006 M06 on M06.cidconce01=m08.cidconce01", "where CFOLIO=" & nOrden & " and CSERIEDO01='" & sSerie.Replace("'", "''") & "' and M06.CCODIGOC01='" & Me.txtCodConcep.Text.Replace("'", "''") & "' and M10.CNUMEROM01=" & (Lote * 10), "I"))
                             Else
                                 'Establecer costo en cero de los productos que no son producidos.
-                                IClsManttoTablas.operacion("update admMovimientos set CIMPORTEEXTRA1=0 where CIDMOVIMIENTO=" & ICLSDevuelveDts.DevuelveValor("M10.CIDMOVIMIENTO", "admDocumentos M08 inner join admMovimientos M10 on M08.CIDDOCUMENTO=M10.CIDDOCUMENTO inner join admConceptos M06 on M06.CIDCONCEPTODOCUMENTO=m08.CIDCONCEPTODOCUMENTO", "where CFOLIO=" & nOrden & "and CSERIEDOCUMENTO='" & sSerie.Replace("'", "''") & "' and M06.CCODIGOCONCEPTO='" & Me.txtCodConcep.Text.Replace("'", "''") & "' and CNUMEROMOVIMIENTO=" & Lote, "I"))
+                                IClsManttoTablas.operacion("update admMovimientos set CIMPORTEEXTRA1=0 where CIDMOVIMIENTO=" & ICLSDevuelveDts.DevuelveValor("M10.CIDMOVIMIENTO", "admDocumentos M08 inner join admMovimientos M10 on M08.CIDDOCUMENTO=M10.CIDDOCUMENTO inner join admConceptos M06 on M06.CIDCONCEPTODOCUMENTO=m08.CIDCONCEPTODOCUMENTO", "where CFOLIO=" & nOrden & " and CSERIEDOCUMENTO='" & sSerie.Replace("'", "''") & "' and M06.CCODIGOCONCEPTO='" & Me.txtCodConcep.Text.Replace("'", "''") & "' and CNUMEROMOVIMIENTO=" & Lote, "I"))
                             End If
                         Else
                             'Establecer costo en cero.
