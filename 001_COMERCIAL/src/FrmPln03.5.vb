@@ -7,6 +7,8 @@ Partial Public Class FrmPln03
     Private bandera As Byte
     Private lOrdProd As List(Of String)
     Private infoMantto() As mantto
+    Private menuMapa As ContextMenuStrip
+    Private preMapa As ToolTip
 
     Friend WithEvents Panel5 As System.Windows.Forms.Panel
     Friend WithEvents Panel6 As System.Windows.Forms.Panel
@@ -103,7 +105,9 @@ Partial Public Class FrmPln03
                 ' maintenance cells open no menu here.
                 If DgvMapa.Rows(e.RowIndex).Cells(e.ColumnIndex).Style.BackColor = Panel6.BackColor Or DgvMapa.Rows(e.RowIndex).Cells(e.ColumnIndex).Style.BackColor = Panel11.BackColor Then 'PANEL PLANEADO
                     'ORDENES
+                    If menuMapa IsNot Nothing Then menuMapa.Dispose()
                     Dim cntmenustrip As New ContextMenuStrip
+                    menuMapa = cntmenustrip
                     ' The strip also becomes the form's context menu, so a later right-click on
                     ' the form shows the last menu built.
                     Me.ContextMenuStrip = cntmenustrip
@@ -119,6 +123,7 @@ Partial Public Class FrmPln03
                     Dim dato As Point
                     For f = 0 To _dato.Length - 1
 
+                        sDet = Nothing
                         Dim MenuToolStripMenuItem As New ToolStripMenuItem()
                         Dim nCol As Integer = e.ColumnIndex
                         Dim nRow As Integer = e.RowIndex
@@ -196,7 +201,9 @@ Partial Public Class FrmPln03
 
     Private Sub msgInstantaneo(ByVal titulo As String, ByVal sText As String)
         ' A new ToolTip is created on each call and attached to the whole grid, not to one cell.
+        If preMapa IsNot Nothing Then preMapa.Dispose()
         Dim pre As New ToolTip
+        preMapa = pre
         With pre
             .IsBalloon = True
             .ToolTipIcon = ToolTipIcon.Info
