@@ -134,7 +134,7 @@ Partial Public Class FrmPln03
         ' while it runs.
         Timer1.Enabled = 0
         Call iniciaProceso()
-        Timer1.Enabled = 0
+        Timer1.Enabled = 1
     End Sub
 
     Private Sub DgvMapa_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DgvMapa.CellContentClick
