@@ -56,7 +56,8 @@ Partial Public Class FrmPln03
             ' NumUpDownFrec is in minutes and the timer needs milliseconds, so a value of 5 gives
             ' 5 * 1000 * 60 = 300000.
             Timer1.Interval = (CInt(NumUpDownFrec.Value) * 1000 * 60)
-            If ICLSdevuelveDts.DevuelveValor("idTurno", "tblturnos", "", "S").Trim <> "NULL" Or Not ICLSdevuelveDts.DevuelveValor("idTurno", "tblturnos", "", "S").Trim = "" Then
+            Dim sTurno As String = ICLSdevuelveDts.DevuelveValor("idTurno", "tblturnos", "", "S").Trim
+            If sTurno <> "NULL" AndAlso sTurno <> "" Then
                 CmbTurno.DataSource = ICLSdevuelveDts.DevuelveDTS("idTurno,Nombregrup", "tblturnos", "", 21).Tables(0)
             End If
 
