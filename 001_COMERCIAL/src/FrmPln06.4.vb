@@ -129,8 +129,8 @@ Partial Public Class FrmPln06
     Private Sub DgvPedidos_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DgvPedidos.CellEndEdit
 
         Try
-            ' columna is set in CellClick, not from this event, so the branch follows the last
-            ' clicked column.
+            ' columna is taken from this event, so the branch follows the column just edited.
+            columna = e.ColumnIndex
             If columna = 1 Then
                 obtenerPrd()
             ElseIf columna = Ccantidad.Index Then
@@ -171,24 +171,22 @@ Partial Public Class FrmPln06
                     Dim C As Integer
 
                     ' Each product sharing the mold gets one step. A code already in the grid has
-                    ' its quantity overwritten at renglonN; a new code is appended with the edited
-                    ' row's warehouse and quantity. renglonN advances every step, so those
-                    ' overwrites land on successive rows below the edited one.
+                    ' its quantity overwritten on the row where it was found; a new code is appended
+                    ' with the edited row's warehouse and quantity. renglonN advances every step.
                     For I = 0 To DtOrdenProduccion.Rows.Count - 1
                         Tipo = 0
 
-                        ' Only rows 0 to RowCount-5 are scanned, so the last four grid rows are
-                        ' never checked for a repeated code; with 10 rows, rows 0 to 5 are
-                        ' compared.
-                        For C = 0 To DgvPedidos.RowCount - 5
-                            If DtOrdenProduccion(I)(0).ToString.Trim = DgvPedidos.Item(Ccodigo.Index, C).Value.ToString.Trim Then
+                        ' Every grid row is scanned for a repeated code; empty cells compare as
+                        ' empty text.
+                        For C = 0 To DgvPedidos.RowCount - 1
+                            If DtOrdenProduccion(I)(0).ToString.Trim = Convert.ToString(DgvPedidos.Item(Ccodigo.Index, C).Value).Trim Then
                                 Tipo = 1
                                 Exit For
                             End If
                         Next
 
                         If Tipo = 1 Then
-                            DgvPedidos.Item(Ccantidad.Index, renglonN).Value = Cantidad
+                            DgvPedidos.Item(Ccantidad.Index, C).Value = Cantidad
                         Else
                             ' These five values fill the grid columns in order: code, name,
                             ' warehouse, quantity, product id.
@@ -242,15 +240,12 @@ Partial Public Class FrmPln06
     Private Sub totalProd()
         Dim arProd As Double
         Dim i As Integer
-        ' Same row range as the mold expansion: the last four rows never count toward the total.
-        ' With fewer than five rows the loop never runs and the total text keeps its previous
-        ' value.
-        For i = 0 To DgvPedidos.RowCount - 5
+        ' Same row range as the mold expansion: every grid row counts toward the total.
+        For i = 0 To DgvPedidos.RowCount - 1
             arProd = arProd + CDbl(DgvPedidos.Item("Ccantidad", i).Value)
-            ' Formatting happens inside the loop, so the shown total is the one left by the last
-            ' counted row.
-            txtTotalProd.Text = FormatNumber(arProd, decCantidad, TriState.True, TriState.False, TriState.False)
         Next
+        ' Formatting happens after the loop, so the shown total covers every counted row.
+        txtTotalProd.Text = FormatNumber(arProd, decCantidad, TriState.True, TriState.False, TriState.False)
     End Sub
 
     Private Sub DgvPedidos_CellValuePushed(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellValueEventArgs) Handles DgvPedidos.CellValuePushed
