@@ -123,7 +123,7 @@ Partial Public Class FrmPln06
 
             ' columna is reset so the next key-up treats the cursor as starting a new line.
             columna = DgvPedidos.CurrentCell.ColumnIndex
-            ubicarCelda(Ccodigo.Index, DgvPedidos.CurrentRow.Index + 1)
+            ubicarCelda(Ccodigo.Index, DgvPedidos.CurrentRow.Index)
         End If
     End Sub
 
