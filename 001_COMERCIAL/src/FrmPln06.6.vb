@@ -207,7 +207,7 @@ Partial Public Class FrmPln06
             Gtabla = "transacciodocto INNER JOIN mgw10002 ON transacciodocto.codcteprov = mgw10002.ccodigoc01 "
             GCondicion = "WHERE concep='OP' and "
         ElseIf sTipoSistema = "LORLEREL I COMERCIAL" Then
-            GCampo1 = "CASE WHEN (serie=NULL or serie='') THEN str(folio) ELSE str(folio)+'_'+serie END"
+            GCampo1 = "CASE WHEN (serie IS NULL or serie='') THEN str(folio) ELSE str(folio)+'_'+serie END"
             GCampo2 = "crazonsocial"
             GCampo3 = "iddocto"
             Gtabla = "transacciodocto INNER JOIN admclientes ON transacciodocto.codcteprov = admclientes.CCODIGOCLIENTE "
