@@ -170,7 +170,7 @@ Partial Public Class FrmPln06
                                                   & "INNER JOIN admUnidadesMedidaPeso ON transacciomovi.idunidad=admUnidadesMedidaPeso.cidunidad",
                                                   "WHERE concep='OP' AND folio=" & folio & " and serie='" & Txtserie.Text.Replace("'", "''") & "' order by consec").Tables(0)
             Else
-                dts2 = iClsDevuelveDts.DevuelveDTS("fecha,codcteprov,OfficialName,IdentificationValue,codprod,ProductName,DepotID,unidades,Unit,idmovi,serie",
+                dts2 = iClsDevuelveDts.DevuelveDTS("fecha,codcteprov,OfficialName,IdentificationValue,codprod,ProductName,DepotID,unidades,Unit,idmovi,serie,observdoc,observmov,muestra",
                                                    "transacciodocto INNER JOIN orgBusinessEntity ON transacciodocto.codcteprov = orgBusinessEntity.BusinessEntityKey " _
                                                   & "INNER JOIN transacciomovi ON transacciodocto.iddocto=transacciomovi.iddocto " _
                                                   & "INNER JOIN orgProduct ON transacciomovi.codprod=orgProduct.ProductKey " _
@@ -185,7 +185,7 @@ Partial Public Class FrmPln06
                 Me.TxtNombre.Text = dts2(0).Item(2).ToString.Trim
                 Me.TxtRfc.Text = dts2(0).Item(3).ToString.Trim
                 Me.Txtserie.Text = dts2(0).Item(10).ToString.Trim
-                Me.txtObservOp.Text = dts2(0).Item(12).ToString.Trim
+                Me.txtObservOp.Text = dts2(0).Item(11).ToString.Trim
                 Me.chkMuestra.Checked = dts2(0).Item(13).ToString.Trim
                 Me.DgvPedidos.Rows.Clear()
                 btnGrid.Visible = True
@@ -233,6 +233,8 @@ Partial Public Class FrmPln06
     End Sub
 
     Private Sub txtFolio_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFolio.LostFocus
+
+        If txtFolio.Text.Trim = "" Then Exit Sub
 
         despliegaOrden(CInt(txtFolio.Text))
 
@@ -391,7 +393,7 @@ Partial Public Class FrmPln06
 
                         Else
 
-                            dgvDivPart.Rows.Add(nombrePart, FormatNumber(cantUni + porDividir, OdbConnection.iDecimalesUnidades))
+                            dgvDivPart.Rows.Add(nombrePart, FormatNumber(porDividir, OdbConnection.iDecimalesUnidades))
 
                         End If
 
