@@ -71,13 +71,13 @@ Partial Public Class FrmPln06
 
     Private Sub txtDivPart_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) _
     Handles txtDivPart.KeyPress
-        ' In quantity mode, the decimal point always passes. Backspace is kept only while the text
-        ' after the point is shorter than 6 characters. Any other non-digit key is rejected.
+        ' In quantity mode, the decimal point and Backspace always pass. Any other non-digit key
+        ' is rejected.
         If (rdbPzaOrd.Checked = True) Then
             If (Asc(e.KeyChar) = 46) = False Then
                 If Asc(e.KeyChar) = 8 Then
                     If txtDivPart.Text.Contains(".") Then
-                        e.Handled = True
+                        e.Handled = False
                         Dim var = txtDivPart.Text.Split(".")
                         If var.Length = 1 Then
                             var(1) = var(0)
@@ -94,9 +94,9 @@ Partial Public Class FrmPln06
                 End If
             End If
         ElseIf (rdbDivOrd.Checked = True) Then
-            ' In line-count mode, a comma always passes. Other keys are rejected once the text
-            ' reaches 5 characters, and non-digits are always rejected.
-            If (Asc(e.KeyChar) = 44) = False Then
+            ' In line-count mode, a comma and Backspace always pass. Other keys are rejected once
+            ' the text reaches 5 characters, and non-digits are always rejected.
+            If (Asc(e.KeyChar) = 44 Or Asc(e.KeyChar) = 8) = False Then
                 If (txtDivPart.Text.Length < 5) = False Then
                     e.Handled = True
                 End If
