@@ -294,15 +294,15 @@ Partial Class FrmPrd01
         Me.Panel5.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Panel5.Controls.Add(Me.chkOCerradas)
         Me.Panel5.Controls.Add(Me.chkOProgramadas)
-        Me.Panel5.Location = New System.Drawing.Point(-1740, -1212)
+        Me.Panel5.Location = New System.Drawing.Point(-1222, 28)
         Me.Panel5.Name = "Panel5"
-        Me.Panel5.Size = New System.Drawing.Size(4565, 41)
+        Me.Panel5.Size = New System.Drawing.Size(4565, 28)
         Me.Panel5.TabIndex = 53
         '
         'chkOCerradas
         '
         Me.chkOCerradas.AutoSize = True
-        Me.chkOCerradas.Location = New System.Drawing.Point(-753, 6)
+        Me.chkOCerradas.Location = New System.Drawing.Point(1380, 1)
         Me.chkOCerradas.Name = "chkOCerradas"
         Me.chkOCerradas.Size = New System.Drawing.Size(215, 17)
         Me.chkOCerradas.TabIndex = 255
