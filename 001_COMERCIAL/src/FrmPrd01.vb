@@ -21,8 +21,8 @@ Public Class FrmPrd01
     Dim dttOProduccion As DataTable
     Dim dttOProduccionFiltrada As DataTable = Nothing
     ''' <summary>
-    ''' Stays 0 until RunWorkerCompleted finishes. The chkOProgramadas handler does nothing while it
-    ''' is 0, because dttOProduccion may still be Nothing.
+    ''' Stays 0 until RunWorkerCompleted finishes, and after it when the load failed. The check box
+    ''' handlers do nothing while it is 0, because dttOProduccion may still be Nothing.
     ''' </summary>
     Dim datCargados As Byte = 0
 #End Region
@@ -135,7 +135,7 @@ Public Class FrmPrd01
         Me.ICLSLlenaControl.BloqueaControl(Me, False)
 
         ' Set last so checkbox changes only refilter once the grid and controls are ready.
-        Me.datCargados = 1
+        If Me.dttOProduccion IsNot Nothing Then Me.datCargados = 1
     End Sub
 
     ''' <summary>
@@ -221,10 +221,11 @@ Public Class FrmPrd01
     End Sub
 
     ''' <summary>
-    ''' Both boxes checked and only chkOProgramadas checked both map to filter 2. Neither checked
-    ''' shows an empty grid.
+    ''' Both boxes checked map to filter 2 and only chkOProgramadas checked maps to filter 1. Neither
+    ''' checked shows an empty grid.
     ''' </summary>
     Private Sub chkOCerradas_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkOCerradas.CheckedChanged
+        If Me.datCargados = 0 Then Exit Sub
         If Me.chkOCerradas.Checked = True Then
             If Me.chkOProgramadas.Checked = True Then
                 Me.ObtenerOrdenesFiltradas(2)
@@ -233,7 +234,7 @@ Public Class FrmPrd01
             End If
         Else
             If Me.chkOProgramadas.Checked = True Then
-                Me.ObtenerOrdenesFiltradas(2)
+                Me.ObtenerOrdenesFiltradas(1)
             Else
                 Dim dttTmporal As DataTable = Me.dttOProduccion.Clone
                 Me.dgvOProduccion.DataSource = dttTmporal
@@ -270,7 +271,7 @@ Public Class FrmPrd01
                                         ' takes the first match. If no row matches, the index
                                         ' throws and the Catch below shows the message.
                                         With Me.dttOProduccion.Select("cidmovim01 = " & LTrim(Trim(Me.dgvOProduccion.CurrentRow.Cells("cidmovim01").Value)) & " AND idprodu01 = " & LTrim(Trim(Me.dgvOProduccion.CurrentRow.Cells("idprodu01").Value)) & " AND serie = " & LTrim(Trim(Me.dgvOProduccion.CurrentRow.Cells("serie").Value)))(0)
-                                            .Item("STATORD") = 2
+                                            .Item("STATORD") = 1
                                             .Item("FCIERRE") = fecha
                                         End With
 
@@ -278,13 +279,13 @@ Public Class FrmPrd01
                                         ' bound table is a copy and does not see the edit above.
                                         If Me.chkOProgramadas.Checked = True Then
                                             If Me.chkOCerradas.Checked = True Then
-                                                Me.ObtenerOrdenesFiltradas(6)
+                                                Me.ObtenerOrdenesFiltradas(2)
                                             Else
                                                 Me.ObtenerOrdenesFiltradas(1)
                                             End If
                                         Else
                                             If Me.chkOCerradas.Checked = True Then
-                                                Me.ObtenerOrdenesFiltradas(2)
+                                                Me.ObtenerOrdenesFiltradas(5)
                                             End If
                                         End If
 
@@ -310,13 +311,13 @@ Public Class FrmPrd01
 
                             Case 2
                                 Me.ICLSLlenaControl.Mensaje(Me.lblMensajes, Me.picMensajes, "Contraseña incorrecta", 27)
-                                Me.ICLSLlenaControl.BloqueaControl(Me, True)
+                                Me.ICLSLlenaControl.BloqueaControl(Me, False)
                                 Me.mskAcceso.Focus()
                                 Exit Sub
                         End Select
                     Else
                         Me.ICLSLlenaControl.Mensaje(Me.lblMensajes, Me.picMensajes, "Se necesita clave de acceso", 29)
-                        Me.ICLSLlenaControl.BloqueaControl(Me, True)
+                        Me.ICLSLlenaControl.BloqueaControl(Me, False)
                         Me.mskAcceso.Focus()
                         Exit Sub
                     End If
@@ -350,19 +351,19 @@ Public Class FrmPrd01
                                         ' cidmovim01 and idprodu01 only. (0) edits just the first
                                         ' matching row and throws when none is found.
                                         With Me.dttOProduccion.Select("cidmovim01 = " & LTrim(Trim(Me.dgvOProduccion.CurrentRow.Cells("cidmovim01").Value)) & " AND idprodu01 = " & LTrim(Trim(Me.dgvOProduccion.CurrentRow.Cells("idprodu01").Value)))(0)
-                                            .Item("STATORD") = 3
+                                            .Item("STATORD") = 2
                                             .Item("FCIERRE") = fecha
                                         End With
 
                                         If Me.chkOProgramadas.Checked = True Then
                                             If Me.chkOCerradas.Checked = True Then
-                                                Me.ObtenerOrdenesFiltradas(7)
+                                                Me.ObtenerOrdenesFiltradas(2)
                                             Else
                                                 Me.ObtenerOrdenesFiltradas(5)
                                             End If
                                         Else
                                             If Me.chkOCerradas.Checked = True Then
-                                                Me.ObtenerOrdenesFiltradas(3)
+                                                Me.ObtenerOrdenesFiltradas(5)
                                             End If
                                         End If
 
@@ -370,20 +371,20 @@ Public Class FrmPrd01
 
                                     Case 1
                                         Me.ICLSLlenaControl.Mensaje(Me.lblMensajes, Me.picMensajes, "Error durante el envío del mensaje, la operación solicitada no se realizará, favor de intentarlo nuevamente", 3)
-                                        Me.ICLSLlenaControl.BloqueaControl(Me, True)
+                                        Me.ICLSLlenaControl.BloqueaControl(Me, False)
                                         Me.tstMenu.Focus()
                                         Exit Sub
 
                                     Case 2
                                         Me.ICLSLlenaControl.Mensaje(Me.lblMensajes, Me.picMensajes, "La operación solicitada no se realizará, no tiene instalado MS Outlook", 15)
-                                        Me.ICLSLlenaControl.BloqueaControl(Me, True)
+                                        Me.ICLSLlenaControl.BloqueaControl(Me, False)
                                         Me.tstMenu.Focus()
                                         Exit Sub
                                 End Select
 
                             Case 1
                                 Me.ICLSLlenaControl.Mensaje(Me.lblMensajes, Me.picMensajes, "El usuario no tiene privilegios para realizar esta acción", 37)
-                                Me.ICLSLlenaControl.BloqueaControl(Me, True)
+                                Me.ICLSLlenaControl.BloqueaControl(Me, False)
                                 Me.mskAcceso.Focus()
                                 Exit Sub
 
@@ -395,7 +396,7 @@ Public Class FrmPrd01
                         End Select
                     Else
                         Me.ICLSLlenaControl.Mensaje(Me.lblMensajes, Me.picMensajes, "Se necesita clave de acceso", 29)
-                        Me.ICLSLlenaControl.BloqueaControl(Me, True)
+                        Me.ICLSLlenaControl.BloqueaControl(Me, False)
                         Me.mskAcceso.Focus()
                         Exit Sub
                     End If
