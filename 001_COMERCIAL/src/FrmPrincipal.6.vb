@@ -227,7 +227,7 @@ Partial Public Class FrmPrincipal
                 'para el proceso de actualizar 1 solo decimal
                 Dim ssql As String = iCLSdevuelveDts.DevuelveValor(" valor ", " tblconfiguraciontk ", "WHERE ident=26 AND ctipodoc=120", "S")
 
-                If ssql = OdbConnection.iDecimalesUnidades Then
+                If ssql <> OdbConnection.iDecimalesUnidades Then
                     iCLSManttoTablas.operacion("UPDATE tblconfiguraciontk SET valor=" & OdbConnection.iDecimalesUnidades & " WHERE ident=26 AND ctipodoc=120")
                 End If
                 ''validar si hay transacciones programadas
@@ -237,7 +237,7 @@ Partial Public Class FrmPrincipal
                 OdbConnection.sTransac = ""
 
                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                    Codigo = iCLSdevuelveDts.DevuelveValor("iddocto", "transacciodocto", "WHERE edotrans=0 and (concep<>'OP' or concep<>'CT')", "S").Trim()
+                    Codigo = iCLSdevuelveDts.DevuelveValor("iddocto", "transacciodocto", "WHERE edotrans=0 and (concep<>'OP' and concep<>'CT')", "S").Trim()
                     If Codigo <> "NULL" Then
 
                         Dim rutaEmpresa As String = PRutaEmpresa
