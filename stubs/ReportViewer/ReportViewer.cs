@@ -157,7 +157,7 @@ namespace Microsoft.Reporting.WinForms
             Values.Add(value);
         }
 
-        internal string Name { get; }
+        public string Name { get; }
 
         internal System.Collections.Specialized.StringCollection Values { get; } = new System.Collections.Specialized.StringCollection();
     }
