@@ -47,6 +47,8 @@ Public Class FrmReportesConf
     End Sub
 
     Public Sub setParametros(ByVal nombreParam As String, ByVal valorParam As String)
+        listaParametros.RemoveAll(Function(p) p.Name = nombreParam)
+        listaParametros.Add(New ReportParameter(nombreParam, valorParam))
         Try
             ReportViewer1.LocalReport.SetParameters(listaParametros)
         Catch ex As Exception
