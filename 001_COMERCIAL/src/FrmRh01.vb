@@ -91,7 +91,7 @@ Public Class FrmRh01
     Private Sub CargarTurnos()
         Try
             Dim cTurno As String = ""
-            cTurno = Trim(ICLSDevuelveDts.DevuelveValor("idturno", "grupos", "WHERE maquina = '" & Trim(txtCodigoM.Text) & "'", "S"))
+            cTurno = Trim(ICLSDevuelveDts.DevuelveValor("idturno", "grupos", "WHERE maquina = '" & Replace(Trim(txtCodigoM.Text), "'", "''") & "'", "S"))
             If cTurno = "NULL" Or cTurno = "" Then
                 Call ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Este Centro de Tabajo no tiene Ciclos de Producción asignados", 3)
                 Me.idTurnoMaq = 0
@@ -116,7 +116,7 @@ Public Class FrmRh01
             If Me.BbanderaF3 = 0 Then
                 If txtCodigoM.Text <> "" Then
                     Dim cMaq As String = ""
-                    cMaq = Trim(ICLSDevuelveDts.DevuelveValor("nombre", "maquinas", "WHERE clave='" & txtCodigoM.Text & "' AND estado=0", "S"))
+                    cMaq = Trim(ICLSDevuelveDts.DevuelveValor("nombre", "maquinas", "WHERE clave='" & Replace(txtCodigoM.Text, "'", "''") & "' AND estado=0", "S"))
                     ' Verifica si es nulo
                     If cMaq = "NULL" Or cMaq = "" Then
                         Call ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Registro no encontrado", 3)
@@ -243,9 +243,9 @@ Public Class FrmRh01
                     Else
                         Dim valorMaximo As String
                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                            valorMaximo = ICLSDevuelveDts.DevuelveBand("*", "dias_no_laborales", "WHERE fecha = {^" & fechaTurno.ToString("yyyy/MM/dd") & "} AND turno = " & cmbTurnos.SelectedIndex + 1 & " AND maquina = '" & txtCodigoM.Text & "'")
+                            valorMaximo = ICLSDevuelveDts.DevuelveBand("*", "dias_no_laborales", "WHERE fecha = {^" & fechaTurno.ToString("yyyy/MM/dd") & "} AND turno = " & cmbTurnos.SelectedIndex + 1 & " AND maquina = '" & Replace(txtCodigoM.Text, "'", "''") & "'")
                         Else
-                            valorMaximo = ICLSDevuelveDts.DevuelveBand("*", "dias_no_laborales", "WHERE fecha = '" & fechaTurno.ToString("yyyyMMdd") & "' AND turno = " & cmbTurnos.SelectedIndex + 1 & " AND maquina = '" & txtCodigoM.Text & "'")
+                            valorMaximo = ICLSDevuelveDts.DevuelveBand("*", "dias_no_laborales", "WHERE fecha = '" & fechaTurno.ToString("yyyyMMdd") & "' AND turno = " & cmbTurnos.SelectedIndex + 1 & " AND maquina = '" & Replace(txtCodigoM.Text, "'", "''") & "'")
                         End If
 
                         If valorMaximo = 1 Then
@@ -262,17 +262,18 @@ Public Class FrmRh01
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            Call ICLSLlenaControl.BloqueaControl(Me, False)
         End Try
     End Sub
     Private Sub GuardarDatos(ByVal concepto As String, ByVal turno As Short, ByVal fecha As Date, ByVal clvMaquina As String, ByVal idtblConcepto As Short, ByVal idtblTurno As Short)
         Try
             If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                ICLSManttoTablas.operacion("INSERT INTO dias_no_laborales VALUES ({^" & fecha.ToString("yyyy/MM/dd") & "}, " & turno & ", '" & concepto & "', '" & clvMaquina & "', " & idtblConcepto & ", " & idtblTurno & ")")
+                ICLSManttoTablas.operacion("INSERT INTO dias_no_laborales VALUES ({^" & fecha.ToString("yyyy/MM/dd") & "}, " & turno & ", '" & Replace(concepto, "'", "''") & "', '" & Replace(clvMaquina, "'", "''") & "', " & idtblConcepto & ", " & idtblTurno & ")")
             Else
-                ICLSManttoTablas.operacion("INSERT INTO dias_no_laborales VALUES ('" & fecha.ToString("yyyyMMdd") & "', " & turno & ", '" & concepto & "', '" & clvMaquina & "', " & idtblConcepto & ", " & idtblTurno & ")")
+                ICLSManttoTablas.operacion("INSERT INTO dias_no_laborales VALUES ('" & fecha.ToString("yyyyMMdd") & "', " & turno & ", '" & Replace(concepto, "'", "''") & "', '" & Replace(clvMaquina, "'", "''") & "', " & idtblConcepto & ", " & idtblTurno & ")")
             End If
         Catch ex As Exception
-            MessageBox.Show(ex.Message)
+            Throw
         End Try
     End Sub
     Private Sub LimpiarComboBox(ByRef combo As ComboBox)
@@ -307,9 +308,9 @@ Public Class FrmRh01
                             End If
                         Else
                             If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                                ICLSManttoTablas.operacion("DELETE FROM dias_no_laborales WHERE fecha = {^" & fechaDel.ToString("yyyy/MM/dd") & "} AND turno = " & turnoDel & " AND maquina = '" & maqDel & "'")
+                                ICLSManttoTablas.operacion("DELETE FROM dias_no_laborales WHERE fecha = {^" & fechaDel.ToString("yyyy/MM/dd") & "} AND turno = " & turnoDel & " AND maquina = '" & Replace(maqDel, "'", "''") & "'")
                             Else
-                                ICLSManttoTablas.operacion("DELETE FROM dias_no_laborales WHERE fecha = '" & fechaDel.ToString("yyyyMMdd") & "' AND turno = " & turnoDel & " AND maquina = '" & maqDel & "'")
+                                ICLSManttoTablas.operacion("DELETE FROM dias_no_laborales WHERE fecha = '" & fechaDel.ToString("yyyyMMdd") & "' AND turno = " & turnoDel & " AND maquina = '" & Replace(maqDel, "'", "''") & "'")
                             End If
                         End If
                         Me.BackgroundWorker1.RunWorkerAsync()
