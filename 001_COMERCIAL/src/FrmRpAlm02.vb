@@ -17,6 +17,7 @@ Partial Public Class FrmRpAlm02
     Dim FrowsM As DataRow()
     Dim PRows As DataRow()
     Dim TIME_ESPERA As Integer = 0
+    Dim UltimoMinuto As Integer = DateTime.Now.Minute
     Public rutactual As String
     Public rutatemp As String
 
@@ -27,13 +28,14 @@ Partial Public Class FrmRpAlm02
             Label3.Text = Date.Now
             If NudTiempo.Value > 0 Then
 
-                ' The timer ticks every second, so TIME_ESPERA advances only on ticks at second
-                ' zero and counts whole minutes toward the NudTiempo interval.
-                If DateTime.Now.Second = 0 Then
+                ' The timer ticks every second, so TIME_ESPERA advances on the first tick of each
+                ' new minute and counts whole minutes toward the NudTiempo interval.
+                If DateTime.Now.Minute <> UltimoMinuto Then
+                    UltimoMinuto = DateTime.Now.Minute
                     TIME_ESPERA = TIME_ESPERA + 1
                 End If
 
-                If TIME_ESPERA = NudTiempo.Value Then
+                If TIME_ESPERA >= NudTiempo.Value Then
                     TIME_ESPERA = 0
                     ' MEnviado goes back to 0 before each check so RunWorkerCompleted may send
                     ' mail again in this cycle. outlookMen sets 1 on success, 2 on error and
@@ -84,11 +86,14 @@ Partial Public Class FrmRpAlm02
                                       " MGW10005 M5 INNER JOIN  MGW10016 M16  ON M5.CIDPRODU01=M16.CIDPRODU01 INNER JOIN MGW10003 M3 ON M3.CIDALMACEN=M16.CIDALMACEN ", "", 0).Tables(0)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            Throw
         End Try
     End Sub
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
 
         Try
+            If e.Error IsNot Nothing Then Exit Sub
+            cadenas = ""
 
             Dim X As Integer = 0
             Dim Y As Integer = 0
@@ -110,10 +115,10 @@ Partial Public Class FrmRpAlm02
                     PExcistenias = FTK.ExistenciasAdmin(IDProd, "cidalmacen=" & IDAlmacen)
                     ' CEXISTEN01 is used as the minimum and CEXISTEN02 as the maximum. FaMM holds
                     ' rows below the minimum and FaMAx rows above the maximum.
-                    FRows = AProd.Select("cidprodu01=" & IDProd & "AND cexisten01>" & PExcistenias)
+                    FRows = AProd.Select("cidprodu01=" & IDProd & " AND cidalmacen=" & IDAlmacen & " AND cexisten01>" & PExcistenias)
 
                     If FRows.Count = 0 Then
-                        FrowsM = AProd.Select("cidprodu01=" & IDProd & " AND cexisten02<" & PExcistenias)
+                        FrowsM = AProd.Select("cidprodu01=" & IDProd & " AND cidalmacen=" & IDAlmacen & " AND cexisten02<" & PExcistenias)
                     End If
                     If FRows.Count > 0 Then
                         FaMM(X, 0) = AProd.Rows(x1)("cidprodu01").ToString.Trim : FaMM(X, 1) = AProd.Rows(x1)("CODIGO").ToString.Trim : FaMM(X, 2) = AProd.Rows(x1)("NOMBRE").ToString.Trim : FaMM(X, 3) = FormatNumber(PExcistenias) : X = X + 1
@@ -133,7 +138,7 @@ Partial Public Class FrmRpAlm02
                         ttMensaje.Show("Se encontraron productos con Maximos y Minimos en almacenes", CType(picMensajes, System.Windows.Forms.IWin32Window))
                         If X > 0 Then
 
-                            For I = 0 To X
+                            For I = 0 To X - 1
                                 ' The minimum mail lists stock, code and name. The maximum mail
                                 ' lists code, name and stock.
                                 DatosProd += FaMM(I, 3) & " " & FaMM(I, 1) & "  " & FaMM(I, 2) & vbCr
@@ -144,7 +149,7 @@ Partial Public Class FrmRpAlm02
                         End If
 
                         If Y > 0 Then
-                            For I = 0 To Y
+                            For I = 0 To Y - 1
                                 DatosProd += FaMAx(I, 1) & " " & FaMAx(I, 2) & "  " & FaMAx(I, 3) & vbCr
                             Next
                             aEstados = OFCE.EnvioCorreoElectronico(2, "Productos con Maximos de existencias" & vbCr & DatosProd, "")
