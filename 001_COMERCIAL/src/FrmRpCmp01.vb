@@ -182,7 +182,7 @@ Public Class FrmRpCmp01
             ElseIf b.Text = "Rango por Fecha" Then
                 Dim opckb01 = False
                 Dim opckb02 = False
-                Dim opckb03 = False
+                Dim opckb03 = True
                 Dim opckb04 = True
                 Dim opckb05 = False
                 Dim opckb06 = False
@@ -255,7 +255,7 @@ Public Class FrmRpCmp01
                 Dim opckb03 = False
                 Dim opckb04 = False
                 Dim opckb05 = True
-                Dim opckb06 = False
+                Dim opckb06 = True
                 Dim opckb07 = True
                 Dim opckb08 = True
                 Dim opckb09 = True
@@ -452,10 +452,10 @@ Public Class FrmRpCmp01
             End If
 
             Dim renglon As Integer = 3
-            Hoja.Cells.Item(1, 2) = "Reporte Ordenes de Compra"
+            Hoja.Cells.Item(2, 1) = "Reporte Ordenes de Compra"
             With Hoja.Range("A2:H2")
                 .MergeCells = True
-                .HorizontalAlignment = Microsoft.Office.Interop.Excel.XlHAlign.xlHAlignFill
+                .HorizontalAlignment = Microsoft.Office.Interop.Excel.XlHAlign.xlHAlignCenter
                 .Font.Size = 14
                 .Font.Bold = True
                 ' ColorIndex 2 is white in Excel's default palette.
@@ -465,7 +465,7 @@ Public Class FrmRpCmp01
                 .Interior.Color = RGB(31, 78, 120)
             End With
             Dim inumrenglod As Integer = 5
-            renglon = 2
+            renglon = inumrenglod
 
             Hoja.Cells.Item(4, 1) = "Fecha de impresión de Reporte:" + New String(ControlChars.Tab, 3) + FormatDateTime(Now, DateFormat.ShortDate)
             Dim sCompara As String = ""
@@ -498,7 +498,7 @@ Public Class FrmRpCmp01
 
                     inumColumn += 1
                 Next
-                renglon += 3
+                renglon += 1
             Next
             ' Autofits columns A to X.
             Hoja.Range("A1:X1000").EntireColumn.AutoFit()
