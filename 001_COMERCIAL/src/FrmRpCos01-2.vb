@@ -78,9 +78,8 @@ Partial Public Class FrmRpCos01
                     Dim longitudFol As Integer = consulta.Count
                     Dim contador As Integer = 1
                     If longitudFol > 0 Then
-                        ' folioInicial is the first ident and folioFinal the last ident in the
-                        ' order the rows come back. They are not the minimum and maximum. With one
-                        ' row, both ends take that ident.
+                        ' folioInicial is the lowest ident and folioFinal the highest ident among
+                        ' the matching rows. With one row, both ends take that ident.
                         For Each sFolOp In consulta
                             If longitudFol = 1 Then
                                 folioInicial = sFolOp.ident
@@ -93,10 +92,12 @@ Partial Public Class FrmRpCos01
                             End If
                             contador += 1
                         Next
+                        folioInicial = consulta.Min(Function(x) CLng(x.ident)).ToString
+                        folioFinal = consulta.Max(Function(x) CLng(x.ident)).ToString
                         siOP = 1
                     End If
 
-                    Dim dtMoviOP As DataTable = iCLSdevuelveDts.DevuelveDTS("min(pp.ident)folmin,max(pp.ident)folmax", "planea_produccion pp inner join mgw10008 td on pp.orden = td.cfolio", "where pp.tipodoc = 'P' and pp.seccion=1 AND pp.padre='0' and td.cidconce01= " & sIdConcep & "and td.cfecha between date(" & fechaI.Year & ", " & fechaI.Month & ", " & fechaI.Day & ") and date(" & fechaF.Year & ", " & fechaF.Month & ", " & fechaF.Day & ")", 0).Tables(0)
+                    Dim dtMoviOP As DataTable = iCLSdevuelveDts.DevuelveDTS("min(pp.ident)folmin,max(pp.ident)folmax", "planea_produccion pp inner join mgw10008 td on pp.orden = td.cfolio", "where pp.tipodoc = 'P' and pp.seccion=1 AND pp.padre='0' and td.cidconce01= " & sIdConcep & " and td.cfecha between date(" & fechaI.Year & ", " & fechaI.Month & ", " & fechaI.Day & ") and date(" & fechaF.Year & ", " & fechaF.Month & ", " & fechaF.Day & ")", 0).Tables(0)
                     If dtMoviOP.Rows.Count > 0 Then
                         ' MIN/MAX return one row even when nothing matches, with NULL values. NULL
                         ' is mapped to 0, which the rest of the method reads as "no folio".
