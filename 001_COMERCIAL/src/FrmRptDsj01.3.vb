@@ -166,7 +166,7 @@ Partial Public Class FrmRptDsj01
                     incidencia = 5
                 Else
                     iCLSLlenaControl.Mensaje(LblInfo, PicMsg, "", 6)
-                    incidencia = 6
+                    incidencia = 0
                 End If
             End If
         End If
@@ -203,7 +203,7 @@ Partial Public Class FrmRptDsj01
                     incidencia = 2
                 Else
                     iCLSLlenaControl.Mensaje(LblInfo, PicMsg, "", 17)
-                    incidencia = 13
+                    incidencia = 0
                 End If
             End If
         End If
