@@ -364,7 +364,7 @@ Partial Class FrmRptDsj01
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(91, 13)
         Me.Label4.TabIndex = 5
-        Me.Label4.Text = "Actividad fin:"
+        Me.Label4.Text = "Proceso fin:"
         '
         'Label1
         '
