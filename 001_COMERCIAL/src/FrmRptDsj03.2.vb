@@ -62,13 +62,15 @@ Partial Public Class FrmRptDsj03
     End Sub
 
     Private Sub dtpFechaI_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpFechaI.ValueChanged
+        iniciFechas()
     End Sub
 
     ''' <summary>
-    ''' This runs only from the load handler, so the range is set from the start date as it is at
-    ''' load time.
+    ''' This runs from the load handler and whenever the start date changes, so the range follows
+    ''' the current start date.
     ''' </summary>
     Private Sub iniciFechas()
+        dtpFechaF.MaxDate = System.Windows.Forms.DateTimePicker.MaximumDateTime
         dtpFechaF.MinDate = dtpFechaI.Value
         ' The end date may fall from the start date to six days after it, a seven-day span. A
         ' start of the 1st allows an end from the 1st to the 7th.
