@@ -19,14 +19,15 @@ Partial Public Class FrmRptDsj03
         Dim dTotCost As Double = 0
 
         For iReg As Integer = 0 To dtImp.Rows.Count - 1
-            ' Weekday counts from Sunday = 1 by default, so Sunday is moved to 7. The quantity
+            ' Weekday counts from Sunday = 1 by default, so Sunday is moved to 8. The quantity
             ' lands in index iDia + 24, e.g. Monday (2) goes to 26.
             Dim iDia As Integer = Weekday(dtImp.Rows(iReg)("fechatra"))
-            If iDia = 1 Then iDia = 7
+            If iDia = 1 Then iDia = 8
             If sFechaAct <> dtImp.Rows(iReg)("nomactiv").ToString.Trim Then
                 ' Only indexes 2 to 34 are cleared; 0, 1 and anything above 34 keep earlier
                 ' values.
                 limpiaArreglo()
+                sFechaAct = dtImp.Rows(iReg)("nomactiv").ToString.Trim
                 ' These zeros are defaults; 13, 14, 15 and 17 are overwritten just below.
                 sCol(19) = FormatNumber(0, iDecimalesUnidades, TriState.UseDefault, TriState.True, TriState.False)
                 sCol(18) = FormatNumber(0, iDecimalesUnidades, TriState.False, TriState.False, TriState.True)
@@ -41,17 +42,17 @@ Partial Public Class FrmRptDsj03
                 sCol(19 - 4) = dtImp.Rows(iReg)("nomactiv").ToString.Trim
                 sCol(5) = FormatNumber(dtImp.Rows(iReg)("cost_act"), iDecimalesUnidades, vbTrue, TriState.UseDefault, TriState.UseDefault)
                 dTotCost = dTotCost + dtImp.Rows(iReg)("cost_act")
-                ' This is the running cost since the last reset, not the cost of this row alone.
+                ' This is the running cost of the operator's rows so far, not this row's cost alone.
                 sCol(19 - 2) = FormatNumber(dTotCost, iDecimalesUnidades, vbFalse, vbFalse, 0)
                 sCol(20) = FormatNumber(0, iDecimalesUnidades, vbFalse, vbFalse, vbFalse)
                 sCol(9) = FormatNumber(dtImp.Rows(iReg)("SAM"), iDecimalesUnidades, TriState.False, TriState.UseDefault, TriState.True)
                 sCol(iDia + 25 - 1) = FormatNumber(dtImp.Rows(iReg)("cantidad"), iDecimalesUnidades, vbTrue, vbTrue, TriState.UseDefault)
-                sCol(36 - 2) = FormatNumber(sCol(31 - 2) * sCol(30 - 2), iDecimalesUnidades, TriState.False, TriState.True, TriState.False)
+                sCol(36 - 2) = FormatNumber(If(sCol(31 - 2) = "", 0, CDbl(sCol(31 - 2))) * If(sCol(30 - 2) = "", 0, CDbl(sCol(30 - 2))), iDecimalesUnidades, TriState.False, TriState.True, TriState.False)
             Else
                 sCol(iDia + 25 - 1) = FormatNumber(dtImp.Rows(iReg)("cantidad"), iDecimalesUnidades, TriState.False, TriState.True, TriState.True)
                 dTotCost = dTotCost + dtImp.Rows(iReg)("cost_act")
-                sFechaAct = dtImp.Rows(iReg)("fechatra")
-                dTotCost = 0
+                sFechaAct = dtImp.Rows(iReg)("nomactiv").ToString.Trim
+                sCol(19 - 2) = FormatNumber(dTotCost, iDecimalesUnidades, vbFalse, vbFalse, 0)
             End If
             ' Every query row produces its own sheet row, in both branches.
             enviaExcel(hojaExc, 1, iFila, rValores, sFormato)
