@@ -210,7 +210,7 @@ Partial Public Class FrmRptDsj04
         If codigo <> "" Then
             txtTipoFin.Text = codigo
             txtTipoFinId.Text = id
-            If txtTipoFin.Text <> "" Then
+            If txtTipoIni.Text <> "" Then
                 If CInt(IIf(txtTipoFinId.Text <> "", txtTipoFinId.Text, "0")) < CInt(IIf(txtTipoIniId.Text <> "", txtTipoIniId.Text, "0")) Then
                     iCLSLlenaControl.Mensaje(LblInfo, PicMsg, "El tipo final no puede ser menor al inicial", 1)
                     incidencia = 1
