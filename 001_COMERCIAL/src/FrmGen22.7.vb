@@ -29,18 +29,25 @@ Partial Public Class FrmGen22
             codigoBarras.Code = codigo
             codigoBarras.GenerateChecksum = True
             codigoBarras.CodeType = Barcode.CODE128
-            Dim code As New Bitmap(codigoBarras.CreateDrawingImage(Color.Black, Color.White))
+            Dim imgOrigen As Image = codigoBarras.CreateDrawingImage(Color.Black, Color.White)
+            Dim code As New Bitmap(imgOrigen)
+            imgOrigen.Dispose()
             ' The barcode is copied onto a white canvas of the same size so the label shows no
             ' transparent areas.
             Dim newImage As Image = New Bitmap(code.Width, code.Height)
             Dim g As Graphics = Graphics.FromImage(newImage)
-            g.FillRectangle(New SolidBrush(Color.White), 0, 0, code.Width, code.Height)
+            Using brocha As New SolidBrush(Color.White)
+                g.FillRectangle(brocha, 0, 0, code.Width, code.Height)
+            End Using
             g.DrawImage(code, 0, 0)
             lblCol5.Text = "" 'Texto que lleva el codigo
 
             lblCol5.ImageAlign = ContentAlignment.MiddleCenter 'Alineacion del texto
+            Dim imgAnterior As Image = lblCol5.Image
             lblCol5.Image = newImage
+            If imgAnterior IsNot Nothing Then imgAnterior.Dispose()
             g.Dispose()
+            code.Dispose()
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)
@@ -156,10 +163,10 @@ Partial Public Class FrmGen22
                     If dgvAsigna.RowCount > 0 Then
                         For i As Integer = 0 To dgvAsigna.RowCount - 1
                             ' Each row is its own UPDATE keyed by ident. If one throws, the rows
-                            ' already written stay changed and the empty Catch shows nothing.
+                            ' already written stay changed and the Catch shows the error.
                             iClsManttoTablas.operacion("UPDATE tblcapturaoper SET idoperador=" & dgvAsigna.Item(4, i).Value & " WHERE ident=" & dgvAsigna.Item(3, i).Value)
                         Next
-                        plnAsigna.Visible = 1
+                        plnAsigna.Visible = 0
                         grbEncabezado.Enabled = 1
                         tstMenu.Enabled = 1
                     Else
@@ -182,14 +189,14 @@ Partial Public Class FrmGen22
                 PicMsg.Focus()
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
     Private Sub dgvAsigna_KeyUp(sender As Object, e As KeyEventArgs) Handles dgvAsigna.KeyUp
         ' 46 is the Delete key. This removes the coupon from the pending list only; nothing is
         ' written to the database.
-        If e.KeyCode = 46 Then
+        If e.KeyCode = 46 AndAlso dgvAsigna.CurrentRow IsNot Nothing Then
             If MsgBox("Deseas eliminar el registro seleccionado", MsgBoxStyle.YesNo) = vbYes Then
                 dgvAsigna.Rows.RemoveAt(dgvAsigna.CurrentRow.Index)
             End If
@@ -290,11 +297,9 @@ Partial Public Class FrmGen22
                 txtMinJornadas.Text = FormatNumber(DateDiff(DateInterval.Minute, dIni, dFinal), iDecimalesUnidades)
 
             End If
-            ' If either box is blank, both are reset to 0, even the one that held a value.
-            If txtMinJornadas.Text = "" Or txtMinComida.Text = "" Then
-                txtMinJornadas.Text = 0
-                txtMinComida.Text = "0"
-            End If
+            ' A blank box is reset to 0; the other keeps its value.
+            If txtMinJornadas.Text = "" Then txtMinJornadas.Text = 0
+            If txtMinComida.Text = "" Then txtMinComida.Text = "0"
             ' For example, 570 shift minutes minus 60 meal minutes gives 510.
             txtTotalJor.Text = FormatNumber(CDbl(txtMinJornadas.Text) - CDbl(txtMinComida.Text), iDecimalesUnidades)
 
