@@ -226,7 +226,7 @@ Partial Public Class FrmGen22
 
                     pnlCerrar.Visible = False
                     grbEncabezado.Enabled = True
-                    tstMenu.Enabled = False
+                    tstMenu.Enabled = True
                 Case USUARIONOAUTORIZADO
                     iCLSLlenaControl.Mensaje(LblInfo, PicMsg, "El usuario no tiene privilegios para realizar esta operación")
                     PicMsg.Focus()
