@@ -17,10 +17,10 @@ Partial Public Class FrmGen22
             Dim dtsRpt As New DtsReportes
             Dim dttFrm05 As New DataTable
             Dim arrBytImg As Byte()
-            ' i counts the slots used on the current sheet, 0 to 2. Starting at 2 sends the first
-            ' record to the third slot, and the panel is then rendered when the second record
+            ' i counts the slots used on the current sheet, 0 to 2. Starting at 0 sends the first
+            ' record to the first slot, and the panel is then rendered when the fourth record
             ' arrives.
-            Dim i As Integer = 2
+            Dim i As Integer = 0
             limpiaPanel()
 
             ' Row 1 of tblEtiqueta is the label layout: column j holds the name of the field to
@@ -54,7 +54,7 @@ Partial Public Class FrmGen22
                         arrBytImg = System.Text.Encoding.GetEncoding("ISO-8859-8").GetBytes(dttFrm05(0).Item(j).ToString.Trim)
                         Dim iRetVal As String = System.Text.Encoding.UTF8.GetString(arrBytImg)
 
-                        Dim count = 1
+                        Dim count = 0
                         For Each Fila As DataColumn In dttDatos.Columns
                             Dim valor As String = Fila.ColumnName.Trim
                             ' Underscores become spaces, so the alias Codigo_de_barras matches
@@ -76,7 +76,7 @@ Partial Public Class FrmGen22
                         ' lblCol5 always shows the barcode of M, whatever its layout cell says.
                         If valorLabel.Name = "lblCol5" Then
                             convert_barcode(M)
-                        ElseIf iRetVal = "" Then
+                        ElseIf iRetVal = "" Or count = dttDatos.Columns.Count Then
                             valorLabel.Text = ""
                             'Determinar Dato según el valor del campo
                         ElseIf iRetVal = "Bultos" Then
@@ -110,6 +110,7 @@ Partial Public Class FrmGen22
                     Bm.Dispose()
 
                     row.cImagen = ImageToByte(Imagen)
+                    Imagen.Dispose()
                     dtsRpt.dttImagen.AdddttImagenRow(row)
                     limpiaPanel()
 
@@ -149,7 +150,7 @@ Partial Public Class FrmGen22
 
             Next
             ' Renders the labels still on the panel after the last record.
-            If i > 1 Then
+            If i > 0 Then
                 Dim row As DtsReportes.dttImagenRow = dtsRpt.dttImagen.NewdttImagenRow()
                 i = 10
                 Imagen = New Bitmap(pnlEtiContent.Width, pnlEtiContent.Height)
@@ -158,6 +159,7 @@ Partial Public Class FrmGen22
                 Bm.Dispose()
 
                 row.cImagen = ImageToByte(Imagen)
+                Imagen.Dispose()
                 dtsRpt.dttImagen.AdddttImagenRow(row)
                 limpiaPanel()
 
@@ -168,11 +170,11 @@ Partial Public Class FrmGen22
                 ' The WHERE rebuilds the same order key expression as Ord_prod in the first query,
                 ' so both expressions must change together. Single quotes are doubled because the
                 ' value is concatenated into the SQL text.
-                dttFrm03 = iCLSdevuelveDts.DevuelveDTS("CCODIGOP01,mgw10005.CNOMBREP01,CNOMBREU01,cantidad,producir,cidmovim01,tipodoc,orden,seriedoc", "planea_produccion inner join mgw10005 on planea_produccion.idprodu01=mgw10005.CIDPRODU01 inner join mgw10026 on planea_produccion.unidad=mgw10026.CIDUNIDAD", "where IIF(seriedoc='', allTRIM(STR(orden)) + allTRIM(folio) + '->' + tipodoc,allTRIM(STR(orden)) + allTRIM(folio) + '->' + allTRIM(tipodoc)+'_'+allTRIM(seriedoc))='" & dttDatos(0).Item(4).ToString.Trim.Replace("'", "''") & "'").Tables(0)
+                dttFrm03 = iCLSdevuelveDts.DevuelveDTS("CCODIGOP01,mgw10005.CNOMBREP01,CNOMBREU01,cantidad,producir,cidmovim01,tipodoc,orden,seriedoc", "planea_produccion inner join mgw10005 on planea_produccion.idprodu01=mgw10005.CIDPRODU01 inner join mgw10026 on planea_produccion.unidad=mgw10026.CIDUNIDAD", "where IIF(seriedoc='', allTRIM(STR(orden)) + allTRIM(folio) + '->' + tipodoc,allTRIM(STR(orden)) + allTRIM(folio) + '->' + allTRIM(tipodoc)+'_'+allTRIM(seriedoc))='" & dttDatos(0).Item(6).ToString.Trim.Replace("'", "''") & "'").Tables(0)
             Else
                 ' Same key expression as Orden_de_produccion in the first query; keep them
                 ' identical.
-                dttFrm03 = iCLSdevuelveDts.DevuelveDTS("CCODIGOPRODUCTO,CNOMBREPRODUCTO,CNOMBREUNIDAD,cantidad,producir,cidmovim01,tipodoc,orden,seriedoc", "planea_produccion inner join admProductos on planea_produccion.idprodu01=admProductos.CIDPRODUCTO inner join admUnidadesMedidaPeso on planea_produccion.unidad=admUnidadesMedidaPeso.CIDUNIDAD", "where CASE WHEN (seriedoc IS NULL or seriedoc='') THEN LTRIM(RTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE LTRIM(RTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END = '" & dttDatos(0).Item(1).ToString.Trim.Replace("'", "''") & "'").Tables(0)
+                dttFrm03 = iCLSdevuelveDts.DevuelveDTS("CCODIGOPRODUCTO,CNOMBREPRODUCTO,CNOMBREUNIDAD,cantidad,producir,cidmovim01,tipodoc,orden,seriedoc", "planea_produccion inner join admProductos on planea_produccion.idprodu01=admProductos.CIDPRODUCTO inner join admUnidadesMedidaPeso on planea_produccion.unidad=admUnidadesMedidaPeso.CIDUNIDAD", "where CASE WHEN (seriedoc IS NULL or seriedoc='') THEN LTRIM(RTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE LTRIM(RTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END = '" & dttDatos(0).Item(6).ToString.Trim.Replace("'", "''") & "'").Tables(0)
 
             End If
 
@@ -242,7 +244,7 @@ Partial Public Class FrmGen22
 
             frmRpt05_1.addParametros("NombreEmp", FrmPrincipal.PNomEmpresa)
 
-            frmRpt05_1.addParametros("Lote", dttDatos(1).Item(2).ToString.Trim)
+            frmRpt05_1.addParametros("Lote", dttDatos(0).Item(2).ToString.Trim)
 
             ' The client value is "name$rfc" split at the first '$'. A value without '$' makes
             ' Substring throw, and the catch shows the error. A '$' inside the name moves the
@@ -273,15 +275,14 @@ Partial Public Class FrmGen22
         ' Lets pending window messages run before the slot labels are blanked.
         Application.DoEvents()
         For i As Integer = 0 To 3
-            If i = 1 Then
+            If i = 0 Then
                 lblDst1(i).Image = Nothing
                 lblDst2(i).Image = Nothing
                 lblDst3(i).Image = Nothing
-            Else
-                lblDst1(i).Text = ""
-                lblDst2(i).Text = ""
-                lblDst3(i).Text = ""
             End If
+            lblDst1(i).Text = ""
+            lblDst2(i).Text = ""
+            lblDst3(i).Text = ""
 
         Next
     End Sub
