@@ -26,6 +26,22 @@ Public Class GeneralFormsTests
         Assert.Equal("Corte y costura", CStr(Valor("SELECT nombre FROM tbldepartamentos WHERE codigo='D01'")).Trim)
     End Sub
 
+    ' M21013: Nuevo forgets the department the list had chosen, so Eliminar on a code typed after
+    ' it deletes nothing.
+    <Fact>
+    Public Sub Departamentos_NuevoNoEliminaElElegido()
+        Empresa("Gen", "tblDepartamentos", "tblConceptos_Improductivos")
+        Ejecuta("INSERT INTO tbldepartamentos (codigo, nombre, responsab) VALUES ('D01', 'Corte', 'Ana'), ('D02', 'Pintura', 'Luis')")
+        DesdeMenu("M21013", Sub(f)
+                                Dim lista As DataGridView = Control(Of DataGridView)(f, "dgvDepto")
+                                lista.CurrentCell = lista.Rows(1).Cells(0)
+                                Pulsa(f, "tsbNuevo")
+                                Escribe(f, "txtCodDepto", "D03")
+                                Pulsa(f, "tsbEliminar")
+                            End Sub, New List(Of String), DialogResult.Yes)
+        Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM tbldepartamentos WHERE codigo='D02'")))
+    End Sub
+
     ' M21014 "Conceptos Improductivos" (Frmgen26): a concept saved with a department code that the
     ' code box looks up is stored against that department's id.
     <Fact>
@@ -97,6 +113,29 @@ Public Class GeneralFormsTests
         Assert.Equal("Limpieza general", CStr(Valor("SELECT nomactiv FROM tblactividades WHERE codactiv='A1'")))
         Assert.Equal(2, CInt(Valor("SELECT tipo_act FROM tblactividades WHERE codactiv='A1'")))
         Assert.Equal(12.5, CDbl(Valor("SELECT costactiv FROM tblactividades WHERE codactiv='A1'")))
+    End Sub
+
+    ' M21010: an extraordinary activity that the list shows is saved back as extraordinary, and one
+    ' made with Nuevo is saved as productive.
+    <Fact>
+    Public Sub Actividades_GuardaElTipoMostrado()
+        Empresa("Gen", "procesos", "tblActividades")
+        Ejecuta("INSERT INTO procesos (nombre, clave) VALUES ('Corte', 'P1')",
+                "INSERT INTO tblactividades (codactiv, nomactiv, costactiv, minactiv, tipo_act, idproce) VALUES ('A1', 'Limpieza', 2, 1, 2, 0), ('E1', 'Horas extra', 5, 7, 3, -2)")
+        DesdeMenu("M21010", Sub(f)
+                                Dim lista As DataGridView = Control(Of DataGridView)(f, "DgvActividades")
+                                lista.CurrentCell = lista.Rows(1).Cells(0)
+                                Assert.Equal("E1", Control(Of TextBox)(f, "txtCodActiv").Text)
+                                Pulsa(f, "tsbGuardar")
+                                Pulsa(f, "tsbNuevo")
+                                Escribe(f, "txtCodActiv", "A2")
+                                Escribe(f, "txtNomActiv", "Cortar")
+                                Escribe(f, "txtCosto", "3")
+                                Escribe(f, "txtMinutos", "4")
+                                Pulsa(f, "tsbGuardar")
+                            End Sub)
+        Assert.Equal(3, CInt(Valor("SELECT tipo_act FROM tblactividades WHERE codactiv='E1'")))
+        Assert.Equal(1, CInt(Valor("SELECT tipo_act FROM tblactividades WHERE codactiv='A2'")))
     End Sub
 
     ' M60002 "Permisos" (FrmCng00): for the user the F3 list gives, the menu tree is built; the
@@ -217,6 +256,20 @@ Public Class GeneralFormsTests
                                                     Assert.True(Control(Of Button)(f, "btnGuardarSemanas").Enabled)
                                                 End Sub)
         Assert.Equal(GetType(COMERCIAL.FrmGen24), forma)
+    End Sub
+
+    ' M60008: Guardar confirmed with Aceptar saves the weeks generated.
+    <Fact>
+    Public Sub CalendarioDestajo_GuardaAlAceptar()
+        Empresa("Gen", "tblcalendario")
+        DesdeMenu("M60008", Sub(f)
+                                Control(Of DateTimePicker)(f, "dtInicio").Value = New Date(2026, 1, 1)
+                                Control(Of DateTimePicker)(f, "dtfinal").Value = New Date(2026, 1, 31)
+                                Control(Of ComboBox)(f, "cmbDiaSem").SelectedIndex = 1
+                                Control(Of Button)(f, "btnGenerar").PerformClick()
+                                Control(Of Button)(f, "btnGuardarSemanas").PerformClick()
+                            End Sub, New List(Of String), DialogResult.OK)
+        Assert.Equal(5, CInt(Valor("SELECT COUNT(*) FROM tblcalendario")))
     End Sub
 
 End Class
