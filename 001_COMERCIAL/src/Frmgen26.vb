@@ -137,7 +137,7 @@ Public Class FrmGen26
 
     Private Sub tsbEliminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbEliminar.Click
         Try
-            If txtCodDepto.Text <> "" Then
+            If txtCodDepto.Text <> "" And sOperacion = "Modifica" Then
                 ' 68 is YesNo (4) plus Information (64).
                 If MsgBox("Deseas eliminar el registro seleccionado", 68) = MsgBoxResult.Yes Then
                     ' Deletes the concept whose id came from the last selected row.
