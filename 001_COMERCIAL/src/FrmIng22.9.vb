@@ -5,6 +5,7 @@ Partial Public Class FrmIng22
 #Region "Imprimir Etiqueta"
 
     Private Sub tsbPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbPrint.Click
+        Dim dbfConn As OleDb.OleDbConnection = Nothing
         Try
 
             Dim dtEtiqueta As New DataTable, _
@@ -64,6 +65,7 @@ Partial Public Class FrmIng22
                     dt.Merge(dt1)
                     dt.Merge(dt2)
                     dt.DefaultView.Sort = "codigo_de_barras asc"
+                    dt = dt.DefaultView.ToTable()
 
                     ''Obtenemos el numero de impresiones que tiene el documento
                     Dim sFolioImpresion As String = iClsDevuelveDts.DevuelveValor("max(impreso) + 1", "tblCupones", "where Id_docto = " & CInt(TxtIdDocto.Text), "S")
@@ -73,7 +75,7 @@ Partial Public Class FrmIng22
 
                     ' The DBF folder sits on the client's C drive as seen through the remote
                     ' session share.
-                    Dim dbfConn As New OleDb.OleDbConnection
+                    dbfConn = New OleDb.OleDbConnection
                     ''Conexión al DBF
                     dbfConn = New OleDb.OleDbConnection("Provider=VFPOLEDB.1;Data Source=\\tsclient\C\cuponprod;mode=share deny Read;BackGroudFetch=Yes")
                     ' If the open fails, the catch shows the error. Nothing is then deleted,
@@ -257,6 +259,7 @@ Partial Public Class FrmIng22
 
 
         Catch ex As Exception
+            If dbfConn IsNot Nothing Then dbfConn.Close()
             MessageBox.Show(ex.Message)
         End Try
     End Sub
@@ -275,14 +278,16 @@ Partial Public Class FrmIng22
             codigo_barra.CodeType = iTextSharp.text.pdf.Barcode.CODE128_UCC
 
             'Con Barcode se Crea un mapa de Bits
-            Dim bmp As New System.Drawing.Bitmap(codigo_barra.CreateDrawingImage(System.Drawing.Color.Black, System.Drawing.Color.White))
+            Dim barImg As System.Drawing.Image = codigo_barra.CreateDrawingImage(System.Drawing.Color.Black, System.Drawing.Color.White)
+            Dim bmp As New System.Drawing.Bitmap(barImg)
             'Convertimos el bitmat a un formato Image
             Dim imagen As System.Drawing.Image = New System.Drawing.Bitmap(bmp.Width, bmp.Height)
 
             ' The barcode is copied onto a white-filled bitmap of the same size, so areas the
             ' barcode leaves undrawn show white on the label.
             Dim graphic As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(imagen)
-            graphic.FillRectangle(New System.Drawing.SolidBrush(System.Drawing.Color.White), 0, 0, bmp.Width, bmp.Height)
+            Dim brocha As New System.Drawing.SolidBrush(System.Drawing.Color.White)
+            graphic.FillRectangle(brocha, 0, 0, bmp.Width, bmp.Height)
             graphic.DrawImage(bmp, 0, 0)
 
             '' Ponemos la imagen en el control
@@ -292,6 +297,9 @@ Partial Public Class FrmIng22
 
             '' Liberamos recursos
             graphic.Dispose()
+            brocha.Dispose()
+            bmp.Dispose()
+            barImg.Dispose()
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)
