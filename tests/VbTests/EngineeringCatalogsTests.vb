@@ -249,6 +249,38 @@ Public Class EngineeringCatalogsTests
         Assert.Equal({"5", "1", "101", "150", "50"}, fila.ItemArray.Select(Function(v) CStr(v)).ToArray())
     End Sub
 
+    ' FrmIng21: a saved range counts at once against the pending labels; picked in the grid and
+    ' deleted, its labels are pending again and the next range is stored as a new one.
+    <Fact>
+    Public Sub MarbetesBorradoElRangoElSiguienteSeGuarda()
+        Empresa("Ing", "planea_produccion", "seguimiento", "tblconceptostk", "tblMarbetes")
+        OrdenLiberada()
+        Dim mensajes As New List(Of String)
+        Dim exceso As String = Nothing
+        DesdeMenu("M42005", Sub(f)
+                                EligeOrden(f)
+                                Escribe(f, "TxtMarbeteInicio", "101")
+                                Escribe(f, "TxtMarbeteFin", "150")
+                                Pulsa(f, "tsbGuardar")
+                                Escribe(f, "TxtMarbeteInicio", "151")
+                                Escribe(f, "TxtMarbeteFin", "210")
+                                Pulsa(f, "tsbGuardar")
+                                exceso = Busca(f, "LblInfo").Text
+                                Dim grid = Busca(Of DataGridView)(f, "DgvPedidos")
+                                Dim celda = grid.Rows(0).Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+                                grid.CurrentCell = celda
+                                GetType(DataGridView).GetMethod("OnCellClick", Privado).Invoke(grid, {New DataGridViewCellEventArgs(celda.ColumnIndex, 0)})
+                                Pulsa(f, "tsbEliminar")
+                                Escribe(f, "TxtMarbeteInicio", "101")
+                                Escribe(f, "TxtMarbeteFin", "200")
+                                Pulsa(f, "tsbGuardar")
+                            End Sub, mensajes, DialogResult.Yes)
+        Assert.Equal({"Deseas eliminar el registro seleccionado"}, mensajes)
+        Assert.Contains("pendientes", exceso)
+        Dim fila = Consulta("SELECT marb_ini, marb_fin, marb_total FROM tblMarbetes").Rows.Cast(Of DataRow).Single()
+        Assert.Equal({"101", "200", "100"}, fila.ItemArray.Select(Function(v) CStr(v)).ToArray())
+    End Sub
+
     ' The coupon tables, the cap's two activities and the user (in the host's users table) whose
     ' password the coupons ask for.
     Private Shared Sub Destajos()
@@ -315,6 +347,29 @@ Public Class EngineeringCatalogsTests
         Assert.Contains("ya esta registrada", textos(1))
         Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM tblCupones")))
     End Sub
+    ' FrmIng22: a coupon picked by two cells of its row is cancelled once and reported cancelled.
+    <Fact>
+    Public Sub CuponElegidoPorDosCeldasSeCancelaUnaVez()
+        Destajos()
+        Ejecuta(Script("tblcapturaoperC"),
+                "INSERT INTO tblCupones (Id_docto, Id_prod, Id_act, Num_bulto, Num_piezas, total_bult, Total_prod, Cod_barra, Estatus, Tipo_cupon, impreso, Id_ConImp, Min_CI, Id_proceso) VALUES (5, 1, 1, 1, 100, 1, 100, '4000', 1, '1', 0, 0, 0, 1)")
+        Dim mensajes As New List(Of String)
+        Dim aviso As String = Nothing
+        DesdeMenu("M42006", Sub(f)
+                                EligeOrden(f)
+                                Dim grid = Busca(Of DataGridView)(f, "DgvCupones")
+                                grid.ClearSelection()
+                                grid("cod_barra", 0).Selected = True
+                                grid("num_piezas", 0).Selected = True
+                                Escribe(f, "txtPwd", "x7")
+                                Pulsa(f, "btnCancelarPartida")
+                                aviso = Busca(f, "LblInfo").Text
+                            End Sub, mensajes, DialogResult.Yes)
+        Assert.Equal({"Deseas cancelar los cupones seleccionados"}, mensajes)
+        Assert.Equal("Cupones cancelados correctamente", aviso)
+        Assert.Equal(0, CInt(Valor("SELECT Estatus FROM tblCupones")))
+        Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM tblBitacora_Cupones")))
+    End Sub
     ' M80002 "Catálogo de Caracteristicas" (FrmIng16): a new characteristic is saved with the value
     ' typed in its grid; typed again, it is loaded and deleted with its values.
     <Fact>
@@ -373,5 +428,26 @@ Public Class EngineeringCatalogsTests
         Assert.Equal({"7", "13"}, resultados)
         Assert.Equal("[A]*[B]+1", CStr(Valor("SELECT f.formula FROM tblFormulas f JOIN tblNombreFormula n ON n.idnomform = f.idnomform WHERE n.nombre = 'CAJA'")))
         Assert.Equal({"A=4", "B=3"}, Consulta("SELECT nombre, valor FROM tblValorFormula ORDER BY nombre").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0)) & "=" & CStr(r(1))).ToArray())
+    End Sub
+
+    ' FrmIng23: a saved formula changed is written to the structure that uses it, and not to one that
+    ' uses another formula whose number starts the same (12 after 1).
+    <Fact>
+    Public Sub FormulaCambiadaNoTocaLaEstructuraDeOtraFormula()
+        Empresa("Ing", "tblNombreFormula", "tblValorFormulas", "tblFormulas", "estruc_producto")
+        Dim mensajes As New List(Of String)
+        DesdeMenu("M21017", Sub(f)
+                                Escribe(f, "TxtCodigo", "CAJA")
+                                Busca(Of DataGridView)(f, "dgvValores")(0, 0).Value = "A"
+                                Dim formulas = Busca(Of DataGridView)(f, "DgvFormulas")
+                                formulas(0, 0).Value = "[A]+1"
+                                Pulsa(f, "tsbGuardar")
+                                Dim id = CStr(Valor("SELECT idformula FROM tblFormulas"))
+                                Ejecuta("INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, id_molde, proceso, cantidad, n_optimo, formula) VALUES ('0', '1', '11', 1, 0, 'INY', 1, 1, '" & id & ":[A=1]+1'), ('0', '2', '11', 2, 0, 'INY', 1, 1, '" & id & "2:[B=1]*2')")
+                                formulas(0, 0).Value = "[A]+5"
+                                Pulsa(f, "tsbGuardar")
+                            End Sub, mensajes)
+        Dim id1 = CStr(Valor("SELECT idformula FROM tblFormulas"))
+        Assert.Equal({id1 & ":[A=1]+5", id1 & "2:[B=1]*2"}, Consulta("SELECT formula FROM estruc_producto ORDER BY codigo").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0)).Trim()).ToArray())
     End Sub
 End Class
