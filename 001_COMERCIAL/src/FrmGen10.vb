@@ -75,13 +75,13 @@ Public Class FrmGen10
                 OdbConnection.GCampo2 = "CRAZONSO01"
                 OdbConnection.GCampo3 = "CIDCLIEN01"
                 OdbConnection.Gtabla = "mgw10002"
-                OdbConnection.GCondicion = "WHERE CTIPOCLI01 = 1 OR CTIPOCLI01 = 2 AND"
+                OdbConnection.GCondicion = "WHERE (CTIPOCLI01 = 1 OR CTIPOCLI01 = 2) AND"
             Else
                 OdbConnection.GCampo1 = "CCODIGOCLIENTE"
                 OdbConnection.GCampo2 = "CRAZONSOCIAL"
                 OdbConnection.GCampo3 = "CIDCLIENTEPROVEEDOR"
                 OdbConnection.Gtabla = "admClientes"
-                OdbConnection.GCondicion = "WHERE CTIPOCLIENTE=1 OR CTIPOCLIENTE=2 AND"
+                OdbConnection.GCondicion = "WHERE (CTIPOCLIENTE=1 OR CTIPOCLIENTE=2) AND"
             End If
 
             Me.ICLSConfiguraControl.BuscaF3(Me.txtCCliente, CByte(0), CByte(0), Nothing)
