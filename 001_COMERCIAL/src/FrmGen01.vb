@@ -138,7 +138,7 @@ Public Class FrmGen01
                 OdbConnection.GCampo2 = "ProductName"
                 OdbConnection.GCampo3 = "ProductID"
                 OdbConnection.Gtabla = "orgProduct"
-                OdbConnection.GCondicion = "Where ProductTypeID=2 AND DiscontinuedOn is null or DiscontinuedOn > GETDATE() and "
+                OdbConnection.GCondicion = "Where ProductTypeID=2 AND (DiscontinuedOn is null or DiscontinuedOn > GETDATE()) and "
             End If
 
             ' After the dialog, its selected code, description and identifier are copied back. The
