@@ -65,11 +65,14 @@ Public Class EngineeringViewsTests
         Assert.Equal(1, CInt(Valor("SELECT integrador FROM moldes")))
     End Sub
 
-    ' FrmIng18 "Eliminar": the chosen product of the mold found by its code is unlinked at once.
+    ' FrmIng18 "Eliminar": the chosen product of the mold found by its code leaves the grid; its link is
+    ' deleted by Guardar, so the mold is not left with fewer than three links without a save.
     <Fact>
     Public Sub MoldeIntegradorQuitaUnProducto()
         Dim forma = MoldeConProductos(1)
-        Ejecuta("INSERT INTO moldeintegrador (idprodu01, id_molde) SELECT CIDPRODUCTO, (SELECT id_molde FROM moldes) FROM admProductos WHERE CIDPRODUCTO < 3")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO) VALUES (4, 'JARRA', 'Jarra')",
+                "INSERT INTO moldeintegrador (idprodu01, id_molde) SELECT CIDPRODUCTO, (SELECT id_molde FROM moldes) FROM admProductos")
+        Dim antes As Integer = 0
         Muestra(forma,
             Sub()
                 EligeMolde(forma)
@@ -77,8 +80,11 @@ Public Class EngineeringViewsTests
                 grid.CurrentCell = grid.Rows(grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value) = "VASO").Index).Cells(0)
                 grid.Rows(grid.CurrentCell.RowIndex).Selected = True
                 Clic(forma, "tsbCancelar")
+                antes = CInt(Valor("SELECT COUNT(*) FROM moldeintegrador"))
+                Clic(forma, "tsbAceptar")
             End Sub, mensajes)
         Assert.Empty(mensajes)
-        Assert.Equal({1}, Consulta("SELECT idprodu01 FROM moldeintegrador").Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToArray())
+        Assert.Equal(4, antes)
+        Assert.Equal({1, 3, 4}, Consulta("SELECT idprodu01 FROM moldeintegrador ORDER BY idprodu01").Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToArray())
     End Sub
 End Class
