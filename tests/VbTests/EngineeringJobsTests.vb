@@ -33,6 +33,25 @@ Public Class EngineeringJobsTests
         Assert.Equal(3060.0, CDbl(tras))
         Assert.Equal(0, Consulta("SELECT clave FROM procesos").Rows.Count)
     End Sub
+    ' FrmIng11: a process saved with "Genera orden" unchecked shows it unchecked when its row is chosen.
+    <Fact>
+    Public Sub ProcesoSinGenerarOrdenSeMuestraSinMarcar()
+        Empresa("Ing", "procesos", "moldes", "tblconfiguraciontk")
+        Dim forma = NuevaForma("FrmIng11")
+        Dim marcada As Boolean = True
+        Muestra(forma,
+            Sub()
+                Clic(forma, "ToolStripButton2")
+                Busca(Of TextBox)(forma, "txtClave").Text = "INY"
+                Busca(Of TextBox)(forma, "txtValInef").Text = "85"
+                Busca(Of TextBox)(forma, "txtmerma").Text = "5"
+                Clic(forma, "TstEmbarque")
+                Elige(Busca(Of DataGridView)(forma, "DgvProceso"), 0)
+                marcada = Busca(Of CheckBox)(forma, "chkGenera").Checked
+            End Sub, mensajes, DialogResult.Yes)
+        Assert.Empty(mensajes)
+        Assert.False(marcada)
+    End Sub
     ' M21003 "Centros de trabajo" (FrmIng02): a machine is added, renamed, given its leave and deleted.
     <Fact>
     Public Sub CentrosDeTrabajoAltaModificaBajaYElimina()
@@ -195,6 +214,26 @@ Public Class EngineeringJobsTests
             End Sub, mensajes, DialogResult.Yes)
         Assert.Empty(mensajes)
         Assert.Equal({"TAPA"}, productos)
+    End Sub
+
+    ' FrmIng15: an order that is not cancelled and starts tomorrow is offered among the production orders.
+    <Fact>
+    Public Sub MateriaPrimaPorEstructuraOfreceLasOrdenesNoCanceladas()
+        Empresa("Ing", "estruc_producto", "planea_produccion", "seguimiento", "tblconceptostk")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO) VALUES (1, 'TAPA', 'Tapa 38 mm')")
+        Ejecuta("INSERT INTO planea_produccion (orden, folio, padre, codigo, idprodu01, maquina, finicial, ffinal, cancel_vir) VALUES (15, 'A', '0', '1', 1, '', '" & Today.AddDays(1).ToString("yyyyMMdd") & "', '" & Today.AddDays(2).ToString("yyyyMMdd") & "', 0)")
+        Dim forma = NuevaForma("FrmIng15")
+        Dim ordenes As New List(Of String)
+        Muestra(forma,
+            Sub()
+                Dim combo = Busca(Of ComboBox)(forma, "cmbProduccion")
+                Espera(Function() combo.Enabled)
+                For i = 0 To combo.Items.Count - 1
+                    ordenes.Add(combo.GetItemText(combo.Items(i)))
+                Next
+            End Sub, mensajes, DialogResult.Yes)
+        Assert.Empty(mensajes)
+        Assert.Equal({"TAPA  |  Tapa 38 mm"}, ordenes)
     End Sub
 
     ' M21007 "Factor de conversión" (FrmIng08): the resin, used in a structure in sacks and kept in kilograms, gets its factor; a second save changes it.
