@@ -36,4 +36,25 @@ Public Class AlmPrdIngFormsTests
         Assert.Empty(mensajes)
         Assert.Equal(100.0, CDbl(filas("RESINA")))
     End Sub
+
+    ' M42004: the product code typed in its box is looked up on leaving it, filling its name and id.
+    <Fact>
+    Public Sub SimuladorBuscaElCodigoTecleado()
+        Empresa("Ing", "estruc_producto", "unidad_conversion", "tblgextras", "procesos")
+        Estructura()
+        Dim forma = NuevaForma("FrmIng13")
+        Dim nombre As String = Nothing, id As String = Nothing
+        Muestra(forma,
+            Sub()
+                Dim caja = Busca(Of TextBox)(forma, "txtCodigoP")
+                GetType(Control).GetMethod("OnKeyDown", Privado).Invoke(caja, {New KeyEventArgs(Keys.T)})
+                caja.Text = "TAPA"
+                GetType(Control).GetMethod("OnLostFocus", Privado).Invoke(caja, {EventArgs.Empty})
+                nombre = Busca(Of TextBox)(forma, "txtNombreP").Text
+                id = Busca(Of TextBox)(forma, "txtIdProd").Text
+            End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Assert.Equal("Tapa 38 mm", nombre)
+        Assert.Equal("1", id)
+    End Sub
 End Class
