@@ -24,10 +24,10 @@ Partial Public Class FrmCmp02
             CmbOrdProdIni.DataSource = ICLSdevuelveDTS.DevuelveDTS("IIF(seriedoc='',LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc)),LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc+'_'+seriedoc))) orden,ident", "planea_produccion inner join seguimiento on (planea_produccion.orden=seguimiento.cfolio and planea_produccion.tipodoc=seguimiento.tipodoc and planea_produccion.seriedoc=seguimiento.SERIE)", "where seguimiento.estado>=21 and bcierrecos=.F. and padre='0'", 150).Tables(0)
         Else
             ' Only open parent orders are listed: estado 21 or higher, bcierrecos false and padre
-            ' '0'. Here the join also matches partida to characters 2-3 of folio, e.g. folio "X05"
+            ' '0'. Here the join also matches partida to folio after its first character, e.g. folio "X05"
             ' gives partida 5. The display text must match the expression used later to find the
             ' last ident.
-            CmbOrdProdIni.DataSource = ICLSdevuelveDTS.DevuelveDTS("CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc)) ELSE LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc+'_'+seriedoc)) END orden,ident", "planea_produccion inner join seguimiento on (planea_produccion.orden=seguimiento.cfolio and planea_produccion.tipodoc=seguimiento.tipodoc and planea_produccion.SERIEDOC=seguimiento.SERIE and CAST(SUBSTRING(planea_produccion.folio,2,2) as int)=seguimiento.partida )", "where seguimiento.estado>=21 and bcierrecos=0 and padre='0'").Tables(0)
+            CmbOrdProdIni.DataSource = ICLSdevuelveDTS.DevuelveDTS("CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc)) ELSE LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc+'_'+seriedoc)) END orden,ident", "planea_produccion inner join seguimiento on (planea_produccion.orden=seguimiento.cfolio and planea_produccion.tipodoc=seguimiento.tipodoc and planea_produccion.SERIEDOC=seguimiento.SERIE and CAST(SUBSTRING(planea_produccion.folio,2,LEN(planea_produccion.folio)) as int)=seguimiento.partida )", "where seguimiento.estado>=21 and bcierrecos=0 and padre='0'").Tables(0)
         End If
 
         'Procesos Maquilas
