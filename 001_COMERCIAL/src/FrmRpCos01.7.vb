@@ -57,6 +57,9 @@ Partial Public Class FrmRpCos01
             For I As Integer = 0 To codigosOrdenes.Rows.Count - 1
                 CdatoS = CdatoS & "'" & codigosOrdenes.Rows(I)(0).ToString.Trim & "',"
             Next
+            If CdatoS = "" Then
+                Exit Sub
+            End If
             CdatoS = CdatoS.Substring(0, CdatoS.LastIndexOf(","))
             CdatoS = " in (" & CdatoS & ")"
 
@@ -72,7 +75,7 @@ Partial Public Class FrmRpCos01
 
             If sTipoSistema = "AdminPAQ" Then
 
-                stdSQL = "distinct IIF(seriedoc='',RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)),RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc))) as ordprod,ccodigop01,mgw10005.cnombrep01,cabrevia01,mgw10005.cidprodu01,reservado," + producir + "," + cclavesat + ",mgw10026.cclaveint,mgw10005.ccontrol01,mgw10005.cidunixml,seriedoc,'' as cobserva01, serie"
+                stdSQL = "distinct IIF(seriedoc='',RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)),RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc))) as ordprod,ccodigop01,mgw10005.cnombrep01,cabrevia01,mgw10005.cidprodu01,reservado," + producir + "," + cclavesat + ",mgw10026.cclaveint,mgw10005.ccontrol01,mgw10005.cidunixml,seriedoc,'' as cobserva01, serie,mgw10005.cidunida01 as cidunidad"
                 sTablas = "planea_produccion inner join mgw10005 on planea_produccion.idprodu01=mgw10005.cidprodu01 INNER JOIN mgw10026 ON mgw10005.cidunida01=mgw10026.cidunidad left join mgw10010 ON (IIF(seriedoc='',RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)),RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)))=mgw10010.ctextoex01) INNER JOIN tblmovcostos ON MGW10010.CIDMOVIM01 = tblmovcostos.idmovim and MGW10010.CIDPRODU01 = tblmovcostos.idprodu01 and tblmovcostos.TIPO <> 'DV'"
                 sCondicion = sCondicion & " AND seccion<=2 and mgw10010.ciddocum02=32"
 
@@ -89,12 +92,12 @@ Partial Public Class FrmRpCos01
                 If validaAnexo = True Then
                     If dt.Rows.Count > 0 Then
                         For I As Integer = 0 To dt.Rows.Count - 1
-                            If dt.Rows(I).Item("Cdigoproducto") = "666666" And I <> 0 Then
+                            If dt.Rows(I).Item("ccodigop01") = "666666" And I <> 0 Then
                                 dt.Rows(I).Item("Cclaveint") = iCLSdevuelveDts.DevuelveValor("cclaveint", "mgw10026", "where cidunidad = " & dt.Rows(I).Item("cidunidad"), "S").ToString
                             End If
                         Next
                     End If
-                    dt = iclsFuncionesTK.reporteAnexo20(dt, "CodigosSAT", "cidproducto")
+                    dt = iclsFuncionesTK.reporteAnexo20(dt, "CodigosSAT", "cidprodu01")
                     dt = iclsFuncionesTK.reporteAnexo20(dt, "UMSAT", "cidunidad")
                 End If
 
@@ -104,7 +107,7 @@ Partial Public Class FrmRpCos01
 
                     sCondicion = sCondicion & " AND seccion<=2 and admMovimientos.ciddocumentode=32 order by CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END"
 
-                    dt = iCLSdevuelveDts.DevuelveDTS("distinct CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END as ordprod,ccodigoproducto,admproductos.cnombreproducto,cabreviatura,admproductos.cidproducto,reservado," + producir + "," + cclavesat + ",admUnidadesMedidaPeso.cclaveint,admProductos.ccontrolexistencia,admProductos.cidunixml,seriedoc,'' as cobservamov, serie",
+                    dt = iCLSdevuelveDts.DevuelveDTS("distinct CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END as ordprod,ccodigoproducto,admproductos.cnombreproducto,cabreviatura,admproductos.cidproducto,reservado," + producir + "," + cclavesat + ",admUnidadesMedidaPeso.cclaveint,admProductos.ccontrolexistencia,admProductos.cidunixml,seriedoc,'' as cobservamov, serie,admProductos.cidunidadbase as cidunidad",
                                             "planea_produccion inner join admproductos on planea_produccion.idprodu01=admproductos.cidproducto INNER JOIN admunidadesmedidapeso ON admProductos.cidunidadbase=admUnidadesMedidaPeso.cidunidad left JOIN admMovimientos ON (/*planea_produccion.idprodu01=admMovimientos.cidproducto AND*/ CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END=admMovimientos.ctextoextra1) INNER JOIN tblmovcostos ON admMovimientos.CIDMOVIMIENTO = tblmovcostos.idmovim and admMovimientos.CIDPRODUCTO = tblmovcostos.idprodu01 and tblmovcostos.TIPO <> 'DV'",
                                             sCondicion, 0).Tables(0)
 
@@ -253,7 +256,7 @@ Partial Public Class FrmRpCos01
 
                     dgvReporte.Rows.Add(dt.Rows(i).Item(0), dt.Rows(i).Item(1), dt.Rows(i).Item(2), stipoCosto, _
                                         FormatNumber(dt.Rows(i).Item(6), iDecimalesUnidades), FormatNumber(dt.Rows(i).Item(4), iDecimalesUnidades), _
-                                       FormatNumber(Cunidades2, iDecimalesUnidades), dt.Rows(i).Item(5), _
+                                       FormatNumber(Cunidades2, iDecimalesUnidades), dt.Rows(i).Item(3), _
                                         FormatNumber(sCostoActual1, iDecimalesUnidades), FormatNumber(Cunidades2 * sCostoActual1, iDecimalesUnidades), "", "", "", "", "", "", "", "", "", dt.Rows(i).Item(6).ToString.Trim, dt.Rows(i).Item(7).ToString.Trim, FormatNumber(dt.Rows(i).Item(8), iDecimalesUnidades))
 
                     'subproductos de la orden
@@ -525,7 +528,7 @@ Partial Public Class FrmRpCos01
                                                                          "where m.CTEXTOEXTRA1 = '" & dt.Rows(i).Item(0).ToString.Trim & "' and m.CIMPORTEEXTRA3 = " & dt.Rows(i).Item(1) & " AND m.CIDDOCUMENTODE = 32 and s.idprodpadr = " & dt.Rows(i).Item(4).ToString.Trim & " and m.CTEXTOEXTRA2 <> 'DEV')", 0).Tables(0)
                         End If
 
-                        For iSub As Integer = 0 To dtSubproductos.Rows.Count - 1
+                        For iSub As Integer = 0 To If(I2 = 0, dtSubproductos.Rows.Count - 1, -1)
 
                             If rdbEstandar.Checked Then
 
