@@ -252,9 +252,12 @@ Public Class PurchasingFormsTests
         Dim reporte = CType(Busca(f, "DgvReporte"), DataGridView)
         Assert.Equal(2, reporte.RowCount)
         Dim hoja = LibroEscrito(antes)
-        Assert.StartsWith("5 -> PRV01", CStr(hoja.Cells(2, 1).Value))
-        Assert.Equal("MP-01", CStr(hoja.Cells(4, 1).Value))
-        Assert.Equal("MP-02", CStr(hoja.Cells(9, 1).Value))
+        ' The title on row 2, the print date on row 4, then each order: its header, the column
+        ' titles and its lines, one block after the other.
+        Assert.Equal("Reporte Ordenes de Compra", CStr(hoja.Cells(2, 1).Value))
+        Assert.StartsWith("5 -> PRV01", CStr(hoja.Cells(5, 1).Value))
+        Assert.Equal("MP-01", CStr(hoja.Cells(7, 1).Value))
+        Assert.Equal("MP-02", CStr(hoja.Cells(10, 1).Value))
         f.Close()
     End Sub
 
