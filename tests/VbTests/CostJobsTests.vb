@@ -361,6 +361,32 @@ Public Class CostJobsTests
         Assert.Contains(libro, Function(r) r.Contains("OP1|Ana|15"))
     End Sub
 
+    ' A process range picked from start to end (here one process) is valid, so the report runs.
+    <Fact>
+    Public Sub NominaPorRangoDeProcesos()
+        DatosNomina()
+        Dim filas As New List(Of String)
+        Dim empezado = False
+        Dim mensajes = Menu("M50231_Click", "FrmRptDsj01",
+            Function(f)
+                ' The searches are modal, so the step must not start again while they are open.
+                If empezado Then Return False
+                empezado = True
+                CType(Busca(f, "chkProceso"), CheckBox).Checked = True
+                EligeConF3(f, "btnProcesoIni", "CST")
+                EligeConF3(f, "btnProcesoFin", "CST")
+                Clic(f, "tsbAceptarMovEnl")
+                Dim grid = CType(Busca(f, "DgvReporte"), DataGridView)
+                For i = 0 To grid.RowCount - 1
+                    filas.Add(Celda(grid, i, "codoper") & "|" & CDbl(Celda(grid, i, "unidades")))
+                Next
+                Return True
+            End Function)
+
+        Assert.Empty(mensajes)
+        Assert.Equal({"OP1|15", "OP2|8"}, filas)
+    End Sub
+
     <Fact>
     Public Sub NominaPorOperarioAExcel()
         DatosNomina()
