@@ -219,8 +219,8 @@ Partial Public Class FrmRptDsj03
     End Sub
 
     ''' <summary>
-    ''' CloseUp fires when the calendar drop-down closes, so a date typed into the field does not
-    ''' run iniciFechas.
+    ''' CloseUp fires when the calendar drop-down closes; a date typed into the field runs
+    ''' iniciFechas through ValueChanged.
     ''' </summary>
     Private Sub dtpFechaI_CloseUp(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpFechaI.CloseUp
         iniciFechas()
