@@ -55,6 +55,24 @@ Public Class PieceworkPayrollTests
         ' The hidden value per piece stays out of the book.
         Assert.Equal("OP1|Ana|COS|Costura|2|2.00|20.00|0.00|10.00|0.00|0.00|0.00|0.00|30.00|15.00|1.50|45.00", renglones(1))
     End Sub
+    ' A start date two weeks after the one shown: the end date may then be picked in that week.
+    <Fact>
+    Public Sub NominaDiariaDeUnaSemanaPosterior()
+        Empresa("Pn", "tbloperarios", "procesos", "tblaccesostks")
+        Dim inicio = Date.Today.AddDays(14)
+        Dim fin As Date
+        Dim mensajes = Menu("Destajo3ToolStripMenuItem_Click", "FrmRptDsj03",
+            Function(f)
+                CType(Busca(f, "dtpFechaI"), DateTimePicker).Value = inicio
+                Dim fechaF = CType(Busca(f, "dtpFechaF"), DateTimePicker)
+                fechaF.Value = inicio.AddDays(6)
+                fin = fechaF.Value.Date
+                Return True
+            End Function)
+
+        Assert.Empty(mensajes)
+        Assert.Equal(inicio.AddDays(6), fin)
+    End Sub
     <Fact>
     Public Sub GastosDelSimuladorPorConcepto()
         CostJobsTests.DatosSimulador("Pn", 1, "tblaccesostks")
