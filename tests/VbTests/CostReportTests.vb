@@ -147,6 +147,28 @@ Public Class CostReportTests
         Assert.Equal(60.0, CDbl(filas(0)(9)))
     End Sub
 
+    ' M50173, detailed: an order delivered in two movements, with a subproduct, lists each delivery
+    ' and the subproduct once.
+    <Fact>
+    Public Sub EntregasDetalladas_ListanCadaSubproductoUnaVez()
+        PreparaEmpresa()
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE, CCOSTOESTANDAR) VALUES (2, '2002', 'Retazo', 1, 1)")
+        Ejecuta("INSERT INTO subproducto (idprodpadr, idprodhijo) VALUES (1, 2)")
+        Ejecuta("INSERT INTO admDocumentos (CIDDOCUMENTO, CFOLIO, CIDDOCUMENTODE, CFECHA) VALUES (20, 7, 32, '2026-12-08'), (21, 8, 32, '2026-12-09')")
+        Ejecuta("INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTO, CIDDOCUMENTODE, CIDPRODUCTO, CUNIDADES, CTEXTOEXTRA1, CTEXTOEXTRA2, CIMPORTEEXTRA3) VALUES (200, 20, 32, 1, 8, '12A->OP', '', 1001), (201, 21, 32, 1, 2, '12A->OP', '', 1001), (202, 21, 32, 2, 1, '12A->OP', '', 1001)")
+        Ejecuta("INSERT INTO tblmovcostos (idmovim, tipo, ordprod, costo, idprodu01, iddocto, cantidad, fecha, concepto) VALUES (200, 'PT', '12A->OP', 7, 1, 20, 8, '2026-12-08', '1'), (201, 'PT', '12A->OP', 7, 1, 21, 2, '2026-12-09', '1')")
+        Dim mensajes As New List(Of String)
+        Dim filas = Reporte("Costo3ToolStripMenuItem_Click",
+            Sub(forma)
+                CType(Busca(forma, "rdbFolio"), RadioButton).PerformClick()
+                CType(Busca(forma, "cmbFolioInicio"), ComboBox).SelectedIndex = 0
+                CType(Busca(forma, "rdbEstandar"), RadioButton).Checked = True
+                CType(Busca(forma, "chkDetallado"), CheckBox).Checked = True
+            End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Assert.Equal({"1001", "1001", "2002"}, filas.Select(Function(r) r(1)).OrderBy(Function(c) c).ToArray())
+    End Sub
+
     ' M50171 "Consumos por órdenes de producción": the raw material the order's outputs consumed,
     ' valued at the cost of the movements.
     <Fact>
