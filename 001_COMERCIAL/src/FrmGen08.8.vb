@@ -19,7 +19,8 @@ Partial Public Class FrmGen08
             Dim ident As Int16 = 0
             For Each dr As DataRow In dtCatPlaneacion.Rows
                 If dr.RowState = DataRowState.Added Then 'insertar
-                    ident = ICLSDevuelveDts.DevuelveValor("MAX(ident)", "tblconceptostk", "WHERE clave = 'PNOP' AND ctipodoc = 70", "S")
+                    Dim str As String = ICLSDevuelveDts.DevuelveValor("MAX(ident)", "tblconceptostk", "WHERE clave = 'PNOP' AND ctipodoc = 70", "S").Trim
+                    If str <> "" AndAlso str <> "NULL" Then ident = CType(str, Int16)
                     ICLSManttoTablas.operacion("INSERT INTO tblconceptostk VALUES(" & ident + 1 & ", 'PNOP', '" & dr("descrip") & "', 'Planeacion', 70, 0)")
                 End If
 
@@ -74,7 +75,8 @@ Partial Public Class FrmGen08
             For Each dr As DataRow In dtCatIMoldes.Rows
                 If dr.RowState = DataRowState.Added Then 'insertar
                     Dim ident As Int16 = 0000
-                    ident = ICLSDevuelveDts.DevuelveValor("MAX(ident)", "tblconceptostk", "WHERE ctipodoc = 91", "S")
+                    Dim str As String = ICLSDevuelveDts.DevuelveValor("MAX(ident)", "tblconceptostk", "WHERE ctipodoc = 91", "S").Trim
+                    If str <> "" AndAlso str <> "NULL" Then ident = CType(str, Int16)
                     ICLSManttoTablas.operacion("INSERT INTO tblconceptostk VALUES(" & ident + 1 & ", '" & dr("clave") & "', ' ', 'Ingenieria', 91, 0)")
                 End If
 
