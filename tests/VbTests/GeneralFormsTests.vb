@@ -91,6 +91,27 @@ Public Class GeneralFormsTests
         Assert.Equal(2, CInt(Valor("SELECT idproces FROM tbloperarios WHERE codoper='OP7' AND idproces=2")))
     End Sub
 
+    ' M21009 "Operarios" (FrmGen19): after one operator is brought up by its code, another code
+    ' typed in shows only that operator's processes, and saving leaves the first one's rows his.
+    <Fact>
+    Public Sub Operarios_OtroCodigoMuestraSoloSusProcesos()
+        Empresa("Gen", "procesos", "tbloperarios")
+        Ejecuta("INSERT INTO procesos (nombre, clave) VALUES ('Corte', 'P1'), ('Pintura', 'P2')",
+                "INSERT INTO tbloperarios (codoper, nomoper, idproces) VALUES ('OP1', 'ANA', 1), ('OP1', 'ANA', 2), ('OP2', 'LUIS', 2)")
+        DesdeMenu("M21009", Sub(f)
+                                Dim codigo As TextBox = Control(Of TextBox)(f, "txtCodOper")
+                                For Each operario As String In {"OP1", "OP2"}
+                                    codigo.Focus()
+                                    codigo.Text = operario
+                                    Control(Of TextBox)(f, "txtNomOper").Focus()
+                                    Application.DoEvents()
+                                Next
+                                Assert.Equal({"Pintura", ""}, Control(Of DataGridView)(f, "DgvOperarios").Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) Convert.ToString(r.Cells("cNombrePross").Value)).ToArray)
+                                Pulsa(f, "tsbGuardar")
+                            End Sub)
+        Assert.Equal(2, CInt(Valor("SELECT COUNT(*) FROM tbloperarios WHERE codoper='OP1'")))
+    End Sub
+
     ' M21010 "Actividades" (FrmGen20): an unproductive activity is saved with its type and no
     ' process, and a second save updates it.
     <Fact>
