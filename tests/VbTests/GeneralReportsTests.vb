@@ -283,6 +283,22 @@ Public Class GeneralReportsTests
         Assert.True(Enumerable.Range(1, 20).Any(Function(r) {"5A->OP", "M1", "Molde vaso"}.All(Function(t) Enumerable.Range(1, 20).Any(Function(c) Convert.ToString(hoja.Cells(r, c).Value) = t))))
     End Sub
 
+    ' M50004 "Bitácora de producción" (FrmGen09): a job that starts before the period and ends
+    ' after it is listed too.
+    <Fact>
+    Public Sub BitacoraDeProduccion_ListaLaOrdenQueAbarcaElPeriodo()
+        Compania("tblconceptostk", "planea_produccion", "maquinas", "moldes", "procesos", "fecha_cliente", "dias_no_laborales", "planeaseries", "log_reprograma", "motivo_rep")
+        Producto(7, "P7", "Vaso")
+        Ejecuta("INSERT INTO procesos (clave, nombre) VALUES ('INY', 'Inyeccion')",
+                "INSERT INTO moldes (codigo_m, nombre, n_cav) VALUES ('MD1', 'Molde vaso', 4)",
+                "INSERT INTO planea_produccion (orden, folio, tipodoc, seriedoc, padre, codigo, seccion, idprodu01, maquina, molde, proceso, finicial, ffinal, tinicial, tfinal, statord, cancel_vir, serie, producir) VALUES " &
+                "(5, 'A', 'OP', '', '0', 'P7', 1, 7, 'M1', 'MD1', 'INY', '" & Now.AddDays(-2).ToString("yyyyMMdd") & "', '" & Now.AddDays(40).ToString("yyyyMMdd") & "', 1, 2, 0, 0, 1, 100)")
+        DesdeMenu("M50004", Sub(f)
+                                Espera(Function() Campo(Of Byte)(f, "datCargados") = 1 AndAlso Not Cargando(f))
+                                Assert.Equal({"5A->OP"}, Columna(Control(Of DataGridView)(f, "dgvReporteProd"), "ordenprod").ToArray)
+                            End Sub)
+    End Sub
+
     ' M50007 "Calendario de producción por pedidos" (FrmGen13): the order's products, then the
     ' chosen product's OPs with their machine and mould.
     <Fact>
