@@ -95,6 +95,22 @@ Public Class EngineeringJobsTests
         Assert.Equal(1, Consulta("SELECT clave FROM maquinas").Rows.Count)
     End Sub
 
+    ' FrmIng02: a machine whose planned production runs through today keeps working, not given its leave.
+    <Fact>
+    Public Sub CentroDeTrabajoConProduccionEnCursoNoSeDaDeBaja()
+        Empresa("Ing", "maquinas", "planea_produccion", "grupos")
+        Ejecuta("INSERT INTO maquinas (clave, nombre, consumo_kw, precio_kw, linea, estado) VALUES ('M1', 'Inyectora', 0, 0, 0, 0)",
+                "INSERT INTO planea_produccion (orden, folio, maquina, seccion, finicial, ffinal, cancel_vir) VALUES (15, 'A', 'M1', 1, '" & Today.AddDays(-1).ToString("yyyyMMdd") & "', '" & Today.AddDays(1).ToString("yyyyMMdd") & "', 0)")
+        Dim forma = NuevaForma("FrmIng02")
+        Muestra(forma,
+            Sub()
+                Elige(Busca(Of DataGridView)(forma, "DgvMaquinas"), 0)
+                Clic(forma, "tsbBaja")
+            End Sub, mensajes, DialogResult.Yes)
+        Assert.Contains(mensajes, Function(m) m.Contains("tiene producción asignada"))
+        Assert.Equal(0, CInt(Valor("SELECT estado FROM maquinas WHERE clave='M1'")))
+    End Sub
+
     ' M21005 "Grupos" (FrmIng04): the machines ticked with the mouse (the last one still in the cell's
     ' edit) join the shift and process chosen on Guardar; then one leaves.
     <Fact>
@@ -144,6 +160,24 @@ Public Class EngineeringJobsTests
             End Sub, mensajes, DialogResult.Yes)
         Assert.Contains(mensajes, Function(m) m.StartsWith("Para eliminar el centro de trabajo del grupo"))
         Assert.Equal(1, Consulta("SELECT Maquina FROM grupos").Rows.Count)
+    End Sub
+
+    ' FrmIng04: Eliminar while no group is listed does nothing.
+    <Fact>
+    Public Sub GruposEliminarSinGruposNoHaceNada()
+        Empresa("Ing", "procesos", "tblturnos", "maquinas", "grupos", "moldes_maquina")
+        Dim forma = NuevaForma("FrmIng04")
+        Dim fallo As Exception = Nothing
+        Muestra(forma,
+            Sub()
+                Try
+                    Clic(forma, "ToolStripButton7")
+                Catch ex As Exception
+                    fallo = ex
+                End Try
+            End Sub, mensajes, DialogResult.Yes)
+        Assert.Null(fallo)
+        Assert.Empty(mensajes)
     End Sub
 
     ''' <summary>Two products: the cap with its one-level structure on an operation of the injection process, the glass without one.</summary>
