@@ -223,6 +223,24 @@ Public Class EngineeringCatalogsTests
         Assert.Equal(0, Consulta("SELECT cidprodu01 FROM cat_sustitutos").Rows.Count)
     End Sub
 
+    ' FrmIng06: the substitute chosen before the raw material is the one saved.
+    <Fact>
+    Public Sub SustitutoElegidoAntesDeLaMateriaPrimaEsElQueSeGuarda()
+        Empresa("Ing", "estruc_producto", "cat_sustitutos")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CTIPOPRODUCTO) VALUES (1, 'TAPA', 'Tapa 38 mm', 1, 1), (2, 'RESINA', 'Resina PP', 1, 1), (3, 'RESINA2', 'Resina PE', 1, 1)",
+                "INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, cantidad, n_optimo, comp_mt) VALUES ('0', '1', '1', 1, 1, 1, '0'), ('1', '2', '1', 2, 2.5, 1, '3')")
+        Dim mensajes As New List(Of String)
+        DesdeMenu("M21006", Sub(f)
+                                For Each caja In {"txtCSustituto", "txtCMPrima", "txtCProducto"}
+                                    Escribe(f, caja, If(caja = "txtCMPrima", "RESINA", If(caja = "txtCSustituto", "RESINA2", "TAPA")))
+                                    Sale(Busca(f, caja))
+                                Next
+                                Pulsa(f, "tstGuardar")
+                            End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Assert.Equal("3", CStr(Valor("SELECT cidprodu03 FROM cat_sustitutos")))
+    End Sub
+
     ' M42005 "Marbetes" (FrmIng21): labels 101-150 are assigned to the order picked; more labels
     ' than the order has pending are refused.
     <Fact>
