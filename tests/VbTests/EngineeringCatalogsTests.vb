@@ -193,6 +193,31 @@ Public Class EngineeringCatalogsTests
         Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM moldes_maquina")))
     End Sub
 
+    ' FrmIng09: a relation whose order is planned ahead with no end day yet is kept, with the order named.
+    <Fact>
+    Public Sub RelacionConOrdenSinFechaFinalSeQueda()
+        Empresa("Ing", "estruc_producto", "moldes", "procesos", "moldes_maquina", "maquinas", "planea_produccion", "tblconceptostk")
+        TapaConRelaciones("('M1', 'Inyectora', 0)", "(1, '1', 'M1', 1, 12, 1020, 0, 1, 0, 1)")
+        Ejecuta("INSERT INTO planea_produccion (orden, folio, producto, idprodu01, maquina, seccion, finicial, cancel_vir) VALUES (15, 'A', '11', 1, 'M1', 1, '" & Today.AddDays(2).ToString("yyyyMMdd") & "', 0)")
+        Dim mensajes As New List(Of String)
+        Dim aviso As String = Nothing
+        Dim cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-MX")
+        DesdeMenu("M42002", Sub(f)
+                                EnLaConsulta(f, Function(consulta)
+                                            If aviso IsNot Nothing Then Return True
+                                            aviso = ""
+                                            Pulsa(consulta, "tstEliminar")
+                                            aviso = Busca(consulta, "lblMensajes").Text
+                                            Return True
+                                        End Function, mensajes, DialogResult.Yes)
+                            End Sub, mensajes, DialogResult.Yes)
+        Threading.Thread.CurrentThread.CurrentCulture = cultura
+        Assert.Equal({"¿Desea eliminar este registro?"}, mensajes)
+        Assert.Contains("Está programada la Orden: 15A", aviso)
+        Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM moldes_maquina")))
+    End Sub
+
     ' M21006 "Materia prima sustituta" (FrmIng06): the cap's resin gets its substitute, once; the
     ' query (FrmIng07, from the form's Consultar) shows it and deletes it.
     <Fact>
