@@ -314,14 +314,15 @@ Public Class PlanningJobsTests
         Assert.Equal({"M2|Inyectora 2|"}, Capacidad(False))
         Assert.Empty(mensajes)
     End Sub
-    ' M32004, an order already saved: typing its folio loads it; the changed quantity is saved on its line.
+    ' M32004, an order already saved: typing its folio loads it with its own remarks (not its line's)
+    ' and its total; the changed quantity is saved on its line.
     <Fact>
     Public Sub OrdenDeProduccionAbiertaPorFolioGuardaElCambio()
         DatosOrden(True)
-        Ejecuta("INSERT INTO transacciodocto (folio, serie, concep, fecha, codcteprov, observdoc, muestra) VALUES (1, '', 'OP', '20260306', 'STOCK', '', 0)",
-                "INSERT INTO transacciomovi (iddocto, consec, unidades, codprod, codalm, idprod, idalm, idunidad, observmov) VALUES (1, 2048, 100, 'TAPA', 'PT', 1, 1, 1, '')",
+        Ejecuta("INSERT INTO transacciodocto (folio, serie, concep, fecha, codcteprov, observdoc, muestra) VALUES (1, '', 'OP', '20260306', 'STOCK', 'Urgente', 0)",
+                "INSERT INTO transacciomovi (iddocto, consec, unidades, codprod, codalm, idprod, idalm, idunidad, observmov) VALUES (1, 2048, 100, 'TAPA', 'PT', 1, 1, 1, 'Azul')",
                 "INSERT INTO seguimiento (cfolio, ESTADO, depto, tipodoc, serie, partida) VALUES (1, 20, 'PLN', 'OP', '', 1)")
-        Dim cargada As String = Nothing
+        Dim cargada As String = Nothing, vista As String = Nothing
         DesdeMenu("M32004",
             Sub(f)
                 Dim folio = Control(Of TextBox)(f, "txtFolio")
@@ -329,12 +330,14 @@ Public Class PlanningJobsTests
                 folio.Text = "1"
                 Control(Of TextBox)(f, "txtObservOp").Focus()
                 Application.DoEvents()
+                vista = Control(Of TextBox)(f, "txtObservOp").Text & "|" & Control(Of TextBox)(f, "txtTotalProd").Text
                 Dim grid = Control(Of DataGridView)(f, "DgvPedidos")
                 cargada = Celda(grid, 0, "Ccodigo") & "|" & Celda(grid, 0, "Ccantidad") & "|" & Celda(grid, 0, "CidMov")
                 grid.Item("Ccantidad", 0).Value = "150"
                 Clic(f, "tsbGuardar")
             End Sub, mensajes)
         Assert.Equal({"Transacción realizada con éxito"}, mensajes)
+        Assert.Equal("Urgente|100.00", vista)
         Assert.Equal("TAPA|100|1", cargada)
         Assert.Equal(150.0, CDbl(Valor("SELECT unidades FROM transacciomovi WHERE idmovi = 1")))
         Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM transacciomovi")))
