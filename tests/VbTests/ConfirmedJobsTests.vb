@@ -112,6 +112,21 @@ Public Class ConfirmedJobsTests
         Assert.Equal(2, mensajes.Count)
     End Sub
 
+    ' M80005: Cerrar answered Yes with no key typed asks for the key and leaves the form usable to type it.
+    <Fact>
+    Public Sub CierreDeOrdenes_SinClaveLaFormaSigueUsable()
+        Ordenes(1)
+        Dim usable As Boolean
+        DesdeMenu("M80005",
+            Sub(f)
+                Espera(Function() f.ControlBox)
+                Clic(f, "tstCerrarOP")
+                usable = f.ControlBox AndAlso Control(Of MaskedTextBox)(f, "mskAcceso").Enabled
+            End Sub, mensajes, DialogResult.Yes)
+        Assert.True(usable)
+        Assert.Equal("5:1:|6:0:", Estados())
+    End Sub
+
     ' M20003: the units 7 and 9, the shipping sheet given on unit 9; unit 'unidad' picked in the
     ' list and deleted with the answer given; the units left.
     Private Function EliminaUnidad(ByVal unidad As Integer, ByVal respuesta As DialogResult) As String
