@@ -129,6 +129,7 @@ Public Class ScreenLayoutTests
     <InlineData("M21003", "Label1 TxtClave Label2 Label5")>
     <InlineData("M21003", "!tstAgregar LblInfo imgInfo")>
     <InlineData("M10005", "!btnConcepto LblInfo picMensajes")>
+    <InlineData("M80005", "mskAcceso chkOProgramadas chkOCerradas")>
     <InlineData("M42002", "tstMenu Label4 Label9 txtCProducto cmdF3Producto Label5 txtNomProducto Label1 txtCMolde cmdF3Molde txtNomMolde Label6 txtCMaquina cmdF3Maquina txtNomMaquina Label13 rdoCiclos txtCiclo txtPxH")>
     Public Sub TheScreenShowsTheControlsOfItsJob(ByVal item As String, ByVal controles As String)
         EmpresaCompleta()
