@@ -75,7 +75,6 @@ Partial Public Class FrmIng22
 
                     ' The DBF folder sits on the client's C drive as seen through the remote
                     ' session share.
-                    dbfConn = New OleDb.OleDbConnection
                     ''Conexión al DBF
                     dbfConn = New OleDb.OleDbConnection("Provider=VFPOLEDB.1;Data Source=\\tsclient\C\cuponprod;mode=share deny Read;BackGroudFetch=Yes")
                     ' If the open fails, the catch shows the error. Nothing is then deleted,

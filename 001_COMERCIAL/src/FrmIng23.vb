@@ -12,7 +12,6 @@ Public Class FrmIng23
     'Manejo de valores
     Dim sValorAnt As String
     Dim sValorNue As String
-    Dim aFormulaAnt() As String
     Dim dtFormula As DataTable
 #End Region
 
@@ -160,11 +159,9 @@ Public Class FrmIng23
 
             dtFormula = iCLSdevuelveDts.DevuelveDTS("formula,idformula", "tblFormulas", "where idnomform=" & sidNombre, 0).Tables(0)
             DgvFormulas.Rows.Clear()
-            ReDim aFormulaAnt(dtFormula.Rows.Count - 1)
             For g As Integer = 0 To dtFormula.Rows.Count - 1
                 Dim iFila As Integer = DgvFormulas.Rows.Add(dtFormula(g).Item(0).ToString.Trim, dtFormula(g).Item(1))
                 DgvFormulas.Rows(iFila).Tag = dtFormula(g).Item(0).ToString.Trim
-                aFormulaAnt(g) = dtFormula(g).Item(0).ToString.Trim
             Next
             sOperacion = "Actualiza"
 

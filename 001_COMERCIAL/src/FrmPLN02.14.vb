@@ -111,7 +111,7 @@ Partial Public Class FrmPln02
                     ' Matching files are copied here only so they can be listed and given icons.
                     ' The double-click handler opens them from the company folder instead.
                     Dim tmpRuta As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
-                    If Directory.Exists(tmpRuta) = False Then Directory.CreateDirectory(tmpRuta)
+                    Directory.CreateDirectory(tmpRuta)
                     For Each Lista In directory_Info.GetFiles()
                         If Lista.Name.Contains("-") Then
                             ' A file matches when its name up to the last "-" equals the product

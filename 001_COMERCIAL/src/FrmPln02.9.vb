@@ -76,9 +76,7 @@ Partial Public Class FrmPln02
                     If ValidaUsuario(Trim(mskAcceso.Text)) = True Then
                         Dim idmotivS As Integer = Me.CboMotivoS.SelectedValue
                         Dim bndSuspen As Short = cEstadoPed
-                        ' Lote is re-read from the same segment used above, and this value
-                        ' drives the log, the state re-read and the cost updates.
-                        Lote = sLote.Substring(sLote.IndexOf(IdCOnceptoOP) + 3, 3)
+                        ' Lote, read above, drives the log, the state re-read and the cost updates.
                         IClsManttoTablas.mtoSeguimientoLog(nOrden, cEstadoPed, ESTADO_SUSPENDIDO, idmotivS, "", ".F.", ".F.", Cod, Me.txtSerieDoc.Text, Lote)
                         'Establece lote en cero de la op.
                         IClsManttoTablas.operacion("update seguimiento set explo=0 where cfolio=" & nOrden & " and tipodoc='" & Cod.Replace("'", "''") & "' and SERIE='" & sSerie.Replace("'", "''") & "' and tipodoc='" & Cod.Replace("'", "''") & "'")

@@ -7,7 +7,6 @@ Partial Public Class FrmPln03
     Private bandera As Byte
     Private lOrdProd As List(Of String)
     Private infoMantto() As mantto
-    Private menuMapa As ContextMenuStrip
     Private preMapa As ToolTip
 
     Friend WithEvents Panel5 As System.Windows.Forms.Panel
@@ -105,9 +104,8 @@ Partial Public Class FrmPln03
                 ' maintenance cells open no menu here.
                 If DgvMapa.Rows(e.RowIndex).Cells(e.ColumnIndex).Style.BackColor = Panel6.BackColor Or DgvMapa.Rows(e.RowIndex).Cells(e.ColumnIndex).Style.BackColor = Panel11.BackColor Then 'PANEL PLANEADO
                     'ORDENES
-                    If menuMapa IsNot Nothing Then menuMapa.Dispose()
+                    If Me.ContextMenuStrip IsNot Nothing Then Me.ContextMenuStrip.Dispose()
                     Dim cntmenustrip As New ContextMenuStrip
-                    menuMapa = cntmenustrip
                     ' The strip also becomes the form's context menu, so a later right-click on
                     ' the form shows the last menu built.
                     Me.ContextMenuStrip = cntmenustrip

@@ -172,7 +172,7 @@ Partial Public Class FrmPln06
 
                     ' Each product sharing the mold gets one step. A code already in the grid has
                     ' its quantity overwritten on the row where it was found; a new code is appended
-                    ' with the edited row's warehouse and quantity. renglonN advances every step.
+                    ' with the edited row's warehouse and quantity.
                     For I = 0 To DtOrdenProduccion.Rows.Count - 1
                         Tipo = 0
 
@@ -192,8 +192,6 @@ Partial Public Class FrmPln06
                             ' warehouse, quantity, product id.
                             DgvPedidos.Rows.Add(DtOrdenProduccion(I)(0), DtOrdenProduccion(I)(1), Almacen, Cantidad, DtOrdenProduccion(I)(4))
                         End If
-
-                        renglonN = renglonN + 1
                     Next
 
                     ' Tipo holds only the last product's result, so a blank entry row is added

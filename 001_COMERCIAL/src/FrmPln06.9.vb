@@ -76,19 +76,7 @@ Partial Public Class FrmPln06
         If (rdbPzaOrd.Checked = True) Then
             If (Asc(e.KeyChar) = 46) = False Then
                 If Asc(e.KeyChar) = 8 Then
-                    If txtDivPart.Text.Contains(".") Then
-                        e.Handled = False
-                        Dim var = txtDivPart.Text.Split(".")
-                        If var.Length = 1 Then
-                            var(1) = var(0)
-                            var(0) = "0"
-                        End If
-                        If var(1).Length < 6 Then
-                            e.Handled = False
-                        End If
-                    End If
-
-
+                    ' Backspace passes.
                 ElseIf (Asc(e.KeyChar) < 48 Or Asc(e.KeyChar) > 57) Then
                     e.Handled = True
                 End If

@@ -266,15 +266,11 @@ Public Class FrmRh01
         End Try
     End Sub
     Private Sub GuardarDatos(ByVal concepto As String, ByVal turno As Short, ByVal fecha As Date, ByVal clvMaquina As String, ByVal idtblConcepto As Short, ByVal idtblTurno As Short)
-        Try
-            If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                ICLSManttoTablas.operacion("INSERT INTO dias_no_laborales VALUES ({^" & fecha.ToString("yyyy/MM/dd") & "}, " & turno & ", '" & Replace(concepto, "'", "''") & "', '" & Replace(clvMaquina, "'", "''") & "', " & idtblConcepto & ", " & idtblTurno & ")")
-            Else
-                ICLSManttoTablas.operacion("INSERT INTO dias_no_laborales VALUES ('" & fecha.ToString("yyyyMMdd") & "', " & turno & ", '" & Replace(concepto, "'", "''") & "', '" & Replace(clvMaquina, "'", "''") & "', " & idtblConcepto & ", " & idtblTurno & ")")
-            End If
-        Catch ex As Exception
-            Throw
-        End Try
+        If OdbConnection.sTipoSistema = "AdminPAQ" Then
+            ICLSManttoTablas.operacion("INSERT INTO dias_no_laborales VALUES ({^" & fecha.ToString("yyyy/MM/dd") & "}, " & turno & ", '" & Replace(concepto, "'", "''") & "', '" & Replace(clvMaquina, "'", "''") & "', " & idtblConcepto & ", " & idtblTurno & ")")
+        Else
+            ICLSManttoTablas.operacion("INSERT INTO dias_no_laborales VALUES ('" & fecha.ToString("yyyyMMdd") & "', " & turno & ", '" & Replace(concepto, "'", "''") & "', '" & Replace(clvMaquina, "'", "''") & "', " & idtblConcepto & ", " & idtblTurno & ")")
+        End If
     End Sub
     Private Sub LimpiarComboBox(ByRef combo As ComboBox)
         combo.Items.Clear()

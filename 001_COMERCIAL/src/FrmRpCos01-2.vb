@@ -76,22 +76,9 @@ Partial Public Class FrmRpCos01
                     ' row has been loaded.
                     Dim consulta = From lFoliOP In dtFolOp Where lFoliOP.Field(Of Date)("fecha") >= fechaI AndAlso lFoliOP.Field(Of Date)("fecha") <= fechaF Select New With {.ident = lFoliOP.Field(Of Object)("ident")}
                     Dim longitudFol As Integer = consulta.Count
-                    Dim contador As Integer = 1
                     If longitudFol > 0 Then
                         ' folioInicial is the lowest ident and folioFinal the highest ident among
                         ' the matching rows. With one row, both ends take that ident.
-                        For Each sFolOp In consulta
-                            If longitudFol = 1 Then
-                                folioInicial = sFolOp.ident
-                                folioFinal = sFolOp.ident
-                                Exit For
-                            ElseIf contador = 1 Then
-                                folioInicial = sFolOp.ident
-                            ElseIf contador = longitudFol Then
-                                folioFinal = sFolOp.ident
-                            End If
-                            contador += 1
-                        Next
                         folioInicial = consulta.Min(Function(x) CLng(x.ident)).ToString
                         folioFinal = consulta.Max(Function(x) CLng(x.ident)).ToString
                         siOP = 1

@@ -51,7 +51,6 @@ Partial Public Class FrmRptDsj03
             Else
                 sCol(iDia + 25 - 1) = FormatNumber(dtImp.Rows(iReg)("cantidad"), iDecimalesUnidades, TriState.False, TriState.True, TriState.True)
                 dTotCost = dTotCost + dtImp.Rows(iReg)("cost_act")
-                sFechaAct = dtImp.Rows(iReg)("nomactiv").ToString.Trim
                 sCol(19 - 2) = FormatNumber(dTotCost, iDecimalesUnidades, vbFalse, vbFalse, 0)
             End If
             ' Every query row produces its own sheet row, in both branches.
