@@ -47,9 +47,9 @@ Public Class AlmPrdIngFormsTests
         Muestra(forma,
             Sub()
                 Dim caja = Busca(Of TextBox)(forma, "txtCodigoP")
-                GetType(Control).GetMethod("OnKeyDown", Privado).Invoke(caja, {New KeyEventArgs(Keys.T)})
+                StructureHandlersTests.Evento(caja, "OnKeyDown", New KeyEventArgs(Keys.T))
                 caja.Text = "TAPA"
-                GetType(Control).GetMethod("OnLostFocus", Privado).Invoke(caja, {EventArgs.Empty})
+                StructureHandlersTests.Evento(caja, "OnLostFocus", EventArgs.Empty)
                 nombre = Busca(Of TextBox)(forma, "txtNombreP").Text
                 id = Busca(Of TextBox)(forma, "txtIdProd").Text
             End Sub, mensajes)
