@@ -247,9 +247,10 @@ Public Class FrmIng18
 
 
         dttMoldeProd = ICLSdevuelveDTS.DevuelveDTS("idprodu01", " moldeintegrador ", "WHERE id_molde = " & idMolde & " and idprodu01 = " & idProducto, 5).Tables(0)
-        ' Rejects the product if it is already pending in this session or already stored for the
-        ' mold, so the same link is never inserted twice.
-        If ltProductos.Contains(idProducto) = 0 And dttMoldeProd.Rows.Count = 0 Then
+        ' Rejects the product if it is already pending in this session or stored for the mold and
+        ' not removed in this session, so the same link is never inserted twice. A removed link is
+        ' deleted by Guardar before the pending ones are inserted.
+        If ltProductos.Contains(idProducto) = 0 And (dttMoldeProd.Rows.Count = 0 Or ltDeletedProductos.Contains(idProducto)) Then
             ltProductos.Add(idProducto)
             dgvMoldeProductos.Rows.Add(New Object() {codigoProducto, nombreProducto})
 
