@@ -123,7 +123,7 @@ Public Class FrmIng11
 
         ' The next number is the highest moldes id plus one. With 9 as highest id the result is
         ' OP10, "OPERACION 10" and "OP0-000-000-10". With 3 it is OP04.
-        cont = CInt(ICLSdevuelveDts.DevuelveValor("ISNULL(MAX(id_molde),0)", "moldes", "", "I"))
+        cont = CInt(ICLSdevuelveDts.DevuelveValor("MAX(id_molde)", "moldes", "", "I"))
 
         'Para codigo_m
         cont = cont + 1

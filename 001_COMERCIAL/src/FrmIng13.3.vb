@@ -194,11 +194,6 @@ Partial Public Class FrmIng13
                             idd -= 1
                             d1 = 0
                         End If
-                    Else
-                        If ctd > -1 Then
-                            d1 = FormatNumber(d1 + tgvListaMat.Item("cCostoTot", idd).Value, iDecimalesUnidades, TriState.True, TriState.True, TriState.False)
-                            tgvListaMat.Item("cCostoUni", ctd).Value = FormatNumber(d1, iDecimalesUnidades, TriState.True, TriState.True, TriState.True)
-                        End If
                     End If
                 Next
 

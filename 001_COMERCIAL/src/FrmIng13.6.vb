@@ -154,13 +154,11 @@ Partial Public Class FrmIng13
             ' This child's scaled quantity is passed down so that its own children multiply by
             ' it. The recursion follows the child's optimal root structure.
             If (dsEstrucHijo(fila).Item("comp_mt").ToString.Trim = "4" Or dsEstrucHijo(fila).Item("comp_mt").ToString.Trim = "2" Or dsEstrucHijo(fila).Item("comp_mt").ToString.Trim = "1") Then
-                Dim dCanNieto As Double = dCanPadreHijo
                 Dim sCodHijo As String = ICLSDevuelveDts.DevuelveValor("codigo", "ESTRUC_PRODUCTO", "WHERE Idprodu01=" & Trim(dsEstrucHijo(fila).Item("cidproducto")) & " and N_Optimo=1  and padre='0'", "S").Trim
                 nHijo.Expand()
-                iRenPadre = iRen - 1
-                Dim iRenHijo As Integer = iRenPadre
+                Dim iRenHijo As Integer = iRen - 1
                 Dim sPHijo As String = dsEstrucHijo(fila).Item("ccodigoprod").ToString.Trim()
-                recursiveHijo(sCodHijo, sPHijo, dCanNieto, nHijo)
+                recursiveHijo(sCodHijo, sPHijo, dCanPadreHijo, nHijo)
                 ' This level's running total goes into the first column of row iRenHijo and into
                 ' the form-wide dCostoComp.
                 Me.tgvListaMat(0, iRenHijo).Value = FormatNumber(dCostoTotHijo, OdbConnection.iDecimalesUnidades, TriState.True, TriState.False, TriState.False)

@@ -101,7 +101,6 @@ Partial Public Class FrmIng13
     ''' Bloquear = 0.
     ''' </summary>
     Private Const Bloquear As Integer = 1
-    Dim iRenPadre As Integer
 
 
     Private Sub tstSalir_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tstSalir.Click
@@ -131,7 +130,6 @@ Partial Public Class FrmIng13
         sCodPadre = ""
         dCostoComp = 0
         iRen = 0
-        iRenPadre = 0
     End Sub
 
     ''' <summary>

@@ -156,16 +156,18 @@ Public Class FrmIng21
                     TxtNombreProducto.Text = Tbl(0).Item(2).ToString.Trim
                     TxtTotalProducir.Text = Tbl(0).Item(3).ToString.Trim
                 End If
-                ' Sums the labels already assigned to this order.
-                Dim marbetesRestantes As Integer = iClsDevuelveDts.DevuelveValor("sum(marb_total) as sumaMarbetes ", "tblMarbetes ", "where id_docto= " & CLng(TxtIdDocto.Text.Trim), "I").Trim
-                ' Pending equals the total to produce minus the labels already assigned. For
-                ' example, 1000 to produce with 300 already labelled gives 700.
-                Pendientes = CInt(TxtTotalProducir.Text.Trim) - marbetesRestantes
-                txtPendientes.Text = Pendientes.ToString
+                CalculaPendientes()
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
+    End Sub
+    ' Pending equals the total to produce minus the labels already assigned to this order. For
+    ' example, 1000 to produce with 300 already labelled gives 700.
+    Private Sub CalculaPendientes()
+        Dim marbetesRestantes As Integer = iClsDevuelveDts.DevuelveValor("sum(marb_total) as sumaMarbetes ", "tblMarbetes ", "where id_docto= " & CLng(TxtIdDocto.Text.Trim), "I").Trim
+        Pendientes = CInt(TxtTotalProducir.Text.Trim) - marbetesRestantes
+        txtPendientes.Text = Pendientes.ToString
     End Sub
     Private Sub btnFolio_Click(sender As Object, e As EventArgs) Handles btnFolio.Click
         Try
@@ -236,9 +238,7 @@ Public Class FrmIng21
                 ' delete, then the inputs are cleared and the next save is an insert.
                 TxtIdMarbete.Clear()
                 llenar()
-                Dim marbetesRestantes As Integer = iClsDevuelveDts.DevuelveValor("sum(marb_total) as sumaMarbetes ", "tblMarbetes ", "where id_docto= " & CLng(TxtIdDocto.Text.Trim), "I").Trim
-                Pendientes = CInt(TxtTotalProducir.Text.Trim) - marbetesRestantes
-                txtPendientes.Text = Pendientes.ToString
+                CalculaPendientes()
                 limpiar()
             End If
         Else
@@ -271,9 +271,7 @@ Public Class FrmIng21
                         ' Reloads the saved ranges and the pending count for the order, then clears
                         ' the inputs for the next entry.
                         llenar()
-                        Dim marbetesRestantes As Integer = iClsDevuelveDts.DevuelveValor("sum(marb_total) as sumaMarbetes ", "tblMarbetes ", "where id_docto= " & CLng(TxtIdDocto.Text.Trim), "I").Trim
-                        Pendientes = CInt(TxtTotalProducir.Text.Trim) - marbetesRestantes
-                        txtPendientes.Text = Pendientes.ToString
+                        CalculaPendientes()
                         limpiar()
                     Else
                         ICLSLlenaControl.Mensaje(LblInfo, picMensajes, "Datos incorrectos el total de marbetes no puede ser negativo o 0", Tipo_Mensaje.Error_base)

@@ -59,7 +59,7 @@ Partial Public Class FrmIng22
                                 For k As Integer = 0 To txtNoCupones.Text - 1 Step 1
 
                                     IClsManttoTablas.operacion("Insert Into tblCupones (Id_docto, Id_prod, Id_act, Num_bulto, Num_piezas, Total_bult, Total_prod, Cod_barra, Fecha_crea, Id_user, Impreso, Estatus, Tipo_cupon, Id_ConImp, Min_CI, Id_proceso) 
-                                                         values (" & NumSql(TxtIdDocto.Text) & ", " & NumSql(TxtIdProd.Text) & ", " & NumSql(txtIdActividad.Text) & ", 0, 0, " & NumSql(txtTotalBultos.Text) & ", " & NumSql(TxtTotalProducir.Text) & ", " & codBarra & ", '" & Date.Now.ToString("yyyy-MM-dd") & "', " & IdUser & ", 0, 1, " & NumSql(lblIdTipoCupon.Text) & ", " & NumSql(txtIdTiempoImp.Text) & ", " & NumSql(txtMinutosImp.Text) & ", " & NumSql(txtIdProceso.Text) & ")")
+                                                         values (" & ValorNumerico(TxtIdDocto.Text) & ", " & ValorNumerico(TxtIdProd.Text) & ", " & ValorNumerico(txtIdActividad.Text) & ", 0, 0, " & ValorNumerico(txtTotalBultos.Text) & ", " & ValorNumerico(TxtTotalProducir.Text) & ", " & codBarra & ", '" & Date.Now.ToString("yyyy-MM-dd") & "', " & IdUser & ", 0, 1, " & ValorNumerico(lblIdTipoCupon.Text) & ", " & ValorNumerico(txtIdTiempoImp.Text) & ", " & ValorNumerico(txtMinutosImp.Text) & ", " & ValorNumerico(txtIdProceso.Text) & ")")
                                     Generar_Bitacora(TxtIdDocto.Text.Trim, TxtFolio.Text.Trim, IdUser, txtIdActividad.Text, codBarra, lblIdTipoCupon.Text,
                                                      "CREACIÓN DE CUPÓN IMPRODUCTIVO", txtIdProceso.Text, txtIdTiempoImp.Text)
                                     codBarra += 1
@@ -136,10 +136,6 @@ Partial Public Class FrmIng22
         End Try
 
     End Sub
-
-    Private Function NumSql(ByVal valor As String) As String
-        Return Convert.ToDouble(valor.Trim()).ToString(System.Globalization.CultureInfo.InvariantCulture)
-    End Function
 
     Private Sub TsbNuevo_Click(sender As System.Object, e As System.EventArgs) Handles TsbNuevo.Click
         Try
