@@ -379,7 +379,6 @@ Public Class FrmGen20
                                 Dim itipoact As Integer
                                 If cadena(4) = "P" Or cadena(4) = "p" Then
                                     itipoact = 1
-                                    iCodProceso = iCLSdevuelveDts.DevuelveValor("id_pross", "procesos", "where nombre = '" & EscapaComillas(cadena(5)) & "'", "S")
                                     Visualcadena = "P"
                                 ElseIf cadena(4) = "I" Or cadena(4) = "i" Then
                                     itipoact = 2
@@ -446,8 +445,6 @@ Public Class FrmGen20
             If Not DgvActividades.Rows(iIndex).IsNewRow AndAlso actividad = DgvActividades.Item(0, iIndex).Value.ToString().Trim() Then
                 bValida = False
                 Exit While
-            Else
-                bValida = True
             End If
             iIndex = iIndex + 1
         End While

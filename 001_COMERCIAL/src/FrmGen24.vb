@@ -60,11 +60,7 @@ Public Class FrmGen24
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles btnGuardarSemanas.Click
 
         Dim result As Integer = MessageBox.Show("Esta información ya no podrá ser modificada", "¡Importante!", MessageBoxButtons.OKCancel, MessageBoxIcon.Warning)
-        ' If it is Cancel - ABORT the action
-
-        If result = DialogResult.Cancel Then
-
-        ElseIf result = DialogResult.OK Then
+        If result = DialogResult.OK Then
 
             btnGenerar.Enabled = True
             btnGuardarSemanas.Enabled = False
