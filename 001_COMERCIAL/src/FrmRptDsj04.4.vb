@@ -270,6 +270,7 @@ Partial Public Class FrmRptDsj04
                     Else
                         'lanzamos un mensaje de "No se puede ejecutar el reporte, corrija los parámetros"
                         iCLSLlenaControl.Mensaje(LblInfo, PicMsg, "No se puede ejecutar el reporte, corrija los parámetros", 5)
+                        incidencia = 0
                         Exit Sub
                     End If
                 Else
@@ -291,13 +292,12 @@ Partial Public Class FrmRptDsj04
             Dim finSem As Integer = Convert.ToInt32(cbSemanaFin.Text)
             If finSem < iniSem Then
                 iCLSLlenaControl.Mensaje(LblInfo, PicMsg, "La semana final no puede ser menor a la inicial", 61)
-                ' Any nonzero value blocks the report. A valid start week still sets 4 here, so
-                ' the run stays blocked until the end-week handler sets 0.
+                ' Any nonzero value blocks the report. A valid start week sets 0 here.
                 incidencia = 3
                 Exit Sub
             Else
                 iCLSLlenaControl.Mensaje(LblInfo, PicMsg, "", 63)
-                incidencia = 4
+                incidencia = 0
             End If
         End If
     End Sub
@@ -312,9 +312,8 @@ Partial Public Class FrmRptDsj04
                 Exit Sub
             Else
                 iCLSLlenaControl.Mensaje(LblInfo, PicMsg, "", 6)
-                ' This is the only place in this class that sets incidencia back to 0. Every other
-                ' assignment leaves a nonzero value, and any nonzero value blocks the next run at
-                ' the InvalidFilter check.
+                ' A valid week range sets incidencia back to 0. Any nonzero value blocks the next
+                ' run at the InvalidFilter check.
                 incidencia = 0
             End If
         End If
@@ -332,9 +331,9 @@ Partial Public Class FrmRptDsj04
             cbSemanaFin.Enabled = False
             iCLSLlenaControl.Mensaje(LblInfo, PicMsg, "", 5)
             llenaFiltroSemanas()
-            ' Unchecking the week filter leaves incidencia nonzero. The next run is blocked until
-            ' an end week is picked again.
-            incidencia = 2
+            ' Unchecking the week filter clears incidencia, since the week range no longer
+            ' applies.
+            incidencia = 0
         End If
     End Sub
 
