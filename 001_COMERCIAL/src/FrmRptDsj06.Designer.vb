@@ -709,7 +709,7 @@ Partial Class FrmRptDsj06
         Me.gb1.Controls.Add(Me.Panel3)
         Me.gb1.Location = New System.Drawing.Point(-393, 251)
         Me.gb1.Name = "gb1"
-        Me.gb1.Size = New System.Drawing.Size(-393, 120)
+        Me.gb1.Size = New System.Drawing.Size(393, 120)
         Me.gb1.TabIndex = 15
         Me.gb1.TabStop = False
         '
