@@ -511,7 +511,7 @@ Public Class FrmRptIng21
 
             For z As Integer = 0 To Me.dgvConsolidado.RowCount - 2
                 columna = 1
-                For i As Integer = 0 To Me.dgvConsolidado.ColumnCount - 2
+                For i As Integer = 0 To Me.dgvConsolidado.ColumnCount - 1
                     Hoja.Range(Hoja.Cells(fila, columna), Hoja.Cells(fila, columna)).BorderAround(Missing.Value, Excel.XlBorderWeight.xlThin, 48, Missing.Value)
                     Hoja.Cells(fila, columna) = Me.dgvConsolidado.Item(i, z).Value
                     columna = columna + 1
