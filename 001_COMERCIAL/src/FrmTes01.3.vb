@@ -107,7 +107,7 @@ Partial Public Class FrmTes01
                             Do While iP < iElementos
                                 If DgvPedidos.Item(4, iP).Value = "" Then
                                 Else
-                                    seguimientos(109, Str(CmbTipoDoc.SelectedValue), iP + 2)
+                                    seguimientos(109, Str(CmbTipoDoc.SelectedValue), iP + 1)
                                 End If
                                 iP += 1
                             Loop
@@ -121,7 +121,7 @@ Partial Public Class FrmTes01
 
                                 If DgvPedidos.Item(5, iP).Value = "" Then
                                 Else
-                                    seguimientos(109, Str(CmbTipoDoc.SelectedValue), iP + 3)
+                                    seguimientos(109, Str(CmbTipoDoc.SelectedValue), iP + 1)
                                 End If
 
                                 iP += 1
