@@ -90,10 +90,10 @@ Partial Public Class FrmTes01
             Dim FechaAux As Date
 
             For i As Integer = 0 To DgvPedidos.RowCount - 1
-                ' Rows with an empty first column are skipped. Rows with an empty second column
-                ' are listed as having no customer date.
+                ' Rows with an empty first column are skipped. Rows with an empty customer-date
+                ' column are listed as having no customer date.
                 If DgvPedidos.Item(0, i).Value <> "" Then
-                    If DgvPedidos.Item(1, i).Value = "" Then
+                    If DgvPedidos.Item(8, i).Value = "" Then
                         correcto = correcto & DgvPedidos.Rows(i).Cells(1).Value & " --> " & DgvPedidos.Rows(i).Cells(2).Value & Chr(13)
                     Else
                         ' A Valor of zero, non-numeric or "NULL" turns the lead-day check off for
@@ -101,10 +101,9 @@ Partial Public Class FrmTes01
                         If Val(DiasAux) = 0 Or DiasAux = "NULL" Then
                         Else
                             Dim FechaComp As Date = IClsLlenaControl.FechaServer
-                            correcto = ""
                             ' Both dates are cut to short dates so the time of day does not change
                             ' the count.
-                            FechaAux = FormatDateTime(CDate(DgvPedidos.Item(5, i).Value), DateFormat.ShortDate)
+                            FechaAux = FormatDateTime(CDate(DgvPedidos.Item(8, i).Value), DateFormat.ShortDate)
                             Dim FechaSer As Date = FormatDateTime(IClsLlenaControl.FechaServer, DateFormat.ShortDate)
                             ' Counts days from the server date to the line's customer date. A date
                             ' 3 days ahead gives 3, and with Valor 5 the line is reported as
