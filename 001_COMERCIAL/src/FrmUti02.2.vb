@@ -196,6 +196,7 @@ Partial Public Class FrmUti02
         Dim dt As New DataTable
         Dim cSQL As String
         ODBConnectionAdm.Open()
+        Try
         ' Only companies with an id above 1 are listed. Names and folders are trimmed inside the
         ' query, and Identificador carries the company's data folder that later fills txtRuta.
         cSQL = "SELECT cidempresa as Codigo, alltrim(Cnombree01) as Descripcion,alltrim(Crutadatos) as Identificador From MGW00001 WHERE cidempresa>1"
@@ -215,7 +216,9 @@ Partial Public Class FrmUti02
             txtCodigoP.Text = FrmGen002_Busquedas.GDescripcion
             txtRuta.Text = FrmGen002_Busquedas.Gidentificador.Trim
         End If
-        ODBConnectionAdm.Close()
+        Finally
+            ODBConnectionAdm.Close()
+        End Try
     End Sub
 
 End Class
