@@ -24,6 +24,7 @@ Partial Public Class FrmUti02
                     Dim Dtbdatos As New DataTable
                     Dim AdpDatos As New OleDb.OleDbDataAdapter(strConsulta, ODBConnectionAdm)
                     AdpDatos.Fill(Dtbdatos)
+                    ODBConnectionAdm.Close()
 
                     pgbTablas.Maximum = 2
                     pgbTablas.Minimum = 0
@@ -184,6 +185,8 @@ Partial Public Class FrmUti02
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+        Finally
+            If ODBConnectionAdm IsNot Nothing Then ODBConnectionAdm.Close()
         End Try
     End Sub
 
