@@ -14,7 +14,7 @@ Partial Public Class FrmUti02
         Dim oDatAdap As New OleDb.OleDbDataAdapter(sCadSQL, ODBConnectionAdm)
         oDatAdap.Fill(dt)
         If dt.Rows.Count > 0 Then
-            Return dt(0)(0)
+            Return dt.Rows(0)(0).ToString()
         Else
             ' A query with no rows yields "0" rather than an empty string, so callers always get a
             ' value.
@@ -62,7 +62,7 @@ Partial Public Class FrmUti02
         vaciarOpc()
         pnlMenu.Enabled = True
         pnlBuscaProd.Enabled = True
-        pnlConfig.Visible = True
+        pnlConfig.Visible = False
     End Sub
 
     ''' <summary>
