@@ -47,6 +47,11 @@ Partial Public Class FrmVts01
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         IClsLlenaControl.Mensaje(LblInfo, picMensajes, "", 2)
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message)
+            Close()
+            Exit Sub
+        End If
         IClsLlenaControl.BloqueaControl(Me, 0)
         bandera = TipoOperacion.Nuevo
         ' An order number already in the box is looked up only here, once the tables exist.
