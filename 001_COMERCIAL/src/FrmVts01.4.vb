@@ -8,7 +8,7 @@ Partial Public Class FrmVts01
             limpia()
             txtPwd.Enabled = True
 
-            Dim result = (From pedido In dtDocumento.AsEnumerable Join producto In dtProducto.AsEnumerable On pedido("CIDPRODU01") Equals producto("CIDPRODU01") Where pedido.Field(Of Integer)("Cidalmacen") <> 13 Select pedido, producto)
+            Dim result = (From pedido In dtDocumento.AsEnumerable Join producto In dtProducto.AsEnumerable On pedido("CIDPRODU01") Equals producto("CIDPRODU01") Where pedido.Field(Of Integer)("Cidalmacen") <> 13 And pedido.Field(Of [Object])("Cfolio").ToString = TxtNoPedido.Text Select pedido, producto)
 
             Dim idM As Integer = 0
             Dim dtClie As DataTable
@@ -99,7 +99,7 @@ Partial Public Class FrmVts01
                 estatusPedido = dt.Rows(0).Item(1)
                 ChkEtiqueta.Checked = dt.Rows(0).Item(2)
                 ChkReetiqueta.Checked = dt.Rows(0).Item(3)
-                CmbMotivo.SelectedValue = dt(0).Item(4)
+                CmbMotivo.SelectedValue = dt.Rows(0).Item(4)
             End If
 
             If estado = 0 Then
@@ -164,7 +164,7 @@ Partial Public Class FrmVts01
                 End If
 
                 IClsManttoTablas.operacion("UPDATE MGW10008 SET Ccancelado=1,Cafectado=0,Cimpreso =1 " & _
-                                           "WHERE cfolio = " & TxtNoPedido.Text & " AND Cidconce01 = " & tipoDocto)
+                                           "WHERE cfolio = " & TxtNoPedido.Text & " AND CIDDOCUM01 = " & idDetalle)
 
                 motivo = CmbMotivo.SelectedValue
                 seguimientos(6, motivo)
