@@ -155,9 +155,9 @@ Partial Public Class FrmVts01
                     End If
 
                     Dim resultadito As System.Data.DataTable
-                    resultadito = IClsDevuelveDts.DevuelveDTS("E.Clave,S.Estado,S.Etiquetas,S.Agrupa_lot,S.Observacio", "tblconceptostk as E INNER JOIN seguimiento as S ON E.Ident=S.Estado ", "WHERE Cfolio=" & folioPedido.ToString(CultureInfo.InvariantCulture) & "AND E.ctipodoc=10", 3).Tables(0)
+                    resultadito = IClsDevuelveDts.DevuelveDTS("E.Clave,S.Estado,S.Etiquetas,S.Agrupa_lot,S.Observacio", "tblconceptostk as E INNER JOIN seguimiento as S ON E.Ident=S.Estado ", "WHERE Cfolio=" & folioPedido.ToString(CultureInfo.InvariantCulture) & " AND E.ctipodoc=10", 3).Tables(0)
                     estatusPedido = resultadito.Rows(0)(1)
-                    LblEdo.Text = Trim(resultadito.Rows(1)(0))
+                    LblEdo.Text = Trim(resultadito.Rows(0)(0))
                 End If
             End If
         End If
