@@ -205,7 +205,7 @@ Partial Public Class FrmVts03
             Dim folio As String = ""
             Dim sucursal As Integer
 
-            folio = Trim(dgvPedidos.SelectedCells.Item(dgvPedidos.Columns("folioP").Index).Value)
+            folio = Trim(dgvPedidos.Item(dgvPedidos.Columns("folioP").Index, dgvPedidos.CurrentRow.Index).Value)
 
             ' Lines are ordered by movement id, so the numbered suffix written into the folio
             ' column follows entry order.
