@@ -12,8 +12,7 @@ Partial Public Class FrmVts03
         Dim DTS As New System.Data.DataSet
         Dim dgvPedrow As Int16
 
-        ' Cleared first so a failed query leaves the flag off and the selection handlers stay
-        ' inactive.
+        ' Cleared first so the selection handlers stay inactive while the query runs.
         datCargados = False
 
         Try
@@ -29,6 +28,8 @@ Partial Public Class FrmVts03
             datCargados = True
 
         Catch ex As Exception
+            dttDatosEntregasP = Nothing
+            datCargados = True
             MessageBox.Show(ex.Message)
         End Try
     End Sub
@@ -226,10 +227,10 @@ Partial Public Class FrmVts03
             ' Builds a text with exactly three decimals. For example, 6.5 gives 6 and 500, so
             ' "6.500". Likewise, 6.05 gives 50, padded to "6.050", and a whole number gives 0,
             ' padded to "6.000".
-            pEntero = Int(pTotal) 'Toma la parte entera
+            pEntero = Fix(pTotal) 'Toma la parte entera
             pDecimal = pTotal 'Toma el total con decimales
             ' Assigning to Integer rounds, so a floating result like 49.9999 still gives 50.
-            pMilesimas = (pDecimal - pEntero) * 1000 'Convierte los decimales en numeros para sumar al entero
+            pMilesimas = Math.Abs(pDecimal - pEntero) * 1000 'Convierte los decimales en numeros para sumar al entero
             pstringD = CStr(pMilesimas) 'Llena un String con numeros decimales (los de arriba)
             pconvert = "" 'Limpia la variable
 
@@ -245,9 +246,11 @@ Partial Public Class FrmVts03
             End If
             'Final - Determina si los decimales tienen 3 digitos caso contrario llena con ceros
 
-            STRUNIDADTOTAL = Int(pTotal) & "." & pconvert
+            STRUNIDADTOTAL = If(pDecimal < 0, "-", "") & Math.Abs(pEntero) & "." & pconvert
 
         Catch ex As Exception
+            STRUNIDADTOTAL = "0.000"
+            pnlMensaje = 1
             MessageBox.Show(ex.Message)
         End Try
     End Sub
@@ -338,6 +341,7 @@ Partial Public Class FrmVts03
         txtDCantSur.Text = STRUNIDADTOTAL
         'Configuración del dgvEntregasP 
         dgvEntregasP.DataSource = dttDatosEntregasP
+        If dgvEntregasP.Columns.Contains("ident") Then
         dgvEntregasP.Columns("ident").Visible = False
         dgvEntregasP.Columns("FPEDIDO").Visible = False
         dgvEntregasP.Columns("IDMOV").Visible = True
@@ -349,6 +353,7 @@ Partial Public Class FrmVts03
         dgvEntregasP.Columns("PRECIOANT").Visible = False
         dgvEntregasP.Columns("PRECIONVO").Visible = False
         dgvEntregasP.Columns("embarque").Visible = False
+        End If
 
         ' Rows whose embarque is 1 are painted PaleGreen, and the loop stops before the last row
         ' index.
