@@ -119,6 +119,7 @@ Partial Public Class FrmVts03
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub dgvEntregasP_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles dgvEntregasP.EditingControlShowing
+        RemoveHandler e.Control.KeyPress, AddressOf ValidarKeypress
         AddHandler e.Control.KeyPress, AddressOf ValidarKeypress
     End Sub
     Private Sub ValidarKeypress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
