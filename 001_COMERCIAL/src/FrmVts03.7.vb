@@ -104,7 +104,7 @@ Partial Public Class FrmVts03
                         Else
                             ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Se necesita clave de acceso", 15)
                             dtpDFechaCliN.Text = txtDFechaCli.Text
-                            ICLSLlenaControl.BloqueaControl(Me, True)
+                            ICLSLlenaControl.BloqueaControl(Me, False)
                             mskAcceso.Focus()
                             Return
                         End If
@@ -141,9 +141,13 @@ Partial Public Class FrmVts03
 
                                 If RpsEnviado = 133 Then
                                     ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Error durante el envío del mensaje, la operación solicitada no se realizará, favor de intentarlo nuevamente", 53)
+                                    ICLSLlenaControl.BloqueaControl(Me, False)
+                                    datCargados = 1
                                     Exit Try
                                 ElseIf RpsEnviado = 135 Then
                                     ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "La operación solicitada no se realizará, no tiene instalado MS Outlook", 51)
+                                    ICLSLlenaControl.BloqueaControl(Me, False)
+                                    datCargados = 1
                                     Exit Try
                                 End If
 
