@@ -37,6 +37,11 @@ Partial Public Class FrmVts03
                         Case 2
                             ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "La operación solicitada no se realizará ya que no tiene instalado MS Outlook")
                     End Select
+                    If intRsp = 1 OrElse intRsp = 2 Then
+                        ICLSLlenaControl.BloqueaControl(Me, False)
+                        datCargados = 5
+                        Exit Sub
+                    End If
 
                     For n = 0 To arrIdEntregasP.Length - 2
                         ICLSManttoTablas.operacion("DELETE FROM LOG_ENTREGAS_PARCIALES WHERE ident = " & arrIdEntregasP(n))
@@ -131,6 +136,11 @@ Partial Public Class FrmVts03
                             Case 2
                                 ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "La operación solicitada no se realizará, no tiene instalado MS Outlook")
                         End Select
+                        If intRsp = 1 OrElse intRsp = 2 Then
+                            ICLSLlenaControl.BloqueaControl(Me, False)
+                            datCargados = 5
+                            Exit Sub
+                        End If
 
                         For Each dtrFila As DataRow In dttDatosEntregasP.Rows
                             If dtrFila.RowState = DataRowState.Deleted Then
@@ -157,7 +167,7 @@ Partial Public Class FrmVts03
 
                             If dtrFila.RowState = DataRowState.Added Then
                                 If sTipoSistema = "AdminPAQ" Then
-                                    ICLSManttoTablas.operacion("INSERT INTO LOG_ENTREGAS_PARCIALES (IDDOC, IDMOV, FPEDIDO, CODIGOC, NOMBREC, FECHAANT, FECHANUE, CANTIDAD, LOGACT, PRECIOANT, PRECIONVO, OBSERVA, embarque, cantidadr, fechar) value(" & CIDDOCUM04 & "," & CIDMOVIM04 & "," & FPEDIDO & ",'" & CODIGOC & "','" & nombre & "',{^" & FECHAANT.ToString("yyyy/MM/dd") & "},{^" & FECHANUE.ToString("yyyy/MM/dd") & "}," & strCantidad & ",{^" & fechaAuxiliar.ToString("yyyy/MM/dd HH:mm:ss") & "}," & PRECIOANT & "," & PRECIONVO & ", '" & OBSERVA & "', 0," & cantidadr & ",{^" & dteFechaR.ToString("yyyy/MM/dd") & "})")
+                                    ICLSManttoTablas.operacion("INSERT INTO LOG_ENTREGAS_PARCIALES (IDDOC, IDMOV, FPEDIDO, CODIGOC, NOMBREC, FECHAANT, FECHANUE, CANTIDAD, LOGACT, PRECIOANT, PRECIONVO, OBSERVA, embarque, cantidadr, fechar) value(" & CIDDOCUM04 & "," & CIDMOVIM04 & "," & FPEDIDO & ",'" & CODIGOC & "'," & LiteralTexto(nombre) & ",{^" & FECHAANT.ToString("yyyy/MM/dd") & "},{^" & FECHANUE.ToString("yyyy/MM/dd") & "}," & strCantidad & ",{^" & fechaAuxiliar.ToString("yyyy/MM/dd HH:mm:ss") & "}," & PRECIOANT & "," & PRECIONVO & ", " & LiteralTexto(OBSERVA) & ", 0," & cantidadr & ",{^" & dteFechaR.ToString("yyyy/MM/dd") & "})")
                                 Else
                                     ConsultaParametros.Ejecuta("INSERT INTO LOG_ENTREGAS_PARCIALES (IDDOC, IDMOV, FPEDIDO, CODIGOC, NOMBREC, FECHAANT, FECHANUE, CANTIDAD, LOGACT, PRECIOANT, PRECIONVO, OBSERVA, embarque, cantidadr, fechar) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, 0, ?, ?)",
                                         CIDDOCUM04, CIDMOVIM04, FPEDIDO, CODIGOC, nombre, FECHAANT, FECHANUE, strCantidad, fechaAuxiliar, PRECIOANT, PRECIONVO, OBSERVA, cantidadr, dteFechaR)
@@ -174,7 +184,7 @@ Partial Public Class FrmVts03
                             If dtrFila.RowState <> DataRowState.Deleted Then
                                 If dtrFila("embarque") = 1 Then
                                     If sTipoSistema = "AdminPAQ" Then
-                                    ICLSManttoTablas.operacion("UPDATE LOG_ENTREGAS_PARCIALES SET FECHANUE = {^" & FECHANUE.ToString("yyyy/MM/dd") & "}, CANTIDAD = " & strCantidad & ", OBSERVA = '" & OBSERVA & "', cantidadr = " & cantidadr & ", fechar = {^" & dteFechaR.ToString("yyyy/MM/dd") & "} WHERE ident = " & Trim(dtrFila("ident")))
+                                    ICLSManttoTablas.operacion("UPDATE LOG_ENTREGAS_PARCIALES SET FECHANUE = {^" & FECHANUE.ToString("yyyy/MM/dd") & "}, CANTIDAD = " & strCantidad & ", OBSERVA = " & LiteralTexto(OBSERVA) & ", cantidadr = " & cantidadr & ", fechar = {^" & dteFechaR.ToString("yyyy/MM/dd") & "} WHERE ident = " & Trim(dtrFila("ident")))
                                     Else
                                         ConsultaParametros.Ejecuta("UPDATE LOG_ENTREGAS_PARCIALES SET FECHANUE = ?, CANTIDAD = ?, OBSERVA = ?, cantidadr = ?, fechar = ? WHERE ident = ?", FECHANUE, strCantidad, OBSERVA, cantidadr, dteFechaR, Trim(dtrFila("ident")))
                                     End If
