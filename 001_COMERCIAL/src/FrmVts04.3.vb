@@ -42,11 +42,14 @@ Partial Public Class FrmVts04
             Dim dtEstadoPedido As DataTable
             dtEstadoPedido = ICLSDevuelveDts.DevuelveDTS("Clave, Ident", "tblconceptostk TC inner join seguimiento S on TC.ident=S.estado", " where S.cFolio=" & VAR_folio & " and ctipodoc=" & My.Resources.ident_01, BaseIntelisis).Tables(0)
 
-            If dtEstadoPedido.Rows.Count < 33 Then
+            If dtEstadoPedido.Rows.Count > 0 Then
 
                 lblEstadoM.Text = Trim(dtEstadoPedido.Rows(0)("Clave"))
                 IestadoPedido = dtEstadoPedido.Rows(0)("Ident")
 
+            Else
+                lblEstadoM.Text = ""
+                IestadoPedido = 0
             End If
 
             If IestadoPedido = My.Resources.ident_02 Then
@@ -55,7 +58,7 @@ Partial Public Class FrmVts04
                                 Join Producto In dttProductos _
                                 On Partidas.Item("CIDPRODU01") Equals Producto.Item("CIDPRODU01") _
                                 Where Partidas.Item("CFOLIO") = VAR_folio _
-                                Order By "CIDMOVIM01" Ascending _
+                                Order By Partidas.Item("CIDMOVIM01") Ascending _
                                 Select CFOLIO = Partidas.Field(Of Object)("CFOLIO"), _
                                        CCODIGOP01 = Producto.Field(Of Object)("CCODIGOP01"), _
                                        CNOMBREP01 = Producto.Field(Of Object)("CNOMBREP01"), _
@@ -76,7 +79,7 @@ Partial Public Class FrmVts04
                     grdPartidas.Rows.Add()
 
                     'ALINEA NUMERO DE LINEA
-                    If vCve.ToString.Length < 2 Then
+                    If (vCve + 1).ToString.Length < 2 Then
                         vCeros = "0"
                         vCeros = vCeros + (vCve + 1).ToString
                     Else
@@ -156,7 +159,7 @@ Partial Public Class FrmVts04
             If existeExplosion = 2 Then
                 ICLSLlenaControl.Mensaje(Mensajes, Mensaje, "Espere un momento... Proceso activo", PedidoIcono)
                 ICLSLlenaControl.BloqueaControl(Me, True)
-                bgwExplosion.RunWorkerAsync()
+                bgwExplosion.RunWorkerAsync(vFolioPEx)
 
             Else
                 ICLSLlenaControl.Mensaje(Mensajes, Mensaje, "Folio no explosionado ... ", AdvertenciaIcono)
@@ -171,7 +174,7 @@ Partial Public Class FrmVts04
         'PROPOSITO:         Ejecuta el proceso de explosion en segundo plano
         'CREACION:          03.MAR.2011
 
-        Dim vFolioPEx As String = grdPartidas.SelectedCells(1).Value        'obtiene el folio de planea produccion
+        Dim vFolioPEx As String = CStr(e.Argument)        'obtiene el folio de planea produccion
 
         dttEstrucProducto = ICLSDevuelveDts.DevuelveDTS("PROCESO,CANTIDAD,0 AS DISPONIBLE,RESERVADO,TOTALPROD AS SALDO,IDPRODU01,PADRE,CODIGO,CANTIDAD_U,SECCION AS COMP_MT,UNIDAD,RECHUMANO AS RH,SUFIJO,PRODUCTO,SALIDA_ACT,IDENT", "PLANEA_PRODUCCION", "WHERE ALLTRIM(STR(ORDEN))+ALLTRIM(FOLIO)='" & Replace(vFolioPEx, "'", "") & "'", BasePtp).Tables(0)
 
