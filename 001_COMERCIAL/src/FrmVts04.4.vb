@@ -9,6 +9,10 @@ Partial Public Class FrmVts04
     Private Sub bgwExplosion_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwExplosion.RunWorkerCompleted
         Me.Cursor = Cursors.Default
         Try
+            If e.Error IsNot Nothing Then
+                MessageBox.Show(e.Error.Message)
+                Exit Sub
+            End If
             If (dttEstrucProducto.Rows.Count < 0) = False Then
                 Dim Lista = (From TEMPPROD In dttEstrucProducto
                              Join Producto In dttProductos
@@ -66,11 +70,11 @@ Partial Public Class FrmVts04
                                 Filtro = ICLSLlenaControl.ElaboraFiltro("1", "cidalmacen", "", Filtro)
                             End If
                             Dim ExistenciaTkp As String = ICLSDevuelveDts.DevuelveValor("SUM(CUNIDADES) AS EXISTENCIAS", "ACUMULADOLOTESTK", "WHERE CIDPRODU01=" & IDPRODU01 & " AND DISPONIBLE=1 AND " & Filtro, "S")
-                            Dim ExistenciaFinal As Double
+                            Dim ExistenciaFinal As Double = 0
                             If ExistenciaTkp = "NULL" Then
                                 ExistenciaFinal = 0
                             Else
-                                If UNIDAD = UNIDADADMIN Then
+                                If UNIDAD <> UNIDADADMIN Then
                                     If FactConv = 0 Then
                                         Dim Factor As String = ICLSDevuelveDts.DevuelveValor("CFACTORC01", "MGW10027", "WHERE CIDUNIDAD2=" & UNIDAD & " AND CIDUNIDAD1=" & UNIDADADMIN, "S")
                                         If Factor = "NULL" Then
@@ -126,10 +130,11 @@ Partial Public Class FrmVts04
                     i = i + 1
                 Next
             End If
-            ICLSLlenaControl.Mensaje(Mensajes, Mensaje, "", 0)
-            ICLSLlenaControl.BloqueaControl(Me, False)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+        Finally
+            ICLSLlenaControl.Mensaje(Mensajes, Mensaje, "", 0)
+            ICLSLlenaControl.BloqueaControl(Me, False)
         End Try
     End Sub
 
