@@ -405,7 +405,7 @@ Partial Class FrmVts04
         '
         'CIDUNIDA01
         '
-        Me.CIDUNIDA01.DataPropertyName = "COBSERVA01"
+        Me.CIDUNIDA01.DataPropertyName = "CIDUNIDA01"
         Me.CIDUNIDA01.HeaderText = "CIDUNIDA01"
         Me.CIDUNIDA01.Name = "CIDUNIDA01"
         Me.CIDUNIDA01.ReadOnly = True
