@@ -154,7 +154,7 @@ Partial Public Class FrmVts05
                 valor = txtDescuento.Text
                 ' Values from 0 to 1001 are accepted for the calculation. TextChanged separately
                 ' warns above 1000.99 and zeroes the price.
-                If IsNumeric(valor) AndAlso CDbl(valor) >= 0 And CDbl(valor) <= 1001 Then
+                If IsNumeric(valor) AndAlso CDbl(valor) >= 0 AndAlso CDbl(valor) <= 1001 Then
                     ajuste = CDbl(valor) / 100
 
 
@@ -180,15 +180,15 @@ Partial Public Class FrmVts05
         key = "6" Or key = "7" Or key = "8" Or key = "9" Or key = "0" Or key = "." Or _
         key = "-" Then
             ' KeyPress fires before the typed character reaches the box, so the candidate value is
-            ' the current text plus this key.
-            valor = txtDescuento.Text & e.KeyChar
-            If IsNumeric(valor) AndAlso CDbl(valor) >= 0 And CDbl(valor) <= 1001 Then
+            ' the current text with the selected part replaced by this key at the caret.
+            valor = txtDescuento.Text.Remove(txtDescuento.SelectionStart, txtDescuento.SelectionLength).Insert(txtDescuento.SelectionStart, key)
+            If IsNumeric(valor) AndAlso CDbl(valor) >= 0 AndAlso CDbl(valor) <= 1001 Then
 
                 ajuste = CDbl(valor) / 100
 
                 txtPrecioProd.Text = CStr((ajuste * CDbl(txtPrecioL.Text)))
 
-                txtPrecioProd.Text = FormatNumber((CDbl(txtPrecioL.Text) - CDbl(txtPrecioProd.Text)), decim)
+                txtPrecioProd.Text = FormatNumber(txtPrecioProd.Text, decim)
             End If
         End If
 
@@ -233,7 +233,7 @@ Partial Public Class FrmVts05
             bandera = 1
         End If
 
-        If txtDescuento.Text = 0 Then
+        If txtDescuento.Text = "" OrElse txtDescuento.Text = "." OrElse txtDescuento.Text = 0 Then
 
             ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "El % de ajuste no puede ser igual a 0")
             bandera = 1
@@ -263,9 +263,9 @@ Partial Public Class FrmVts05
                 ' This is the price implied by the entered percentage. For example, 80% of a list
                 ' price of 50.00 gives 40.00.
                 Dim CostoLista As Double = (CDbl(txtDescuento.Text) / 100) * CDbl(txtPrecioL.Text)
-                ' The branch is taken only when CostoUnit is strictly less than CostoLista. Equal
+                ' The branch is taken only when CostoUnit is strictly greater than CostoLista. Equal
                 ' values fall through and add the entered price unchanged.
-                If Not CostoUnit >= CostoLista Then
+                If CostoUnit > CostoLista Then
                     txtPrecioProd.Text = FormatNumber(CostoUnit, decim)
                     txtPrecioProd.ForeColor = Color.Red
                     ' Rewrites the percentage so that it matches the suggested price. For example,
