@@ -117,6 +117,12 @@ Partial Public Class FrmVts07
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
+            If e.Error IsNot Nothing Then
+                Me.IClsLlenaControl.Mensaje(Me.LblInfo, Me.PictureBox2, "", 4)
+                Me.IClsLlenaControl.BloqueaControl(Me, False)
+                MessageBox.Show(e.Error.Message)
+                Return
+            End If
             Me.llenarGridFactura()
 
         Catch ex As Exception
