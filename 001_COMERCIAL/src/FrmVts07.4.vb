@@ -114,7 +114,7 @@ Partial Public Class FrmVts07
                                     cadena = cadena + "pedido=" & dgvFacturasP(3, i2).Value & " OR "
                                 End If
                             Next
-                            cadena = Mid(Me.cadena, 7, Len(Me.cadena) - 4)
+                            If Me.cadena <> "" Then cadena = Mid(Me.cadena, 1, Len(Me.cadena) - 4)
                             IClsLlenaControl.Mensaje(Me.LblInfo, Me.PictureBox2, "Espere...", 1)
                             IClsLlenaControl.BloqueaControl(Me, True)
                             panelAux = Panel3
@@ -162,6 +162,13 @@ Partial Public Class FrmVts07
     End Sub
 
     Private Sub BackgroundWorker2_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bg.RunWorkerCompleted, BackgroundWorker2.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            IClsLlenaControl.Mensaje(Me.LblInfo, Me.PictureBox2, "", 10)
+            IClsLlenaControl.BloqueaControl(Me, False)
+            Me.tsbSalir.Enabled = True
+            MessageBox.Show(e.Error.Message)
+            Exit Sub
+        End If
         lblCont.Text = cont
         lblTotal.Text = dtTotal.Rows.Count
         Panel3.Visible = True
