@@ -101,7 +101,7 @@ Partial Public Class FrmVts07
                             If OdbConnection.sTipoSistema = "AdminPAQ" Then
                                 facy = IClsDevuelveDts.DevuelveDTS("Mgw10010.Cidmovim01", "mgw10008 INNER JOIN mgw10010 ON mgw10008.ciddocum01=mgw10010.ciddocum01", "WHERE mgw10008.cfolio=" & Me.lblFolio.Text & " AND mgw10008.ciddocum02 =4 AND Mgw10008.Cidconce01=" & Me.cmbTipo.SelectedValue.ToString.Trim, 0).Tables(0)
                             Else
-                                facy = IClsDevuelveDts.DevuelveDTS("M10.CIDMOVIMIENTO", "admDocumentos M8 INNER JOIN admMovimientos M10 ON M8.CIDDOCUMENTO=M10.CIDDOCUMENTO", "WHERE M8.cfolio=" & Me.lblFolio.Text & " AND M8.CIDDOCUMENTO=4 AND M8.CIDCONCEPTODOCUMENTO=" & Me.cmbTipo.SelectedValue.ToString.Trim, 1).Tables(0)
+                                facy = IClsDevuelveDts.DevuelveDTS("M10.CIDMOVIMIENTO", "admDocumentos M8 INNER JOIN admMovimientos M10 ON M8.CIDDOCUMENTO=M10.CIDDOCUMENTO", "WHERE M8.cfolio=" & Me.lblFolio.Text & " AND M8.CIDDOCUMENTODE=4 AND M8.CIDCONCEPTODOCUMENTO=" & Me.cmbTipo.SelectedValue.ToString.Trim, 1).Tables(0)
                             End If
                             ' Every movement restored in this pass gets the same server date.
                             Dim farmacy As Date = IClsLlenaControl.FechaServer
@@ -136,10 +136,10 @@ Partial Public Class FrmVts07
                                         End If
 
                                     ElseIf OdbConnection.sTipoSistema = "AdminPAQ" Then
-                                        IClsManttoTablas.operacion("INSERT INTO acumuladolotestk (Cidprodu01,Cunidades,lote,Fechae,Ufentrada,Ufsalida,Disponible,Existencia,Cidalmacen,excedente) value (" & LotePadre & "," & mov_embarque(0).Item("Cantidad") & ",'" & cidproducto & "'," & farmacy.ToString("{^yyyy/MM/dd}") & "," & farmacy.ToString("{^yyyy/MM/dd}") & "," & farmacy.ToString("{^yyyy/MM/dd}") & ",0,0," & almacen & ",0)")
+                                        IClsManttoTablas.operacion("INSERT INTO acumuladolotestk (Cidprodu01,Cunidades,lote,Fechae,Ufentrada,Ufsalida,Disponible,Existencia,Cidalmacen,excedente) values (" & LotePadre & "," & mov_embarque(0).Item("Cantidad") & ",'" & cidproducto & "'," & farmacy.ToString("{^yyyy/MM/dd}") & "," & farmacy.ToString("{^yyyy/MM/dd}") & "," & farmacy.ToString("{^yyyy/MM/dd}") & ",0,0," & almacen & ",0)")
 
                                     Else
-                                        IClsManttoTablas.operacion("INSERT INTO acumuladolotestk (Cidprodu01,Cunidades,lote,Fechae,Ufentrada,Ufsalida,Disponible,Existencia,Cidalmacen,excedente) value (" & LotePadre & "," & mov_embarque(0).Item("Cantidad") & ",'" & cidproducto & "','" & farmacy.ToString("yyyyMMdd") & "','" & farmacy.ToString("yyyyMMdd") & "','" & farmacy.ToString("yyyyMMdd") & "',0,0," & almacen & ",0)")
+                                        IClsManttoTablas.operacion("INSERT INTO acumuladolotestk (Cidprodu01,Cunidades,lote,Fechae,Ufentrada,Ufsalida,Disponible,Existencia,Cidalmacen,excedente) values (" & LotePadre & "," & mov_embarque(0).Item("Cantidad") & ",'" & cidproducto & "','" & farmacy.ToString("yyyyMMdd") & "','" & farmacy.ToString("yyyyMMdd") & "','" & farmacy.ToString("yyyyMMdd") & "',0,0," & almacen & ",0)")
                                     End If
 
 
