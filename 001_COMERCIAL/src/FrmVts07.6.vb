@@ -101,7 +101,7 @@ Partial Public Class FrmVts07
                     ' non-numeric text becomes 0.
                     where = "WHERE ctipodir01=0 AND ctipocat01=1 AND cidclien01=" & Val(idcliente)
                 Else
-                    consulta = "CNOMBRECALLE,CCIUDAD,CMUNICIPIO,CESTADO,CCODIGOPOSTAL"
+                    consulta = "CNOMBRECALLE AS Cnombrec01,CCIUDAD,CMUNICIPIO,CESTADO,CCODIGOPOSTAL AS Ccodigop01"
                     tabla = "admClientes M2 INNER JOIN admDomicilios M11 ON CIDCLIENTEPROVEEDOR=CIDCATALOGO"
                     where = "WHERE CTIPODIRECCION=0 AND CTIPOCATALOGO=1 AND CIDCLIENTEPROVEEDOR=" & Val(idcliente)
                 End If
