@@ -15,9 +15,11 @@ Partial Public Class FrmVts07
         Dim resultado As Long
         Dim basecliente As String
         Dim dts As DataTable
+        Dim sdkIniciado As Boolean = False
 
         Try
             IClsFuncionesSDK.iniciaSDK()
+            sdkIniciado = True
             ' An empty cadena leads only to the "nothing to show" message. No lookup or SDK call
             ' is made in that case.
             If cadena <> "" Then
@@ -53,7 +55,7 @@ Partial Public Class FrmVts07
                     Dim ffact As Date = IClsLlenaControl.FechaServer
                     Dim moneda As String = cmbMonedas.SelectedValue
                     Dim agente As String = cmbAgente.SelectedValue
-                    resultado = IClsFuncionesSDK.documentoAltonivel(ffact.ToString("MM/dd/yyyy"), tipoconcepto, dgvDocumento, "Alta TeknoProd", moneda, txtCodCli.Text, agente, 1, 1, 112, txtserie.Text, 0, 0, 0, 0, "", 0)
+                    resultado = IClsFuncionesSDK.documentoAltonivel(ffact.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture), tipoconcepto, dgvDocumento, "Alta TeknoProd", moneda, txtCodCli.Text, agente, 1, 1, 112, txtserie.Text, 0, 0, 0, 0, "", 0)
 
                     ' If the SDK result is anything other than Ok, nothing below runs. No
                     ' quantities change and no message is shown.
@@ -66,9 +68,8 @@ Partial Public Class FrmVts07
 
                         Dim ind As Integer = 0
 
-                        ' All later updates, including the per-line loop and Cimpreso, sit inside
-                        ' this check. A customer with no type 1 address gets the document but none
-                        ' of those updates.
+                        ' Only the address calls sit inside this check. The per-line loop and
+                        ' Cimpreso run for every customer, with or without a type 1 address.
                         If dts.Rows.Count > 0 Then
 
                             If OdbConnection.sTipoSistema = "AdminPAQ" Then
@@ -88,6 +89,8 @@ Partial Public Class FrmVts07
                             If OdbConnection.sTipoSistema = "AdminPAQ" Then
                                 Call IClsFuncionesSDK.altaClienteDir(txtCodCli.Text, dts(ind).Item("Cnombrec01").ToString.Trim, dts(ind).Item("Cnumeroe01").ToString.Trim, dts(ind).Item("Cnumeroi01").ToString.Trim, dts(ind).Item("Ccolonia").ToString.Trim, dts(ind).Item("Ccodigop01").ToString.Trim, dts(ind).Item("Ctelefono1").ToString.Trim, dts(ind).Item("Ctelefono2").ToString.Trim, dts(ind).Item("Ctelefono3").ToString.Trim, dts(ind).Item("Ctelefono4").ToString.Trim, dts(ind).Item("Cemail").ToString.Trim, dts(ind).Item("Cdirecci01").ToString.Trim, dts(ind).Item("Cciudad").ToString.Trim, dts(ind).Item("Cestado").ToString.Trim, dts(ind).Item("Cpais").ToString.Trim, IClsFuncionesSDK.slIdDocumento, "1", dts(ind).Item("Cmunicipio").ToString.Trim)
                             End If
+
+                        End If
 
                             Dim cuentas0 As Integer = dgvDocumento.Rows.Count - 1
 
@@ -163,7 +166,6 @@ Partial Public Class FrmVts07
 
                             MsgBox("El registro se grabo correctamente", vbOKOnly)
 
-                        End If
                     End If
                 Else
                     If OdbConnection.tipoMovimiento = "Facturas" Then
@@ -181,10 +183,12 @@ Partial Public Class FrmVts07
                 End If
             End If
 
-            IClsFuncionesSDK.terminaSDK()
-
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+        Finally
+            If sdkIniciado Then
+                IClsFuncionesSDK.terminaSDK()
+            End If
         End Try
 
     End Sub
