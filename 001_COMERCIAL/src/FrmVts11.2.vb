@@ -100,6 +100,11 @@ Partial Public Class FrmVts11
 
                 txtCodAgente.Text = iCLSdevuelveDts.DevuelveValor("Ccodigoa01", "Mgw10001", "WHERE Cidagente=0", "S").Trim
             Else
+                TxtNombre.Text = ""
+                TxtRfc.Text = ""
+                txtMoneda.Text = ""
+                TxtDirCli.Text = ""
+                txtTipoCamb.Text = ""
                 iclsLlenaControl.Mensaje(LblInfo, PictureBox2, "Código introducido no existe", 7)
                 LblInfo.Focus()
             End If
