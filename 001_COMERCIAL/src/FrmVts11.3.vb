@@ -73,9 +73,9 @@ Partial Public Class FrmVts11
                                     If DifExist > CDbl(.Item(3).ToString.Trim) Then
                                         DifExist = FormatNumber(CDbl(.Item(3).ToString.Trim), 2, TriState.True, TriState.False, TriState.True)
                                     End If
-                                    ' The percent becomes a rate rounded to two decimals, so 16
-                                    ' gives 0.16 but a rate such as 10.5 loses its third decimal.
-                                    Dim Preunit As Double = FormatNumber(CDbl(.Item(17).ToString.Trim) / 100, 2, TriState.True, TriState.False, TriState.False)
+                                    ' The percent becomes a rate, so 16 gives 0.16 and 10.5
+                                    ' gives 0.105.
+                                    Dim Preunit As Double = CDbl(.Item(17).ToString.Trim) / 100
                                     ' The line total is amount plus first tax only. Price 100,
                                     ' quantity 6 and rate 0.16 give 600 + 96 = 696. Discounts, the
                                     ' other taxes and retentions are not part of it.
@@ -207,6 +207,7 @@ Partial Public Class FrmVts11
         Catch ex As Exception
             ' Any failure ends here, including a numeric field that does not convert. Rows added
             ' before the failure stay in the grid.
+            btnAgregar.Enabled = True
             MessageBox.Show(ex.Message)
         End Try
     End Sub
