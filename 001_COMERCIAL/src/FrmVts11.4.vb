@@ -85,7 +85,7 @@ Partial Public Class FrmVts11
             Dim dFecha As DateTime
             Dim sMoneda As String
             'FOLIO DUPLICADO 
-            If iCLSdevuelveDts.DevuelveValor("Cfolio", "mgw10008 INNER JOIN mgw10006 ON mgw10008.cidconce01 = mgw10006.cidconce01", "WHERE ccodigoc01='" & cmbTipo.SelectedValue & "' AND cfolio=" & txtFolio.Text, "S").Trim <> "NULL" Then
+            If iCLSdevuelveDts.DevuelveValor("Cfolio", "mgw10008 INNER JOIN mgw10006 ON mgw10008.cidconce01 = mgw10006.cidconce01", "WHERE ccodigoc01='" & cmbTipo.SelectedValue & "' AND cfolio=" & CDbl(txtFolio.Text).ToString(System.Globalization.CultureInfo.InvariantCulture), "S").Trim <> "NULL" Then
                 MsgBox("El folio de la factura ya existe")
             Else
                 If DgvEntradas.RowCount > 0 Then
@@ -109,7 +109,7 @@ Partial Public Class FrmVts11
 
                     If idDoc = CLng(0) Then
                         'VERIFICAR SI EL CLIENTE EXISTE HASTA LA MATRIZ
-                        Dim DtsCliente As DataTable = iCLSdevuelveDts.DevuelveDTS("*", "mgw10011 INNER JOIN Mgw10002 ON Mgw10011.cidcatal01 = Mgw10002.cidclien01", "WHERE Mgw10002.ccodigoc01 = '" & txtCodCli.Text & "' AND mgw10011.ctipocat01 =1", 0).Tables(0)
+                        Dim DtsCliente As DataTable = iCLSdevuelveDts.DevuelveDTS("*", "mgw10011 INNER JOIN Mgw10002 ON Mgw10011.cidcatal01 = Mgw10002.cidclien01", "WHERE Mgw10002.ccodigoc01 = '" & txtCodCli.Text.Replace("'", "''") & "' AND mgw10011.ctipocat01 =1", 0).Tables(0)
                         Dim RenglonCliente As Integer = 0
                         If DtsCliente.Rows.Count > 0 = True Then
                             IClsFuncionesSDK.altaClienteDir(txtCodCli.Text, DtsCliente(0)("Cnombrec01").ToString.Trim(), DtsCliente(0)("Cnumeroe01").ToString.Trim(), DtsCliente(0)("Cnumeroi01").ToString.Trim(), DtsCliente(0)("Ccolonia").ToString.Trim(), DtsCliente(0)("Ccodigop01").ToString.Trim, DtsCliente(0)("Ctelefono1").ToString.Trim(), DtsCliente(0)("Ctelefono2").ToString.Trim(), DtsCliente(0)("Ctelefono3").ToString.Trim(), DtsCliente(0)("Ctelefono4").ToString.Trim(), DtsCliente(0)("Cemail").ToString.Trim(), DtsCliente(0)("Cdirecci01").ToString.Trim(), DtsCliente(0)("Cciudad").ToString.Trim(), DtsCliente(0)("Cestado").ToString.Trim(), DtsCliente(0)("Cpais").ToString.Trim(), IClsFuncionesSDK.slIdDocumento, "0", DtsCliente(0)("Cmunicipio").ToString.Trim)
@@ -186,6 +186,8 @@ Partial Public Class FrmVts11
                 Else
                     txtMoneda.Text = FrmGen002_Busquedas.GDescripcion
                 End If
+            ElseIf IdMonedaCte = FrmGen002_Busquedas.GCodigo.Trim Or IdMonedaCte2 = FrmGen002_Busquedas.GCodigo.Trim Then
+                txtMoneda.Text = FrmGen002_Busquedas.GDescripcion
             End If
 
         End If
