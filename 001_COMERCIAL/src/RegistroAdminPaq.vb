@@ -58,7 +58,7 @@ Public Class RegistroAdminPaq
         If currentVersion = VerPaq Then
             Return 1
         End If
-        If CInt(currentVersion) = CInt(VerPaq) + 1 Then
+        If VerPaq <> "" AndAlso CInt(currentVersion) = CInt(VerPaq) + 1 Then
             Return 3
         End If
 
@@ -139,6 +139,7 @@ Public Class RegistroAdminPaq
                 OdbConnection.sBaseDatos = "CompacWAdmin"
             End If
 
+            regeditkey1.Close()
             Return 1
         End If
 
@@ -150,6 +151,8 @@ Public Class RegistroAdminPaq
         VarBySwitch = 0
         If regeditkey1 Is Nothing Then
             VarBySwitch = 1
+        Else
+            regeditkey1.Close()
         End If
         Return VarBySwitch
     End Function
@@ -161,10 +164,12 @@ Public Class RegistroAdminPaq
         Dim sVar As String = ""
         If Not regeditkey1 Is Nothing Then
             sVar = CStr(regeditkey1.GetValue("TIPOSISTEMA"))
+            regeditkey1.Close()
         End If
         ' The system chosen at the first start (FrmGen18 keeps it as tipoSys) where the key holds none.
         Dim sistema As RegistryKey = Registry.ClassesRoot.OpenSubKey(".xlns\xl360sys", False)
         If sVar = "" AndAlso sistema IsNot Nothing Then sVar = CStr(sistema.GetValue("tipoSys"))
+        If sistema IsNot Nothing Then sistema.Close()
 
         Return sVar
 
@@ -200,6 +205,12 @@ Public Class RegistroAdminPaq
                 End If
             Next
             If iExisteVer = 0 Then
+                regeditkey1.Close()
+                If OdbConnection.sTipoSistema = "AdminPAQ" Then
+                    regeditkey1 = Registry.ClassesRoot.OpenSubKey(".xln\xl374dys", True)
+                Else
+                    regeditkey1 = Registry.LocalMachine.OpenSubKey("SOFTWARE\Wow6432Node\Gartetra Tech\ConexioDB", True)
+                End If
                 regeditkey1.SetValue("Version", miFileVer)
                 checaVersion = 5
             Else
