@@ -35,10 +35,11 @@ Public Class SDK_PRO
                 End If
 
                 ' A connection is attempted only when the chosen section has a DataSource entry,
-                ' and a failed connection is not reported to the caller.
+                ' and a failed connection is shown in a message, as exceptions are below.
                 If .GetIni("DataSource") <> "" Then
                     If .CreateConnectionByIniFile() Is Nothing Then
                         'Error al conectar.
+                        MessageBox.Show("Error al conectar.", "Error de conexion del SDK")
                     End If
                 End If
             End With
