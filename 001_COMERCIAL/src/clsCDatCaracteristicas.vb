@@ -32,6 +32,8 @@ Public Class clsCDatCaracteristicas
             If ClsCDatValorCaracteristicas.eliminaValor(idCaract, manConstantes.CARACTERISTICAS) = manConstantes.OPERACION_EXITOSA Then
                 cadSql = "DELETE FROM tkscaracteristicas WHERE Idcaract=" & CStr(idCaract)
                 IClsManttoTablas.operacion(cadSql)
+            Else
+                Return manConstantes.OPERACION_FALLO
             End If
             Return manConstantes.OPERACION_EXITOSA
         Catch ex As Exception
