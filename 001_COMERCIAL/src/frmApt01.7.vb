@@ -35,19 +35,19 @@ Namespace COMERCIAL
 
                     If OdbConnection.sTipoSistema = "AdminPAQ" Then
                         If CmbOrdPro.Text.Contains("_") Then
-                            OdbConnection.GCondicion = "WHERE (seccion=1 OR seccion=2) AND ALLTRIM(STR(orden))+ALLTRIM(folio)+'->'+ ALLTRIM(tipodoc)+'_'+ALLTRIM(seriedoc)='" & CmbOrdPro.Text & "' AND Ctipopro01 <> 2 AND Movdestino=0 AND "
+                            OdbConnection.GCondicion = "WHERE (seccion=1 OR seccion=2) AND ALLTRIM(STR(orden))+ALLTRIM(folio)+'->'+ ALLTRIM(tipodoc)+'_'+ALLTRIM(seriedoc)='" & CmbOrdPro.Text.Replace("'", "''") & "' AND Ctipopro01 <> 2 AND Movdestino=0 AND "
                         Else
-                            OdbConnection.GCondicion = "WHERE (seccion=1 OR seccion=2) AND ALLTRIM(STR(orden))+ALLTRIM(folio)+'->'+ ALLTRIM(tipodoc)='" & CmbOrdPro.Text & "' AND SERIEDOC = '' AND Ctipopro01 <> 2 AND Movdestino=0 AND "
+                            OdbConnection.GCondicion = "WHERE (seccion=1 OR seccion=2) AND ALLTRIM(STR(orden))+ALLTRIM(folio)+'->'+ ALLTRIM(tipodoc)='" & CmbOrdPro.Text.Replace("'", "''") & "' AND SERIEDOC = '' AND Ctipopro01 <> 2 AND Movdestino=0 AND "
                         End If
 
                     ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
                         If CmbOrdPro.Text.Contains("_") Then
-                            OdbConnection.GCondicion = "WHERE (seccion=1 OR seccion=2) AND RTRIM(LTRIM(STR(orden)))+RTRIM(LTRIM(folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc))='" & CmbOrdPro.Text & "' AND CTIPOPRODUCTO <> 2 AND Movdestino=0 AND "
+                            OdbConnection.GCondicion = "WHERE (seccion=1 OR seccion=2) AND RTRIM(LTRIM(STR(orden)))+RTRIM(LTRIM(folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc))='" & CmbOrdPro.Text.Replace("'", "''") & "' AND CTIPOPRODUCTO <> 2 AND Movdestino=0 AND "
                         Else
-                            OdbConnection.GCondicion = "WHERE (seccion=1 OR seccion=2) AND RTRIM(LTRIM(STR(orden)))+RTRIM(LTRIM(folio))+'->'+RTRIM(LTRIM(tipodoc))='" & CmbOrdPro.Text & "' AND SERIEDOC = '' AND CTIPOPRODUCTO <> 2 AND Movdestino=0 AND "
+                            OdbConnection.GCondicion = "WHERE (seccion=1 OR seccion=2) AND RTRIM(LTRIM(STR(orden)))+RTRIM(LTRIM(folio))+'->'+RTRIM(LTRIM(tipodoc))='" & CmbOrdPro.Text.Replace("'", "''") & "' AND SERIEDOC = '' AND CTIPOPRODUCTO <> 2 AND Movdestino=0 AND "
                         End If
                     Else
-                        OdbConnection.GCondicion = "WHERE (PP.seccion=1 OR PP.seccion=2) AND RTRIM(LTRIM(STR(PP.orden)+PP.folio+'->'+PP.tipodoc))='" & CmbOrdPro.Text & "' AND OP.ProductTypeID <> 4 AND PP.Movdestino=0 AND "
+                        OdbConnection.GCondicion = "WHERE (PP.seccion=1 OR PP.seccion=2) AND RTRIM(LTRIM(STR(PP.orden)+PP.folio+'->'+PP.tipodoc))='" & CmbOrdPro.Text.Replace("'", "''") & "' AND OP.ProductTypeID <> 4 AND PP.Movdestino=0 AND "
                     End If
 
                 Else
@@ -59,19 +59,19 @@ Namespace COMERCIAL
 
                     If OdbConnection.sTipoSistema = "AdminPAQ" Then
                         If CmbOrdPro.Text.Contains("_") Then
-                            OdbConnection.GCondicion = "WHERE (seccion=1 OR seccion=2) AND ALLTRIM(STR(orden))+ALLTRIM(folio)+'->'+ ALLTRIM(tipodoc)+'_'+ALLTRIM(seriedoc)='" & CmbOrdPro.Text & "' AND Ctipopro01 <> 2 AND fcierre = {/ /} AND Estado=0 AND Movdestino=0" & sProdProd & " AND "
+                            OdbConnection.GCondicion = "WHERE (seccion=1 OR seccion=2) AND ALLTRIM(STR(orden))+ALLTRIM(folio)+'->'+ ALLTRIM(tipodoc)+'_'+ALLTRIM(seriedoc)='" & CmbOrdPro.Text.Replace("'", "''") & "' AND Ctipopro01 <> 2 AND fcierre = {/ /} AND Estado=0 AND Movdestino=0" & sProdProd & " AND "
                         Else
-                            OdbConnection.GCondicion = "WHERE (seccion=1 OR seccion=2) AND ALLTRIM(STR(orden))+ALLTRIM(folio)+'->'+ tipodoc='" & CmbOrdPro.Text & "' AND Ctipopro01 <> 2 AND fcierre = {/ /} AND Estado=0 AND Movdestino=0" & sProdProd & " AND "
+                            OdbConnection.GCondicion = "WHERE (seccion=1 OR seccion=2) AND ALLTRIM(STR(orden))+ALLTRIM(folio)+'->'+ tipodoc='" & CmbOrdPro.Text.Replace("'", "''") & "' AND Ctipopro01 <> 2 AND fcierre = {/ /} AND Estado=0 AND Movdestino=0" & sProdProd & " AND "
                         End If
 
                     ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
                         If CmbOrdPro.Text.Contains("_") Then
-                            OdbConnection.GCondicion = "WHERE (seccion=1 OR seccion=2) AND RTRIM(LTRIM(STR(orden)))+RTRIM(LTRIM(folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc))='" & CmbOrdPro.Text & "' AND CTIPOPRODUCTO <> 2 AND fcierre IS NULL AND Estado=0 AND Movdestino=0" & sProdProd & " AND "
+                            OdbConnection.GCondicion = "WHERE (seccion=1 OR seccion=2) AND RTRIM(LTRIM(STR(orden)))+RTRIM(LTRIM(folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc))='" & CmbOrdPro.Text.Replace("'", "''") & "' AND CTIPOPRODUCTO <> 2 AND fcierre IS NULL AND Estado=0 AND Movdestino=0" & sProdProd & " AND "
                         Else
-                            OdbConnection.GCondicion = "WHERE (seccion=1 OR seccion=2) AND RTRIM(LTRIM(STR(orden)))+RTRIM(LTRIM(folio))+'->'+RTRIM(LTRIM(tipodoc))='" & CmbOrdPro.Text & "' AND CTIPOPRODUCTO <> 2 AND fcierre IS NULL AND Estado=0 AND Movdestino=0" & sProdProd & " AND "
+                            OdbConnection.GCondicion = "WHERE (seccion=1 OR seccion=2) AND RTRIM(LTRIM(STR(orden)))+RTRIM(LTRIM(folio))+'->'+RTRIM(LTRIM(tipodoc))='" & CmbOrdPro.Text.Replace("'", "''") & "' AND CTIPOPRODUCTO <> 2 AND fcierre IS NULL AND Estado=0 AND Movdestino=0" & sProdProd & " AND "
                         End If
                     Else
-                        OdbConnection.GCondicion = "WHERE (PP.seccion=1 OR PP.seccion=2) AND RTRIM(LTRIM(STR(PP.orden)+PP.folio+'->'+PP.tipodoc))='" & CmbOrdPro.Text & "' AND OP.ProductTypeID <> 4 AND PP.fcierre IS NULL AND PP.Estado=0 AND PP.Movdestino=0 AND "
+                        OdbConnection.GCondicion = "WHERE (PP.seccion=1 OR PP.seccion=2) AND RTRIM(LTRIM(STR(PP.orden)+PP.folio+'->'+PP.tipodoc))='" & CmbOrdPro.Text.Replace("'", "''") & "' AND OP.ProductTypeID <> 4 AND PP.fcierre IS NULL AND PP.Estado=0 AND PP.Movdestino=0 AND "
                     End If
                 End If
 
@@ -80,7 +80,7 @@ Namespace COMERCIAL
                 If FrmGen002_Busquedas.GCodigo <> "" Then
                     Dim sCadena As String = FrmGen002_Busquedas.GCodigo
                     TxtProd.Text = Mid(FrmGen002_Busquedas.GCodigo, 1, FrmGen002_Busquedas.GCodigo.LastIndexOf(">") - 1)
-                    txtSerie.Text = Mid(FrmGen002_Busquedas.GCodigo, FrmGen002_Busquedas.GCodigo.LastIndexOf(">") + 2, 1)
+                    txtSerie.Text = Mid(FrmGen002_Busquedas.GCodigo, FrmGen002_Busquedas.GCodigo.LastIndexOf(">") + 2)
 
                     identif = FrmGen002_Busquedas.Gidentificador
                     sProces = FrmGen002_Busquedas.GDescripcion
@@ -227,7 +227,7 @@ Namespace COMERCIAL
                                         ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
                                             cmbAlmAdmon.SelectedValue = iclsDevuelveDts.DevuelveValor("CCODIGOALMACEN", "admAlmacenes", "WHERE Cidalmacen=" & idAlmacen, "S")
                                         Else
-                                            cmbAlmAdmon.SelectedValue = iclsDevuelveDts.DevuelveDTS("DepotID", "orgDepot", "where DepotID = " & idAlmacen & " and OwnedBusinessEntityID = " & OdbConnection.iIdEmpresa & "", 1).Tables(0)
+                                            cmbAlmAdmon.SelectedValue = iclsDevuelveDts.DevuelveValor("DepotID", "orgDepot", "where DepotID = " & idAlmacen & " and OwnedBusinessEntityID = " & OdbConnection.iIdEmpresa & "", "S")
                                         End If
                                     End If
                                 End If
@@ -266,7 +266,7 @@ Namespace COMERCIAL
                                     End If
 
                                     sIdProceso = FrmGen002_Busquedas.GDescripcion
-                                    sIdProceso = sIdProceso.Substring(sIdProceso.IndexOf(">") + 3)
+                                    sIdProceso = sIdProceso.Substring(sIdProceso.IndexOf(">") + 1)
                                     sIdProceso = iclsDevuelveDts.DevuelveValor("clave", "procesos", "WHERE nombre='" & sIdProceso & "'", "S").Trim
 
                                     sCostoServ = ""
@@ -513,7 +513,7 @@ Namespace COMERCIAL
 
                                 pnlSeriesDev.Visible = True
                                 grbDetalle.Enabled = False
-                                grbEncabezado.Enabled = True
+                                grbEncabezado.Enabled = False
                                 tstMenu.Enabled = False
 
                                 dgvSeries.Rows.Clear()
