@@ -52,6 +52,9 @@ Partial Public Class frmCos09
                 'SI costo Real
                 Me.rdbReal.Checked = True
                 Me.rdbMov.Checked = False
+            Else
+                Me.rdbReal.Checked = False
+                Me.rdbMov.Checked = True
             End If
         End If
     End Sub
