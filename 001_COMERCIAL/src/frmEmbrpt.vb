@@ -39,6 +39,7 @@ Public Class frmEmbrpt
     End Sub
 
     Private Sub TstEmbarque_Click(sender As Object, e As EventArgs) Handles TstEmbarque.Click
+        If RadioButton2.Checked AndAlso (cmbFolio.Text = "" OrElse cmbFolio2.Text = "") Then Exit Sub
         Panel1.Visible = False
         Dim tablaGen As DataTable
 
