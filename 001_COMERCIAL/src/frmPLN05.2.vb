@@ -211,8 +211,8 @@ Partial Public Class FRMPLN05
                     Dim menorGlobal As Integer
                     menorGlobal = CInt(componentesTop.First.sufijo.Min)
 
-                    Dim idProduAgrupado As New List(Of Decimal)
-                    ' Collects the idProdu01 of every candidate whose lowest sufijo equals the
+                    Dim idProduAgrupado As New List(Of componenteAgrupado)
+                    ' Collects every candidate whose lowest sufijo equals the
                     ' overall lowest. Example: lowest sufijos 3, 1, 1, 2 give menorGlobal 1 and
                     ' the second and third candidates, in list order. The first candidate is
                     ' dropped when 1 is found.
@@ -222,7 +222,7 @@ Partial Public Class FRMPLN05
                         End If
                         If cg.sufijo.Min <= menorGlobal Then
                             menorGlobal = CInt(cg.sufijo.Min)
-                            idProduAgrupado.Add(cg.idProdu01)
+                            idProduAgrupado.Add(cg)
                         End If
                     Next
 
@@ -232,12 +232,12 @@ Partial Public Class FRMPLN05
                     Dim contadorSufijos As Integer = 0
                     ' Defaults to the first candidate, so it is kept when no VerificarPadre result
                     ' exceeds 0.
-                    pedidosAgrupadosHijos = componentesAgrupados.Where(Function(c) c.idProdu01 = idProduAgrupado.First).ToList
+                    pedidosAgrupadosHijos = New List(Of componenteAgrupado) From {idProduAgrupado.First}
                     For Each idProdu In idProduAgrupado
 
-                        ' Single requires that no two groups share an idProdu01. Otherwise it
-                        ' throws and the Catch shows the message.
-                        Dim datoAgrupado = componentesAgrupados.Where(Function(c) c.idProdu01 = idProdu).Single
+                        ' The candidate itself is used, so groups that share an idProdu01 stay
+                        ' apart.
+                        Dim datoAgrupado = idProdu
                         datocidmovim01.Clear()
                         contadorSufijos = 0
                         ' sufijo, codigoP, padres and cidmovim01 are parallel arrays, one entry
@@ -261,7 +261,7 @@ Partial Public Class FRMPLN05
                         ' Only a strictly larger result replaces the choice, so on a tie the
                         ' earlier candidate stays.
                         If idProductoTest > idProducto Then
-                            pedidosAgrupadosHijos = componentesAgrupados.Where(Function(c) c.idProdu01 = idProdu).ToList
+                            pedidosAgrupadosHijos = New List(Of componenteAgrupado) From {idProdu}
                             idProducto = idProductoTest
                         End If
                     Next
@@ -269,7 +269,7 @@ Partial Public Class FRMPLN05
                     ' The group number and the links below are always written to the first
                     ' candidate in idProduAgrupado. The values themselves are read from
                     ' pedidosAgrupadosHijos, which may be another candidate.
-                    componentesAgrupados.Where(Function(c) c.idProdu01 = idProduAgrupado.First).Single.idProducto = idUnico
+                    idProduAgrupado.First.idProducto = idUnico
                     ' codigoEstructura, cidmovim01Componente and codigoPadre all use the index of
                     ' the lowest sufijo, so they come from one planning row.
                     Dim codigoEstructura = (pedidosAgrupadosHijos.Single.codigoP(Array.IndexOf(pedidosAgrupadosHijos.Single.sufijo,
@@ -278,11 +278,11 @@ Partial Public Class FRMPLN05
                     Dim cidmovim01Componente = (pedidosAgrupadosHijos.Single.cidmovim01(Array.IndexOf(pedidosAgrupadosHijos.Single.sufijo,
                             pedidosAgrupadosHijos.Single.sufijo.Min)))
 
-                    componentesAgrupados.Where(Function(cg) cg.idProdu01 = idProduAgrupado.First).Single.codigoPadre = (pedidosAgrupadosHijos.Single.padres(Array.IndexOf(pedidosAgrupadosHijos.Single.sufijo,
+                    idProduAgrupado.First.codigoPadre = (pedidosAgrupadosHijos.Single.padres(Array.IndexOf(pedidosAgrupadosHijos.Single.sufijo,
                             pedidosAgrupadosHijos.Single.sufijo.Min)))
 
-                    componentesAgrupados.Where(Function(cg) cg.idProdu01 = idProduAgrupado.First).Single.codigoEstructura = codigoEstructura
-                    componentesAgrupados.Where(Function(cg) cg.idProdu01 = idProduAgrupado.First).Single.cidmovim01Agrupado = cidmovim01Componente
+                    idProduAgrupado.First.codigoEstructura = codigoEstructura
+                    idProduAgrupado.First.cidmovim01Agrupado = cidmovim01Componente
                     listaPadres.Add(codigoEstructura.Trim)
                     datocidmovim01.Clear()
                     contadorSufijos = 0
