@@ -47,6 +47,11 @@ Public Class frmRptCopper
 
     Private Sub bkwReporte_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bkwReporte.RunWorkerCompleted
 
+        If e.Error IsNot Nothing Then
+            iCLSLlenaControl.Mensaje(LblInfo, PicMsg, e.Error.Message, 2)
+            Exit Sub
+        End If
+
         'resultado de los dts
         cmbOpInicio.DataSource = dtTabla1
         ' Setting DataSource raises SelectedIndexChanged on each start combo, which fills the
@@ -98,6 +103,9 @@ Public Class frmRptCopper
                 For Conta = 0 To dtProduccion.Rows.Count - 1
                     'obtiene detalle del documento cabecero
                     Dim dtRecepcion As DataTable = iCLSdevuelveDts.DevuelveDTS("ccodigoc01,mgw10008.crazonso01", "mgw10008 INNER JOIN mgw10002 ON mgw10008.cidclien01=mgw10002.cidclien01", "WHERE cfolio=" & dtProduccion.AsEnumerable()(Conta).Item(4) & " AND ciddocum02=2", 3).Tables(0)
+                    ' A folio with no customer document gets one empty row, so its customer cells come
+                    ' out blank.
+                    If dtRecepcion.Rows.Count = 0 Then dtRecepcion.Rows.Add()
 
                     'crea hoja con el nombre en el libro
                     If cmbArchivo.Text.Trim = "1-OP CINTAS" Then
@@ -315,9 +323,8 @@ Public Class frmRptCopper
                             'copia el reporte
                             iWorkSheet.Range("A1:Q76").Copy()
 
-                            ' xlPasteFormats copies formatting only, so the added sheet receives
-                            ' no cell values from the template.
-                            iHojaCableado.Range("A1").PasteSpecial(Excel.XlPasteType.xlPasteFormats, Excel.XlPasteSpecialOperation.xlPasteSpecialOperationNone)
+                            ' xlPasteAll brings formulas and formatting along with the values.
+                            iHojaCableado.Range("A1").PasteSpecial(Excel.XlPasteType.xlPasteAll, Excel.XlPasteSpecialOperation.xlPasteSpecialOperationNone)
 
                             iWorkSheet.Range("J5").Value = FormatDateTime(Now, DateFormat.ShortDate)
                             iWorkSheet.Range("J6").Value = dtRecepcion.AsEnumerable()(0).Item(1).ToString
