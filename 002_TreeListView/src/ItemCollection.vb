@@ -57,10 +57,12 @@ Public Class ItemCollection
     End Function
     Public Sub Insert(ByVal index As Integer, ByVal value As Item)
         List.Insert(index, value)
+        AddHandler value.MouseDown, AddressOf OnMouseDown
         OnChanged(Me, New System.EventArgs)
     End Sub
     Public Sub Remove(ByVal value As Item)
         List.Remove(value)
+        RemoveHandler value.MouseDown, AddressOf OnMouseDown
         OnChanged(Me, New System.EventArgs)
     End Sub
     Public Function Contains(ByVal value As Item) As Boolean
@@ -70,6 +72,9 @@ Public Class ItemCollection
     ''' Clear raises Changed even when the list was already empty.
     ''' </summary>
     Public Shadows Sub Clear()
+        For Each i As Item In List
+            RemoveHandler i.MouseDown, AddressOf OnMouseDown
+        Next
         MyBase.Clear()
         OnChanged(Me, New System.EventArgs)
     End Sub
