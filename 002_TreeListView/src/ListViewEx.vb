@@ -37,7 +37,7 @@ Public Class ListViewEx
             ' With RowHeight 20, HeaderHeight 24 and a scroll offset of 30, row 3 starts at
             ' 3*20+24-30 = 54. The height of RowHeight-1 leaves a one-pixel gap between rows, and
             ' the width drops by the scroll bar's width while it is shown.
-            Return New Rectangle(-1, (item * RowHeight) + HeaderHeight - VScroll.Value, Me.Width - 4 - VScroll.Width, RowHeight - 1)
+            Return New Rectangle(1, (item * RowHeight) + HeaderHeight - VScroll.Value, Me.Width - 4 - VScroll.Width, RowHeight - 1)
         Else
             Return New Rectangle(1, (item * RowHeight) + HeaderHeight - VScroll.Value, Me.Width - 4, RowHeight - 1)
         End If
@@ -334,11 +334,13 @@ Public Class ListViewExSubItemCollection
 
     Public Sub Insert(ByVal index As Integer, ByVal value As ListViewExSubItem)
         List.Insert(index, CType(value, Object))
+        AddHandler value.Changed, AddressOf OnChanged
         Me.OnChanged(Me, New System.EventArgs)
     End Sub
 
     Public Sub Remove(ByVal value As ListViewExSubItem)
         List.Remove(CType(value, Object))
+        RemoveHandler value.Changed, AddressOf OnChanged
         Me.OnChanged(Me, New System.EventArgs)
     End Sub
 
@@ -411,7 +413,7 @@ Public Class ListViewExItemTypeConverter
             Dim item As ListViewExItem = CType(value, ListViewExItem)
             ' The designer recreates the item with the parameterless constructor and no arguments.
             Dim cons As System.Reflection.ConstructorInfo = GetType(ListViewExItem).GetConstructor(New Type() {})
-            Return New System.ComponentModel.Design.Serialization.InstanceDescriptor(cons, New Object() {}, True)
+            Return New System.ComponentModel.Design.Serialization.InstanceDescriptor(cons, New Object() {}, False)
         Else
             Return MyBase.ConvertTo(context, culture, value, destType)
         End If
@@ -437,7 +439,7 @@ Public Class ListViewExSubItemTypeConverter
             ' The designer recreates the sub-item with the parameterless constructor and no
             ' arguments.
             Dim cons As System.Reflection.ConstructorInfo = GetType(ListViewExSubItem).GetConstructor(New Type() {})
-            Return New System.ComponentModel.Design.Serialization.InstanceDescriptor(cons, New Object() {}, True)
+            Return New System.ComponentModel.Design.Serialization.InstanceDescriptor(cons, New Object() {}, False)
         Else
             Return MyBase.ConvertTo(context, culture, value, destType)
         End If
