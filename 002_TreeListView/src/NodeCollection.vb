@@ -81,6 +81,8 @@ Public Class NodeCollection
     ''' </summary>
     Public Sub Insert(ByVal index As Integer, ByVal value As Node)
         List.Insert(index, value)
+        AddHandler value.Changed, AddressOf OnChanged
+        AddHandler value.MouseDown, AddressOf OnMouseDown
         OnChanged(Me, New System.EventArgs)
     End Sub
     Public Function Contains(ByVal value As Node) As Boolean
@@ -91,9 +93,18 @@ Public Class NodeCollection
         ' so the Selected setter's call back into SelectedNodes.Remove does not recurse.
         If mView Is Nothing = False Then value.Selected = False
         List.Remove(value)
+        RemoveHandler value.Changed, AddressOf OnChanged
+        RemoveHandler value.MouseDown, AddressOf OnMouseDown
         OnChanged(Me, New System.EventArgs)
     End Sub
     Public Shadows Sub Clear()
+        Dim nodes(Me.Count - 1) As Node
+        Me.InnerList.CopyTo(nodes)
+        For Each n As Node In nodes
+            RemoveHandler n.Changed, AddressOf OnChanged
+            RemoveHandler n.MouseDown, AddressOf OnMouseDown
+            If mView Is Nothing = False AndAlso mView.SelectedNodes.Contains(n) Then n.Selected = False
+        Next n
         MyBase.Clear()
         OnChanged(Me, New System.EventArgs)
     End Sub
