@@ -269,6 +269,7 @@ Public MustInherit Class View
             ' 300, and the clamp below keeps Value there after a resize.
             VScroll.Maximum = TotalHeight
             VScroll.LargeChange = r.Height
+            VScroll.SmallChange = RowHeight
 
             If HScroll.Visible Then
                 VScroll.Height = r.Height - 4 - HScroll.Height
@@ -314,7 +315,9 @@ Public MustInherit Class View
     End Sub
 
     Private Sub DrawBackground(ByVal g As Graphics, ByVal r As Rectangle)
-        g.FillRectangle(New SolidBrush(mBackColor), r)
+        Using b As New SolidBrush(mBackColor)
+            g.FillRectangle(b, r)
+        End Using
     End Sub
 
     Private Sub DrawColumns(ByVal g As Graphics, ByVal r As Rectangle)
@@ -425,9 +428,9 @@ Public MustInherit Class View
         If e.Button = Windows.Forms.MouseButtons.Left Then
             LeftHeld = True
         End If
-        ' Sizing starts only when the press is within the top RowHeight pixels and an edge is
+        ' Sizing starts only when a left press is within the top RowHeight pixels and an edge is
         ' being hovered. TheColumn then comes from the last mouse move.
-        If e.Y < RowHeight Then
+        If e.Y < RowHeight AndAlso e.Button = Windows.Forms.MouseButtons.Left Then
             If Not ColSizeHover Then Exit Sub
             ColSizing = True
             ColStartDrag = e.X
@@ -524,6 +527,7 @@ Public Class ColumnCollection
 
     Public Sub Insert(ByVal index As Integer, ByVal value As Column)
         List.Insert(index, value)
+        AddHandler value.Changed, AddressOf OnChanged
         OnChanged(Me, New EventArgs)
     End Sub
 
