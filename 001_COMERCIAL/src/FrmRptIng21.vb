@@ -509,7 +509,7 @@ Public Class FrmRptIng21
 
             fila = fila + 2
 
-            For z As Integer = 0 To Me.dgvConsolidado.RowCount - 2
+            For z As Integer = 0 To Me.dgvConsolidado.RowCount - 1
                 columna = 1
                 For i As Integer = 0 To Me.dgvConsolidado.ColumnCount - 1
                     Hoja.Range(Hoja.Cells(fila, columna), Hoja.Cells(fila, columna)).BorderAround(Missing.Value, Excel.XlBorderWeight.xlThin, 48, Missing.Value)
