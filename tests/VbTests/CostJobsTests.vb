@@ -267,6 +267,53 @@ Public Class CostJobsTests
         Assert.Contains(Renglones(antes), Function(r) r.Contains("CB1") AndAlso r.Contains("Costura"))
     End Sub
 
+    ''' <summary>M50025 on one coupon of order 12, after the steps in pasos: the tickets the report lists.</summary>
+    Private Function BitacoraTras(ByVal pasos As Action(Of Form)) As List(Of String)
+        Empresa("Cj", "tblBitacora_Cupones", "tblActividades", "procesos", "tblEtiqueta", "tblcalendario")
+        Dim idUsuario = Usuario("U" & Base)
+        Ejecuta("INSERT INTO tblActividades (codactiv, nomactiv) VALUES ('COS', 'Costura')")
+        Ejecuta("INSERT INTO procesos (nombre, clave) VALUES ('Confección', 'CNF')")
+        Ejecuta("INSERT INTO tblEtiqueta (tipo, Abrevia, Descrip) VALUES ('1', 'D', 'Destajo')")
+        Ejecuta("INSERT INTO tblBitacora_Cupones (id_doc, folio_doc, id, id_usuario, cod_barra, concepto, fecha, id_activ, id_proceso, tipo_cupon) VALUES (1, 12, 1, " & idUsuario & ", 'CB1', 'Captura', '2026-12-08', 1, 1, '1')")
+        Dim filas As New List(Of String)
+        Menu("M50025_Click", "FrmRptDsj04",
+            Function(f)
+                pasos(f)
+                CType(Busca(f, "chkOP"), CheckBox).Checked = True
+                Clic(f, "tsbAceptarMovEnl")
+                Dim grid = CType(Busca(f, "DgvReporte"), DataGridView)
+                For i = 0 To grid.RowCount - 1
+                    filas.Add(Celda(grid, i, "ticket"))
+                Next
+                Return True
+            End Function)
+        Return filas
+    End Function
+
+    <Fact>
+    Public Sub BitacoraDeCuponesTrasQuitarElFiltroDeSemana()
+        Dim filas = BitacoraTras(Sub(f)
+                                     CType(Busca(f, "chkSemana"), CheckBox).Checked = True
+                                     CType(Busca(f, "chkSemana"), CheckBox).Checked = False
+                                 End Sub)
+
+        Assert.Equal({"CB1"}, filas)
+    End Sub
+
+    <Fact>
+    Public Sub BitacoraDeCuponesTrasUnRangoIncompleto()
+        Dim filas = BitacoraTras(Sub(f)
+                                     ' A first Aceptar with the end folio left empty is refused; then it is filled in.
+                                     CType(Busca(f, "chkOP"), CheckBox).Checked = True
+                                     Dim fin = Busca(f, "txtFolioFinId").Text
+                                     Escribe(f, "txtFolioFinId", "")
+                                     Clic(f, "tsbAceptarMovEnl")
+                                     Escribe(f, "txtFolioFinId", fin)
+                                 End Sub)
+
+        Assert.Equal({"CB1"}, filas)
+    End Sub
+
     ''' <summary>Order 12A open with a cost line of 5; the product's latest historic cost is 7.25.</summary>
     Private Sub DatosCierre(ByVal cerrada As Integer)
         Empresa("Cj", "planea_produccion", "tblmovcostos")

@@ -240,6 +240,21 @@ Public Class PlanningJobsTests
         Assert.NotNull(LibroEscrito(inicio))
     End Sub
 
+    ' M50020: the workbook's Consolidado part gives each product and quantity with its total of labels.
+    <Fact>
+    Public Sub MarbetesConsolidadoEnElLibro()
+        DatosMarbetes()
+        Dim inicio = DateTime.Now.AddSeconds(-1)
+        Marbetes(Sub(f)
+                     Control(Of RadioButton)(f, "rdbFolio").PerformClick()
+                     Control(Of ComboBox)(f, "cmbFolioFin").SelectedIndex = 1
+                 End Sub)
+        Dim hoja = LibroEscrito(inicio)
+        Dim filas = Enumerable.Range(1, 30).Select(Function(r) String.Join("|", Enumerable.Range(1, 4).Select(Function(c) Convert.ToString(hoja.Cells(r, c).Value)))).ToList()
+        Assert.Empty(mensajes)
+        Assert.Contains("TAPA|Tapa 38 mm|100|6", filas)
+    End Sub
+
     ' M50020 by date: the orders whose documents fall in the range.
     <Fact>
     Public Sub MarbetesDelRangoDeFechas()
