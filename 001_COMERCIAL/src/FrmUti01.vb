@@ -72,7 +72,7 @@ Public Class FrmUti01
                     ' Issued side: units of document type 33 are compared against salida_act.
                     dtME = iCLSdevuelveDts.DevuelveDTS("IIF(seriedoc='',RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)),RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc+'_'+seriedoc))),idprodu01,salida_act,ident", "planea_produccion", "WHERE orden=" & dt(x).Item(0) & " AND tipodoc='" & dt(x).Item(1) & "' AND seccion>=3", 0).Tables(0)
                 Else
-                    dtME = iCLSdevuelveDts.DevuelveDTS("CASE WHEN (seriedoc IS NULL or seriedoc='') THEN LTRIM(RTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE LTRIM(RTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END,idprodu01,salida_act,ident", "planea_produccion", "WHERE orden=" & dt(x).Item(0) & " AND tipodoc='" & dt(x).Item(1) & "' AND seccion>=1", 0).Tables(0)
+                    dtME = iCLSdevuelveDts.DevuelveDTS("CASE WHEN (seriedoc IS NULL or seriedoc='') THEN LTRIM(RTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE LTRIM(RTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END,idprodu01,salida_act,ident", "planea_produccion", "WHERE orden=" & dt(x).Item(0) & " AND tipodoc='" & dt(x).Item(1) & "' AND seccion>=3", 0).Tables(0)
                 End If
                 For y As Integer = 0 To dtME.Rows.Count - 1
 
@@ -101,10 +101,10 @@ Public Class FrmUti01
                     End If
                 Next
                 Dim pgb As Long
-                ' A percentage is computed but applied only while it stays below Maximum (row
+                ' The row index is applied only while it stays below Maximum (row
                 ' count minus 1). For example, 201 orders give Maximum 200, and x=3 gives
-                ' 400/200=2.
-                If dt.Rows.Count > 1 Then pgb = ((x + 1) * 100) / (dt.Rows.Count - 1)
+                ' 3.
+                If dt.Rows.Count > 1 Then pgb = x
                 If pgb < Me.pgbProceso.Maximum Then pgbProceso.Value = pgb
                 ' Index of the last finished order, appended to the error text; it is still 0 when
                 ' the first order fails.
