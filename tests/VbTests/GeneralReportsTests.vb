@@ -366,6 +366,17 @@ Public Class GeneralReportsTests
         Assert.Equal(GetType(COMERCIAL.FrmUti02), forma)
     End Sub
 
+    ' FrmUti02: Aceptar takes the options and closes their panel.
+    <Fact>
+    Public Sub MigracionDeCatalogos_AceptarCierraLasOpciones()
+        Compania("procesos", "moldes", "maquinas", "tblturnos", "grupos", "cat_sustitutos", "unidad_conversion", "tbloperarios", "tblactividades", "tblasignacion", "dias_no_laborales", "lista_v2", "cat_unidades")
+        DesdeMenu("M10004", Sub(f)
+                                Pulsa(f, "ToolStripButton1")
+                                Pulsa(f, "tsbAceptarObserv")
+                                Assert.False(Control(Of Panel)(f, "pnlConfig").Visible)
+                            End Sub)
+    End Sub
+
     ' M10002 "Empresas": the company list opens again, and the company chosen becomes the main
     ' window's company.
     <Fact>

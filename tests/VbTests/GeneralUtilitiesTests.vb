@@ -185,6 +185,39 @@ Public Class GeneralUtilitiesTests
         Assert.Equal(2, CInt(Valor("SELECT COUNT(*) FROM seguimiento WHERE cfolio=101 AND ESTADO=126 AND Observacio=7")))
     End Sub
 
+    ' FrmTes01: an order whose credit is not yet released goes to material explosion, and its
+    ' first line takes that state (109) under its own line number.
+    <Fact>
+    Public Sub Tesoreria_SinLiberarMarcaSusPartidas()
+        Dim clave As String = PedidoACredito()
+        Ejecuta("UPDATE admDocumentos SET CIMPORTEEXTRA1=0 WHERE CIDDOCUMENTO=1",
+                "INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTO, CNUMEROMOVIMIENTO, CIDPRODUCTO, CUNIDADES, CPRECIO, CTOTAL, CIMPUESTO1) VALUES (3, 1, 3, 10, 5, 10, 58, 8)",
+                "INSERT INTO seguimiento (cfolio, ESTADO, tipodoc, serie, partida, Observacio) VALUES (101, 15, 'P', '', 3, 0)")
+        DesdeMenu("M30001", Sub(f)
+                                CargaPedido(f, "101")
+                                Escribe(f, "txtPwd", clave)
+                                Pulsa(f, "TstEmbarque")
+                            End Sub, New List(Of String), DialogResult.Yes)
+        Assert.Equal(109, CInt(Valor("SELECT ESTADO FROM seguimiento WHERE cfolio=101 AND partida=1")))
+    End Sub
+
+    ' FrmTes01: with the delivery-days check on, the lines without a customer date are listed,
+    ' and the release goes on.
+    <Fact>
+    Public Sub Tesoreria_PartidasSinFechaDeCliente()
+        Dim clave As String = PedidoACredito()
+        Ejecuta("UPDATE admDocumentos SET CIMPORTEEXTRA1=0 WHERE CIDDOCUMENTO=1",
+                "UPDATE tblconfiguraciontk SET validar=1, valor=3 WHERE ident=14 AND ctipodoc=101")
+        Dim mensajes As New List(Of String)
+        DesdeMenu("M30001", Sub(f)
+                                CargaPedido(f, "101")
+                                Escribe(f, "txtPwd", clave)
+                                Pulsa(f, "TstEmbarque")
+                            End Sub, mensajes, DialogResult.Yes)
+        Assert.Equal(2, mensajes.Count)
+        Assert.StartsWith("Las siguientes partidas no tienen fecha de cliente", mensajes(1))
+    End Sub
+
     ' ---------------------------------------------------------------- M21011 FrmGen21
 
     ' Product P10 whose preferred mould is M5 with activity A1 (Lijar, sequence 1) assigned, and

@@ -22,6 +22,15 @@ Public Class UtilitiesJobsTests
         Assert.Equal(4.0, CDbl(Valor("SELECT salida_act FROM planea_produccion WHERE idprodu01=20")))
     End Sub
 
+    ' FrmUti01: the issued quantity of the order's received rows (sections 1 and 2) is left as it is.
+    <Fact>
+    Public Sub ValidacionDeMovimientos_DejaLoRecibido()
+        Empresa("Uti", "planea_produccion", "tblmovcostos", "sustitucionmulti")
+        Ejecuta("INSERT INTO planea_produccion (orden, folio, tipodoc, seriedoc, padre, seccion, idprodu01, ent_prod, salida_act) VALUES (5, 'A', 'OP', '', '0', 1, 10, 0, 2)")
+        DesdeMenu("M10003", Sub(f) Pulsa(f, "tsbNuevo"), New List(Of String))
+        Assert.Equal(2.0, CDbl(Valor("SELECT salida_act FROM planea_produccion WHERE idprodu01=10")))
+    End Sub
+
     Private Shared ReadOnly TablasSaldoCero As String() = {"seguimiento", "seguimientolog", "planea_produccion", "transacciodocto",
         "transacciomovi", "acumuladolotestk", "tblReservado", "tblmovcostos", "doc_embarque", "mov_embarque", "log_entregas_parciales",
         "subproducto", "tblActividades", "tblasignacion", "tblcapamov", "tblcostosgraltk", "tblcostunidmtks", "tbldetallecostostk",
