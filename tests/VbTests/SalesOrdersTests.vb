@@ -326,4 +326,46 @@ Public Class SalesOrdersTests
         Assert.Equal(2, CInt(Valor("SELECT COUNT(*) FROM log_entregas_parciales WHERE IDMOV = 2 AND CANTIDAD = 2")))
         Assert.Equal(dia & " " & dia & " Embarcada", CDate(Valor("SELECT FECHANUE FROM log_entregas_parciales WHERE ident = 1")).ToString("yyyyMMdd") & " " & CDate(Valor("SELECT fechar FROM log_entregas_parciales WHERE ident = 1")).ToString("yyyyMMdd") & " " & CStr(Valor("SELECT OBSERVA FROM log_entregas_parciales WHERE ident = 1")))
     End Sub
+
+    ' FrmVts03's partial delivery when the notice of the change cannot be sent (a recipient is set
+    ' for it, no mail server): the program says the operation will not be done, and it is not logged.
+    <Fact>
+    Public Sub EnviosParciales_NoGuardaSinEnviarElAviso()
+        PedidoAbierto("VtsSinAviso")
+        Ejecuta("INSERT INTO tbl00002tk (ident, para_to, operacion, subopera, para_cc, para_bcc, descrip) VALUES (5, '1', '1', '1', '', '', 'Entregas parciales')")
+        Dim f As FrmVts03 = EnviosParciales()
+        Dim partidas As DataGridView = Control(Of DataGridView)(f, "dgvDetallesP")
+        Control(Of TextBox)(f, "txtDCantPar").Text = "4"
+        Pulsa(f, "tstCrearEP")
+        Dim mensajes As New List(Of String)
+        Using vigia As Timer = Cierra(mensajes)
+            Pulsa(f, "tstGuardarCambiosEP")
+            Espera(Function() Not Cargando(f) AndAlso partidas.Enabled)
+        End Using
+        Dim aviso As String = Control(Of Label)(f, "lblMensajes").Text
+        f.Close()
+        Assert.Contains("la operación solicitada no se realizará", aviso.ToLower())
+        Assert.Equal(0, CInt(Valor("SELECT COUNT(*) FROM log_entregas_parciales")))
+    End Sub
+
+    ' FrmVts03's client date moved back with no access key typed (M31002): on Yes the program asks
+    ' for the key and leaves the form open to type it; the client's date stays.
+    <Fact>
+    Public Sub EnviosParciales_PideLaClaveDeLaFechaDelCliente()
+        PedidoAbierto("VtsSinClave")
+        Dim f As FrmVts03 = EnviosParciales()
+        Dim partidas As DataGridView = Control(Of DataGridView)(f, "dgvDetallesP")
+        Control(Of DateTimePicker)(f, "dtpDFechaCliN").Value = New Date(2026, 12, 10)
+        Dim mensajes As New List(Of String)
+        Using vigia As Timer = Cierra(mensajes, DialogResult.Yes)
+            Pulsa(f, "tstGuardarCambiosP")
+            Espera(Function() Not Cargando(f) AndAlso partidas.Enabled)
+        End Using
+        Dim aviso As String = Control(Of Label)(f, "lblMensajes").Text
+        Dim abierta As Boolean = partidas.Enabled
+        f.Close()
+        Assert.Equal("Se necesita clave de acceso", aviso)
+        Assert.True(abierta)
+        Assert.Equal("20261218", CDate(Valor("SELECT CFECHAEX01 FROM fecha_cliente WHERE CIDMOVIM01 = 2")).ToString("yyyyMMdd"))
+    End Sub
 End Class
