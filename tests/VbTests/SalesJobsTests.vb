@@ -81,6 +81,36 @@ Public Class SalesJobsTests
         Assert.Equal(1, Control(Of DataGridView)(f, "dgvListaClien").RowCount)
     End Sub
 
+    ' M20002: the % of adjustment cleared by a click in its box is refused on adding, and 80 typed
+    ' key by key shows 80% of the list price; the product is then added.
+    <Fact>
+    Public Sub ListaDePrecios_AjusteBorradoYTecleado()
+        Empresa("VtsListaAjuste", "lista_v2", "log_precios_v2", "tbl00002tk", "tblconceptostk")
+        Ejecuta("INSERT INTO admClientes (CIDCLIENTEPROVEEDOR, CCODIGOCLIENTE, CRAZONSOCIAL, CTIPOCLIENTE, CESTATUS) VALUES (1, 'C001', 'Cliente A', 1, 1)")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CTIPOPRODUCTO, CPRECIO1, CIMPORTEEXTRA1) VALUES (1, 'P01', 'Producto 1', 1, 1, 50, 12)")
+        Dim f As New FrmVts05()
+        f.Show()
+        Using reloj As Timer = EligeEnBusqueda("P01")
+            Control(Of Button)(f, "cmdF3Productos").PerformClick()
+        End Using
+        Using reloj As Timer = EligeEnBusqueda("C001")
+            Control(Of Button)(f, "cmdF3Clientes").PerformClick()
+        End Using
+        Dim ajuste As TextBox = Control(Of TextBox)(f, "txtDescuento")
+        GetType(Control).GetMethod("OnClick", Privado).Invoke(ajuste, {EventArgs.Empty})
+        Boton(f, "tstAgregar").PerformClick()
+        Assert.Equal("El % de ajuste no puede ser igual a 0", Control(Of Label)(f, "lblMensajes").Text)
+        For Each c As Char In "80"
+            Dim tecla As New KeyPressEventArgs(c)
+            GetType(Control).GetMethod("OnKeyPress", Privado).Invoke(ajuste, {tecla})
+            If Not tecla.Handled Then ajuste.SelectedText = c
+        Next
+        Assert.Equal("40.00", Control(Of TextBox)(f, "txtPrecioProd").Text)
+        Boton(f, "tstAgregar").PerformClick()
+        Assert.Equal(1, Control(Of DataGridView)(f, "dgvListaClien").RowCount)
+        f.Close()
+    End Sub
+
     ' M20002: F3 in the product box picks the product and, on leaving the box, its code is looked up
     ' again (name, list price and packing from the one table DevuelveDTS returns) with no error
     ' shown.
