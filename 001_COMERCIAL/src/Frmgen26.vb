@@ -112,12 +112,17 @@ Public Class FrmGen26
         Try
             If txtCodInpro.Text <> "" And txtNomInpro.Text <> "" And txtCodDepto.Text <> "" Then
                 If sOperacion = "Nuevo" Then
-                    ' sIdDepto goes in unquoted as a numeric id. It is filled by the F3 lookup, by
-                    ' leaving the code box, or by selecting a row.
+                    ' sIdDepto goes in unquoted as a numeric id. It is read here for the code in the
+                    ' box, since a toolbar click does not leave the box.
+                    sIdDepto = iCLSdevuelveDts.DevuelveValor("id", "tbldepartamentos", "where codigo='" & txtCodDepto.Text.Replace("'", "''") & "'", "S").Trim
+                    If sIdDepto = "NULL" Then
+                        iCLSLlenaControl.Mensaje(LblInfo, PicMsg, "El código de departamento no existe!!!", 2)
+                        PicMsg.Focus()
+                        Exit Sub
+                    End If
                     iClsManttoTablas.operacion("INSERT INTO tblConceptos_Improductivos(codigo,nombre,id_depto)values('" & txtCodInpro.Text.Replace("'", "''") & "','" & txtNomInpro.Text.Replace("'", "''") & "'," & sIdDepto & ")")
                     iCLSLlenaControl.Mensaje(LblInfo, PicMsg, "Transacción exitosa!!!", 1)
                     PicMsg.Focus()
-                    sIdDepto = iCLSdevuelveDts.DevuelveValor("id", "tbldepartamentos", "where codigo='" & txtCodDepto.Text.Replace("'", "''") & "'", "S").Trim
                     ' From here on, another Guardar takes the UPDATE branch.
                     sOperacion = "Modifica"
                 Else
