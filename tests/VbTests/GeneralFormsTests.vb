@@ -64,6 +64,26 @@ Public Class GeneralFormsTests
         Assert.Equal(2, CInt(Valor("SELECT id_depto FROM tblConceptos_Improductivos WHERE codigo='C01'")))
     End Sub
 
+    ' M21014: after Nuevo, a concept whose department code is typed and saved from the toolbar (the
+    ' box is not left) goes to that department, not to the one of the row the list had chosen.
+    <Fact>
+    Public Sub ConceptosImproductivos_NuevoGuardaElDepartamentoEscrito()
+        Empresa("Gen", "tblDepartamentos", "tblConceptos_Improductivos")
+        Ejecuta("INSERT INTO tbldepartamentos (codigo, nombre, responsab) VALUES ('X', 'Otro', ''), ('D02', 'Pintura', 'Luis')",
+                "INSERT INTO tblConceptos_Improductivos (codigo, nombre, id_depto) VALUES ('C01', 'Limpieza', 1)")
+        DesdeMenu("M21014", Sub(f)
+                                Dim lista As DataGridView = Control(Of DataGridView)(f, "dgvImpro")
+                                lista.CurrentCell = lista.Rows(0).Cells(0)
+                                Pulsa(f, "tsbNuevo")
+                                Escribe(f, "txtCodInpro", "C02")
+                                Escribe(f, "txtNomInpro", "Falta de material")
+                                Control(Of TextBox)(f, "txtCodDepto").Focus()
+                                Escribe(f, "txtCodDepto", "D02")
+                                Pulsa(f, "tsbGuardar")
+                            End Sub)
+        Assert.Equal(2, CInt(Valor("SELECT id_depto FROM tblConceptos_Improductivos WHERE codigo='C02'")))
+    End Sub
+
     ' M21009 "Operarios" (FrmGen19): an operator with the processes put in its grid (as the F3 list
     ' puts them) is saved once per process, and the grid shows them back with their ids.
     <Fact>
