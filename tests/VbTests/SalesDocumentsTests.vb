@@ -19,7 +19,7 @@ Public Class SalesDocumentsTests
     ' M31005 "Factura": FrmVts07 lists the closed shipments (estatus 1) not yet invoiced.
     <Fact>
     Public Sub Factura_ListaLosEmbarquesPorFacturar()
-        Empresa("VtsFactura", "doc_embarque", "mov_embarque", "cat_unidades")
+        Empresa("VtsFactura", "doc_embarque", "mov_embarque", "cat_unidades", "seguimiento")
         Ejecuta("INSERT INTO cat_unidades (Nombre, unidad, Estado) VALUES ('TORTON', 1, 1)")
         Embarque(7, 1, 301)
         Embarque(8, 0, 302)
@@ -63,7 +63,7 @@ Public Class SalesDocumentsTests
     ' M31004 "Remisión": with no closed shipment waiting, FrmVts07 opens for remissions and says so.
     <Fact>
     Public Sub Remision_SinEmbarquesLoAvisa()
-        Empresa("VtsRemision", "doc_embarque", "mov_embarque", "cat_unidades")
+        Empresa("VtsRemision", "doc_embarque", "mov_embarque", "cat_unidades", "seguimiento")
         Embarque(9, 0, 303)
         Odb.GetField("tipoMovimiento").SetValue(Nothing, "Remisiones")
         Dim f As New FrmVts07()
