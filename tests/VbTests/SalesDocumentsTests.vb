@@ -116,4 +116,37 @@ Public Class SalesDocumentsTests
         Assert.Equal(8.0, CDbl(Valor("SELECT CUNIDADESPENDIENTES FROM admDocumentos WHERE CIDDOCUMENTO = 1")))
         Assert.Equal(CInt(movimiento(0)), CInt(Valor("SELECT movfinal FROM mov_embarque WHERE folio = 41")))
     End Sub
+
+    ' M31005: a customer with no address of its own (the list shows the address its order, document 3,
+    ' holds) is invoiced as well, and the order line keeps only what is still to invoice.
+    <Fact>
+    Public Sub Factura_ClienteSinDomicilioBajaLoPendiente()
+        Empresa("VtsFacturar", "doc_embarque", "mov_embarque", "cat_unidades", "seguimiento", "sustitucionmulti", "unidad_conversion")
+        Odb.GetField("StrRutaDatos2").SetValue(Nothing, Base)
+        Ejecuta("INSERT INTO admMonedas (CIDMONEDA, CNOMBREMONEDA) VALUES (1, 'Peso mexicano')",
+                "INSERT INTO admAgentes (CIDAGENTE, CCODIGOAGENTE, CNOMBREAGENTE) VALUES (1, 'A1', 'Agente 1')",
+                "INSERT INTO admDocumentosModelo (CIDDOCUMENTODE) VALUES (12)",
+                "INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE, CVERFACELE) VALUES (4, '4', 'Factura', 12, '0')",
+                "INSERT INTO admClientes (CIDCLIENTEPROVEEDOR, CCODIGOCLIENTE, CRAZONSOCIAL, CRFC, CESTATUS) VALUES (3, 'C3', 'Cliente A', 'CAA010101AB1', 1)",
+                "INSERT INTO admDomicilios (CIDDIRECCION, CIDCATALOGO, CTIPOCATALOGO, CTIPODIRECCION, CNOMBRECALLE, CCOLONIA) VALUES (1, 3, 3, 0, 'Hidalgo 10', 'Centro')",
+                "INSERT INTO admAlmacenes (CIDALMACEN, CCODIGOALMACEN, CNOMBREALMACEN) VALUES (1, '1', 'Producto terminado')",
+                "INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE) VALUES (5, 'PT-5', 'Tapa roscada', 1)",
+                "INSERT INTO admDocumentos (CIDDOCUMENTO, CFOLIO, CIDCONCEPTODOCUMENTO, CIDDOCUMENTODE, CIDCLIENTEPROVEEDOR, CRAZONSOCIAL, CIDAGENTE, CUNIDADESPENDIENTES) VALUES (3, 301, 2, 2, 3, 'Cliente A', 1, 20)",
+                "INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTO, CIDPRODUCTO, CIDALMACEN, CUNIDADES, CUNIDADESPENDIENTES, CPRECIO) VALUES (1, 3, 5, 1, 20, 20, 5)",
+                "INSERT INTO seguimiento (cfolio, ESTADO, tipodoc, serie, Observacio) VALUES (301, 10, 'P', '', 0)",
+                "INSERT INTO cat_unidades (unidad, Nombre, Estado) VALUES (7, 'TORTON', 1)",
+                "INSERT INTO doc_embarque (folio, elaboro, unidad, estatus) VALUES (41, 'JUAN', 7, 1)",
+                "INSERT INTO mov_embarque (folio, pedido, idclien01, cidprodu01, cnombrep01, lote, cantidad, movorigen, Smaquila, movfinal, Cidalmacen) VALUES (41, 301, 3, 5, 'Tapa roscada', 'L-01', 12, 1, 0, 0, 1)")
+        Dim mensajes As New List(Of String)
+        AbreComoUsuario("M31005", Sub(f)
+                                      Dim lista As DataGridView = Control(Of DataGridView)(f, "dgvFacturasP")
+                                      Espera(Function() lista.RowCount > 0 AndAlso Not Cargando(f))
+                                      lista.Rows(0).Cells("Column4").Value = True
+                                      Pulsa(f, "tsbFactura")
+                                      Espera(Function() Not Cargando(f) AndAlso Boton(f, "TsbGuardar").Enabled)
+                                      Pulsa(f, "TsbGuardar")
+                                  End Sub, mensajes)
+        Assert.Equal({"El documento con folio 1 se guardó correctamente", "El registro se grabo correctamente"}, mensajes)
+        Assert.Equal(8.0, CDbl(Valor("SELECT CUNIDADESPENDIENTES FROM admMovimientos WHERE CIDMOVIMIENTO = 1")))
+    End Sub
 End Class
