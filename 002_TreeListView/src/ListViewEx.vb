@@ -99,6 +99,7 @@ Public Class ListViewEx
                 g.DrawString(ClipText(subItem.Text, g, colR.Width), Font, SystemBrushes.WindowText, colR.Left + 1, itemR.Top + 1)
             Next
         Next
+        selectedBrush.Dispose()
     End Sub
 
     Protected Overrides Sub OnMouseDown(ByVal e As System.Windows.Forms.MouseEventArgs)

@@ -40,6 +40,7 @@ Partial Public Class TreeListView
             Next
             If n.State = NodeState.Expanded Then DrawNodes(g, r, n.Nodes)
         Next
+        selectedBrush.Dispose()
         If nodes Is mNodes Then TotalHeight = LinesDrawn * RowHeight
     End Sub
 
