@@ -11,6 +11,12 @@ Public Class TreeListViewTests
         Public Sub Press(ByVal x As Integer, ByVal y As Integer)
             OnMouseDown(New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
         End Sub
+        Public Sub PressRight(ByVal x As Integer, ByVal y As Integer)
+            OnMouseDown(New MouseEventArgs(MouseButtons.Right, 1, x, y, 0))
+        End Sub
+        Public Sub MoveTo(ByVal x As Integer, ByVal y As Integer)
+            OnMouseMove(New MouseEventArgs(MouseButtons.None, 0, x, y, 0))
+        End Sub
     End Class
 
     Private Shared Function Shown(ByVal tree As ClickableTree) As Form
@@ -104,6 +110,34 @@ Public Class TreeListViewTests
             Paint(tree)
             tree.Press(dondeHijo.X + 5, dondeHijo.Y + 5)
             Assert.False(hijo.Selected)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ClearingTheNodesDropsTheirSelection()
+        Dim tree As New ClickableTree
+        Dim uno As TreeListView.Node = tree.Nodes.Add("Uno")
+        Using f As Form = Shown(tree)
+            tree.Press(uno.Bounds.X + 5, uno.Bounds.Y + 5)
+            tree.Nodes.Clear()
+            Assert.Equal(0, tree.SelectedNodes.Count)
+
+            Dim dos As TreeListView.Node = tree.Nodes.Add("Dos")
+            Paint(tree)
+            tree.Press(dos.Bounds.X + 5, dos.Bounds.Y + 5)
+            tree.Clear()
+            Assert.Equal(0, tree.Nodes.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ARightPressOnAColumnEdgeDoesNotSizeIt()
+        Dim tree As New ClickableTree
+        Using f As Form = Shown(tree)
+            tree.MoveTo(150, 5)
+            tree.PressRight(150, 5)
+            tree.MoveTo(190, 5)
+            Assert.Equal(150, tree.Columns(0).Width)
         End Using
     End Sub
 
