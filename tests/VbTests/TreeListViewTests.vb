@@ -142,6 +142,25 @@ Public Class TreeListViewTests
     End Sub
 
     <Fact>
+    Public Sub AClickOnTheScrollArrowMovesTheRows()
+        Dim tree As New ClickableTree
+        For i As Integer = 1 To 40
+            tree.Nodes.Add("Nodo " & i)
+        Next
+        Using f As Form = Shown(tree)
+            Paint(tree)
+            Dim barra As VScrollBar = tree.Controls.OfType(Of VScrollBar).Single
+            Dim flecha As New MouseEventArgs(MouseButtons.Left, 1, barra.Width \ 2, barra.Height - barra.Width \ 2, 0)
+            Dim alto As Integer = tree.Nodes(1).Bounds.Y - tree.Nodes(0).Bounds.Y
+            Dim antes As Integer = tree.Nodes(0).Bounds.Y
+            GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(barra, {flecha})
+            GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(barra, {flecha})
+            Paint(tree)
+            Assert.Equal(antes - alto, tree.Nodes(0).Bounds.Y)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SortTypeOrdersEveryLevel()
         Dim tree As New ClickableTree
         Dim b As TreeListView.Node = tree.Nodes.Add("b")
