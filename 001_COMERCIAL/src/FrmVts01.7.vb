@@ -199,7 +199,7 @@ Partial Public Class FrmVts01
 
 
         diasConfig = IClsDevuelveDts.DevuelveValor("Valor", "tblconfiguraciontk", "WHERE ident = 14", "S")
-        If diasConfig <> "NULL" Then
+        If diasConfig <> "" AndAlso diasConfig <> "NULL" Then
             Dim a1 As Date = IClsLlenaControl.FechaServer
 
             ' One slot per row plus one. j counts only flagged rows, so it cannot run past the
