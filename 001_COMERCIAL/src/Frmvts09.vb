@@ -248,7 +248,7 @@ Public Class Frmvts09
 
                     For iRow As Integer = 1 To caract.Length - 1
                         Dim tb1 As String = caract(iRow)
-                        Dim caract1 As String() = tb1.Split("-")
+                        Dim caract1 As String() = tb1.Split("=")
 
                         For iColum As Integer = 1 To DgvValores.ColumnCount - 1
                             If DgvValores.Columns(iColum).HeaderText.Trim() = caract1(0) Then
@@ -418,6 +418,7 @@ Public Class Frmvts09
         ' attached only once.
         RemoveHandler e.Control.KeyPress, New KeyPressEventHandler(AddressOf Valid)
         AddHandler e.Control.KeyPress, New KeyPressEventHandler(AddressOf Valid)
+        textGrid = ""
     End Sub
 
     Private Sub DgvValores_Scroll(ByVal sender As Object, ByVal e As ScrollEventArgs) Handles DgvValores.Scroll
@@ -493,7 +494,7 @@ Public Class Frmvts09
                         Dim NEnteros As Integer = textGrid.Split(".")(0).ToString.Length
                         Dim NDecimales As Integer = textGrid.Split(".")(1).ToString.Length
 
-                        If NDecimales < cantEnteros And textGrid.Length <= cantDecimales + cantEnteros + 1 - 1 Then
+                        If NDecimales < cantDecimales And textGrid.Length <= cantDecimales + cantEnteros + 1 - 1 Then
                             textGrid = textGrid & caracter
                             e.Handled = False
                         Else
