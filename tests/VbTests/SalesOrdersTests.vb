@@ -193,6 +193,58 @@ Public Class SalesOrdersTests
         f.Close()
     End Sub
 
+    ' Frmvts09 shown for the product given as FrmCmp01's quantity cell shows it, the products MP-01
+    ' and MP-02 sold by size (CH, M) and the entries of the lines typed before in the list; runs the
+    ' steps, then gives back the list's entries.
+    Private Shared Function Tallas(ByVal producto As String, ByVal antes As String, ByVal pasos As Action(Of Form)) As String
+        Empresa("VtsTallas")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE, CBANCARACTERISTICAS, CIDPADRECARACTERISTICA1) VALUES (1, 'MP-01', 'Playera', 1, 1, 4), (2, 'MP-02', 'Sudadera', 1, 1, 4)",
+                "INSERT INTO admCaracteristicas (CIDPADRECARACTERISTICA, CNOMBRECARACTERISTICA) VALUES (4, 'Talla')",
+                "INSERT INTO admCaracteristicasValores (CIDVALORCARACTERISTICA, CIDPADRECARACTERISTICA, CNEMOCARACTERISTICA, CVALORCARACTERISTICA) VALUES (1, 4, 'CH', 'Chica'), (2, 4, 'M', 'Mediana')")
+        Dim lista = CType(Odb.GetField("lstCaracteristicas").GetValue(Nothing), List(Of String))
+        lista.Clear()
+        If antes <> "" Then lista.Add(antes)
+        Odb.GetField("GCampo1").SetValue(Nothing, producto)
+        Dim forma As Form = NuevaForma("Frmvts09")
+        Escribe(forma, "Label1", producto)
+        Muestra(forma, Sub() pasos(forma), New List(Of String))
+        Dim resto As String = String.Join("|", lista)
+        lista.Clear()
+        Return resto
+    End Function
+
+    ' Frmvts09 opened for a second line's product: Aceptar keeps the sizes typed for the first
+    ' line's product with it.
+    <Fact>
+    Public Sub Caracteristicas_OtroProductoConservaLasTallas()
+        Assert.Equal("MP-01,CH=2.00|MP-02", Tallas("MP-02", "MP-01,CH=2", Sub(f) Pulsa(f, "ToolStripButton5")))
+    End Sub
+
+    ' Frmvts09: a quantity typed in one cell leaves the next cell its own count of keys, and a cell
+    ' takes two decimals at most: "5.678" typed after "1234" comes in as "5.67".
+    <Fact>
+    Public Sub Caracteristicas_CadaCeldaTomaSusCifras()
+        Dim tomadas As String = ""
+        Tallas("MP-01", "", Sub(f)
+                                Dim valores = Control(Of DataGridView)(f, "DgvValores")
+                                For Each columna In {1, 2}
+                                    valores.CurrentCell = valores.Rows(0).Cells(columna)
+                                    valores.BeginEdit(True)
+                                    tomadas = ""
+                                    For Each tecla As Char In If(columna = 1, "1234", "5.678")
+                                        Dim args As New KeyPressEventArgs(tecla)
+                                        GetType(Control).GetMethod("OnKeyPress", Privado).Invoke(valores.EditingControl, {args})
+                                        If Not args.Handled Then
+                                            tomadas &= tecla
+                                            valores.EditingControl.Text &= tecla
+                                        End If
+                                    Next
+                                    valores.EndEdit()
+                                Next
+                            End Sub)
+        Assert.Equal("5.67", tomadas)
+    End Sub
+
     ' Presses FrmCmp01's "Requerimientos" (ToolStripButton1); in the MRP window it shows (FrmCmp02) the
     ' requirements are listed by folio, all chosen and sent to purchasing.
     Friend Shared Sub Requerimientos(ByVal f As Form)
