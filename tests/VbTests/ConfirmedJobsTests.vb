@@ -239,7 +239,7 @@ Public Class ConfirmedJobsTests
     ' Frmvts09: on No the row and its quantities stay.
     <Fact>
     Public Sub Caracteristicas_NoEliminaSinConfirmar()
-        Assert.Equal("MP-01,CH=2,M=3", EliminaCaracteristicas(DialogResult.No))
+        Assert.Equal("MP-01,CH=2.00,M=3.00", EliminaCaracteristicas(DialogResult.No))
     End Sub
 
     ' M31002: open order 501 of client C001, its line 2 of 4 units with the client's date 18/12/2026
