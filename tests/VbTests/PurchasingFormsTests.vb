@@ -370,8 +370,8 @@ Public Class PurchasingFormsTests
         guardadas.Clear()
         Dim cantidad As String = CStr(lineas.Rows(0).Cells("Ccantidad").Value)
         f.Close()
-        Assert.Equal({"MP-01,,", "MP-01,2,3"}, vistas.ToArray)
-        Assert.Equal("MP-01,CH=2,M=3", lista)
+        Assert.Equal({"MP-01,,", "MP-01,2.00,3.00"}, vistas.ToArray)
+        Assert.Equal("MP-01,CH=2.00,M=3.00", lista)
         Assert.Equal("5", cantidad)
     End Sub
 
