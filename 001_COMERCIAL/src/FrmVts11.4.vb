@@ -176,8 +176,8 @@ Partial Public Class FrmVts11
         IClsConfiguraControl.BuscaF3(txtMoneda, 1, 2, Nothing)
 
         If FrmGen002_Busquedas.GCodigo <> "" Then
-            Dim IdMonedaCte As String = iCLSdevuelveDts.DevuelveValor("cidmoneda", "mgw10002", "WHERE Ccodigoc01='" & txtCodCli.Text & "'", "S").Trim
-            Dim IdMonedaCte2 As String = iCLSdevuelveDts.DevuelveValor("cidmoneda2", "mgw10002", "WHERE Ccodigoc01='" & txtCodCli.Text & "'", "S").Trim
+            Dim IdMonedaCte As String = iCLSdevuelveDts.DevuelveValor("cidmoneda", "mgw10002", "WHERE Ccodigoc01='" & txtCodCli.Text.Replace("'", "''") & "'", "S").Trim
+            Dim IdMonedaCte2 As String = iCLSdevuelveDts.DevuelveValor("cidmoneda2", "mgw10002", "WHERE Ccodigoc01='" & txtCodCli.Text.Replace("'", "''") & "'", "S").Trim
             If FrmGen002_Busquedas.GCodigo = 1 Then
                 txtMoneda.Text = FrmGen002_Busquedas.GDescripcion
             ElseIf IdMonedaCte = IdMonedaCte2 Then
