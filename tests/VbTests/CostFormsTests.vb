@@ -110,26 +110,39 @@ Public Class CostFormsTests
         Assert.Equal(5.0, CDbl(Celda(grid, 0, "CostoUnitario")))
     End Sub
 
-    <Fact>
-    Public Sub CierreDeOrdenConRecosteoActual()
-        DatosCostos()
-        Dim cerrada = False
-        Dim mensajes = Menu("M44008_Click",
-            Function()
-                Dim forma = Abierta("frmCos09")
-                If forma Is Nothing Then Return False
-                If cerrada Then Return True
+    ''' <summary>Closes order 12A with "Actual" chosen, its warning answered as given.</summary>
+    Private Function CierraConCostoActual(ByVal respuesta As DialogResult) As List(Of String)
+        Dim mensajes As New List(Of String)
+        DesdeMenu("M44008",
+            Sub(forma)
                 Busca(forma, "cmbFolioInicio").Text = "12A->OP"
                 Busca(forma, "cmbFolioFin").Text = "12A->OP"
                 CType(Busca(forma, "rdbReal"), RadioButton).Checked = True
-                cerrada = True
                 CType(Busca(forma, "btnCerrar"), Button).PerformClick()
-                Return False
-            End Function)
+            End Sub, mensajes, respuesta)
+        Return mensajes
+    End Function
+
+    <Fact>
+    Public Sub CierreDeOrdenConRecosteoActual()
+        DatosCostos()
+        Dim mensajes = CierraConCostoActual(DialogResult.Yes)
 
         Assert.Contains(mensajes, Function(m) m.Contains("satisfactoria"))
         Assert.Equal(1.0, CDbl(Valor("SELECT bcierrecos FROM planea_produccion WHERE orden=12")))
         ' "Actual" takes the product's latest cost.
         Assert.Equal(2, CInt(Valor("SELECT COUNT(*) FROM tblmovcostos WHERE costo=7.25")))
+    End Sub
+
+    ' M44008: "Actual" refused at its warning goes back to "Por movimiento": the order closes and its
+    ' cost lines keep the cost of their movements.
+    <Fact>
+    Public Sub CierreDeOrdenConCostoActualRechazadoNoRecostea()
+        DatosCostos()
+        Dim mensajes = CierraConCostoActual(DialogResult.No)
+
+        Assert.Contains(mensajes, Function(m) m.Contains("satisfactoria"))
+        Assert.Equal(1.0, CDbl(Valor("SELECT bcierrecos FROM planea_produccion WHERE orden=12")))
+        Assert.Equal(0, CInt(Valor("SELECT COUNT(*) FROM tblmovcostos WHERE costo=7.25")))
     End Sub
 End Class
