@@ -149,4 +149,26 @@ Public Class SalesDocumentsTests
         Assert.Equal({"El documento con folio 1 se guardó correctamente", "El registro se grabo correctamente"}, mensajes)
         Assert.Equal(8.0, CDbl(Valor("SELECT CUNIDADESPENDIENTES FROM admMovimientos WHERE CIDMOVIMIENTO = 1")))
     End Sub
+
+    ' M31006 "Factura Posfechada": a client allowed pesos and dollars (currencies 1 and 2) who picks
+    ' dollars in the currency search gets dollars on the invoice.
+    <Fact>
+    Public Sub FacturaPosfechada_TomaLaSegundaMonedaDelCliente()
+        Empresa("VtsPosfechada")
+        Odb.GetField("StrRutaDatos2").SetValue(Nothing, Base)
+        Ejecuta("CREATE TABLE MGW10006 (CCODIGOC01 varchar(30), CNOMBREC01 varchar(60), CIDDOCUM01 int, CSERIEPO01 varchar(11))",
+                "CREATE TABLE MGW10001 (CIDAGENTE int, CCODIGOA01 varchar(30), CNOMBREA01 varchar(60))",
+                "CREATE TABLE MGW10002 (CCODIGOC01 varchar(30), CIDMONEDA int, CIDMONEDA2 int)",
+                "CREATE TABLE MGW10034 (CIDMONEDA int, CNOMBREM01 varchar(60), CDESCRIP01 varchar(60))",
+                "INSERT INTO MGW10001 VALUES (0, '(Ninguno)', '(Ninguno)')",
+                "INSERT INTO MGW10002 VALUES ('C1', 1, 2)",
+                "INSERT INTO MGW10034 VALUES (1, 'Peso', 'Pesos'), (2, 'Dolar', 'Dolares')")
+        Dim moneda As String = Nothing
+        Abre("M31006", Sub(f)
+                           Escribe(f, "txtCodCli", "C1")
+                           EligeConF3(f, "Button1", "2")
+                           moneda = Control(Of TextBox)(f, "txtMoneda").Text
+                       End Sub)
+        Assert.Equal("DOLAR", moneda)
+    End Sub
 End Class
