@@ -75,11 +75,9 @@ Public Class SalesDocumentsTests
         Assert.Equal("Remisión", Boton(f, "tsbFactura").Text)
     End Sub
 
-    ' M31005 "Factura": the released shipment ticked in the list is invoiced (Facturar, then Guardar) in the
-    ' host's document of the concept chosen; the order line keeps what is still to invoice and the
-    ' shipment line points at the invoice's movement.
-    <Fact>
-    Public Sub Factura_FacturaElEmbarqueElegido()
+    ' Released shipment 41 of order 301 (document documento, 20 units of PT-5 for customer C3), with the
+    ' address Hidalgo 10 in the host's catalogue tipoCatalogo (1 the customer's, 3 the document's).
+    Private Shared Sub EmbarqueLiberado(ByVal documento As Integer, ByVal tipoCatalogo As Integer)
         Empresa("VtsFacturar", "doc_embarque", "mov_embarque", "cat_unidades", "seguimiento", "sustitucionmulti", "unidad_conversion")
         Odb.GetField("StrRutaDatos2").SetValue(Nothing, Base)
         Ejecuta("INSERT INTO admMonedas (CIDMONEDA, CNOMBREMONEDA) VALUES (1, 'Peso mexicano')",
@@ -87,15 +85,23 @@ Public Class SalesDocumentsTests
                 "INSERT INTO admDocumentosModelo (CIDDOCUMENTODE) VALUES (12)",
                 "INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE, CVERFACELE) VALUES (4, '4', 'Factura', 12, '0')",
                 "INSERT INTO admClientes (CIDCLIENTEPROVEEDOR, CCODIGOCLIENTE, CRAZONSOCIAL, CRFC, CESTATUS) VALUES (3, 'C3', 'Cliente A', 'CAA010101AB1', 1)",
-                "INSERT INTO admDomicilios (CIDDIRECCION, CIDCATALOGO, CTIPOCATALOGO, CTIPODIRECCION, CNOMBRECALLE, CCOLONIA) VALUES (1, 3, 1, 0, 'Hidalgo 10', 'Centro')",
+                "INSERT INTO admDomicilios (CIDDIRECCION, CIDCATALOGO, CTIPOCATALOGO, CTIPODIRECCION, CNOMBRECALLE, CCOLONIA) VALUES (1, 3, " & tipoCatalogo & ", 0, 'Hidalgo 10', 'Centro')",
                 "INSERT INTO admAlmacenes (CIDALMACEN, CCODIGOALMACEN, CNOMBREALMACEN) VALUES (1, '1', 'Producto terminado')",
                 "INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE) VALUES (5, 'PT-5', 'Tapa roscada', 1)",
-                "INSERT INTO admDocumentos (CIDDOCUMENTO, CFOLIO, CIDCONCEPTODOCUMENTO, CIDDOCUMENTODE, CIDCLIENTEPROVEEDOR, CRAZONSOCIAL, CIDAGENTE, CUNIDADESPENDIENTES) VALUES (1, 301, 2, 2, 3, 'Cliente A', 1, 20)",
-                "INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTO, CIDPRODUCTO, CIDALMACEN, CUNIDADES, CUNIDADESPENDIENTES, CPRECIO) VALUES (1, 1, 5, 1, 20, 20, 5)",
+                "INSERT INTO admDocumentos (CIDDOCUMENTO, CFOLIO, CIDCONCEPTODOCUMENTO, CIDDOCUMENTODE, CIDCLIENTEPROVEEDOR, CRAZONSOCIAL, CIDAGENTE, CUNIDADESPENDIENTES) VALUES (" & documento & ", 301, 2, 2, 3, 'Cliente A', 1, 20)",
+                "INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTO, CIDPRODUCTO, CIDALMACEN, CUNIDADES, CUNIDADESPENDIENTES, CPRECIO) VALUES (1, " & documento & ", 5, 1, 20, 20, 5)",
                 "INSERT INTO seguimiento (cfolio, ESTADO, tipodoc, serie, Observacio) VALUES (301, 10, 'P', '', 0)",
                 "INSERT INTO cat_unidades (unidad, Nombre, Estado) VALUES (7, 'TORTON', 1)",
                 "INSERT INTO doc_embarque (folio, elaboro, unidad, estatus) VALUES (41, 'JUAN', 7, 1)",
                 "INSERT INTO mov_embarque (folio, pedido, idclien01, cidprodu01, cnombrep01, lote, cantidad, movorigen, Smaquila, movfinal, Cidalmacen) VALUES (41, 301, 3, 5, 'Tapa roscada', 'L-01', 12, 1, 0, 0, 1)")
+    End Sub
+
+    ' M31005 "Factura": the released shipment ticked in the list is invoiced (Facturar, then Guardar) in the
+    ' host's document of the concept chosen; the order line keeps what is still to invoice and the
+    ' shipment line points at the invoice's movement.
+    <Fact>
+    Public Sub Factura_FacturaElEmbarqueElegido()
+        EmbarqueLiberado(1, 1)
         Dim mensajes As New List(Of String), factura As String = ""
         AbreComoUsuario("M31005", Sub(f)
                                       Dim lista As DataGridView = Control(Of DataGridView)(f, "dgvFacturasP")
@@ -121,22 +127,7 @@ Public Class SalesDocumentsTests
     ' holds) is invoiced as well, and the order line keeps only what is still to invoice.
     <Fact>
     Public Sub Factura_ClienteSinDomicilioBajaLoPendiente()
-        Empresa("VtsFacturar", "doc_embarque", "mov_embarque", "cat_unidades", "seguimiento", "sustitucionmulti", "unidad_conversion")
-        Odb.GetField("StrRutaDatos2").SetValue(Nothing, Base)
-        Ejecuta("INSERT INTO admMonedas (CIDMONEDA, CNOMBREMONEDA) VALUES (1, 'Peso mexicano')",
-                "INSERT INTO admAgentes (CIDAGENTE, CCODIGOAGENTE, CNOMBREAGENTE) VALUES (1, 'A1', 'Agente 1')",
-                "INSERT INTO admDocumentosModelo (CIDDOCUMENTODE) VALUES (12)",
-                "INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE, CVERFACELE) VALUES (4, '4', 'Factura', 12, '0')",
-                "INSERT INTO admClientes (CIDCLIENTEPROVEEDOR, CCODIGOCLIENTE, CRAZONSOCIAL, CRFC, CESTATUS) VALUES (3, 'C3', 'Cliente A', 'CAA010101AB1', 1)",
-                "INSERT INTO admDomicilios (CIDDIRECCION, CIDCATALOGO, CTIPOCATALOGO, CTIPODIRECCION, CNOMBRECALLE, CCOLONIA) VALUES (1, 3, 3, 0, 'Hidalgo 10', 'Centro')",
-                "INSERT INTO admAlmacenes (CIDALMACEN, CCODIGOALMACEN, CNOMBREALMACEN) VALUES (1, '1', 'Producto terminado')",
-                "INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE) VALUES (5, 'PT-5', 'Tapa roscada', 1)",
-                "INSERT INTO admDocumentos (CIDDOCUMENTO, CFOLIO, CIDCONCEPTODOCUMENTO, CIDDOCUMENTODE, CIDCLIENTEPROVEEDOR, CRAZONSOCIAL, CIDAGENTE, CUNIDADESPENDIENTES) VALUES (3, 301, 2, 2, 3, 'Cliente A', 1, 20)",
-                "INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTO, CIDPRODUCTO, CIDALMACEN, CUNIDADES, CUNIDADESPENDIENTES, CPRECIO) VALUES (1, 3, 5, 1, 20, 20, 5)",
-                "INSERT INTO seguimiento (cfolio, ESTADO, tipodoc, serie, Observacio) VALUES (301, 10, 'P', '', 0)",
-                "INSERT INTO cat_unidades (unidad, Nombre, Estado) VALUES (7, 'TORTON', 1)",
-                "INSERT INTO doc_embarque (folio, elaboro, unidad, estatus) VALUES (41, 'JUAN', 7, 1)",
-                "INSERT INTO mov_embarque (folio, pedido, idclien01, cidprodu01, cnombrep01, lote, cantidad, movorigen, Smaquila, movfinal, Cidalmacen) VALUES (41, 301, 3, 5, 'Tapa roscada', 'L-01', 12, 1, 0, 0, 1)")
+        EmbarqueLiberado(3, 3)
         Dim mensajes As New List(Of String)
         AbreComoUsuario("M31005", Sub(f)
                                       Dim lista As DataGridView = Control(Of DataGridView)(f, "dgvFacturasP")

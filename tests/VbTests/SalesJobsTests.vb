@@ -57,11 +57,9 @@ Public Class SalesJobsTests
         Assert.Equal(4.0, CDbl(Valor("SELECT CANTIDAD FROM log_entregas_parciales WHERE FPEDIDO = '501' AND IDMOV = 2")))
     End Sub
 
-    ' M20002 "Lista de Precios Cliente/Producto": a product added to the customer's list with its %
-    ' of adjustment is saved in the list.
-    <Fact>
-    Public Sub ListaDePrecios_GuardaElProductoAgregadoAlCliente()
-        Empresa("VtsLista", "lista_v2", "log_precios_v2", "tbl00002tk", "tblconceptostk")
+    ' FrmVts05 with customer C001 and product P01 (list price 50) chosen through their searches.
+    Private Shared Function ListaDePrecios(ByVal prefijo As String) As FrmVts05
+        Empresa(prefijo, "lista_v2", "log_precios_v2", "tbl00002tk", "tblconceptostk")
         Ejecuta("INSERT INTO admClientes (CIDCLIENTEPROVEEDOR, CCODIGOCLIENTE, CRAZONSOCIAL, CTIPOCLIENTE, CESTATUS) VALUES (1, 'C001', 'Cliente A', 1, 1)")
         Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CTIPOPRODUCTO, CPRECIO1, CIMPORTEEXTRA1) VALUES (1, 'P01', 'Producto 1', 1, 1, 50, 12)")
         Dim f As New FrmVts05()
@@ -72,6 +70,14 @@ Public Class SalesJobsTests
         Using reloj As Timer = EligeEnBusqueda("C001")
             Control(Of Button)(f, "cmdF3Clientes").PerformClick()
         End Using
+        Return f
+    End Function
+
+    ' M20002 "Lista de Precios Cliente/Producto": a product added to the customer's list with its %
+    ' of adjustment is saved in the list.
+    <Fact>
+    Public Sub ListaDePrecios_GuardaElProductoAgregadoAlCliente()
+        Dim f As FrmVts05 = ListaDePrecios("VtsLista")
         Assert.Equal("50.00", Control(Of TextBox)(f, "txtPrecioL").Text)
         Control(Of TextBox)(f, "txtDescuento").Text = "80"
         Boton(f, "tstAgregar").PerformClick()
@@ -85,17 +91,7 @@ Public Class SalesJobsTests
     ' key by key shows 80% of the list price; the product is then added.
     <Fact>
     Public Sub ListaDePrecios_AjusteBorradoYTecleado()
-        Empresa("VtsListaAjuste", "lista_v2", "log_precios_v2", "tbl00002tk", "tblconceptostk")
-        Ejecuta("INSERT INTO admClientes (CIDCLIENTEPROVEEDOR, CCODIGOCLIENTE, CRAZONSOCIAL, CTIPOCLIENTE, CESTATUS) VALUES (1, 'C001', 'Cliente A', 1, 1)")
-        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CTIPOPRODUCTO, CPRECIO1, CIMPORTEEXTRA1) VALUES (1, 'P01', 'Producto 1', 1, 1, 50, 12)")
-        Dim f As New FrmVts05()
-        f.Show()
-        Using reloj As Timer = EligeEnBusqueda("P01")
-            Control(Of Button)(f, "cmdF3Productos").PerformClick()
-        End Using
-        Using reloj As Timer = EligeEnBusqueda("C001")
-            Control(Of Button)(f, "cmdF3Clientes").PerformClick()
-        End Using
+        Dim f As FrmVts05 = ListaDePrecios("VtsListaAjuste")
         Dim ajuste As TextBox = Control(Of TextBox)(f, "txtDescuento")
         GetType(Control).GetMethod("OnClick", Privado).Invoke(ajuste, {EventArgs.Empty})
         Boton(f, "tstAgregar").PerformClick()
