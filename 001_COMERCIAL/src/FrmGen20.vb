@@ -382,11 +382,9 @@ Public Class FrmGen20
                                     Visualcadena = "P"
                                 ElseIf cadena(4) = "I" Or cadena(4) = "i" Then
                                     itipoact = 2
-                                    iCodProceso = "0"
                                     Visualcadena = "I"
                                 ElseIf cadena(4) = "E" Or cadena(4) = "e" Then
                                     itipoact = 3
-                                    iCodProceso = "0"
                                     Visualcadena = "E"
 
                                 End If

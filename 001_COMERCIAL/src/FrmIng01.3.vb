@@ -374,7 +374,7 @@ Partial Public Class FrmIng01
                     lstEstructuras.ValueMember = "ID_MOLDE"
                     ' The built text is one "id_molde<>x AND " piece per list item, to keep moulds
                     ' already in the structure out of the search.
-                    condM = condM + "id_molde<>" + Trim(CStr(System.ComponentModel.TypeDescriptor.GetProperties(lstEstructuras.Items(i)).Find(lstEstructuras.ValueMember, True).GetValue(lstEstructuras.Items(i)))) + " AND "
+                    condM = condM + "id_molde<>" + Trim(CStr(CType(lstEstructuras.Items(i), DataRowView)(lstEstructuras.ValueMember))) + " AND "
                 Next
             End If
 

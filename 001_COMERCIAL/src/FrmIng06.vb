@@ -188,14 +188,9 @@ Public Class FrmIng06
                         Else
                             stmp = Trim(ICLSDevuelveDts.DevuelveValor("EP.idprodu01", "admProductos M5 INNER JOIN estruc_producto EP ON M5.CIDPRODUCTO=EP.idprodu01", "WHERE EP.comp_mt>'2' AND M5.CTIPOPRODUCTO=1 AND M5.CSTATUSPRODUCTO=1 AND M5.CCODIGOPRODUCTO='" & Replace(txtCMPrima.Text, "'", "''") & "'", "S"))
                         End If
-                        ' IDsus holds the raw material's id only while ChecarMezcla runs, so it
-                        ' tests the raw material itself for comp_mt='4'. The previous IDsus is
-                        ' kept afterwards.
+                        ' ChecarMezcla tests the raw material itself (IDmp) for comp_mt='4'.
                         Me.IDmp = stmp
-                        Dim sSus As String = Me.IDsus
-                        Me.IDsus = stmp
                         ChecarMezcla()
-                        Me.IDsus = sSus
                     End If
                 Else
                     txtNomMPrima.Text = ""
@@ -238,10 +233,7 @@ Public Class FrmIng06
             Me.txtCMPrima.Text = FrmGen002_Busquedas.GCodigo.Trim
             Me.txtNomMPrima.Text = FrmGen002_Busquedas.GDescripcion.Trim
             Me.IDmp = FrmGen002_Busquedas.Gidentificador.Trim
-            Dim sSus As String = Me.IDsus
-            Me.IDsus = Me.IDmp
             ChecarMezcla()
-            Me.IDsus = sSus
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
@@ -478,16 +470,16 @@ Public Class FrmIng06
 #Region "Seccion de checado para productos con mezcla"
 
     ''' <summary>
-    ''' Enables the blend factor only when IDsus has an estruc_producto row with comp_mt='4'. It is
+    ''' Enables the blend factor only when IDmp has an estruc_producto row with comp_mt='4'. It is
     ''' called only from the raw material paths, so choosing a substitute later does not re-run it.
-    ''' An empty IDsus leaves the panel as it was.
+    ''' An empty IDmp leaves the panel as it was.
     ''' </summary>
     Private Sub ChecarMezcla()
         Try
-            If IDsus <> "" Then
+            If IDmp <> "" Then
                 ' Either way the factor text is cleared, so an old factor is never carried over to
                 ' a different raw material.
-                If ICLSDevuelveDts.DevuelveBand("idprodu01", "estruc_producto", "WHERE comp_mt='4' AND idprodu01=" & IDsus) > 0 Then
+                If ICLSDevuelveDts.DevuelveBand("idprodu01", "estruc_producto", "WHERE comp_mt='4' AND idprodu01=" & IDmp) > 0 Then
                     Me.pnlFactor.Enabled = True
                     Me.txtFactor.Text = ""
                 Else

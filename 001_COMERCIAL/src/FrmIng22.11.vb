@@ -3,7 +3,6 @@ Imports System.Text
 Imports System.Drawing.Imaging
 Imports System.Data.SqlClient
 Imports System.Globalization
-Imports System.Collections.Generic
 
 Namespace COMERCIAL
 Partial Public Class FrmIng22

@@ -139,8 +139,8 @@ Public Class FrmPrd01
     End Sub
 
     ''' <summary>
-    ''' tipoFiltro 3 keeps statord = 0 and 2 keeps any statord. Every other value, including 1, 5, 6
-    ''' and 7, keeps statord &gt;= 1. All cases also require producir &lt;&gt; 0, seccion &lt; 3 and
+    ''' tipoFiltro 2 keeps any statord. Every other value, including 1, 5 and 7, keeps
+    ''' statord &gt;= 1. All cases also require producir &lt;&gt; 0, seccion &lt; 3 and
     ''' a start date on or before today, sorted by proceso then maquina.
     ''' </summary>
     Private Sub ObtenerOrdenesFiltradas(ByVal tipoFiltro As Byte)
@@ -156,9 +156,7 @@ Public Class FrmPrd01
 
             Dim drrFiltro As DataRow()
 
-            If tipoFiltro = 3 Then
-                drrFiltro = Me.dttOProduccion.Select("producir <> 0 AND seccion < 3 AND statord = 0 AND finicial <= '" & fecha & "'", "proceso ASC, maquina ASC")
-            ElseIf tipoFiltro = 2 Then
+            If tipoFiltro = 2 Then
                 drrFiltro = Me.dttOProduccion.Select("producir <> 0 AND seccion < 3 AND finicial <= '" & fecha & "'", "proceso ASC, maquina ASC")
             Else
                 drrFiltro = Me.dttOProduccion.Select("producir <> 0 AND seccion < 3 AND statord >= 1 AND finicial <= '" & fecha & "'", "proceso ASC, maquina ASC")

@@ -89,7 +89,7 @@ Public Class FrmReportes02
 
     Public Sub setParametros(ByVal nombreParam As String, ByVal valorParam As String)
         listaParametros.RemoveAll(Function(p) p.Name = nombreParam)
-        listaParametros.Add(New ReportParameter(nombreParam, valorParam))
+        addParametros(nombreParam, valorParam)
         ReportViewer1.LocalReport.SetParameters(listaParametros)
     End Sub
 

@@ -48,7 +48,7 @@ Public Class FrmReportesConf
 
     Public Sub setParametros(ByVal nombreParam As String, ByVal valorParam As String)
         listaParametros.RemoveAll(Function(p) p.Name = nombreParam)
-        listaParametros.Add(New ReportParameter(nombreParam, valorParam))
+        addParametros(nombreParam, valorParam)
         Try
             ReportViewer1.LocalReport.SetParameters(listaParametros)
         Catch ex As Exception

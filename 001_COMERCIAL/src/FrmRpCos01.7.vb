@@ -513,6 +513,8 @@ Partial Public Class FrmRpCos01
                                         Cunidades2, dt.Rows(i).Item(3), _
                                          sCostoActual1, Cunidades2 * sCostoActual1, dtmNo.Rows(I2).Item(1), dtmNo.Rows(I2).Item(2), "", "", "", "", "", "", "", dt.Rows(i).Item(4).ToString.Trim, dt.Rows(i).Item(5).ToString.Trim, dt.Rows(i).Item(6))
 
+                        ' The order's subproducts are listed once, with its first delivery.
+                        If I2 > 0 Then Continue For
                         'subproductos de la orden
                         If sTipoSistema = "AdminPAQ" Then
                             dtSubproductos = iCLSdevuelveDts.DevuelveDTS("distinct m.CIDMOVIM01, d.cfolio, d.cfecha, m.CIMPORTE03, p.CIDPRODU01, p.CCODIGOP01, p.CNOMBREP01, IIF(um.CABREVIA01 = '', um.CNOMBREU01, um.CABREVIA01) as UM, m.ctextoex01",
@@ -528,7 +530,7 @@ Partial Public Class FrmRpCos01
                                                                          "where m.CTEXTOEXTRA1 = '" & dt.Rows(i).Item(0).ToString.Trim & "' and m.CIMPORTEEXTRA3 = " & dt.Rows(i).Item(1) & " AND m.CIDDOCUMENTODE = 32 and s.idprodpadr = " & dt.Rows(i).Item(4).ToString.Trim & " and m.CTEXTOEXTRA2 <> 'DEV')", 0).Tables(0)
                         End If
 
-                        For iSub As Integer = 0 To If(I2 = 0, dtSubproductos.Rows.Count - 1, -1)
+                        For iSub As Integer = 0 To dtSubproductos.Rows.Count - 1
 
                             If rdbEstandar.Checked Then
 

@@ -218,14 +218,6 @@ Partial Public Class FrmRptDsj03
         Me.Dispose()
     End Sub
 
-    ''' <summary>
-    ''' CloseUp fires when the calendar drop-down closes; a date typed into the field runs
-    ''' iniciFechas through ValueChanged.
-    ''' </summary>
-    Private Sub dtpFechaI_CloseUp(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtpFechaI.CloseUp
-        iniciFechas()
-    End Sub
-
     Private Function devuelveDts(ByVal campos As String, ByVal tabla As String, ByVal condicion As String) As DataSet
         Dim dtsResultado As DataSet
         Dim dtsA As DataSet = New DataSet

@@ -100,12 +100,10 @@ Public Class FrmUti01
                         iClsManttoTablas.operacion("UPDATE planea_produccion SET salida_act=" & Stotalunid & " WHERE ident=" & dtME(y).Item(3))
                     End If
                 Next
-                Dim pgb As Long
                 ' The row index is applied only while it stays below Maximum (row
                 ' count minus 1). For example, 201 orders give Maximum 200, and x=3 gives
                 ' 3.
-                If dt.Rows.Count > 1 Then pgb = x
-                If pgb < Me.pgbProceso.Maximum Then pgbProceso.Value = pgb
+                If x < Me.pgbProceso.Maximum Then pgbProceso.Value = x
                 ' Index of the last finished order, appended to the error text; it is still 0 when
                 ' the first order fails.
                 iRenglon = x

@@ -178,7 +178,6 @@ Partial Public Class FrmUti02
                 Label1.Text = ""
                 pgbProceso.Value = 0
                 pgbTablas.Value = 0
-                ODBConnectionAdm.Close()
                 tstAnalizar.Enabled = False
             Else
                 MsgBox("No ha seleccionado la empresa a importar", MsgBoxStyle.OkOnly)
@@ -186,7 +185,7 @@ Partial Public Class FrmUti02
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         Finally
-            If ODBConnectionAdm IsNot Nothing Then ODBConnectionAdm.Close()
+            Call CierraArchivos()
         End Try
     End Sub
 
