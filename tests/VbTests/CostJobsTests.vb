@@ -237,15 +237,22 @@ Public Class CostJobsTests
         End Using
     End Function
 
-    <Fact>
-    Public Sub BitacoraDeCuponesPorOrdenAExcel()
+    ''' <summary>A company with user U&lt;base&gt; and his coupon CB1 of order 12 (activity Costura, process
+    ''' Confección, label D); returns his id.</summary>
+    Private Function UnCupon() As Integer
         Empresa("Cj", "tblBitacora_Cupones", "tblActividades", "procesos", "tblEtiqueta", "tblcalendario")
-        Dim nombre = "U" & Base
-        Dim idUsuario = Usuario(nombre)
+        Dim idUsuario = Usuario("U" & Base)
         Ejecuta("INSERT INTO tblActividades (codactiv, nomactiv) VALUES ('COS', 'Costura')")
         Ejecuta("INSERT INTO procesos (nombre, clave) VALUES ('Confección', 'CNF')")
         Ejecuta("INSERT INTO tblEtiqueta (tipo, Abrevia, Descrip) VALUES ('1', 'D', 'Destajo')")
         Ejecuta("INSERT INTO tblBitacora_Cupones (id_doc, folio_doc, id, id_usuario, cod_barra, concepto, fecha, id_activ, id_proceso, tipo_cupon) VALUES (1, 12, 1, " & idUsuario & ", 'CB1', 'Captura', '2026-12-08', 1, 1, '1')")
+        Return idUsuario
+    End Function
+
+    <Fact>
+    Public Sub BitacoraDeCuponesPorOrdenAExcel()
+        Dim idUsuario = UnCupon()
+        Dim nombre = "U" & Base
         Ejecuta("INSERT INTO tblBitacora_Cupones (id_doc, folio_doc, id, id_usuario, cod_barra, concepto, fecha, id_activ, id_proceso, tipo_cupon) VALUES (2, 13, 2, " & idUsuario & ", 'CB2', 'Captura', '2026-12-09', 1, 1, '1')")
         Dim antes = DateTime.Now.AddSeconds(-1)
         Dim filas As New List(Of String)
@@ -269,12 +276,7 @@ Public Class CostJobsTests
 
     ''' <summary>M50025 on one coupon of order 12, after the steps in pasos: the tickets the report lists.</summary>
     Private Function BitacoraTras(ByVal pasos As Action(Of Form)) As List(Of String)
-        Empresa("Cj", "tblBitacora_Cupones", "tblActividades", "procesos", "tblEtiqueta", "tblcalendario")
-        Dim idUsuario = Usuario("U" & Base)
-        Ejecuta("INSERT INTO tblActividades (codactiv, nomactiv) VALUES ('COS', 'Costura')")
-        Ejecuta("INSERT INTO procesos (nombre, clave) VALUES ('Confección', 'CNF')")
-        Ejecuta("INSERT INTO tblEtiqueta (tipo, Abrevia, Descrip) VALUES ('1', 'D', 'Destajo')")
-        Ejecuta("INSERT INTO tblBitacora_Cupones (id_doc, folio_doc, id, id_usuario, cod_barra, concepto, fecha, id_activ, id_proceso, tipo_cupon) VALUES (1, 12, 1, " & idUsuario & ", 'CB1', 'Captura', '2026-12-08', 1, 1, '1')")
+        UnCupon()
         Dim filas As New List(Of String)
         Menu("M50025_Click", "FrmRptDsj04",
             Function(f)
@@ -413,12 +415,9 @@ Public Class CostJobsTests
     Public Sub NominaPorRangoDeProcesos()
         DatosNomina()
         Dim filas As New List(Of String)
-        Dim empezado = False
-        Dim mensajes = Menu("M50231_Click", "FrmRptDsj01",
-            Function(f)
-                ' The searches are modal, so the step must not start again while they are open.
-                If empezado Then Return False
-                empezado = True
+        Dim mensajes As New List(Of String)
+        DesdeMenu("M50231",
+            Sub(f)
                 CType(Busca(f, "chkProceso"), CheckBox).Checked = True
                 EligeConF3(f, "btnProcesoIni", "CST")
                 EligeConF3(f, "btnProcesoFin", "CST")
@@ -427,8 +426,7 @@ Public Class CostJobsTests
                 For i = 0 To grid.RowCount - 1
                     filas.Add(Celda(grid, i, "codoper") & "|" & CDbl(Celda(grid, i, "unidades")))
                 Next
-                Return True
-            End Function)
+            End Sub, mensajes)
 
         Assert.Empty(mensajes)
         Assert.Equal({"OP1|15", "OP2|8"}, filas)

@@ -286,11 +286,10 @@ Public Class CostReportTests
         Ejecuta("INSERT INTO Estruc_Producto (padre,codigo,producto,idprodu01,id_molde,nombre,lineas,rh,comp_mt,unidad,cantidad,proceso,n_optimo,peso_u,peso_c,rango,RetirarMP) VALUES ('1', '2', '1001', 2, 0, 'Resina', 1, 0, '3', 1, 2.5, 'ENS', 1, 0, 0, 0, 0)")
         Dim funciones = Activator.CreateInstance(Programa.GetType("COMERCIAL.ClsFuncionesTK"))
         Dim mensajes As New List(Of String)
-        Dim reloj As New Timer With {.Interval = 300}
-        AddHandler reloj.Tick, Sub() CierraMensajes(mensajes)
-        reloj.Start()
-        Dim estructura = CType(funciones.GetType().GetMethod("EstructuraProductoRecursiva").Invoke(funciones, {1, 100.0}), DataTable)
-        reloj.Stop()
+        Dim estructura As DataTable
+        Using vigia = Cierra(mensajes)
+            estructura = CType(funciones.GetType().GetMethod("EstructuraProductoRecursiva").Invoke(funciones, {1, 100.0}), DataTable)
+        End Using
         Assert.Empty(mensajes)
         Assert.Equal(2, estructura.Rows.Count)
         Assert.Equal(2, CInt(estructura.Rows(1)("idprodu01")))

@@ -218,13 +218,18 @@ Public Class EngineeringCatalogsTests
         Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM moldes_maquina")))
     End Sub
 
+    ' The cap TAPA whose structure takes the resin RESINA, and the resin RESINA2.
+    Private Shared Sub Sustitutos()
+        Empresa("Ing", "estruc_producto", "cat_sustitutos")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CTIPOPRODUCTO) VALUES (1, 'TAPA', 'Tapa 38 mm', 1, 1), (2, 'RESINA', 'Resina PP', 1, 1), (3, 'RESINA2', 'Resina PE', 1, 1)",
+                "INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, cantidad, n_optimo, comp_mt) VALUES ('0', '1', '1', 1, 1, 1, '0'), ('1', '2', '1', 2, 2.5, 1, '3')")
+    End Sub
+
     ' M21006 "Materia prima sustituta" (FrmIng06): the cap's resin gets its substitute, once; the
     ' query (FrmIng07, from the form's Consultar) shows it and deletes it.
     <Fact>
     Public Sub MateriaPrimaSustitutaSeGuardaUnaVezYSeElimina()
-        Empresa("Ing", "estruc_producto", "cat_sustitutos")
-        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CTIPOPRODUCTO) VALUES (1, 'TAPA', 'Tapa 38 mm', 1, 1), (2, 'RESINA', 'Resina PP', 1, 1), (3, 'RESINA2', 'Resina PE', 1, 1)",
-                "INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, cantidad, n_optimo, comp_mt) VALUES ('0', '1', '1', 1, 1, 1, '0'), ('1', '2', '1', 2, 2.5, 1, '3')")
+        Sustitutos()
         Dim mensajes As New List(Of String)
         DesdeMenu("M21006", Sub(f)
                                 For vez = 1 To 2
@@ -251,9 +256,7 @@ Public Class EngineeringCatalogsTests
     ' FrmIng06: the substitute chosen before the raw material is the one saved.
     <Fact>
     Public Sub SustitutoElegidoAntesDeLaMateriaPrimaEsElQueSeGuarda()
-        Empresa("Ing", "estruc_producto", "cat_sustitutos")
-        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CTIPOPRODUCTO) VALUES (1, 'TAPA', 'Tapa 38 mm', 1, 1), (2, 'RESINA', 'Resina PP', 1, 1), (3, 'RESINA2', 'Resina PE', 1, 1)",
-                "INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, cantidad, n_optimo, comp_mt) VALUES ('0', '1', '1', 1, 1, 1, '0'), ('1', '2', '1', 2, 2.5, 1, '3')")
+        Sustitutos()
         Dim mensajes As New List(Of String)
         DesdeMenu("M21006", Sub(f)
                                 For Each caja In {"txtCSustituto", "txtCMPrima", "txtCProducto"}
@@ -310,9 +313,7 @@ Public Class EngineeringCatalogsTests
                                 Pulsa(f, "tsbGuardar")
                                 exceso = Busca(f, "LblInfo").Text
                                 Dim grid = Busca(Of DataGridView)(f, "DgvPedidos")
-                                Dim celda = grid.Rows(0).Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
-                                grid.CurrentCell = celda
-                                GetType(DataGridView).GetMethod("OnCellClick", Privado).Invoke(grid, {New DataGridViewCellEventArgs(celda.ColumnIndex, 0)})
+                                PlanningHandlersTests.ClicEnFila(grid, 0)
                                 Pulsa(f, "tsbEliminar")
                                 Escribe(f, "TxtMarbeteInicio", "101")
                                 Escribe(f, "TxtMarbeteFin", "200")

@@ -197,7 +197,7 @@ Public Class PlanningHandlersTests
     End Sub
 
     ' A click on the grid's row, as the user gives it: the cell is made current, then clicked.
-    Private Shared Sub ClicEnFila(ByVal grid As DataGridView, ByVal fila As Integer)
+    Friend Shared Sub ClicEnFila(ByVal grid As DataGridView, ByVal fila As Integer)
         Dim celda = grid.Rows(fila).Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
         grid.CurrentCell = celda
         grid.GetType().GetMethod("OnCellClick", Privado).Invoke(grid, {New DataGridViewCellEventArgs(celda.ColumnIndex, fila)})

@@ -96,13 +96,10 @@ Public Class SalesDocumentsTests
                 "INSERT INTO mov_embarque (folio, pedido, idclien01, cidprodu01, cnombrep01, lote, cantidad, movorigen, Smaquila, movfinal, Cidalmacen) VALUES (41, 301, 3, 5, 'Tapa roscada', 'L-01', 12, 1, 0, 0, 1)")
     End Sub
 
-    ' M31005 "Factura": the released shipment ticked in the list is invoiced (Facturar, then Guardar) in the
-    ' host's document of the concept chosen; the order line keeps what is still to invoice and the
-    ' shipment line points at the invoice's movement.
-    <Fact>
-    Public Sub Factura_FacturaElEmbarqueElegido()
-        EmbarqueLiberado(1, 1)
-        Dim mensajes As New List(Of String), factura As String = ""
+    ' M31005 as the user: the first shipment of the list ticked, Facturar, then Guardar; the customer,
+    ' address and total the invoice showed.
+    Private Shared Function FacturaElPrimero(ByVal mensajes As List(Of String)) As String
+        Dim factura As String = ""
         AbreComoUsuario("M31005", Sub(f)
                                       Dim lista As DataGridView = Control(Of DataGridView)(f, "dgvFacturasP")
                                       Espera(Function() lista.RowCount > 0 AndAlso Not Cargando(f))
@@ -112,6 +109,17 @@ Public Class SalesDocumentsTests
                                       factura = String.Join("|", Control(Of TextBox)(f, "txtCli").Text, Control(Of TextBox)(f, "txtDir").Text, Control(Of TextBox)(f, "txtTotal").Text)
                                       Pulsa(f, "TsbGuardar")
                                   End Sub, mensajes)
+        Return factura
+    End Function
+
+    ' M31005 "Factura": the released shipment ticked in the list is invoiced (Facturar, then Guardar) in the
+    ' host's document of the concept chosen; the order line keeps what is still to invoice and the
+    ' shipment line points at the invoice's movement.
+    <Fact>
+    Public Sub Factura_FacturaElEmbarqueElegido()
+        EmbarqueLiberado(1, 1)
+        Dim mensajes As New List(Of String)
+        Dim factura As String = FacturaElPrimero(mensajes)
         Assert.Equal({"El documento con folio 1 se guardó correctamente", "El registro se grabo correctamente"}, mensajes)
         Assert.Equal("Cliente A|Hidalgo 10 Centro|69.60", factura)
         Assert.Equal("1|4|1", String.Join("|", Consulta("SELECT CFOLIO, CIDCONCEPTODOCUMENTO, CIMPRESO FROM admDocumentos WHERE CIDDOCUMENTODE = 12").Rows(0).ItemArray))
@@ -129,14 +137,7 @@ Public Class SalesDocumentsTests
     Public Sub Factura_ClienteSinDomicilioBajaLoPendiente()
         EmbarqueLiberado(3, 3)
         Dim mensajes As New List(Of String)
-        AbreComoUsuario("M31005", Sub(f)
-                                      Dim lista As DataGridView = Control(Of DataGridView)(f, "dgvFacturasP")
-                                      Espera(Function() lista.RowCount > 0 AndAlso Not Cargando(f))
-                                      lista.Rows(0).Cells("Column4").Value = True
-                                      Pulsa(f, "tsbFactura")
-                                      Espera(Function() Not Cargando(f) AndAlso Boton(f, "TsbGuardar").Enabled)
-                                      Pulsa(f, "TsbGuardar")
-                                  End Sub, mensajes)
+        FacturaElPrimero(mensajes)
         Assert.Equal({"El documento con folio 1 se guardó correctamente", "El registro se grabo correctamente"}, mensajes)
         Assert.Equal(8.0, CDbl(Valor("SELECT CUNIDADESPENDIENTES FROM admMovimientos WHERE CIDMOVIMIENTO = 1")))
     End Sub

@@ -93,13 +93,11 @@ Public Class SalesJobsTests
     Public Sub ListaDePrecios_AjusteBorradoYTecleado()
         Dim f As FrmVts05 = ListaDePrecios("VtsListaAjuste")
         Dim ajuste As TextBox = Control(Of TextBox)(f, "txtDescuento")
-        GetType(Control).GetMethod("OnClick", Privado).Invoke(ajuste, {EventArgs.Empty})
+        StructureHandlersTests.Evento(ajuste, "OnClick", EventArgs.Empty)
         Boton(f, "tstAgregar").PerformClick()
         Assert.Equal("El % de ajuste no puede ser igual a 0", Control(Of Label)(f, "lblMensajes").Text)
         For Each c As Char In "80"
-            Dim tecla As New KeyPressEventArgs(c)
-            GetType(Control).GetMethod("OnKeyPress", Privado).Invoke(ajuste, {tecla})
-            If Not tecla.Handled Then ajuste.SelectedText = c
+            ScreenFaultsTests.Teclea(ajuste, c)
         Next
         Assert.Equal("40.00", Control(Of TextBox)(f, "txtPrecioProd").Text)
         Boton(f, "tstAgregar").PerformClick()

@@ -9,7 +9,7 @@ Imports System.Reflection
 Public Class ScreenFaultsTests
 
     ' Types the key in the box as the user does: its KeyPress runs, and the box takes it unless refused.
-    Private Shared Sub Teclea(ByVal caja As TextBox, ByVal tecla As Char)
+    Friend Shared Sub Teclea(ByVal caja As TextBox, ByVal tecla As Char)
         Dim e As New KeyPressEventArgs(tecla)
         GetType(Control).GetMethod("OnKeyPress", Privado).Invoke(caja, {e})
         If Not e.Handled AndAlso tecla <> ChrW(8) Then caja.SelectedText = tecla

@@ -153,8 +153,8 @@ Public Class TreeListViewTests
             Dim flecha As New MouseEventArgs(MouseButtons.Left, 1, barra.Width \ 2, barra.Height - barra.Width \ 2, 0)
             Dim alto As Integer = tree.Nodes(1).Bounds.Y - tree.Nodes(0).Bounds.Y
             Dim antes As Integer = tree.Nodes(0).Bounds.Y
-            GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(barra, {flecha})
-            GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(barra, {flecha})
+            GetType(Control).GetMethod("OnMouseDown", Privado).Invoke(barra, {flecha})
+            GetType(Control).GetMethod("OnMouseUp", Privado).Invoke(barra, {flecha})
             Paint(tree)
             Assert.Equal(antes - alto, tree.Nodes(0).Bounds.Y)
         End Using
