@@ -284,7 +284,7 @@ Namespace COMERCIAL
                     ' Each new row re-reads MAX(ident) for ctipodoc 80 before inserting. With a
                     ' max of 12, two added rows get 13 and then 14.
                     If dr.RowState = DataRowState.Added Then
-                        Dim id As Short = CShort(0)
+                        Dim id As Short = 0
                         id = ICLSDevuelveDts.DevuelveValor(" MAX(ident) ", "  tblconceptostk ", " WHERE ctipodoc = 80", "S")
                         ICLSManttoTablas.operacion("INSERT INTO tblconceptostk VALUES (" & (id + 1) & ",'" & Replace(dr("clave").ToString, "'", "''") & "','" & Replace(dr("descrip").ToString, "'", "''") & "', 'General',80,0)")
                     End If

@@ -19,31 +19,28 @@ Partial Public Class FrmGen08
     Dim dtCatDNLaborales As New DataTable
     Dim dtCatConfiguraciones As New DataTable
     Dim dttCatAConcep As New DataTable
-    ''' <summary>
-    ''' CBool(0) is False, so the flag starts cleared.
-    ''' </summary>
-    Dim ATValor As Boolean = CBool(0)
+    Dim ATValor As Boolean = False
     Dim datCargados As Byte = 0
-    Dim datCargadosConceptos As Byte = CByte(0)
-    Dim modoSeleccionGrid As Byte = CByte(0)
-    Dim cajaCheckGrid As Byte = CByte(0)
-    Dim saltarEspera As Byte = CByte(0)
+    Dim datCargadosConceptos As Byte = 0
+    Dim modoSeleccionGrid As Byte = 0
+    Dim cajaCheckGrid As Byte = 0
+    Dim saltarEspera As Byte = 0
     Dim salirForm As Byte = 0
     Dim idEmpresa As String = ""
     Dim rutactual As String = ""
     Dim identifAnt As String = ""
     Dim identNuevo As String = ""
-    Dim band As Integer = CInt(0)
-    Dim Tupla As Integer = CInt(0)
-    Dim Activa As Integer = CInt(0)
-    Dim fichaCarga As Int16 = CInt(0)
+    Dim band As Integer = 0
+    Dim Tupla As Integer = 0
+    Dim Activa As Integer = 0
+    Dim fichaCarga As Int16 = 0
 
     Dim identificador As String = ""
 
     Dim IDClienteStock As String = ""
     Dim ValorTxtCS As String = ""
     Dim IDCStock As String = ""
-    Dim ACStock As Integer = CInt(0)
+    Dim ACStock As Integer = 0
     Dim BCStock As String = ""
     Dim dtCStock As New DataTable
     Dim expanded As New List(Of Boolean)
