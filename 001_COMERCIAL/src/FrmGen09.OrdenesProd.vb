@@ -97,8 +97,8 @@ Partial Public Class FrmGen09
             ' day, so the 31st becomes the last day of a shorter next month.
             dtpFechaFinProd.Value = DateAdd("M", 1, ICLSLlenaControl.FechaServer.Date)
             ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Espere un momento... Proceso activo")
-            ' 1=1 evaluates to True, which locks the form's controls while processes load.
-            ICLSLlenaControl.BloqueaControl(Me, 1=1)
+            ' Locks the form's controls while processes load.
+            ICLSLlenaControl.BloqueaControl(Me, True)
 
             ICLSLlenaControl.llenaCombo(cmbProcesos, "clave, nombre", "procesos", "ORDER BY nombre")
             BackgroundWorker1.RunWorkerAsync()
