@@ -166,7 +166,7 @@ Partial Public Class FrmGen08
     End Sub
 
     Private Sub cargarPermisos()
-        Dim dttablanoseusa As DataTable
+        Dim dttConceptos As DataTable
         ' Ident 11 holds a comma-separated list of concept codes. Those concepts fill the delivery
         ' and return grids.
         Dim varprod As String = ICLSDevuelveDts.DevuelveValor("clave", "tblconceptostk", "where ident=11 and ctipodoc=1000", "S").Trim
@@ -175,19 +175,19 @@ Partial Public Class FrmGen08
         If OdbConnection.sTipoSistema = "AdminPAQ" Then
             ' Document type 2 is orders. Every one of its concepts is listed, with no filter by
             ' code.
-            dttablanoseusa = ICLSDevuelveDts.DevuelveDTS("CCODIGOC01,CNOMBREC01,CIDCONCE01", "mgw10006", "where ciddocum01=2", 0).Tables(0)
+            dttConceptos = ICLSDevuelveDts.DevuelveDTS("CCODIGOC01,CNOMBREC01,CIDCONCE01", "mgw10006", "where ciddocum01=2", 0).Tables(0)
         Else
-            dttablanoseusa = ICLSDevuelveDts.DevuelveDTS("CCODIGOCONCEPTO,CNOMBRECONCEPTO,CIDCONCEPTODOCUMENTO", "admConceptos", "where CIDDOCUMENTODE=2", 8).Tables(0)
+            dttConceptos = ICLSDevuelveDts.DevuelveDTS("CCODIGOCONCEPTO,CNOMBRECONCEPTO,CIDCONCEPTODOCUMENTO", "admConceptos", "where CIDDOCUMENTODE=2", 8).Tables(0)
         End If
 
         Me.dgvPedidos.Rows.Clear()
 
-        For index As Integer = 0 To dttablanoseusa.Rows.Count - 1 Step 1
+        For index As Integer = 0 To dttConceptos.Rows.Count - 1 Step 1
             ' The column order is code, name, placeholder image, concept id, then a "0" flag.
-            Me.dgvPedidos.Rows.Add(dttablanoseusa(index)(0).ToString.Trim,
-                                   dttablanoseusa(index)(1).ToString.Trim,
+            Me.dgvPedidos.Rows.Add(dttConceptos(index)(0).ToString.Trim,
+                                   dttConceptos(index)(1).ToString.Trim,
                                    My.Resources.nada,
-                                   dttablanoseusa(index)(2),
+                                   dttConceptos(index)(2),
                                    "0")
         Next
 
@@ -200,25 +200,25 @@ Partial Public Class FrmGen08
             varprod = varprod.Replace("'", "''").Replace(",", "','")
 
             If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                dttablanoseusa = ICLSDevuelveDts.DevuelveDTS("CCODIGOC01,CNOMBREC01,CIDCONCE01", "mgw10006", "where ciddocum01=32 and CCODIGOC01 in ('" + varprod + "')", 9).Tables(0)
+                dttConceptos = ICLSDevuelveDts.DevuelveDTS("CCODIGOC01,CNOMBREC01,CIDCONCE01", "mgw10006", "where ciddocum01=32 and CCODIGOC01 in ('" + varprod + "')", 9).Tables(0)
             Else
-                dttablanoseusa = ICLSDevuelveDts.DevuelveDTS("CCODIGOCONCEPTO,CNOMBRECONCEPTO,CIDCONCEPTODOCUMENTO", "admConceptos", "where CIDDOCUMENTODE=32 and CCODIGOCONCEPTO in ('" + varprod + "')", 0).Tables(0)
+                dttConceptos = ICLSDevuelveDts.DevuelveDTS("CCODIGOCONCEPTO,CNOMBRECONCEPTO,CIDCONCEPTODOCUMENTO", "admConceptos", "where CIDDOCUMENTODE=32 and CCODIGOCONCEPTO in ('" + varprod + "')", 0).Tables(0)
             End If
 
             ' The delivery and return grids are cleared. Both receive the same rows.
             Me.dgvEntregas.Rows.Clear()
             Me.dgvDevoluciones.Rows.Clear()
-            For index As Integer = 0 To dttablanoseusa.Rows.Count - 1 Step 1
-                Me.dgvEntregas.Rows.Add(dttablanoseusa(index)(0).ToString.Trim,
-                                        dttablanoseusa(index)(1).ToString.Trim,
+            For index As Integer = 0 To dttConceptos.Rows.Count - 1 Step 1
+                Me.dgvEntregas.Rows.Add(dttConceptos(index)(0).ToString.Trim,
+                                        dttConceptos(index)(1).ToString.Trim,
                                         My.Resources.nada,
-                                        dttablanoseusa(index)(2),
+                                        dttConceptos(index)(2),
                                         "0")
 
-                Me.dgvDevoluciones.Rows.Add(dttablanoseusa(index)(0).ToString.Trim,
-                                            dttablanoseusa(index)(1).ToString.Trim,
+                Me.dgvDevoluciones.Rows.Add(dttConceptos(index)(0).ToString.Trim,
+                                            dttConceptos(index)(1).ToString.Trim,
                                             My.Resources.nada,
-                                            dttablanoseusa(index)(2),
+                                            dttConceptos(index)(2),
                                             "0")
             Next
         End If
@@ -233,17 +233,17 @@ Partial Public Class FrmGen08
             varprod = varprod.Replace("'", "''").Replace(",", "','")
 
             If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                dttablanoseusa = ICLSDevuelveDts.DevuelveDTS("CCODIGOC01,CNOMBREC01,CIDCONCE01", "mgw10006", "where ciddocum01=33 and CCODIGOC01 in ('" + varprod + "')", 0).Tables(0)
+                dttConceptos = ICLSDevuelveDts.DevuelveDTS("CCODIGOC01,CNOMBREC01,CIDCONCE01", "mgw10006", "where ciddocum01=33 and CCODIGOC01 in ('" + varprod + "')", 0).Tables(0)
             Else
-                dttablanoseusa = ICLSDevuelveDts.DevuelveDTS("CCODIGOCONCEPTO,CNOMBRECONCEPTO,CIDCONCEPTODOCUMENTO", "admConceptos", "where CIDDOCUMENTODE=33 and CCODIGOCONCEPTO in ('" + varprod + "')", 8).Tables(0)
+                dttConceptos = ICLSDevuelveDts.DevuelveDTS("CCODIGOCONCEPTO,CNOMBRECONCEPTO,CIDCONCEPTODOCUMENTO", "admConceptos", "where CIDDOCUMENTODE=33 and CCODIGOCONCEPTO in ('" + varprod + "')", 8).Tables(0)
             End If
 
             Me.dgvConsumos.Rows.Clear()
-            For index As Integer = 0 To dttablanoseusa.Rows.Count - 1 Step 1
-                Me.dgvConsumos.Rows.Add(dttablanoseusa(index)(0).ToString.Trim,
-                                        dttablanoseusa(index)(1).ToString.Trim,
+            For index As Integer = 0 To dttConceptos.Rows.Count - 1 Step 1
+                Me.dgvConsumos.Rows.Add(dttConceptos(index)(0).ToString.Trim,
+                                        dttConceptos(index)(1).ToString.Trim,
                                         My.Resources.nada,
-                                        dttablanoseusa(index)(2),
+                                        dttConceptos(index)(2),
                                         "0")
             Next
         End If
