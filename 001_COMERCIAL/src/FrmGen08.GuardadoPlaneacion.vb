@@ -182,11 +182,11 @@ Partial Public Class FrmGen08
 
 
     Private Sub GuardarPermisos()
-        Dim lIddd(3) As String
-        lIddd(0) = "1001"
-        lIddd(1) = "1002"
-        lIddd(2) = "1003"
-        lIddd(3) = "1004"
+        Dim lTipoDoc(3) As String
+        lTipoDoc(0) = "1001"
+        lTipoDoc(1) = "1002"
+        lTipoDoc(2) = "1003"
+        lTipoDoc(3) = "1004"
         Dim lConcep(3) As String
         lConcep(0) = Label63.Text
         lConcep(1) = Label64.Text
@@ -204,10 +204,10 @@ Partial Public Class FrmGen08
                     End If
                 Next
                 If sCadena <> "" Then sCadena = sCadena.Substring(0, sCadena.LastIndexOf(","))
-                If ICLSDevuelveDts.DevuelveValor("clave", "tblconceptostk", "WHERE ident=" & sIdUser & " and ctipodoc=" & lIddd(j), "S").Trim = "NULL" Then
-                    ICLSManttoTablas.operacion("INSERT INTO tblconceptostk VALUES(" & sIdUser & ",'" & sCadena & "', '" & lConcep(j) & "', 'Permisos Usuarios'," & lIddd(j) & ", 0)")
+                If ICLSDevuelveDts.DevuelveValor("clave", "tblconceptostk", "WHERE ident=" & sIdUser & " and ctipodoc=" & lTipoDoc(j), "S").Trim = "NULL" Then
+                    ICLSManttoTablas.operacion("INSERT INTO tblconceptostk VALUES(" & sIdUser & ",'" & sCadena & "', '" & lConcep(j) & "', 'Permisos Usuarios'," & lTipoDoc(j) & ", 0)")
                 Else
-                    ICLSManttoTablas.operacion("UPDATE tblconceptostk SET clave='" & sCadena & "' WHERE ident=" & sIdUser & " and ctipodoc=" & lIddd(j))
+                    ICLSManttoTablas.operacion("UPDATE tblconceptostk SET clave='" & sCadena & "' WHERE ident=" & sIdUser & " and ctipodoc=" & lTipoDoc(j))
                 End If
             Next
 
