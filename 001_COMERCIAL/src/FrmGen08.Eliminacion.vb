@@ -189,13 +189,13 @@ Partial Public Class FrmGen08
                                 Else
                                     sFecha = Format(Date.Parse(dts.Rows(ii)(0)), "yyyyMMdd")
                                 End If
-                                Dim SqlEvdlborable As String
+                                Dim diaNoLaborable As String
                                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                                    SqlEvdlborable = ICLSDevuelveDts.DevuelveBand(" * ", "planea_produccion", "WHERE BETWEEN({^" & sFecha & "},finicial,ffinal) AND bnolaboral=.T.")
+                                    diaNoLaborable = ICLSDevuelveDts.DevuelveBand(" * ", "planea_produccion", "WHERE BETWEEN({^" & sFecha & "},finicial,ffinal) AND bnolaboral=.T.")
                                 Else
-                                    SqlEvdlborable = ICLSDevuelveDts.DevuelveBand(" * ", "planea_produccion", "WHERE '" & sFecha & "' BETWEEN finicial AND ffinal AND bnolaboral=1")
+                                    diaNoLaborable = ICLSDevuelveDts.DevuelveBand(" * ", "planea_produccion", "WHERE '" & sFecha & "' BETWEEN finicial AND ffinal AND bnolaboral=1")
                                 End If
-                                If SqlEvdlborable = 1 Then
+                                If diaNoLaborable = 1 Then
                                     BalanceI += 1
                                 End If
                             Next ii
