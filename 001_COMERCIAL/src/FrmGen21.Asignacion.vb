@@ -264,11 +264,11 @@ Partial Public Class FrmGen21
                 .Title = "Open File"
                 .ShowDialog()
             End With
-            If OpenFileDialog.FileName.ToString = "" Then Exit Sub
+            If OpenFileDialog.FileName = "" Then Exit Sub
 
             iCLSLlenaControl.Mensaje(LblInfo, PicMsg, "Obteniendo datos", CLSLlenaControl.Information)
             Dim app As New Microsoft.Office.Interop.Excel.Application()
-            Dim book As Microsoft.Office.Interop.Excel.Workbook = app.Workbooks.Open(OpenFileDialog.FileName.ToString)
+            Dim book As Microsoft.Office.Interop.Excel.Workbook = app.Workbooks.Open(OpenFileDialog.FileName)
             Dim hoja As Microsoft.Office.Interop.Excel.Worksheet = book.Worksheets(1)
             Dim filas As Integer = 20
             Dim agregadas As Integer = 0
