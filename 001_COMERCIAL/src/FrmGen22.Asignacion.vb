@@ -194,9 +194,9 @@ Partial Public Class FrmGen22
     End Sub
 
     Private Sub dgvAsigna_KeyUp(sender As Object, e As KeyEventArgs) Handles dgvAsigna.KeyUp
-        ' 46 is the Delete key. This removes the coupon from the pending list only; nothing is
-        ' written to the database.
-        If e.KeyCode = 46 AndAlso dgvAsigna.CurrentRow IsNot Nothing Then
+        ' Delete removes the coupon from the pending list only; nothing is written to the
+        ' database.
+        If e.KeyCode = Keys.Delete AndAlso dgvAsigna.CurrentRow IsNot Nothing Then
             If MsgBox("Deseas eliminar el registro seleccionado", MsgBoxStyle.YesNo) = vbYes Then
                 dgvAsigna.Rows.RemoveAt(dgvAsigna.CurrentRow.Index)
             End If
@@ -211,7 +211,7 @@ Partial Public Class FrmGen22
         Try
             ' Ctrl+F2 cancels and Delete removes. In VB, = binds tighter than And, so this reads
             ' as Control And (KeyCode = F2).
-            If e.Control And e.KeyCode = 113 Then ' Cancelar
+            If e.Control And e.KeyCode = Keys.F2 Then ' Cancelar
                 If MsgBox("Desea Cancelar el registro seleccionado", MsgBoxStyle.YesNo) = vbYes Then
                     Dim i As Integer
                     i = dgvAsignacion.CurrentRow.Index
@@ -243,7 +243,7 @@ Partial Public Class FrmGen22
                         MsgBox("No se puede cancelar este cupón ya que todavía no ha sido asignado a un operario")
                     End If
                 End If
-            ElseIf e.KeyCode = 46 Then ' Eliminar
+            ElseIf e.KeyCode = Keys.Delete Then ' Eliminar
                 If MsgBox("Deseas Eliminar el registro seleccionado", MsgBoxStyle.YesNo) = vbYes Then
                     ' A coupon id of "0" means no stored record exists, so only the grid row is
                     ' removed.
