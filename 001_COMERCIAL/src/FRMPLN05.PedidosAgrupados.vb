@@ -233,11 +233,8 @@ Partial Public Class FRMPLN05
                     ' Defaults to the first candidate, so it is kept when no VerificarPadre result
                     ' exceeds 0.
                     pedidosAgrupadosHijos = New List(Of componenteAgrupado) From {idProduAgrupado.First}
-                    For Each idProdu In idProduAgrupado
+                    For Each datoAgrupado In idProduAgrupado
 
-                        ' The candidate itself is used, so groups that share an idProdu01 stay
-                        ' apart.
-                        Dim datoAgrupado = idProdu
                         datocidmovim01.Clear()
                         contadorSufijos = 0
                         ' sufijo, codigoP, padres and cidmovim01 are parallel arrays, one entry
@@ -261,7 +258,7 @@ Partial Public Class FRMPLN05
                         ' Only a strictly larger result replaces the choice, so on a tie the
                         ' earlier candidate stays.
                         If idProductoTest > idProducto Then
-                            pedidosAgrupadosHijos = New List(Of componenteAgrupado) From {idProdu}
+                            pedidosAgrupadosHijos = New List(Of componenteAgrupado) From {datoAgrupado}
                             idProducto = idProductoTest
                         End If
                     Next
