@@ -211,18 +211,18 @@ Partial Public Class FRMPLN05
                     Dim menorGlobal As Integer
                     menorGlobal = CInt(componentesTop.First.sufijo.Min)
 
-                    Dim idProduAgrupado As New List(Of componenteAgrupado)
+                    Dim candidatos As New List(Of componenteAgrupado)
                     ' Collects every candidate whose lowest sufijo equals the
                     ' overall lowest. Example: lowest sufijos 3, 1, 1, 2 give menorGlobal 1 and
                     ' the second and third candidates, in list order. The first candidate is
                     ' dropped when 1 is found.
                     For Each cg In componentesTop
                         If cg.sufijo.Min < menorGlobal Then
-                            idProduAgrupado.Clear()
+                            candidatos.Clear()
                         End If
                         If cg.sufijo.Min <= menorGlobal Then
                             menorGlobal = CInt(cg.sufijo.Min)
-                            idProduAgrupado.Add(cg)
+                            candidatos.Add(cg)
                         End If
                     Next
 
@@ -232,8 +232,8 @@ Partial Public Class FRMPLN05
                     Dim contadorSufijos As Integer = 0
                     ' Defaults to the first candidate, so it is kept when no VerificarPadre result
                     ' exceeds 0.
-                    pedidosAgrupadosHijos = New List(Of componenteAgrupado) From {idProduAgrupado.First}
-                    For Each datoAgrupado In idProduAgrupado
+                    pedidosAgrupadosHijos = New List(Of componenteAgrupado) From {candidatos.First}
+                    For Each datoAgrupado In candidatos
 
                         datocidmovim01.Clear()
                         contadorSufijos = 0
@@ -264,9 +264,9 @@ Partial Public Class FRMPLN05
                     Next
 
                     ' The group number and the links below are always written to the first
-                    ' candidate in idProduAgrupado. The values themselves are read from
+                    ' candidate in candidatos. The values themselves are read from
                     ' pedidosAgrupadosHijos, which may be another candidate.
-                    idProduAgrupado.First.idProducto = idUnico
+                    candidatos.First.idProducto = idUnico
                     ' codigoEstructura, cidmovim01Componente and codigoPadre all use the index of
                     ' the lowest sufijo, so they come from one planning row.
                     Dim codigoEstructura = (pedidosAgrupadosHijos.Single.codigoP(Array.IndexOf(pedidosAgrupadosHijos.Single.sufijo,
@@ -275,11 +275,11 @@ Partial Public Class FRMPLN05
                     Dim cidmovim01Componente = (pedidosAgrupadosHijos.Single.cidmovim01(Array.IndexOf(pedidosAgrupadosHijos.Single.sufijo,
                             pedidosAgrupadosHijos.Single.sufijo.Min)))
 
-                    idProduAgrupado.First.codigoPadre = (pedidosAgrupadosHijos.Single.padres(Array.IndexOf(pedidosAgrupadosHijos.Single.sufijo,
+                    candidatos.First.codigoPadre = (pedidosAgrupadosHijos.Single.padres(Array.IndexOf(pedidosAgrupadosHijos.Single.sufijo,
                             pedidosAgrupadosHijos.Single.sufijo.Min)))
 
-                    idProduAgrupado.First.codigoEstructura = codigoEstructura
-                    idProduAgrupado.First.cidmovim01Agrupado = cidmovim01Componente
+                    candidatos.First.codigoEstructura = codigoEstructura
+                    candidatos.First.cidmovim01Agrupado = cidmovim01Componente
                     listaPadres.Add(codigoEstructura.Trim)
                     datocidmovim01.Clear()
                     contadorSufijos = 0
