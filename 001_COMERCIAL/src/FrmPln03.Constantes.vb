@@ -8,10 +8,6 @@ Partial Public Class FrmPln03
     ' own table (dtsF3Folios) loaded into it.
     Private Const F3CVEGRUPOF As Byte = 0
     Private Const F3FOLIOS As Byte = 1
-    ' The message kind of the range warnings (1, an alert).
-    Private Enum eMsg As Short
-        Alerta = 1
-    End Enum
 
 End Class
 End Namespace
