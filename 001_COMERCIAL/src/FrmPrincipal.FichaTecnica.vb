@@ -61,7 +61,7 @@ Partial Public Class FrmPrincipal
         FrmRptIng21.ShowDialog()
     End Sub
 
-    Private Sub yg(sender As System.Object, e As System.EventArgs)
+    Private Sub AsignacionDeCuponesToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
         FrmGen22.ShowDialog()
     End Sub
 
