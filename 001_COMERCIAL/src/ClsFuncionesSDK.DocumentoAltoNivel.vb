@@ -100,12 +100,12 @@ Partial Public Class ClsFuncionesSDK
                 Dim id As String = "0"
                 ReDim idMovimientos(DgvMovimiento.RowCount - 1)
                 For i As Integer = 0 To DgvMovimiento.RowCount - 1
-                    Dim rosenBird As String
+                    Dim codigoProducto As String
                     If bBanAuto = 0 Then
-                        rosenBird = Trim(DgvMovimiento.Item("codigo", i).Value)
+                        codigoProducto = Trim(DgvMovimiento.Item("codigo", i).Value)
                         If DgvMovimiento.Columns.Contains("Column5") Then lote = Trim(DgvMovimiento.Item("Column5", i).Value)
                     Else
-                        rosenBird = Trim(DgvMovimiento.Item("CodigoAuto", i).Value)
+                        codigoProducto = Trim(DgvMovimiento.Item("CodigoAuto", i).Value)
                     End If
                     impext = 0
                     If bBanAuto = 0 Then
@@ -127,14 +127,14 @@ Partial Public Class ClsFuncionesSDK
                         Dim factconv As Double
                         If CDbl(iclsDevuelveDts.DevuelveValor("valor", "tblconfiguraciontk", "WHERE ident=42 and ctipodoc=102", "I")) = 2 Then
                             If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                                factconv = iclsDevuelveDts.DevuelveValor("UC.factconv", "sustitucionmulti SM inner join MGW10005 M05 on SM.idprodh=M05.CIDPRODU01 inner join unidad_conversion UC on SM.idprodp=UC.cidprodu01", "where M05.CCODIGOP01='" & rosenBird & "'", "I")
+                                factconv = iclsDevuelveDts.DevuelveValor("UC.factconv", "sustitucionmulti SM inner join MGW10005 M05 on SM.idprodh=M05.CIDPRODU01 inner join unidad_conversion UC on SM.idprodp=UC.cidprodu01", "where M05.CCODIGOP01='" & codigoProducto & "'", "I")
                                 If factconv > 0 Then
                                     unid = CDbl(DgvMovimiento.Item("cant", i).Value) * factconv
                                 Else
                                     unid = DgvMovimiento.Item("cant", i).Value
                                 End If
                             Else
-                                factconv = iclsDevuelveDts.DevuelveValor("UC.factconv", "sustitucionmulti SM inner join admProductos M05 on SM.idprodh=M05.CIDPRODUCTO inner join unidad_conversion UC on SM.idprodp=UC.cidprodu01", "where M05.CCODIGOPRODUCTO='" & rosenBird & "'", "I")
+                                factconv = iclsDevuelveDts.DevuelveValor("UC.factconv", "sustitucionmulti SM inner join admProductos M05 on SM.idprodh=M05.CIDPRODUCTO inner join unidad_conversion UC on SM.idprodp=UC.cidprodu01", "where M05.CCODIGOPRODUCTO='" & codigoProducto & "'", "I")
                                 If factconv > 0 Then
                                     unid = CDbl(DgvMovimiento.Item("cant", i).Value) * factconv
                                 Else
@@ -149,9 +149,9 @@ Partial Public Class ClsFuncionesSDK
                     End If
                     Dim control As String = ""
                     If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                        control = iclsDevuelveDts.DevuelveValor("CCONTROL01", "mgw10005", "where CCODIGOP01='" & rosenBird & "'", "S").Trim()
+                        control = iclsDevuelveDts.DevuelveValor("CCONTROL01", "mgw10005", "where CCODIGOP01='" & codigoProducto & "'", "S").Trim()
                     Else
-                        control = iclsDevuelveDts.DevuelveValor("CCONTROLEXISTENCIA", "admProductos", "where CCODIGOPRODUCTO='" & rosenBird & "'", "S").Trim()
+                        control = iclsDevuelveDts.DevuelveValor("CCONTROLEXISTENCIA", "admProductos", "where CCODIGOPRODUCTO='" & codigoProducto & "'", "S").Trim()
                     End If
 
                     movim.aCodAlmacen = alm
@@ -161,7 +161,7 @@ Partial Public Class ClsFuncionesSDK
                     Else
                         movim.aUnidades = unid
                     End If
-                    movim.aCodProdSer = rosenBird
+                    movim.aCodProdSer = codigoProducto
                     If (iddocto = "4") Then
                         movim.aPrecio = precio
                     Else
@@ -169,7 +169,7 @@ Partial Public Class ClsFuncionesSDK
                     If DgvMovimiento.Columns.Contains("Column4") AndAlso Trim(DgvMovimiento.Item("Column4", i).Value) = "DEV" Then
                         If (control = "17" Or control = "9" Or control = "4" Or control = "3") Then
                             If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                                Dim numplaneas = iclsDevuelveDts.DevuelveValor("seccion", "planea_produccion INNER JOIN mgw10005 ON planea_produccion.idprodu01 = mgw10005.cidprodu01 ", "WHERE IIF(seriedoc='',LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc)),LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc+'_'+seriedoc)))= '" & lote & "' and ccodigop01 ='" & rosenBird & "'", "I")
+                                Dim numplaneas = iclsDevuelveDts.DevuelveValor("seccion", "planea_produccion INNER JOIN mgw10005 ON planea_produccion.idprodu01 = mgw10005.cidprodu01 ", "WHERE IIF(seriedoc='',LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc)),LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc+'_'+seriedoc)))= '" & lote & "' and ccodigop01 ='" & codigoProducto & "'", "I")
                                 If numplaneas > 2 Then
                                     Dim hoyf As DateTime = Now
                                     Dim costoProm As Double = 0
@@ -180,7 +180,7 @@ Partial Public Class ClsFuncionesSDK
                                 Else
                                 End If
                             Else
-                                Dim numplaneas = iclsDevuelveDts.DevuelveValor("pp.seccion", "planea_produccion pp INNER JOIN admProductos p ON pp.idprodu01 = p.cidproducto ", "WHERE CASE WHEN (pp.seriedoc='' or pp.seriedoc IS NULL) THEN RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc)) ELSE RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc))+'_'+RTRIM(LTRIM(pp.seriedoc)) END = '" & lote & "' and p.ccodigoproducto ='" & rosenBird & "'", "I")
+                                Dim numplaneas = iclsDevuelveDts.DevuelveValor("pp.seccion", "planea_produccion pp INNER JOIN admProductos p ON pp.idprodu01 = p.cidproducto ", "WHERE CASE WHEN (pp.seriedoc='' or pp.seriedoc IS NULL) THEN RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc)) ELSE RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc))+'_'+RTRIM(LTRIM(pp.seriedoc)) END = '" & lote & "' and p.ccodigoproducto ='" & codigoProducto & "'", "I")
                                 If numplaneas > 2 Then
                                     Dim costoProm As Double = 0
                                     For Each iclsC In OdbConnection.lstCapas
@@ -191,9 +191,9 @@ Partial Public Class ClsFuncionesSDK
                             End If
                         Else
                             If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                                movim.aCosto = iClsFuncionesTK.dCostoMP(iclsDevuelveDts.DevuelveValor("cidprodu01", "mgw10005", "where CCODIGOP01='" & rosenBird & "'", "S").Trim(), alm)
+                                movim.aCosto = iClsFuncionesTK.dCostoMP(iclsDevuelveDts.DevuelveValor("cidprodu01", "mgw10005", "where CCODIGOP01='" & codigoProducto & "'", "S").Trim(), alm)
                             Else
-                                movim.aCosto = iClsFuncionesTK.dCostoMP(iclsDevuelveDts.DevuelveValor("cidproducto", "admProductos", "where CCODIGOPRODUCTO='" & rosenBird & "'", "S").Trim(), alm)
+                                movim.aCosto = iClsFuncionesTK.dCostoMP(iclsDevuelveDts.DevuelveValor("cidproducto", "admProductos", "where CCODIGOPRODUCTO='" & codigoProducto & "'", "S").Trim(), alm)
                             End If
                         End If
                     Else
@@ -207,7 +207,7 @@ Partial Public Class ClsFuncionesSDK
                             Dim arr1() As String = code.Split(Chr(9))
                             Dim unidades As Double = 0
                             Dim carVAl As New SDK_ADMW.tCaracteristicas
-                            If rosenBird = arr1(0) Then
+                            If codigoProducto = arr1(0) Then
                                 For x = 0 To arr1.Length - 1
                                     Dim code1 As String = arr1(x)
                                     Dim arr2() As String = code1.Split(Chr(10))
@@ -228,14 +228,14 @@ Partial Public Class ClsFuncionesSDK
                         If (control = "17" Or control = "9" Or control = "4") Then
                             Dim series As New SDK_ADMW.tSeriesCapas
                             For l = 0 To OdbConnection.lstCapas.Count - 1
-                                Dim iCon As String = iclsDevuelveDts.DevuelveValor("factconv", "unidad_conversion", "WHERE Codigop='" + rosenBird + "'", "S")
+                                Dim iCon As String = iclsDevuelveDts.DevuelveValor("factconv", "unidad_conversion", "WHERE Codigop='" + codigoProducto + "'", "S")
                                 Dim idunidad As Double
                                 If iCon <> "NULL" Then
                                     idunidad = CDbl(FormatNumber(CDbl(iCon) * OdbConnection.lstCapas.Item(l).dUnidades, OdbConnection.iDecimalesUnidades, TriState.False, TriState.False, TriState.False))
                                 Else
                                     idunidad = CDbl(FormatNumber(OdbConnection.lstCapas.Item(l).dUnidades, OdbConnection.iDecimalesUnidades, TriState.True, TriState.False, TriState.True))
                                 End If
-                                Dim rastreo As Boolean = OdbConnection.lstCapas.Item(l).sCodigoP = rosenBird And OdbConnection.lstCapas.Item(l).sCodigoA = alm And lote = OdbConnection.lstCapas.Item(l).sOrdProd
+                                Dim rastreo As Boolean = OdbConnection.lstCapas.Item(l).sCodigoP = codigoProducto And OdbConnection.lstCapas.Item(l).sCodigoA = alm And lote = OdbConnection.lstCapas.Item(l).sOrdProd
                                 If rastreo Then
                                     If control = "17" Then
                                         Dim lote1 As String = OdbConnection.lstCapas.Item(l).sNumeroLote
@@ -335,7 +335,7 @@ Partial Public Class ClsFuncionesSDK
                             idpp = iclsDevuelveDts.DevuelveValor("cidprodu01", "mgw10005", "WHERE ccodigop01='" & DgvMovimiento.Item("Codigo", i).Value & "'", "S")
                             iClsManttoTablas.operacion("UPDATE MGW10010 SET cimporte04=" & idpp & " WHERE cidmovim01=" & opcion)
                         Else
-                            idpp = iclsDevuelveDts.DevuelveValor("CIDPRODUCTO", "admproductos", "where CCODIGOPRODUCTO='" & If(DgvMovimiento.Columns.Contains("CodigoPro"), DgvMovimiento.Item("CodigoPro", i).Value, rosenBird) & "'", "S")
+                            idpp = iclsDevuelveDts.DevuelveValor("CIDPRODUCTO", "admproductos", "where CCODIGOPRODUCTO='" & If(DgvMovimiento.Columns.Contains("CodigoPro"), DgvMovimiento.Item("CodigoPro", i).Value, codigoProducto) & "'", "S")
                             iClsManttoTablas.operacion("UPDATE admmovimientos SET cimporteextra4=" & idpp & " WHERE cidmovimiento=" & opcion)
                         End If
                     End If
@@ -345,10 +345,10 @@ Partial Public Class ClsFuncionesSDK
                     If DgvMovimiento.Columns.Contains("Column4") AndAlso Trim(DgvMovimiento.Item("Column4", i).Value) = "DEV" Then
                         Dim costo As Double
                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                            Dim numplaneas = iclsDevuelveDts.DevuelveValor("seccion", "planea_produccion INNER JOIN mgw10005 ON planea_produccion.idprodu01 = mgw10005.cidprodu01 ", "WHERE IIF(seriedoc='',LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc)),LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc+'_'+seriedoc)))= '" & lote & "' and ccodigop01 ='" & rosenBird & "'", "I")
+                            Dim numplaneas = iclsDevuelveDts.DevuelveValor("seccion", "planea_produccion INNER JOIN mgw10005 ON planea_produccion.idprodu01 = mgw10005.cidprodu01 ", "WHERE IIF(seriedoc='',LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc)),LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc+'_'+seriedoc)))= '" & lote & "' and ccodigop01 ='" & codigoProducto & "'", "I")
                             If numplaneas > 2 Then
                                 Dim hoyf As DateTime = Now
-                                Dim lista As Double = iclsDevuelveDts.DevuelveValor("cultimoc01", "mgw10017 INNER JOIN mgw10005 ON mgw10017.cidprodu01 = mgw10005.cidprodu01 ", " WHERE ccodigop01 = '" & rosenBird & "'  AND cidalmacen=0 AND cfechaco01<=" & hoyf.ToString("{^yyyy/MM/dd}") & " order BY cfechaco01 desc ", "S")
+                                Dim lista As Double = iclsDevuelveDts.DevuelveValor("cultimoc01", "mgw10017 INNER JOIN mgw10005 ON mgw10017.cidprodu01 = mgw10005.cidprodu01 ", " WHERE ccodigop01 = '" & codigoProducto & "'  AND cidalmacen=0 AND cfechaco01<=" & hoyf.ToString("{^yyyy/MM/dd}") & " order BY cfechaco01 desc ", "S")
                                 costo = lista
                             Else
                                 costo = CDbl(iclsDevuelveDts.DevuelveValor("ccostoca01", "mgw10010", "WHERE cidmovim01=" & opcion, "S"))
@@ -366,7 +366,7 @@ Partial Public Class ClsFuncionesSDK
                             Dim errores As New Microsoft.VisualBasic.Compatibility.VB6.FixedLengthString(16383)
                             errores.Value = New String(vbNullChar, 16384)
                             SDK_ADMW.fError(Resp, errores.Value, 16383)
-                            OdbConnection.sTransac += "El Código de Producto: " & rosenBird & " " & errores.Value & vbCr
+                            OdbConnection.sTransac += "El Código de Producto: " & codigoProducto & " " & errores.Value & vbCr
                         End If
                     End If
                 Next
