@@ -109,9 +109,9 @@ Partial Public Class FrmAlm05
                             Dim dReservado As Double = 0
                             Dim bSustituto As Boolean = buscaSusti(CStr(dtSalidas.Rows(j).Item(9)), sCodigoProd, dReservado) > 0
                             If bSustituto Then
-                                Dim sPareto As Boolean = OdbConnection.sTipoSistema = "AdminPAQ"
+                                Dim bAdminPAQ As Boolean = OdbConnection.sTipoSistema = "AdminPAQ"
                                 Dim sNameProd As String
-                                If sPareto Then
+                                If bAdminPAQ Then
                                     sNameProd = iclsDevuelveDts.DevuelveValor("cnombrep01", "mgw10005", "WHERE ccodigop01='" & sCodigoProd & "'", "S").Trim()
                                 Else
                                     sNameProd = iclsDevuelveDts.DevuelveValor("CNOMBREPRODUCTO", "admProductos", "where CCODIGOPRODUCTO='" & sCodigoProd & "'", "S").Trim()
