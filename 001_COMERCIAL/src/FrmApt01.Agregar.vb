@@ -13,7 +13,7 @@ Partial Public Class FrmApt01
             cant = Nothing
             p = ((TxtProd.Text <> "") And (TxtAlm.Text <> "") And (MkTCant.Text <> "") And (CmbOrdPro.Text <> ""))
             If p = False Then
-                iclsLlenaControl.Mensaje(LblInfo, PicMsg, "Se debe llenar todos los campos obligatorios", 2)
+                iclsLlenaControl.Mensaje(LblInfo, PicMsg, "Se debe llenar todos los campos obligatorios", itwERROR)
             Else
 
                 cant = CmbOrdPro.Text
@@ -33,17 +33,17 @@ Partial Public Class FrmApt01
                 End If
 
                 If seralm = "NULL" Then
-                    iclsLlenaControl.Mensaje(LblInfo, PicMsg, "El código del almacén no existe", 2)
+                    iclsLlenaControl.Mensaje(LblInfo, PicMsg, "El código del almacén no existe", itwERROR)
                     Return
                 Else
-                    iclsLlenaControl.Mensaje(LblInfo, PicMsg, "", 0)
+                    iclsLlenaControl.Mensaje(LblInfo, PicMsg, "", itwNOERR)
                 End If
 
                 If txtCant.Text = "0" Then
-                    iclsLlenaControl.Mensaje(LblInfo, PicMsg, "Cantidad no debe de ser 0", 2)
+                    iclsLlenaControl.Mensaje(LblInfo, PicMsg, "Cantidad no debe de ser 0", itwERROR)
                     Return
                 Else
-                    iclsLlenaControl.Mensaje(LblInfo, PicMsg, "", 0)
+                    iclsLlenaControl.Mensaje(LblInfo, PicMsg, "", itwNOERR)
                 End If
 
                 If TxtAlm.Text = "(Ninguno)" Then
@@ -63,7 +63,7 @@ Partial Public Class FrmApt01
                         End If
                         If finicio = "NULL" Then
                             limpiaCampos()
-                            iclsLlenaControl.Mensaje(LblInfo, PicMsg, "El producto que intenta agregar no tiene fecha de inicio de producción", 2)
+                            iclsLlenaControl.Mensaje(LblInfo, PicMsg, "El producto que intenta agregar no tiene fecha de inicio de producción", itwERROR)
                             PicMsg.Focus()
                             Return
                         End If

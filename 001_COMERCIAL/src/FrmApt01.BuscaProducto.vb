@@ -535,7 +535,7 @@ Namespace COMERCIAL
 
                         If txtExis.Visible = True Then
                             If CDbl(txtExis.Text) <= 0 Then
-                                iclsLlenaControl.Mensaje(LblInfo, PicMsg, "El producto no tiene existencias en este almacén", 2)
+                                iclsLlenaControl.Mensaje(LblInfo, PicMsg, "El producto no tiene existencias en este almacén", itwERROR)
                                 TxtAlm.Focus()
                                 Exit Sub
                             Else
@@ -544,7 +544,7 @@ Namespace COMERCIAL
                         End If
 
                     Else
-                        iclsLlenaControl.Mensaje(LblInfo, PicMsg, "Este producto esta Inactivo... favor de llamar al administrador", 2)
+                        iclsLlenaControl.Mensaje(LblInfo, PicMsg, "Este producto esta Inactivo... favor de llamar al administrador", itwERROR)
                         PicMsg.Focus()
                         TxtProd.Text = ""
                     End If

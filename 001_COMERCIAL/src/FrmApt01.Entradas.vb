@@ -135,7 +135,7 @@ Partial Public Class FrmApt01
 
         tsbAgregar.Enabled = True : tsbGuardar.Enabled = False
         txtCantProd.Text = ""
-        iclsLlenaControl.Mensaje(LblInfo, PicMsg, "", 0)
+        iclsLlenaControl.Mensaje(LblInfo, PicMsg, "", itwNOERR)
         txtCantProd.Text = FormatNumber(0, OdbConnection.iDecimalesUnidades, vbFalse, vbFalse, vbFalse) : txtCantRes.Text = FormatNumber(0, OdbConnection.iDecimalesUnidades, vbFalse, vbFalse, vbFalse)
         ' These lists live on OdbConnection, not on the form, so they must be emptied or the
         ' previous entry's layers and characteristics would carry into the new one.
@@ -149,7 +149,7 @@ Partial Public Class FrmApt01
 
     Private Sub DgvEntradas_CellBeginEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles DgvEntradas.CellBeginEdit
         PicMsg.Visible = False
-        iclsLlenaControl.Mensaje(LblInfo, PicMsg, "Editando registro", 0)
+        iclsLlenaControl.Mensaje(LblInfo, PicMsg, "Editando registro", itwNOERR)
         PicMsg.Focus()
     End Sub
 
@@ -223,11 +223,11 @@ Partial Public Class FrmApt01
                 If dgvEntradas2.RowCount > 0 Then
                     tsbGuardar.Enabled = True
                     cargaMovAdmin()
-                    iclsLlenaControl.Mensaje(LblInfo, PicMsg, "Se realizaron movimientos administrativos ocultos", 1)
+                    iclsLlenaControl.Mensaje(LblInfo, PicMsg, "Se realizaron movimientos administrativos ocultos", itwWARNING)
                     PicMsg.Focus()
                     tsbGuardar.Enabled = False
                 Else
-                    iclsLlenaControl.Mensaje(LblInfo, PicMsg, "No hay datos que guardar", 2)
+                    iclsLlenaControl.Mensaje(LblInfo, PicMsg, "No hay datos que guardar", itwERROR)
                     PicMsg.Focus()
                 End If
             Else 'que algun producto este sujeto a devolucion
@@ -313,7 +313,7 @@ Partial Public Class FrmApt01
                 End If
                 ' Existence is checked first, so Rows(0) below always has a row.
                 If band = 0 Then
-                    iclsLlenaControl.Mensaje(LblInfo, PicMsg, "El código del Almacén no existe", 2)
+                    iclsLlenaControl.Mensaje(LblInfo, PicMsg, "El código del Almacén no existe", itwERROR)
                     PicMsg.Focus()
 
                 Else
