@@ -100,7 +100,7 @@ Partial Public Class FrmAlm06
     End Sub
 
     Private Sub FrmAlm06_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' The helpers FrmALM06.vb declares without New.
+        ' The helpers FrmAlm06.vb declares without New.
         iclsDevuelveDts = New CLSdevuelveDts
         IClsConfiguraControl = New CLSConfiguraControl
         ICLSLlenacontrol = New CLSLlenaControl
