@@ -33,7 +33,7 @@ Partial Public Class FrmCmp01
 
             ' A blank or non-numeric exchange rate throws here, before anything is saved.
             mTipoCambio = CDbl(txtTipo.Text.Trim)
-            Dim mImporte As Double = Val(0)
+            Dim mImporte As Double = 0
             ' A combo with no selection throws here, also before any save.
             Dim mCodConcepto As String = cmbConceptoCom.SelectedValue.ToString.Trim
             Dim mCodCteProv As String = TxtCodigo.Text.Trim
@@ -136,7 +136,7 @@ Partial Public Class FrmCmp01
                             ' Row 0 gets 100 and row 2 gets 300. Rows with an empty code are
                             ' skipped but still advance the number.
                             Dim mConsecutivo As Integer = (i + 1) * 100
-                            Dim mCosto As Double = Val(0)
+                            Dim mCosto As Double = 0
                             Dim mPrecio As Double = CDbl(DgvCompras.Item(Cprecio.Index, i).Value)
                             Dim mUnidades As Double = CDbl(DgvCompras.Item(Ccantidad.Index, i).Value)
                             If OdbConnection.sTipoSistema = "AdminPAQ" Then

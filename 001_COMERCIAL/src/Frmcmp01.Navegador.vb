@@ -47,7 +47,7 @@ Partial Public Class FrmCmp01
             _lDatosComp.Clear()
             FrmCmp02.ShowDialog()
             If sCodProv.Count > 0 Then
-                grpNavegador.Visible = CBool(1)
+                grpNavegador.Visible = True
                 lblContDoctos.Text = "1"
                 lblTotalDoctos.Text = sCodProv.Count
                 TxtCodigo.Text = sCodProv.Item(0).Trim
@@ -59,7 +59,7 @@ Partial Public Class FrmCmp01
                     TxtNombre.Text = ICLSdevuelveDts.DevuelveValor("CRAZONSOCIAL", "admClientes", "WHERE CCODIGOCLIENTE='" & comillas(sCodProv.Item(0).Trim) & "'", "S").Trim
                 End If
                 obtenMoneda()
-                grbDetalle.Enabled = CBool(1)
+                grbDetalle.Enabled = True
                 ' Set to 1 as soon as any requested product has two or more purchase-price rows,
                 ' meaning it is offered by several suppliers.
                 Dim cont As Byte = 0
@@ -83,10 +83,10 @@ Partial Public Class FrmCmp01
                 ' summary panel is hidden. The supplier is chosen in llenarSelec, and
                 ' ToolStripButton4 unlocks them again.
                 If cont > 0 Then
-                    pnlOpciones.Enabled = CBool(0)
-                    grbEncabezado.Enabled = CBool(0)
-                    grbDetalle.Enabled = CBool(1)
-                    Panel7.Visible = CBool(0)
+                    pnlOpciones.Enabled = False
+                    grbEncabezado.Enabled = False
+                    grbDetalle.Enabled = True
+                    Panel7.Visible = False
                     llenarSelec()
                 Else
                     llenarDocto()
@@ -287,10 +287,10 @@ Partial Public Class FrmCmp01
         efecto(ptbAtras, 0)
     End Sub
     Private Sub ToolStripButton4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton4.Click
-        pnlOpciones.Enabled = CBool(1)
-        grbEncabezado.Enabled = CBool(1)
-        grbDetalle.Enabled = CBool(1)
-        Panel7.Visible = CBool(1)
+        pnlOpciones.Enabled = True
+        grbEncabezado.Enabled = True
+        grbDetalle.Enabled = True
+        Panel7.Visible = True
 
         Dim dlist As New List(Of Integer)
         For i = 0 To dgvResumen.Rows.Count - 1
