@@ -71,7 +71,7 @@ Partial Public Class FrmRpCos01
 
             Dim vtotal As Double = 0
 
-            For i As Integer = CInt(0) To CInt(dtsRegistros.Rows.Count) - 1
+            For i As Integer = 0 To dtsRegistros.Rows.Count - 1
                 'CODIGOS DE LAS O.P.'
                 Dim dtsInsumos, dtsProds As DataTable
                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
@@ -85,7 +85,7 @@ Partial Public Class FrmRpCos01
                         dtsInsumos = iclsFuncionesTK.reporteAnexo20(dtsInsumos, "CodigosSAT", "ccodigoproducto", "cclavesat")
                     End If
                 End If
-                For e As Integer = CInt(0) To CInt(dtsInsumos.Rows.Count) - 1 'insumos
+                For e As Integer = 0 To dtsInsumos.Rows.Count - 1 'insumos
                     'CODIGOS DE LAS O.P.'
                     If OdbConnection.sTipoSistema = "AdminPAQ" Then 'BD DEL LORLEREL I ADMINPAQ
                         If CDbl(dtsInsumos.Rows(e)("subgrupo").ToString.Trim) = 1 Then
@@ -104,8 +104,8 @@ Partial Public Class FrmRpCos01
                         End If
                         If validaAnexo = True Then
                             If dtsProds.Rows.Count > 1 Then
-                                For j As Integer = CInt(0) To CInt(dtsProds.Rows.Count) - 1
-                                    If dtsProds.Rows(j)("Ciddocum02") = CByte(2) And dtsProds.Rows(j)("folio") <> CInt(0) Then
+                                For j As Integer = 0 To dtsProds.Rows.Count - 1
+                                    If dtsProds.Rows(j)("Ciddocum02") = CByte(2) And dtsProds.Rows(j)("folio") <> 0 Then
                                         dtsProds.Rows(j)("cclavesat") = iCLSdevuelveDts.DevuelveValor("cclaveint", "mgw10026", "where cidunidad = " & dtsProds.Rows(j)("cidunixml")).ToString()
                                     End If
                                 Next
@@ -128,8 +128,8 @@ Partial Public Class FrmRpCos01
                         End If
                         If validaAnexo = True Then
                             If dtsProds.Rows.Count > 1 Then
-                                For j As Integer = CInt(0) To CInt(dtsProds.Rows.Count) - 1
-                                    If dtsProds.Rows(j)("Ciddocumentode") = CByte(2) And dtsProds.Rows(j)("folio") <> CInt(0) Then
+                                For j As Integer = 0 To dtsProds.Rows.Count - 1
+                                    If dtsProds.Rows(j)("Ciddocumentode") = CByte(2) And dtsProds.Rows(j)("folio") <> 0 Then
                                         dtsProds.Rows(j)("cclavesat") = iCLSdevuelveDts.DevuelveValor("cclaveint", "admUnidadesMedidaPeso", "where cidunidad = " & dtsProds.Rows(j)("cidunixml")).ToString()
                                     End If
                                 Next
@@ -140,7 +140,7 @@ Partial Public Class FrmRpCos01
                     Else
                         dtsProds = iCLSdevuelveDts.DevuelveDTS("", "", "").Tables("ConsultaR")
                     End If
-                    For f As Integer = CInt(0) To CInt(dtsProds.Rows.Count) - 1 'productos(subproducto)
+                    For f As Integer = 0 To dtsProds.Rows.Count - 1 'productos(subproducto)
                         Dim cConsumoP, cUnidadesCap, cUnidadesCapMul, cUnidadesCapMP, cConsumoD, cCostoH As String
                         cConsumoP = Nothing
                         cUnidadesCap = Nothing
@@ -149,7 +149,7 @@ Partial Public Class FrmRpCos01
                         cConsumoD = Nothing
                         Dim dtsUnidades As DataTable = New DataTable
 
-                        Dim bSustMulti As Boolean = CInt(0)
+                        Dim bSustMulti As Boolean = False
 
                         Dim dSumaCostoUnitario As Double = 0
                         Dim dSumaInsumo As Double = 0
@@ -162,7 +162,7 @@ Partial Public Class FrmRpCos01
                         End If
 
                         If dtsUnidades.Rows.Count > 0 Then
-                            bSustMulti = CInt(1)
+                            bSustMulti = True
 
                             If OdbConnection.sTipoSistema = "AdminPAQ" Then
                                 cConsumoP = iCLSdevuelveDts.DevuelveValor("sum(CUNIDADES)as total", "mgw10010", "WHERE ctextoex01='" & dtsProds.Rows(f)("folio").ToString.Trim & "' AND ciddocum02=33 and cidprodu01 in (select idprodh from sustitucionmulti where idprodp = " & dtsProds.Rows(f)("cidprodu01") & ") AND CIMPORTE04 =" & dtsInsumos.Rows(e)("serie")).Trim
@@ -172,7 +172,7 @@ Partial Public Class FrmRpCos01
                                 cUnidadesCapMul = iCLSdevuelveDts.DevuelveValor("sum(CUNIDADES)as total", "admMovimientos", "WHERE CTEXTOEXTRA1='" & dtsProds.Rows(f)("folio").ToString.Trim & "' AND ciddocumentode=32 and CIDPRODUCTO in (select idprodh from sustitucionmulti where idprodp = " & dtsProds.Rows(f)("cidprodu01") & ") and CTEXTOEXTRA2='DEV'").Trim()
                             End If
                         Else
-                            bSustMulti = CInt(0)
+                            bSustMulti = False
 
                             If OdbConnection.sTipoSistema = "AdminPAQ" Then
                                 cConsumoP = iCLSdevuelveDts.DevuelveValor("sum(cunidades)as total", "mgw10010", "WHERE ctextoex01='" & dtsProds.Rows(f)("folio").ToString.Trim & "' and CIMPORTE03 = " & dtsProds.Rows(f)("serie") & " AND cidprodu01=" & dtsProds.Rows(f)("cidprodu01") & " AND ciddocum02=33 and cimporte04=" & dtsInsumos.Rows(e)("serie")).Trim
@@ -248,7 +248,7 @@ Partial Public Class FrmRpCos01
                             cUnidadesCapMP = cUnidadesIdeales
 
                             dCantFaltante = CDbl(cUnidadesCap) - CDbl(cUnidadesCapMP)
-                            bTipoAlte = CByte(0)
+                            bTipoAlte = 0
                         End If
 
                         Dim dCantIdeal As Double = CDbl(cConsumoP) - CDbl(cUnidadesCapMul)
@@ -279,7 +279,7 @@ Partial Public Class FrmRpCos01
 
                         Dim dInsumoEquivalencia As Double = 0
 
-                        For s As Integer = CInt(0) To CInt(dtsUnidades.Rows.Count) - 1
+                        For s As Integer = 0 To dtsUnidades.Rows.Count - 1
 
                             If rdbEstandar.Checked = True Then 'consultamos de la materia prima si es costo estandar
                                 If OdbConnection.sTipoSistema = "AdminPAQ" Then 'BD DEL LORLEREL I ADMINPAQ
@@ -372,7 +372,7 @@ Partial Public Class FrmRpCos01
                 Next
             Next
 
-            If bTipoAlte = CByte(0) Then
+            If bTipoAlte = 0 Then
                 C10.Visible = False
                 C12.Visible = False
                 C14.Visible = False
