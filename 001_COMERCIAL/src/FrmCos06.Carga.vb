@@ -116,7 +116,7 @@ Partial Public Class FrmCos06
     End Sub
 
     ' The dialog result ends the sheet, as Close would; under Mono, Close is refused while the
-    ' simulator (modal too) is the active window, and the simulator then stayed disabled. FrmCos01
+    ' simulator (modal too) is the active window, which would leave the simulator disabled. FrmCos01
     ' disposes the sheet once its ShowDialog returns.
     Private Sub tstSalir_Click(sender As Object, e As EventArgs) Handles tstSalir.Click
         Me.DialogResult = DialogResult.Cancel
