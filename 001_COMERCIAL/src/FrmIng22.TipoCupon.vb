@@ -213,15 +213,15 @@ Partial Public Class FrmIng22
                 DgvCupones.Refresh()
             ElseIf e.ColumnIndex = wpoxrqom.relycciq(-271287670) Then
                 'SE VA A EDITAR EL BULTO EN TODOS LOS CUPONES 
-                Dim fdfds As Integer = DgvCupones.Item(e.ColumnIndex, e.RowIndex).Value
+                Dim iNuevoBulto As Integer = DgvCupones.Item(e.ColumnIndex, e.RowIndex).Value
                 ' The row at iPosAct is written first. Then every row from iPosAct onward whose
                 ' bundle equals iNumBulto gets the new bundle number, both in the grid and in
                 ' tblCupones.
-                IClsManttoTablas.operacion("update tblCupones set Num_bulto=" & fdfds & " where id=" & DgvCupones.Item("idCupon1", iPosAct).Value)
+                IClsManttoTablas.operacion("update tblCupones set Num_bulto=" & iNuevoBulto & " where id=" & DgvCupones.Item("idCupon1", iPosAct).Value)
                 For index As Integer = iPosAct To DgvCupones.RowCount - wpoxrqom.relycciq(-271287673)
                     If iNumBulto = DgvCupones.Item(xpxmjssq.yvmtbjup(-1195569190), index).Value Then
-                        DgvCupones.Item(oirfaqqe.pctrfbqg(-32294118), index).Value = fdfds
-                        IClsManttoTablas.operacion("update tblCupones set Num_bulto=" & fdfds & " where id=" & DgvCupones.Item("idCupon1", index).Value)
+                        DgvCupones.Item(oirfaqqe.pctrfbqg(-32294118), index).Value = iNuevoBulto
+                        IClsManttoTablas.operacion("update tblCupones set Num_bulto=" & iNuevoBulto & " where id=" & DgvCupones.Item("idCupon1", index).Value)
                     End If
                 Next
             End If
