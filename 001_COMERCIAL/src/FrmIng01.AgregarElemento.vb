@@ -29,11 +29,11 @@ Partial Public Class FrmIng01
                     'validacion para que no inserte en la estructura un producto con el mismo codigo del que plantea la estructura
                     '1 agarramos el parametro del que nos define si es que se pueden duplicar la misma MP/Prod en una estructura de produccion
 
-                    Dim otbllPar As String = ICLSdevuelveDts.DevuelveValor("validar", "tblconfiguraciontk", "WHERE ctipodoc=102 AND ident=39", "S")
+                    Dim sValidaDuplicados As String = ICLSdevuelveDts.DevuelveValor("validar", "tblconfiguraciontk", "WHERE ctipodoc=102 AND ident=39", "S")
 
                     ' Both checks run only inside this condition; when it fails, the line is added
                     ' without either of them.
-                    If CBool(otbllPar.Trim) Then
+                    If CBool(sValidaDuplicados.Trim) Then
                         '2 ahora si buscamos retirarnos el ident antes de comparar MP con la Mp a agregar y buscar repeticiones en el mismo documento
                         'LA ESTRUCTURA NO SE PUEDE AGREGAR LA MISMA MP/PROD PADRE E HIJO EN SU ESTRUCTURA DE PRODUCCION
                         If TxtCodigoMP.Text = txtCodigoP.Text Then
