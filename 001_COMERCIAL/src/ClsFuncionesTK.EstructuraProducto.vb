@@ -12,7 +12,7 @@ Partial Public Class ClsFuncionesTK
         Try
             Dim SUFIJO As Short = 0
             Dim cret As String
-            Dim tooo As Integer
+            Dim iUnidadEstruc As Integer
 
             ' The highest N_optimo among the product's root rows (padre='0') selects which
             ' structure to use.
@@ -115,7 +115,7 @@ Partial Public Class ClsFuncionesTK
                             If optim = 0 Then
                                 optim = 1
                             End If
-                            tooo = CType(tablaEstruc.Rows(ace).Item("UNIDAD"), Integer)
+                            iUnidadEstruc = CType(tablaEstruc.Rows(ace).Item("UNIDAD"), Integer)
                             ' Looks up the row product's own root structure at that optimum. No
                             ' match leads to the "no optimal structure" message.
                             tablita1 = ICLSdevuelveDts.DevuelveDTS("Producto, Nombre, ID_Molde, Lineas, RH, Proceso, N_Optimo, Codigo, Peso_u, Peso_C, Rango, Unidad, " & _
@@ -149,7 +149,7 @@ Partial Public Class ClsFuncionesTK
                                 pesoc = CType(tablita1.Rows(0).Item("PESO_C"), Double)
                                 crango = CType(tablita1.Rows(0).Item("RANGO"), Double)
                                 cunitad = CType(tablita1.Rows(0).Item("UNIDAD"), Integer)
-                                tooo = CType(tablita1.Rows(0).Item("UNIDAD"), Integer)
+                                iUnidadEstruc = CType(tablita1.Rows(0).Item("UNIDAD"), Integer)
                                 ' A structure unit of 0 falls back to the unit stored on the row.
                                 If cunitad = 0 Then
                                     cunitad = character
@@ -267,7 +267,7 @@ Partial Public Class ClsFuncionesTK
 
                                             ' FACTORBAN is 1 when the child uses the same unit as
                                             ' the structure just read, and 2 otherwise.
-                                            If tooo = rowHL_what_UR_doing.item("UNIDAD") Then
+                                            If iUnidadEstruc = rowHL_what_UR_doing.item("UNIDAD") Then
                                                 rowHL_what_UR_doing.item("FACTORBAN") = 1
                                             Else
                                                 rowHL_what_UR_doing.item("FACTORBAN") = 2
