@@ -98,8 +98,6 @@ Partial Public Class FrmIng22
 
 #Region "Declaraciones"
     Dim claveUser As String
-    ' The form is not the login window: its handle's end disposes it.
-    Private Const LOGIN As Boolean = False
     ''' <summary>
     ''' A Bitmap holds a GDI+ handle until Dispose is called. Assigning a new one to this field
     ''' without disposing the old one leaves the old handle alive until finalization.
