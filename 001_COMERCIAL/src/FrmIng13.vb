@@ -142,7 +142,7 @@ Partial Public Class FrmIng13
 
     Private Sub tstExcel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tstExcel.Click
         Dim IClsAutomatizacionOffice As New ClsAutomatizacionOffice
-        ICLSLlenaControl.Mensaje(Mensajes, Mensaje, "Espere un momento... Proceso activo", 1)
+        ICLSLlenaControl.Mensaje(Mensajes, Mensaje, "Espere un momento... Proceso activo", Alerta)
         ICLSLlenaControl.BloqueaControl(Me, True)
         Dim Resultado As Short = IClsAutomatizacionOffice.ExportarGridAExcel(tgvListaMat, "Simulador de Lista de Materiales", "", "Fecha de impresión de Reporte:" & Space(1) & FormatDateTime(Now, DateFormat.GeneralDate), "")
         If Resultado = 1 Then
@@ -151,7 +151,7 @@ Partial Public Class FrmIng13
             MessageBox.Show("La aplicación MS Excel no se encuentra instalada")
         End If
         ICLSLlenaControl.BloqueaControl(Me, False)
-        ICLSLlenaControl.Mensaje(Mensajes, Mensaje, "", 0)
+        ICLSLlenaControl.Mensaje(Mensajes, Mensaje, "", Informacion)
     End Sub
 
     ''' <summary>
