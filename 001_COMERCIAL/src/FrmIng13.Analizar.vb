@@ -221,8 +221,7 @@ Partial Public Class FrmIng13
 
                             d2 = 0
                             For ctd = 0 To tabla.Rows.Count - 1
-                                ' The scan starts at the last row, so the bottom row is matched
-                                ' too.
+                                ' The scan runs from the last row up to the first, so every row can match.
                                 hd = tgvListaMat.Rows.Count - 1
                                 For iuni = hd To 0 Step -1
                                     If tabla(ctd)(0) = tgvListaMat.Item("cCodProd", iuni).Value Then
