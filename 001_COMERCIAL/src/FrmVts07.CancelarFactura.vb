@@ -61,19 +61,19 @@ Partial Public Class FrmVts07
                     Dim almacen As String
                     Dim uniades As Double
                     Dim uni As Double
-                    Dim kha As String
-                    Dim mosca As DataTable
-                    Dim facy As DataTable
+                    Dim unidadesLote As String
+                    Dim dtConcepto As DataTable
+                    Dim dtMovimientos As DataTable
 
                     If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                        mosca = IClsDevuelveDts.DevuelveDTS("Ccodigoc01,Cseriedo01", "Mgw10008 INNER JOIN Mgw10006 ON Mgw10008.Cidconce01=Mgw10006.Cidconce01", "WHERE Mgw10008.Cidconce01 =" & Me.cmbTipo.SelectedValue.ToString.Trim & " AND Cfolio=" & Me.lblFolio.Text, 0).Tables(0)
+                        dtConcepto = IClsDevuelveDts.DevuelveDTS("Ccodigoc01,Cseriedo01", "Mgw10008 INNER JOIN Mgw10006 ON Mgw10008.Cidconce01=Mgw10006.Cidconce01", "WHERE Mgw10008.Cidconce01 =" & Me.cmbTipo.SelectedValue.ToString.Trim & " AND Cfolio=" & Me.lblFolio.Text, 0).Tables(0)
                     Else
-                        mosca = IClsDevuelveDts.DevuelveDTS("CCODIGOCONCEPTO,CSERIEDOCUMENTO", "admDocumentos M8 INNER JOIN admConceptos M6 ON M8.CIDCONCEPTODOCUMENTO=M6.CIDCONCEPTODOCUMENTO", "WHERE M8.CIDCONCEPTODOCUMENTO =" & Me.cmbTipo.SelectedValue.ToString.Trim & " AND Cfolio=" & Me.lblFolio.Text, 2).Tables(0)
+                        dtConcepto = IClsDevuelveDts.DevuelveDTS("CCODIGOCONCEPTO,CSERIEDOCUMENTO", "admDocumentos M8 INNER JOIN admConceptos M6 ON M8.CIDCONCEPTODOCUMENTO=M6.CIDCONCEPTODOCUMENTO", "WHERE M8.CIDCONCEPTODOCUMENTO =" & Me.cmbTipo.SelectedValue.ToString.Trim & " AND Cfolio=" & Me.lblFolio.Text, 2).Tables(0)
                     End If
                     ' If the folio and concept match no document, reading row 0 throws. The Catch
                     ' then shows the message, and nothing has been cancelled yet.
-                    xAux = mosca(0).Item(0).ToString
-                    xAux2 = mosca(0).Item(1).ToString
+                    xAux = dtConcepto(0).Item(0).ToString
+                    xAux2 = dtConcepto(0).Item(1).ToString
 
                     ' The concept code buffer holds 20 bytes and the series buffer holds 1. If a
                     ' longer UTF-8 value is copied in, GetBytes throws before the SDK is called.
@@ -99,14 +99,14 @@ Partial Public Class FrmVts07
                             ' any later statement throws, the invoice stays cancelled and the rows
                             ' after it are not restored.
                             If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                                facy = IClsDevuelveDts.DevuelveDTS("Mgw10010.Cidmovim01", "mgw10008 INNER JOIN mgw10010 ON mgw10008.ciddocum01=mgw10010.ciddocum01", "WHERE mgw10008.cfolio=" & Me.lblFolio.Text & " AND mgw10008.ciddocum02 =4 AND Mgw10008.Cidconce01=" & Me.cmbTipo.SelectedValue.ToString.Trim, 0).Tables(0)
+                                dtMovimientos = IClsDevuelveDts.DevuelveDTS("Mgw10010.Cidmovim01", "mgw10008 INNER JOIN mgw10010 ON mgw10008.ciddocum01=mgw10010.ciddocum01", "WHERE mgw10008.cfolio=" & Me.lblFolio.Text & " AND mgw10008.ciddocum02 =4 AND Mgw10008.Cidconce01=" & Me.cmbTipo.SelectedValue.ToString.Trim, 0).Tables(0)
                             Else
-                                facy = IClsDevuelveDts.DevuelveDTS("M10.CIDMOVIMIENTO", "admDocumentos M8 INNER JOIN admMovimientos M10 ON M8.CIDDOCUMENTO=M10.CIDDOCUMENTO", "WHERE M8.cfolio=" & Me.lblFolio.Text & " AND M8.CIDDOCUMENTODE=4 AND M8.CIDCONCEPTODOCUMENTO=" & Me.cmbTipo.SelectedValue.ToString.Trim, 1).Tables(0)
+                                dtMovimientos = IClsDevuelveDts.DevuelveDTS("M10.CIDMOVIMIENTO", "admDocumentos M8 INNER JOIN admMovimientos M10 ON M8.CIDDOCUMENTO=M10.CIDDOCUMENTO", "WHERE M8.cfolio=" & Me.lblFolio.Text & " AND M8.CIDDOCUMENTODE=4 AND M8.CIDCONCEPTODOCUMENTO=" & Me.cmbTipo.SelectedValue.ToString.Trim, 1).Tables(0)
                             End If
                             ' Every movement restored in this pass gets the same server date.
-                            Dim farmacy As Date = IClsLlenaControl.FechaServer
-                            For j As Integer = 0 To facy.Rows.Count - 1
-                                Dim mov_embarque As DataTable = IClsDevuelveDts.DevuelveDTS("Cidprodu01,lote,Cantidad,Cidalmacen,Movorigen", "Mov_embarque", "WHERE Movfinal=" & facy(j).Item(0), 0).Tables(0)
+                            Dim fechaServidor As Date = IClsLlenaControl.FechaServer
+                            For j As Integer = 0 To dtMovimientos.Rows.Count - 1
+                                Dim mov_embarque As DataTable = IClsDevuelveDts.DevuelveDTS("Cidprodu01,lote,Cantidad,Cidalmacen,Movorigen", "Mov_embarque", "WHERE Movfinal=" & dtMovimientos(j).Item(0), 0).Tables(0)
 
 
                                 ' Invoice movements with no shipment link are skipped. Only the
@@ -119,27 +119,27 @@ Partial Public Class FrmVts07
                                     cidproducto = CStr(mov_embarque(0).Item(1)).Replace("'", "''")
                                     almacen = mov_embarque(0).Item(3)
 
-                                    kha = IClsDevuelveDts.DevuelveValor("Cunidades", "acumuladolotestk", "WHERE Cidprodu01=" & LotePadre & " and Lote='" & cidproducto & "' and Cidalmacen=" & almacen, "S")
+                                    unidadesLote = IClsDevuelveDts.DevuelveValor("Cunidades", "acumuladolotestk", "WHERE Cidprodu01=" & LotePadre & " and Lote='" & cidproducto & "' and Cidalmacen=" & almacen, "S")
                                     ' The string "NULL" means the product, lot and warehouse have
                                     ' no stock row, so one is inserted with the shipped quantity.
-                                    If kha <> "NULL" Then
+                                    If unidadesLote <> "NULL" Then
                                         ' The shipped quantity goes back to lot stock. For
                                         ' example, 40 in stock plus 10 shipped gives 50.
-                                        uni = CDbl(kha) + CDbl(mov_embarque(0).Item(2))
+                                        uni = CDbl(unidadesLote) + CDbl(mov_embarque(0).Item(2))
                                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
                                             ' AdminPAQ gets an unquoted {^yyyy/MM/dd} strict date
                                             ' literal. The other branch gets a quoted yyyyMMdd
                                             ' string.
-                                            IClsManttoTablas.operacion("UPDATE acumuladolotestk SET Cunidades=" & uni & ",Ufentrada=" & farmacy.ToString("{^yyyy/MM/dd}") & "WHERE Cidprodu01=" & LotePadre & " and Lote='" & cidproducto & "' and Cidalmacen=" & almacen)
+                                            IClsManttoTablas.operacion("UPDATE acumuladolotestk SET Cunidades=" & uni & ",Ufentrada=" & fechaServidor.ToString("{^yyyy/MM/dd}") & "WHERE Cidprodu01=" & LotePadre & " and Lote='" & cidproducto & "' and Cidalmacen=" & almacen)
                                         Else
-                                            IClsManttoTablas.operacion("UPDATE acumuladolotestk SET Cunidades=" & uni & ",Ufentrada='" & farmacy.ToString("yyyyMMdd") & "' WHERE Cidprodu01=" & LotePadre & " and Lote='" & cidproducto & "' and Cidalmacen=" & almacen)
+                                            IClsManttoTablas.operacion("UPDATE acumuladolotestk SET Cunidades=" & uni & ",Ufentrada='" & fechaServidor.ToString("yyyyMMdd") & "' WHERE Cidprodu01=" & LotePadre & " and Lote='" & cidproducto & "' and Cidalmacen=" & almacen)
                                         End If
 
                                     ElseIf OdbConnection.sTipoSistema = "AdminPAQ" Then
-                                        IClsManttoTablas.operacion("INSERT INTO acumuladolotestk (Cidprodu01,Cunidades,lote,Fechae,Ufentrada,Ufsalida,Disponible,Existencia,Cidalmacen,excedente) values (" & LotePadre & "," & mov_embarque(0).Item("Cantidad") & ",'" & cidproducto & "'," & farmacy.ToString("{^yyyy/MM/dd}") & "," & farmacy.ToString("{^yyyy/MM/dd}") & "," & farmacy.ToString("{^yyyy/MM/dd}") & ",0,0," & almacen & ",0)")
+                                        IClsManttoTablas.operacion("INSERT INTO acumuladolotestk (Cidprodu01,Cunidades,lote,Fechae,Ufentrada,Ufsalida,Disponible,Existencia,Cidalmacen,excedente) values (" & LotePadre & "," & mov_embarque(0).Item("Cantidad") & ",'" & cidproducto & "'," & fechaServidor.ToString("{^yyyy/MM/dd}") & "," & fechaServidor.ToString("{^yyyy/MM/dd}") & "," & fechaServidor.ToString("{^yyyy/MM/dd}") & ",0,0," & almacen & ",0)")
 
                                     Else
-                                        IClsManttoTablas.operacion("INSERT INTO acumuladolotestk (Cidprodu01,Cunidades,lote,Fechae,Ufentrada,Ufsalida,Disponible,Existencia,Cidalmacen,excedente) values (" & LotePadre & "," & mov_embarque(0).Item("Cantidad") & ",'" & cidproducto & "','" & farmacy.ToString("yyyyMMdd") & "','" & farmacy.ToString("yyyyMMdd") & "','" & farmacy.ToString("yyyyMMdd") & "',0,0," & almacen & ",0)")
+                                        IClsManttoTablas.operacion("INSERT INTO acumuladolotestk (Cidprodu01,Cunidades,lote,Fechae,Ufentrada,Ufsalida,Disponible,Existencia,Cidalmacen,excedente) values (" & LotePadre & "," & mov_embarque(0).Item("Cantidad") & ",'" & cidproducto & "','" & fechaServidor.ToString("yyyyMMdd") & "','" & fechaServidor.ToString("yyyyMMdd") & "','" & fechaServidor.ToString("yyyyMMdd") & "',0,0," & almacen & ",0)")
                                     End If
 
 
@@ -175,7 +175,7 @@ Partial Public Class FrmVts07
                                     ' This step must come last. Clearing Movfinal ends the link
                                     ' that the lookup above depends on, and it releases the
                                     ' shipment movement for a new invoice.
-                                    IClsManttoTablas.operacion("UPDATE mov_embarque SET Movfinal=0 WHERE Movfinal=" & facy(j).Item(0))
+                                    IClsManttoTablas.operacion("UPDATE mov_embarque SET Movfinal=0 WHERE Movfinal=" & dtMovimientos(j).Item(0))
 
 
                                 End If
