@@ -336,7 +336,7 @@ Partial Public Class FrmVts03
     Private Sub BackgroundWorker3_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker3.RunWorkerCompleted
         Dim r As Integer
         Dim rMax As Integer
-        Dim FevfeeR As Boolean
+        Dim embarcada As Boolean
 
         txtDCantSur.Text = STRUNIDADTOTAL
         'Configuración del dgvEntregasP 
@@ -361,8 +361,8 @@ Partial Public Class FrmVts03
         r = 0
         While (r < rMax)
             'Colorear si deshabilitado embarques adicionales
-            FevfeeR = dgvEntregasP.Item("embarque", r).Value = 1
-            If (FevfeeR = True) Then
+            embarcada = dgvEntregasP.Item("embarque", r).Value = 1
+            If (embarcada = True) Then
                 With dgvEntregasP.Rows(r)
                     .DefaultCellStyle.BackColor = Color.PaleGreen
                 End With
