@@ -140,11 +140,11 @@ Partial Public Class FrmVts04
             ' Saving is allowed only for orders in state 4.
             If IestadoPedido = 4 Then
                 If grdExplosion.RowCount > 0 Then
-                    Dim iux As Byte
+                    Dim claveValida As Byte
                     ' Only a return of 1 counts as a valid key. Any other value takes the
                     ' rejection branch.
-                    iux = ValidaUsuario(Trim(mskAcceso.Text))
-                    If iux = 1 Then
+                    claveValida = ValidaUsuario(Trim(mskAcceso.Text))
+                    If claveValida = 1 Then
                         Dim lIdMovimientoCON, lIdDocumenCON As Integer
                         Dim dFechaMov As Date
                         Dim lOrden As Integer, lFolio As String
