@@ -73,8 +73,8 @@ Partial Public Class FrmVts05 ' Listas de precio * Comercialización
 
     Private Sub tstGuardarCambios_Click(sender As System.Object, e As System.EventArgs) Handles tstGuardarCambios.Click
         Dim respuesta As Integer = 0
-        Dim sw_8 As String
-        Dim sw_7 As String
+        Dim equipo As String
+        Dim usuario As String
         Dim fecha_dia As Date
         Dim xdescuento As Decimal = 0
         Dim dtRows() As DataRow
@@ -118,16 +118,16 @@ Partial Public Class FrmVts05 ' Listas de precio * Comercialización
                                         ' FoxPro uses ALLTRIM. The other branch uses
                                         ' RTRIM(LTRIM()) for the same "paterno materno nombre"
                                         ' result.
-                                        sw_7 = ICLSDevuelveDts.DevuelveValor("ALLTRIM(paterno) + ' ' + ALLTRIM(materno) + ' ' + ALLTRIM(nombre)", "tbl00001tk", "where iduser=" & FrmPrincipal.Susuario, "S").Trim
+                                        usuario = ICLSDevuelveDts.DevuelveValor("ALLTRIM(paterno) + ' ' + ALLTRIM(materno) + ' ' + ALLTRIM(nombre)", "tbl00001tk", "where iduser=" & FrmPrincipal.Susuario, "S").Trim
                                     Else
-                                        sw_7 = ICLSDevuelveDts.DevuelveValor("RTRIM(LTRIM(paterno)) + ' ' + RTRIM(LTRIM(materno)) + ' ' + RTRIM(LTRIM(nombre))", "tbl00001tk", "where iduser=" & FrmPrincipal.Susuario, "S").Trim
+                                        usuario = ICLSDevuelveDts.DevuelveValor("RTRIM(LTRIM(paterno)) + ' ' + RTRIM(LTRIM(materno)) + ' ' + RTRIM(LTRIM(nombre))", "tbl00001tk", "where iduser=" & FrmPrincipal.Susuario, "S").Trim
                                     End If
                                     CreaConnection(rutactual, sTipoSistema)
 
-                                    sw_8 = My.Computer.Name
+                                    equipo = My.Computer.Name
                                     ' USUARIO is stored as the full name, " --> " and the machine
                                     ' name, e.g. "Name Surname --> PC01".
-                                    sw_7 = sw_7 & " --> " & sw_8
+                                    usuario = usuario & " --> " & equipo
 
                                     Dim Msj As Byte = 0
                                     Msj = IClsAutomatizacionOffice.EnvioCorreoElectronico(850, _
@@ -157,13 +157,13 @@ Partial Public Class FrmVts05 ' Listas de precio * Comercialización
                                         ' {^yyyy/MM/dd HH:mm:ss} form is FoxPro's strict date-time
                                         ' literal.
                                         ICLSManttoTablas.operacion("INSERT INTO LOG_PRECIOS_V2 (CCODIGOP01, descuento, CLIENTE, FECHA, ESTADO, USUARIO) " _
-                                                                           & "VALUES(" & LiteralFox(codigoProd) & ", " & descuentoAnterior & ", " & LiteralFox(Trim(txtCCliente.Text)) & ", {^" & fecha_dia.ToString("yyyy/MM/dd HH:mm:ss") & "}, 'CV', " & LiteralFox(sw_7) & ")")
+                                                                           & "VALUES(" & LiteralFox(codigoProd) & ", " & descuentoAnterior & ", " & LiteralFox(Trim(txtCCliente.Text)) & ", {^" & fecha_dia.ToString("yyyy/MM/dd HH:mm:ss") & "}, 'CV', " & LiteralFox(usuario) & ")")
                                     Else
                                         ' The SQL Server branch doubles apostrophes instead of
                                         ' using CHR(39). yyyyMMdd HH:mm:ss is read the same
                                         ' regardless of the server's language setting.
                                         ICLSManttoTablas.operacion("INSERT INTO LOG_PRECIOS_V2 (CCODIGOP01, descuento, CLIENTE, FECHA, ESTADO, USUARIO) " _
-                                                                           & "VALUES('" & Replace(codigoProd, "'", "''") & "', " & descuentoAnterior & ", '" & Replace(Trim(txtCCliente.Text), "'", "''") & "', '" & fecha_dia.ToString("yyyyMMdd HH:mm:ss") & "', 'CV', '" & Replace(sw_7, "'", "''") & "')")
+                                                                           & "VALUES('" & Replace(codigoProd, "'", "''") & "', " & descuentoAnterior & ", '" & Replace(Trim(txtCCliente.Text), "'", "''") & "', '" & fecha_dia.ToString("yyyyMMdd HH:mm:ss") & "', 'CV', '" & Replace(usuario, "'", "''") & "')")
                                     End If
                                 End If
 
