@@ -188,7 +188,7 @@ Namespace COMERCIAL
                                 Else
                                     dt_partidas = iCLSdevuelveDts.DevuelveDTS("pp.ident, CASE WHEN (pp.seriedoc='' or pp.seriedoc IS NULL) THEN RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc)) ELSE RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc))+'_'+RTRIM(LTRIM(pp.seriedoc)) END as folio, pp.idprodu01 as id_prod, p.ccodigoproducto as codigo_prod, p.cnombreproducto as nombre_prod, pp.codigo as codigo, pp.proceso as codigo_proc, pr.nombre as nombre_proc, '' as fecha_doc", "planea_produccion pp INNER JOIN procesos pr on pp.proceso=pr.clave INNER JOIN admproductos p on pp.idprodu01=p.cidproducto", "WHERE pp.ident in (" & SFolios & ") order by pp.ident asc").Tables(0)
                                 End If
-                                Dim _ptr = Nothing
+                                Dim partidasFolio = Nothing
                                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
                                     Dim re = From fol In dt_ordenes
                                         Join pad In dt_partidas On fol("ident").ToString().Trim() Equals pad("ident").ToString().Trim()
@@ -200,7 +200,7 @@ Namespace COMERCIAL
                                             codigo_proc = pad.Field(Of Object)("codigo_proc"),
                                             nombre_proc = pad.Field(Of Object)("nombre_proc"),
                                             fecha_doc = fol.Field(Of Object)("fecha_doc")
-                                    _ptr = re
+                                    partidasFolio = re
                                 Else
                                     Dim re = From fol In dt_Docs
                                         Join pad In dt_partidas On fol("ident").ToString().Trim() Equals pad("ident").ToString().Trim()
@@ -212,10 +212,10 @@ Namespace COMERCIAL
                                             codigo_proc = pad.Field(Of Object)("codigo_proc"),
                                             nombre_proc = pad.Field(Of Object)("nombre_proc"),
                                             fecha_doc = fol.Field(Of Object)("fecha_doc")
-                                    _ptr = re
+                                    partidasFolio = re
                                 End If
                                 Dim idx As Integer = 0
-                                For Each item In _ptr
+                                For Each item In partidasFolio
                                     dt_partidas(idx)(8) = item.fecha_doc
                                     idx += 1
                                 Next
