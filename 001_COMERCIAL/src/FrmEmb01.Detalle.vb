@@ -91,16 +91,16 @@ Partial Public Class FrmEmb01
             For y = 0 To dtExpander.Rows.Count - 1
                 DgvDetalle.Rows.Add()
             Next
-            Dim rensXadiam As Integer = dtExpander.Rows.Count
+            Dim rensAgregados As Integer = dtExpander.Rows.Count
             ' Example: with 10 rows, renglon 3 and 2 deliveries, this is 6. The loop then copies
             ' rows 8 down to 3 into rows 10 down to 5.
-            Dim norenm = totalRen - (renglonIni + 1)
+            Dim rensAMover = totalRen - (renglonIni + 1)
             Dim renIniCopy As Integer = totalRen - 2
-            Dim lesuma As Integer = renIniCopy + rensXadiam
+            Dim lesuma As Integer = renIniCopy + rensAgregados
 
             ' Copying runs bottom up so each source row is read before the shift overwrites it.
             ' Only the listed columns move, and the others stay in place.
-            For z = 1 To norenm
+            For z = 1 To rensAMover
                 DgvDetalle.Rows(lesuma).Cells(7).Value = DgvDetalle.Rows(renIniCopy).Cells(7).Value
                 DgvDetalle.Rows(lesuma).Cells(8).Value = DgvDetalle.Rows(renIniCopy).Cells(8).Value
                 DgvDetalle.Rows(lesuma).Cells(2).Value = DgvDetalle.Rows(renIniCopy).Cells(2).Value
@@ -114,11 +114,10 @@ Partial Public Class FrmEmb01
                 DgvDetalle.Rows(renIniCopy).Cells(1).Value = ""
                 DgvDetalle.Rows(renIniCopy).Cells(19).Value = ""
                 renIniCopy = renIniCopy - 1
-                lesuma = renIniCopy + rensXadiam
+                lesuma = renIniCopy + rensAgregados
             Next
             DgvDetalle.Rows(renglon).Cells(0).Value = "-"
-            Dim tamPared As Integer = rensXadiam - 1
-            For i = 0 To tamPared
+            For i = 0 To rensAgregados - 1
                 renglon = renglon + 1
                 DgvDetalle.Rows(renglon).Cells(16).Value = ""
                 DgvDetalle.Rows(renglon).Cells(18).Value = Trim(DgvDetalle(1, DgvDetalle.CurrentRow.Index).Value)
