@@ -11,7 +11,7 @@ Partial Public Class FrmVts04
     ' not read it), and the row count under which no line is selected.
     Const BaseIntelisis As Byte = 0
     Const BasePtp As Byte = 0
-    Const carentonula As Integer = 0
+    Const SinPartidas As Integer = 0
 #End Region
 
 #Region "Manda llamar al formulario de consulta de folios"
@@ -129,7 +129,7 @@ Partial Public Class FrmVts04
 
         Try
 
-            If grdPartidas.RowCount > carentonula Then
+            If grdPartidas.RowCount > SinPartidas Then
                 cargarExplosion()
             Else
                 ICLSLlenaControl.Mensaje(Mensajes, Mensaje, "Seleccione un producto a explosionar ...", ErrorIcono)
