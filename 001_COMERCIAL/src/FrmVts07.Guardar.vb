@@ -92,9 +92,7 @@ Partial Public Class FrmVts07
 
                         End If
 
-                            Dim cuentas0 As Integer = dgvDocumento.Rows.Count - 1
-
-                            For cuentas As Integer = 0 To cuentas0 Step 1
+                            For cuentas As Integer = 0 To dgvDocumento.Rows.Count - 1 Step 1
 
                                 Dim pendientes As Double
                                 Dim iddocumento As Long
