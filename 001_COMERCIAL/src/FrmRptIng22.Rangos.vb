@@ -224,8 +224,8 @@ Partial Public Class FrmRptIng22
 #Region "Busquedas F3"
     Private Sub btnFolioIni_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFolioIni.Click
         CAMBIOS_TEMPORALES_USUARIOS()
-        Dim variableTId As String = Nothing
-        Dim variableT As String = Nothing
+        Dim folioSelId As String = Nothing
+        Dim folioSel As String = Nothing
         Dim dtBusqueda As New DataTable
         ' The two branches send the same lookup in two SQL dialects. The AdminPAQ one uses IIF,
         ' the other uses CASE. Codigo joins orden and folio, then "->" and the document type, then
@@ -240,14 +240,14 @@ Partial Public Class FrmRptIng22
         ' FrmGen002_Busquedas. It has to be read right after BuscaF3 returns, before another
         ' lookup overwrites it.
         ICLSConfiguraControl.BuscaF3(txtFolioIni, 0, 1, dtBusqueda)
-        variableT = Trim(FrmGen002_Busquedas.GCodigo)
-        variableTId = Trim(FrmGen002_Busquedas.Gidentificador)
+        folioSel = Trim(FrmGen002_Busquedas.GCodigo)
+        folioSelId = Trim(FrmGen002_Busquedas.Gidentificador)
         ' An empty code leaves both boxes and the message line as they were.
-        If variableT <> "" Then
-            txtFolioIni.Text = variableT
+        If folioSel <> "" Then
+            txtFolioIni.Text = folioSel
             ' The visible box shows the code. The hidden Id box keeps the identifier that the
             ' range check compares.
-            txtFolioIniId.Text = variableTId
+            txtFolioIniId.Text = folioSelId
             ' The order is only checked once the other end of the range has a code.
             If txtFolioFin.Text <> "" Then
                 ' The check compares identifiers, not the displayed codes, so "final" means a
@@ -268,8 +268,8 @@ Partial Public Class FrmRptIng22
 
     Private Sub btnFolioFin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFolioFin.Click
         CAMBIOS_TEMPORALES_USUARIOS()
-        Dim variableTId As String = Nothing
-        Dim variableT As String = Nothing
+        Dim folioSelId As String = Nothing
+        Dim folioSel As String = Nothing
         Dim dtBusqueda As New DataTable
         If OdbConnection.sTipoSistema = "AdminPAQ" Then
             dtBusqueda = iCLSdevuelveDts.DevuelveDTS("distinct IIF(pp.seriedoc='',RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc)),RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc))+'_'+RTRIM(LTRIM(pp.seriedoc))) as Codigo, pp.cnombrep01 as Descripcion, pp.ident as Identificador", "planea_produccion pp", "where pp.seccion=1 AND pp.padre='0' order by pp.ident asc", 1).Tables(0)
@@ -277,11 +277,11 @@ Partial Public Class FrmRptIng22
             dtBusqueda = iCLSdevuelveDts.DevuelveDTS("distinct CASE WHEN (pp.seriedoc='' or pp.seriedoc IS NULL) THEN RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc)) ELSE RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc))+'_'+RTRIM(LTRIM(pp.seriedoc)) END as Codigo, pp.cnombrep01 as Descripcion, pp.ident as Identificador", "planea_produccion pp", "where pp.seccion=1 AND pp.padre='0' order by pp.ident asc", 0).Tables(0)
         End If
         ICLSConfiguraControl.BuscaF3(txtFolioFin, 0, 1, dtBusqueda)
-        variableT = Trim(FrmGen002_Busquedas.GCodigo)
-        variableTId = Trim(FrmGen002_Busquedas.Gidentificador)
-        If variableT <> "" Then
-            txtFolioFin.Text = variableT
-            txtFolioFinId.Text = variableTId
+        folioSel = Trim(FrmGen002_Busquedas.GCodigo)
+        folioSelId = Trim(FrmGen002_Busquedas.Gidentificador)
+        If folioSel <> "" Then
+            txtFolioFin.Text = folioSel
+            txtFolioFinId.Text = folioSelId
             If txtFolioIni.Text <> "" Then
                 ' Same rule as for the start button, applied after the end changes. Either button
                 ' can be the one that completes the range, so both must run the check.
@@ -298,8 +298,8 @@ Partial Public Class FrmRptIng22
 
     Private Sub btnProdPadreIni_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnProdPadreIni.Click
         CAMBIOS_TEMPORALES_USUARIOS()
-        Dim variableTId As String = Nothing
-        Dim variableT As String = Nothing
+        Dim vlsCveProdPadreSelId As String = Nothing
+        Dim vlsCveProdSel As String = Nothing
         Dim dtBusqueda As New DataTable
         If OdbConnection.sTipoSistema = "AdminPAQ" Then
             ' Finished products come from the same planea_produccion rows as the folio lookup
@@ -311,11 +311,11 @@ Partial Public Class FrmRptIng22
         End If
 
         ICLSConfiguraControl.BuscaF3(txtProdPadreIni, 0, 1, dtBusqueda)
-        variableT = Trim(FrmGen002_Busquedas.GCodigo)
-        variableTId = Trim(FrmGen002_Busquedas.Gidentificador)
-        If variableT <> "" Then
-            txtProdPadreIni.Text = variableT
-            txtProdPadreIniId.Text = variableTId
+        vlsCveProdSel = Trim(FrmGen002_Busquedas.GCodigo)
+        vlsCveProdPadreSelId = Trim(FrmGen002_Busquedas.Gidentificador)
+        If vlsCveProdSel <> "" Then
+            txtProdPadreIni.Text = vlsCveProdSel
+            txtProdPadreIniId.Text = vlsCveProdPadreSelId
             If txtProdPadreFin.Text <> "" Then
                 ' Products are ordered by their product identifier, not by code, so "final" means
                 ' a higher CIDPRODU01 or CIDPRODUCTO. Example: start id 40 and end id 15 give 15 <
