@@ -17,7 +17,7 @@ namespace CsTests
     {
         static string Empresa()
         {
-            string ruta = Path.Combine(Path.GetTempPath(), "i10-" + Guid.NewGuid().ToString("N"), "Empresas", "Emp1");
+            string ruta = Path.Combine(Path.GetTempPath(), "UpdateDBTP-" + Guid.NewGuid().ToString("N"), "Empresas", "Emp1");
             Directory.CreateDirectory(ruta);
             return ruta;
         }
