@@ -123,12 +123,12 @@ Public Class FrmGen002_Busquedas
     End Sub
     Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BuscaDat.TextChanged
         Dim comandobusca As String = " DISTINC " & OdbConnection.GCampo1 & " As Codigo, upper(" & OdbConnection.GCampo2 & ") As Descripcion"
-        Dim dteurekamigo As String = "*" + UCase(BuscaDat.Text).Replace("[", "[[]").Replace("?", "[?]").Replace("#", "[#]").Replace("*", "[*]") + "*"
+        Dim patron As String = "*" + UCase(BuscaDat.Text).Replace("[", "[[]").Replace("?", "[?]").Replace("#", "[#]").Replace("*", "[*]") + "*"
 
         
         Try
             Dim filteredRows = From catalog In dt _
-                              Where UCase(Convert.ToString(catalog.Item("Codigo"))) Like dteurekamigo Or UCase(Convert.ToString(catalog.Item("Descripcion"))) Like dteurekamigo
+                              Where UCase(Convert.ToString(catalog.Item("Codigo"))) Like patron Or UCase(Convert.ToString(catalog.Item("Descripcion"))) Like patron
 
             ContieneDat.DataSource = If(filteredRows.Any, filteredRows.CopyToDataTable, dt.Clone)
         Catch ex As Exception
