@@ -66,9 +66,9 @@ Public Class CLSdevuelveDts
                 End If
                 sVerify = "SELECT " + campos + " From " + tabla + " " + condicion
                 Dim adaptorTablas As New SqlDataAdapter()
-                Dim Epelero As New SqlCommand(sVerify, OdbConnection.SQLConnection)
-                Epelero.CommandTimeout = 60
-                adaptorTablas.SelectCommand = Epelero
+                Dim comandoSql As New SqlCommand(sVerify, OdbConnection.SQLConnection)
+                comandoSql.CommandTimeout = 60
+                adaptorTablas.SelectCommand = comandoSql
                 adaptorTablas.Fill(ds, "Tabla")
             End If
 
