@@ -447,8 +447,7 @@ Public Class FrmGen20
             iIndex = iIndex + 1
         End While
         If bValida = True Then
-            Dim iVieneDeEseIva As String = iCLSdevuelveDts.DevuelveValor("*", "tblActividades", "where codactiv='" & EscapaComillas(actividad) & "'", "S")
-            validaExistencia = (iVieneDeEseIva.Trim <> "NULL")
+            validaExistencia = (iCLSdevuelveDts.DevuelveValor("*", "tblActividades", "where codactiv='" & EscapaComillas(actividad) & "'", "S").Trim <> "NULL")
         End If
 
         validaExistenciaExcel = bValida
