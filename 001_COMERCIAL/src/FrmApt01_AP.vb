@@ -388,10 +388,10 @@ Partial Public Class FrmApt01
                     DgvEntradas.Rows(inum).Cells(0).Value = sCodigo
                     DgvEntradas.Rows(inum).Cells(1).Value = Trim(Convert.ToString(fila.Cells(cSubProd.Index).Value))
                     DgvEntradas.Rows(inum).Cells(2).Value = TxtAlm.Text
-                    DgvEntradas.Rows(inum).Cells(3).Value = FormatNumber(fila.Cells(cSubCant.Index).Value, CInt(OdbConnection.iDecimalesUnidades), TriState.False, TriState.False, TriState.True)
+                    DgvEntradas.Rows(inum).Cells(3).Value = FormatNumber(fila.Cells(cSubCant.Index).Value, OdbConnection.iDecimalesUnidades, TriState.False, TriState.False, TriState.True)
                     DgvEntradas.Rows(inum).Cells(8).Value = TxtProd.Text
                     DgvEntradas.Rows(inum).Cells(9).Value = CmbOrdPro.Text.Trim
-                    DgvEntradas.Rows(inum).Cells(11).Value = FormatNumber(fila.Cells(cSubCos.Index).Value, CInt(OdbConnection.iDecimalesUnidades), TriState.True, TriState.True, TriState.UseDefault)
+                    DgvEntradas.Rows(inum).Cells(11).Value = FormatNumber(fila.Cells(cSubCos.Index).Value, OdbConnection.iDecimalesUnidades, TriState.True, TriState.True, TriState.UseDefault)
                     If dtsProducto.Rows.Count > 0 Then DgvEntradas.Rows(inum).Cells(10).Value = dtsProducto.Rows(0)(0).ToString.Trim
                     If dtsAlmacen.Rows.Count > 0 Then DgvEntradas.Rows(inum).Cells(13).Value = dtsAlmacen.Rows(0)(0).ToString.Trim
                 End If

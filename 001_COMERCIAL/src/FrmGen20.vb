@@ -213,7 +213,7 @@ Public Class FrmGen20
     Private Sub DgvActividades_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DgvActividades.SelectionChanged
         Try
             ' Mono adds a row before it puts its values in, and the first row added selects itself.
-            If DgvActividades.RowCount > CInt(0) AndAlso DgvActividades.Item("cCodigoAc", DgvActividades.CurrentRow.Index).Value IsNot Nothing Then
+            If DgvActividades.RowCount > 0 AndAlso DgvActividades.Item("cCodigoAc", DgvActividades.CurrentRow.Index).Value IsNot Nothing Then
                 txtCodActiv.Text = DgvActividades.Item("cCodigoAc", DgvActividades.CurrentRow.Index).Value.ToString.Trim
                 txtNomActiv.Text = DgvActividades.Item("cNombreAc", DgvActividades.CurrentRow.Index).Value.ToString.Trim
                 If IsDBNull(DgvActividades.Item("cCostoAc", DgvActividades.CurrentRow.Index).Value) = False Then
