@@ -118,9 +118,7 @@ Public Class ClsGeneraTablas
             Dim resultData As String = results(index)
             ArrEncontradas.Add(resultData)
         Next
-        ' The upper bound is 61 - 1 = 60, so every index 0 to 60 is checked, including
-        ' tblmovcostos, tblcapamov and tblReservado. An entry added at the end of strTablas is
-        ' covered as well.
+        ' Every entry of strTablas is checked, from index 0 to its last.
         For iteml As Integer = 0 To strTablas.Length - 1
             Dim bndExiste As Byte = 0
             For Each item In ArrEncontradas
