@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>
-''' Faults that stopped jobs done by hand: a new user, saving work centres, typing and
+''' Jobs done by hand on the screens: a new user, saving work centres, typing and
 ''' Backspace in guarded boxes, leaving forms, opening a form again, shortcuts, the documents of a
 ''' structure and the status line's messages; each form opened from the main window's menu as the
 ''' program opens it, on a company database of the SQL Server stand-in. Runs under Xvfb.
