@@ -54,7 +54,7 @@ Partial Public Class FrmApt01
 
     ''' <summary>
     ''' The process number AutorizaProceso checks when fewer units than planned are delivered; the
-    ''' other path of the same check (FrmApt01.9) passes it as 11.
+    ''' other path of the same check (FrmApt01.Devoluciones) passes it as 11.
     ''' </summary>
     Private Enum PrivilegiosOperation
         OpApt01 = 11
