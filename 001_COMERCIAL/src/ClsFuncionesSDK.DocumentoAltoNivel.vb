@@ -539,5 +539,13 @@ Partial Public Class ClsFuncionesSDK
         End Try
     End Function
 
+    ''' <summary>
+    ''' A document date as the SDK takes it (the fecha of documentoAltonivel): MM/dd/yyyy,
+    ''' whatever the local culture is.
+    ''' </summary>
+    Public Function FechaSDK(ByVal fecha As Date) As String
+        Return fecha.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture)
+    End Function
+
 End Class
 End Namespace

@@ -28,7 +28,7 @@ Partial Public Class FrmAlm05
             iclsFuncionesSDK.guardarTransaccion(dtFecha.ToString("dd/MM/yyyy"), sCodC, DgvSalidas, "PRODUCCION", 0, "(Ninguno)", "", 1, 0, 8, "", 0, 1, tipoMovimiento, "MP", 1, "")
             iCodDoct = CInt(iclsDevuelveDts.DevuelveValor("TOP 1 iddocto", "transacciodocto", "ORDER BY iddocto desc", "S").Trim)
             iclsFuncionesSDK.iniciaSDK()
-            iResult = CLng(iclsFuncionesSDK.documentoAltonivel(dtFecha.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture), sCodC, DgvSalidas, "PRODUCCION", 0, "(Ninguno)", "", 1, 1, 0, "", 0, 0, iCodDoct, 0, "", 1))
+            iResult = CLng(iclsFuncionesSDK.documentoAltonivel(iclsFuncionesSDK.FechaSDK(dtFecha), sCodC, DgvSalidas, "PRODUCCION", 0, "(Ninguno)", "", 1, 1, 0, "", 0, 0, iCodDoct, 0, "", 1))
             iclsFuncionesSDK.terminaSDK()
             If iResult = 0 Then
                 If lstCapas.Count > 0 Then

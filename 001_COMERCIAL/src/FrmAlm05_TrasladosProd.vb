@@ -26,7 +26,7 @@ Partial Public Class FrmAlm05
             iId = CInt(iclsDevuelveDts.DevuelveValor("TOP 1 iddocto", "transacciodocto", "ORDER BY iddocto desc", "S").Trim)
             iclsFuncionesSDK.iniciaSDK()
             Try
-                iIdMovimiento = iclsFuncionesSDK.documentoAltonivel(fecha.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture), sCodConSalidas, Me.DgvEntradas, "Produccion", _
+                iIdMovimiento = iclsFuncionesSDK.documentoAltonivel(iclsFuncionesSDK.FechaSDK(fecha), sCodConSalidas, Me.DgvEntradas, "Produccion", _
                                                                                  2, "(Ninguno)", "", _
                                                                                  1, 1, 0, "", 0, 1, _
                                                                                   iId, 1, "", 1)

@@ -49,7 +49,7 @@ Partial Public Class FrmAlm06
                     Dim ultimoFolio As Integer = iclsDevuelveDts.DevuelveValor("TOP 1 iddocto", "transacciodocto", "ORDER BY iddocto desc", "S").Trim
                     If sTipoSistema = "AdminPAQ" Or sTipoSistema = "LORLEREL I COMERCIAL" Then
                         iclsFuncionesSDK.iniciaSDK()
-                        cCodConsumo = iclsFuncionesSDK.documentoAltonivel(dFecha.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture), txtCodConcep.Text, DgvEntradas, "PRODUCCION", 1, "(Ninguno)", "", 1, 15, 19, "", 0, 3, ultimoFolio, 0, "", 1)
+                        cCodConsumo = iclsFuncionesSDK.documentoAltonivel(iclsFuncionesSDK.FechaSDK(dFecha), txtCodConcep.Text, DgvEntradas, "PRODUCCION", 1, "(Ninguno)", "", 1, 15, 19, "", 0, 3, ultimoFolio, 0, "", 1)
                         iclsFuncionesSDK.terminaSDK()
                     End If
 

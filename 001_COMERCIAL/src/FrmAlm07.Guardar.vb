@@ -36,7 +36,7 @@ Partial Public Class FrmAlm07
                     Dim lidDocumento3 As Integer = iclsDevuelveDts.DevuelveValor("TOP 1 iddocto", "transacciodocto", "ORDER BY iddocto desc", "S").Trim()
                     If OdbConnection.sTipoSistema = "AdminPAQ" Or OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
                         iclsFuncionesSDK.iniciaSDK()
-                        lIdreturnSDK = iclsFuncionesSDK.documentoAltonivel(fecha.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture), txtCodConcep.Text, DgvEntradas, "PRODUCCION", 5, "(Ninguno)", "", 1, 1, 0, "", 0, 5, lidDocumento3, 0, "", 5)
+                        lIdreturnSDK = iclsFuncionesSDK.documentoAltonivel(iclsFuncionesSDK.FechaSDK(fecha), txtCodConcep.Text, DgvEntradas, "PRODUCCION", 5, "(Ninguno)", "", 1, 1, 0, "", 0, 5, lidDocumento3, 0, "", 5)
                         iclsFuncionesSDK.terminaSDK()
                     End If
                     If lIdreturnSDK = 0 Then

@@ -463,7 +463,7 @@ Partial Public Class FrmAmp01
     Private Sub bkwMovAlmacen_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bkwMovAlmacen.DoWork
         Dim datos() As Object = CType(e.Argument, Object())
         iclsFuncionesSDK.iniciaSDK()
-        e.Result = CLng(iclsFuncionesSDK.documentoAltonivel(CDate(datos(0)).ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture), serie, DgvEntradas, "PRODUCCION", 0, "(Ninguno)", "", 1, 1, 0, "", 0, 0, CInt(datos(1)), 0, "", 1))
+        e.Result = CLng(iclsFuncionesSDK.documentoAltonivel(iclsFuncionesSDK.FechaSDK(CDate(datos(0))), serie, DgvEntradas, "PRODUCCION", 0, "(Ninguno)", "", 1, 1, 0, "", 0, 0, CInt(datos(1)), 0, "", 1))
         iclsFuncionesSDK.terminaSDK()
     End Sub
 

@@ -225,7 +225,7 @@ Partial Public Class FrmApt01
         iclsFuncionesSDK.guardarTransaccion(fecha.ToString("dd/MM/yyyy"), serie, dgvMovimientos, "Produccion", 3, "(Ninguno)", "", 1, 0, 0, "", 0, 1, OdbConnection.tipoMovimiento, "PT", 1, "")
         Dim iId As Integer = CInt(iclsDevuelveDts.DevuelveValor("TOP 1 iddocto", "transacciodocto", "ORDER BY iddocto desc", "S").Trim)
         iclsFuncionesSDK.iniciaSDK()
-        Dim iResultado As Long = iclsFuncionesSDK.documentoAltonivel(fecha.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture), serie, dgvMovimientos, "Produccion", 2, "(Ninguno)", "", 1, 1, 0, "", 0, 1, iId, 1, "", 1)
+        Dim iResultado As Long = iclsFuncionesSDK.documentoAltonivel(iclsFuncionesSDK.FechaSDK(fecha), serie, dgvMovimientos, "Produccion", 2, "(Ninguno)", "", 1, 1, 0, "", 0, 1, iId, 1, "", 1)
         iclsFuncionesSDK.terminaSDK()
         If iResultado = 0 Then
             iclsFuncionesSDK.actualizaPlaneacion(dgvMovimientos, OdbConnection.iDecimalesUnidades)

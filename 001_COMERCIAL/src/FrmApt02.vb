@@ -188,7 +188,7 @@ Public Class FrmApt02
             Dim respuesta As Long
             Dim fecha As Date = iclsLlenaControl.FechaServer
             ' The SDK receives the date as MM/dd/yyyy text, not the dd/MM/yyyy used for k.
-            respuesta = iclsFuncionesSDK.documentoAltonivel(fecha.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture), serie, DgvMaquila, "Alta RenvoRo", 19, "(Ninguno)", "", 1, 0, 3, "", 0, 0, 0, 0, "", 0)
+            respuesta = iclsFuncionesSDK.documentoAltonivel(iclsFuncionesSDK.FechaSDK(fecha), serie, DgvMaquila, "Alta RenvoRo", 19, "(Ninguno)", "", 1, 0, 3, "", 0, 0, 0, 0, "", 0)
             ' Rows are only marked and the grid only cleared when the call returns 0 (the document
             ' saved). Otherwise the batch stays in DgvMaquila and can be saved again.
             If respuesta = 0 Then

@@ -164,7 +164,7 @@ Public Class FrmAptMovimientos
             iclsFuncionesSDK.guardarTransaccion(fecha.ToString("dd/MM/yyyy"), txtConcepto.Text, DgvEntradas, "Produccion", 3, "(Ninguno)", "", 1, 0, iTraspaso, "", 0, 1, OdbConnection.tipoMovimiento, "PT", 1, "")
             Dim iId As Integer = CInt(iclsDevuelveDts.DevuelveValor("TOP 1 iddocto", "transacciodocto", "ORDER BY iddocto desc", "S").Trim)
             iclsFuncionesSDK.iniciaSDK()
-            Dim iResultado As Long = iclsFuncionesSDK.documentoAltonivel(fecha.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture), txtConcepto.Text, DgvEntradas, "Produccion", 2, "(Ninguno)", "", 1, 1, iTraspaso, "", 0, 1, iId, 0, "", 1)
+            Dim iResultado As Long = iclsFuncionesSDK.documentoAltonivel(iclsFuncionesSDK.FechaSDK(fecha), txtConcepto.Text, DgvEntradas, "Produccion", 2, "(Ninguno)", "", 1, 1, iTraspaso, "", 0, 1, iId, 0, "", 1)
             iclsFuncionesSDK.terminaSDK()
             If iResultado = 0 Then
                 ICLSLlenaControl.Mensaje(lblInfo, picMsg, "Movimiento guardado", 0)

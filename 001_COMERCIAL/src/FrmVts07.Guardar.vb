@@ -50,12 +50,11 @@ Partial Public Class FrmVts07
                         tipoconcepto = IClsDevuelveDts.DevuelveValor("CCODIGOCONCEPTO", "admConceptos", "WHERE CNOMBRECONCEPTO ='" & Replace(Trim(cmbTipo.Text), "'", "''") & "'", "S").Trim
                     End If
 
-                    ' The server date is used instead of the client clock. It is formatted
-                    ' MM/dd/yyyy whatever the local culture is.
+                    ' The server date is used instead of the client clock.
                     Dim ffact As Date = IClsLlenaControl.FechaServer
                     Dim moneda As String = cmbMonedas.SelectedValue
                     Dim agente As String = cmbAgente.SelectedValue
-                    resultado = IClsFuncionesSDK.documentoAltonivel(ffact.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture), tipoconcepto, dgvDocumento, "Alta TeknoProd", moneda, txtCodCli.Text, agente, 1, 1, 112, txtserie.Text, 0, 0, 0, 0, "", 0)
+                    resultado = IClsFuncionesSDK.documentoAltonivel(IClsFuncionesSDK.FechaSDK(ffact), tipoconcepto, dgvDocumento, "Alta TeknoProd", moneda, txtCodCli.Text, agente, 1, 1, 112, txtserie.Text, 0, 0, 0, 0, "", 0)
 
                     ' If the SDK result is anything other than Ok, nothing below runs. No
                     ' quantities change and no message is shown.

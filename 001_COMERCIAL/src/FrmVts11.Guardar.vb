@@ -104,7 +104,7 @@ Partial Public Class FrmVts11
                     dFecha = iclsLlenaControl.FechaServer
                     sMoneda = iCLSdevuelveDts.DevuelveValor("Cidmoneda", "Mgw10034", "WHERE Cnombrem01='" & txtMoneda.Text.Trim & "'", "S").Trim
                     IClsFuncionesSDK.iniciaSDK()
-                    Dim idDoc As Long = IClsFuncionesSDK.documentoAltonivel(dFecha.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture), cmbTipo.SelectedValue, DgvEntradas1, "Alta LorrelinProd", sMoneda, txtCodCli.Text, txtCodAgente.Text.Trim, 1, IDMA_C_Cargos_Abonos.CARGO, IDMA_C_PorRecibir.SI_POR_RECIBIR, Txtserie.Text, 0, DOC_GenerarRecepcion.NO, 0, 0, "", IDMA_C_PreguntarFechaMovimientos.NO)
+                    Dim idDoc As Long = IClsFuncionesSDK.documentoAltonivel(IClsFuncionesSDK.FechaSDK(dFecha), cmbTipo.SelectedValue, DgvEntradas1, "Alta LorrelinProd", sMoneda, txtCodCli.Text, txtCodAgente.Text.Trim, 1, IDMA_C_Cargos_Abonos.CARGO, IDMA_C_PorRecibir.SI_POR_RECIBIR, Txtserie.Text, 0, DOC_GenerarRecepcion.NO, 0, 0, "", IDMA_C_PreguntarFechaMovimientos.NO)
                     IClsFuncionesSDK.terminaSDK()
 
                     If idDoc = CLng(0) Then
