@@ -226,13 +226,12 @@ Partial Public Class FRMPLN05
                         End If
                     Next
 
-                    Dim pedidosAgrupadosHijos As New List(Of componenteAgrupado)
                     Dim idProducto As Integer = 0
                     Dim datocidmovim01 As New List(Of Decimal)
                     Dim contadorSufijos As Integer = 0
                     ' Defaults to the first candidate, so it is kept when no VerificarPadre result
                     ' exceeds 0.
-                    pedidosAgrupadosHijos = New List(Of componenteAgrupado) From {candidatos.First}
+                    Dim candidatoElegido As componenteAgrupado = candidatos.First
                     For Each datoAgrupado In candidatos
 
                         datocidmovim01.Clear()
@@ -258,40 +257,40 @@ Partial Public Class FRMPLN05
                         ' Only a strictly larger result replaces the choice, so on a tie the
                         ' earlier candidate stays.
                         If idProductoTest > idProducto Then
-                            pedidosAgrupadosHijos = New List(Of componenteAgrupado) From {datoAgrupado}
+                            candidatoElegido = datoAgrupado
                             idProducto = idProductoTest
                         End If
                     Next
 
                     ' The group number and the links below are always written to the first
                     ' candidate in candidatos. The values themselves are read from
-                    ' pedidosAgrupadosHijos, which may be another candidate.
+                    ' candidatoElegido, which may be another candidate.
                     candidatos.First.idProducto = idUnico
                     ' codigoEstructura, cidmovim01Componente and codigoPadre all use the index of
                     ' the lowest sufijo, so they come from one planning row.
-                    Dim codigoEstructura = (pedidosAgrupadosHijos.Single.codigoP(Array.IndexOf(pedidosAgrupadosHijos.Single.sufijo,
-                            pedidosAgrupadosHijos.Single.sufijo.Min)))
+                    Dim codigoEstructura = (candidatoElegido.codigoP(Array.IndexOf(candidatoElegido.sufijo,
+                            candidatoElegido.sufijo.Min)))
 
-                    Dim cidmovim01Componente = (pedidosAgrupadosHijos.Single.cidmovim01(Array.IndexOf(pedidosAgrupadosHijos.Single.sufijo,
-                            pedidosAgrupadosHijos.Single.sufijo.Min)))
+                    Dim cidmovim01Componente = (candidatoElegido.cidmovim01(Array.IndexOf(candidatoElegido.sufijo,
+                            candidatoElegido.sufijo.Min)))
 
-                    candidatos.First.codigoPadre = (pedidosAgrupadosHijos.Single.padres(Array.IndexOf(pedidosAgrupadosHijos.Single.sufijo,
-                            pedidosAgrupadosHijos.Single.sufijo.Min)))
+                    candidatos.First.codigoPadre = (candidatoElegido.padres(Array.IndexOf(candidatoElegido.sufijo,
+                            candidatoElegido.sufijo.Min)))
 
                     candidatos.First.codigoEstructura = codigoEstructura
                     candidatos.First.cidmovim01Agrupado = cidmovim01Componente
                     listaPadres.Add(codigoEstructura.Trim)
                     datocidmovim01.Clear()
                     contadorSufijos = 0
-                    Dim codigoAgrupadoP As String = (pedidosAgrupadosHijos.Single.codigoP(Array.IndexOf(pedidosAgrupadosHijos.Single.sufijo,
-                            pedidosAgrupadosHijos.Single.sufijo.Min)))
+                    Dim codigoAgrupadoP As String = (candidatoElegido.codigoP(Array.IndexOf(candidatoElegido.sufijo,
+                            candidatoElegido.sufijo.Min)))
 
                     ' Same collection as above, now for the chosen candidate's lowest-sufijo code.
                     ' The result goes to buscarHijos together with the current group number.
-                    Dim codigoPPadre = pedidosAgrupadosHijos.Single.codigoP
+                    Dim codigoPPadre = candidatoElegido.codigoP
                     For Each c In codigoPPadre
                         If c = codigoAgrupadoP Then
-                            datocidmovim01.Add(pedidosAgrupadosHijos.Single.cidmovim01(contadorSufijos))
+                            datocidmovim01.Add(candidatoElegido.cidmovim01(contadorSufijos))
                         End If
                         contadorSufijos += 1
                     Next
