@@ -41,18 +41,16 @@ Partial Public Class FrmRptDsj03
                 sCol(19 - 5) = dtImp.Rows(iReg)("fechatra").ToString.Trim
                 sCol(19 - 4) = dtImp.Rows(iReg)("nomactiv").ToString.Trim
                 sCol(5) = FormatNumber(dtImp.Rows(iReg)("cost_act"), iDecimalesUnidades, vbTrue, TriState.UseDefault, TriState.UseDefault)
-                dTotCost = dTotCost + dtImp.Rows(iReg)("cost_act")
-                ' This is the running cost of the operator's rows so far, not this row's cost alone.
-                sCol(19 - 2) = FormatNumber(dTotCost, iDecimalesUnidades, vbFalse, vbFalse, 0)
                 sCol(20) = FormatNumber(0, iDecimalesUnidades, vbFalse, vbFalse, vbFalse)
                 sCol(9) = FormatNumber(dtImp.Rows(iReg)("SAM"), iDecimalesUnidades, TriState.False, TriState.UseDefault, TriState.True)
                 sCol(iDia + 25 - 1) = FormatNumber(dtImp.Rows(iReg)("cantidad"), iDecimalesUnidades, vbTrue, vbTrue, TriState.UseDefault)
                 sCol(36 - 2) = FormatNumber(If(sCol(31 - 2) = "", 0, CDbl(sCol(31 - 2))) * If(sCol(30 - 2) = "", 0, CDbl(sCol(30 - 2))), iDecimalesUnidades, TriState.False, TriState.True, TriState.False)
             Else
                 sCol(iDia + 25 - 1) = FormatNumber(dtImp.Rows(iReg)("cantidad"), iDecimalesUnidades, TriState.False, TriState.True, TriState.True)
-                dTotCost = dTotCost + dtImp.Rows(iReg)("cost_act")
-                sCol(19 - 2) = FormatNumber(dTotCost, iDecimalesUnidades, vbFalse, vbFalse, 0)
             End If
+            ' This is the running cost of the operator's rows so far, not this row's cost alone.
+            dTotCost = dTotCost + dtImp.Rows(iReg)("cost_act")
+            sCol(19 - 2) = FormatNumber(dTotCost, iDecimalesUnidades, vbFalse, vbFalse, 0)
             ' Every query row produces its own sheet row, in both branches.
             enviaExcel(hojaExc, 1, iFila, rValores, sFormato)
             iFila = iFila + 1
