@@ -74,10 +74,8 @@ Partial Public Class FrmPln02
                     IClsManttoTablas.operacion("UPDATE tiempome SET Fecha='" & fecha.ToString("yyyyMMdd") & "', Horas=" & horas & ", Identtc=" & identtc & " WHERE ident=" & identtm)
                 End If
             End If
-            Dim dts As New DataTable
             ' Reloads the grid and total after the write so both reflect what is now stored.
-            dts = ICLSDevuelveDts.DevuelveDTS("TM.Fecha, tm.Horas, tc.Descrip, tm.ident, tm.identpp, tm.identtc, tm.tipo", "tiempome tm inner join tblconceptostk tc on tm.identtc=tc.ident", " where tm.tipo = " & bTiempoME & " and (tc.ctipodoc=" & If(bTiempoME = 1, 70, 72) & " and tm.identpp=" & grdPartidas.CurrentRow.Cells("IDENT").Value & ")", 2).Tables(0)
-            dgvTiemposMuertos.DataSource = dts
+            CargaTiemposME()
             Dim total As Double = ICLSDevuelveDts.DevuelveValor("sum(horas) as Horas", "tiempome tm", "Where tm.tipo = " & bTiempoME & " and tm.identpp=" & grdPartidas.CurrentRow.Cells("IDENT").Value, "D")
             txtTotalTME.Text = FormatNumber(total, iDecimalesUnidades,,,)
         End If
@@ -96,9 +94,7 @@ Partial Public Class FrmPln02
         If identtm >= 1 Then
             If MessageBox.Show("Desea eliminar el tiempo muerto?", "Atención", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Yes Then
                 IClsManttoTablas.operacion("DELETE FROM tiempome WHERE ident=" & identtm)
-                Dim dts As New DataTable
-                dts = ICLSDevuelveDts.DevuelveDTS("TM.Fecha, tm.Horas, tc.Descrip, tm.ident, tm.identpp, tm.identtc, tm.tipo", "tiempome tm inner join tblconceptostk tc on tm.identtc=tc.ident", " where tm.tipo = " & bTiempoME & " and (tc.ctipodoc=" & If(bTiempoME = 1, 70, 72) & " and tm.identpp=" & grdPartidas.CurrentRow.Cells("IDENT").Value & ")", 2).Tables(0)
-                dgvTiemposMuertos.DataSource = dts
+                CargaTiemposME()
                 Dim total As String = ICLSDevuelveDts.DevuelveValor("sum(horas) as Horas", "tiempome tm", "Where tm.tipo = " & bTiempoME & " and tm.identpp=" & grdPartidas.CurrentRow.Cells("IDENT").Value, "I")
                 If total = "" Or total = "NULL" Then
                     total = "0.00"
@@ -106,6 +102,16 @@ Partial Public Class FrmPln02
                 txtTotalTME.Text = FormatNumber(total, iDecimalesUnidades,,,)
             End If
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Reloads dgvTiemposMuertos with the selected line's entries of tipo bTiempoME: downtime (1) with
+    ''' the concepts of document type 70, otherwise overtime with those of type 72.
+    ''' </summary>
+    Private Sub CargaTiemposME()
+        Dim dts As New DataTable
+        dts = ICLSDevuelveDts.DevuelveDTS("TM.Fecha, tm.Horas, tc.Descrip, tm.ident, tm.identpp, tm.identtc, tm.tipo", "tiempome tm inner join tblconceptostk tc on tm.identtc=tc.ident", " where tm.tipo = " & bTiempoME & " and (tc.ctipodoc=" & If(bTiempoME = 1, 70, 72) & " and tm.identpp=" & grdPartidas.CurrentRow.Cells("IDENT").Value & ")", 2).Tables(0)
+        dgvTiemposMuertos.DataSource = dts
     End Sub
 
     Private Sub tstSalirTM_Click(sender As Object, e As EventArgs) Handles tstSalirTM.Click
