@@ -61,7 +61,6 @@ Public Class FrmIng11
                     ' The form saves 2 when checked and 0 when not. The grid handler writes 0 or
                     ' 2.
                     gop = 2
-                Else : gop = 0
                 End If
 
                 ' The text is converted to a number for this comparison. Non-numeric input throws
