@@ -59,9 +59,6 @@ Public Class FrmIng18
                         idMolde = Trim(UCase(dttMoldes.Rows(0)("id_molde").ToString))
                         ' Changing mold discards products added or removed but not yet saved, before
                         ' the grid is reloaded for the new mold.
-                        ltProductos.Clear()
-                        ltDeletedProductos.Clear()
-
                         getMoldeProductos(Trim(UCase(dttMoldes.Rows(0)("id_molde").ToString)))
                     Else
                         txtBusquedaMolde.Text = ""
@@ -93,8 +90,6 @@ Public Class FrmIng18
                 txtBusquedaMolde.Text = Codigo
                 txtNombreMolde.Text = Descrip
                 idMolde = Trim(FrmGen002_Busquedas.Gidentificador)
-                ltProductos.Clear()
-                ltDeletedProductos.Clear()
                 getMoldeProductos(idMolde)
             End If
 
@@ -197,11 +192,12 @@ Public Class FrmIng18
     End Sub
 
     ''' <summary>
-    ''' Rebuilds the grid only from stored links, so the caller must clear ltProductos first or
-    ''' pending ids would have no visible row. Columns are aliased so both catalogs yield ccodigop01
-    ''' and cnombrep01.
+    ''' Empties both pending lists and rebuilds the grid from stored links only. Columns are
+    ''' aliased so both catalogs yield ccodigop01 and cnombrep01.
     ''' </summary>
     Private Sub getMoldeProductos(idMolde)
+        ltProductos.Clear()
+        ltDeletedProductos.Clear()
         If sTipoSistema = "AdminPAQ" Then
             dttMoldeProductos = ICLSdevuelveDTS.DevuelveDTS("id_molde, idprodu01, ccodigop01, cnombrep01", _
                                                             " moldeintegrador INNER JOIN mgw10005 ON idprodu01=cidprodu01 ", _
@@ -221,8 +217,8 @@ Public Class FrmIng18
             tsbAceptar.Enabled = False
         End If
 
-        ' Eliminar is enabled only when there is a stored or pending row to remove.
-        If dttMoldeProductos.Rows.Count > 0 Or ltProductos.Count > 0 Then
+        ' Eliminar is enabled only when there is a stored row to remove.
+        If dttMoldeProductos.Rows.Count > 0 Then
             tsbCancelar.Enabled = True
         Else
             tsbCancelar.Enabled = False
@@ -290,11 +286,8 @@ Public Class FrmIng18
                     ICLSManttoTablas.operacion("Update moldes set integrador=0 where Id_molde=" & idMolde)
                 End If
 
-                ' Both lists are reset after the inserts, so a later save does not insert the same
-                ' ids again.
-                ltProductos.Clear()
-                ltDeletedProductos.Clear()
-
+                ' The reload resets both lists after the inserts, so a later save does not insert
+                ' the same ids again.
                 getMoldeProductos(idMolde)
 
                 ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Proceso terminado... Puede continuar", 1)
