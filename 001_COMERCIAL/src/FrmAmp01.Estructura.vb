@@ -39,18 +39,10 @@ Partial Public Class FrmAmp01
                 CadNumCerosIz = CadNumCerosIz & NuevoNumero
                 dConsumo = CadNumCerosIz
             End If
-            If sTipo = "General" Then
-                If dtsProPadre.Rows(i).Item("producto").ToString.Trim = "4" Or dtsProPadre.Rows(i).Item("producto").ToString.Trim = "2" Or dtsProPadre.Rows(i).Item("producto").ToString.Trim = "1" Then
-                    ' With TriState.True for all three flags, a negative saldo from over-issuing
-                    ' shows in parentheses. For example, -1234.5 at two decimals gives
-                    ' "(1,234.50)".
-                    nodoH = nodoP.Nodes.Add(dtsProPadre.Rows(i).Item(sColCodigo).ToString.Trim, dtsProPadre.Rows(i).Item(sColNombre).ToString.Trim, FormatNumber(dtsProPadre.Rows(i).Item("Totalprod"), iDecimalesUnidades, TriState.True, TriState.True, TriState.True), FormatNumber(dtsProPadre.Rows(i).Item("Salida_act"), iDecimalesUnidades, TriState.True, TriState.True, TriState.True), FormatNumber(dtsProPadre.Rows(i).Item("saldo"), iDecimalesUnidades, TriState.True, TriState.True, TriState.True))
-                Else
-                    nodoH = nodoP.Nodes.Add(dtsProPadre.Rows(i).Item(sColCodigo).ToString.Trim, dtsProPadre.Rows(i).Item(sColNombre).ToString.Trim, FormatNumber(dtsProPadre.Rows(i).Item("totalprod"), iDecimalesUnidades, TriState.True, TriState.True, TriState.True), FormatNumber(dtsProPadre.Rows(i).Item("salida_act"), iDecimalesUnidades, TriState.True, TriState.True, TriState.True), FormatNumber(dtsProPadre.Rows(i).Item("saldo"), iDecimalesUnidades, TriState.True, TriState.True, TriState.True))
-                End If
-            Else
-                nodoH = nodoP.Nodes.Add(dtsProPadre.Rows(i).Item(sColCodigo).ToString.Trim, dtsProPadre.Rows(i).Item(sColNombre).ToString.Trim, FormatNumber(dtsProPadre.Rows(i).Item("totalprod"), iDecimalesUnidades, TriState.True, TriState.True, TriState.True), FormatNumber(dtsProPadre.Rows(i).Item("salida_act"), iDecimalesUnidades, TriState.True, TriState.True, TriState.True), FormatNumber(dtsProPadre.Rows(i).Item("saldo"), iDecimalesUnidades, TriState.True, TriState.True, TriState.True))
-            End If
+            ' With TriState.True for all three flags, a negative saldo from over-issuing
+            ' shows in parentheses. For example, -1234.5 at two decimals gives
+            ' "(1,234.50)".
+            nodoH = nodoP.Nodes.Add(dtsProPadre.Rows(i).Item(sColCodigo).ToString.Trim, dtsProPadre.Rows(i).Item(sColNombre).ToString.Trim, FormatNumber(dtsProPadre.Rows(i).Item("totalprod"), iDecimalesUnidades, TriState.True, TriState.True, TriState.True), FormatNumber(dtsProPadre.Rows(i).Item("salida_act"), iDecimalesUnidades, TriState.True, TriState.True, TriState.True), FormatNumber(dtsProPadre.Rows(i).Item("saldo"), iDecimalesUnidades, TriState.True, TriState.True, TriState.True))
             Dim sPro As String = dtsProPadre.Rows(i).Item("producto").ToString.Trim
             Dim iPro As Integer
             ' A blank product type falls back to image 4. A non-numeric value makes CInt throw.
