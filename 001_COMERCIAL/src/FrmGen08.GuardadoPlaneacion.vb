@@ -74,9 +74,7 @@ Partial Public Class FrmGen08
 
             For Each dr As DataRow In dtCatIMoldes.Rows
                 If dr.RowState = DataRowState.Added Then 'insertar
-                    Dim ident As Int16 = 0000
-                    Dim str As String = ICLSDevuelveDts.DevuelveValor("MAX(ident)", "tblconceptostk", "WHERE ctipodoc = 91", "S").Trim
-                    If str <> "" AndAlso str <> "NULL" Then ident = CType(str, Int16)
+                    Dim ident As Int16 = MaxIdentConceptos("WHERE ctipodoc = 91")
                     ICLSManttoTablas.operacion("INSERT INTO tblconceptostk VALUES(" & ident + 1 & ", '" & dr("clave") & "', ' ', 'Ingenieria', 91, 0)")
                 End If
 

@@ -4,6 +4,17 @@ Partial Public Class FrmGen08
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
+    ''' Returns MAX(ident) of the tblconceptostk rows that meet condicion. An empty or "NULL"
+    ''' result means there are no such concepts yet and gives 0, so numbering starts at 1. For
+    ''' example, MAX = 7 gives a new ident of 8.
+    ''' </summary>
+    Private Function MaxIdentConceptos(ByVal condicion As String) As Int16
+        Dim str As String = ICLSDevuelveDts.DevuelveValor("MAX(ident)", "tblconceptostk", condicion, "S").Trim
+        If str = "" Or str = "NULL" Then Return 0
+        Return CType(str, Int16)
+    End Function
+
+    ''' <summary>
     ''' Saves new and edited sales (ctipodoc 40) and period-close (ctipodoc 41) concepts. It then
     ''' saves the purchase order, stock check and ident 18 options. Only rows in the Added or
     ''' Modified state are sent.
@@ -13,9 +24,7 @@ Partial Public Class FrmGen08
             Dim Validar As String
             For Each ROW As DataRow In dtCatVentas.Rows
                 If ROW.RowState = DataRowState.Added Then
-                    Dim ident As Int16 = 0
-                    Dim str As String = ICLSDevuelveDts.DevuelveValor("MAX(ident)", "tblconceptostk", "WHERE ctipodoc = 40", "S").Trim
-                    If str <> "" AndAlso str <> "NULL" Then ident = CType(str, Int16)
+                    Dim ident As Int16 = MaxIdentConceptos("WHERE ctipodoc = 40")
                     ' VALUES is positional, so the six values must follow the column order of
                     ' tblconceptostk.
                     ICLSManttoTablas.operacion("INSERT INTO tblconceptostk VALUES(" & ident + 1 & ", 'V', '" & _
@@ -30,15 +39,7 @@ Partial Public Class FrmGen08
 
             For Each ROW As DataRow In dtCatVCierreP.Rows
                 If ROW.RowState = DataRowState.Added Then
-                    Dim ident As Int16 = 0
-                    Dim str As String = ""
-                    Dim validarident As Boolean
-
-                    ' An empty or "NULL" result means there are no period-close concepts yet, so
-                    ' numbering starts at 1. For example, MAX = 7 gives a new ident of 8.
-                    str = ICLSDevuelveDts.DevuelveValor("MAX(ident)", "tblconceptostk", "WHERE ctipodoc = 41", "S").Trim
-                    validarident = (str = "") Or (str = "NULL")
-                    If validarident = True Then ident = 0 Else ident = CType(str, Int16)
+                    Dim ident As Int16 = MaxIdentConceptos("WHERE ctipodoc = 41")
 
                     ICLSManttoTablas.operacion("INSERT INTO tblconceptostk VALUES(" & ident + 1 & ", 'PC - V', '" & _
                     ROW("descrip").ToString.Replace("'", "''") & "', 'Ventas', 41, 0)")
@@ -103,9 +104,7 @@ Partial Public Class FrmGen08
         Try
             For Each ROW As DataRow In dtCatTesoreria.Rows
                 If ROW.RowState = DataRowState.Added Then
-                    Dim ident As Int16 = 0
-                    Dim str As String = ICLSDevuelveDts.DevuelveValor("MAX(ident)", "tblconceptostk", "WHERE ctipodoc = 40", "S").Trim
-                    If str <> "" AndAlso str <> "NULL" Then ident = CType(str, Int16)
+                    Dim ident As Int16 = MaxIdentConceptos("WHERE ctipodoc = 40")
                     ICLSManttoTablas.operacion("INSERT INTO tblconceptostk VALUES(" & ident + 1 & ", 'T', '" & _
                     ROW("descrip").ToString.Replace("'", "''") & "', 'Tesoreria', 40, 0)")
                 End If
