@@ -226,7 +226,8 @@ Public Class PlanningJobsTests
         Return ordenes
     End Function
 
-    ' M50020: the labels of the orders in the folio range, listed, totalled by product and quantity, and written to a workbook.
+    ' M50020: the labels of the orders in the folio range, listed, totalled by product and quantity, and written to a workbook
+    ' whose Consolidado part gives each product and quantity with its total of labels.
     <Fact>
     Public Sub MarbetesDelRangoDeFolios()
         DatosMarbetes()
@@ -237,21 +238,9 @@ Public Class PlanningJobsTests
                                End Sub)
         Assert.Empty(mensajes)
         Assert.Equal({"10K01->OP|4", "11K01->OP|2", "totales 6"}, ordenes)
-        Assert.NotNull(LibroEscrito(inicio))
-    End Sub
-
-    ' M50020: the workbook's Consolidado part gives each product and quantity with its total of labels.
-    <Fact>
-    Public Sub MarbetesConsolidadoEnElLibro()
-        DatosMarbetes()
-        Dim inicio = DateTime.Now.AddSeconds(-1)
-        Marbetes(Sub(f)
-                     Control(Of RadioButton)(f, "rdbFolio").PerformClick()
-                     Control(Of ComboBox)(f, "cmbFolioFin").SelectedIndex = 1
-                 End Sub)
         Dim hoja = LibroEscrito(inicio)
+        Assert.NotNull(hoja)
         Dim filas = Enumerable.Range(1, 30).Select(Function(r) String.Join("|", Enumerable.Range(1, 4).Select(Function(c) Convert.ToString(hoja.Cells(r, c).Value)))).ToList()
-        Assert.Empty(mensajes)
         Assert.Contains("TAPA|Tapa 38 mm|100|6", filas)
     End Sub
 
