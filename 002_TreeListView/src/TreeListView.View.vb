@@ -269,7 +269,6 @@ Public MustInherit Class View
             ' 300, and the clamp below keeps Value there after a resize.
             VScroll.Maximum = TotalHeight
             VScroll.LargeChange = r.Height
-            VScroll.SmallChange = RowHeight
 
             If HScroll.Visible Then
                 VScroll.Height = r.Height - 4 - HScroll.Height
@@ -454,6 +453,7 @@ Public MustInherit Class View
         ' Font height is a Single and is rounded into Integer pixels. For example, 13.3 gives
         ' a RowHeight of 15 and a HeaderHeight of 19.
         RowHeight = Font.GetHeight + 2
+        VScroll.SmallChange = RowHeight
         HeaderHeight = Font.GetHeight + 6
         Invalidate()
     End Sub
