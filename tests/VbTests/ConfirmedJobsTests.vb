@@ -207,26 +207,13 @@ Public Class ConfirmedJobsTests
     ' size (its code in Label1 and GCampo1), with the sizes already typed for it kept: its row
     ' deleted with the answer given, then accepted; the quantities by characteristic left.
     Private Function EliminaCaracteristicas(ByVal respuesta As DialogResult) As String
-        Empresa("ConfTallas")
-        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE, CBANCARACTERISTICAS, CIDPADRECARACTERISTICA1) VALUES (1, 'MP-01', 'Playera', 1, 1, 4)",
-                "INSERT INTO admCaracteristicas (CIDPADRECARACTERISTICA, CNOMBRECARACTERISTICA) VALUES (4, 'Talla')",
-                "INSERT INTO admCaracteristicasValores (CIDVALORCARACTERISTICA, CIDPADRECARACTERISTICA, CNEMOCARACTERISTICA, CVALORCARACTERISTICA) VALUES (1, 4, 'CH', 'Chica'), (2, 4, 'M', 'Mediana')")
-        Dim lista = CType(Odb.GetField("lstCaracteristicas").GetValue(Nothing), List(Of String))
-        lista.Clear()
-        lista.Add("MP-01,CH=2,M=3")
-        Odb.GetField("GCampo1").SetValue(Nothing, "MP-01")
-        Dim forma As Form = NuevaForma("Frmvts09")
-        Escribe(forma, "Label1", "MP-01")
-        Muestra(forma,
-            Sub()
+        Return SalesOrdersTests.Tallas("MP-01", "MP-01,CH=2,M=3",
+            Sub(forma)
                 Dim valores = Control(Of DataGridView)(forma, "DgvValores")
                 valores.CurrentCell = valores.Rows(0).Cells(1)
                 GetType(Control).GetMethod("OnKeyDown", Privado).Invoke(valores, {New KeyEventArgs(Keys.Delete)})
                 Clic(forma, "ToolStripButton5")
             End Sub, mensajes, respuesta)
-        Dim resto As String = String.Join("|", lista)
-        lista.Clear()
-        Return resto
     End Function
 
     ' Frmvts09: the product's row of quantities by characteristic is deleted on Yes.

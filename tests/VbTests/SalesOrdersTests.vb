@@ -195,8 +195,8 @@ Public Class SalesOrdersTests
 
     ' Frmvts09 shown for the product given as FrmCmp01's quantity cell shows it, the products MP-01
     ' and MP-02 sold by size (CH, M) and the entries of the lines typed before in the list; runs the
-    ' steps, then gives back the list's entries.
-    Private Shared Function Tallas(ByVal producto As String, ByVal antes As String, ByVal pasos As Action(Of Form)) As String
+    ' steps, its messages (kept in mensajes when given) answered as given, then gives back the list's entries.
+    Friend Shared Function Tallas(ByVal producto As String, ByVal antes As String, ByVal pasos As Action(Of Form), Optional ByVal mensajes As List(Of String) = Nothing, Optional ByVal respuesta As DialogResult = DialogResult.None) As String
         Empresa("VtsTallas")
         Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE, CBANCARACTERISTICAS, CIDPADRECARACTERISTICA1) VALUES (1, 'MP-01', 'Playera', 1, 1, 4), (2, 'MP-02', 'Sudadera', 1, 1, 4)",
                 "INSERT INTO admCaracteristicas (CIDPADRECARACTERISTICA, CNOMBRECARACTERISTICA) VALUES (4, 'Talla')",
@@ -207,7 +207,7 @@ Public Class SalesOrdersTests
         Odb.GetField("GCampo1").SetValue(Nothing, producto)
         Dim forma As Form = NuevaForma("Frmvts09")
         Escribe(forma, "Label1", producto)
-        Muestra(forma, Sub() pasos(forma), New List(Of String))
+        Muestra(forma, Sub() pasos(forma), If(mensajes, New List(Of String)), respuesta)
         Dim resto As String = String.Join("|", lista)
         lista.Clear()
         Return resto
