@@ -230,15 +230,10 @@ Public Class SalesOrdersTests
                                 For Each columna In {1, 2}
                                     valores.CurrentCell = valores.Rows(0).Cells(columna)
                                     valores.BeginEdit(True)
-                                    tomadas = ""
                                     For Each tecla As Char In If(columna = 1, "1234", "5.678")
-                                        Dim args As New KeyPressEventArgs(tecla)
-                                        GetType(Control).GetMethod("OnKeyPress", Privado).Invoke(valores.EditingControl, {args})
-                                        If Not args.Handled Then
-                                            tomadas &= tecla
-                                            valores.EditingControl.Text &= tecla
-                                        End If
+                                        ScreenFaultsTests.Teclea(CType(valores.EditingControl, TextBox), tecla)
                                     Next
+                                    tomadas = valores.EditingControl.Text
                                     valores.EndEdit()
                                 Next
                             End Sub)
