@@ -26,9 +26,9 @@ Partial Public Class FrmPln06
                 End If
 
                 'Guardamos el encabezado con el estado "0" de la orden de Produccion
-                iClsManttoTablas.operacion("INSERT INTO transacciodocto(moneda,tipocambio,importe,descuento,descuento2,sistemorig,concepto,serie," & _
+                ConsultaParametros.Ejecuta("INSERT INTO transacciodocto(moneda,tipocambio,importe,descuento,descuento2,sistemorig,concepto,serie," & _
                                            "fecha,codcteprov,codagente,referencia,afecta,gasto1,gasto2,gasto3,tipomov,edotrans,concep,folio,observdoc,muestra) " & _
-                                           "VALUES(1,1.0,0,0,0,'10','OP99','" & Txtserie.Text & "','" & Fecha.ToString("dd/MM/yyyy") & "','" & TxtCodigo.Text & "','','Alta TeknoProd','0',0,0,0,'OrdProd',0,'OP'," & txtFolio.Text & ",'" & txtObservOp.Text & "'," & nMuestra & ")")
+                                           "VALUES(1,1.0,0,0,0,'10','OP99',?,'" & Fecha.ToString("dd/MM/yyyy") & "',?,'','Alta TeknoProd','0',0,0,0,'OrdProd',0,'OP',?,?," & nMuestra & ")", Txtserie.Text, TxtCodigo.Text, Val(txtFolio.Text), txtObservOp.Text)
 
                 'Recuperamos el iddocto maximo de la tabla transacciodocto.
                 iDoctoTran = CInt(iClsDevuelveDts.DevuelveValor("TOP 1(iddocto)", "transacciodocto", "ORDER BY iddocto DESC", "S").Trim)
@@ -39,8 +39,9 @@ Partial Public Class FrmPln06
                 Else
                     nMuestra = 0
                 End If
-                iClsManttoTablas.operacion("UPDATE transacciodocto SET muestra=" & nMuestra & ",serie='" & Txtserie.Text & "',observdoc='" & txtObservOp.Text & "' WHERE concep='OP' and folio=" & txtFolio.Text)
-                iDoctoTran = CInt(iClsDevuelveDts.DevuelveValor("iddocto", "transacciodocto", "WHERE concep='OP' and folio=" & txtFolio.Text, "S").Trim)
+                ConsultaParametros.Ejecuta("UPDATE transacciodocto SET muestra=" & nMuestra & ",serie=?,observdoc=? WHERE concep='OP' and folio=?", Txtserie.Text, txtObservOp.Text, Val(txtFolio.Text))
+                Dim doctos As DataRowCollection = ConsultaParametros.Consulta("SELECT iddocto FROM transacciodocto WHERE concep='OP' and folio=?", Val(txtFolio.Text)).Rows
+                iDoctoTran = CInt(If(doctos.Count > 0, doctos(0)(0).ToString, "NULL").Trim)
             End If
 
             'Recupera los dias de entrega configurados.
@@ -122,10 +123,10 @@ Partial Public Class FrmPln06
                         iidunidad = iClsDevuelveDts.DevuelveValor("ComboID", "engRefCombo", "WHERE ItemValue='" & DgvPedidos.Item(Cunidad.Index, i).Value & "' and CboGroupName='ProductUnits'", "S").Trim()
                     End If
                     If DgvPedidos.Item(CidMov.Index, i).Value = "" Then
-                        iClsManttoTablas.operacion("INSERT INTO transacciomovi(iddocto,consec,unidades,precio,costo,codprod,codalm,referen,codclasif,ordprod,idprod,idalm,idunidad,lote,doctoext,series,fechaprod,observmov)" & _
-                                                   "VALUES(" & iDoctoTran & "," & ((i + 1) * 2048) & "," & CDbl(DgvPedidos.Item(3, i).Value) & ",0,0,'" & DgvPedidos.Item(0, i).Value & "','" & DgvPedidos.Item(2, i).Value & "','','',''," & iidproducto & "," & iidalmacen & "," & iidunidad & ",'','','1','" & FechaProg.ToString("dd/MM/yyyy") & "','" & DgvPedidos.Item(cObserv1.Index, i).Value & "')")
+                        ConsultaParametros.Ejecuta("INSERT INTO transacciomovi(iddocto,consec,unidades,precio,costo,codprod,codalm,referen,codclasif,ordprod,idprod,idalm,idunidad,lote,doctoext,series,fechaprod,observmov)" & _
+                                                   "VALUES(" & iDoctoTran & "," & ((i + 1) * 2048) & "," & CDbl(DgvPedidos.Item(3, i).Value) & ",0,0,?,?,'','',''," & iidproducto & "," & iidalmacen & "," & iidunidad & ",'','','1','" & FechaProg.ToString("dd/MM/yyyy") & "',?)", "" & DgvPedidos.Item(0, i).Value, "" & DgvPedidos.Item(2, i).Value, "" & DgvPedidos.Item(cObserv1.Index, i).Value)
                     Else
-                        iClsManttoTablas.operacion("UPDATE transacciomovi SET codprod='" & DgvPedidos.Item(0, i).Value & "',codalm='" & DgvPedidos.Item(Calmacen.Index, i).Value & "',unidades=" & DgvPedidos.Item(3, i).Value & ",observmov='" & DgvPedidos.Item(cObserv1.Index, i).Value & "' WHERE idmovi=" & DgvPedidos.Item(CidMov.Index, i).Value)
+                        ConsultaParametros.Ejecuta("UPDATE transacciomovi SET codprod=?,codalm=?,unidades=" & DgvPedidos.Item(3, i).Value & ",observmov=? WHERE idmovi=" & DgvPedidos.Item(CidMov.Index, i).Value, "" & DgvPedidos.Item(0, i).Value, "" & DgvPedidos.Item(Calmacen.Index, i).Value, "" & DgvPedidos.Item(cObserv1.Index, i).Value)
                     End If
 
                 End If
@@ -140,26 +141,26 @@ Partial Public Class FrmPln06
                     Dim idProceso As String
                     idProceso = iClsDevuelveDts.DevuelveValor("clave", "tblconceptostk", "WHERE ctipodoc=10 and ident=20", "S").Trim
                     If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                        If iClsDevuelveDts.DevuelveValor("cfolio", "seguimiento", "where cfolio=" & txtFolio.Text & " and tipodoc='OP' and serie='" & Txtserie.Text & "' and partida=" & (i + 1), "S").Trim = "NULL" Then
+                        If ConsultaParametros.Consulta("SELECT cfolio FROM seguimiento where cfolio=? and tipodoc='OP' and serie=? and partida=" & (i + 1), Val(txtFolio.Text), Txtserie.Text).Rows.Count = 0 Then
 
-                            iClsManttoTablas.operacion("INSERT INTO seguimiento(Cfolio,Estado,Depto,Etiquetas,Agrupa_lot,Observacio,Fecha,tipodoc,serie,partida,explo)" & _
-                                                        "VALUES(" & txtFolio.Text & ",20,'" & idProceso & "',.T.,.T.,0," & FechaReg.ToString("{^yyyy/MM/dd HH:mm:ss}") & ",'OP','" & Txtserie.Text & "'," & (i + 1) & ",0)")
+                            ConsultaParametros.Ejecuta("INSERT INTO seguimiento(Cfolio,Estado,Depto,Etiquetas,Agrupa_lot,Observacio,Fecha,tipodoc,serie,partida,explo)" & _
+                                                        "VALUES(?,20,'" & idProceso & "',.T.,.T.,0," & FechaReg.ToString("{^yyyy/MM/dd HH:mm:ss}") & ",'OP',?," & (i + 1) & ",0)", Val(txtFolio.Text), Txtserie.Text)
 
-                            iClsManttoTablas.operacion("INSERT INTO Seguimientolog(cFolio,Estado,Depto,Etiquetas,Agrupa_lot,Observacio,Fecha,tipodoc,serie,partida)value(" & txtFolio.Text & ",20,'" & idProceso & "',.T.,.T.,0," & FechaReg.ToString("{^yyyy/MM/dd HH:mm:ss}") & ",'OP','" & Txtserie.Text & "'," & (i + 1) & ")")
+                            ConsultaParametros.Ejecuta("INSERT INTO Seguimientolog(cFolio,Estado,Depto,Etiquetas,Agrupa_lot,Observacio,Fecha,tipodoc,serie,partida)value(?,20,'" & idProceso & "',.T.,.T.,0," & FechaReg.ToString("{^yyyy/MM/dd HH:mm:ss}") & ",'OP',?," & (i + 1) & ")", Val(txtFolio.Text), Txtserie.Text)
                         Else
-                            iClsManttoTablas.operacion("UPDATE seguimiento set estado=20,depto='" & idProceso & "',serie='" & Txtserie.Text & "',fecha=" & FechaReg.ToString("{^yyyy/MM/dd HH:mm:ss}") & " WHERE cfolio=" & txtFolio.Text & " and tipodoc='OP' and partida=" & (i + 1))
-                            iClsManttoTablas.operacion("INSERT INTO Seguimientolog(cFolio,Estado,Depto,Etiquetas,Agrupa_lot,Observacio,Fecha,tipodoc,serie,partida)value(" & txtFolio.Text & ",20,'" & idProceso & "',.T.,.T.,0," & FechaReg.ToString("{^yyyy/MM/dd HH:mm:ss}") & ",'OP','" & Txtserie.Text & "'," & (i + 1) & ")")
+                            ConsultaParametros.Ejecuta("UPDATE seguimiento set estado=20,depto='" & idProceso & "',serie=?,fecha=" & FechaReg.ToString("{^yyyy/MM/dd HH:mm:ss}") & " WHERE cfolio=? and tipodoc='OP' and partida=" & (i + 1), Txtserie.Text, Val(txtFolio.Text))
+                            ConsultaParametros.Ejecuta("INSERT INTO Seguimientolog(cFolio,Estado,Depto,Etiquetas,Agrupa_lot,Observacio,Fecha,tipodoc,serie,partida)value(?,20,'" & idProceso & "',.T.,.T.,0," & FechaReg.ToString("{^yyyy/MM/dd HH:mm:ss}") & ",'OP',?," & (i + 1) & ")", Val(txtFolio.Text), Txtserie.Text)
                         End If
                     Else
-                        If iClsDevuelveDts.DevuelveValor("cfolio", "seguimiento", "where cfolio=" & txtFolio.Text & " and tipodoc='OP' and serie='" & Txtserie.Text & "' and partida=" & (i + 1), "S").Trim = "NULL" Then
+                        If ConsultaParametros.Consulta("SELECT cfolio FROM seguimiento where cfolio=? and tipodoc='OP' and serie=? and partida=" & (i + 1), Val(txtFolio.Text), Txtserie.Text).Rows.Count = 0 Then
 
-                            iClsManttoTablas.operacion("INSERT INTO seguimiento(Cfolio,Estado,Depto,Etiquetas,Agrupa_lot,Observacio,Fecha,tipodoc,serie,partida,explo)" & _
-                                                        "VALUES(" & txtFolio.Text & ",20,'" & idProceso & "',1,1,0,'" & FechaReg.ToString("yyyyMMdd HH:mm:ss") & "','OP','" & Txtserie.Text & "'," & (i + 1) & ",0)")
+                            ConsultaParametros.Ejecuta("INSERT INTO seguimiento(Cfolio,Estado,Depto,Etiquetas,Agrupa_lot,Observacio,Fecha,tipodoc,serie,partida,explo)" & _
+                                                        "VALUES(?,20,'" & idProceso & "',1,1,0,'" & FechaReg.ToString("yyyyMMdd HH:mm:ss") & "','OP',?," & (i + 1) & ",0)", Val(txtFolio.Text), Txtserie.Text)
 
-                            iClsManttoTablas.operacion("INSERT INTO Seguimientolog(cFolio,Estado,Depto,Etiquetas,Agrupa_lot,Observacio,Fecha,tipodoc,serie,partida)VALUES(" & txtFolio.Text & ",20,'" & idProceso & "',1,1,0,'" & FechaReg.ToString("yyyyMMdd HH:mm:ss") & "','OP','" & Txtserie.Text & "'," & (i + 1) & ")")
+                            ConsultaParametros.Ejecuta("INSERT INTO Seguimientolog(cFolio,Estado,Depto,Etiquetas,Agrupa_lot,Observacio,Fecha,tipodoc,serie,partida)VALUES(?,20,'" & idProceso & "',1,1,0,'" & FechaReg.ToString("yyyyMMdd HH:mm:ss") & "','OP',?," & (i + 1) & ")", Val(txtFolio.Text), Txtserie.Text)
                         Else
-                            iClsManttoTablas.operacion("UPDATE seguimiento set estado=20,depto='" & idProceso & "',serie='" & Txtserie.Text & "',fecha='" & FechaReg.ToString("yyyyMMdd HH:mm:ss") & "' WHERE cfolio=" & txtFolio.Text & " and tipodoc='OP' and partida=" & (i + 1))
-                            iClsManttoTablas.operacion("INSERT INTO Seguimientolog(cFolio,Estado,Depto,Etiquetas,Agrupa_lot,Observacio,Fecha,tipodoc,serie,partida)VALUES(" & txtFolio.Text & ",20,'" & idProceso & "',1,1,0,'" & FechaReg.ToString("yyyyMMdd HH:mm:ss") & "','OP','" & Txtserie.Text & "'," & (i + 1) & ")")
+                            ConsultaParametros.Ejecuta("UPDATE seguimiento set estado=20,depto='" & idProceso & "',serie=?,fecha='" & FechaReg.ToString("yyyyMMdd HH:mm:ss") & "' WHERE cfolio=? and tipodoc='OP' and partida=" & (i + 1), Txtserie.Text, Val(txtFolio.Text))
+                            ConsultaParametros.Ejecuta("INSERT INTO Seguimientolog(cFolio,Estado,Depto,Etiquetas,Agrupa_lot,Observacio,Fecha,tipodoc,serie,partida)VALUES(?,20,'" & idProceso & "',1,1,0,'" & FechaReg.ToString("yyyyMMdd HH:mm:ss") & "','OP',?," & (i + 1) & ")", Val(txtFolio.Text), Txtserie.Text)
                         End If
 
                     End If

@@ -50,32 +50,35 @@ Public Class PlanningJobsTests
                 "INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, cantidad, n_optimo) VALUES ('0', '1', '1', 1, 1, 1)")
     End Sub
 
-    ' Saves the order of 100 caps asked on Friday 6 March 2026; the line's production date.
+    ' Saves the order of 100 caps asked on Friday 6 March 2026, its remarks and its line's holding an
+    ' apostrophe; the line's production date.
     Private Function GuardaOrden() As Date
         DesdeMenu("M32004",
             Sub(f)
                 Control(Of DateTimePicker)(f, "dtpFechaPed").Value = New Date(2026, 3, 6)
+                Escribe(f, "txtObservOp", "Tubo 1/2'")
                 Dim grid = Control(Of DataGridView)(f, "DgvPedidos")
                 grid.Item("Ccodigo", 0).Value = "TAPA"
                 grid.Item("Cnombre", 0).Value = "Tapa 38 mm"
                 grid.Item("Calmacen", 0).Value = "PT"
                 grid.Item("Ccantidad", 0).Value = "100"
                 grid.Item("Cunidad", 0).Value = "Pieza"
+                grid.Item("cObserv1", 0).Value = "Rosca 1/2'"
                 Clic(f, "tsbGuardar")
             End Sub, mensajes)
         Assert.Equal({"Transacción realizada con éxito"}, mensajes)
         Return CDate(Valor("SELECT fechaprod FROM transacciomovi"))
     End Function
 
-    ' M32004: the order is saved for the stock customer with its line, warehouse and unit, and starts
-    ' its tracking in planning; a six-day shift leaves Sunday out of the 3 days to deliver.
+    ' M32004: the order is saved for the stock customer with its line, warehouse, unit and remarks, and
+    ' starts its tracking in planning; a six-day shift leaves Sunday out of the 3 days to deliver.
     <Fact>
     Public Sub OrdenDeProduccionGuardaLaOrdenYSuSeguimiento()
         DatosOrden(True)
         Dim fecha = GuardaOrden()
-        Dim linea = Consulta("SELECT d.folio, d.codcteprov, m.codprod, m.codalm, m.unidades, m.idalm, m.idunidad FROM transacciodocto d JOIN transacciomovi m ON m.iddocto = d.iddocto WHERE d.concep = 'OP'").Rows
+        Dim linea = Consulta("SELECT d.folio, d.codcteprov, m.codprod, m.codalm, m.unidades, m.idalm, m.idunidad, d.observdoc, m.observmov FROM transacciodocto d JOIN transacciomovi m ON m.iddocto = d.iddocto WHERE d.concep = 'OP'").Rows
         Assert.Equal(1, linea.Count)
-        Assert.Equal({"1", "STOCK", "TAPA", "PT", "100", "1", "1"}, linea(0).ItemArray.Select(Function(x) Convert.ToString(x).Trim()).ToArray())
+        Assert.Equal({"1", "STOCK", "TAPA", "PT", "100", "1", "1", "Tubo 1/2'", "Rosca 1/2'"}, linea(0).ItemArray.Select(Function(x) Convert.ToString(x).Trim()).ToArray())
         Assert.Equal(New Date(2026, 3, 10), fecha)
         Assert.Equal("EN PLANEACION", CStr(Valor("SELECT depto FROM seguimiento WHERE cfolio = 1 AND tipodoc = 'OP' AND partida = 1 AND estado = 20")).Trim())
     End Sub
@@ -319,7 +322,8 @@ Public Class PlanningJobsTests
         Assert.Empty(mensajes)
     End Sub
     ' M32004, an order already saved: typing its folio loads it with its own remarks (not its line's)
-    ' and its total; the changed quantity is saved on its line.
+    ' and its total; the changed quantity is saved on its line, and the changed remarks (with an
+    ' apostrophe) on the order and on its line.
     <Fact>
     Public Sub OrdenDeProduccionAbiertaPorFolioGuardaElCambio()
         DatosOrden(True)
@@ -338,12 +342,15 @@ Public Class PlanningJobsTests
                 Dim grid = Control(Of DataGridView)(f, "DgvPedidos")
                 cargada = Celda(grid, 0, "Ccodigo") & "|" & Celda(grid, 0, "Ccantidad") & "|" & Celda(grid, 0, "CidMov")
                 grid.Item("Ccantidad", 0).Value = "150"
+                grid.Item("cObserv1", 0).Value = "Azul 1/2'"
+                Escribe(f, "txtObservOp", "Urgente, tubo 1/2'")
                 Clic(f, "tsbGuardar")
             End Sub, mensajes)
         Assert.Equal({"Transacción realizada con éxito"}, mensajes)
         Assert.Equal("Urgente|100.00", vista)
         Assert.Equal("TAPA|100|1", cargada)
         Assert.Equal(150.0, CDbl(Valor("SELECT unidades FROM transacciomovi WHERE idmovi = 1")))
+        Assert.Equal("Urgente, tubo 1/2'|Azul 1/2'", CStr(Valor("SELECT d.observdoc + '|' + m.observmov FROM transacciodocto d JOIN transacciomovi m ON m.iddocto = d.iddocto")))
         Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM transacciomovi")))
     End Sub
 
