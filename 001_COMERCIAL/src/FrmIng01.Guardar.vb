@@ -28,8 +28,8 @@ Partial Public Class FrmIng01
                     Exit Sub
                 End If
                 Dim IdProceso As String = Trim(cboProcesos.SelectedValue)
-                Dim N_OPTIMO As String = ICLSdevuelveDts.DevuelveValor("idprodu01", "ESTRUC_PRODUCTO", "WHERE IDPRODU01 =" & txtIdProd.Text.Trim & " AND N_OPTIMO=" & _
-                                                                txtNivelOptimo.Text.Trim & " AND proceso='" & IdProceso & "'", "S").Trim
+                Dim N_OPTIMO As String = If(ConsultaParametros.Consulta("SELECT idprodu01 FROM ESTRUC_PRODUCTO WHERE IDPRODU01 =" & txtIdProd.Text.Trim & " AND N_OPTIMO=?" & _
+                                                                " AND proceso=?", CDbl(txtNivelOptimo.Text.Trim), IdProceso).Rows.Count > 0, "", "NULL")
                 If N_OPTIMO <> "NULL" Then
                     ICLSLlenaControl.Mensaje(Mensajes, picMsj, "El producto, el proceso y nivel optimo ya existe no se puede dar de alta")
                     Exit Sub
@@ -90,29 +90,24 @@ Partial Public Class FrmIng01
                     strValorRetirarMP = "0"
                 End If
                 txtIdMolde.Text = ICLSdevuelveDts.DevuelveValor("id_Molde", "Moldes", " WHERE Codigo_M ='" & txtCodigoM.Text & "'", "S").Trim
-                ICLSManttoTablas.operacion("INSERT INTO Estruc_Producto (padre,codigo,producto,idprodu01,id_molde,nombre,lineas,rh,comp_mt,unidad,cantidad," & _
+                ConsultaParametros.Ejecuta("INSERT INTO Estruc_Producto (padre,codigo,producto,idprodu01,id_molde,nombre,lineas,rh,comp_mt,unidad,cantidad," & _
                                            "proceso,n_optimo,peso_u,peso_c,rango, RetirarMP,FORMULA,clasifi_presi) " & _
-                                        "VALUES ('" & "0" & "','" & Identificador & "','" & Trim(txtIdProd.Text) & Trim(txtIdMolde.Text) & "'," & txtIdProd.Text & _
-                                                "," & txtIdMolde.Text & ",''," & ICLSManttoTablas.estlineas & "," & ICLSManttoTablas.estrh & ",''," & _
-                                                CStr(ICLSManttoTablas.estunidad) & ",0,'" & ICLSManttoTablas.estproceso & "'," & _
-                                                ICLSManttoTablas.estn_optimo & "," & _
-                                                ICLSManttoTablas.estpeso_u & "," & _
-                                                ICLSManttoTablas.estpeso_c & "," & _
-                                                ICLSManttoTablas.estrango & "," & _
-                                                strValorRetirarMP & _
-                                                ",'0'," & strMarcaMP & ")")
+                                        "VALUES ('0',?,?," & txtIdProd.Text & "," & txtIdMolde.Text & ",'',?,?,'',?,0,?,?,?,?,?," & strValorRetirarMP & ",'0'," & strMarcaMP & ")", Identificador, Trim(txtIdProd.Text) & Trim(txtIdMolde.Text), _
+                                                CDbl(ICLSManttoTablas.estlineas), CDbl(ICLSManttoTablas.estrh), ICLSManttoTablas.estunidad, "" & ICLSManttoTablas.estproceso, _
+                                                CDbl(ICLSManttoTablas.estn_optimo), CDbl(ICLSManttoTablas.estpeso_u), CDbl(ICLSManttoTablas.estpeso_c), CDbl(ICLSManttoTablas.estrango))
             Else
-                ICLSManttoTablas.operacion("UPDATE Estruc_Producto SET N_Optimo=" & _
-                                            Me.txtNivelOptimo.Text & _
-                                            ",lineas=" & ICLSManttoTablas.estlineas & _
-                                            ",rh=" & ICLSManttoTablas.estrh & _
-                                            ",unidad=" & CStr(ICLSManttoTablas.estunidad) & _
-                                            ",peso_u=" & ICLSManttoTablas.estpeso_u & _
-                                            ",peso_c=" & ICLSManttoTablas.estpeso_c & _
-                                            ",rango=" & ICLSManttoTablas.estrango & _
+                ConsultaParametros.Ejecuta("UPDATE Estruc_Producto SET N_Optimo=?" & _
+                                            ",lineas=?" & _
+                                            ",rh=?" & _
+                                            ",unidad=?" & _
+                                            ",peso_u=?" & _
+                                            ",peso_c=?" & _
+                                            ",rango=?" & _
                                             ",id_molde=" & txtIdMolde.Text & _
                                             ",clasifi_presi=" & strMarcaMP & _
-                                            ",proceso='" & Me.cboProcesos.SelectedValue & "' WHERE CODIGO=" & "'" & Identificador & "'")
+                                            ",proceso=? WHERE CODIGO=?", CDbl(Me.txtNivelOptimo.Text), CDbl(ICLSManttoTablas.estlineas), CDbl(ICLSManttoTablas.estrh), _
+                                            ICLSManttoTablas.estunidad, CDbl(ICLSManttoTablas.estpeso_u), CDbl(ICLSManttoTablas.estpeso_c), CDbl(ICLSManttoTablas.estrango), _
+                                            "" & Me.cboProcesos.SelectedValue, Identificador)
             End If
             If grdContDatos.Rows.Count < 1 Then
             Else

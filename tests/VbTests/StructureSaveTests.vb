@@ -158,7 +158,8 @@ Public Class StructureSaveTests
     End Sub
 
     ' The opened structure's changes are saved in place (they were refused as a new structure that
-    ' already exists), and the structure shown again holds its one component and the empty row.
+    ' already exists), a unit weight pasted with its thousands separator as the number it reads, and
+    ' the structure shown again holds its one component and the empty row.
     <Fact>
     Public Sub GuardaLosCambiosDeLaEstructuraAbierta()
         GuardaEstructura("2", "RESINA", "2.5", "MP", "3")
@@ -171,14 +172,16 @@ Public Class StructureSaveTests
                 AbreEstructura(forma)
                 grid.Rows(0).Cells("grdCantidad").Value = "3"
                 Escribe(forma, "txtRH", "7")
+                Escribe(forma, "txtPesoUnitario", "1,250")
                 Clic(forma, "tstGuardar")
                 mostradas = grid.Rows.Count
             End Sub, mensajes)
         Assert.Empty(mensajes)
         Assert.Equal(2, mostradas)
-        Dim filas = Consulta("SELECT rh, cantidad FROM estruc_producto ORDER BY padre")
+        Dim filas = Consulta("SELECT rh, cantidad, peso_u FROM estruc_producto ORDER BY padre")
         Assert.Equal(2, filas.Rows.Count)
         Assert.Equal(7.0, CDbl(filas.Rows(0)("rh")))
+        Assert.Equal(1250.0, CDbl(filas.Rows(0)("peso_u")))
         Assert.Equal(3.0, CDbl(filas.Rows(1)("cantidad")))
     End Sub
 
