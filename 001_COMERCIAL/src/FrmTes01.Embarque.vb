@@ -203,29 +203,29 @@ Partial Public Class FrmTes01
 
         sdepto = Trim(IClsDevuelveDts.DevuelveValor("Depto", "tblconceptostk", "WHERE Ident=" & idEdo, "S"))
 
-        If IClsDevuelveDts.DevuelveBand("cfolio", "seguimiento", "WHERE cfolio = " & TxtNoPedido.Text & " and tipodoc='P' and serie='" & serie & "' and partida=" & partida) = False Then
+        If ConsultaParametros.Consulta("SELECT cfolio FROM seguimiento WHERE cfolio = ? and tipodoc='P' and serie=? and partida=" & partida, Val(TxtNoPedido.Text), serie).Rows.Count = 0 Then
 
             If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                IClsManttoTablas.operacion("INSERT INTO Seguimiento (cFolio,Estado,Depto,Observacio,Fecha,tipodoc,serie,partida,explo)value(" & TxtNoPedido.Text & "," & idEdo & ",'" & sdepto & "'," & observ & ",{^" & IClsLlenaControl.FechaServer() & "},'P','" & serie & "'," & partida & ",0)")
+                ConsultaParametros.Ejecuta("INSERT INTO Seguimiento (cFolio,Estado,Depto,Observacio,Fecha,tipodoc,serie,partida,explo)value(?," & idEdo & ",'" & sdepto & "'," & observ & ",{^" & IClsLlenaControl.FechaServer() & "},'P',?," & partida & ",0)", Val(TxtNoPedido.Text), serie)
 
-                IClsManttoTablas.operacion("INSERT INTO Seguimientolog (cFolio,Estado,Depto,Observacio,Fecha,tipodoc,serie,partida)value(" & TxtNoPedido.Text & "," & idEdo & ",'" & sdepto & "'," & observ & ",{^" & IClsLlenaControl.FechaServer() & "},'P','" & serie & "'," & partida & ")")
+                ConsultaParametros.Ejecuta("INSERT INTO Seguimientolog (cFolio,Estado,Depto,Observacio,Fecha,tipodoc,serie,partida)value(?," & idEdo & ",'" & sdepto & "'," & observ & ",{^" & IClsLlenaControl.FechaServer() & "},'P',?," & partida & ")", Val(TxtNoPedido.Text), serie)
 
             Else
 
-                IClsManttoTablas.operacion("INSERT INTO Seguimiento (cFolio,Estado,Depto,Observacio,Fecha,tipodoc,serie,partida,explo)values(" & TxtNoPedido.Text & "," & idEdo & ",'" & sdepto & "'," & observ & ",'" & fecha.ToString("yyyyMMdd HH:mm:ss") & "','P','" & serie & "'," & partida & ",0)")
-                IClsManttoTablas.operacion("INSERT INTO Seguimientolog (cFolio,Estado,Depto,Observacio,Fecha,tipodoc,serie,partida)values(" & TxtNoPedido.Text & "," & idEdo & ",'" & sdepto & "'," & observ & ",'" & fecha.ToString("yyyyMMdd HH:mm:ss") & "','P','" & serie & "'," & partida & ")")
+                ConsultaParametros.Ejecuta("INSERT INTO Seguimiento (cFolio,Estado,Depto,Observacio,Fecha,tipodoc,serie,partida,explo)values(?," & idEdo & ",'" & sdepto & "'," & observ & ",'" & fecha.ToString("yyyyMMdd HH:mm:ss") & "','P',?," & partida & ",0)", Val(TxtNoPedido.Text), serie)
+                ConsultaParametros.Ejecuta("INSERT INTO Seguimientolog (cFolio,Estado,Depto,Observacio,Fecha,tipodoc,serie,partida)values(?," & idEdo & ",'" & sdepto & "'," & observ & ",'" & fecha.ToString("yyyyMMdd HH:mm:ss") & "','P',?," & partida & ")", Val(TxtNoPedido.Text), serie)
             End If
         Else
             If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                IClsManttoTablas.operacion("UPDATE Seguimiento SET Estado=" & idEdo & ",depto='" & sdepto & "',Observacio=" & observ & ",Fecha={^" & fecha.ToString("yyyy/MM/dd") & "}" & " WHERE cfolio = " & Trim(TxtNoPedido.Text) & " and tipodoc='P' and serie='" & serie & "' and partida=" & partida)
+                ConsultaParametros.Ejecuta("UPDATE Seguimiento SET Estado=" & idEdo & ",depto='" & sdepto & "',Observacio=" & observ & ",Fecha={^" & fecha.ToString("yyyy/MM/dd") & "}" & " WHERE cfolio = ? and tipodoc='P' and serie=? and partida=" & partida, Val(TxtNoPedido.Text), serie)
 
 
-                IClsManttoTablas.operacion("INSERT INTO Seguimientolog (cFolio,Estado,Depto,etiquetas,agrupa_lot,Observacio,Fecha,tipodoc,serie,partida)value(" & Trim(TxtNoPedido.Text) & "," & idEdo & ",'" & sdepto & "',.F.,.F.," & observ & ",{^" & fecha.ToString("yyyy/MM/dd") & "}" & ",'P','" & serie & "'," & partida & ")")
+                ConsultaParametros.Ejecuta("INSERT INTO Seguimientolog (cFolio,Estado,Depto,etiquetas,agrupa_lot,Observacio,Fecha,tipodoc,serie,partida)value(?," & idEdo & ",'" & sdepto & "',.F.,.F.," & observ & ",{^" & fecha.ToString("yyyy/MM/dd") & "}" & ",'P',?," & partida & ")", Val(TxtNoPedido.Text), serie)
 
             Else
 
-                IClsManttoTablas.operacion("UPDATE Seguimiento SET Estado=" & idEdo & ",depto='" & sdepto & "',Observacio=" & observ & ",Fecha='" & fecha.ToString("yyyyMMdd") & "' WHERE cfolio = " & Trim(TxtNoPedido.Text) & " and tipodoc='P' and serie='" & serie & "' and partida=" & partida)
-                IClsManttoTablas.operacion("INSERT INTO Seguimientolog (cFolio,Estado,Depto,etiquetas,agrupa_lot,Observacio,Fecha,tipodoc,serie,partida)values(" & Trim(TxtNoPedido.Text) & "," & idEdo & ",'" & sdepto & "',0,0," & observ & ",'" & fecha.ToString("yyyyMMdd HH:mm:ss") & "','P','" & serie & "'," & partida & ")")
+                ConsultaParametros.Ejecuta("UPDATE Seguimiento SET Estado=" & idEdo & ",depto='" & sdepto & "',Observacio=" & observ & ",Fecha='" & fecha.ToString("yyyyMMdd") & "' WHERE cfolio = ? and tipodoc='P' and serie=? and partida=" & partida, Val(TxtNoPedido.Text), serie)
+                ConsultaParametros.Ejecuta("INSERT INTO Seguimientolog (cFolio,Estado,Depto,etiquetas,agrupa_lot,Observacio,Fecha,tipodoc,serie,partida)values(?," & idEdo & ",'" & sdepto & "',0,0," & observ & ",'" & fecha.ToString("yyyyMMdd HH:mm:ss") & "','P',?," & partida & ")", Val(TxtNoPedido.Text), serie)
 
             End If
 
