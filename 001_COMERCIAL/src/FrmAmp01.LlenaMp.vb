@@ -25,14 +25,14 @@ Partial Public Class FrmAmp01
             End If
             If sSerie = "1" Then
                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                    NumProdR = iclsDevuelveDts.DevuelveDTS("m5.ccodigop01,m5.cnombrep01,m5.Cidprodu01,pp.totalprod,pp.Salida_act,m26.Cabrevia01,pp.padre,pp.codigo,pp.seccion,pp.Ident,pp.reservado,proceso,pp.cantidad", _
-                                                                 "planea_produccion pp INNER JOIN Mgw10005 m5 ON pp.idprodu01 = m5.cidprodu01  INNER JOIN Mgw10026 m26 ON pp.unidad=m26.Cidunidad", "WHERE alltrim(str(pp.orden)) + allTRIM(pp.folio) + '->' + alltrim(tipodoc)+" & punto & "+alltrim(seriedoc) ='" & CmbOrdPro.Text.Trim & "' AND pp.Padre='" & idprodr & "' AND (pp.seccion>=3 and pp.seccion<7) and grupo=" & idgpo, 0).Tables(0)
+                    NumProdR = ConsultaParametros.Consulta("SELECT m5.ccodigop01,m5.cnombrep01,m5.Cidprodu01,pp.totalprod,pp.Salida_act,m26.Cabrevia01,pp.padre,pp.codigo,pp.seccion,pp.Ident,pp.reservado,proceso,pp.cantidad" & _
+                                                                 " From planea_produccion pp INNER JOIN Mgw10005 m5 ON pp.idprodu01 = m5.cidprodu01  INNER JOIN Mgw10026 m26 ON pp.unidad=m26.Cidunidad WHERE alltrim(str(pp.orden)) + allTRIM(pp.folio) + '->' + alltrim(tipodoc)+" & punto & "+alltrim(seriedoc) =? AND pp.Padre='" & idprodr & "' AND (pp.seccion>=3 and pp.seccion<7) and grupo=" & idgpo, CmbOrdPro.Text.Trim)
                 ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
-                    NumProdR = iclsDevuelveDts.DevuelveDTS("m5.CCODIGOPRODUCTO,m5.CNOMBREPRODUCTO,m5.CIDPRODUCTO,pp.totalprod,pp.Salida_act,m26.CABREVIATURA,pp.padre,pp.codigo,pp.seccion,pp.Ident,pp.reservado,proceso,pp.cantidad", _
-                                                                 "planea_produccion pp INNER JOIN admProductos m5 ON pp.idprodu01 = m5.CIDPRODUCTO INNER JOIN admUnidadesMedidaPeso m26 ON pp.unidad=m26.CIDUNIDAD", "WHERE LTRIM(RTRIM(str(pp.orden)))+LTRIM(RTRIM(pp.folio))+'->'+LTRIM(RTRIM(tipodoc))+" & punto & "+LTRIM(RTRIM(seriedoc)) ='" & CmbOrdPro.Text.Trim & "' AND pp.Padre='" & idprodr & "' AND (pp.seccion>=3 and pp.seccion<7) and grupo=" & idgpo, 0).Tables(0)
+                    NumProdR = ConsultaParametros.Consulta("SELECT m5.CCODIGOPRODUCTO,m5.CNOMBREPRODUCTO,m5.CIDPRODUCTO,pp.totalprod,pp.Salida_act,m26.CABREVIATURA,pp.padre,pp.codigo,pp.seccion,pp.Ident,pp.reservado,proceso,pp.cantidad" & _
+                                                                 " From planea_produccion pp INNER JOIN admProductos m5 ON pp.idprodu01 = m5.CIDPRODUCTO INNER JOIN admUnidadesMedidaPeso m26 ON pp.unidad=m26.CIDUNIDAD WHERE LTRIM(RTRIM(str(pp.orden)))+LTRIM(RTRIM(pp.folio))+'->'+LTRIM(RTRIM(tipodoc))+" & punto & "+LTRIM(RTRIM(seriedoc)) =? AND pp.Padre='" & idprodr & "' AND (pp.seccion>=3 and pp.seccion<7) and grupo=" & idgpo, CmbOrdPro.Text.Trim)
                 Else
-                    NumProdR = iclsDevuelveDts.DevuelveDTS("op.ProductKey,op.ProductName,op.ProductID,pp.totalprod,pp.Salida_act,op.Unit,pp.padre,pp.codigo,pp.seccion,pp.Ident,pp.reservado,proceso,pp.cantidad", _
-                                                                 "planea_produccion pp INNER JOIN orgProduct op ON pp.idprodu01 = op.ProductID", "WHERE LTRIM(RTRIM(str(pp.orden))+LTRIM(RTRIM(pp.folio))+'->'+LTRIM(RTRIM(pp.tipodoc))+" & punto & "+LTRIM(RTRIM(seriedoc)) ='" & CmbOrdPro.Text.Trim & "' AND pp.Padre='" & idprodr & "' AND (pp.seccion>=3 and pp.seccion<7)", 0).Tables(0)
+                    NumProdR = ConsultaParametros.Consulta("SELECT op.ProductKey,op.ProductName,op.ProductID,pp.totalprod,pp.Salida_act,op.Unit,pp.padre,pp.codigo,pp.seccion,pp.Ident,pp.reservado,proceso,pp.cantidad" & _
+                                                                 " From planea_produccion pp INNER JOIN orgProduct op ON pp.idprodu01 = op.ProductID WHERE LTRIM(RTRIM(str(pp.orden))+LTRIM(RTRIM(pp.folio))+'->'+LTRIM(RTRIM(pp.tipodoc))+" & punto & "+LTRIM(RTRIM(seriedoc)) =? AND pp.Padre='" & idprodr & "' AND (pp.seccion>=3 and pp.seccion<7)", CmbOrdPro.Text.Trim)
                 End If
 
             Else
@@ -103,9 +103,9 @@ Partial Public Class FrmAmp01
                     Dim clavecptoMolde As String = iclsDevuelveDts.DevuelveValor("clave", "tblconceptostk", "WHERE ident =3 AND ctipodoc = 1000", "S").Trim
                     Dim nonumerico As String = Mid(CmbOrdPro.Text, 1, CmbOrdPro.Text.IndexOf(clavecptoMolde))
                     If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                        Requerido = iclsDevuelveDts.DevuelveValor("Cantidad-Salida_act", "planea_produccion", "WHERE idprodu01=" & NumProdR(i1).Item("Cidprodu01") & " AND allTRIM(STR(orden) + (folio))='" & CmbOrdPro.Text & "'", "S").Trim
+                        Requerido = ConsultaParametros.Consulta("SELECT Cantidad-Salida_act FROM planea_produccion WHERE idprodu01=" & NumProdR(i1).Item("Cidprodu01") & " AND allTRIM(STR(orden) + (folio))=?", CmbOrdPro.Text).Rows(0)(0)
                     Else
-                        Requerido = iclsDevuelveDts.DevuelveValor("Cantidad-Salida_act", "planea_produccion", "WHERE idprodu01=" & NumProdR(i1).Item("ccodigop01") & " AND LTRIM(RTRIM((STR(orden)+folio))='" & CmbOrdPro.Text & "'", "S").Trim
+                        Requerido = ConsultaParametros.Consulta("SELECT Cantidad-Salida_act FROM planea_produccion WHERE idprodu01=" & NumProdR(i1).Item("ccodigop01") & " AND LTRIM(RTRIM((STR(orden)+folio))=?", CmbOrdPro.Text).Rows(0)(0)
                     End If
                 End If
                 Requerido = Requerido - buscaRequerido(NumProdR(i1)(0).ToString.Trim, TxtCodigo.Text, CmbOrdPro.Text, "N/A", NumProdR(i1)(1).ToString.Trim, 0)
@@ -140,11 +140,11 @@ Partial Public Class FrmAmp01
                     For i2 As Integer = 0 To dtablapsustitutos.Rows.Count - 1
                         If sMovimiento = "Entrada" Then
                             If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                                salpro = iclsDevuelveDts.DevuelveValor("nvl(sum(CUNIDADES), 0) as SALIDAS", "mgw10010", "WHERE CTEXTOEX01 = '" & CmbOrdPro.Text & "'" & " and CIDPRODU01 = " & dtablapsustitutos(i2).Item("idprodh") & " and CIDDOCUM02=33", "I")
-                                devolusalpro = iclsDevuelveDts.DevuelveValor("nvl(sum(CUNIDADES), 0) as DEVOLUCIONES", "mgw10010", "WHERE CTEXTOEX01 = '" & CmbOrdPro.Text & "'" & " and CIDPRODU01 = " & dtablapsustitutos(i2).Item("idprodh") & " and CIDDOCUM02=32 and CTEXTOEX02 = 'DEV'", "I")
+                                salpro = ConsultaParametros.Consulta("SELECT nvl(sum(CUNIDADES), 0) as SALIDAS FROM mgw10010 WHERE CTEXTOEX01 = ? and CIDPRODU01 = " & dtablapsustitutos(i2).Item("idprodh") & " and CIDDOCUM02=33", CmbOrdPro.Text).Rows(0)(0)
+                                devolusalpro = ConsultaParametros.Consulta("SELECT nvl(sum(CUNIDADES), 0) as DEVOLUCIONES FROM mgw10010 WHERE CTEXTOEX01 = ? and CIDPRODU01 = " & dtablapsustitutos(i2).Item("idprodh") & " and CIDDOCUM02=32 and CTEXTOEX02 = 'DEV'", CmbOrdPro.Text).Rows(0)(0)
                             Else
-                                salpro = iclsDevuelveDts.DevuelveValor("isnull(sum(CUNIDADES), 0) as SALIDAS", "admMovimientos", "WHERE CTEXTOEXTRA1 = '" & CmbOrdPro.Text & "'" & " and CIDPRODUCTO = " & dtablapsustitutos(i2).Item("idprodh") & " and CIDDOCUMENTODE=33", "I")
-                                devolusalpro = iclsDevuelveDts.DevuelveValor("isnull(sum(CUNIDADES), 0) as DEVOLUCIONES", "admMovimientos", "WHERE CTEXTOEXTRA1 = '" & CmbOrdPro.Text & "'" & " and CIDPRODUCTO = " & dtablapsustitutos(i2).Item("idprodh") & " and CIDDOCUMENTODE=32 and CTEXTOEXTRA2 = 'DEV'", "I")
+                                salpro = ConsultaParametros.Consulta("SELECT isnull(sum(CUNIDADES), 0) as SALIDAS FROM admMovimientos WHERE CTEXTOEXTRA1 = ? and CIDPRODUCTO = " & dtablapsustitutos(i2).Item("idprodh") & " and CIDDOCUMENTODE=33", CmbOrdPro.Text).Rows(0)(0)
+                                devolusalpro = ConsultaParametros.Consulta("SELECT isnull(sum(CUNIDADES), 0) as DEVOLUCIONES FROM admMovimientos WHERE CTEXTOEXTRA1 = ? and CIDPRODUCTO = " & dtablapsustitutos(i2).Item("idprodh") & " and CIDDOCUMENTODE=32 and CTEXTOEXTRA2 = 'DEV'", CmbOrdPro.Text).Rows(0)(0)
                             End If
                             Requerido = salpro - devolusalpro
                         End If
@@ -197,11 +197,11 @@ Partial Public Class FrmAmp01
                         Dim prcmDtsa As DataTable
                         If sSerie = "1" Then
                             If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                                prcmDtsa = iclsDevuelveDts.DevuelveDTS("ccodigop01,mgw10005.cnombrep01,Mgw10005.Cidprodu01,totalprod,Salida_act,Cabrevia01,padre,codigo,seccion,Ident,reservado", _
-                                                                    "planea_produccion INNER JOIN Mgw10005 ON planea_produccion.idprodu01 = mgw10005.cidprodu01  INNER JOIN Mgw10026 ON planea_produccion.unidad=Mgw10026.Cidunidad", "WHERE alltrim(str(orden)) + allTRIM(folio)+'->'+alltrim(tipodoc)+" & punto & "+alltrim(seriedoc)='" & CmbOrdPro.Text.Trim & "' AND Padre='" & NumProdR(i1).Item("codigo").ToString.Trim & "' AND seccion>=3", 0).Tables(0)
+                                prcmDtsa = ConsultaParametros.Consulta("SELECT ccodigop01,mgw10005.cnombrep01,Mgw10005.Cidprodu01,totalprod,Salida_act,Cabrevia01,padre,codigo,seccion,Ident,reservado" & _
+                                                                    " From planea_produccion INNER JOIN Mgw10005 ON planea_produccion.idprodu01 = mgw10005.cidprodu01  INNER JOIN Mgw10026 ON planea_produccion.unidad=Mgw10026.Cidunidad WHERE alltrim(str(orden)) + allTRIM(folio)+'->'+alltrim(tipodoc)+" & punto & "+alltrim(seriedoc)=? AND Padre='" & NumProdR(i1).Item("codigo").ToString.Trim & "' AND seccion>=3", CmbOrdPro.Text.Trim)
                             Else
-                                prcmDtsa = iclsDevuelveDts.DevuelveDTS("CCODIGOPRODUCTO,M5.CNOMBREPRODUCTO,M5.CIDPRODUCTO,totalprod,Salida_act,CABREVIATURA,padre,codigo,seccion,Ident,reservado", _
-                                                                    "planea_produccion INNER JOIN admProductos M5 ON planea_produccion.idprodu01 = M5.CIDPRODUCTO INNER JOIN admUnidadesMedidaPeso M26 ON planea_produccion.unidad=M26.Cidunidad", "WHERE Rtrim(LTRIM(str(orden))) + LTRIM(RTRIM(folio))+'->'+LTRIM(RTRIM(tipodoc))+" & punto & "+LTRIM(RTRIM(seriedoc))='" & CmbOrdPro.Text.Trim & "' AND Padre='" & NumProdR(i1).Item("codigo").ToString.Trim & "' AND seccion>=3", 0).Tables(0)
+                                prcmDtsa = ConsultaParametros.Consulta("SELECT CCODIGOPRODUCTO,M5.CNOMBREPRODUCTO,M5.CIDPRODUCTO,totalprod,Salida_act,CABREVIATURA,padre,codigo,seccion,Ident,reservado" & _
+                                                                    " From planea_produccion INNER JOIN admProductos M5 ON planea_produccion.idprodu01 = M5.CIDPRODUCTO INNER JOIN admUnidadesMedidaPeso M26 ON planea_produccion.unidad=M26.Cidunidad WHERE Rtrim(LTRIM(str(orden))) + LTRIM(RTRIM(folio))+'->'+LTRIM(RTRIM(tipodoc))+" & punto & "+LTRIM(RTRIM(seriedoc))=? AND Padre='" & NumProdR(i1).Item("codigo").ToString.Trim & "' AND seccion>=3", CmbOrdPro.Text.Trim)
                             End If
                         Else
                             If OdbConnection.sTipoSistema = "AdminPAQ" Then
@@ -261,14 +261,14 @@ Partial Public Class FrmAmp01
             '------------------------------------PRODUCTO PRINCIPAL
             Dim NumProd As DataTable
             If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                NumProd = iclsDevuelveDts.DevuelveDTS("m5.ccodigop01,ALLTRIM(m5.cnombrep01)+'->'+ALLTRIM(nombre)as cnombrep01,m5.Cidprodu01,pp.totalprod,pp.salida_act,m26.Cabrevia01,pp.padre,pp.codigo,pp.seccion,pp.Ident,0 reservado,pp.ident,pp.cantidad,totalprod", _
-                                               "planea_produccion pp INNER JOIN Mgw10005 m5 ON pp.idprodu01 = m5.cidprodu01  INNER JOIN Mgw10026 m26 ON pp.unidad=m26.Cidunidad INNER JOIN procesos ON pp.proceso=procesos.clave", "WHERE alltrim(str(pp.orden)) + allTRIM(pp.folio) + '->' + alltrim(tipodoc)+" & punto & "+alltrim(seriedoc) ='" & CmbOrdPro.Text.Trim & "' AND pp.Padre='" & idprodr & "' AND pp.seccion<=3 and serie=" & txtSeriePla.Text & " and grupo=" & idgpo, 0).Tables(0)
+                NumProd = ConsultaParametros.Consulta("SELECT m5.ccodigop01,ALLTRIM(m5.cnombrep01)+'->'+ALLTRIM(nombre)as cnombrep01,m5.Cidprodu01,pp.totalprod,pp.salida_act,m26.Cabrevia01,pp.padre,pp.codigo,pp.seccion,pp.Ident,0 reservado,pp.ident,pp.cantidad,totalprod" & _
+                                               " From planea_produccion pp INNER JOIN Mgw10005 m5 ON pp.idprodu01 = m5.cidprodu01  INNER JOIN Mgw10026 m26 ON pp.unidad=m26.Cidunidad INNER JOIN procesos ON pp.proceso=procesos.clave WHERE alltrim(str(pp.orden)) + allTRIM(pp.folio) + '->' + alltrim(tipodoc)+" & punto & "+alltrim(seriedoc) =? AND pp.Padre='" & idprodr & "' AND pp.seccion<=3 and serie=" & txtSeriePla.Text & " and grupo=" & idgpo, CmbOrdPro.Text.Trim)
             ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
-                NumProd = iclsDevuelveDts.DevuelveDTS("m5.CCODIGOPRODUCTO,RTRIM(LTRIM(m5.CNOMBREPRODUCTO))+'->'+RTRIM(LTRIM(nombre))as cnombrep01,m5.CIDPRODUCTO,pp.totalprod,pp.salida_act,m26.CABREVIATURA,pp.padre,pp.codigo,pp.seccion,pp.Ident,0 reservado,pp.ident,pp.cantidad,totalprod", _
-                                              "planea_produccion pp INNER JOIN admProductos m5 ON pp.idprodu01 = m5.CIDPRODUCTO INNER JOIN admUnidadesMedidaPeso m26 ON pp.unidad=m26.Cidunidad INNER JOIN procesos ON pp.proceso=procesos.clave", "WHERE LTRIM(RTRIM(str(pp.orden)))+LTRIM(RTRIM(pp.folio))+'->'+LTRIM(RTRIM(tipodoc))+" & punto & "+LTRIM(RTRIM(seriedoc))='" & CmbOrdPro.Text.Trim & "' AND pp.Padre='" & idprodr & "' AND pp.seccion<3 and serie=" & txtSeriePla.Text & " and grupo=" & idgpo, 0).Tables(0)
+                NumProd = ConsultaParametros.Consulta("SELECT m5.CCODIGOPRODUCTO,RTRIM(LTRIM(m5.CNOMBREPRODUCTO))+'->'+RTRIM(LTRIM(nombre))as cnombrep01,m5.CIDPRODUCTO,pp.totalprod,pp.salida_act,m26.CABREVIATURA,pp.padre,pp.codigo,pp.seccion,pp.Ident,0 reservado,pp.ident,pp.cantidad,totalprod" & _
+                                              " From planea_produccion pp INNER JOIN admProductos m5 ON pp.idprodu01 = m5.CIDPRODUCTO INNER JOIN admUnidadesMedidaPeso m26 ON pp.unidad=m26.Cidunidad INNER JOIN procesos ON pp.proceso=procesos.clave WHERE LTRIM(RTRIM(str(pp.orden)))+LTRIM(RTRIM(pp.folio))+'->'+LTRIM(RTRIM(tipodoc))+" & punto & "+LTRIM(RTRIM(seriedoc))=? AND pp.Padre='" & idprodr & "' AND pp.seccion<3 and serie=" & txtSeriePla.Text & " and grupo=" & idgpo, CmbOrdPro.Text.Trim)
             Else
-                NumProd = iclsDevuelveDts.DevuelveDTS("op.ProductKey,RTRIM(LTRIM(op.ProductName))+'->'+RTRIM(LTRIM(procesos.nombre))as cnombrep01,op.ProductID,pp.totalprod,pp.salida_act,op.Unit,pp.padre,pp.codigo,pp.seccion,pp.Ident,pp.reservado,pp.ident,pp.cantidad,producir", _
-                                              "planea_produccion pp INNER JOIN orgProduct op ON pp.idprodu01 = op.ProductID INNER JOIN procesos ON pp.proceso=procesos.clave", "WHERE rtrim(ltrim(str(pp.orden)+pp.folio+'->'+pp.tipodoc+" & punto & "+seriedoc))='" & CmbOrdPro.Text.Trim & "' AND pp.Padre='" & idprodr & "' AND pp.seccion<3", 0).Tables(0)
+                NumProd = ConsultaParametros.Consulta("SELECT op.ProductKey,RTRIM(LTRIM(op.ProductName))+'->'+RTRIM(LTRIM(procesos.nombre))as cnombrep01,op.ProductID,pp.totalprod,pp.salida_act,op.Unit,pp.padre,pp.codigo,pp.seccion,pp.Ident,pp.reservado,pp.ident,pp.cantidad,producir" & _
+                                              " From planea_produccion pp INNER JOIN orgProduct op ON pp.idprodu01 = op.ProductID INNER JOIN procesos ON pp.proceso=procesos.clave WHERE rtrim(ltrim(str(pp.orden)+pp.folio+'->'+pp.tipodoc+" & punto & "+seriedoc))=? AND pp.Padre='" & idprodr & "' AND pp.seccion<3", CmbOrdPro.Text.Trim)
             End If
             For i1 As Integer = 0 To NumProd.Rows.Count - 1
                 Dim UniMed As String

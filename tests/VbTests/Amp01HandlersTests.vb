@@ -105,6 +105,23 @@ Public Class Amp01HandlersTests
         Assert.Equal("RESINA|40|12A01->P|1", String.Join("|", Consulta("SELECT codprod, unidades, ordprod, idunidad FROM transacciomovi").Rows(0).ItemArray.Select(Function(v) Convert.ToString(v).Trim)))
     End Sub
 
+    ' M33002 "Insumos > Salidas": order 12 of series O'N (listed as 12A01->P_O'N) lists its caps'
+    ' materials as an order without a series does.
+    <Fact>
+    Public Sub OrdenDeSerieConApostrofoListaSusMateriales()
+        Orden12()
+        Ejecuta("UPDATE admDocumentos SET CSERIEDOCUMENTO = 'O''N'", "UPDATE seguimiento SET serie = 'O''N'", "UPDATE planea_produccion SET seriedoc = 'O''N'")
+        Dim orden As String = Nothing, materiales As String = Nothing
+        AbreComoUsuario("M33002", Sub(f)
+                                      Dim lista = ListaDeLaOrden(f)
+                                      orden = Control(Of ComboBox)(f, "CmbOrdPro").Text
+                                      materiales = String.Join(" ", lista.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join("|", {0, 1, 3, 4, 5}.Select(Function(c) Celda(lista, r.Index, c)))))
+                                  End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Assert.Equal("12A01->P_O'N", orden)
+        Assert.Equal("RESINA|Resina PP|KG|1|300.00", materiales)
+    End Sub
+
     ' M33002 "Insumos > Salidas" then M33001 "Devoluciones": 40 kg of resin issued to order 12 and
     ' 15 returned, each saved without a message, leave 25 issued on the resin's planning row.
     <Fact>
