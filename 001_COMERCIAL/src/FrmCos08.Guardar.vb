@@ -47,37 +47,41 @@ Partial Public Class FrmCos08
 
             'OPERACION
             'creo el documdo
-            iClsManttoTablas.operacion("INSERT INTO transacciodocto(moneda,tipocambio,importe,descuento,descuento2,sistemorig,concepto,serie,fecha,codcteprov,codagente,referencia,afecta,gasto1,gasto2,gasto3,tipomov,edotrans,concep,folio) VALUES(1,1.0,0,0,0,'10','" & txtCodConcep.Text & "','1','" & dtFecha.ToString("dd/MM/yyyy") & "','(NINGUNO)','','Alta RenvoRo','0',0,0,0,'Costos',0,'CT'," & dFolio & ")")
+            ConsultaParametros.Ejecuta("INSERT INTO transacciodocto(moneda,tipocambio,importe,descuento,descuento2,sistemorig,concepto,serie,fecha,codcteprov,codagente,referencia,afecta,gasto1,gasto2,gasto3,tipomov,edotrans,concep,folio) VALUES(1,1.0,0,0,0,'10',?,'1','" & dtFecha.ToString("dd/MM/yyyy") & "','(NINGUNO)','','Alta RenvoRo','0',0,0,0,'Costos',0,'CT'," & dFolio & ")", txtCodConcep.Text)
             iIdDocto = iCLSdevuelveDts.DevuelveValor("TOP 1(iddocto)", "transacciodocto", "ORDER BY iddocto DESC", "S").Trim
             'creo los movimientos del documento
             Dim sIdProd, sIdAlm, iIdClasi, sIdUnidad As String
+            Dim dtId As DataTable
             sIdProd = Nothing
             If rdbCostoAdmin.Checked Then
                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                    sIdProd = iCLSdevuelveDts.DevuelveValor("cidprodu01", "mgw10005", "WHERE ccodigop01='" & TxtCodigo.Text & "'", "S").Trim
+                    dtId = ConsultaParametros.Consulta("SELECT cidprodu01 FROM mgw10005 WHERE ccodigop01=?", TxtCodigo.Text)
                 Else
-                    sIdProd = iCLSdevuelveDts.DevuelveValor("CIDPRODUCTO", "admProductos", "WHERE CCODIGOPRODUCTO='" & TxtCodigo.Text & "'", "S").Trim
+                    dtId = ConsultaParametros.Consulta("SELECT CIDPRODUCTO FROM admProductos WHERE CCODIGOPRODUCTO=?", TxtCodigo.Text)
                 End If
             Else
-                sIdProd = iCLSdevuelveDts.DevuelveValor("idgtoext", "tblgextras", "where codgtoext='" & TxtCodigo.Text & "'", "S").Trim
+                dtId = ConsultaParametros.Consulta("SELECT idgtoext FROM tblgextras where codgtoext=?", TxtCodigo.Text)
             End If
+            sIdProd = If(dtId.Rows.Count > 0, dtId(0)(0).ToString.Trim, "NULL")
             If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                sIdAlm = iCLSdevuelveDts.DevuelveValor("cidalmacen", "mgw10003", "WHERE ccodigoa01='" & txtCodAlm.Text & "'", "S").Trim
+                dtId = ConsultaParametros.Consulta("SELECT cidalmacen FROM mgw10003 WHERE ccodigoa01=?", txtCodAlm.Text)
             Else
-                sIdAlm = iCLSdevuelveDts.DevuelveValor("CIDALMACEN", "admAlmacenes", "WHERE CCODIGOALMACEN='" & txtCodAlm.Text & "'", "S").Trim
+                dtId = ConsultaParametros.Consulta("SELECT CIDALMACEN FROM admAlmacenes WHERE CCODIGOALMACEN=?", txtCodAlm.Text)
             End If
+            sIdAlm = If(dtId.Rows.Count > 0, dtId(0)(0).ToString.Trim, "NULL")
 
             sIdUnidad = Nothing
             If rdbCostoAdmin.Checked Then
                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                    sIdUnidad = iCLSdevuelveDts.DevuelveValor("cidunida01", "MGW10005", "WHERE ccodigop01='" & TxtCodigo.Text & "'", "S").Trim
+                    dtId = ConsultaParametros.Consulta("SELECT cidunida01 FROM MGW10005 WHERE ccodigop01=?", TxtCodigo.Text)
                 Else
-                    sIdUnidad = iCLSdevuelveDts.DevuelveValor("CIDUNIDADBASE", "admProductos", "WHERE CCODIGOPRODUCTO='" & TxtCodigo.Text & "'", "S").Trim
+                    dtId = ConsultaParametros.Consulta("SELECT CIDUNIDADBASE FROM admProductos WHERE CCODIGOPRODUCTO=?", TxtCodigo.Text)
                 End If
             Else
-                sIdUnidad = iCLSdevuelveDts.DevuelveValor("iunigtoext", "tblgextras", "where codgtoext='" & TxtCodigo.Text & "'", "S").Trim
+                dtId = ConsultaParametros.Consulta("SELECT iunigtoext FROM tblgextras where codgtoext=?", TxtCodigo.Text)
             End If
-            iClsManttoTablas.operacion("INSERT INTO transacciomovi(iddocto,consec,unidades,precio,costo,codprod,codalm,referen,codclasif,ordprod,idprod,idalm,idunidad,lote,doctoext,series,fechaprod)VALUES(" & iIdDocto & ",100," & txtImporte.Text & ",0,0,'" & TxtCodigo.Text & "','" & txtCodAlm.Text & "','','',''," & sIdProd & "," & sIdAlm & "," & sIdUnidad & ",'','','1','" & dtFecha.ToString("dd/MM/yyyy") & "')")
+            sIdUnidad = If(dtId.Rows.Count > 0, dtId(0)(0).ToString.Trim, "NULL")
+            ConsultaParametros.Ejecuta("INSERT INTO transacciomovi(iddocto,consec,unidades,precio,costo,codprod,codalm,referen,codclasif,ordprod,idprod,idalm,idunidad,lote,doctoext,series,fechaprod)VALUES(" & iIdDocto & ",100," & txtImporte.Text & ",0,0,?,?,'','',''," & sIdProd & "," & sIdAlm & "," & sIdUnidad & ",'','','1','" & dtFecha.ToString("dd/MM/yyyy") & "')", TxtCodigo.Text, txtCodAlm.Text)
 
             If OdbConnection.sTipoSistema = "AdminPAQ" Then
 
