@@ -96,6 +96,7 @@ Partial Public Class frmCos09
             Dim llavePrincipalInicio As String
             Dim llavePrincipalFin As String
             Dim dtsRecibido As DataTable
+            Dim valores As New List(Of Object)
             '********************************
             'por FOLIO
             '********************************
@@ -117,10 +118,11 @@ Partial Public Class frmCos09
                 If cmbFolioInicio.Text.Trim = cmbFolioFin.Text.Trim Then
                     '-----SABER SI ES ADMIN PAQ---
                     If OdbConnection.sTipo = "AdminPAQ" Then
-                        filtro = "WHERE seccion=1 AND padre='0' and alltrim(str(orden)+folio+'->'+tipodoc" + adicional + ")='" + cmbFolioInicio.Text + "'"
+                        filtro = "WHERE seccion=1 AND padre='0' and alltrim(str(orden)+folio+'->'+tipodoc" + adicional + ")=?"
                     Else
-                        filtro = "WHERE seccion=1 AND padre='0' and ltrim(rtrim(str(orden)+folio))+'->'+LTRIM(RTRIM(tipodoc" + adicional + "))='" + cmbFolioInicio.Text + "'"
+                        filtro = "WHERE seccion=1 AND padre='0' and ltrim(rtrim(str(orden)+folio))+'->'+LTRIM(RTRIM(tipodoc" + adicional + "))=?"
                     End If
+                    valores.Add(cmbFolioInicio.Text)
                     '----------------------------
                 Else
                     'YA CON LOS DATOS REGRESO SU ID
@@ -129,8 +131,10 @@ Partial Public Class frmCos09
                     If OdbConnection.sTipoSistema = "AdminPAQ" Then
                         coincidir = ".T."
                     End If
-                    llavePrincipalInicio = iCLSdevuelveDts.DevuelveValor("ident", "planea_produccion", "WHERE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc" + adicional + "))='" + cmbFolioInicio.Text.Trim() + "' AND padre='0' and bcierrecos=" + coincidir, "S").Trim()
-                    llavePrincipalFin = iCLSdevuelveDts.DevuelveValor("ident", "planea_produccion", "WHERE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc" + adicional + "))='" + cmbFolioFin.Text.Trim() + "' AND padre='0' and bcierrecos=" + coincidir, "S").Trim()
+                    Dim dtLlave As DataTable = ConsultaParametros.Consulta("SELECT ident FROM planea_produccion WHERE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc" + adicional + "))=? AND padre='0' and bcierrecos=" + coincidir, cmbFolioInicio.Text.Trim())
+                    llavePrincipalInicio = If(dtLlave.Rows.Count > 0, dtLlave(0)(0).ToString.Trim(), "NULL")
+                    dtLlave = ConsultaParametros.Consulta("SELECT ident FROM planea_produccion WHERE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc" + adicional + "))=? AND padre='0' and bcierrecos=" + coincidir, cmbFolioFin.Text.Trim())
+                    llavePrincipalFin = If(dtLlave.Rows.Count > 0, dtLlave(0)(0).ToString.Trim(), "NULL")
                     '------
                     '--------CARGAR------
                     filtro = "WHERE seccion=1 AND padre='0' and ident>=" + llavePrincipalInicio + " and ident<=" + llavePrincipalFin
@@ -170,7 +174,8 @@ Partial Public Class frmCos09
                     Else
                         adicional = ""
                     End If
-                    filtro = filtro + "RTRIM(LTRIM(str(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc" & adicional & "))='" & lsbDestino.Items(i) & "' OR "
+                    filtro = filtro + "RTRIM(LTRIM(str(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc" & adicional & "))=? OR "
+                    valores.Add(lsbDestino.Items(i))
                 Next
                 filtro = filtro.Substring(0, filtro.Length - 4)
                 filtro = "WHERE seccion=1 AND padre='0' and (" & filtro & ")"
@@ -187,9 +192,9 @@ Partial Public Class frmCos09
                     'regresar a la ventana de proceso
                     Exit Sub
                 End If
-                dtsRecibido = iCLSdevuelveDts.DevuelveDTS(stocar, debase, filtro, 0).Tables(0)
+                dtsRecibido = ConsultaParametros.Consulta("SELECT " + stocar + " From " + debase + " " + filtro, valores.ToArray)
             Else
-                dtsRecibido = iCLSdevuelveDts.DevuelveDTS("orden,folio,tipodoc,idprodu01,seriedoc", "planea_produccion", filtro, CInt(eTipoBase.Comercial)).Tables(0)
+                dtsRecibido = ConsultaParametros.Consulta("SELECT orden,folio,tipodoc,idprodu01,seriedoc From planea_produccion " + filtro, valores.ToArray)
             End If
 
 
@@ -197,7 +202,7 @@ Partial Public Class frmCos09
             'pero cuanda un elemento se cerro ya no puede volver a reabrirse, su estatus cambio
             'no se podra regresar
             For i As Integer = 0 To dtsRecibido.Rows.Count - 1
-                iClsManttoTablas.operacion("update planea_produccion set bcierrecos=1 where orden=" & dtsRecibido(i)(0) & " and folio='" & dtsRecibido(i)(1).ToString.Trim & "' and tipodoc='" & dtsRecibido(i)(2).ToString.Trim & "' and seriedoc='" & dtsRecibido(i)(4) & "'")
+                ConsultaParametros.Ejecuta("update planea_produccion set bcierrecos=1 where orden=? and folio=? and tipodoc=? and seriedoc=?", dtsRecibido(i)(0), dtsRecibido(i)(1).ToString.Trim, dtsRecibido(i)(2).ToString.Trim, dtsRecibido(i)(4).ToString)
             Next
 
             MsgBox("El proceso término de forma satisfactoria", MsgBoxStyle.Information, Nothing)

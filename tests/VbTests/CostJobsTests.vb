@@ -345,6 +345,24 @@ Public Class CostJobsTests
         Assert.Equal(5.0, CDbl(Valor("SELECT costo FROM tblmovcostos WHERE ordprod='12A->OP'")))
     End Sub
 
+    ' M44008: order 12A of series O'N, its folio 12A->OP_O'N in both combos, is terminated as an
+    ' order without a series is.
+    <Fact>
+    Public Sub TerminarOrdenDeSerieConApostrofo()
+        DatosCierre(0)
+        Ejecuta("UPDATE planea_produccion SET seriedoc = 'O''N'")
+        Dim mensajes = Menu("M44008_Click", "frmCos09",
+            Function(f)
+                Busca(f, "cmbFolioInicio").Text = "12A->OP_O'N"
+                Busca(f, "cmbFolioFin").Text = "12A->OP_O'N"
+                CType(Busca(f, "btnTerminar"), Button).PerformClick()
+                Return True
+            End Function)
+
+        Assert.Equal({"El proceso término de forma satisfactoria"}, mensajes)
+        Assert.Equal(1.0, CDbl(Valor("SELECT bcierrecos FROM planea_produccion WHERE orden=12")))
+    End Sub
+
     <Fact>
     Public Sub ReabrirOrdenCerrada()
         DatosCierre(1)
