@@ -196,6 +196,11 @@ Partial Public Class ClsFuncionesTK
                         dcost = ICLSdevuelveDts.DevuelveValor("CCOSTO", "admCapasProducto", "where CIDPRODUCTO=" & i.producto("CIDPRODU01").ToString.Trim() & " order by CFECHA desc", "S").Trim()
 
                     End If
+                    If dcost <> "NULL" Then
+                        dtMatPrima.Rows(nLinea)("CostoMC") = FormatNumber(CDbl(dcost), ndecimal, TriState.True, TriState.False, TriState.False)
+                    Else
+                        dtMatPrima.Rows(nLinea)("CostoMC") = "0.00"
+                    End If
                 Else                                    '--------Producto semiterminado
                     If (tipoCos = False) Then   '-------Contable
                         Dim costoC As String = ICLSdevuelveDts.DevuelveValor("Costo", "tblcostosetks", "WHERE Cidprodu01=" & i.producto("CIDPRODU01").ToString.Trim(), "S").Trim()

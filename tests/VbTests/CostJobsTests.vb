@@ -531,6 +531,26 @@ Public Class CostJobsTests
         Assert.Equal("1,000.00", directo)
     End Sub
 
+    ' M44001 with the resin kept by layers (stock control 9): its cost is its last layer's, 3.50.
+    <Fact>
+    Public Sub SimuladorCosteaLaMateriaPrimaPorCapas()
+        DatosSimulador("Cj", 0)
+        Ejecuta("UPDATE admProductos SET CCONTROLEXISTENCIA = 9 WHERE CIDPRODUCTO = 2",
+                "INSERT INTO admCapasProducto (CIDCAPA, CIDALMACEN, CIDPRODUCTO, CFECHA, CCOSTO, CEXISTENCIA) VALUES (1, 1, 2, '20261201', 3.5, 100)")
+        Dim materias As New List(Of String)
+        Dim mensajes = Menu("M44001_Click_1", "FrmCos01", Simula(
+            Function(f)
+                Dim grid = CType(Busca(f, "dgvMateriaPrima"), DataGridView)
+                For i = 0 To grid.RowCount - 1
+                    materias.Add(String.Join("|", grid.Rows(i).Cells.Cast(Of DataGridViewCell).Select(Function(c) Convert.ToString(c.Value))))
+                Next
+                Return True
+            End Function))
+
+        Assert.Empty(mensajes)
+        Assert.Contains("RESINA|Resina PP|250.00|pz|3.50|875.00", materias)
+    End Sub
+
     ' M44001, Exportar after Calcular: the workbook goes on past the direct cost to the indirect
     ' concept's section, its cost of the cap's process.
     <Fact>
