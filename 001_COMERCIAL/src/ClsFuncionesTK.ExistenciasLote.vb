@@ -135,9 +135,11 @@ Partial Public Class ClsFuncionesTK
             LoteE = Trim(RowE1("CTEXTOEX02"))
             ExistenciasL = RowE1("CUNIDADES")
             AlmacenMovE = RowE1("cidalmacen")
-            ' If no entry rows exist, outflow rows are added unchanged, with positive units.
+            ' If no entry rows exist, the outflow row is added with its units taken from zero, so a
+            ' lot with only outflows of 4 and 3 ends at -7.
             If DtsMovtos2.Rows.Count = 0 Then
                 DtsMovtos2.ImportRow(RowE1)
+                DtsMovtos2.Rows(0)("CUNIDADES") = -ExistenciasL
             Else
                 Dim UnidadesS As Double = 0.0
                 Dim No_if_Salidas As Byte = 0

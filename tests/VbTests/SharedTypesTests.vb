@@ -160,4 +160,18 @@ Public Class ExistenciasLoteTests
         Assert.Equal(11.0, unidades("L1"))
         Assert.Equal(3.0, unidades("L2"))
     End Sub
+
+    ' A lot with transfer outflows of 4 and 3 and no entry yet stands at -7, not at 4 - 3.
+    <Fact>
+    Public Sub ExistenciasLote_SalidasSinEntradasRestanDeCero()
+        Empresa("LotesSal", "tblconceptostk", "mov_embarque")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CTIPOPRODUCTO) VALUES (1, 'P01', 'Producto 1', 1)",
+                "INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTO, CIDPRODUCTO, CIDALMACEN, CUNIDADES, CAFECTAEXISTENCIA, CTEXTOEXTRA2, CMOVTOOCULTO) VALUES " &
+                "(1, 0, 1, 1, 4, 2, 'L1', 1), (2, 0, 1, 1, 3, 2, 'L1', 1)")
+
+        Dim lotes As DataTable = New ClsFuncionesTK().ExistenciasLote(1, "1=1", 0, 0, "")
+
+        Assert.Equal(1, lotes.Rows.Count)
+        Assert.Equal(-7.0, CDbl(lotes.Rows(0)("CUNIDADES")))
+    End Sub
 End Class
