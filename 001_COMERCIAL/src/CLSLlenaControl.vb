@@ -370,10 +370,11 @@ Public Class CLSLlenaControl
                 ' PtrToStructure has already copied the data into todi, so the API buffer can be
                 ' freed before the fields are used.
                 NetApiBufferFree(ptodi)
-                ' The zone offset in minutes is subtracted from the minutes, and TimeSerial
-                ' carries the result into the hours. For example, 18:30 with an offset of 360
-                ' gives TimeSerial(18, -330, s), which is 12:30.
-                dDate = CDate(DateSerial(todi.tod_year, todi.tod_month, todi.tod_day) & " " & TimeSerial(todi.tod_hours, todi.tod_mins - todi.tod_timezone, todi.tod_secs))
+                ' The zone offset in minutes is subtracted from the minutes, and the TimeSpan
+                ' carries the result into the hours and the day. For example, 18:30 with an offset
+                ' of 360 gives 12:30 the same day, and 02:00 with an offset of 360 gives 20:00 the
+                ' day before.
+                dDate = DateSerial(todi.tod_year, todi.tod_month, todi.tod_day).Add(New TimeSpan(todi.tod_hours, todi.tod_mins - todi.tod_timezone, todi.tod_secs))
             End If
             ' A swallowed exception leaves the return value at its default, Date.MinValue, so
             ' callers see the same result as for a failed call.
