@@ -103,7 +103,7 @@ Partial Public Class FrmEmb01
             If Me.txtEstatus.Text = "1" Then
                 status = 2
 
-                If txtPwd.Text <> "admin" Or txtPwd.Text = "" Then
+                If txtPwd.Text <> claveAcceso Or txtPwd.Text = "" Then
                     MsgBox("La clave no es correcta", MsgBoxStyle.Information)
                     Exit Sub
                 End If

@@ -58,7 +58,7 @@ Partial Public Class FrmEmb01
                 End If
 
                 If txtEstatus.Text = "1" Then
-                    If txtPwd.Text <> "admin" Or txtPwd.Text = "" Then
+                    If txtPwd.Text <> claveAcceso Or txtPwd.Text = "" Then
                         MsgBox("Proporcione la contraseña correcta")
                         Label22.Visible = False
                         Exit Sub

@@ -416,7 +416,7 @@ Partial Public Class FrmEmb01
     ''' </summary>
     Private Sub tstSuspencion_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tstSuspencion.Click
         Try
-            If txtPwd.Text <> "admin" Or txtPwd.Text = "" Then
+            If txtPwd.Text <> claveAcceso Or txtPwd.Text = "" Then
                 MsgBox("Proporcione la contraseña correcta")
                 Exit Sub
             End If
@@ -436,7 +436,7 @@ Partial Public Class FrmEmb01
     ''' </summary>
     Private Sub txtPwd_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles txtPwd.KeyPress
         If e.KeyChar = ChrW(Keys.Enter) Then
-            If txtPwd.Text <> "admin" Or txtPwd.Text = "" Then
+            If txtPwd.Text <> claveAcceso Or txtPwd.Text = "" Then
                 MsgBox("Proporcione la contraseña correcta")
                 Label22.Visible = False
             Else

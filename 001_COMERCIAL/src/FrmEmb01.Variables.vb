@@ -24,6 +24,9 @@ Partial Public Class FrmEmb01
     ''' </summary>
     Dim parciales(4) As String
 
+    ' The access password that passes a released sheet (status 1), read when the form loads.
+    Dim claveAcceso As String = ""
+
     Public Sub New()
         InitializeComponent()
     End Sub

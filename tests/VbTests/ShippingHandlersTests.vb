@@ -90,6 +90,26 @@ Public Class ShippingHandlersTests
         Assert.Equal(2, CInt(Valor("SELECT estatus FROM doc_embarque WHERE folio=41")))
     End Sub
 
+    ' Suspensión with the access password the company keeps (tblconceptostk 5004) changed to x7: x7
+    ' passes, admin no longer does.
+    <Fact>
+    Public Sub HojaDeEmbarque_SuspensionTomaLaClaveDeLaEmpresa()
+        Embarques("EmbClaveEmpresa", 1)
+        Ejecuta("INSERT INTO tblconceptostk (ident, clave, descrip, depto, ctipodoc, valida) VALUES (1, 'x7', 'Contraseña de la hoja de embarque', 'Embarques', 5004, 0)")
+        Dim mensajes As New List(Of String), conAdmin As Integer
+        DesdeMenu("M32003", Sub(f)
+                                Abre(f, "41")
+                                Control(Of TextBox)(f, "txtPwd").Text = "admin"
+                                Pulsa(f, "tstSuspencion")
+                                conAdmin = CInt(Valor("SELECT estatus FROM doc_embarque WHERE folio=41"))
+                                Control(Of TextBox)(f, "txtPwd").Text = "x7"
+                                Pulsa(f, "tstSuspencion")
+                            End Sub, mensajes)
+        Assert.Equal({"Proporcione la contraseña correcta"}, mensajes)
+        Assert.Equal(1, conAdmin)
+        Assert.Equal(2, CInt(Valor("SELECT estatus FROM doc_embarque WHERE folio=41")))
+    End Sub
+
     ' Imprimir: the report window gets the lines of the shipment on the sheet, not those of another.
     <Fact>
     Public Sub HojaDeEmbarque_ImprimirDaLaHojaAlReporte()
