@@ -134,7 +134,7 @@ Public Class CLSMovimiento
     Public Function Delete(ByVal LlaveDocto) As Object
         Delete = (lError = 0)
         Dim iDocumento As SDK_ADMW.tLlaveDocto = LlaveDocto
-        If fBuscarIdMovimiento(idMovimiento) = 1 Then
+        If fBuscarIdMovimiento(idMovimiento) = 0 Then
             Delete = (lError = fEditarMovimiento())
             If Delete = True Then
                 Delete = (lError = fSetDatoMovimiento("Cunidades", "0"))
@@ -170,11 +170,11 @@ Public Class CLSMovimiento
 
         Update = (lError = 0)
         Update = (lError = fBuscarIdMovimiento(idMovimiento))
-        If (Update = 1) Then
+        If (Update <> 0) Then
             Update = lError = fEditarMovimiento()
-            If (Update = 0) Then
+            If (Update <> 0) Then
                 Update = (lError = fSetDatoMovimiento(campo, valor))
-                If (Update = 0) Then
+                If (Update <> 0) Then
                     Update = (lError = fGuardaMovimiento())
                     Afecta(LlaveDocto)
                 End If
