@@ -127,14 +127,16 @@ Partial Public Class ClsFuncionesSDK
                         Dim factconv As Double
                         If CDbl(iclsDevuelveDts.DevuelveValor("valor", "tblconfiguraciontk", "WHERE ident=42 and ctipodoc=102", "I")) = 2 Then
                             If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                                factconv = iclsDevuelveDts.DevuelveValor("UC.factconv", "sustitucionmulti SM inner join MGW10005 M05 on SM.idprodh=M05.CIDPRODU01 inner join unidad_conversion UC on SM.idprodp=UC.cidprodu01", "where M05.CCODIGOP01='" & codigoProducto & "'", "I")
+                                Dim dtFactor As DataTable = ConsultaParametros.Consulta("SELECT UC.factconv FROM sustitucionmulti SM inner join MGW10005 M05 on SM.idprodh=M05.CIDPRODU01 inner join unidad_conversion UC on SM.idprodp=UC.cidprodu01 where M05.CCODIGOP01=?", codigoProducto)
+                                factconv = If(dtFactor.Rows.Count > 0 AndAlso Not IsDBNull(dtFactor.Rows(0)(0)), CDbl(dtFactor.Rows(0)(0)), 0)
                                 If factconv > 0 Then
                                     unid = CDbl(DgvMovimiento.Item("cant", i).Value) * factconv
                                 Else
                                     unid = DgvMovimiento.Item("cant", i).Value
                                 End If
                             Else
-                                factconv = iclsDevuelveDts.DevuelveValor("UC.factconv", "sustitucionmulti SM inner join admProductos M05 on SM.idprodh=M05.CIDPRODUCTO inner join unidad_conversion UC on SM.idprodp=UC.cidprodu01", "where M05.CCODIGOPRODUCTO='" & codigoProducto & "'", "I")
+                                Dim dtFactor As DataTable = ConsultaParametros.Consulta("SELECT UC.factconv FROM sustitucionmulti SM inner join admProductos M05 on SM.idprodh=M05.CIDPRODUCTO inner join unidad_conversion UC on SM.idprodp=UC.cidprodu01 where M05.CCODIGOPRODUCTO=?", codigoProducto)
+                                factconv = If(dtFactor.Rows.Count > 0 AndAlso Not IsDBNull(dtFactor.Rows(0)(0)), CDbl(dtFactor.Rows(0)(0)), 0)
                                 If factconv > 0 Then
                                     unid = CDbl(DgvMovimiento.Item("cant", i).Value) * factconv
                                 Else
@@ -149,9 +151,11 @@ Partial Public Class ClsFuncionesSDK
                     End If
                     Dim control As String = ""
                     If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                        control = iclsDevuelveDts.DevuelveValor("CCONTROL01", "mgw10005", "where CCODIGOP01='" & codigoProducto & "'", "S").Trim()
+                        Dim dtControl As DataTable = ConsultaParametros.Consulta("SELECT CCONTROL01 FROM mgw10005 where CCODIGOP01=?", codigoProducto)
+                        control = If(dtControl.Rows.Count > 0, Convert.ToString(dtControl.Rows(0)(0)).Trim(), "NULL")
                     Else
-                        control = iclsDevuelveDts.DevuelveValor("CCONTROLEXISTENCIA", "admProductos", "where CCODIGOPRODUCTO='" & codigoProducto & "'", "S").Trim()
+                        Dim dtControl As DataTable = ConsultaParametros.Consulta("SELECT CCONTROLEXISTENCIA FROM admProductos where CCODIGOPRODUCTO=?", codigoProducto)
+                        control = If(dtControl.Rows.Count > 0, Convert.ToString(dtControl.Rows(0)(0)).Trim(), "NULL")
                     End If
 
                     movim.aCodAlmacen = alm
@@ -169,7 +173,8 @@ Partial Public Class ClsFuncionesSDK
                     If DgvMovimiento.Columns.Contains("Column4") AndAlso Trim(DgvMovimiento.Item("Column4", i).Value) = "DEV" Then
                         If (control = "17" Or control = "9" Or control = "4" Or control = "3") Then
                             If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                                Dim numplaneas = iclsDevuelveDts.DevuelveValor("seccion", "planea_produccion INNER JOIN mgw10005 ON planea_produccion.idprodu01 = mgw10005.cidprodu01 ", "WHERE IIF(seriedoc='',LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc)),LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc+'_'+seriedoc)))= '" & lote & "' and ccodigop01 ='" & codigoProducto & "'", "I")
+                                Dim dtPlaneas As DataTable = ConsultaParametros.Consulta("SELECT seccion FROM planea_produccion INNER JOIN mgw10005 ON planea_produccion.idprodu01 = mgw10005.cidprodu01 WHERE IIF(seriedoc='',LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc)),LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc+'_'+seriedoc)))= ? and ccodigop01 =?", lote, codigoProducto)
+                                Dim numplaneas = If(dtPlaneas.Rows.Count > 0 AndAlso Not IsDBNull(dtPlaneas.Rows(0)(0)), CDbl(dtPlaneas.Rows(0)(0)), 0)
                                 If numplaneas > 2 Then
                                     Dim hoyf As DateTime = Now
                                     Dim costoProm As Double = 0
@@ -180,7 +185,8 @@ Partial Public Class ClsFuncionesSDK
                                 Else
                                 End If
                             Else
-                                Dim numplaneas = iclsDevuelveDts.DevuelveValor("pp.seccion", "planea_produccion pp INNER JOIN admProductos p ON pp.idprodu01 = p.cidproducto ", "WHERE CASE WHEN (pp.seriedoc='' or pp.seriedoc IS NULL) THEN RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc)) ELSE RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc))+'_'+RTRIM(LTRIM(pp.seriedoc)) END = '" & lote & "' and p.ccodigoproducto ='" & codigoProducto & "'", "I")
+                                Dim dtPlaneas As DataTable = ConsultaParametros.Consulta("SELECT pp.seccion FROM planea_produccion pp INNER JOIN admProductos p ON pp.idprodu01 = p.cidproducto WHERE CASE WHEN (pp.seriedoc='' or pp.seriedoc IS NULL) THEN RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc)) ELSE RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc))+'_'+RTRIM(LTRIM(pp.seriedoc)) END = ? and p.ccodigoproducto =?", lote, codigoProducto)
+                                Dim numplaneas = If(dtPlaneas.Rows.Count > 0 AndAlso Not IsDBNull(dtPlaneas.Rows(0)(0)), CDbl(dtPlaneas.Rows(0)(0)), 0)
                                 If numplaneas > 2 Then
                                     Dim costoProm As Double = 0
                                     For Each iclsC In OdbConnection.lstCapas
@@ -191,9 +197,11 @@ Partial Public Class ClsFuncionesSDK
                             End If
                         Else
                             If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                                movim.aCosto = iClsFuncionesTK.dCostoMP(iclsDevuelveDts.DevuelveValor("cidprodu01", "mgw10005", "where CCODIGOP01='" & codigoProducto & "'", "S").Trim(), alm)
+                                Dim dtIdProd As DataTable = ConsultaParametros.Consulta("SELECT cidprodu01 FROM mgw10005 where CCODIGOP01=?", codigoProducto)
+                                movim.aCosto = iClsFuncionesTK.dCostoMP(If(dtIdProd.Rows.Count > 0, Convert.ToString(dtIdProd.Rows(0)(0)).Trim(), "NULL"), alm)
                             Else
-                                movim.aCosto = iClsFuncionesTK.dCostoMP(iclsDevuelveDts.DevuelveValor("cidproducto", "admProductos", "where CCODIGOPRODUCTO='" & codigoProducto & "'", "S").Trim(), alm)
+                                Dim dtIdProd As DataTable = ConsultaParametros.Consulta("SELECT cidproducto FROM admProductos where CCODIGOPRODUCTO=?", codigoProducto)
+                                movim.aCosto = iClsFuncionesTK.dCostoMP(If(dtIdProd.Rows.Count > 0, Convert.ToString(dtIdProd.Rows(0)(0)).Trim(), "NULL"), alm)
                             End If
                         End If
                     Else
@@ -228,7 +236,8 @@ Partial Public Class ClsFuncionesSDK
                         If (control = "17" Or control = "9" Or control = "4") Then
                             Dim series As New SDK_ADMW.tSeriesCapas
                             For l = 0 To OdbConnection.lstCapas.Count - 1
-                                Dim iCon As String = iclsDevuelveDts.DevuelveValor("factconv", "unidad_conversion", "WHERE Codigop='" + codigoProducto + "'", "S")
+                                Dim dtCon As DataTable = ConsultaParametros.Consulta("SELECT factconv FROM unidad_conversion WHERE Codigop=?", codigoProducto)
+                                Dim iCon As String = If(dtCon.Rows.Count > 0 AndAlso Convert.ToString(dtCon.Rows(0)(0)) <> "", Trim(dtCon.Rows(0)(0).ToString), "NULL")
                                 Dim idunidad As Double
                                 If iCon <> "NULL" Then
                                     idunidad = CDbl(FormatNumber(CDbl(iCon) * OdbConnection.lstCapas.Item(l).dUnidades, OdbConnection.iDecimalesUnidades, TriState.False, TriState.False, TriState.False))
@@ -302,9 +311,11 @@ Partial Public Class ClsFuncionesSDK
                     If DgvMovimiento.Columns.Contains("idPadre") Then
                         Dim PPR As Integer
                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                            PPR = CInt(iclsDevuelveDts.DevuelveValor("idprodhijo", "subproducto SP inner join mgw10005 M05 on SP.idprodhijo=M05.CIDPRODU01", " where CCODIGOP01='" & DgvMovimiento.Item("Codigo", i).Value & "' and idprodpadr=" & DgvMovimiento.Item("idPadre", i).Value, "I"))
+                            Dim dtHijo As DataTable = ConsultaParametros.Consulta("SELECT idprodhijo FROM subproducto SP inner join mgw10005 M05 on SP.idprodhijo=M05.CIDPRODU01 where CCODIGOP01=? and idprodpadr=?", DgvMovimiento.Item("Codigo", i).Value, CInt(DgvMovimiento.Item("idPadre", i).Value))
+                            PPR = If(dtHijo.Rows.Count > 0 AndAlso Not IsDBNull(dtHijo.Rows(0)(0)), CInt(dtHijo.Rows(0)(0)), 0)
                         Else
-                            PPR = CInt(iclsDevuelveDts.DevuelveValor("idprodhijo", "subproducto SP inner join admProductos M05 on SP.idprodhijo=M05.CIDPRODUCTO", "where CCODIGOPRODUCTO='" & DgvMovimiento.Item("Codigo", i).Value & "' and idprodpadr=" & DgvMovimiento.Item("idPadre", i).Value, "I"))
+                            Dim dtHijo As DataTable = ConsultaParametros.Consulta("SELECT idprodhijo FROM subproducto SP inner join admProductos M05 on SP.idprodhijo=M05.CIDPRODUCTO where CCODIGOPRODUCTO=? and idprodpadr=?", DgvMovimiento.Item("Codigo", i).Value, CInt(DgvMovimiento.Item("idPadre", i).Value))
+                            PPR = If(dtHijo.Rows.Count > 0 AndAlso Not IsDBNull(dtHijo.Rows(0)(0)), CInt(dtHijo.Rows(0)(0)), 0)
                         End If
                         If PPR = 0 Then
                             PPR = CInt(DgvMovimiento.Item("idPadre", i).Value)
@@ -332,10 +343,12 @@ Partial Public Class ClsFuncionesSDK
                     Else
                         Dim idpp As String = Nothing
                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                            idpp = iclsDevuelveDts.DevuelveValor("cidprodu01", "mgw10005", "WHERE ccodigop01='" & DgvMovimiento.Item("Codigo", i).Value & "'", "S")
+                            Dim dtIdpp As DataTable = ConsultaParametros.Consulta("SELECT cidprodu01 FROM mgw10005 WHERE ccodigop01=?", DgvMovimiento.Item("Codigo", i).Value)
+                            idpp = If(dtIdpp.Rows.Count > 0 AndAlso Convert.ToString(dtIdpp.Rows(0)(0)) <> "", Trim(dtIdpp.Rows(0)(0).ToString), "NULL")
                             iClsManttoTablas.operacion("UPDATE MGW10010 SET cimporte04=" & idpp & " WHERE cidmovim01=" & opcion)
                         Else
-                            idpp = iclsDevuelveDts.DevuelveValor("CIDPRODUCTO", "admproductos", "where CCODIGOPRODUCTO='" & If(DgvMovimiento.Columns.Contains("CodigoPro"), DgvMovimiento.Item("CodigoPro", i).Value, codigoProducto) & "'", "S")
+                            Dim dtIdpp As DataTable = ConsultaParametros.Consulta("SELECT CIDPRODUCTO FROM admproductos where CCODIGOPRODUCTO=?", If(DgvMovimiento.Columns.Contains("CodigoPro"), DgvMovimiento.Item("CodigoPro", i).Value, codigoProducto))
+                            idpp = If(dtIdpp.Rows.Count > 0 AndAlso Convert.ToString(dtIdpp.Rows(0)(0)) <> "", Trim(dtIdpp.Rows(0)(0).ToString), "NULL")
                             iClsManttoTablas.operacion("UPDATE admmovimientos SET cimporteextra4=" & idpp & " WHERE cidmovimiento=" & opcion)
                         End If
                     End If
@@ -345,10 +358,12 @@ Partial Public Class ClsFuncionesSDK
                     If DgvMovimiento.Columns.Contains("Column4") AndAlso Trim(DgvMovimiento.Item("Column4", i).Value) = "DEV" Then
                         Dim costo As Double
                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                            Dim numplaneas = iclsDevuelveDts.DevuelveValor("seccion", "planea_produccion INNER JOIN mgw10005 ON planea_produccion.idprodu01 = mgw10005.cidprodu01 ", "WHERE IIF(seriedoc='',LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc)),LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc+'_'+seriedoc)))= '" & lote & "' and ccodigop01 ='" & codigoProducto & "'", "I")
+                            Dim dtPlaneas As DataTable = ConsultaParametros.Consulta("SELECT seccion FROM planea_produccion INNER JOIN mgw10005 ON planea_produccion.idprodu01 = mgw10005.cidprodu01 WHERE IIF(seriedoc='',LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc)),LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc+'_'+seriedoc)))= ? and ccodigop01 =?", lote, codigoProducto)
+                            Dim numplaneas = If(dtPlaneas.Rows.Count > 0 AndAlso Not IsDBNull(dtPlaneas.Rows(0)(0)), CDbl(dtPlaneas.Rows(0)(0)), 0)
                             If numplaneas > 2 Then
                                 Dim hoyf As DateTime = Now
-                                Dim lista As Double = iclsDevuelveDts.DevuelveValor("cultimoc01", "mgw10017 INNER JOIN mgw10005 ON mgw10017.cidprodu01 = mgw10005.cidprodu01 ", " WHERE ccodigop01 = '" & codigoProducto & "'  AND cidalmacen=0 AND cfechaco01<=" & hoyf.ToString("{^yyyy/MM/dd}") & " order BY cfechaco01 desc ", "S")
+                                Dim dtLista As DataTable = ConsultaParametros.Consulta("SELECT cultimoc01 FROM mgw10017 INNER JOIN mgw10005 ON mgw10017.cidprodu01 = mgw10005.cidprodu01 WHERE ccodigop01 = ?  AND cidalmacen=0 AND cfechaco01<=" & hoyf.ToString("{^yyyy/MM/dd}") & " order BY cfechaco01 desc ", codigoProducto)
+                                Dim lista As Double = If(dtLista.Rows.Count > 0 AndAlso Convert.ToString(dtLista.Rows(0)(0)) <> "", Trim(dtLista.Rows(0)(0).ToString), "NULL")
                                 costo = lista
                             Else
                                 costo = CDbl(iclsDevuelveDts.DevuelveValor("ccostoca01", "mgw10010", "WHERE cidmovim01=" & opcion, "S"))
@@ -426,15 +441,15 @@ Partial Public Class ClsFuncionesSDK
                         End If
                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
                             If Trim(DgvMovimiento.Item(DgvMovimiento.ColumnCount - 1, a).Value) = "DEV" Then
-                                iClsManttoTablas.operacion("UPDATE Mgw10010 SET Ctextoex01='" & almMov & "',Cimporte02=" & id & ",Ctextoex03='" & user & "',Ctextoex02='" & alm1 & "',Cimporte03=" & codser & ",cobserva01='" & DgvMovimiento.Item(DgvMovimiento.ColumnCount - 5, a).Value & "' WHERE Cidmovim01=" & idMovimientos(a))
+                                ConsultaParametros.Ejecuta("UPDATE Mgw10010 SET Ctextoex01=?,Cimporte02=" & id & ",Ctextoex03=?,Ctextoex02=?,Cimporte03=" & codser & ",cobserva01=? WHERE Cidmovim01=" & idMovimientos(a), almMov, user, alm1, Convert.ToString(DgvMovimiento.Item(DgvMovimiento.ColumnCount - 5, a).Value))
                             Else
-                                iClsManttoTablas.operacion("UPDATE Mgw10010 SET Ctextoex01='" & almMov & "',Cimporte02=" & id & ",Ctextoex03='" & user & "',Ctextoex02='" & alm1 & "',Cimporte03=" & codser & ",cobserva01='" & DgvMovimiento.Item(DgvMovimiento.ColumnCount - 1, a).Value & "' WHERE Cidmovim01=" & idMovimientos(a))
+                                ConsultaParametros.Ejecuta("UPDATE Mgw10010 SET Ctextoex01=?,Cimporte02=" & id & ",Ctextoex03=?,Ctextoex02=?,Cimporte03=" & codser & ",cobserva01=? WHERE Cidmovim01=" & idMovimientos(a), almMov, user, alm1, Convert.ToString(DgvMovimiento.Item(DgvMovimiento.ColumnCount - 1, a).Value))
                             End If
                         Else
                             If Trim(DgvMovimiento.Item(DgvMovimiento.ColumnCount - 1, a).Value) = "DEV" Then
-                                iClsManttoTablas.operacion("UPDATE admMovimientos SET CTEXTOEXTRA1='" & almMov & "',CIMPORTEEXTRA2=" & id & ",CTEXTOEXTRA3='" & user & "',CTEXTOEXTRA2='" & alm1 & "',CIMPORTEEXTRA3=" & codser & ",COBSERVAMOV='" & DgvMovimiento.Item(DgvMovimiento.ColumnCount - 2, a).Value & "' WHERE CIDMOVIMIENTO=" & idMovimientos(a))
+                                ConsultaParametros.Ejecuta("UPDATE admMovimientos SET CTEXTOEXTRA1=?,CIMPORTEEXTRA2=" & id & ",CTEXTOEXTRA3=?,CTEXTOEXTRA2=?,CIMPORTEEXTRA3=" & codser & ",COBSERVAMOV=? WHERE CIDMOVIMIENTO=" & idMovimientos(a), almMov, user, alm1, Convert.ToString(DgvMovimiento.Item(DgvMovimiento.ColumnCount - 2, a).Value))
                             Else
-                                iClsManttoTablas.operacion("UPDATE admMovimientos SET CTEXTOEXTRA1='" & almMov & "',CIMPORTEEXTRA2=" & id & ",CTEXTOEXTRA3='" & user & "',CTEXTOEXTRA2='" & alm1 & "',CIMPORTEEXTRA3=" & codser & ",COBSERVAMOV='" & DgvMovimiento.Item(DgvMovimiento.ColumnCount - 1, a).Value & "' WHERE CIDMOVIMIENTO=" & idMovimientos(a))
+                                ConsultaParametros.Ejecuta("UPDATE admMovimientos SET CTEXTOEXTRA1=?,CIMPORTEEXTRA2=" & id & ",CTEXTOEXTRA3=?,CTEXTOEXTRA2=?,CIMPORTEEXTRA3=" & codser & ",COBSERVAMOV=? WHERE CIDMOVIMIENTO=" & idMovimientos(a), almMov, user, alm1, Convert.ToString(DgvMovimiento.Item(DgvMovimiento.ColumnCount - 1, a).Value))
                             End If
                         End If
                         Dim iddoctoCon As String
@@ -512,9 +527,9 @@ Partial Public Class ClsFuncionesSDK
                     End If
                 Next
                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                    iClsManttoTablas.operacion("UPDATE mgw10008 SET cobserva01='" & sObserv & "' WHERE ciddocum01=" & idDocumento)
+                    ConsultaParametros.Ejecuta("UPDATE mgw10008 SET cobserva01=? WHERE ciddocum01=" & idDocumento, sObserv)
                 Else
-                    iClsManttoTablas.operacion("UPDATE admDocumentos SET COBSERVACIONES='" & sObserv & "' WHERE CIDDOCUMENTO=" & idDocumento)
+                    ConsultaParametros.Ejecuta("UPDATE admDocumentos SET COBSERVACIONES=? WHERE CIDDOCUMENTO=" & idDocumento, sObserv)
                 End If
                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
                     Afecta(Llave)

@@ -50,26 +50,36 @@ Partial Public Class ClsFuncionesSDK
                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
                     If bBanAuto = 1 Then
                         Dim cadenaConsulta As String = "Cprecio1" 'Consulto el precio normal
-                        precio = iclsDevuelveDts.DevuelveValor(cadenaConsulta, "Mgw10005", "WHERE Ccodigop01 = '" & Trim(DgvMovimiento.Item("codigo", i).Value) & "'", "I")
-                        costoCaptura = iclsDevuelveDts.DevuelveValor("Ccostoes01", "Mgw10005", "WHERE Ccodigop01 = '" & Trim(DgvMovimiento.Item("codigo", i).Value) & "'", "I")
+                        Dim dtPrecio As DataTable = ConsultaParametros.Consulta("SELECT " & cadenaConsulta & " FROM Mgw10005 WHERE Ccodigop01 = ?", Trim(DgvMovimiento.Item("codigo", i).Value))
+                        precio = If(dtPrecio.Rows.Count > 0 AndAlso Not IsDBNull(dtPrecio.Rows(0)(0)), CDbl(dtPrecio.Rows(0)(0)), 0)
+                        Dim dtCosto As DataTable = ConsultaParametros.Consulta("SELECT Ccostoes01 FROM Mgw10005 WHERE Ccodigop01 = ?", Trim(DgvMovimiento.Item("codigo", i).Value))
+                        costoCaptura = If(dtCosto.Rows.Count > 0 AndAlso Not IsDBNull(dtCosto.Rows(0)(0)), CDbl(dtCosto.Rows(0)(0)), 0)
                     Else
                         Dim cadenaConsulta As String = "Cprecio1" 'Consulto el precio normal
-                        precio = iclsDevuelveDts.DevuelveValor(cadenaConsulta, "Mgw10005", "WHERE Ccodigop01 = '" & Trim(DgvMovimiento.Item("CodigoAuto", i).Value) & "'", "I")
-                        costoCaptura = iclsDevuelveDts.DevuelveValor("Ccostoes01", "Mgw10005", "WHERE Ccodigop01 = '" & Trim(DgvMovimiento.Item("CodigoAuto", i).Value) & "'", "I")
+                        Dim dtPrecio As DataTable = ConsultaParametros.Consulta("SELECT " & cadenaConsulta & " FROM Mgw10005 WHERE Ccodigop01 = ?", Trim(DgvMovimiento.Item("CodigoAuto", i).Value))
+                        precio = If(dtPrecio.Rows.Count > 0 AndAlso Not IsDBNull(dtPrecio.Rows(0)(0)), CDbl(dtPrecio.Rows(0)(0)), 0)
+                        Dim dtCosto As DataTable = ConsultaParametros.Consulta("SELECT Ccostoes01 FROM Mgw10005 WHERE Ccodigop01 = ?", Trim(DgvMovimiento.Item("CodigoAuto", i).Value))
+                        costoCaptura = If(dtCosto.Rows.Count > 0 AndAlso Not IsDBNull(dtCosto.Rows(0)(0)), CDbl(dtCosto.Rows(0)(0)), 0)
                     End If
                 ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
                     If bBanAuto = 1 Then
                         Dim cadenaConsulta As String = "CPRECIO1" 'Consulto el precio normal
-                        precio = iclsDevuelveDts.DevuelveValor(cadenaConsulta, "admProductos", "WHERE CCODIGOPRODUCTO = '" & Trim(DgvMovimiento.Item("codigo", i).Value) & "'", "I")
-                        costoCaptura = iclsDevuelveDts.DevuelveValor("CCOSTOESTANDAR", "admProductos", "WHERE CCODIGOPRODUCTO = '" & Trim(DgvMovimiento.Item("codigo", i).Value) & "'", "I")
+                        Dim dtPrecio As DataTable = ConsultaParametros.Consulta("SELECT " & cadenaConsulta & " FROM admProductos WHERE CCODIGOPRODUCTO = ?", Trim(DgvMovimiento.Item("codigo", i).Value))
+                        precio = If(dtPrecio.Rows.Count > 0 AndAlso Not IsDBNull(dtPrecio.Rows(0)(0)), CDbl(dtPrecio.Rows(0)(0)), 0)
+                        Dim dtCosto As DataTable = ConsultaParametros.Consulta("SELECT CCOSTOESTANDAR FROM admProductos WHERE CCODIGOPRODUCTO = ?", Trim(DgvMovimiento.Item("codigo", i).Value))
+                        costoCaptura = If(dtCosto.Rows.Count > 0 AndAlso Not IsDBNull(dtCosto.Rows(0)(0)), CDbl(dtCosto.Rows(0)(0)), 0)
                     Else
                         Dim cadenaConsulta As String = "CPRECIO1" 'Consulto el precio normal
-                        precio = iclsDevuelveDts.DevuelveValor(cadenaConsulta, "admProductos", "WHERE CCODIGOPRODUCTO = '" & Trim(DgvMovimiento.Item("CodigoAuto", i).Value) & "'", "I")
-                        costoCaptura = iclsDevuelveDts.DevuelveValor("CCOSTOESTANDAR", "admProductos", "WHERE CCODIGOPRODUCTO = '" & Trim(DgvMovimiento.Item("CodigoAuto", i).Value) & "'", "I")
+                        Dim dtPrecio As DataTable = ConsultaParametros.Consulta("SELECT " & cadenaConsulta & " FROM admProductos WHERE CCODIGOPRODUCTO = ?", Trim(DgvMovimiento.Item("CodigoAuto", i).Value))
+                        precio = If(dtPrecio.Rows.Count > 0 AndAlso Not IsDBNull(dtPrecio.Rows(0)(0)), CDbl(dtPrecio.Rows(0)(0)), 0)
+                        Dim dtCosto As DataTable = ConsultaParametros.Consulta("SELECT CCOSTOESTANDAR FROM admProductos WHERE CCODIGOPRODUCTO = ?", Trim(DgvMovimiento.Item("CodigoAuto", i).Value))
+                        costoCaptura = If(dtCosto.Rows.Count > 0 AndAlso Not IsDBNull(dtCosto.Rows(0)(0)), CDbl(dtCosto.Rows(0)(0)), 0)
                     End If
                 Else
-                    precio = iclsDevuelveDts.DevuelveValor("PriceList", "orgProduct", "Where ProductKey = '" & Trim(DgvMovimiento.Item("codigo", i).Value) & "'", "I")
-                    costoCaptura = iclsDevuelveDts.DevuelveValor("CostPrice", "orgProduct", "Where ProductKey = '" & Trim(DgvMovimiento.Item("codigo", i).Value) & "'", "I")
+                    Dim dtPrecio As DataTable = ConsultaParametros.Consulta("SELECT PriceList FROM orgProduct Where ProductKey = ?", Trim(DgvMovimiento.Item("codigo", i).Value))
+                    precio = If(dtPrecio.Rows.Count > 0 AndAlso Not IsDBNull(dtPrecio.Rows(0)(0)), CDbl(dtPrecio.Rows(0)(0)), 0)
+                    Dim dtCosto As DataTable = ConsultaParametros.Consulta("SELECT CostPrice FROM orgProduct Where ProductKey = ?", Trim(DgvMovimiento.Item("codigo", i).Value))
+                    costoCaptura = If(dtCosto.Rows.Count > 0 AndAlso Not IsDBNull(dtCosto.Rows(0)(0)), CDbl(dtCosto.Rows(0)(0)), 0)
 
                 End If
                 If bBanAuto = 1 Then
@@ -118,16 +128,22 @@ Partial Public Class ClsFuncionesSDK
                     DocExt = Trim(DgvMovimiento.Item("DocExt", i).Value)
                 Else
                     If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                        idProd1 = iclsDevuelveDts.DevuelveValor("cidprodu01", "mgw10005", "WHERE ccodigop01='" & CodigoAux & "'", "S").Trim
-                        idAlm1 = iclsDevuelveDts.DevuelveValor("cidalmacen", "mgw10003", "WHERE ccodigoa01='" & almacen & "'", "S").Trim
+                        Dim dtProd As DataTable = ConsultaParametros.Consulta("SELECT cidprodu01 FROM mgw10005 WHERE ccodigop01=?", CodigoAux)
+                        idProd1 = If(dtProd.Rows.Count > 0 AndAlso Convert.ToString(dtProd.Rows(0)(0)) <> "", Trim(dtProd.Rows(0)(0).ToString), "NULL")
+                        Dim dtAlm As DataTable = ConsultaParametros.Consulta("SELECT cidalmacen FROM mgw10003 WHERE ccodigoa01=?", almacen)
+                        idAlm1 = If(dtAlm.Rows.Count > 0 AndAlso Convert.ToString(dtAlm.Rows(0)(0)) <> "", Trim(dtAlm.Rows(0)(0).ToString), "NULL")
                         idUnidad = iclsDevuelveDts.DevuelveValor("cidunidad", "mgw10026", "WHERE cabrevia01='" & Trim(DgvMovimiento.Item("Column18", i).Value) & "'", "S")
                     ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
-                        idProd1 = iclsDevuelveDts.DevuelveValor("CIDPRODUCTO", "admProductos", "WHERE CCODIGOPRODUCTO='" & CodigoAux & "'", "S").Trim
-                        idAlm1 = iclsDevuelveDts.DevuelveValor("CIDALMACEN", "admAlmacenes", "WHERE CCODIGOALMACEN='" & almacen & "'", "S").Trim
+                        Dim dtProd As DataTable = ConsultaParametros.Consulta("SELECT CIDPRODUCTO FROM admProductos WHERE CCODIGOPRODUCTO=?", CodigoAux)
+                        idProd1 = If(dtProd.Rows.Count > 0 AndAlso Convert.ToString(dtProd.Rows(0)(0)) <> "", Trim(dtProd.Rows(0)(0).ToString), "NULL")
+                        Dim dtAlm As DataTable = ConsultaParametros.Consulta("SELECT CIDALMACEN FROM admAlmacenes WHERE CCODIGOALMACEN=?", almacen)
+                        idAlm1 = If(dtAlm.Rows.Count > 0 AndAlso Convert.ToString(dtAlm.Rows(0)(0)) <> "", Trim(dtAlm.Rows(0)(0).ToString), "NULL")
                         idUnidad = iclsDevuelveDts.DevuelveValor("CIDUNIDAD", "admUnidadesMedidaPeso", "WHERE CABREVIATURA='" & Trim(DgvMovimiento.Item("Column18", i).Value) & "'", "S")
                     Else
-                        idProd1 = iclsDevuelveDts.DevuelveValor("ProductID", "orgProduct", "WHERE ProductKey='" & CodigoAux & "'", "S").Trim
-                        idAlm1 = iclsDevuelveDts.DevuelveValor("DepotID", "orgDepot", "WHERE DepotID='" & almacen & "'", "S").Trim
+                        Dim dtProd As DataTable = ConsultaParametros.Consulta("SELECT ProductID FROM orgProduct WHERE ProductKey=?", CodigoAux)
+                        idProd1 = If(dtProd.Rows.Count > 0 AndAlso Convert.ToString(dtProd.Rows(0)(0)) <> "", Trim(dtProd.Rows(0)(0).ToString), "NULL")
+                        Dim dtAlm As DataTable = ConsultaParametros.Consulta("SELECT DepotID FROM orgDepot WHERE DepotID=?", almacen)
+                        idAlm1 = If(dtAlm.Rows.Count > 0 AndAlso Convert.ToString(dtAlm.Rows(0)(0)) <> "", Trim(dtAlm.Rows(0)(0).ToString), "NULL")
                         idUnidad = iclsDevuelveDts.DevuelveValor("ComboID", "engRefCombo", "WHERE ItemValue='" & Trim(DgvMovimiento.Item("Column18", i).Value) & "'", "S")
                     End If
                     lote = Trim(DgvMovimiento.Item("Column23", i).Value)

@@ -75,6 +75,23 @@ Public Class HostDocumentTests
         Assert.Equal(1, CInt(Valor("SELECT edotrans FROM transacciodocto")))
     End Sub
 
+    ' M34005 "Entradas Administrativas": a product whose code holds a quote (TUBO-1/2') is saved as
+    ' any other, into the warehouse typed.
+    <Fact>
+    Public Sub EntradaAdministrativaGuardaUnProductoConComillaEnSuCodigo()
+        Empresa()
+        Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE) VALUES (60, '32', 'Entrada', 32)")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CSTATUSPRODUCTO, CIDUNIDADBASE, CTIPOPRODUCTO) VALUES (4, 'TUBO-1/2''', 'Tubo 1/2''', 1, 1, 1)")
+        Dim aviso As String = Nothing
+        Abre("M34005", Sub(f)
+                           CapturaYGuarda(f, "32", {({"codigo", "TUBO-1/2'"}), ({"cant", "3"}), ({"almacen", "2"})})
+                           aviso = Control(Of Label)(f, "lblInfo").Text
+                       End Sub, mensajes)
+        Assert.Equal("", String.Join(" | ", mensajes))
+        Assert.Equal("Movimiento guardado", aviso)
+        Assert.Equal({"TUBO-1/2'|2|3|2"}, Movimientos(60))
+    End Sub
+
     ' M34004 "Salidas a Maquilas": two shipment lines marked for outsourcing, added to the batch
     ' with the exit concept chosen, are saved as one exit document of the host; each shipment line
     ' keeps its movement and leaves the list of lines to send.
