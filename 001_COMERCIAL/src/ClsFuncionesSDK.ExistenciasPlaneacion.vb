@@ -15,7 +15,8 @@ Partial Public Class ClsFuncionesSDK
                 Dim cantexistencia As Double = 0
 
                 Dim idprod As String = dgvMovimientos.Item("idProd1", movimiento).Value
-                dato = iclsDevuelveDts.DevuelveValor("Cunidades", "acumuladolotestk", "WHERE Cidprodu01=" & dgvMovimientos.Item("idProd1", movimiento).Value & " and Lote='" & dgvMovimientos.Item("lote2", movimiento).Value & "'", "S")
+                Dim dtLote As DataTable = ConsultaParametros.Consulta("SELECT Cunidades FROM acumuladolotestk WHERE Cidprodu01=" & dgvMovimientos.Item("idProd1", movimiento).Value & " and Lote=?", Convert.ToString(dgvMovimientos.Item("lote2", movimiento).Value))
+                dato = If(dtLote.Rows.Count > 0 AndAlso Convert.ToString(dtLote.Rows(0)(0)) <> "", Trim(dtLote.Rows(0)(0).ToString), "NULL")
                 If dato <> "NULL" Then
                     'tipoMovimiento
                     If OdbConnection.tipoMovimiento = "Entrada" Then
@@ -25,9 +26,9 @@ Partial Public Class ClsFuncionesSDK
                     End If
 
                     If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                        iClsManttoTablas.operacion("UPDATE acumuladolotestk SET Cunidades=" & cantexistencia & ",Ufentrada=" & fechaserver.ToString("{^yyyy/MM/dd}") & " WHERE Cidprodu01=" & dgvMovimientos.Item("idProd1", movimiento).Value & " and Lote='" & dgvMovimientos.Item("lote2", movimiento).Value & "'")
+                        ConsultaParametros.Ejecuta("UPDATE acumuladolotestk SET Cunidades=" & cantexistencia & ",Ufentrada=" & fechaserver.ToString("{^yyyy/MM/dd}") & " WHERE Cidprodu01=" & dgvMovimientos.Item("idProd1", movimiento).Value & " and Lote=?", Convert.ToString(dgvMovimientos.Item("lote2", movimiento).Value))
                     Else
-                        iClsManttoTablas.operacion("UPDATE acumuladolotestk SET Cunidades=" & cantexistencia & ",Ufentrada='" & fechaserver.ToString("yyyyMMdd") & "' WHERE Cidprodu01=" & dgvMovimientos.Item("idProd1", movimiento).Value & " and Lote='" & dgvMovimientos.Item("lote2", movimiento).Value & "'")
+                        ConsultaParametros.Ejecuta("UPDATE acumuladolotestk SET Cunidades=" & cantexistencia & ",Ufentrada='" & fechaserver.ToString("yyyyMMdd") & "' WHERE Cidprodu01=" & dgvMovimientos.Item("idProd1", movimiento).Value & " and Lote=?", Convert.ToString(dgvMovimientos.Item("lote2", movimiento).Value))
                     End If
 
 
@@ -54,9 +55,9 @@ Partial Public Class ClsFuncionesSDK
                         End If
 
                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                            iClsManttoTablas.operacion("INSERT INTO acumuladolotestk (Cidprodu01,Cunidades,lote,Fechae,Ufentrada,Ufsalida,Disponible,Existencia,Cidalmacen,excedente) value (" & dgvMovimientos.Item("idProd1", movimiento).Value & "," & CDbl(dgvMovimientos.Item(sCant, movimiento).Value) & ",'" & dgvMovimientos.Item("lote2", movimiento).Value & "'," & fechaserver.ToString("{^yyyy/MM/dd}") & "," & fechaserver.ToString("{^yyyy/MM/dd}") & "," & fechaserver.ToString("{^yyyy/MM/dd}") & "," & idalmacen & ",0,0,0)")
+                            ConsultaParametros.Ejecuta("INSERT INTO acumuladolotestk (Cidprodu01,Cunidades,lote,Fechae,Ufentrada,Ufsalida,Disponible,Existencia,Cidalmacen,excedente) value (" & dgvMovimientos.Item("idProd1", movimiento).Value & "," & CDbl(dgvMovimientos.Item(sCant, movimiento).Value) & ",?," & fechaserver.ToString("{^yyyy/MM/dd}") & "," & fechaserver.ToString("{^yyyy/MM/dd}") & "," & fechaserver.ToString("{^yyyy/MM/dd}") & "," & idalmacen & ",0,0,0)", Convert.ToString(dgvMovimientos.Item("lote2", movimiento).Value))
                         Else
-                            iClsManttoTablas.operacion("INSERT INTO acumuladolotestk (Cidprodu01,Cunidades,lote,Fechae,Ufentrada,Ufsalida,Disponible,Existencia,Cidalmacen,excedente) values (" & dgvMovimientos.Item("idProd1", movimiento).Value & "," & CDbl(dgvMovimientos.Item(sCant, movimiento).Value) & ",'" & dgvMovimientos.Item("lote2", movimiento).Value & "','" & fechaserver.ToString("yyyyMMdd") & "','" & fechaserver.ToString("yyyyMMdd") & "','" & fechaserver.ToString("yyyyMMdd") & "'," & idalmacen & ",0,0,0)")
+                            ConsultaParametros.Ejecuta("INSERT INTO acumuladolotestk (Cidprodu01,Cunidades,lote,Fechae,Ufentrada,Ufsalida,Disponible,Existencia,Cidalmacen,excedente) values (" & dgvMovimientos.Item("idProd1", movimiento).Value & "," & CDbl(dgvMovimientos.Item(sCant, movimiento).Value) & ",?,'" & fechaserver.ToString("yyyyMMdd") & "','" & fechaserver.ToString("yyyyMMdd") & "','" & fechaserver.ToString("yyyyMMdd") & "'," & idalmacen & ",0,0,0)", Convert.ToString(dgvMovimientos.Item("lote2", movimiento).Value))
                         End If
 
                     End If
@@ -68,9 +69,11 @@ Partial Public Class ClsFuncionesSDK
                 Dim sPlaneacion As String
                 ver = dgvMovimientos.Item(If(dgvMovimientos.Columns.Contains("ProductoAuto"), "ProductoAuto", "descrip"), movimiento).Value
                 If OdbConnection.tipoMovimiento = "Entrada" Then
-                    sPlaneacion = iclsDevuelveDts.DevuelveValor("Ent_prod", "planea_produccion", "WHERE Ident=" & dgvMovimientos.Item("lote2", movimiento).Value, "S")
+                    Dim dtPlan As DataTable = ConsultaParametros.Consulta("SELECT Ent_prod FROM planea_produccion WHERE Ident=?", CInt(dgvMovimientos.Item("lote2", movimiento).Value))
+                    sPlaneacion = If(dtPlan.Rows.Count > 0 AndAlso Convert.ToString(dtPlan.Rows(0)(0)) <> "", Trim(dtPlan.Rows(0)(0).ToString), "NULL")
                 Else
-                    sPlaneacion = iclsDevuelveDts.DevuelveValor("Salida_act", "planea_produccion", "WHERE Ident=" & dgvMovimientos.Item("lote2", movimiento).Value, "S")
+                    Dim dtPlan As DataTable = ConsultaParametros.Consulta("SELECT Salida_act FROM planea_produccion WHERE Ident=?", CInt(dgvMovimientos.Item("lote2", movimiento).Value))
+                    sPlaneacion = If(dtPlan.Rows.Count > 0 AndAlso Convert.ToString(dtPlan.Rows(0)(0)) <> "", Trim(dtPlan.Rows(0)(0).ToString), "NULL")
 
                 End If
                 If sPlaneacion = "0" Or sPlaneacion = "NULL" Then
@@ -81,12 +84,13 @@ Partial Public Class ClsFuncionesSDK
                 planeacion = planeacion + CDbl(dgvMovimientos.Item(sCant, movimiento).Value)
 
                 If OdbConnection.tipoMovimiento = "Entrada" Then
-                    iClsManttoTablas.operacion("UPDATE planea_produccion SET Ent_prod =" & planeacion & " WHERE Ident =" & dgvMovimientos.Item("lote2", movimiento).Value)
+                    ConsultaParametros.Ejecuta("UPDATE planea_produccion SET Ent_prod =" & planeacion & " WHERE Ident =?", CInt(dgvMovimientos.Item("lote2", movimiento).Value))
                 Else
-                    iClsManttoTablas.operacion("UPDATE planea_produccion SET Salida_act =" & planeacion & " WHERE Ident =" & dgvMovimientos.Item("lote2", movimiento).Value)
-                    Dim liquidar As Double = iclsDevuelveDts.DevuelveValor("Ent_prod", "planea_produccion", "WHERE Ident =" & dgvMovimientos.Item("lote2", movimiento).Value, "I")
+                    ConsultaParametros.Ejecuta("UPDATE planea_produccion SET Salida_act =" & planeacion & " WHERE Ident =?", CInt(dgvMovimientos.Item("lote2", movimiento).Value))
+                    Dim dtLiquidar As DataTable = ConsultaParametros.Consulta("SELECT Ent_prod FROM planea_produccion WHERE Ident =?", CInt(dgvMovimientos.Item("lote2", movimiento).Value))
+                    Dim liquidar As Double = If(dtLiquidar.Rows.Count > 0 AndAlso Not IsDBNull(dtLiquidar.Rows(0)(0)), CDbl(dtLiquidar.Rows(0)(0)), 0)
                     If liquidar > 0 Then
-                        iClsManttoTablas.operacion("UPDATE planea_produccion SET Ent_prod =" & liquidar - CDbl(dgvMovimientos.Item(sCant, movimiento).Value) & " WHERE Ident =" & dgvMovimientos.Item("lote2", movimiento).Value)
+                        ConsultaParametros.Ejecuta("UPDATE planea_produccion SET Ent_prod =" & liquidar - CDbl(dgvMovimientos.Item(sCant, movimiento).Value) & " WHERE Ident =?", CInt(dgvMovimientos.Item("lote2", movimiento).Value))
                     End If
                 End If
                 planeacion = 0
