@@ -25,11 +25,14 @@ Partial Public Class FrmApt01
 
                 Dim seralm As String
                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                    seralm = iclsDevuelveDts.DevuelveValor("Ccodigoa01", "Mgw10003", "WHERE Ccodigoa01='" & TxtAlm.Text & "'", "S").Trim
+                    Dim dtAlm As DataTable = ConsultaParametros.Consulta("SELECT Ccodigoa01 FROM Mgw10003 WHERE Ccodigoa01=?", TxtAlm.Text)
+                    seralm = If(dtAlm.Rows.Count > 0 AndAlso Convert.ToString(dtAlm.Rows(0)(0)) <> "", Trim(dtAlm.Rows(0)(0).ToString), "NULL")
                 ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
-                    seralm = iclsDevuelveDts.DevuelveValor("CCODIGOALMACEN", "admAlmacenes", "WHERE CCODIGOALMACEN='" & TxtAlm.Text & "'", "S").Trim
+                    Dim dtAlm As DataTable = ConsultaParametros.Consulta("SELECT CCODIGOALMACEN FROM admAlmacenes WHERE CCODIGOALMACEN=?", TxtAlm.Text)
+                    seralm = If(dtAlm.Rows.Count > 0 AndAlso Convert.ToString(dtAlm.Rows(0)(0)) <> "", Trim(dtAlm.Rows(0)(0).ToString), "NULL")
                 Else
-                    seralm = iclsDevuelveDts.DevuelveValor("DepotID", "orgDepot", "WHERE DepotID='" & TxtAlm.Text & "'", "S").Trim
+                    Dim dtAlm As DataTable = ConsultaParametros.Consulta("SELECT DepotID FROM orgDepot WHERE DepotID=?", TxtAlm.Text)
+                    seralm = If(dtAlm.Rows.Count > 0 AndAlso Convert.ToString(dtAlm.Rows(0)(0)) <> "", Trim(dtAlm.Rows(0)(0).ToString), "NULL")
                 End If
 
                 If seralm = "NULL" Then
@@ -55,11 +58,14 @@ Partial Public Class FrmApt01
                     If iclsDevuelveDts.DevuelveValor("validar", "tblconfiguraciontk", "WHERE ident=44 AND ctipodoc=102", "S").Trim Then
                         Dim finicio As String
                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                            finicio = iclsDevuelveDts.DevuelveValor("ident", "planea_produccion INNER JOIN mgw10005 ON planea_produccion.idprodu01 = mgw10005.cidprodu01", "WHERE ALLTRIM(STR(orden)) + ALLTRIM(folio) + '->' + ALLTRIM(tipodoc)+ALLTRIM(" & cant & ")='" & CmbOrdPro.Text.Trim & "' AND ccodigop01='" & TxtProd.Text & "' AND finicial<>{/ /}", "S").Trim
+                            Dim dtInicio As DataTable = ConsultaParametros.Consulta("SELECT ident FROM planea_produccion INNER JOIN mgw10005 ON planea_produccion.idprodu01 = mgw10005.cidprodu01 WHERE ALLTRIM(STR(orden)) + ALLTRIM(folio) + '->' + ALLTRIM(tipodoc)+ALLTRIM(" & cant & ")=? AND ccodigop01=? AND finicial<>{/ /}", CmbOrdPro.Text.Trim, TxtProd.Text)
+                            finicio = If(dtInicio.Rows.Count > 0 AndAlso Convert.ToString(dtInicio.Rows(0)(0)) <> "", Trim(dtInicio.Rows(0)(0).ToString), "NULL")
                         ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
-                            finicio = iclsDevuelveDts.DevuelveValor("ident", "planea_produccion INNER JOIN admProductos ON planea_produccion.idprodu01 = admProductos.CIDPRODUCTO", "WHERE RTRIM(LTRIM(STR(orden))) + RTRIM(LTRIM(folio)) + '->' + RTRIM(LTRIM(tipodoc))+RTRIM(LTRIM(" & cant & "))='" & CmbOrdPro.Text.Trim & "' AND CCODIGOPRODUCTO='" & TxtProd.Text & "' AND finicial<>''", "S").Trim
+                            Dim dtInicio As DataTable = ConsultaParametros.Consulta("SELECT ident FROM planea_produccion INNER JOIN admProductos ON planea_produccion.idprodu01 = admProductos.CIDPRODUCTO WHERE RTRIM(LTRIM(STR(orden))) + RTRIM(LTRIM(folio)) + '->' + RTRIM(LTRIM(tipodoc))+RTRIM(LTRIM(" & cant & "))=? AND CCODIGOPRODUCTO=? AND finicial<>''", CmbOrdPro.Text.Trim, TxtProd.Text)
+                            finicio = If(dtInicio.Rows.Count > 0 AndAlso Convert.ToString(dtInicio.Rows(0)(0)) <> "", Trim(dtInicio.Rows(0)(0).ToString), "NULL")
                         Else
-                            finicio = iclsDevuelveDts.DevuelveValor("pp.ident", "planea_produccion pp INNER JOIN orgProduct p ON pp.idprodu01 = p.ProductID", "WHERE RTRIM(LTRIM(STR(pp.orden))) + RTRIM(LTRIM(pp.folio)) + '->' + pp.tipodoc+" & cant & "='" & CmbOrdPro.Text.Trim & "' AND p.ProductKey='" & TxtProd.Text & "' AND pp.finicial<>''", "S").Trim
+                            Dim dtInicio As DataTable = ConsultaParametros.Consulta("SELECT pp.ident FROM planea_produccion pp INNER JOIN orgProduct p ON pp.idprodu01 = p.ProductID WHERE RTRIM(LTRIM(STR(pp.orden))) + RTRIM(LTRIM(pp.folio)) + '->' + pp.tipodoc+" & cant & "=? AND p.ProductKey=? AND pp.finicial<>''", CmbOrdPro.Text.Trim, TxtProd.Text)
+                            finicio = If(dtInicio.Rows.Count > 0 AndAlso Convert.ToString(dtInicio.Rows(0)(0)) <> "", Trim(dtInicio.Rows(0)(0).ToString), "NULL")
                         End If
                         If finicio = "NULL" Then
                             limpiaCampos()
@@ -75,14 +81,14 @@ Partial Public Class FrmApt01
                     inum = Len(tor)
                     letra = Mid(tor, inum - 1)
                     glote = Mid(tor, 2, inum - 2)
-                    If iclsDevuelveDts.DevuelveBand("RTRIM(LTRIM(STR(orden)))+RTRIM(LTRIM(folio)) as lote", "Planea_Produccion", "WHERE RTRIM(LTRIM(STR(orden)))+RTRIM(LTRIM(folio)) + '->' + RTRIM(LTRIM(tipodoc))+RTRIM(LTRIM(" & cant & "))='" & CmbOrdPro.Text.Trim & "' and Idprodu01=" & idprod) = False Then
+                    If ConsultaParametros.Consulta("SELECT RTRIM(LTRIM(STR(orden)))+RTRIM(LTRIM(folio)) as lote FROM Planea_Produccion WHERE RTRIM(LTRIM(STR(orden)))+RTRIM(LTRIM(folio)) + '->' + RTRIM(LTRIM(tipodoc))+RTRIM(LTRIM(" & cant & "))=? and Idprodu01=" & idprod, CmbOrdPro.Text.Trim).Rows.Count = 0 Then
                         LblInfo.Text = "No se encontró ningún registro con esa orden de producción"
                         PicMsg.Visible = True
                     Else
                         If OdbConnection.tipoMovimiento = "Entrada" Then
                             If iclsDevuelveDts.DevuelveBand("clave", "tblconceptostk", "WHERE clave like '%" & serie & "%' and ctipodoc=1000 AND ident=7") <> 0 Then
                                 Dim dt As DataTable
-                                dt = iclsDevuelveDts.DevuelveDTS("serie,proceso,producir,pxhora,Finicial,Tinicial,maquina,molde,diacomplet,turnodiari,Horaini,Diaadi,Turnoadi,tblturnos.Idturno,Ent_prod,bnolaboral,Durhoras,Ffinal,Tfinal,Horas_ext,producir", "planea_produccion INNER JOIN tblturnos ON planea_produccion.idturno =tblturnos.idturno", "WHERE RTRIM(LTRIM(STR(orden)))+RTRIM(LTRIM(folio)) + '->' + RTRIM(LTRIM(tipodoc))+RTRIM(LTRIM(" & cant & "))='" & CmbOrdPro.Text.Trim & "' and Idprodu01=" & idprod & " AND serie=" & txtSerie.Text, 0).Tables(0)
+                                dt = ConsultaParametros.Consulta("SELECT serie,proceso,producir,pxhora,Finicial,Tinicial,maquina,molde,diacomplet,turnodiari,Horaini,Diaadi,Turnoadi,tblturnos.Idturno,Ent_prod,bnolaboral,Durhoras,Ffinal,Tfinal,Horas_ext,producir FROM planea_produccion INNER JOIN tblturnos ON planea_produccion.idturno =tblturnos.idturno WHERE RTRIM(LTRIM(STR(orden)))+RTRIM(LTRIM(folio)) + '->' + RTRIM(LTRIM(tipodoc))+RTRIM(LTRIM(" & cant & "))=? and Idprodu01=" & idprod & " AND serie=" & txtSerie.Text, CmbOrdPro.Text.Trim)
                                 Dim ind As Integer = 19
                                 Dim shora As String = dt.AsEnumerable.ElementAtOrDefault(0).Item(10)
                                 shora = shora.Replace(".", ":")
@@ -172,9 +178,9 @@ Partial Public Class FrmApt01
                             If mov Then
                                 Dim r As DataTable
                                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                                    r = iclsDevuelveDts.DevuelveDTS("Ccodigop01,Mgw10005.Cnombrep01,cunidades,Ccodigoa01,ident,Mgw10005.Cidprodu01,Mgw10003.Cidalmacen,Cidunida01", "acumuladolotestk INNER JOIN Mgw10005 ON acumuladolotestk.cidprodu01 =mgw10005.cidprodu01 INNER JOIN Mgw10003 ON acumuladolotestk.cidalmacen = mgw10003.cidalmacen INNER JOIN planea_produccion ON acumuladolotestk.cidprodu01=planea_produccion.idprodu01", "WHERE ALLTRIM(STR(planea_produccion.orden))+ALLTRIM(planea_produccion.folio) + '->' + tipodoc+" & cant & "='" & CmbOrdPro.Text & "' AND Serie=1 AND lote='" & CmbOrdPro.Text.Trim & "' AND acumuladolotestk.cidprodu01 IN (SELECT p1.idprodu01 FROM planea_produccion p1 INNER JOIN planea_produccion p2 ON  p1.padre=p2.codigo where ALLTRIM(STR(p2.orden))+ALLTRIM(p2.folio+" & cant & ")='" & CmbOrdPro.Text.Trim & "' AND p2.idprodu01=" & idprod & " AND (p1.seccion=1 OR p1.seccion=2))", 0).Tables(0)
+                                    r = ConsultaParametros.Consulta("SELECT Ccodigop01,Mgw10005.Cnombrep01,cunidades,Ccodigoa01,ident,Mgw10005.Cidprodu01,Mgw10003.Cidalmacen,Cidunida01 FROM acumuladolotestk INNER JOIN Mgw10005 ON acumuladolotestk.cidprodu01 =mgw10005.cidprodu01 INNER JOIN Mgw10003 ON acumuladolotestk.cidalmacen = mgw10003.cidalmacen INNER JOIN planea_produccion ON acumuladolotestk.cidprodu01=planea_produccion.idprodu01 WHERE ALLTRIM(STR(planea_produccion.orden))+ALLTRIM(planea_produccion.folio) + '->' + tipodoc+" & cant & "=? AND Serie=1 AND lote=? AND acumuladolotestk.cidprodu01 IN (SELECT p1.idprodu01 FROM planea_produccion p1 INNER JOIN planea_produccion p2 ON  p1.padre=p2.codigo where ALLTRIM(STR(p2.orden))+ALLTRIM(p2.folio+" & cant & ")=? AND p2.idprodu01=" & idprod & " AND (p1.seccion=1 OR p1.seccion=2))", CmbOrdPro.Text, CmbOrdPro.Text.Trim, CmbOrdPro.Text.Trim)
                                 Else
-                                    r = iclsDevuelveDts.DevuelveDTS("CCODIGOPRODUCTO,admProductos.CNOMBREPRODUCTO,cunidades,CCODIGOALMACEN,ident,admProductos.CIDPRODUCTO,admAlmacenes.Cidalmacen,CIDUNIDADBASE", "acumuladolotestk INNER JOIN admProductos ON acumuladolotestk.cidprodu01 =admProductos.CIDPRODUCTO INNER JOIN admAlmacenes ON acumuladolotestk.cidalmacen = admAlmacenes.cidalmacen INNER JOIN planea_produccion ON acumuladolotestk.cidprodu01=planea_produccion.idprodu01", "WHERE RTRIM(LTRIM(STR(planea_produccion.orden)))+RTRIM(LTRIM(planea_produccion.folio)) + '->' + tipodoc+" & cant & "='" & CmbOrdPro.Text & "' AND Serie=1 AND lote='" & CmbOrdPro.Text.Trim & "' AND acumuladolotestk.cidprodu01 IN (SELECT p1.idprodu01 FROM planea_produccion p1 INNER JOIN planea_produccion p2 ON  p1.padre=p2.codigo where RTRIM(LTRIM(STR(p2.orden)))+RTRIM(LTRIM(p2.folio+" & cant & "))='" & CmbOrdPro.Text.Trim & "' AND p2.idprodu01=" & idprod & " AND (p1.seccion=1 OR p1.seccion=2))", 0).Tables(0)
+                                    r = ConsultaParametros.Consulta("SELECT CCODIGOPRODUCTO,admProductos.CNOMBREPRODUCTO,cunidades,CCODIGOALMACEN,ident,admProductos.CIDPRODUCTO,admAlmacenes.Cidalmacen,CIDUNIDADBASE FROM acumuladolotestk INNER JOIN admProductos ON acumuladolotestk.cidprodu01 =admProductos.CIDPRODUCTO INNER JOIN admAlmacenes ON acumuladolotestk.cidalmacen = admAlmacenes.cidalmacen INNER JOIN planea_produccion ON acumuladolotestk.cidprodu01=planea_produccion.idprodu01 WHERE RTRIM(LTRIM(STR(planea_produccion.orden)))+RTRIM(LTRIM(planea_produccion.folio)) + '->' + tipodoc+" & cant & "=? AND Serie=1 AND lote=? AND acumuladolotestk.cidprodu01 IN (SELECT p1.idprodu01 FROM planea_produccion p1 INNER JOIN planea_produccion p2 ON  p1.padre=p2.codigo where RTRIM(LTRIM(STR(p2.orden)))+RTRIM(LTRIM(p2.folio+" & cant & "))=? AND p2.idprodu01=" & idprod & " AND (p1.seccion=1 OR p1.seccion=2))", CmbOrdPro.Text, CmbOrdPro.Text.Trim, CmbOrdPro.Text.Trim)
                                 End If
                                 If r.Rows.Count > 0 Then
                                     For i = 0 To r.Rows.Count - 1
@@ -211,11 +217,14 @@ Partial Public Class FrmApt01
                         'operación consume capacidad
                         Dim idp, dorden As String
                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                            idp = iclsDevuelveDts.DevuelveValor("cidprodu01", "mgw10005", "WHERE ccodigop01='" & TxtProd.Text & "'", "S")
+                            Dim dtIdp As DataTable = ConsultaParametros.Consulta("SELECT cidprodu01 FROM mgw10005 WHERE ccodigop01=?", TxtProd.Text)
+                            idp = If(dtIdp.Rows.Count > 0 AndAlso Convert.ToString(dtIdp.Rows(0)(0)) <> "", Trim(dtIdp.Rows(0)(0).ToString), "NULL")
                         ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
-                            idp = iclsDevuelveDts.DevuelveValor("cidproducto", "admProductos", "WHERE ccodigoproducto='" & TxtProd.Text & "'", "S")
+                            Dim dtIdp As DataTable = ConsultaParametros.Consulta("SELECT cidproducto FROM admProductos WHERE ccodigoproducto=?", TxtProd.Text)
+                            idp = If(dtIdp.Rows.Count > 0 AndAlso Convert.ToString(dtIdp.Rows(0)(0)) <> "", Trim(dtIdp.Rows(0)(0).ToString), "NULL")
                         Else
-                            idp = iclsDevuelveDts.DevuelveValor("ProductID", "orgProduct", "WHERE ProductKey='" & TxtProd.Text & "'", "S")
+                            Dim dtIdp As DataTable = ConsultaParametros.Consulta("SELECT ProductID FROM orgProduct WHERE ProductKey=?", TxtProd.Text)
+                            idp = If(dtIdp.Rows.Count > 0 AndAlso Convert.ToString(dtIdp.Rows(0)(0)) <> "", Trim(dtIdp.Rows(0)(0).ToString), "NULL")
                         End If
                         dorden = CmbOrdPro.Text
                         sProces = sProces.Substring(sProces.IndexOf(">") + 1)
@@ -226,12 +235,14 @@ Partial Public Class FrmApt01
                         sCostoServ = ""
                         sCostoMP = ""
                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                            cantentp = iclsDevuelveDts.DevuelveValor("cantidad", "planea_produccion", "where idprodu01=" & idp & "and ALLTRIM(STR(orden))+ALLTRIM(folio)+'->'+ALLTRIM(tipodoc)+ALLTRIM(" & cant & ")='" & dorden.Trim & "'", "S")
+                            Dim dtCantidad As DataTable = ConsultaParametros.Consulta("SELECT cantidad FROM planea_produccion where idprodu01=" & idp & "and ALLTRIM(STR(orden))+ALLTRIM(folio)+'->'+ALLTRIM(tipodoc)+ALLTRIM(" & cant & ")=?", dorden.Trim)
+                            cantentp = If(dtCantidad.Rows.Count > 0 AndAlso Convert.ToString(dtCantidad.Rows(0)(0)) <> "", Trim(dtCantidad.Rows(0)(0).ToString), "NULL")
                         Else
-                            cantentp = iclsDevuelveDts.DevuelveValor("cantidad", "planea_produccion", "where idprodu01=" & idp & "and LTRIM(RTRIM(STR(orden)))+LTRIM(RTRIM(folio))+'->'+LTRIM(RTRIM(tipodoc))+LTRIM(RTRIM(" & cant & "))='" & dorden & "'", "S")
+                            Dim dtCantidad As DataTable = ConsultaParametros.Consulta("SELECT cantidad FROM planea_produccion where idprodu01=" & idp & "and LTRIM(RTRIM(STR(orden)))+LTRIM(RTRIM(folio))+'->'+LTRIM(RTRIM(tipodoc))+LTRIM(RTRIM(" & cant & "))=?", dorden)
+                            cantentp = If(dtCantidad.Rows.Count > 0 AndAlso Convert.ToString(dtCantidad.Rows(0)(0)) <> "", Trim(dtCantidad.Rows(0)(0).ToString), "NULL")
                         End If
                         Dim incpr As Integer
-                        If iclsDevuelveDts.DevuelveValor("count(codigo)", "planea_produccion", "WHERE LTRIM(RTRIM(STR(orden)))+LTRIM(RTRIM(folio))+'->'+LTRIM(RTRIM(tipodoc))+LTRIM(RTRIM(" & cant & "))='" & dorden & "' AND idprodu01=" & idprod & " AND proceso='" & sProces & "'", "S") >= 1 Then
+                        If CInt(ConsultaParametros.Consulta("SELECT count(codigo) FROM planea_produccion WHERE LTRIM(RTRIM(STR(orden)))+LTRIM(RTRIM(folio))+'->'+LTRIM(RTRIM(tipodoc))+LTRIM(RTRIM(" & cant & "))=? AND idprodu01=" & idprod & " AND proceso='" & sProces & "'", dorden).Rows(0)(0)) >= 1 Then
                             incpr = identif
                         Else
                             incpr = 0
@@ -252,11 +263,14 @@ Partial Public Class FrmApt01
                                     If DgvEntradas.Item(8, i).Value = TxtProd.Text Then
                                         Dim idsuban As String
                                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                                            idsuban = iclsDevuelveDts.DevuelveValor("cidprodu01", "mgw10005", "WHERE ccodigop01='" & DgvEntradas.Item(0, i).Value & "'", "S")
+                                            Dim dtSuban As DataTable = ConsultaParametros.Consulta("SELECT cidprodu01 FROM mgw10005 WHERE ccodigop01=?", Convert.ToString(DgvEntradas.Item(0, i).Value))
+                                            idsuban = If(dtSuban.Rows.Count > 0 AndAlso Convert.ToString(dtSuban.Rows(0)(0)) <> "", Trim(dtSuban.Rows(0)(0).ToString), "NULL")
                                         ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
-                                            idsuban = iclsDevuelveDts.DevuelveValor("cidproducto", "admproductos", "WHERE ccodigoproducto='" & DgvEntradas.Item(0, i).Value & "'", "S")
+                                            Dim dtSuban As DataTable = ConsultaParametros.Consulta("SELECT cidproducto FROM admproductos WHERE ccodigoproducto=?", Convert.ToString(DgvEntradas.Item(0, i).Value))
+                                            idsuban = If(dtSuban.Rows.Count > 0 AndAlso Convert.ToString(dtSuban.Rows(0)(0)) <> "", Trim(dtSuban.Rows(0)(0).ToString), "NULL")
                                         Else
-                                            idsuban = iclsDevuelveDts.DevuelveValor("ProductID", "orgProduct", "WHERE ProductKey='" & DgvEntradas.Item(0, i).Value & "'", "S")
+                                            Dim dtSuban As DataTable = ConsultaParametros.Consulta("SELECT ProductID FROM orgProduct WHERE ProductKey=?", Convert.ToString(DgvEntradas.Item(0, i).Value))
+                                            idsuban = If(dtSuban.Rows.Count > 0 AndAlso Convert.ToString(dtSuban.Rows(0)(0)) <> "", Trim(dtSuban.Rows(0)(0).ToString), "NULL")
                                         End If
                                         Dim fact As Double = iclsDevuelveDts.DevuelveValor("factor", "subproducto", "WHERE idprodpadr=" & idprod & " and idprodhijo=" & idsuban, "S")
                                         costsuban = costsuban + (CDbl(DgvEntradas.Item(3, i).Value) * fact)
@@ -283,11 +297,14 @@ Partial Public Class FrmApt01
                         DgvEntradas.Rows(inum).Cells(9).Value = CmbOrdPro.Text.Trim
                         DgvEntradas.Rows(inum).Cells(10).Value = idprod
                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                            DgvEntradas.Rows(inum).Cells(13).Value = iclsDevuelveDts.DevuelveValor("cidalmacen", "mgw10003", "WHERE ccodigoa01='" & TxtAlm.Text.Trim & "'", "S").Trim
+                            Dim dtIdAlm As DataTable = ConsultaParametros.Consulta("SELECT cidalmacen FROM mgw10003 WHERE ccodigoa01=?", TxtAlm.Text.Trim)
+                            DgvEntradas.Rows(inum).Cells(13).Value = If(dtIdAlm.Rows.Count > 0 AndAlso Convert.ToString(dtIdAlm.Rows(0)(0)) <> "", Trim(dtIdAlm.Rows(0)(0).ToString), "NULL")
                         ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
-                            DgvEntradas.Rows(inum).Cells(13).Value = iclsDevuelveDts.DevuelveValor("CIDALMACEN", "admAlmacenes", "WHERE CCODIGOALMACEN='" & TxtAlm.Text.Trim & "'", "S").Trim
+                            Dim dtIdAlm As DataTable = ConsultaParametros.Consulta("SELECT CIDALMACEN FROM admAlmacenes WHERE CCODIGOALMACEN=?", TxtAlm.Text.Trim)
+                            DgvEntradas.Rows(inum).Cells(13).Value = If(dtIdAlm.Rows.Count > 0 AndAlso Convert.ToString(dtIdAlm.Rows(0)(0)) <> "", Trim(dtIdAlm.Rows(0)(0).ToString), "NULL")
                         Else
-                            DgvEntradas.Rows(inum).Cells(13).Value = iclsDevuelveDts.DevuelveValor("DepotID", "orgDepot", "WHERE DepotID='" & TxtAlm.Text.Trim & "'", "S").Trim
+                            Dim dtIdAlm As DataTable = ConsultaParametros.Consulta("SELECT DepotID FROM orgDepot WHERE DepotID=?", TxtAlm.Text.Trim)
+                            DgvEntradas.Rows(inum).Cells(13).Value = If(dtIdAlm.Rows.Count > 0 AndAlso Convert.ToString(dtIdAlm.Rows(0)(0)) <> "", Trim(dtIdAlm.Rows(0)(0).ToString), "NULL")
                         End If
                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
                             DgvEntradas.Rows(inum).Cells(17).Value = iclsDevuelveDts.DevuelveValor("Cidunidad", "Mgw10026", "WHERE Cnombreu01 ='" & MaskedTextBox1.Text & "'", "S")

@@ -87,9 +87,11 @@ Namespace COMERCIAL
 
                     Dim sUni As String
                     If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                        sUni = iclsDevuelveDts.DevuelveValor("cnombreu01", "mgw10005 INNER JOIN mgw10026 ON mgw10005.cidunida01=mgw10026.cidunidad", "WHERE ccodigop01='" & TxtProd.Text & "'", "S").Trim
+                        Dim dtUni As DataTable = ConsultaParametros.Consulta("SELECT cnombreu01 FROM mgw10005 INNER JOIN mgw10026 ON mgw10005.cidunida01=mgw10026.cidunidad WHERE ccodigop01=?", TxtProd.Text)
+                        sUni = If(dtUni.Rows.Count > 0 AndAlso Convert.ToString(dtUni.Rows(0)(0)) <> "", Trim(dtUni.Rows(0)(0).ToString), "NULL")
                     Else
-                        sUni = iclsDevuelveDts.DevuelveValor("CNOMBREUNIDAD", "admProductos inner join admUnidadesMedidaPeso on admProductos.CIDUNIDADBASE=admUnidadesMedidaPeso.CIDUNIDAD", "where CCODIGOPRODUCTO='" & TxtProd.Text & "'", "S").Trim
+                        Dim dtUni As DataTable = ConsultaParametros.Consulta("SELECT CNOMBREUNIDAD FROM admProductos inner join admUnidadesMedidaPeso on admProductos.CIDUNIDADBASE=admUnidadesMedidaPeso.CIDUNIDAD where CCODIGOPRODUCTO=?", TxtProd.Text)
+                        sUni = If(dtUni.Rows.Count > 0 AndAlso Convert.ToString(dtUni.Rows(0)(0)) <> "", Trim(dtUni.Rows(0)(0).ToString), "NULL")
                     End If
 
                     lblUnid1.Text = sUni
@@ -116,11 +118,12 @@ Namespace COMERCIAL
                     Dim nCaso As Boolean = (iclsDevuelveDts.DevuelveValor("validar", "tblconfiguraciontk", "WHERE ident=44 AND ctipodoc=102", "S").Trim)
 
                     If nCaso = False Then
-                        Dim nProd As Double = iclsDevuelveDts.DevuelveValor("sum(producir)", "planea_produccion", "WHERE RTRIM(LTRIM(STR(orden))) + RTRIM(LTRIM(folio)) + '->' + RTRIM(LTRIM(tipodoc))+" & sFolioDocuProd & " = '" & CmbOrdPro.Text & "' and seccion <3", "S") 'SACA EL TOTAL DE LOS PRODUCTOS A PRODUCIR
+                        Dim dtProd As DataTable = ConsultaParametros.Consulta("SELECT sum(producir) FROM planea_produccion WHERE RTRIM(LTRIM(STR(orden))) + RTRIM(LTRIM(folio)) + '->' + RTRIM(LTRIM(tipodoc))+" & sFolioDocuProd & " = ? and seccion <3", CmbOrdPro.Text)
+                        Dim nProd As Double = If(dtProd.Rows.Count > 0 AndAlso Convert.ToString(dtProd.Rows(0)(0)) <> "", Trim(dtProd.Rows(0)(0).ToString), "NULL") 'SACA EL TOTAL DE LOS PRODUCTOS A PRODUCIR
 
                         If nProd = 0 Then 'Si se termino todo
                             Dim dtsProdDePrd As DataTable
-                            dtsProdDePrd = iclsDevuelveDts.DevuelveDTS("ident,cantidad", "planea_produccion", "WHERE RTRIM(LTRIM(STR(orden))) + RTRIM(LTRIM(folio)) + '->' + RTRIM(LTRIM(tipodoc))+" & sFolioDocuProd & "= '" & CmbOrdPro.Text & "'", 0).Tables(0)
+                            dtsProdDePrd = ConsultaParametros.Consulta("SELECT ident,cantidad FROM planea_produccion WHERE RTRIM(LTRIM(STR(orden))) + RTRIM(LTRIM(folio)) + '->' + RTRIM(LTRIM(tipodoc))+" & sFolioDocuProd & "= ?", CmbOrdPro.Text)
 
                             Dim iU As Integer
                             For iU = 0 To dtsProdDePrd.Rows.Count - 1
@@ -136,7 +139,8 @@ Namespace COMERCIAL
                         sCantidad = iclsDevuelveDts.DevuelveValor("cantidad", "planea_produccion", "WHERE ident=" & identif, "S").Trim
                     End If
 
-                    dFactConvProd = iclsDevuelveDts.DevuelveValor("factconv", "unidad_conversion", "where codigop='" & TxtProd.Text & "'", "I")
+                    Dim dtFactConv As DataTable = ConsultaParametros.Consulta("SELECT factconv FROM unidad_conversion where codigop=?", TxtProd.Text)
+                    dFactConvProd = If(dtFactConv.Rows.Count > 0 AndAlso Convert.ToString(dtFactConv.Rows(0)(0)) <> "", Trim(dtFactConv.Rows(0)(0).ToString), "0")
 
                     sEntregado = iclsDevuelveDts.DevuelveValor("Ent_prod", "planea_produccion", "WHERE ident=" & identif, "S").Trim
 
@@ -152,31 +156,40 @@ Namespace COMERCIAL
                     End If
 
                     If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                        idprod = iclsDevuelveDts.DevuelveValor("Cidprodu01", "Mgw10005", "WHERE Ccodigop01='" & TxtProd.Text & "'", "S")
+                        Dim dtIdProd As DataTable = ConsultaParametros.Consulta("SELECT Cidprodu01 FROM Mgw10005 WHERE Ccodigop01=?", TxtProd.Text)
+                        idprod = If(dtIdProd.Rows.Count > 0 AndAlso Convert.ToString(dtIdProd.Rows(0)(0)) <> "", Trim(dtIdProd.Rows(0)(0).ToString), "NULL")
                     ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
-                        idprod = iclsDevuelveDts.DevuelveValor("Cidproducto", "AdmProductos", "WHERE Ccodigoproducto='" & TxtProd.Text & "'", "S")
+                        Dim dtIdProd As DataTable = ConsultaParametros.Consulta("SELECT Cidproducto FROM AdmProductos WHERE Ccodigoproducto=?", TxtProd.Text)
+                        idprod = If(dtIdProd.Rows.Count > 0 AndAlso Convert.ToString(dtIdProd.Rows(0)(0)) <> "", Trim(dtIdProd.Rows(0)(0).ToString), "NULL")
                     Else
-                        idprod = iclsDevuelveDts.DevuelveValor("ProductID", "orgProduct", "WHERE ProductKey='" & TxtProd.Text & "'", "S")
+                        Dim dtIdProd As DataTable = ConsultaParametros.Consulta("SELECT ProductID FROM orgProduct WHERE ProductKey=?", TxtProd.Text)
+                        idprod = If(dtIdProd.Rows.Count > 0 AndAlso Convert.ToString(dtIdProd.Rows(0)(0)) <> "", Trim(dtIdProd.Rows(0)(0).ToString), "NULL")
                     End If
 
 
                     If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                        sStatus = iclsDevuelveDts.DevuelveValor("Cstatusp01", "mgw10005", "WHERE Ccodigop01='" & TxtProd.Text & "'", "S").Trim
+                        Dim dtStatus As DataTable = ConsultaParametros.Consulta("SELECT Cstatusp01 FROM mgw10005 WHERE Ccodigop01=?", TxtProd.Text)
+                        sStatus = If(dtStatus.Rows.Count > 0 AndAlso Convert.ToString(dtStatus.Rows(0)(0)) <> "", Trim(dtStatus.Rows(0)(0).ToString), "NULL")
                     ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
-                        sStatus = iclsDevuelveDts.DevuelveValor("CSTATUSPRODUCTO", "admProductos", "WHERE Ccodigoproducto='" & TxtProd.Text & "'", "S").Trim
+                        Dim dtStatus As DataTable = ConsultaParametros.Consulta("SELECT CSTATUSPRODUCTO FROM admProductos WHERE Ccodigoproducto=?", TxtProd.Text)
+                        sStatus = If(dtStatus.Rows.Count > 0 AndAlso Convert.ToString(dtStatus.Rows(0)(0)) <> "", Trim(dtStatus.Rows(0)(0).ToString), "NULL")
                     Else
-                        sStatus = iclsDevuelveDts.DevuelveValor("case when DiscontinuedOn IS NOT NULL and DiscontinuedOn < GETDATE() then 0 else 1 end", "orgProduct", "WHERE ProductKey='" & TxtProd.Text & "'", "S").Trim
+                        Dim dtStatus As DataTable = ConsultaParametros.Consulta("SELECT case when DiscontinuedOn IS NOT NULL and DiscontinuedOn < GETDATE() then 0 else 1 end FROM orgProduct WHERE ProductKey=?", TxtProd.Text)
+                        sStatus = If(dtStatus.Rows.Count > 0 AndAlso Convert.ToString(dtStatus.Rows(0)(0)) <> "", Trim(dtStatus.Rows(0)(0).ToString), "NULL")
                     End If
 
                     If sStatus = 1 Then
                         txtDescrip.Text = FrmGen002_Busquedas.GDescripcion
 
                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                            MaskedTextBox1.Text = iclsDevuelveDts.DevuelveValor("Cnombreu01", "Mgw10005 INNER JOIN Mgw10026 ON Mgw10005.Cidunida01=Mgw10026.Cidunidad", " WHERE Ccodigop01 ='" & TxtProd.Text & "'", "S")
+                            Dim dtUnidad As DataTable = ConsultaParametros.Consulta("SELECT Cnombreu01 FROM Mgw10005 INNER JOIN Mgw10026 ON Mgw10005.Cidunida01=Mgw10026.Cidunidad WHERE Ccodigop01 =?", TxtProd.Text)
+                            MaskedTextBox1.Text = If(dtUnidad.Rows.Count > 0 AndAlso Convert.ToString(dtUnidad.Rows(0)(0)) <> "", Trim(dtUnidad.Rows(0)(0).ToString), "NULL")
                         ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
-                            MaskedTextBox1.Text = iclsDevuelveDts.DevuelveValor("CNOMBREUNIDAD", "admProductos INNER JOIN admUnidadesMedidaPeso ON admProductos.CIDUNIDADBASE=admUnidadesMedidaPeso.Cidunidad", " WHERE CCODIGOPRODUCTO ='" & TxtProd.Text & "'", "S")
+                            Dim dtUnidad As DataTable = ConsultaParametros.Consulta("SELECT CNOMBREUNIDAD FROM admProductos INNER JOIN admUnidadesMedidaPeso ON admProductos.CIDUNIDADBASE=admUnidadesMedidaPeso.Cidunidad WHERE CCODIGOPRODUCTO =?", TxtProd.Text)
+                            MaskedTextBox1.Text = If(dtUnidad.Rows.Count > 0 AndAlso Convert.ToString(dtUnidad.Rows(0)(0)) <> "", Trim(dtUnidad.Rows(0)(0).ToString), "NULL")
                         Else
-                            MaskedTextBox1.Text = iclsDevuelveDts.DevuelveValor("Unit", "orgProduct", " WHERE ProductKey ='" & TxtProd.Text & "'", "S")
+                            Dim dtUnidad As DataTable = ConsultaParametros.Consulta("SELECT Unit FROM orgProduct WHERE ProductKey =?", TxtProd.Text)
+                            MaskedTextBox1.Text = If(dtUnidad.Rows.Count > 0 AndAlso Convert.ToString(dtUnidad.Rows(0)(0)) <> "", Trim(dtUnidad.Rows(0)(0).ToString), "NULL")
                         End If
 
                         If OdbConnection.tipoMovimiento = "Entrada" Then 'Si es producto final como productos terminados
@@ -201,7 +214,8 @@ Namespace COMERCIAL
                                     idAlmacen = 1
                                 End If
 
-                                Dim sLoteProd As String = iclsDevuelveDts.DevuelveValor("Cunidades", "acumuladolotestk", "WHERE Cidprodu01=" & idprod & " AND Lote='" & sFolioDocuProdHijo & "'", "S")
+                                Dim dtLoteProd As DataTable = ConsultaParametros.Consulta("SELECT Cunidades FROM acumuladolotestk WHERE Cidprodu01=" & idprod & " AND Lote=?", sFolioDocuProdHijo)
+                                Dim sLoteProd As String = If(dtLoteProd.Rows.Count > 0 AndAlso Convert.ToString(dtLoteProd.Rows(0)(0)) <> "", Trim(dtLoteProd.Rows(0)(0).ToString), "NULL")
                                 If sLoteProd <> "NULL" Then
                                     If sLoteProd > 0 Then
                                         txtAdmincant.Text = ""
@@ -217,7 +231,7 @@ Namespace COMERCIAL
 
                                         ventana(True, pnlAdmon)
 
-                                        Dim dtsAdm As DataTable = iclsDevuelveDts.DevuelveDTS("Cunidades,Lote", "acumuladolotestk", "WHERE Cidprodu01=" & idprod & " AND Lote='" & sFolioDocuProdHijo & "'", 0).Tables(0)
+                                        Dim dtsAdm As DataTable = ConsultaParametros.Consulta("SELECT Cunidades,Lote FROM acumuladolotestk WHERE Cidprodu01=" & idprod & " AND Lote=?", sFolioDocuProdHijo)
 
                                         txtAdmincant.Text = dtsAdm(0).Item(0)
                                         txtAdminLote.Text = dtsAdm(0).Item(1)
@@ -237,9 +251,11 @@ Namespace COMERCIAL
                                 Dim sTipoCap As String
                                 Dim sAplicaAAA As String
                                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                                    sTipoCap = iclsDevuelveDts.DevuelveValor("CCONTROL01", "mgw10005", "where CCODIGOP01='" & TxtProd.Text & "'", "S").Trim
+                                    Dim dtTipoCap As DataTable = ConsultaParametros.Consulta("SELECT CCONTROL01 FROM mgw10005 where CCODIGOP01=?", TxtProd.Text)
+                                    sTipoCap = If(dtTipoCap.Rows.Count > 0 AndAlso Convert.ToString(dtTipoCap.Rows(0)(0)) <> "", Trim(dtTipoCap.Rows(0)(0).ToString), "NULL")
                                 ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
-                                    sTipoCap = iclsDevuelveDts.DevuelveValor("CCONTROLEXISTENCIA", "admProductos", "where CCODIGOPRODUCTO='" & TxtProd.Text & "'", "S").Trim
+                                    Dim dtTipoCap As DataTable = ConsultaParametros.Consulta("SELECT CCONTROLEXISTENCIA FROM admProductos where CCODIGOPRODUCTO=?", TxtProd.Text)
+                                    sTipoCap = If(dtTipoCap.Rows.Count > 0 AndAlso Convert.ToString(dtTipoCap.Rows(0)(0)) <> "", Trim(dtTipoCap.Rows(0)(0).ToString), "NULL")
                                 Else
                                     sTipoCap = 0
                                 End If
@@ -258,11 +274,14 @@ Namespace COMERCIAL
                                     sPro1 = sPro1.Substring(0, sPro1.IndexOf("-")).Trim
 
                                     If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                                        sIdSubProd = iclsDevuelveDts.DevuelveValor("cidprodu01", "mgw10005", "WHERE ccodigop01='" & TxtProd.Text & "'", "S")
+                                        Dim dtIdSubProd As DataTable = ConsultaParametros.Consulta("SELECT cidprodu01 FROM mgw10005 WHERE ccodigop01=?", TxtProd.Text)
+                                        sIdSubProd = If(dtIdSubProd.Rows.Count > 0 AndAlso Convert.ToString(dtIdSubProd.Rows(0)(0)) <> "", Trim(dtIdSubProd.Rows(0)(0).ToString), "NULL")
                                     ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
-                                        sIdSubProd = iclsDevuelveDts.DevuelveValor("cidproducto", "admProductos", "WHERE ccodigoproducto='" & TxtProd.Text & "'", "S")
+                                        Dim dtIdSubProd As DataTable = ConsultaParametros.Consulta("SELECT cidproducto FROM admProductos WHERE ccodigoproducto=?", TxtProd.Text)
+                                        sIdSubProd = If(dtIdSubProd.Rows.Count > 0 AndAlso Convert.ToString(dtIdSubProd.Rows(0)(0)) <> "", Trim(dtIdSubProd.Rows(0)(0).ToString), "NULL")
                                     Else
-                                        sIdSubProd = iclsDevuelveDts.DevuelveValor("ProductID", "orgProduct", "WHERE ProductKey='" & TxtProd.Text & "'", "S")
+                                        Dim dtIdSubProd As DataTable = ConsultaParametros.Consulta("SELECT ProductID FROM orgProduct WHERE ProductKey=?", TxtProd.Text)
+                                        sIdSubProd = If(dtIdSubProd.Rows.Count > 0 AndAlso Convert.ToString(dtIdSubProd.Rows(0)(0)) <> "", Trim(dtIdSubProd.Rows(0)(0).ToString), "NULL")
                                     End If
 
                                     sIdProceso = FrmGen002_Busquedas.GDescripcion
@@ -284,9 +303,11 @@ Namespace COMERCIAL
                                     Dim cant As Double
 
                                     If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                                        cant = iclsDevuelveDts.DevuelveValor("cantidad", "planea_produccion", "where idprodu01=" & sIdSubProd & "and ALLTRIM(STR(orden))+ALLTRIM(folio)+'->'+ALLTRIM(tipodoc)" & sFolioDocuProd2 & "='" & CmbOrdPro.Text.Trim & "'", "S")
+                                        Dim dtCant As DataTable = ConsultaParametros.Consulta("SELECT cantidad FROM planea_produccion where idprodu01=" & sIdSubProd & "and ALLTRIM(STR(orden))+ALLTRIM(folio)+'->'+ALLTRIM(tipodoc)" & sFolioDocuProd2 & "=?", CmbOrdPro.Text.Trim)
+                                        cant = If(dtCant.Rows.Count > 0 AndAlso Convert.ToString(dtCant.Rows(0)(0)) <> "", Trim(dtCant.Rows(0)(0).ToString), "NULL")
                                     Else
-                                        cant = iclsDevuelveDts.DevuelveValor("cantidad", "planea_produccion", "where idprodu01=" & sIdSubProd & "and LTRIM(RTRIM(STR(orden)))+LTRIM(RTRIM(folio))+'->'+LTRIM(RTRIM(tipodoc))" & sFolioDocuProd2 & "='" & CmbOrdPro.Text.Trim & "'", "S")
+                                        Dim dtCant As DataTable = ConsultaParametros.Consulta("SELECT cantidad FROM planea_produccion where idprodu01=" & sIdSubProd & "and LTRIM(RTRIM(STR(orden)))+LTRIM(RTRIM(folio))+'->'+LTRIM(RTRIM(tipodoc))" & sFolioDocuProd2 & "=?", CmbOrdPro.Text.Trim)
+                                        cant = If(dtCant.Rows.Count > 0 AndAlso Convert.ToString(dtCant.Rows(0)(0)) <> "", Trim(dtCant.Rows(0)(0).ToString), "NULL")
                                     End If
 
                                     txtCosto.Text = FormatNumber(iClsFuncionesTK.dCostoEst(sIdSubProd, CmbOrdPro.Text.Trim, sIdProceso, dCostoGI, dCostoGA, sCostoMP, sCostoServ, cant, 0, 0), OdbConnection.iDecimalesUnidades, TriState.False, TriState.UseDefault, TriState.UseDefault)
@@ -403,9 +424,11 @@ Namespace COMERCIAL
                             Dim sCara As String = "0"
 
                             If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                                sCara = iclsDevuelveDts.DevuelveValor("CBANCARA01", "Mgw10005", "WHERE Ccodigop01='" & TxtProd.Text & "'", "S")
+                                Dim dtCara As DataTable = ConsultaParametros.Consulta("SELECT CBANCARA01 FROM Mgw10005 WHERE Ccodigop01=?", TxtProd.Text)
+                                sCara = If(dtCara.Rows.Count > 0 AndAlso Convert.ToString(dtCara.Rows(0)(0)) <> "", Trim(dtCara.Rows(0)(0).ToString), "NULL")
                             ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
-                                sCara = iclsDevuelveDts.DevuelveValor("CBANCARACTERISTICAS", "admProductos", "WHERE CCODIGOPRODUCTO='" & TxtProd.Text & "'", "S").Trim
+                                Dim dtCara As DataTable = ConsultaParametros.Consulta("SELECT CBANCARACTERISTICAS FROM admProductos WHERE CCODIGOPRODUCTO=?", TxtProd.Text)
+                                sCara = If(dtCara.Rows.Count > 0 AndAlso Convert.ToString(dtCara.Rows(0)(0)) <> "", Trim(dtCara.Rows(0)(0).ToString), "NULL")
                             Else
                                 sCara = "0"
                             End If
@@ -443,9 +466,11 @@ Namespace COMERCIAL
                             Dim sTipoCapt As String
 
                             If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                                sTipoCapt = iclsDevuelveDts.DevuelveValor("CCONTROL01", "mgw10005", "where CCODIGOP01='" & TxtProd.Text & "'", "S").Trim
+                                Dim dtTipoCapt As DataTable = ConsultaParametros.Consulta("SELECT CCONTROL01 FROM mgw10005 where CCODIGOP01=?", TxtProd.Text)
+                                sTipoCapt = If(dtTipoCapt.Rows.Count > 0 AndAlso Convert.ToString(dtTipoCapt.Rows(0)(0)) <> "", Trim(dtTipoCapt.Rows(0)(0).ToString), "NULL")
                             ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
-                                sTipoCapt = iclsDevuelveDts.DevuelveValor("CCONTROLEXISTENCIA", "admProductos", "where CCODIGOPRODUCTO='" & TxtProd.Text & "'", "S").Trim
+                                Dim dtTipoCapt As DataTable = ConsultaParametros.Consulta("SELECT CCONTROLEXISTENCIA FROM admProductos where CCODIGOPRODUCTO=?", TxtProd.Text)
+                                sTipoCapt = If(dtTipoCapt.Rows.Count > 0 AndAlso Convert.ToString(dtTipoCapt.Rows(0)(0)) <> "", Trim(dtTipoCapt.Rows(0)(0).ToString), "NULL")
                             Else
                                 sTipoCapt = 0
                             End If
