@@ -50,7 +50,7 @@ Partial Public Class FrmAlm05
                         End If
                         Dim bAdminSalidas As Boolean = OdbConnection.sTipoSistema = "AdminPAQ"
                         If bAdminSalidas Then
-                            dtSalidas = iclsDevuelveDts.DevuelveDTS("m5.ccodigop01," &
+                            dtSalidas = ConsultaParametros.Consulta("SELECT m5.ccodigop01," &
                                                                     "m5.cnombrep01," & _
                                                                     "m5.Cidprodu01," & _
                                                                     sTotalProd & "," & _
@@ -61,11 +61,11 @@ Partial Public Class FrmAlm05
                                                                     "pp.seccion," & _
                                                                     "pp.Ident," & _
                                                                     "pp.reservado," & _
-                                                                    "cantidad_u", "planea_produccion pp INNER JOIN Mgw10005 m5 ON pp.idprodu01 = m5.cidprodu01 " & _
-                                                                    " INNER JOIN Mgw10026 m26 ON pp.unidad=m26.Cidunidad", _
-                                                                    "WHERE alltrim(str(pp.orden)) + allTRIM(pp.folio) + '->' + alltrim(tipodoc)+" & sProdMaster & "='" & CmbOrdPro.Text.Trim & "' AND pp.Padre='" & sControl & "' AND (pp.seccion>=3 and pp.seccion<7)", 1).Tables(0)
+                                                                    "cantidad_u FROM planea_produccion pp INNER JOIN Mgw10005 m5 ON pp.idprodu01 = m5.cidprodu01 " & _
+                                                                    " INNER JOIN Mgw10026 m26 ON pp.unidad=m26.Cidunidad " & _
+                                                                    "WHERE alltrim(str(pp.orden)) + allTRIM(pp.folio) + '->' + alltrim(tipodoc)+" & sProdMaster & "=? AND pp.Padre=? AND (pp.seccion>=3 and pp.seccion<7)", CmbOrdPro.Text.Trim, sControl)
                         Else
-                            dtSalidas = iclsDevuelveDts.DevuelveDTS("m5.CCODIGOPRODUCTO," &
+                            dtSalidas = ConsultaParametros.Consulta("SELECT m5.CCODIGOPRODUCTO," &
                                                                     "m5.CNOMBREPRODUCTO," & _
                                                                     "m5.CIDPRODUCTO," & _
                                                                     sTotalProd & "," & _
@@ -76,9 +76,9 @@ Partial Public Class FrmAlm05
                                                                     "pp.seccion," & _
                                                                     "pp.Ident," & _
                                                                     "pp.reservado," & _
-                                                                    "cantidad_u", "planea_produccion pp INNER JOIN admProductos m5 ON pp.idprodu01 = m5.CIDPRODUCTO" & _
-                                                                    " INNER JOIN admUnidadesMedidaPeso m26 ON pp.unidad=m26.CIDUNIDAD", _
-                                                                    "WHERE LTRIM(RTRIM(str(pp.orden)))+LTRIM(RTRIM(pp.folio))+'->'+LTRIM(RTRIM(tipodoc))+" & sProdMaster & "='" & CmbOrdPro.Text.Trim & "' AND pp.Padre='" & sControl & "' AND (pp.seccion>=3 and pp.seccion<7)", 0).Tables(0)
+                                                                    "cantidad_u FROM planea_produccion pp INNER JOIN admProductos m5 ON pp.idprodu01 = m5.CIDPRODUCTO" & _
+                                                                    " INNER JOIN admUnidadesMedidaPeso m26 ON pp.unidad=m26.CIDUNIDAD " & _
+                                                                    "WHERE LTRIM(RTRIM(str(pp.orden)))+LTRIM(RTRIM(pp.folio))+'->'+LTRIM(RTRIM(tipodoc))+" & sProdMaster & "=? AND pp.Padre=? AND (pp.seccion>=3 and pp.seccion<7)", CmbOrdPro.Text.Trim, sControl)
                         End If
                         DgvSalidas.Rows.Clear()
                         pgbSalidas.Value = 0
@@ -111,11 +111,13 @@ Partial Public Class FrmAlm05
                             If bSustituto Then
                                 Dim bAdminPAQ As Boolean = OdbConnection.sTipoSistema = "AdminPAQ"
                                 Dim sNameProd As String
+                                Dim dtNombre As DataTable
                                 If bAdminPAQ Then
-                                    sNameProd = iclsDevuelveDts.DevuelveValor("cnombrep01", "mgw10005", "WHERE ccodigop01='" & sCodigoProd & "'", "S").Trim()
+                                    dtNombre = ConsultaParametros.Consulta("SELECT cnombrep01 FROM mgw10005 WHERE ccodigop01=?", sCodigoProd)
                                 Else
-                                    sNameProd = iclsDevuelveDts.DevuelveValor("CNOMBREPRODUCTO", "admProductos", "where CCODIGOPRODUCTO='" & sCodigoProd & "'", "S").Trim()
+                                    dtNombre = ConsultaParametros.Consulta("SELECT CNOMBREPRODUCTO FROM admProductos where CCODIGOPRODUCTO=?", sCodigoProd)
                                 End If
+                                sNameProd = If(dtNombre.Rows.Count > 0 AndAlso dtNombre(0)(0).ToString <> "", dtNombre(0)(0).ToString.Trim, "NULL")
                                 DgvSalidas.Rows.Add(sCodigoProd,
                                                     sNameProd,
                                                     CDbl(dtSalidas.Rows(j)(11)) * CDbl(dgvComponente.Item(3, i).Value),
@@ -132,7 +134,7 @@ Partial Public Class FrmAlm05
                         Next
                         Dim bAdminConsumos As Boolean = OdbConnection.sTipoSistema = "AdminPAQ"
                         If bAdminConsumos Then
-                            dtSalidas = iclsDevuelveDts.DevuelveDTS("m5.ccodigop01," &
+                            dtSalidas = ConsultaParametros.Consulta("SELECT m5.ccodigop01," &
                                                             "ALLTRIM(m5.cnombrep01) as cnombrep01," & _
                                                             "m5.Cidprodu01," & _
                                                             sTotalProd & "," & _
@@ -145,11 +147,11 @@ Partial Public Class FrmAlm05
                                                             "pp.reservado," & _
                                                             "pp.ident," & _
                                                             "pp.cantidad," & _
-                                                            "cantidad_u", "planea_produccion pp INNER JOIN Mgw10005 m5 ON pp.idprodu01 = m5.cidprodu01" & _
+                                                            "cantidad_u FROM planea_produccion pp INNER JOIN Mgw10005 m5 ON pp.idprodu01 = m5.cidprodu01" & _
                                                              " INNER JOIN Mgw10026 m26 ON pp.unidad=m26.Cidunidad " & _
-                                             "INNER JOIN procesos ON pp.proceso=procesos.clave", "WHERE alltrim(str(pp.orden)) + allTRIM(pp.folio) + '->' + alltrim(tipodoc)+" & sProdMaster & " ='" & CmbOrdPro.Text.Trim & "' AND pp.Padre='" & sControl & "' AND pp.seccion<3", 0).Tables(0)
+                                             "INNER JOIN procesos ON pp.proceso=procesos.clave WHERE alltrim(str(pp.orden)) + allTRIM(pp.folio) + '->' + alltrim(tipodoc)+" & sProdMaster & " =? AND pp.Padre=? AND pp.seccion<3", CmbOrdPro.Text.Trim, sControl)
                         Else
-                            dtSalidas = iclsDevuelveDts.DevuelveDTS("m5.CCODIGOPRODUCTO," &
+                            dtSalidas = ConsultaParametros.Consulta("SELECT m5.CCODIGOPRODUCTO," &
                                                             "RTRIM(LTRIM(m5.CNOMBREPRODUCTO)) as cnombrep01," & _
                                                             "m5.CIDPRODUCTO," & _
                                                             sTotalProd & "," & _
@@ -162,9 +164,9 @@ Partial Public Class FrmAlm05
                                                             "pp.reservado," & _
                                                             "pp.ident," & _
                                                             "pp.cantidad," & _
-                                                            "cantidad_u", "planea_produccion pp INNER JOIN admProductos m5 ON pp.idprodu01 = m5.CIDPRODUCTO" & _
+                                                            "cantidad_u FROM planea_produccion pp INNER JOIN admProductos m5 ON pp.idprodu01 = m5.CIDPRODUCTO" & _
                                                              " INNER JOIN admUnidadesMedidaPeso m26 ON pp.unidad=m26.Cidunidad " & _
-                                             "INNER JOIN procesos ON pp.proceso=procesos.clave", "WHERE rtrim(ltrim(str(pp.orden)))+LTRIM(RTRIM(pp.folio))+'->'+LTRIM(RTRIM(tipodoc))+" & sProdMaster & "='" & CmbOrdPro.Text.Trim & "' AND pp.Padre='" & sControl & "' AND pp.seccion<3", 0).Tables(0)
+                                             "INNER JOIN procesos ON pp.proceso=procesos.clave WHERE rtrim(ltrim(str(pp.orden)))+LTRIM(RTRIM(pp.folio))+'->'+LTRIM(RTRIM(tipodoc))+" & sProdMaster & "=? AND pp.Padre=? AND pp.seccion<3", CmbOrdPro.Text.Trim, sControl)
 
                         End If
 
@@ -229,11 +231,9 @@ Partial Public Class FrmAlm05
                         Dim sCosto As Double = 0.0, dPorlimp As Double = 0.0
                         Dim iConsec As Integer
                         Comp_Proce = iclsDevuelveDts.DevuelveValor("clave", "procesos", "WHERE nombre='" & Comp_Proce & "'", "S").Trim
-                        Dim hayMultiProceso = CDbl(iclsDevuelveDts.DevuelveValor("count(codigo)",
-                                                                             "planea_produccion",
-                                                                             "WHERE LTRIM(RTRIM(STR(orden)+folio+'->'+tipodoc))='" & vbSalidaAct &
-                                                                            "' AND idprodu01=" & dtDestino.Rows(0).Item(2).ToString().Trim() & " AND proceso='" &
-                                                                            Comp_Proce & "'", "S")) > 1
+                        Dim hayMultiProceso = CDbl(ConsultaParametros.Consulta("SELECT count(codigo) FROM planea_produccion " &
+                                                                             "WHERE LTRIM(RTRIM(STR(orden)+folio+'->'+tipodoc))=? AND idprodu01=? AND proceso=?",
+                                                                             vbSalidaAct, dtDestino.Rows(0).Item(2), Comp_Proce).Rows(0)(0)) > 1
                         If hayMultiProceso Then
                             iConsec = CInt(dgvComponente.Item(2, i).Value)
                         Else
@@ -242,15 +242,13 @@ Partial Public Class FrmAlm05
                         Dim dCantProd As Double
                         Dim bAdminCantidad As Boolean = OdbConnection.sTipoSistema = "AdminPAQ"
                         If bAdminCantidad Then
-                            dCantProd = CDbl(iclsDevuelveDts.DevuelveValor("cantidad_u",
-                                                                       "planea_produccion PP",
-                                                                       "where idprodu01=" & sCodigo & "and ALLTRIM(STR(orden))+LTRIM(RTRIM(folio))+'->'+LTRIM(RTRIM(tipodoc))+" & sProdMaster & "='" & vbSalidaAct.Trim() & "'",
-                                                                       "S"))
+                            dCantProd = CDbl(ConsultaParametros.Consulta("SELECT cantidad_u FROM planea_produccion PP " &
+                                                                       "where idprodu01=? and ALLTRIM(STR(orden))+LTRIM(RTRIM(folio))+'->'+LTRIM(RTRIM(tipodoc))+" & sProdMaster & "=?",
+                                                                       CInt(sCodigo), vbSalidaAct.Trim()).Rows(0)(0))
                         Else
-                            dCantProd = CDbl(iclsDevuelveDts.DevuelveValor("cantidad",
-                                                                       "planea_produccion PP",
-                                                                       "where idprodu01=" & sCodigo & "and LTRIM(RTRIM(STR(orden)))+LTRIM(RTRIM(folio))+'->'+LTRIM(RTRIM(tipodoc))+" & sProdMaster & "='" & vbSalidaAct & "'",
-                                                                       "S"))
+                            dCantProd = CDbl(ConsultaParametros.Consulta("SELECT cantidad FROM planea_produccion PP " &
+                                                                       "where idprodu01=? and LTRIM(RTRIM(STR(orden)))+LTRIM(RTRIM(folio))+'->'+LTRIM(RTRIM(tipodoc))+" & sProdMaster & "=?",
+                                                                       CInt(sCodigo), vbSalidaAct).Rows(0)(0))
                         End If
                         Dim dCosto As Double = CDbl(FormatNumber(iclsFuncionesTk.dCostoEst(CInt(sCodigo), vbSalidaAct, Comp_Proce, sCosto, dPorlimp, susecod, sused,
                                                                                 dCantProd, iConsec, 0), OdbConnection.iDecimalesUnidades))

@@ -33,8 +33,8 @@ Partial Public Class FrmAlm05
             If iResult = 0 Then
                 If lstCapas.Count > 0 Then
                     For Each loteCapa As clsCapas In lstCapas
-                        iclsManttoTablas.operacion("insert into tblcapamov(ordprod,cidcapa)" & _
-                                                   "values(" & "'" & loteCapa.sOrdProd & "'," & loteCapa.iIdCapas & ")")
+                        ConsultaParametros.Ejecuta("insert into tblcapamov(ordprod,cidcapa)" & _
+                                                   "values(?,?)", loteCapa.sOrdProd & "", loteCapa.iIdCapas)
                     Next
                     lstCapas.Clear()
                 End If
@@ -43,19 +43,23 @@ Partial Public Class FrmAlm05
                 Dim iProducto As Integer
                 Dim sLotePP As String
                 Dim sCampoAlmacen As String, sCampoProducto As String
+                Dim dtCampo As DataTable
                 For iProducto = 0 To DgvSalidas.RowCount - 1
                     iCalcula = 0
                     If sTipoSistema = "AdminPAQ" Then
-                        sCampoProducto = iclsDevuelveDts.DevuelveValor("cidprodu01", "mgw10005", "WHERE ccodigop01='" & DgvSalidas.Item("codigo", iProducto).Value & "'", "S")
+                        dtCampo = ConsultaParametros.Consulta("SELECT cidprodu01 FROM mgw10005 WHERE ccodigop01=?", DgvSalidas.Item("codigo", iProducto).Value & "")
                     Else
-                        sCampoProducto = iclsDevuelveDts.DevuelveValor("CIDPRODUCTO", "admProductos", "WHERE CCODIGOPRODUCTO='" & DgvSalidas.Item("codigo", iProducto).Value & "'", "S")
+                        dtCampo = ConsultaParametros.Consulta("SELECT CIDPRODUCTO FROM admProductos WHERE CCODIGOPRODUCTO=?", DgvSalidas.Item("codigo", iProducto).Value & "")
                     End If
+                    sCampoProducto = If(dtCampo.Rows.Count > 0 AndAlso dtCampo(0)(0).ToString <> "", dtCampo(0)(0).ToString.Trim, "NULL")
                     If sTipoSistema = "AdminPAQ" Then
-                        sCampoAlmacen = iclsDevuelveDts.DevuelveValor("cidalmacen", "mgw10003", "WHERE ccodigoa01='" & DgvSalidas.Item("almacen", iProducto).Value & "'", "S")
+                        dtCampo = ConsultaParametros.Consulta("SELECT cidalmacen FROM mgw10003 WHERE ccodigoa01=?", DgvSalidas.Item("almacen", iProducto).Value & "")
                     Else
-                        sCampoAlmacen = iclsDevuelveDts.DevuelveValor("cidalmacen", "admAlmacenes", "WHERE ccodigoalmacen='" & DgvSalidas.Item("almacen", iProducto).Value & "'", "S")
+                        dtCampo = ConsultaParametros.Consulta("SELECT cidalmacen FROM admAlmacenes WHERE ccodigoalmacen=?", DgvSalidas.Item("almacen", iProducto).Value & "")
                     End If
-                    sLotePP = iclsDevuelveDts.DevuelveValor("Cunidades", "acumuladolotestk", "WHERE Cidprodu01=" & sCampoProducto & " and Lote='" & DgvSalidas.Item("Column23", iProducto).Value & "' and Cidalmacen=" & sCampoAlmacen, "S")
+                    sCampoAlmacen = If(dtCampo.Rows.Count > 0 AndAlso dtCampo(0)(0).ToString <> "", dtCampo(0)(0).ToString.Trim, "NULL")
+                    dtCampo = ConsultaParametros.Consulta("SELECT Cunidades FROM acumuladolotestk WHERE Cidprodu01=" & sCampoProducto & " and Lote=? and Cidalmacen=" & sCampoAlmacen, DgvSalidas.Item("Column23", iProducto).Value & "")
+                    sLotePP = If(dtCampo.Rows.Count > 0 AndAlso dtCampo(0)(0).ToString <> "", dtCampo(0)(0).ToString.Trim, "NULL")
                     If sLotePP <> "NULL" Then
                         If tipoMovimiento = "Entrada" Then
                             iCalcula = CDbl(sLotePP) + CDbl(DgvSalidas.Item("cant", iProducto).Value)
@@ -64,23 +68,23 @@ Partial Public Class FrmAlm05
                         End If
                         If DgvSalidas.Item("Column4", iProducto).Value = "" Then
                             If sTipoSistema = "AdminPAQ" Then
-                                iclsManttoTablas.operacion("UPDATE acumuladolotestk SET Cunidades=" & iCalcula & ",Ufentrada=" & dtFecha.ToString("{^yyyy/MM/dd}") & "WHERE Cidprodu01=" & sCampoProducto & " and Lote='" & DgvSalidas.Item("Column23", iProducto).Value & "' and Cidalmacen=" & sCampoAlmacen)
+                                ConsultaParametros.Ejecuta("UPDATE acumuladolotestk SET Cunidades=" & iCalcula & ",Ufentrada=" & dtFecha.ToString("{^yyyy/MM/dd}") & "WHERE Cidprodu01=" & sCampoProducto & " and Lote=? and Cidalmacen=" & sCampoAlmacen, DgvSalidas.Item("Column23", iProducto).Value & "")
                             Else
-                                iclsManttoTablas.operacion("UPDATE acumuladolotestk SET Cunidades=" & iCalcula & ",Ufentrada='" & dtFecha.ToString("yyyyMMdd") & "' WHERE Cidprodu01=" & sCampoProducto & " and Lote='" & DgvSalidas.Item("Column23", iProducto).Value & "' and Cidalmacen=" & sCampoAlmacen)
+                                ConsultaParametros.Ejecuta("UPDATE acumuladolotestk SET Cunidades=" & iCalcula & ",Ufentrada='" & dtFecha.ToString("yyyyMMdd") & "' WHERE Cidprodu01=" & sCampoProducto & " and Lote=? and Cidalmacen=" & sCampoAlmacen, DgvSalidas.Item("Column23", iProducto).Value & "")
                             End If
                         Else
                             Dim dReservado As Double = 0
                             Dim dtRservados As DataTable
                             dtRservados = iclsDevuelveDts.DevuelveDTS("lote,cantidad", "tblreservado", "where idplanea=" & DgvSalidas.Item("Column23", iProducto).Value, 0).Tables(0)
                             For g = 0 To dtRservados.Rows.Count - 1
-                                iclsManttoTablas.operacion("update acumuladolotestk set  cunidades = cunidades-" & dtRservados(g).Item(1) & " where lote='" & dtRservados(g).Item(0) & "' and Cidprodu01=" & sCampoProducto)
+                                ConsultaParametros.Ejecuta("update acumuladolotestk set  cunidades = cunidades-" & dtRservados(g).Item(1) & " where lote=? and Cidprodu01=" & sCampoProducto, dtRservados(g).Item(0) & "")
                                 dReservado += CDbl(dtRservados(g).Item(1))
                             Next
                             iCalcula = CDbl(DgvSalidas.Item("cant", iProducto).Value) - (CDbl(sLotePP) + dReservado)
                             If sTipoSistema = "AdminPAQ" Then
-                                iclsManttoTablas.operacion("UPDATE acumuladolotestk SET Cunidades=" & iCalcula & ",Ufentrada=" & dtFecha.ToString("{^yyyy/MM/dd}") & "WHERE Cidprodu01=" & sCampoProducto & " and Lote='" & DgvSalidas.Item("Column23", iProducto).Value & "' and Cidalmacen=" & sCampoAlmacen)
+                                ConsultaParametros.Ejecuta("UPDATE acumuladolotestk SET Cunidades=" & iCalcula & ",Ufentrada=" & dtFecha.ToString("{^yyyy/MM/dd}") & "WHERE Cidprodu01=" & sCampoProducto & " and Lote=? and Cidalmacen=" & sCampoAlmacen, DgvSalidas.Item("Column23", iProducto).Value & "")
                             Else
-                                iclsManttoTablas.operacion("UPDATE acumuladolotestk SET Cunidades=" & iCalcula & ",Ufentrada='" & dtFecha.ToString("yyyyMMdd") & "' WHERE Cidprodu01=" & sCampoProducto & " and Lote='" & DgvSalidas.Item("Column23", iProducto).Value & "' and Cidalmacen=" & sCampoAlmacen)
+                                ConsultaParametros.Ejecuta("UPDATE acumuladolotestk SET Cunidades=" & iCalcula & ",Ufentrada='" & dtFecha.ToString("yyyyMMdd") & "' WHERE Cidprodu01=" & sCampoProducto & " and Lote=? and Cidalmacen=" & sCampoAlmacen, DgvSalidas.Item("Column23", iProducto).Value & "")
                             End If
                         End If
                     Else
@@ -88,7 +92,7 @@ Partial Public Class FrmAlm05
                             Dim dtRservados As DataTable
                             dtRservados = iclsDevuelveDts.DevuelveDTS("lote,cantidad", "tblreservado", "where idplanea=" & DgvSalidas.Item("Column23", iProducto).Value, 0).Tables(0)
                             For g = 0 To dtRservados.Rows.Count - 1
-                                iclsManttoTablas.operacion("update acumuladolotestk set  cunidades = cunidades-" & dtRservados(g).Item(1) & " where lote='" & dtRservados(g).Item(0) & "' and Cidprodu01=" & sCampoProducto & " and Cidalmacen=" & sCampoAlmacen)
+                                ConsultaParametros.Ejecuta("update acumuladolotestk set  cunidades = cunidades-" & dtRservados(g).Item(1) & " where lote=? and Cidprodu01=" & sCampoProducto & " and Cidalmacen=" & sCampoAlmacen, dtRservados(g).Item(0) & "")
                             Next
                         End If
                     End If

@@ -37,7 +37,7 @@ Partial Public Class FrmAlm05
             If iIdMovimiento = 0 Then 'se inserto sin problemas
                 If lstCapas.Count > 0 Then
                     For Each item In lstCapas
-                        iclsManttoTablas.operacion("insert into tblcapamov(ordprod,cidcapa)values('" & item.sOrdProd & "'," & item.iIdCapas & ")")
+                        ConsultaParametros.Ejecuta("insert into tblcapamov(ordprod,cidcapa)values(?,?)", item.sOrdProd & "", item.iIdCapas)
                     Next
                     lstCapas.Clear()
                 End If

@@ -166,6 +166,25 @@ Public Class LotsAndAutomaticMovementsTests
         Assert.Equal({"1|0|100", "2|250|250"}, Consulta("SELECT codigo, SALIDA_ACT, ent_prod FROM planea_produccion ORDER BY codigo").Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray.Select(Function(v) CDbl(v).ToString))).ToArray)
     End Sub
 
+    ' M36000, Gen. Mov on order 12 of the series O'N (12A01->P_O'N): its materials and its caps are
+    ' found as for any order, the resin leaves and the caps enter, and the planning takes both.
+    <Fact>
+    Public Sub MovimientosEnAutomatico_GeneraLaOrdenDeUnaSerieConApostrofo()
+        OrdenPlaneada()
+        Ejecuta("UPDATE admDocumentos SET CSERIEDOCUMENTO = 'O''N'", "UPDATE seguimiento SET serie = 'O''N'", "UPDATE planea_produccion SET seriedoc = 'O''N'")
+        AbreComoUsuario("M36000", Sub(f)
+                                      Campo(f, "sIdConcep", "5")
+                                      EligeConF3(f, "btnOrdProd", "12A01->P_O'N")
+                                      EligeConF3(f, "Button1", "33")
+                                      EligeConF3(f, "Button2", "1")
+                                      Control(Of DataGridView)(f, "dgvComponente").Rows(0).Cells("colIdComponent").Value = True
+                                      Pulsa(f, "tsbGenera")
+                                  End Sub, mensajes)
+        Assert.Equal({"¡El proceso se realizó de forma exitosa!"}, mensajes.Where(Function(m) Not m.StartsWith("¿")).Select(Function(m) m.Split(Chr(13))(0)).ToArray)
+        Assert.Equal({"33|RESINA|1|250", "32|TAPA|2|100"}, Movimientos())
+        Assert.Equal({"1|0|100", "2|250|250"}, Consulta("SELECT codigo, SALIDA_ACT, ent_prod FROM planea_produccion ORDER BY codigo").Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray.Select(Function(v) CDbl(v).ToString))).ToArray)
+    End Sub
+
     ' M36000, Gen. Mov: the line's Mover box ticked as the user does (Space on the cell, which stays
     ' in the cell's edit while the current cell does not move) is moved.
     <Fact>
