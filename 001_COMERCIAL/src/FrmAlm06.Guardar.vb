@@ -38,7 +38,9 @@ Partial Public Class FrmAlm06
                             cve = iclsDevuelveDts.DevuelveValor("", "", "", "S").Trim
                             cUnidad = iclsDevuelveDts.DevuelveValor("", "", "", "S").Trim
                         Else
-                            cve = iclsDevuelveDts.DevuelveValor("CCODIGOPRODUCTO", "planea_produccion inner join admProductos on planea_produccion.idprodu01=admProductos.CIDPRODUCTO", "where codigo=(select padre from planea_produccion PP where CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN RTRIM(LTRIM(STR(orden)+PP.folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+PP.folio))+'->'+RTRIM(LTRIM(tipodoc+'_'+seriedoc)) END = '" & dgvDistribucion.Item(codigo.Index, iAre).Value.ToString.Trim & "' and idprodu01=" & dgvDistribucion.Item(cIdMovi.Index, iAre).Value.ToString.Trim & ") and CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc+'_'+seriedoc)) END = '" & dgvDistribucion.Item(codigo.Index, iAre).Value.ToString.Trim & "'", "S").Trim
+                            Dim dtCve As DataTable = ConsultaParametros.Consulta("SELECT CCODIGOPRODUCTO FROM planea_produccion inner join admProductos on planea_produccion.idprodu01=admProductos.CIDPRODUCTO where codigo=(select padre from planea_produccion PP where CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN RTRIM(LTRIM(STR(orden)+PP.folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+PP.folio))+'->'+RTRIM(LTRIM(tipodoc+'_'+seriedoc)) END = ? and idprodu01=?) and CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc+'_'+seriedoc)) END = ?",
+                                                                                 dgvDistribucion.Item(codigo.Index, iAre).Value.ToString.Trim, dgvDistribucion.Item(cIdMovi.Index, iAre).Value.ToString.Trim, dgvDistribucion.Item(codigo.Index, iAre).Value.ToString.Trim)
+                            cve = If(dtCve.Rows.Count > 0 AndAlso dtCve(0)(0).ToString <> "", dtCve(0)(0).ToString.Trim, "NULL")
                             cUnidad = iclsDevuelveDts.DevuelveValor("CABREVIATURA", "admProductos M05 inner join admUnidadesMedidaPeso M26 on M05.CIDUNIDADBASE=M26.CIDUNIDAD", "where CIDPRODUCTO=" & dgvDistribucion.Item(cIdMovi.Index, iAre).Value.ToString.Trim, "S").Trim
                         End If
                         DgvEntradas.Rows.Add(dgvDistribucion.Item(cMP05.Index, iAre).Value.ToString.Trim, dgvDistribucion.Item(cMP06.Index, iAre).Value.ToString.Trim, dgvDistribucion.Item(cMP03.Index, iAre).Value.ToString.Trim, "0-" & dgvDistribucion.Item(cMP04.Index, iAre).Value.ToString.Trim, dgvDistribucion.Item(cMP01.Index, iAre).Value.ToString.Trim, cve, cUnidad, dgvDistribucion.Item(cCostoTotal.Index, iAre).Value.ToString.Trim, dgvDistribucion.Item(cMP04.Index, iAre).Value.ToString.Trim, "", "1", "", "")
@@ -59,24 +61,28 @@ Partial Public Class FrmAlm06
                         For i = 0 To DgvEntradas.Rows.Count - 1
                             Dim nUnidades As Double = 0
                             Dim cidProducto As String
+                            Dim dtValor As DataTable
                             If sTipoSistema = "AdminPAQ" Then
-                                cidProducto = iclsDevuelveDts.DevuelveValor("cidprodu01", "mgw10005", "WHERE ccodigop01='" & DgvEntradas.Item(codigo.Index, i).Value & "'", "S")
+                                dtValor = ConsultaParametros.Consulta("SELECT cidprodu01 FROM mgw10005 WHERE ccodigop01=?", DgvEntradas.Item(codigo.Index, i).Value & "")
                             ElseIf sTipoSistema = "LORLEREL I COMERCIAL" Then
-                                cidProducto = iclsDevuelveDts.DevuelveValor("CIDPRODUCTO", "admProductos", "WHERE CCODIGOPRODUCTO='" & DgvEntradas.Item(codigo.Index, i).Value & "'", "S")
+                                dtValor = ConsultaParametros.Consulta("SELECT CIDPRODUCTO FROM admProductos WHERE CCODIGOPRODUCTO=?", DgvEntradas.Item(codigo.Index, i).Value & "")
                             Else
-                                cidProducto = iclsDevuelveDts.DevuelveValor("ProductID", "orgProduct", "WHERE ProductKey='" & DgvEntradas.Item(cUnidad.Index, i).Value & "'", "S")
+                                dtValor = ConsultaParametros.Consulta("SELECT ProductID FROM orgProduct WHERE ProductKey=?", DgvEntradas.Item(cUnidad.Index, i).Value & "")
                             End If
+                            cidProducto = If(dtValor.Rows.Count > 0 AndAlso dtValor(0)(0).ToString <> "", dtValor(0)(0).ToString.Trim, "NULL")
                             Dim cidAlmacen As String
                             If sTipoSistema = "AdminPAQ" Then
-                                cidAlmacen = iclsDevuelveDts.DevuelveValor("cidalmacen", "mgw10003", "WHERE ccodigoa01='" & DgvEntradas.Item(cMP04.Index, i).Value & "'", "S")
+                                dtValor = ConsultaParametros.Consulta("SELECT cidalmacen FROM mgw10003 WHERE ccodigoa01=?", DgvEntradas.Item(cMP04.Index, i).Value & "")
                             ElseIf sTipoSistema = "LORLEREL I COMERCIAL" Then
-                                cidAlmacen = iclsDevuelveDts.DevuelveValor("cidalmacen", "admAlmacenes", "WHERE ccodigoalmacen='" & DgvEntradas.Item(cId04.Index, i).Value & "'", "S")
+                                dtValor = ConsultaParametros.Consulta("SELECT cidalmacen FROM admAlmacenes WHERE ccodigoalmacen=?", DgvEntradas.Item(cId04.Index, i).Value & "")
                             Else
-                                cidAlmacen = iclsDevuelveDts.DevuelveValor("DepotID", "orgDepot", "WHERE DepotID='" & DgvEntradas.Item(cId01.Index, i).Value & "'", "S")
+                                dtValor = ConsultaParametros.Consulta("SELECT DepotID FROM orgDepot WHERE DepotID=?", DgvEntradas.Item(cId01.Index, i).Value & "")
                             End If
+                            cidAlmacen = If(dtValor.Rows.Count > 0 AndAlso dtValor(0)(0).ToString <> "", dtValor(0)(0).ToString.Trim, "NULL")
 
 
-                            Dim nCunidades As String = iclsDevuelveDts.DevuelveValor("Cunidades", "acumuladolotestk", "WHERE Cidprodu01=" & cidProducto & " and Lote='" & DgvEntradas.Item(Column5.Index, i).Value & "'", "S")
+                            dtValor = ConsultaParametros.Consulta("SELECT Cunidades FROM acumuladolotestk WHERE Cidprodu01=" & cidProducto & " and Lote=?", DgvEntradas.Item(Column5.Index, i).Value & "")
+                            Dim nCunidades As String = If(dtValor.Rows.Count > 0 AndAlso dtValor(0)(0).ToString <> "", dtValor(0)(0).ToString.Trim, "NULL")
                             If nCunidades <> "NULL" Then
                                 If tipoMovimiento = "Entrada" Then
                                     nUnidades = CType(nCunidades, Double) + DgvEntradas.Item(cant.Index, i).Value
@@ -86,9 +92,9 @@ Partial Public Class FrmAlm06
                                 If DgvEntradas.Item(fcaducidad.Index, i).Value = "" Then
 
                                     If sTipoSistema = "AdminPAQ" Then
-                                        iclsManttoTablas.operacion("UPDATE acumuladolotestk SET Cunidades=" & nUnidades & ",Ufentrada=" & dFecha.ToString("{^yyyy/MM/dd}") & "WHERE Cidprodu01=" & cidProducto & " and Lote='" & DgvEntradas.Item(Column5.Index, i).Value & "'")
+                                        ConsultaParametros.Ejecuta("UPDATE acumuladolotestk SET Cunidades=" & nUnidades & ",Ufentrada=" & dFecha.ToString("{^yyyy/MM/dd}") & "WHERE Cidprodu01=" & cidProducto & " and Lote=?", DgvEntradas.Item(Column5.Index, i).Value & "")
                                     Else
-                                        iclsManttoTablas.operacion("UPDATE acumuladolotestk SET Cunidades=" & nUnidades & ",Ufentrada='" & dFecha.ToString("yyyyMMdd") & "' WHERE Cidprodu01=" & cidProducto & " and Lote='" & DgvEntradas.Item(Column5.Index, i).Value & "'")
+                                        ConsultaParametros.Ejecuta("UPDATE acumuladolotestk SET Cunidades=" & nUnidades & ",Ufentrada='" & dFecha.ToString("yyyyMMdd") & "' WHERE Cidprodu01=" & cidProducto & " and Lote=?", DgvEntradas.Item(Column5.Index, i).Value & "")
 
                                     End If
                                 Else
@@ -96,15 +102,15 @@ Partial Public Class FrmAlm06
                                     Dim dtAcumulado As DataTable = iclsDevuelveDts.DevuelveDTS("lote,acumulado", "tblreservado", "where idplanea=" & DgvEntradas.Item(m_siIDPlanea, i).Value, 0).Tables(0)
                                     For j = 0 To dtAcumulado.Rows.Count - 1
                                         Dim nCantidadRestar As Double = dtAcumulado(j)(1) - DgvEntradas.Item(cant.Index, i).Value
-                                        iclsManttoTablas.operacion("update acumuladolotestk set  cunidades = cunidades-" & nCantidadRestar & " where lote='" & dtAcumulado(j)(0) & "' and Cidprodu01=" & cidProducto)
+                                        ConsultaParametros.Ejecuta("update acumuladolotestk set  cunidades = cunidades-" & nCantidadRestar & " where lote=? and Cidprodu01=" & cidProducto, dtAcumulado(j)(0) & "")
                                         iclsManttoTablas.operacion("Update tblreservado set acumulado=acumulado-" & nCantidadRestar & " WHERE idplanea=" & DgvEntradas.Item(m_siIDPlanea, i).Value)
                                         nCantidadAcumulado += dtAcumulado(j)(1)
                                     Next
                                     nUnidades = DgvEntradas.Item(cant.Index, i).Value - (nCunidades + nCantidadAcumulado)
                                     If sTipoSistema = "AdminPAQ" Then
-                                        iclsManttoTablas.operacion("UPDATE acumuladolotestk SET Cunidades=" & nUnidades & ",Ufentrada=" & dFecha.ToString("{^yyyy/MM/dd}") & "WHERE Cidprodu01=" & cidProducto & " and Lote='" & DgvEntradas.Item(Column5.Index, i).Value & "'")
+                                        ConsultaParametros.Ejecuta("UPDATE acumuladolotestk SET Cunidades=" & nUnidades & ",Ufentrada=" & dFecha.ToString("{^yyyy/MM/dd}") & "WHERE Cidprodu01=" & cidProducto & " and Lote=?", DgvEntradas.Item(Column5.Index, i).Value & "")
                                     Else
-                                        iclsManttoTablas.operacion("UPDATE acumuladolotestk SET Cunidades=" & nUnidades & ",Ufentrada='" & dFecha.ToString("yyyyMMdd") & "' WHERE Cidprodu01=" & cidProducto & " and Lote='" & DgvEntradas.Item(Column5.Index, i).Value & "'")
+                                        ConsultaParametros.Ejecuta("UPDATE acumuladolotestk SET Cunidades=" & nUnidades & ",Ufentrada='" & dFecha.ToString("yyyyMMdd") & "' WHERE Cidprodu01=" & cidProducto & " and Lote=?", DgvEntradas.Item(Column5.Index, i).Value & "")
 
                                     End If
 
@@ -114,7 +120,7 @@ Partial Public Class FrmAlm06
                                     'se actualiza en acumulado usado*******
                                     Dim dtAcumulado As DataTable = iclsDevuelveDts.DevuelveDTS("lote,cantidad", "tblreservado", "where idplanea=" & DgvEntradas.Item(m_siIDPlanea, i).Value, 0).Tables(0)
                                     For j = 0 To dtAcumulado.Rows.Count - 1
-                                        iclsManttoTablas.operacion("update acumuladolotestk set  cunidades = cunidades-" & dtAcumulado(j)(1) & " where lote='" & dtAcumulado(j)(0) & "' and Cidprodu01=" & cidProducto)
+                                        ConsultaParametros.Ejecuta("update acumuladolotestk set  cunidades = cunidades-" & dtAcumulado(j)(1) & " where lote=? and Cidprodu01=" & cidProducto, dtAcumulado(j)(0) & "")
                                     Next
                                 End If
                             End If

@@ -186,6 +186,35 @@ Public Class HostDocumentTests
         Assert.Equal(85, CDbl(Valor("SELECT salida_act FROM planea_produccion WHERE ident = 2")))
     End Sub
 
+    ' M37002 "Consumos" with order 12 of the series O'N (12A01->P_O'N): its line is saved, finds the
+    ' order's parent product and leaves the resin's lot of the order as any order's line does.
+    <Fact>
+    Public Sub ConsumoGuardaLaOrdenDeUnaSerieConApostrofo()
+        Empresa()
+        Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE) VALUES (50, '35', 'Consumo de produccion', 33)")
+        Ejecuta("UPDATE tblconceptostk SET clave = 'A' WHERE ident = 3 AND ctipodoc = 1000")
+        Ejecuta("INSERT INTO planea_produccion (codigo, orden, folio, tipodoc, seriedoc, padre, idprodu01, proceso, seccion, CANTIDAD, ent_prod, bcierrecos) VALUES " &
+                "('1', 12, 'A01', 'P', 'O''N', '0', 1, 'INY', 1, 100, 100, 0), ('2', 12, 'A01', 'P', 'O''N', '1', 2, 'INY', 3, 250, 0, 0)")
+        Ejecuta("INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTODE, CIDPRODUCTO, CTEXTOEXTRA1, CUNIDADES) VALUES (1, 33, 2, '12A01->P_O''N', 40)")
+        Ejecuta("INSERT INTO acumuladolotestk (cidprodu01, lote, cunidades) VALUES (2, '12A01->P_O''N', 100)")
+        Dim padre As String = Nothing
+        Abre("M37002", Sub(f)
+                           Control(Of DateTimePicker)(f, "dtpFecha").Value = New Date(2026, 3, 5)
+                           Pulsa(f, "ToolStripButton1")
+                           Control(Of RadioButton)(f, "rdbFolio").Checked = True
+                           Pulsa(f, "ToolStripButton2")
+                           Control(Of DataGridView)(f, "dgvMateriaPrima").Item("DataGridViewTextBoxColumn3", 0).Value = "41"
+                           Pulsa(f, "tsbAceptarMovEnl")
+                           Control(Of TextBox)(f, "txtCodConcep").Text = "35"
+                           Pulsa(f, "tsbGuardar")
+                           padre = String.Join("|", Control(Of DataGridView)(f, "DgvEntradas").Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("Column6").Value)))
+                       End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Assert.Equal("TAPA", padre)
+        Assert.Equal({"RESINA|1|40|"}, Movimientos(50))
+        Assert.Equal("12A01->P_O'N|60", String.Join(" ", Consulta("SELECT lote, cunidades FROM acumuladolotestk ORDER BY lote").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0)).Trim & "|" & CDbl(r(1)))))
+    End Sub
+
     ' M33001 "Insumos > Devoluciones": the materials given back by order 12, two lines as Agregar
     ' leaves them, are saved as one entry document of the host, each a return line into its warehouse.
     <Fact>
