@@ -12,6 +12,7 @@ Partial Public Class FrmAlm05
         Dim dtDestino As DataTable
         Dim msg As String = Nothing
         Dim iProceso As Integer
+        Dim bFallo As Boolean = False
         Dim sCondwhere As String = "cidalmacen=" & idAlmacenS
         Try
             Dim sProdMaster As String
@@ -295,11 +296,13 @@ Partial Public Class FrmAlm05
                             msg &= "Entregas      Folio: " & OdbConnection.sFolio & Chr(13)
                             msg &= "****************************************************************" & Chr(13)
                             OdbConnection.sFolio = "1"
+                        Else
+                            bFallo = True
                         End If
                     End If
                 Next
                 pgbEntradas.Value = 100
-                MsgBox("¡El proceso se realizó de forma exitosa!" & Chr(13) & "****************************************************************" & Chr(13) & msg, MsgBoxStyle.OkOnly)
+                If Not bFallo Then MsgBox("¡El proceso se realizó de forma exitosa!" & Chr(13) & "****************************************************************" & Chr(13) & msg, MsgBoxStyle.OkOnly)
                 tsbGenera.Enabled = False
                 OdbConnection.sFolio = "0"
                 bkwMovAlmacen.RunWorkerAsync()

@@ -185,6 +185,21 @@ Public Class LotsAndAutomaticMovementsTests
         Assert.Equal({"1|0|100", "2|250|250"}, Consulta("SELECT codigo, SALIDA_ACT, ent_prod FROM planea_produccion ORDER BY codigo").Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray.Select(Function(v) CDbl(v).ToString))).ToArray)
     End Sub
 
+    ' M36000, Gen. Mov with an exit concept typed that the host lacks (99): the host refuses the exit,
+    ' says so, and nothing is moved; the job does not then say it was done.
+    <Fact>
+    Public Sub MovimientosEnAutomatico_NoDaPorHechaUnaSalidaRechazada()
+        OrdenPlaneada()
+        AbreComoUsuario("M36000", Sub(f)
+                                      Dim grid = LineasDeLaOrden(f)
+                                      Control(Of TextBox)(f, "txtConcepSal").Text = "99"
+                                      grid.Rows(0).Cells("colIdComponent").Value = True
+                                      Pulsa(f, "tsbGenera")
+                                  End Sub, mensajes)
+        Assert.Equal({"El concepto no existe"}, mensajes.Where(Function(m) Not m.StartsWith("¿")).Select(Function(m) m.Split(Chr(13))(0).Trim).ToArray)
+        Assert.Empty(Movimientos())
+    End Sub
+
     ' M36000, Gen. Mov: the line's Mover box ticked as the user does (Space on the cell, which stays
     ' in the cell's edit while the current cell does not move) is moved.
     <Fact>
