@@ -509,6 +509,11 @@ Public Class CostJobsTests
             End Function}
     End Function
 
+    ' The simulator's raw-material rows, each as its cells joined by |.
+    Private Shared Function FilasMateriaPrima(ByVal f As Form) As IEnumerable(Of String)
+        Return CType(Busca(f, "dgvMateriaPrima"), DataGridView).Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join("|", r.Cells.Cast(Of DataGridViewCell).Select(Function(c) Convert.ToString(c.Value))))
+    End Function
+
     <Fact>
     Public Sub SimuladorDeCostoPorEstructura()
         DatosSimulador("Cj", 0)
@@ -516,10 +521,7 @@ Public Class CostJobsTests
         Dim directo = ""
         Dim mensajes = Menu("M44001_Click_1", "FrmCos01", Simula(
             Function(f)
-                Dim grid = CType(Busca(f, "dgvMateriaPrima"), DataGridView)
-                For i = 0 To grid.RowCount - 1
-                    materias.Add(String.Join("|", grid.Rows(i).Cells.Cast(Of DataGridViewCell).Select(Function(c) Convert.ToString(c.Value))))
-                Next
+                materias.AddRange(FilasMateriaPrima(f))
                 directo = Busca(f, "txtCostoDir").Text
                 Return True
             End Function))
@@ -540,10 +542,7 @@ Public Class CostJobsTests
         Dim materias As New List(Of String)
         Dim mensajes = Menu("M44001_Click_1", "FrmCos01", Simula(
             Function(f)
-                Dim grid = CType(Busca(f, "dgvMateriaPrima"), DataGridView)
-                For i = 0 To grid.RowCount - 1
-                    materias.Add(String.Join("|", grid.Rows(i).Cells.Cast(Of DataGridViewCell).Select(Function(c) Convert.ToString(c.Value))))
-                Next
+                materias.AddRange(FilasMateriaPrima(f))
                 Return True
             End Function))
 
