@@ -62,13 +62,13 @@ Partial Public Class FrmCos08
             Else
                 dtId = ConsultaParametros.Consulta("SELECT idgtoext FROM tblgextras where codgtoext=?", TxtCodigo.Text)
             End If
-            sIdProd = If(dtId.Rows.Count > 0, dtId(0)(0).ToString.Trim, "NULL")
+            sIdProd = If(dtId.Rows.Count > 0 AndAlso dtId(0)(0).ToString.Trim <> "", dtId(0)(0).ToString.Trim, "NULL")
             If OdbConnection.sTipoSistema = "AdminPAQ" Then
                 dtId = ConsultaParametros.Consulta("SELECT cidalmacen FROM mgw10003 WHERE ccodigoa01=?", txtCodAlm.Text)
             Else
                 dtId = ConsultaParametros.Consulta("SELECT CIDALMACEN FROM admAlmacenes WHERE CCODIGOALMACEN=?", txtCodAlm.Text)
             End If
-            sIdAlm = If(dtId.Rows.Count > 0, dtId(0)(0).ToString.Trim, "NULL")
+            sIdAlm = If(dtId.Rows.Count > 0 AndAlso dtId(0)(0).ToString.Trim <> "", dtId(0)(0).ToString.Trim, "NULL")
 
             sIdUnidad = Nothing
             If rdbCostoAdmin.Checked Then
@@ -80,7 +80,7 @@ Partial Public Class FrmCos08
             Else
                 dtId = ConsultaParametros.Consulta("SELECT iunigtoext FROM tblgextras where codgtoext=?", TxtCodigo.Text)
             End If
-            sIdUnidad = If(dtId.Rows.Count > 0, dtId(0)(0).ToString.Trim, "NULL")
+            sIdUnidad = If(dtId.Rows.Count > 0 AndAlso dtId(0)(0).ToString.Trim <> "", dtId(0)(0).ToString.Trim, "NULL")
             ConsultaParametros.Ejecuta("INSERT INTO transacciomovi(iddocto,consec,unidades,precio,costo,codprod,codalm,referen,codclasif,ordprod,idprod,idalm,idunidad,lote,doctoext,series,fechaprod)VALUES(" & iIdDocto & ",100," & txtImporte.Text & ",0,0,?,?,'','',''," & sIdProd & "," & sIdAlm & "," & sIdUnidad & ",'','','1','" & dtFecha.ToString("dd/MM/yyyy") & "')", TxtCodigo.Text, txtCodAlm.Text)
 
             If OdbConnection.sTipoSistema = "AdminPAQ" Then
