@@ -19,6 +19,16 @@ Module ConsultaParametros
         Return dt
     End Function
 
+    ''' <summary>
+    ''' The first value the SQL returns, trimmed, as iclsDevuelveDts.DevuelveValor gives it: sinValor
+    ''' ("NULL" for its opcion "S", "0" for "I") when there is no row or the value is empty.
+    ''' </summary>
+    Public Function Valor(ByVal sql As String, ByVal sinValor As String, ByVal ParamArray valores() As Object) As String
+        Dim dt As DataTable = Consulta(sql, valores)
+        If dt.Rows.Count = 0 OrElse dt.Rows(0)(0).ToString.Trim = "" Then Return sinValor
+        Return dt.Rows(0)(0).ToString.Trim
+    End Function
+
     Public Function Ejecuta(ByVal sql As String, ByVal ParamArray valores() As Object) As Integer
         Dim cmd As Data.Common.DbCommand = Comando(sql, valores)
         Dim abierta As Boolean = cmd.Connection.State = ConnectionState.Open

@@ -51,36 +51,32 @@ Partial Public Class FrmCos08
             iIdDocto = iCLSdevuelveDts.DevuelveValor("TOP 1(iddocto)", "transacciodocto", "ORDER BY iddocto DESC", "S").Trim
             'creo los movimientos del documento
             Dim sIdProd, sIdAlm, iIdClasi, sIdUnidad As String
-            Dim dtId As DataTable
             sIdProd = Nothing
             If rdbCostoAdmin.Checked Then
                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                    dtId = ConsultaParametros.Consulta("SELECT cidprodu01 FROM mgw10005 WHERE ccodigop01=?", TxtCodigo.Text)
+                    sIdProd = ConsultaParametros.Valor("SELECT cidprodu01 FROM mgw10005 WHERE ccodigop01=?", "NULL", TxtCodigo.Text)
                 Else
-                    dtId = ConsultaParametros.Consulta("SELECT CIDPRODUCTO FROM admProductos WHERE CCODIGOPRODUCTO=?", TxtCodigo.Text)
+                    sIdProd = ConsultaParametros.Valor("SELECT CIDPRODUCTO FROM admProductos WHERE CCODIGOPRODUCTO=?", "NULL", TxtCodigo.Text)
                 End If
             Else
-                dtId = ConsultaParametros.Consulta("SELECT idgtoext FROM tblgextras where codgtoext=?", TxtCodigo.Text)
+                sIdProd = ConsultaParametros.Valor("SELECT idgtoext FROM tblgextras where codgtoext=?", "NULL", TxtCodigo.Text)
             End If
-            sIdProd = If(dtId.Rows.Count > 0 AndAlso dtId(0)(0).ToString.Trim <> "", dtId(0)(0).ToString.Trim, "NULL")
             If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                dtId = ConsultaParametros.Consulta("SELECT cidalmacen FROM mgw10003 WHERE ccodigoa01=?", txtCodAlm.Text)
+                sIdAlm = ConsultaParametros.Valor("SELECT cidalmacen FROM mgw10003 WHERE ccodigoa01=?", "NULL", txtCodAlm.Text)
             Else
-                dtId = ConsultaParametros.Consulta("SELECT CIDALMACEN FROM admAlmacenes WHERE CCODIGOALMACEN=?", txtCodAlm.Text)
+                sIdAlm = ConsultaParametros.Valor("SELECT CIDALMACEN FROM admAlmacenes WHERE CCODIGOALMACEN=?", "NULL", txtCodAlm.Text)
             End If
-            sIdAlm = If(dtId.Rows.Count > 0 AndAlso dtId(0)(0).ToString.Trim <> "", dtId(0)(0).ToString.Trim, "NULL")
 
             sIdUnidad = Nothing
             If rdbCostoAdmin.Checked Then
                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                    dtId = ConsultaParametros.Consulta("SELECT cidunida01 FROM MGW10005 WHERE ccodigop01=?", TxtCodigo.Text)
+                    sIdUnidad = ConsultaParametros.Valor("SELECT cidunida01 FROM MGW10005 WHERE ccodigop01=?", "NULL", TxtCodigo.Text)
                 Else
-                    dtId = ConsultaParametros.Consulta("SELECT CIDUNIDADBASE FROM admProductos WHERE CCODIGOPRODUCTO=?", TxtCodigo.Text)
+                    sIdUnidad = ConsultaParametros.Valor("SELECT CIDUNIDADBASE FROM admProductos WHERE CCODIGOPRODUCTO=?", "NULL", TxtCodigo.Text)
                 End If
             Else
-                dtId = ConsultaParametros.Consulta("SELECT iunigtoext FROM tblgextras where codgtoext=?", TxtCodigo.Text)
+                sIdUnidad = ConsultaParametros.Valor("SELECT iunigtoext FROM tblgextras where codgtoext=?", "NULL", TxtCodigo.Text)
             End If
-            sIdUnidad = If(dtId.Rows.Count > 0 AndAlso dtId(0)(0).ToString.Trim <> "", dtId(0)(0).ToString.Trim, "NULL")
             ConsultaParametros.Ejecuta("INSERT INTO transacciomovi(iddocto,consec,unidades,precio,costo,codprod,codalm,referen,codclasif,ordprod,idprod,idalm,idunidad,lote,doctoext,series,fechaprod)VALUES(" & iIdDocto & ",100," & txtImporte.Text & ",0,0,?,?,'','',''," & sIdProd & "," & sIdAlm & "," & sIdUnidad & ",'','','1','" & dtFecha.ToString("dd/MM/yyyy") & "')", TxtCodigo.Text, txtCodAlm.Text)
 
             If OdbConnection.sTipoSistema = "AdminPAQ" Then

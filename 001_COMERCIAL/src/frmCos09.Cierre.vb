@@ -131,10 +131,8 @@ Partial Public Class frmCos09
                     If OdbConnection.sTipoSistema = "AdminPAQ" Then
                         coincidir = ".T."
                     End If
-                    Dim dtLlave As DataTable = ConsultaParametros.Consulta("SELECT ident FROM planea_produccion WHERE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc" + adicional + "))=? AND padre='0' and bcierrecos=" + coincidir, cmbFolioInicio.Text.Trim())
-                    llavePrincipalInicio = If(dtLlave.Rows.Count > 0, dtLlave(0)(0).ToString.Trim(), "NULL")
-                    dtLlave = ConsultaParametros.Consulta("SELECT ident FROM planea_produccion WHERE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc" + adicional + "))=? AND padre='0' and bcierrecos=" + coincidir, cmbFolioFin.Text.Trim())
-                    llavePrincipalFin = If(dtLlave.Rows.Count > 0, dtLlave(0)(0).ToString.Trim(), "NULL")
+                    llavePrincipalInicio = ConsultaParametros.Valor("SELECT ident FROM planea_produccion WHERE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc" + adicional + "))=? AND padre='0' and bcierrecos=" + coincidir, "NULL", cmbFolioInicio.Text.Trim())
+                    llavePrincipalFin = ConsultaParametros.Valor("SELECT ident FROM planea_produccion WHERE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc" + adicional + "))=? AND padre='0' and bcierrecos=" + coincidir, "NULL", cmbFolioFin.Text.Trim())
                     '------
                     '--------CARGAR------
                     filtro = "WHERE seccion=1 AND padre='0' and ident>=" + llavePrincipalInicio + " and ident<=" + llavePrincipalFin
