@@ -25,7 +25,7 @@ Module ConsultaParametros
     ''' </summary>
     Public Function Valor(ByVal sql As String, ByVal sinValor As String, ByVal ParamArray valores() As Object) As String
         Dim dt As DataTable = Consulta(sql, valores)
-        If dt.Rows.Count = 0 OrElse dt.Rows(0)(0).ToString.Trim = "" Then Return sinValor
+        If dt.Rows.Count = 0 OrElse dt.Rows(0)(0).ToString = "" Then Return sinValor
         Return dt.Rows(0)(0).ToString.Trim
     End Function
 
