@@ -26,7 +26,7 @@ Module ConsultaParametros
     Public Function Valor(ByVal sql As String, ByVal sinValor As String, ByVal ParamArray valores() As Object) As String
         Dim dt As DataTable = Consulta(sql, valores)
         If dt.Rows.Count = 0 OrElse dt.Rows(0)(0).ToString = "" Then Return sinValor
-        Return dt.Rows(0)(0).ToString.Trim
+        Return Trim(dt.Rows(0)(0).ToString)
     End Function
 
     Public Function Ejecuta(ByVal sql As String, ByVal ParamArray valores() As Object) As Integer

@@ -112,13 +112,11 @@ Partial Public Class FrmAlm05
                             If bSustituto Then
                                 Dim bAdminPAQ As Boolean = OdbConnection.sTipoSistema = "AdminPAQ"
                                 Dim sNameProd As String
-                                Dim dtNombre As DataTable
                                 If bAdminPAQ Then
-                                    dtNombre = ConsultaParametros.Consulta("SELECT cnombrep01 FROM mgw10005 WHERE ccodigop01=?", sCodigoProd)
+                                    sNameProd = ConsultaParametros.Valor("SELECT cnombrep01 FROM mgw10005 WHERE ccodigop01=?", "NULL", sCodigoProd)
                                 Else
-                                    dtNombre = ConsultaParametros.Consulta("SELECT CNOMBREPRODUCTO FROM admProductos where CCODIGOPRODUCTO=?", sCodigoProd)
+                                    sNameProd = ConsultaParametros.Valor("SELECT CNOMBREPRODUCTO FROM admProductos where CCODIGOPRODUCTO=?", "NULL", sCodigoProd)
                                 End If
-                                sNameProd = If(dtNombre.Rows.Count > 0 AndAlso dtNombre(0)(0).ToString <> "", dtNombre(0)(0).ToString.Trim, "NULL")
                                 DgvSalidas.Rows.Add(sCodigoProd,
                                                     sNameProd,
                                                     CDbl(dtSalidas.Rows(j)(11)) * CDbl(dgvComponente.Item(3, i).Value),

@@ -43,23 +43,19 @@ Partial Public Class FrmAlm05
                 Dim iProducto As Integer
                 Dim sLotePP As String
                 Dim sCampoAlmacen As String, sCampoProducto As String
-                Dim dtCampo As DataTable
                 For iProducto = 0 To DgvSalidas.RowCount - 1
                     iCalcula = 0
                     If sTipoSistema = "AdminPAQ" Then
-                        dtCampo = ConsultaParametros.Consulta("SELECT cidprodu01 FROM mgw10005 WHERE ccodigop01=?", DgvSalidas.Item("codigo", iProducto).Value & "")
+                        sCampoProducto = ConsultaParametros.Valor("SELECT cidprodu01 FROM mgw10005 WHERE ccodigop01=?", "NULL", DgvSalidas.Item("codigo", iProducto).Value & "")
                     Else
-                        dtCampo = ConsultaParametros.Consulta("SELECT CIDPRODUCTO FROM admProductos WHERE CCODIGOPRODUCTO=?", DgvSalidas.Item("codigo", iProducto).Value & "")
+                        sCampoProducto = ConsultaParametros.Valor("SELECT CIDPRODUCTO FROM admProductos WHERE CCODIGOPRODUCTO=?", "NULL", DgvSalidas.Item("codigo", iProducto).Value & "")
                     End If
-                    sCampoProducto = If(dtCampo.Rows.Count > 0 AndAlso dtCampo(0)(0).ToString <> "", dtCampo(0)(0).ToString.Trim, "NULL")
                     If sTipoSistema = "AdminPAQ" Then
-                        dtCampo = ConsultaParametros.Consulta("SELECT cidalmacen FROM mgw10003 WHERE ccodigoa01=?", DgvSalidas.Item("almacen", iProducto).Value & "")
+                        sCampoAlmacen = ConsultaParametros.Valor("SELECT cidalmacen FROM mgw10003 WHERE ccodigoa01=?", "NULL", DgvSalidas.Item("almacen", iProducto).Value & "")
                     Else
-                        dtCampo = ConsultaParametros.Consulta("SELECT cidalmacen FROM admAlmacenes WHERE ccodigoalmacen=?", DgvSalidas.Item("almacen", iProducto).Value & "")
+                        sCampoAlmacen = ConsultaParametros.Valor("SELECT cidalmacen FROM admAlmacenes WHERE ccodigoalmacen=?", "NULL", DgvSalidas.Item("almacen", iProducto).Value & "")
                     End If
-                    sCampoAlmacen = If(dtCampo.Rows.Count > 0 AndAlso dtCampo(0)(0).ToString <> "", dtCampo(0)(0).ToString.Trim, "NULL")
-                    dtCampo = ConsultaParametros.Consulta("SELECT Cunidades FROM acumuladolotestk WHERE Cidprodu01=" & sCampoProducto & " and Lote=? and Cidalmacen=" & sCampoAlmacen, DgvSalidas.Item("Column23", iProducto).Value & "")
-                    sLotePP = If(dtCampo.Rows.Count > 0 AndAlso dtCampo(0)(0).ToString <> "", dtCampo(0)(0).ToString.Trim, "NULL")
+                    sLotePP = ConsultaParametros.Valor("SELECT Cunidades FROM acumuladolotestk WHERE Cidprodu01=" & sCampoProducto & " and Lote=? and Cidalmacen=" & sCampoAlmacen, "NULL", DgvSalidas.Item("Column23", iProducto).Value & "")
                     If sLotePP <> "NULL" Then
                         If tipoMovimiento = "Entrada" Then
                             iCalcula = CDbl(sLotePP) + CDbl(DgvSalidas.Item("cant", iProducto).Value)

@@ -38,9 +38,8 @@ Partial Public Class FrmAlm06
                             cve = iclsDevuelveDts.DevuelveValor("", "", "", "S").Trim
                             cUnidad = iclsDevuelveDts.DevuelveValor("", "", "", "S").Trim
                         Else
-                            Dim dtCve As DataTable = ConsultaParametros.Consulta("SELECT CCODIGOPRODUCTO FROM planea_produccion inner join admProductos on planea_produccion.idprodu01=admProductos.CIDPRODUCTO where codigo=(select padre from planea_produccion PP where CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN RTRIM(LTRIM(STR(orden)+PP.folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+PP.folio))+'->'+RTRIM(LTRIM(tipodoc+'_'+seriedoc)) END = ? and idprodu01=?) and CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc+'_'+seriedoc)) END = ?",
+                            cve = ConsultaParametros.Valor("SELECT CCODIGOPRODUCTO FROM planea_produccion inner join admProductos on planea_produccion.idprodu01=admProductos.CIDPRODUCTO where codigo=(select padre from planea_produccion PP where CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN RTRIM(LTRIM(STR(orden)+PP.folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+PP.folio))+'->'+RTRIM(LTRIM(tipodoc+'_'+seriedoc)) END = ? and idprodu01=?) and CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc+'_'+seriedoc)) END = ?", "NULL",
                                                                                  dgvDistribucion.Item(codigo.Index, iAre).Value.ToString.Trim, dgvDistribucion.Item(cIdMovi.Index, iAre).Value.ToString.Trim, dgvDistribucion.Item(codigo.Index, iAre).Value.ToString.Trim)
-                            cve = If(dtCve.Rows.Count > 0 AndAlso dtCve(0)(0).ToString <> "", dtCve(0)(0).ToString.Trim, "NULL")
                             cUnidad = iclsDevuelveDts.DevuelveValor("CABREVIATURA", "admProductos M05 inner join admUnidadesMedidaPeso M26 on M05.CIDUNIDADBASE=M26.CIDUNIDAD", "where CIDPRODUCTO=" & dgvDistribucion.Item(cIdMovi.Index, iAre).Value.ToString.Trim, "S").Trim
                         End If
                         DgvEntradas.Rows.Add(dgvDistribucion.Item(cMP05.Index, iAre).Value.ToString.Trim, dgvDistribucion.Item(cMP06.Index, iAre).Value.ToString.Trim, dgvDistribucion.Item(cMP03.Index, iAre).Value.ToString.Trim, "0-" & dgvDistribucion.Item(cMP04.Index, iAre).Value.ToString.Trim, dgvDistribucion.Item(cMP01.Index, iAre).Value.ToString.Trim, cve, cUnidad, dgvDistribucion.Item(cCostoTotal.Index, iAre).Value.ToString.Trim, dgvDistribucion.Item(cMP04.Index, iAre).Value.ToString.Trim, "", "1", "", "")
@@ -61,28 +60,24 @@ Partial Public Class FrmAlm06
                         For i = 0 To DgvEntradas.Rows.Count - 1
                             Dim nUnidades As Double = 0
                             Dim cidProducto As String
-                            Dim dtValor As DataTable
                             If sTipoSistema = "AdminPAQ" Then
-                                dtValor = ConsultaParametros.Consulta("SELECT cidprodu01 FROM mgw10005 WHERE ccodigop01=?", DgvEntradas.Item(codigo.Index, i).Value & "")
+                                cidProducto = ConsultaParametros.Valor("SELECT cidprodu01 FROM mgw10005 WHERE ccodigop01=?", "NULL", DgvEntradas.Item(codigo.Index, i).Value & "")
                             ElseIf sTipoSistema = "LORLEREL I COMERCIAL" Then
-                                dtValor = ConsultaParametros.Consulta("SELECT CIDPRODUCTO FROM admProductos WHERE CCODIGOPRODUCTO=?", DgvEntradas.Item(codigo.Index, i).Value & "")
+                                cidProducto = ConsultaParametros.Valor("SELECT CIDPRODUCTO FROM admProductos WHERE CCODIGOPRODUCTO=?", "NULL", DgvEntradas.Item(codigo.Index, i).Value & "")
                             Else
-                                dtValor = ConsultaParametros.Consulta("SELECT ProductID FROM orgProduct WHERE ProductKey=?", DgvEntradas.Item(cUnidad.Index, i).Value & "")
+                                cidProducto = ConsultaParametros.Valor("SELECT ProductID FROM orgProduct WHERE ProductKey=?", "NULL", DgvEntradas.Item(cUnidad.Index, i).Value & "")
                             End If
-                            cidProducto = If(dtValor.Rows.Count > 0 AndAlso dtValor(0)(0).ToString <> "", dtValor(0)(0).ToString.Trim, "NULL")
                             Dim cidAlmacen As String
                             If sTipoSistema = "AdminPAQ" Then
-                                dtValor = ConsultaParametros.Consulta("SELECT cidalmacen FROM mgw10003 WHERE ccodigoa01=?", DgvEntradas.Item(cMP04.Index, i).Value & "")
+                                cidAlmacen = ConsultaParametros.Valor("SELECT cidalmacen FROM mgw10003 WHERE ccodigoa01=?", "NULL", DgvEntradas.Item(cMP04.Index, i).Value & "")
                             ElseIf sTipoSistema = "LORLEREL I COMERCIAL" Then
-                                dtValor = ConsultaParametros.Consulta("SELECT cidalmacen FROM admAlmacenes WHERE ccodigoalmacen=?", DgvEntradas.Item(cId04.Index, i).Value & "")
+                                cidAlmacen = ConsultaParametros.Valor("SELECT cidalmacen FROM admAlmacenes WHERE ccodigoalmacen=?", "NULL", DgvEntradas.Item(cId04.Index, i).Value & "")
                             Else
-                                dtValor = ConsultaParametros.Consulta("SELECT DepotID FROM orgDepot WHERE DepotID=?", DgvEntradas.Item(cId01.Index, i).Value & "")
+                                cidAlmacen = ConsultaParametros.Valor("SELECT DepotID FROM orgDepot WHERE DepotID=?", "NULL", DgvEntradas.Item(cId01.Index, i).Value & "")
                             End If
-                            cidAlmacen = If(dtValor.Rows.Count > 0 AndAlso dtValor(0)(0).ToString <> "", dtValor(0)(0).ToString.Trim, "NULL")
 
 
-                            dtValor = ConsultaParametros.Consulta("SELECT Cunidades FROM acumuladolotestk WHERE Cidprodu01=" & cidProducto & " and Lote=?", DgvEntradas.Item(Column5.Index, i).Value & "")
-                            Dim nCunidades As String = If(dtValor.Rows.Count > 0 AndAlso dtValor(0)(0).ToString <> "", dtValor(0)(0).ToString.Trim, "NULL")
+                            Dim nCunidades As String = ConsultaParametros.Valor("SELECT Cunidades FROM acumuladolotestk WHERE Cidprodu01=" & cidProducto & " and Lote=?", "NULL", DgvEntradas.Item(Column5.Index, i).Value & "")
                             If nCunidades <> "NULL" Then
                                 If tipoMovimiento = "Entrada" Then
                                     nUnidades = CType(nCunidades, Double) + DgvEntradas.Item(cant.Index, i).Value

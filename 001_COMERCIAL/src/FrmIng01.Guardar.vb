@@ -28,8 +28,8 @@ Partial Public Class FrmIng01
                     Exit Sub
                 End If
                 Dim IdProceso As String = Trim(cboProcesos.SelectedValue)
-                Dim N_OPTIMO As String = If(ConsultaParametros.Consulta("SELECT idprodu01 FROM ESTRUC_PRODUCTO WHERE IDPRODU01 =" & txtIdProd.Text.Trim & " AND N_OPTIMO=?" & _
-                                                                " AND proceso=?", CDbl(txtNivelOptimo.Text.Trim), IdProceso).Rows.Count > 0, "", "NULL")
+                Dim N_OPTIMO As String = ConsultaParametros.Valor("SELECT idprodu01 FROM ESTRUC_PRODUCTO WHERE IDPRODU01 =" & txtIdProd.Text.Trim & " AND N_OPTIMO=?" & _
+                                                                " AND proceso=?", "NULL", CDbl(txtNivelOptimo.Text.Trim), IdProceso)
                 If N_OPTIMO <> "NULL" Then
                     ICLSLlenaControl.Mensaje(Mensajes, picMsj, "El producto, el proceso y nivel optimo ya existe no se puede dar de alta")
                     Exit Sub

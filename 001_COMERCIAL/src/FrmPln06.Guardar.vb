@@ -40,8 +40,7 @@ Partial Public Class FrmPln06
                     nMuestra = 0
                 End If
                 ConsultaParametros.Ejecuta("UPDATE transacciodocto SET muestra=" & nMuestra & ",serie=?,observdoc=? WHERE concep='OP' and folio=?", Txtserie.Text, txtObservOp.Text, Val(txtFolio.Text))
-                Dim doctos As DataRowCollection = ConsultaParametros.Consulta("SELECT iddocto FROM transacciodocto WHERE concep='OP' and folio=?", Val(txtFolio.Text)).Rows
-                iDoctoTran = CInt(If(doctos.Count > 0, doctos(0)(0).ToString, "NULL").Trim)
+                iDoctoTran = CInt(ConsultaParametros.Valor("SELECT iddocto FROM transacciodocto WHERE concep='OP' and folio=?", "NULL", Val(txtFolio.Text)))
             End If
 
             'Recupera los dias de entrega configurados.

@@ -23,8 +23,7 @@ Partial Public Class FrmVts01
                     Else
                         Dim Maximo As Double = CDbl(DgvPedidos.Rows(i).Cells("preciomax").Value) + 2
                         Dim Minimo As Double = CDbl(DgvPedidos.Rows(i).Cells("preciomin").Value) - 2
-                        Dim productos As DataRowCollection = ConsultaParametros.Consulta("SELECT cidprodu01 FROM Mgw10005 WHERE ccodigop01 = ?", "" & DgvPedidos.Rows(i).Cells("ccodigop01").Value).Rows
-                        idprod = If(productos.Count > 0, Trim(productos(0)(0).ToString), "NULL")
+                        idprod = ConsultaParametros.Valor("SELECT cidprodu01 FROM Mgw10005 WHERE ccodigop01 = ?", "NULL", "" & DgvPedidos.Rows(i).Cells("ccodigop01").Value)
                         'vefica que tenga precioespcial
                         If IClsDevuelveDts.DevuelveBand("precio_m", "lista", "WHERE cidclien01 =" & NumeroSql(TxtCodigo.Text) & "AND cidprodu01 =" & idprod & " AND precio_m BETWEEN " & Minimo & " AND " & Maximo) = 1 Then
                             precio = IClsDevuelveDts.DevuelveValor("precio_m", "lista", "WHERE cidclien01 =" & NumeroSql(TxtCodigo.Text) & "AND cidprodu01 =" & idprod)
