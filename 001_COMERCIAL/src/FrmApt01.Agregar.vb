@@ -25,14 +25,11 @@ Partial Public Class FrmApt01
 
                 Dim seralm As String
                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                    Dim dtAlm As DataTable = ConsultaParametros.Consulta("SELECT Ccodigoa01 FROM Mgw10003 WHERE Ccodigoa01=?", TxtAlm.Text)
-                    seralm = If(dtAlm.Rows.Count > 0 AndAlso Convert.ToString(dtAlm.Rows(0)(0)) <> "", Trim(dtAlm.Rows(0)(0).ToString), "NULL")
+                    seralm = ConsultaParametros.Valor("SELECT Ccodigoa01 FROM Mgw10003 WHERE Ccodigoa01=?", "NULL", TxtAlm.Text)
                 ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
-                    Dim dtAlm As DataTable = ConsultaParametros.Consulta("SELECT CCODIGOALMACEN FROM admAlmacenes WHERE CCODIGOALMACEN=?", TxtAlm.Text)
-                    seralm = If(dtAlm.Rows.Count > 0 AndAlso Convert.ToString(dtAlm.Rows(0)(0)) <> "", Trim(dtAlm.Rows(0)(0).ToString), "NULL")
+                    seralm = ConsultaParametros.Valor("SELECT CCODIGOALMACEN FROM admAlmacenes WHERE CCODIGOALMACEN=?", "NULL", TxtAlm.Text)
                 Else
-                    Dim dtAlm As DataTable = ConsultaParametros.Consulta("SELECT DepotID FROM orgDepot WHERE DepotID=?", TxtAlm.Text)
-                    seralm = If(dtAlm.Rows.Count > 0 AndAlso Convert.ToString(dtAlm.Rows(0)(0)) <> "", Trim(dtAlm.Rows(0)(0).ToString), "NULL")
+                    seralm = ConsultaParametros.Valor("SELECT DepotID FROM orgDepot WHERE DepotID=?", "NULL", TxtAlm.Text)
                 End If
 
                 If seralm = "NULL" Then
@@ -58,14 +55,11 @@ Partial Public Class FrmApt01
                     If iclsDevuelveDts.DevuelveValor("validar", "tblconfiguraciontk", "WHERE ident=44 AND ctipodoc=102", "S").Trim Then
                         Dim finicio As String
                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                            Dim dtInicio As DataTable = ConsultaParametros.Consulta("SELECT ident FROM planea_produccion INNER JOIN mgw10005 ON planea_produccion.idprodu01 = mgw10005.cidprodu01 WHERE ALLTRIM(STR(orden)) + ALLTRIM(folio) + '->' + ALLTRIM(tipodoc)+ALLTRIM(" & cant & ")=? AND ccodigop01=? AND finicial<>{/ /}", CmbOrdPro.Text.Trim, TxtProd.Text)
-                            finicio = If(dtInicio.Rows.Count > 0 AndAlso Convert.ToString(dtInicio.Rows(0)(0)) <> "", Trim(dtInicio.Rows(0)(0).ToString), "NULL")
+                            finicio = ConsultaParametros.Valor("SELECT ident FROM planea_produccion INNER JOIN mgw10005 ON planea_produccion.idprodu01 = mgw10005.cidprodu01 WHERE ALLTRIM(STR(orden)) + ALLTRIM(folio) + '->' + ALLTRIM(tipodoc)+ALLTRIM(" & cant & ")=? AND ccodigop01=? AND finicial<>{/ /}", "NULL", CmbOrdPro.Text.Trim, TxtProd.Text)
                         ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
-                            Dim dtInicio As DataTable = ConsultaParametros.Consulta("SELECT ident FROM planea_produccion INNER JOIN admProductos ON planea_produccion.idprodu01 = admProductos.CIDPRODUCTO WHERE RTRIM(LTRIM(STR(orden))) + RTRIM(LTRIM(folio)) + '->' + RTRIM(LTRIM(tipodoc))+RTRIM(LTRIM(" & cant & "))=? AND CCODIGOPRODUCTO=? AND finicial<>''", CmbOrdPro.Text.Trim, TxtProd.Text)
-                            finicio = If(dtInicio.Rows.Count > 0 AndAlso Convert.ToString(dtInicio.Rows(0)(0)) <> "", Trim(dtInicio.Rows(0)(0).ToString), "NULL")
+                            finicio = ConsultaParametros.Valor("SELECT ident FROM planea_produccion INNER JOIN admProductos ON planea_produccion.idprodu01 = admProductos.CIDPRODUCTO WHERE RTRIM(LTRIM(STR(orden))) + RTRIM(LTRIM(folio)) + '->' + RTRIM(LTRIM(tipodoc))+RTRIM(LTRIM(" & cant & "))=? AND CCODIGOPRODUCTO=? AND finicial<>''", "NULL", CmbOrdPro.Text.Trim, TxtProd.Text)
                         Else
-                            Dim dtInicio As DataTable = ConsultaParametros.Consulta("SELECT pp.ident FROM planea_produccion pp INNER JOIN orgProduct p ON pp.idprodu01 = p.ProductID WHERE RTRIM(LTRIM(STR(pp.orden))) + RTRIM(LTRIM(pp.folio)) + '->' + pp.tipodoc+" & cant & "=? AND p.ProductKey=? AND pp.finicial<>''", CmbOrdPro.Text.Trim, TxtProd.Text)
-                            finicio = If(dtInicio.Rows.Count > 0 AndAlso Convert.ToString(dtInicio.Rows(0)(0)) <> "", Trim(dtInicio.Rows(0)(0).ToString), "NULL")
+                            finicio = ConsultaParametros.Valor("SELECT pp.ident FROM planea_produccion pp INNER JOIN orgProduct p ON pp.idprodu01 = p.ProductID WHERE RTRIM(LTRIM(STR(pp.orden))) + RTRIM(LTRIM(pp.folio)) + '->' + pp.tipodoc+" & cant & "=? AND p.ProductKey=? AND pp.finicial<>''", "NULL", CmbOrdPro.Text.Trim, TxtProd.Text)
                         End If
                         If finicio = "NULL" Then
                             limpiaCampos()
@@ -217,14 +211,11 @@ Partial Public Class FrmApt01
                         'operación consume capacidad
                         Dim idp, dorden As String
                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                            Dim dtIdp As DataTable = ConsultaParametros.Consulta("SELECT cidprodu01 FROM mgw10005 WHERE ccodigop01=?", TxtProd.Text)
-                            idp = If(dtIdp.Rows.Count > 0 AndAlso Convert.ToString(dtIdp.Rows(0)(0)) <> "", Trim(dtIdp.Rows(0)(0).ToString), "NULL")
+                            idp = ConsultaParametros.Valor("SELECT cidprodu01 FROM mgw10005 WHERE ccodigop01=?", "NULL", TxtProd.Text)
                         ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
-                            Dim dtIdp As DataTable = ConsultaParametros.Consulta("SELECT cidproducto FROM admProductos WHERE ccodigoproducto=?", TxtProd.Text)
-                            idp = If(dtIdp.Rows.Count > 0 AndAlso Convert.ToString(dtIdp.Rows(0)(0)) <> "", Trim(dtIdp.Rows(0)(0).ToString), "NULL")
+                            idp = ConsultaParametros.Valor("SELECT cidproducto FROM admProductos WHERE ccodigoproducto=?", "NULL", TxtProd.Text)
                         Else
-                            Dim dtIdp As DataTable = ConsultaParametros.Consulta("SELECT ProductID FROM orgProduct WHERE ProductKey=?", TxtProd.Text)
-                            idp = If(dtIdp.Rows.Count > 0 AndAlso Convert.ToString(dtIdp.Rows(0)(0)) <> "", Trim(dtIdp.Rows(0)(0).ToString), "NULL")
+                            idp = ConsultaParametros.Valor("SELECT ProductID FROM orgProduct WHERE ProductKey=?", "NULL", TxtProd.Text)
                         End If
                         dorden = CmbOrdPro.Text
                         sProces = sProces.Substring(sProces.IndexOf(">") + 1)
@@ -235,11 +226,9 @@ Partial Public Class FrmApt01
                         sCostoServ = ""
                         sCostoMP = ""
                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                            Dim dtCantidad As DataTable = ConsultaParametros.Consulta("SELECT cantidad FROM planea_produccion where idprodu01=" & idp & "and ALLTRIM(STR(orden))+ALLTRIM(folio)+'->'+ALLTRIM(tipodoc)+ALLTRIM(" & cant & ")=?", dorden.Trim)
-                            cantentp = If(dtCantidad.Rows.Count > 0 AndAlso Convert.ToString(dtCantidad.Rows(0)(0)) <> "", Trim(dtCantidad.Rows(0)(0).ToString), "NULL")
+                            cantentp = ConsultaParametros.Valor("SELECT cantidad FROM planea_produccion where idprodu01=" & idp & "and ALLTRIM(STR(orden))+ALLTRIM(folio)+'->'+ALLTRIM(tipodoc)+ALLTRIM(" & cant & ")=?", "NULL", dorden.Trim)
                         Else
-                            Dim dtCantidad As DataTable = ConsultaParametros.Consulta("SELECT cantidad FROM planea_produccion where idprodu01=" & idp & "and LTRIM(RTRIM(STR(orden)))+LTRIM(RTRIM(folio))+'->'+LTRIM(RTRIM(tipodoc))+LTRIM(RTRIM(" & cant & "))=?", dorden)
-                            cantentp = If(dtCantidad.Rows.Count > 0 AndAlso Convert.ToString(dtCantidad.Rows(0)(0)) <> "", Trim(dtCantidad.Rows(0)(0).ToString), "NULL")
+                            cantentp = ConsultaParametros.Valor("SELECT cantidad FROM planea_produccion where idprodu01=" & idp & "and LTRIM(RTRIM(STR(orden)))+LTRIM(RTRIM(folio))+'->'+LTRIM(RTRIM(tipodoc))+LTRIM(RTRIM(" & cant & "))=?", "NULL", dorden)
                         End If
                         Dim incpr As Integer
                         If CInt(ConsultaParametros.Consulta("SELECT count(codigo) FROM planea_produccion WHERE LTRIM(RTRIM(STR(orden)))+LTRIM(RTRIM(folio))+'->'+LTRIM(RTRIM(tipodoc))+LTRIM(RTRIM(" & cant & "))=? AND idprodu01=" & idprod & " AND proceso='" & sProces & "'", dorden).Rows(0)(0)) >= 1 Then
@@ -263,14 +252,11 @@ Partial Public Class FrmApt01
                                     If DgvEntradas.Item(8, i).Value = TxtProd.Text Then
                                         Dim idsuban As String
                                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                                            Dim dtSuban As DataTable = ConsultaParametros.Consulta("SELECT cidprodu01 FROM mgw10005 WHERE ccodigop01=?", Convert.ToString(DgvEntradas.Item(0, i).Value))
-                                            idsuban = If(dtSuban.Rows.Count > 0 AndAlso Convert.ToString(dtSuban.Rows(0)(0)) <> "", Trim(dtSuban.Rows(0)(0).ToString), "NULL")
+                                            idsuban = ConsultaParametros.Valor("SELECT cidprodu01 FROM mgw10005 WHERE ccodigop01=?", "NULL", Convert.ToString(DgvEntradas.Item(0, i).Value))
                                         ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
-                                            Dim dtSuban As DataTable = ConsultaParametros.Consulta("SELECT cidproducto FROM admproductos WHERE ccodigoproducto=?", Convert.ToString(DgvEntradas.Item(0, i).Value))
-                                            idsuban = If(dtSuban.Rows.Count > 0 AndAlso Convert.ToString(dtSuban.Rows(0)(0)) <> "", Trim(dtSuban.Rows(0)(0).ToString), "NULL")
+                                            idsuban = ConsultaParametros.Valor("SELECT cidproducto FROM admproductos WHERE ccodigoproducto=?", "NULL", Convert.ToString(DgvEntradas.Item(0, i).Value))
                                         Else
-                                            Dim dtSuban As DataTable = ConsultaParametros.Consulta("SELECT ProductID FROM orgProduct WHERE ProductKey=?", Convert.ToString(DgvEntradas.Item(0, i).Value))
-                                            idsuban = If(dtSuban.Rows.Count > 0 AndAlso Convert.ToString(dtSuban.Rows(0)(0)) <> "", Trim(dtSuban.Rows(0)(0).ToString), "NULL")
+                                            idsuban = ConsultaParametros.Valor("SELECT ProductID FROM orgProduct WHERE ProductKey=?", "NULL", Convert.ToString(DgvEntradas.Item(0, i).Value))
                                         End If
                                         Dim fact As Double = iclsDevuelveDts.DevuelveValor("factor", "subproducto", "WHERE idprodpadr=" & idprod & " and idprodhijo=" & idsuban, "S")
                                         costsuban = costsuban + (CDbl(DgvEntradas.Item(3, i).Value) * fact)
@@ -297,14 +283,11 @@ Partial Public Class FrmApt01
                         DgvEntradas.Rows(inum).Cells(9).Value = CmbOrdPro.Text.Trim
                         DgvEntradas.Rows(inum).Cells(10).Value = idprod
                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                            Dim dtIdAlm As DataTable = ConsultaParametros.Consulta("SELECT cidalmacen FROM mgw10003 WHERE ccodigoa01=?", TxtAlm.Text.Trim)
-                            DgvEntradas.Rows(inum).Cells(13).Value = If(dtIdAlm.Rows.Count > 0 AndAlso Convert.ToString(dtIdAlm.Rows(0)(0)) <> "", Trim(dtIdAlm.Rows(0)(0).ToString), "NULL")
+                            DgvEntradas.Rows(inum).Cells(13).Value = ConsultaParametros.Valor("SELECT cidalmacen FROM mgw10003 WHERE ccodigoa01=?", "NULL", TxtAlm.Text.Trim)
                         ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
-                            Dim dtIdAlm As DataTable = ConsultaParametros.Consulta("SELECT CIDALMACEN FROM admAlmacenes WHERE CCODIGOALMACEN=?", TxtAlm.Text.Trim)
-                            DgvEntradas.Rows(inum).Cells(13).Value = If(dtIdAlm.Rows.Count > 0 AndAlso Convert.ToString(dtIdAlm.Rows(0)(0)) <> "", Trim(dtIdAlm.Rows(0)(0).ToString), "NULL")
+                            DgvEntradas.Rows(inum).Cells(13).Value = ConsultaParametros.Valor("SELECT CIDALMACEN FROM admAlmacenes WHERE CCODIGOALMACEN=?", "NULL", TxtAlm.Text.Trim)
                         Else
-                            Dim dtIdAlm As DataTable = ConsultaParametros.Consulta("SELECT DepotID FROM orgDepot WHERE DepotID=?", TxtAlm.Text.Trim)
-                            DgvEntradas.Rows(inum).Cells(13).Value = If(dtIdAlm.Rows.Count > 0 AndAlso Convert.ToString(dtIdAlm.Rows(0)(0)) <> "", Trim(dtIdAlm.Rows(0)(0).ToString), "NULL")
+                            DgvEntradas.Rows(inum).Cells(13).Value = ConsultaParametros.Valor("SELECT DepotID FROM orgDepot WHERE DepotID=?", "NULL", TxtAlm.Text.Trim)
                         End If
                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
                             DgvEntradas.Rows(inum).Cells(17).Value = iclsDevuelveDts.DevuelveValor("Cidunidad", "Mgw10026", "WHERE Cnombreu01 ='" & MaskedTextBox1.Text & "'", "S")

@@ -87,11 +87,9 @@ Namespace COMERCIAL
 
                     Dim sUni As String
                     If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                        Dim dtUni As DataTable = ConsultaParametros.Consulta("SELECT cnombreu01 FROM mgw10005 INNER JOIN mgw10026 ON mgw10005.cidunida01=mgw10026.cidunidad WHERE ccodigop01=?", TxtProd.Text)
-                        sUni = If(dtUni.Rows.Count > 0 AndAlso Convert.ToString(dtUni.Rows(0)(0)) <> "", Trim(dtUni.Rows(0)(0).ToString), "NULL")
+                        sUni = ConsultaParametros.Valor("SELECT cnombreu01 FROM mgw10005 INNER JOIN mgw10026 ON mgw10005.cidunida01=mgw10026.cidunidad WHERE ccodigop01=?", "NULL", TxtProd.Text)
                     Else
-                        Dim dtUni As DataTable = ConsultaParametros.Consulta("SELECT CNOMBREUNIDAD FROM admProductos inner join admUnidadesMedidaPeso on admProductos.CIDUNIDADBASE=admUnidadesMedidaPeso.CIDUNIDAD where CCODIGOPRODUCTO=?", TxtProd.Text)
-                        sUni = If(dtUni.Rows.Count > 0 AndAlso Convert.ToString(dtUni.Rows(0)(0)) <> "", Trim(dtUni.Rows(0)(0).ToString), "NULL")
+                        sUni = ConsultaParametros.Valor("SELECT CNOMBREUNIDAD FROM admProductos inner join admUnidadesMedidaPeso on admProductos.CIDUNIDADBASE=admUnidadesMedidaPeso.CIDUNIDAD where CCODIGOPRODUCTO=?", "NULL", TxtProd.Text)
                     End If
 
                     lblUnid1.Text = sUni
@@ -118,8 +116,7 @@ Namespace COMERCIAL
                     Dim nCaso As Boolean = (iclsDevuelveDts.DevuelveValor("validar", "tblconfiguraciontk", "WHERE ident=44 AND ctipodoc=102", "S").Trim)
 
                     If nCaso = False Then
-                        Dim dtProd As DataTable = ConsultaParametros.Consulta("SELECT sum(producir) FROM planea_produccion WHERE RTRIM(LTRIM(STR(orden))) + RTRIM(LTRIM(folio)) + '->' + RTRIM(LTRIM(tipodoc))+" & sFolioDocuProd & " = ? and seccion <3", CmbOrdPro.Text)
-                        Dim nProd As Double = If(dtProd.Rows.Count > 0 AndAlso Convert.ToString(dtProd.Rows(0)(0)) <> "", Trim(dtProd.Rows(0)(0).ToString), "NULL") 'SACA EL TOTAL DE LOS PRODUCTOS A PRODUCIR
+                        Dim nProd As Double = ConsultaParametros.Valor("SELECT sum(producir) FROM planea_produccion WHERE RTRIM(LTRIM(STR(orden))) + RTRIM(LTRIM(folio)) + '->' + RTRIM(LTRIM(tipodoc))+" & sFolioDocuProd & " = ? and seccion <3", "NULL", CmbOrdPro.Text) 'SACA EL TOTAL DE LOS PRODUCTOS A PRODUCIR
 
                         If nProd = 0 Then 'Si se termino todo
                             Dim dtsProdDePrd As DataTable
@@ -139,8 +136,7 @@ Namespace COMERCIAL
                         sCantidad = iclsDevuelveDts.DevuelveValor("cantidad", "planea_produccion", "WHERE ident=" & identif, "S").Trim
                     End If
 
-                    Dim dtFactConv As DataTable = ConsultaParametros.Consulta("SELECT factconv FROM unidad_conversion where codigop=?", TxtProd.Text)
-                    dFactConvProd = If(dtFactConv.Rows.Count > 0 AndAlso Convert.ToString(dtFactConv.Rows(0)(0)) <> "", Trim(dtFactConv.Rows(0)(0).ToString), "0")
+                    dFactConvProd = ConsultaParametros.Valor("SELECT factconv FROM unidad_conversion where codigop=?", "0", TxtProd.Text)
 
                     sEntregado = iclsDevuelveDts.DevuelveValor("Ent_prod", "planea_produccion", "WHERE ident=" & identif, "S").Trim
 
@@ -156,26 +152,20 @@ Namespace COMERCIAL
                     End If
 
                     If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                        Dim dtIdProd As DataTable = ConsultaParametros.Consulta("SELECT Cidprodu01 FROM Mgw10005 WHERE Ccodigop01=?", TxtProd.Text)
-                        idprod = If(dtIdProd.Rows.Count > 0 AndAlso Convert.ToString(dtIdProd.Rows(0)(0)) <> "", Trim(dtIdProd.Rows(0)(0).ToString), "NULL")
+                        idprod = ConsultaParametros.Valor("SELECT Cidprodu01 FROM Mgw10005 WHERE Ccodigop01=?", "NULL", TxtProd.Text)
                     ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
-                        Dim dtIdProd As DataTable = ConsultaParametros.Consulta("SELECT Cidproducto FROM AdmProductos WHERE Ccodigoproducto=?", TxtProd.Text)
-                        idprod = If(dtIdProd.Rows.Count > 0 AndAlso Convert.ToString(dtIdProd.Rows(0)(0)) <> "", Trim(dtIdProd.Rows(0)(0).ToString), "NULL")
+                        idprod = ConsultaParametros.Valor("SELECT Cidproducto FROM AdmProductos WHERE Ccodigoproducto=?", "NULL", TxtProd.Text)
                     Else
-                        Dim dtIdProd As DataTable = ConsultaParametros.Consulta("SELECT ProductID FROM orgProduct WHERE ProductKey=?", TxtProd.Text)
-                        idprod = If(dtIdProd.Rows.Count > 0 AndAlso Convert.ToString(dtIdProd.Rows(0)(0)) <> "", Trim(dtIdProd.Rows(0)(0).ToString), "NULL")
+                        idprod = ConsultaParametros.Valor("SELECT ProductID FROM orgProduct WHERE ProductKey=?", "NULL", TxtProd.Text)
                     End If
 
 
                     If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                        Dim dtStatus As DataTable = ConsultaParametros.Consulta("SELECT Cstatusp01 FROM mgw10005 WHERE Ccodigop01=?", TxtProd.Text)
-                        sStatus = If(dtStatus.Rows.Count > 0 AndAlso Convert.ToString(dtStatus.Rows(0)(0)) <> "", Trim(dtStatus.Rows(0)(0).ToString), "NULL")
+                        sStatus = ConsultaParametros.Valor("SELECT Cstatusp01 FROM mgw10005 WHERE Ccodigop01=?", "NULL", TxtProd.Text)
                     ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
-                        Dim dtStatus As DataTable = ConsultaParametros.Consulta("SELECT CSTATUSPRODUCTO FROM admProductos WHERE Ccodigoproducto=?", TxtProd.Text)
-                        sStatus = If(dtStatus.Rows.Count > 0 AndAlso Convert.ToString(dtStatus.Rows(0)(0)) <> "", Trim(dtStatus.Rows(0)(0).ToString), "NULL")
+                        sStatus = ConsultaParametros.Valor("SELECT CSTATUSPRODUCTO FROM admProductos WHERE Ccodigoproducto=?", "NULL", TxtProd.Text)
                     Else
-                        Dim dtStatus As DataTable = ConsultaParametros.Consulta("SELECT case when DiscontinuedOn IS NOT NULL and DiscontinuedOn < GETDATE() then 0 else 1 end FROM orgProduct WHERE ProductKey=?", TxtProd.Text)
-                        sStatus = If(dtStatus.Rows.Count > 0 AndAlso Convert.ToString(dtStatus.Rows(0)(0)) <> "", Trim(dtStatus.Rows(0)(0).ToString), "NULL")
+                        sStatus = ConsultaParametros.Valor("SELECT case when DiscontinuedOn IS NOT NULL and DiscontinuedOn < GETDATE() then 0 else 1 end FROM orgProduct WHERE ProductKey=?", "NULL", TxtProd.Text)
                     End If
 
                     If sStatus = 1 Then
@@ -214,8 +204,7 @@ Namespace COMERCIAL
                                     idAlmacen = 1
                                 End If
 
-                                Dim dtLoteProd As DataTable = ConsultaParametros.Consulta("SELECT Cunidades FROM acumuladolotestk WHERE Cidprodu01=" & idprod & " AND Lote=?", sFolioDocuProdHijo)
-                                Dim sLoteProd As String = If(dtLoteProd.Rows.Count > 0 AndAlso Convert.ToString(dtLoteProd.Rows(0)(0)) <> "", Trim(dtLoteProd.Rows(0)(0).ToString), "NULL")
+                                Dim sLoteProd As String = ConsultaParametros.Valor("SELECT Cunidades FROM acumuladolotestk WHERE Cidprodu01=" & idprod & " AND Lote=?", "NULL", sFolioDocuProdHijo)
                                 If sLoteProd <> "NULL" Then
                                     If sLoteProd > 0 Then
                                         txtAdmincant.Text = ""
@@ -251,11 +240,9 @@ Namespace COMERCIAL
                                 Dim sTipoCap As String
                                 Dim sAplicaAAA As String
                                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                                    Dim dtTipoCap As DataTable = ConsultaParametros.Consulta("SELECT CCONTROL01 FROM mgw10005 where CCODIGOP01=?", TxtProd.Text)
-                                    sTipoCap = If(dtTipoCap.Rows.Count > 0 AndAlso Convert.ToString(dtTipoCap.Rows(0)(0)) <> "", Trim(dtTipoCap.Rows(0)(0).ToString), "NULL")
+                                    sTipoCap = ConsultaParametros.Valor("SELECT CCONTROL01 FROM mgw10005 where CCODIGOP01=?", "NULL", TxtProd.Text)
                                 ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
-                                    Dim dtTipoCap As DataTable = ConsultaParametros.Consulta("SELECT CCONTROLEXISTENCIA FROM admProductos where CCODIGOPRODUCTO=?", TxtProd.Text)
-                                    sTipoCap = If(dtTipoCap.Rows.Count > 0 AndAlso Convert.ToString(dtTipoCap.Rows(0)(0)) <> "", Trim(dtTipoCap.Rows(0)(0).ToString), "NULL")
+                                    sTipoCap = ConsultaParametros.Valor("SELECT CCONTROLEXISTENCIA FROM admProductos where CCODIGOPRODUCTO=?", "NULL", TxtProd.Text)
                                 Else
                                     sTipoCap = 0
                                 End If
@@ -274,14 +261,11 @@ Namespace COMERCIAL
                                     sPro1 = sPro1.Substring(0, sPro1.IndexOf("-")).Trim
 
                                     If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                                        Dim dtIdSubProd As DataTable = ConsultaParametros.Consulta("SELECT cidprodu01 FROM mgw10005 WHERE ccodigop01=?", TxtProd.Text)
-                                        sIdSubProd = If(dtIdSubProd.Rows.Count > 0 AndAlso Convert.ToString(dtIdSubProd.Rows(0)(0)) <> "", Trim(dtIdSubProd.Rows(0)(0).ToString), "NULL")
+                                        sIdSubProd = ConsultaParametros.Valor("SELECT cidprodu01 FROM mgw10005 WHERE ccodigop01=?", "NULL", TxtProd.Text)
                                     ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
-                                        Dim dtIdSubProd As DataTable = ConsultaParametros.Consulta("SELECT cidproducto FROM admProductos WHERE ccodigoproducto=?", TxtProd.Text)
-                                        sIdSubProd = If(dtIdSubProd.Rows.Count > 0 AndAlso Convert.ToString(dtIdSubProd.Rows(0)(0)) <> "", Trim(dtIdSubProd.Rows(0)(0).ToString), "NULL")
+                                        sIdSubProd = ConsultaParametros.Valor("SELECT cidproducto FROM admProductos WHERE ccodigoproducto=?", "NULL", TxtProd.Text)
                                     Else
-                                        Dim dtIdSubProd As DataTable = ConsultaParametros.Consulta("SELECT ProductID FROM orgProduct WHERE ProductKey=?", TxtProd.Text)
-                                        sIdSubProd = If(dtIdSubProd.Rows.Count > 0 AndAlso Convert.ToString(dtIdSubProd.Rows(0)(0)) <> "", Trim(dtIdSubProd.Rows(0)(0).ToString), "NULL")
+                                        sIdSubProd = ConsultaParametros.Valor("SELECT ProductID FROM orgProduct WHERE ProductKey=?", "NULL", TxtProd.Text)
                                     End If
 
                                     sIdProceso = FrmGen002_Busquedas.GDescripcion
@@ -303,11 +287,9 @@ Namespace COMERCIAL
                                     Dim cant As Double
 
                                     If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                                        Dim dtCant As DataTable = ConsultaParametros.Consulta("SELECT cantidad FROM planea_produccion where idprodu01=" & sIdSubProd & "and ALLTRIM(STR(orden))+ALLTRIM(folio)+'->'+ALLTRIM(tipodoc)" & sFolioDocuProd2 & "=?", CmbOrdPro.Text.Trim)
-                                        cant = If(dtCant.Rows.Count > 0 AndAlso Convert.ToString(dtCant.Rows(0)(0)) <> "", Trim(dtCant.Rows(0)(0).ToString), "NULL")
+                                        cant = ConsultaParametros.Valor("SELECT cantidad FROM planea_produccion where idprodu01=" & sIdSubProd & "and ALLTRIM(STR(orden))+ALLTRIM(folio)+'->'+ALLTRIM(tipodoc)" & sFolioDocuProd2 & "=?", "NULL", CmbOrdPro.Text.Trim)
                                     Else
-                                        Dim dtCant As DataTable = ConsultaParametros.Consulta("SELECT cantidad FROM planea_produccion where idprodu01=" & sIdSubProd & "and LTRIM(RTRIM(STR(orden)))+LTRIM(RTRIM(folio))+'->'+LTRIM(RTRIM(tipodoc))" & sFolioDocuProd2 & "=?", CmbOrdPro.Text.Trim)
-                                        cant = If(dtCant.Rows.Count > 0 AndAlso Convert.ToString(dtCant.Rows(0)(0)) <> "", Trim(dtCant.Rows(0)(0).ToString), "NULL")
+                                        cant = ConsultaParametros.Valor("SELECT cantidad FROM planea_produccion where idprodu01=" & sIdSubProd & "and LTRIM(RTRIM(STR(orden)))+LTRIM(RTRIM(folio))+'->'+LTRIM(RTRIM(tipodoc))" & sFolioDocuProd2 & "=?", "NULL", CmbOrdPro.Text.Trim)
                                     End If
 
                                     txtCosto.Text = FormatNumber(iClsFuncionesTK.dCostoEst(sIdSubProd, CmbOrdPro.Text.Trim, sIdProceso, dCostoGI, dCostoGA, sCostoMP, sCostoServ, cant, 0, 0), OdbConnection.iDecimalesUnidades, TriState.False, TriState.UseDefault, TriState.UseDefault)
@@ -424,11 +406,9 @@ Namespace COMERCIAL
                             Dim sCara As String = "0"
 
                             If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                                Dim dtCara As DataTable = ConsultaParametros.Consulta("SELECT CBANCARA01 FROM Mgw10005 WHERE Ccodigop01=?", TxtProd.Text)
-                                sCara = If(dtCara.Rows.Count > 0 AndAlso Convert.ToString(dtCara.Rows(0)(0)) <> "", Trim(dtCara.Rows(0)(0).ToString), "NULL")
+                                sCara = ConsultaParametros.Valor("SELECT CBANCARA01 FROM Mgw10005 WHERE Ccodigop01=?", "NULL", TxtProd.Text)
                             ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
-                                Dim dtCara As DataTable = ConsultaParametros.Consulta("SELECT CBANCARACTERISTICAS FROM admProductos WHERE CCODIGOPRODUCTO=?", TxtProd.Text)
-                                sCara = If(dtCara.Rows.Count > 0 AndAlso Convert.ToString(dtCara.Rows(0)(0)) <> "", Trim(dtCara.Rows(0)(0).ToString), "NULL")
+                                sCara = ConsultaParametros.Valor("SELECT CBANCARACTERISTICAS FROM admProductos WHERE CCODIGOPRODUCTO=?", "NULL", TxtProd.Text)
                             Else
                                 sCara = "0"
                             End If
@@ -466,11 +446,9 @@ Namespace COMERCIAL
                             Dim sTipoCapt As String
 
                             If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                                Dim dtTipoCapt As DataTable = ConsultaParametros.Consulta("SELECT CCONTROL01 FROM mgw10005 where CCODIGOP01=?", TxtProd.Text)
-                                sTipoCapt = If(dtTipoCapt.Rows.Count > 0 AndAlso Convert.ToString(dtTipoCapt.Rows(0)(0)) <> "", Trim(dtTipoCapt.Rows(0)(0).ToString), "NULL")
+                                sTipoCapt = ConsultaParametros.Valor("SELECT CCONTROL01 FROM mgw10005 where CCODIGOP01=?", "NULL", TxtProd.Text)
                             ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
-                                Dim dtTipoCapt As DataTable = ConsultaParametros.Consulta("SELECT CCONTROLEXISTENCIA FROM admProductos where CCODIGOPRODUCTO=?", TxtProd.Text)
-                                sTipoCapt = If(dtTipoCapt.Rows.Count > 0 AndAlso Convert.ToString(dtTipoCapt.Rows(0)(0)) <> "", Trim(dtTipoCapt.Rows(0)(0).ToString), "NULL")
+                                sTipoCapt = ConsultaParametros.Valor("SELECT CCONTROLEXISTENCIA FROM admProductos where CCODIGOPRODUCTO=?", "NULL", TxtProd.Text)
                             Else
                                 sTipoCapt = 0
                             End If
