@@ -172,14 +172,11 @@ Namespace COMERCIAL
                         txtDescrip.Text = FrmGen002_Busquedas.GDescripcion
 
                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                            Dim dtUnidad As DataTable = ConsultaParametros.Consulta("SELECT Cnombreu01 FROM Mgw10005 INNER JOIN Mgw10026 ON Mgw10005.Cidunida01=Mgw10026.Cidunidad WHERE Ccodigop01 =?", TxtProd.Text)
-                            MaskedTextBox1.Text = If(dtUnidad.Rows.Count > 0 AndAlso Convert.ToString(dtUnidad.Rows(0)(0)) <> "", Trim(dtUnidad.Rows(0)(0).ToString), "NULL")
+                            MaskedTextBox1.Text = ConsultaParametros.Valor("SELECT Cnombreu01 FROM Mgw10005 INNER JOIN Mgw10026 ON Mgw10005.Cidunida01=Mgw10026.Cidunidad WHERE Ccodigop01 =?", "NULL", TxtProd.Text)
                         ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
-                            Dim dtUnidad As DataTable = ConsultaParametros.Consulta("SELECT CNOMBREUNIDAD FROM admProductos INNER JOIN admUnidadesMedidaPeso ON admProductos.CIDUNIDADBASE=admUnidadesMedidaPeso.Cidunidad WHERE CCODIGOPRODUCTO =?", TxtProd.Text)
-                            MaskedTextBox1.Text = If(dtUnidad.Rows.Count > 0 AndAlso Convert.ToString(dtUnidad.Rows(0)(0)) <> "", Trim(dtUnidad.Rows(0)(0).ToString), "NULL")
+                            MaskedTextBox1.Text = ConsultaParametros.Valor("SELECT CNOMBREUNIDAD FROM admProductos INNER JOIN admUnidadesMedidaPeso ON admProductos.CIDUNIDADBASE=admUnidadesMedidaPeso.Cidunidad WHERE CCODIGOPRODUCTO =?", "NULL", TxtProd.Text)
                         Else
-                            Dim dtUnidad As DataTable = ConsultaParametros.Consulta("SELECT Unit FROM orgProduct WHERE ProductKey =?", TxtProd.Text)
-                            MaskedTextBox1.Text = If(dtUnidad.Rows.Count > 0 AndAlso Convert.ToString(dtUnidad.Rows(0)(0)) <> "", Trim(dtUnidad.Rows(0)(0).ToString), "NULL")
+                            MaskedTextBox1.Text = ConsultaParametros.Valor("SELECT Unit FROM orgProduct WHERE ProductKey =?", "NULL", TxtProd.Text)
                         End If
 
                         If OdbConnection.tipoMovimiento = "Entrada" Then 'Si es producto final como productos terminados
