@@ -127,16 +127,14 @@ Partial Public Class ClsFuncionesSDK
                         Dim factconv As Double
                         If CDbl(iclsDevuelveDts.DevuelveValor("valor", "tblconfiguraciontk", "WHERE ident=42 and ctipodoc=102", "I")) = 2 Then
                             If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                                Dim dtFactor As DataTable = ConsultaParametros.Consulta("SELECT UC.factconv FROM sustitucionmulti SM inner join MGW10005 M05 on SM.idprodh=M05.CIDPRODU01 inner join unidad_conversion UC on SM.idprodp=UC.cidprodu01 where M05.CCODIGOP01=?", codigoProducto)
-                                factconv = If(dtFactor.Rows.Count > 0 AndAlso Not IsDBNull(dtFactor.Rows(0)(0)), CDbl(dtFactor.Rows(0)(0)), 0)
+                                factconv = ConsultaParametros.Valor("SELECT UC.factconv FROM sustitucionmulti SM inner join MGW10005 M05 on SM.idprodh=M05.CIDPRODU01 inner join unidad_conversion UC on SM.idprodp=UC.cidprodu01 where M05.CCODIGOP01=?", "0", codigoProducto)
                                 If factconv > 0 Then
                                     unid = CDbl(DgvMovimiento.Item("cant", i).Value) * factconv
                                 Else
                                     unid = DgvMovimiento.Item("cant", i).Value
                                 End If
                             Else
-                                Dim dtFactor As DataTable = ConsultaParametros.Consulta("SELECT UC.factconv FROM sustitucionmulti SM inner join admProductos M05 on SM.idprodh=M05.CIDPRODUCTO inner join unidad_conversion UC on SM.idprodp=UC.cidprodu01 where M05.CCODIGOPRODUCTO=?", codigoProducto)
-                                factconv = If(dtFactor.Rows.Count > 0 AndAlso Not IsDBNull(dtFactor.Rows(0)(0)), CDbl(dtFactor.Rows(0)(0)), 0)
+                                factconv = ConsultaParametros.Valor("SELECT UC.factconv FROM sustitucionmulti SM inner join admProductos M05 on SM.idprodh=M05.CIDPRODUCTO inner join unidad_conversion UC on SM.idprodp=UC.cidprodu01 where M05.CCODIGOPRODUCTO=?", "0", codigoProducto)
                                 If factconv > 0 Then
                                     unid = CDbl(DgvMovimiento.Item("cant", i).Value) * factconv
                                 Else
@@ -154,8 +152,7 @@ Partial Public Class ClsFuncionesSDK
                         Dim dtControl As DataTable = ConsultaParametros.Consulta("SELECT CCONTROL01 FROM mgw10005 where CCODIGOP01=?", codigoProducto)
                         control = If(dtControl.Rows.Count > 0, Convert.ToString(dtControl.Rows(0)(0)).Trim(), "NULL")
                     Else
-                        Dim dtControl As DataTable = ConsultaParametros.Consulta("SELECT CCONTROLEXISTENCIA FROM admProductos where CCODIGOPRODUCTO=?", codigoProducto)
-                        control = If(dtControl.Rows.Count > 0, Convert.ToString(dtControl.Rows(0)(0)).Trim(), "NULL")
+                        control = ConsultaParametros.Valor("SELECT CCONTROLEXISTENCIA FROM admProductos where CCODIGOPRODUCTO=?", "NULL", codigoProducto)
                     End If
 
                     movim.aCodAlmacen = alm
@@ -173,8 +170,7 @@ Partial Public Class ClsFuncionesSDK
                     If DgvMovimiento.Columns.Contains("Column4") AndAlso Trim(DgvMovimiento.Item("Column4", i).Value) = "DEV" Then
                         If (control = "17" Or control = "9" Or control = "4" Or control = "3") Then
                             If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                                Dim dtPlaneas As DataTable = ConsultaParametros.Consulta("SELECT seccion FROM planea_produccion INNER JOIN mgw10005 ON planea_produccion.idprodu01 = mgw10005.cidprodu01 WHERE IIF(seriedoc='',LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc)),LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc+'_'+seriedoc)))= ? and ccodigop01 =?", lote, codigoProducto)
-                                Dim numplaneas = If(dtPlaneas.Rows.Count > 0 AndAlso Not IsDBNull(dtPlaneas.Rows(0)(0)), CDbl(dtPlaneas.Rows(0)(0)), 0)
+                                Dim numplaneas = CDbl(ConsultaParametros.Valor("SELECT seccion FROM planea_produccion INNER JOIN mgw10005 ON planea_produccion.idprodu01 = mgw10005.cidprodu01 WHERE IIF(seriedoc='',LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc)),LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc+'_'+seriedoc)))= ? and ccodigop01 =?", "0", lote, codigoProducto))
                                 If numplaneas > 2 Then
                                     Dim hoyf As DateTime = Now
                                     Dim costoProm As Double = 0
@@ -185,8 +181,7 @@ Partial Public Class ClsFuncionesSDK
                                 Else
                                 End If
                             Else
-                                Dim dtPlaneas As DataTable = ConsultaParametros.Consulta("SELECT pp.seccion FROM planea_produccion pp INNER JOIN admProductos p ON pp.idprodu01 = p.cidproducto WHERE CASE WHEN (pp.seriedoc='' or pp.seriedoc IS NULL) THEN RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc)) ELSE RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc))+'_'+RTRIM(LTRIM(pp.seriedoc)) END = ? and p.ccodigoproducto =?", lote, codigoProducto)
-                                Dim numplaneas = If(dtPlaneas.Rows.Count > 0 AndAlso Not IsDBNull(dtPlaneas.Rows(0)(0)), CDbl(dtPlaneas.Rows(0)(0)), 0)
+                                Dim numplaneas = CDbl(ConsultaParametros.Valor("SELECT pp.seccion FROM planea_produccion pp INNER JOIN admProductos p ON pp.idprodu01 = p.cidproducto WHERE CASE WHEN (pp.seriedoc='' or pp.seriedoc IS NULL) THEN RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc)) ELSE RTRIM(LTRIM(STR(pp.orden)+pp.folio))+'->'+RTRIM(LTRIM(pp.tipodoc))+'_'+RTRIM(LTRIM(pp.seriedoc)) END = ? and p.ccodigoproducto =?", "0", lote, codigoProducto))
                                 If numplaneas > 2 Then
                                     Dim costoProm As Double = 0
                                     For Each iclsC In OdbConnection.lstCapas
@@ -200,8 +195,7 @@ Partial Public Class ClsFuncionesSDK
                                 Dim dtIdProd As DataTable = ConsultaParametros.Consulta("SELECT cidprodu01 FROM mgw10005 where CCODIGOP01=?", codigoProducto)
                                 movim.aCosto = iClsFuncionesTK.dCostoMP(If(dtIdProd.Rows.Count > 0, Convert.ToString(dtIdProd.Rows(0)(0)).Trim(), "NULL"), alm)
                             Else
-                                Dim dtIdProd As DataTable = ConsultaParametros.Consulta("SELECT cidproducto FROM admProductos where CCODIGOPRODUCTO=?", codigoProducto)
-                                movim.aCosto = iClsFuncionesTK.dCostoMP(If(dtIdProd.Rows.Count > 0, Convert.ToString(dtIdProd.Rows(0)(0)).Trim(), "NULL"), alm)
+                                movim.aCosto = iClsFuncionesTK.dCostoMP(ConsultaParametros.Valor("SELECT cidproducto FROM admProductos where CCODIGOPRODUCTO=?", "NULL", codigoProducto), alm)
                             End If
                         End If
                     Else
@@ -236,8 +230,7 @@ Partial Public Class ClsFuncionesSDK
                         If (control = "17" Or control = "9" Or control = "4") Then
                             Dim series As New SDK_ADMW.tSeriesCapas
                             For l = 0 To OdbConnection.lstCapas.Count - 1
-                                Dim dtCon As DataTable = ConsultaParametros.Consulta("SELECT factconv FROM unidad_conversion WHERE Codigop=?", codigoProducto)
-                                Dim iCon As String = If(dtCon.Rows.Count > 0 AndAlso Convert.ToString(dtCon.Rows(0)(0)) <> "", Trim(dtCon.Rows(0)(0).ToString), "NULL")
+                                Dim iCon As String = ConsultaParametros.Valor("SELECT factconv FROM unidad_conversion WHERE Codigop=?", "NULL", codigoProducto)
                                 Dim idunidad As Double
                                 If iCon <> "NULL" Then
                                     idunidad = CDbl(FormatNumber(CDbl(iCon) * OdbConnection.lstCapas.Item(l).dUnidades, OdbConnection.iDecimalesUnidades, TriState.False, TriState.False, TriState.False))
@@ -311,11 +304,9 @@ Partial Public Class ClsFuncionesSDK
                     If DgvMovimiento.Columns.Contains("idPadre") Then
                         Dim PPR As Integer
                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                            Dim dtHijo As DataTable = ConsultaParametros.Consulta("SELECT idprodhijo FROM subproducto SP inner join mgw10005 M05 on SP.idprodhijo=M05.CIDPRODU01 where CCODIGOP01=? and idprodpadr=?", DgvMovimiento.Item("Codigo", i).Value, CInt(DgvMovimiento.Item("idPadre", i).Value))
-                            PPR = If(dtHijo.Rows.Count > 0 AndAlso Not IsDBNull(dtHijo.Rows(0)(0)), CInt(dtHijo.Rows(0)(0)), 0)
+                            PPR = CInt(ConsultaParametros.Valor("SELECT idprodhijo FROM subproducto SP inner join mgw10005 M05 on SP.idprodhijo=M05.CIDPRODU01 where CCODIGOP01=? and idprodpadr=?", "0", DgvMovimiento.Item("Codigo", i).Value, CInt(DgvMovimiento.Item("idPadre", i).Value)))
                         Else
-                            Dim dtHijo As DataTable = ConsultaParametros.Consulta("SELECT idprodhijo FROM subproducto SP inner join admProductos M05 on SP.idprodhijo=M05.CIDPRODUCTO where CCODIGOPRODUCTO=? and idprodpadr=?", DgvMovimiento.Item("Codigo", i).Value, CInt(DgvMovimiento.Item("idPadre", i).Value))
-                            PPR = If(dtHijo.Rows.Count > 0 AndAlso Not IsDBNull(dtHijo.Rows(0)(0)), CInt(dtHijo.Rows(0)(0)), 0)
+                            PPR = CInt(ConsultaParametros.Valor("SELECT idprodhijo FROM subproducto SP inner join admProductos M05 on SP.idprodhijo=M05.CIDPRODUCTO where CCODIGOPRODUCTO=? and idprodpadr=?", "0", DgvMovimiento.Item("Codigo", i).Value, CInt(DgvMovimiento.Item("idPadre", i).Value)))
                         End If
                         If PPR = 0 Then
                             PPR = CInt(DgvMovimiento.Item("idPadre", i).Value)
@@ -343,12 +334,10 @@ Partial Public Class ClsFuncionesSDK
                     Else
                         Dim idpp As String = Nothing
                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                            Dim dtIdpp As DataTable = ConsultaParametros.Consulta("SELECT cidprodu01 FROM mgw10005 WHERE ccodigop01=?", DgvMovimiento.Item("Codigo", i).Value)
-                            idpp = If(dtIdpp.Rows.Count > 0 AndAlso Convert.ToString(dtIdpp.Rows(0)(0)) <> "", Trim(dtIdpp.Rows(0)(0).ToString), "NULL")
+                            idpp = ConsultaParametros.Valor("SELECT cidprodu01 FROM mgw10005 WHERE ccodigop01=?", "NULL", DgvMovimiento.Item("Codigo", i).Value)
                             iClsManttoTablas.operacion("UPDATE MGW10010 SET cimporte04=" & idpp & " WHERE cidmovim01=" & opcion)
                         Else
-                            Dim dtIdpp As DataTable = ConsultaParametros.Consulta("SELECT CIDPRODUCTO FROM admproductos where CCODIGOPRODUCTO=?", If(DgvMovimiento.Columns.Contains("CodigoPro"), DgvMovimiento.Item("CodigoPro", i).Value, codigoProducto))
-                            idpp = If(dtIdpp.Rows.Count > 0 AndAlso Convert.ToString(dtIdpp.Rows(0)(0)) <> "", Trim(dtIdpp.Rows(0)(0).ToString), "NULL")
+                            idpp = ConsultaParametros.Valor("SELECT CIDPRODUCTO FROM admproductos where CCODIGOPRODUCTO=?", "NULL", If(DgvMovimiento.Columns.Contains("CodigoPro"), DgvMovimiento.Item("CodigoPro", i).Value, codigoProducto))
                             iClsManttoTablas.operacion("UPDATE admmovimientos SET cimporteextra4=" & idpp & " WHERE cidmovimiento=" & opcion)
                         End If
                     End If
@@ -358,12 +347,10 @@ Partial Public Class ClsFuncionesSDK
                     If DgvMovimiento.Columns.Contains("Column4") AndAlso Trim(DgvMovimiento.Item("Column4", i).Value) = "DEV" Then
                         Dim costo As Double
                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                            Dim dtPlaneas As DataTable = ConsultaParametros.Consulta("SELECT seccion FROM planea_produccion INNER JOIN mgw10005 ON planea_produccion.idprodu01 = mgw10005.cidprodu01 WHERE IIF(seriedoc='',LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc)),LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc+'_'+seriedoc)))= ? and ccodigop01 =?", lote, codigoProducto)
-                            Dim numplaneas = If(dtPlaneas.Rows.Count > 0 AndAlso Not IsDBNull(dtPlaneas.Rows(0)(0)), CDbl(dtPlaneas.Rows(0)(0)), 0)
+                            Dim numplaneas = CDbl(ConsultaParametros.Valor("SELECT seccion FROM planea_produccion INNER JOIN mgw10005 ON planea_produccion.idprodu01 = mgw10005.cidprodu01 WHERE IIF(seriedoc='',LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc)),LTRIM(RTRIM(str(orden)+folio+'->'+planea_produccion.tipodoc+'_'+seriedoc)))= ? and ccodigop01 =?", "0", lote, codigoProducto))
                             If numplaneas > 2 Then
                                 Dim hoyf As DateTime = Now
-                                Dim dtLista As DataTable = ConsultaParametros.Consulta("SELECT cultimoc01 FROM mgw10017 INNER JOIN mgw10005 ON mgw10017.cidprodu01 = mgw10005.cidprodu01 WHERE ccodigop01 = ?  AND cidalmacen=0 AND cfechaco01<=" & hoyf.ToString("{^yyyy/MM/dd}") & " order BY cfechaco01 desc ", codigoProducto)
-                                Dim lista As Double = If(dtLista.Rows.Count > 0 AndAlso Convert.ToString(dtLista.Rows(0)(0)) <> "", Trim(dtLista.Rows(0)(0).ToString), "NULL")
+                                Dim lista As Double = ConsultaParametros.Valor("SELECT cultimoc01 FROM mgw10017 INNER JOIN mgw10005 ON mgw10017.cidprodu01 = mgw10005.cidprodu01 WHERE ccodigop01 = ?  AND cidalmacen=0 AND cfechaco01<=" & hoyf.ToString("{^yyyy/MM/dd}") & " order BY cfechaco01 desc ", "NULL", codigoProducto)
                                 costo = lista
                             Else
                                 costo = CDbl(iclsDevuelveDts.DevuelveValor("ccostoca01", "mgw10010", "WHERE cidmovim01=" & opcion, "S"))

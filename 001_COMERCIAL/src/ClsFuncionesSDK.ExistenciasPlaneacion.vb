@@ -15,8 +15,7 @@ Partial Public Class ClsFuncionesSDK
                 Dim cantexistencia As Double = 0
 
                 Dim idprod As String = dgvMovimientos.Item("idProd1", movimiento).Value
-                Dim dtLote As DataTable = ConsultaParametros.Consulta("SELECT Cunidades FROM acumuladolotestk WHERE Cidprodu01=" & dgvMovimientos.Item("idProd1", movimiento).Value & " and Lote=?", Convert.ToString(dgvMovimientos.Item("lote2", movimiento).Value))
-                dato = If(dtLote.Rows.Count > 0 AndAlso Convert.ToString(dtLote.Rows(0)(0)) <> "", Trim(dtLote.Rows(0)(0).ToString), "NULL")
+                dato = ConsultaParametros.Valor("SELECT Cunidades FROM acumuladolotestk WHERE Cidprodu01=" & dgvMovimientos.Item("idProd1", movimiento).Value & " and Lote=?", "NULL", Convert.ToString(dgvMovimientos.Item("lote2", movimiento).Value))
                 If dato <> "NULL" Then
                     'tipoMovimiento
                     If OdbConnection.tipoMovimiento = "Entrada" Then
@@ -69,11 +68,9 @@ Partial Public Class ClsFuncionesSDK
                 Dim sPlaneacion As String
                 ver = dgvMovimientos.Item(If(dgvMovimientos.Columns.Contains("ProductoAuto"), "ProductoAuto", "descrip"), movimiento).Value
                 If OdbConnection.tipoMovimiento = "Entrada" Then
-                    Dim dtPlan As DataTable = ConsultaParametros.Consulta("SELECT Ent_prod FROM planea_produccion WHERE Ident=?", CInt(dgvMovimientos.Item("lote2", movimiento).Value))
-                    sPlaneacion = If(dtPlan.Rows.Count > 0 AndAlso Convert.ToString(dtPlan.Rows(0)(0)) <> "", Trim(dtPlan.Rows(0)(0).ToString), "NULL")
+                    sPlaneacion = ConsultaParametros.Valor("SELECT Ent_prod FROM planea_produccion WHERE Ident=?", "NULL", CInt(dgvMovimientos.Item("lote2", movimiento).Value))
                 Else
-                    Dim dtPlan As DataTable = ConsultaParametros.Consulta("SELECT Salida_act FROM planea_produccion WHERE Ident=?", CInt(dgvMovimientos.Item("lote2", movimiento).Value))
-                    sPlaneacion = If(dtPlan.Rows.Count > 0 AndAlso Convert.ToString(dtPlan.Rows(0)(0)) <> "", Trim(dtPlan.Rows(0)(0).ToString), "NULL")
+                    sPlaneacion = ConsultaParametros.Valor("SELECT Salida_act FROM planea_produccion WHERE Ident=?", "NULL", CInt(dgvMovimientos.Item("lote2", movimiento).Value))
 
                 End If
                 If sPlaneacion = "0" Or sPlaneacion = "NULL" Then
@@ -87,8 +84,7 @@ Partial Public Class ClsFuncionesSDK
                     ConsultaParametros.Ejecuta("UPDATE planea_produccion SET Ent_prod =" & planeacion & " WHERE Ident =?", CInt(dgvMovimientos.Item("lote2", movimiento).Value))
                 Else
                     ConsultaParametros.Ejecuta("UPDATE planea_produccion SET Salida_act =" & planeacion & " WHERE Ident =?", CInt(dgvMovimientos.Item("lote2", movimiento).Value))
-                    Dim dtLiquidar As DataTable = ConsultaParametros.Consulta("SELECT Ent_prod FROM planea_produccion WHERE Ident =?", CInt(dgvMovimientos.Item("lote2", movimiento).Value))
-                    Dim liquidar As Double = If(dtLiquidar.Rows.Count > 0 AndAlso Not IsDBNull(dtLiquidar.Rows(0)(0)), CDbl(dtLiquidar.Rows(0)(0)), 0)
+                    Dim liquidar As Double = ConsultaParametros.Valor("SELECT Ent_prod FROM planea_produccion WHERE Ident =?", "0", CInt(dgvMovimientos.Item("lote2", movimiento).Value))
                     If liquidar > 0 Then
                         ConsultaParametros.Ejecuta("UPDATE planea_produccion SET Ent_prod =" & liquidar - CDbl(dgvMovimientos.Item(sCant, movimiento).Value) & " WHERE Ident =?", CInt(dgvMovimientos.Item("lote2", movimiento).Value))
                     End If

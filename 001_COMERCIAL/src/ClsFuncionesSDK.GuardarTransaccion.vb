@@ -50,36 +50,26 @@ Partial Public Class ClsFuncionesSDK
                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
                     If bBanAuto = 1 Then
                         Dim cadenaConsulta As String = "Cprecio1" 'Consulto el precio normal
-                        Dim dtPrecio As DataTable = ConsultaParametros.Consulta("SELECT " & cadenaConsulta & " FROM Mgw10005 WHERE Ccodigop01 = ?", Trim(DgvMovimiento.Item("codigo", i).Value))
-                        precio = If(dtPrecio.Rows.Count > 0 AndAlso Not IsDBNull(dtPrecio.Rows(0)(0)), CDbl(dtPrecio.Rows(0)(0)), 0)
-                        Dim dtCosto As DataTable = ConsultaParametros.Consulta("SELECT Ccostoes01 FROM Mgw10005 WHERE Ccodigop01 = ?", Trim(DgvMovimiento.Item("codigo", i).Value))
-                        costoCaptura = If(dtCosto.Rows.Count > 0 AndAlso Not IsDBNull(dtCosto.Rows(0)(0)), CDbl(dtCosto.Rows(0)(0)), 0)
+                        precio = ConsultaParametros.Valor("SELECT " & cadenaConsulta & " FROM Mgw10005 WHERE Ccodigop01 = ?", "0", Trim(DgvMovimiento.Item("codigo", i).Value))
+                        costoCaptura = ConsultaParametros.Valor("SELECT Ccostoes01 FROM Mgw10005 WHERE Ccodigop01 = ?", "0", Trim(DgvMovimiento.Item("codigo", i).Value))
                     Else
                         Dim cadenaConsulta As String = "Cprecio1" 'Consulto el precio normal
-                        Dim dtPrecio As DataTable = ConsultaParametros.Consulta("SELECT " & cadenaConsulta & " FROM Mgw10005 WHERE Ccodigop01 = ?", Trim(DgvMovimiento.Item("CodigoAuto", i).Value))
-                        precio = If(dtPrecio.Rows.Count > 0 AndAlso Not IsDBNull(dtPrecio.Rows(0)(0)), CDbl(dtPrecio.Rows(0)(0)), 0)
-                        Dim dtCosto As DataTable = ConsultaParametros.Consulta("SELECT Ccostoes01 FROM Mgw10005 WHERE Ccodigop01 = ?", Trim(DgvMovimiento.Item("CodigoAuto", i).Value))
-                        costoCaptura = If(dtCosto.Rows.Count > 0 AndAlso Not IsDBNull(dtCosto.Rows(0)(0)), CDbl(dtCosto.Rows(0)(0)), 0)
+                        precio = ConsultaParametros.Valor("SELECT " & cadenaConsulta & " FROM Mgw10005 WHERE Ccodigop01 = ?", "0", Trim(DgvMovimiento.Item("CodigoAuto", i).Value))
+                        costoCaptura = ConsultaParametros.Valor("SELECT Ccostoes01 FROM Mgw10005 WHERE Ccodigop01 = ?", "0", Trim(DgvMovimiento.Item("CodigoAuto", i).Value))
                     End If
                 ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
                     If bBanAuto = 1 Then
                         Dim cadenaConsulta As String = "CPRECIO1" 'Consulto el precio normal
-                        Dim dtPrecio As DataTable = ConsultaParametros.Consulta("SELECT " & cadenaConsulta & " FROM admProductos WHERE CCODIGOPRODUCTO = ?", Trim(DgvMovimiento.Item("codigo", i).Value))
-                        precio = If(dtPrecio.Rows.Count > 0 AndAlso Not IsDBNull(dtPrecio.Rows(0)(0)), CDbl(dtPrecio.Rows(0)(0)), 0)
-                        Dim dtCosto As DataTable = ConsultaParametros.Consulta("SELECT CCOSTOESTANDAR FROM admProductos WHERE CCODIGOPRODUCTO = ?", Trim(DgvMovimiento.Item("codigo", i).Value))
-                        costoCaptura = If(dtCosto.Rows.Count > 0 AndAlso Not IsDBNull(dtCosto.Rows(0)(0)), CDbl(dtCosto.Rows(0)(0)), 0)
+                        precio = ConsultaParametros.Valor("SELECT " & cadenaConsulta & " FROM admProductos WHERE CCODIGOPRODUCTO = ?", "0", Trim(DgvMovimiento.Item("codigo", i).Value))
+                        costoCaptura = ConsultaParametros.Valor("SELECT CCOSTOESTANDAR FROM admProductos WHERE CCODIGOPRODUCTO = ?", "0", Trim(DgvMovimiento.Item("codigo", i).Value))
                     Else
                         Dim cadenaConsulta As String = "CPRECIO1" 'Consulto el precio normal
-                        Dim dtPrecio As DataTable = ConsultaParametros.Consulta("SELECT " & cadenaConsulta & " FROM admProductos WHERE CCODIGOPRODUCTO = ?", Trim(DgvMovimiento.Item("CodigoAuto", i).Value))
-                        precio = If(dtPrecio.Rows.Count > 0 AndAlso Not IsDBNull(dtPrecio.Rows(0)(0)), CDbl(dtPrecio.Rows(0)(0)), 0)
-                        Dim dtCosto As DataTable = ConsultaParametros.Consulta("SELECT CCOSTOESTANDAR FROM admProductos WHERE CCODIGOPRODUCTO = ?", Trim(DgvMovimiento.Item("CodigoAuto", i).Value))
-                        costoCaptura = If(dtCosto.Rows.Count > 0 AndAlso Not IsDBNull(dtCosto.Rows(0)(0)), CDbl(dtCosto.Rows(0)(0)), 0)
+                        precio = ConsultaParametros.Valor("SELECT " & cadenaConsulta & " FROM admProductos WHERE CCODIGOPRODUCTO = ?", "0", Trim(DgvMovimiento.Item("CodigoAuto", i).Value))
+                        costoCaptura = ConsultaParametros.Valor("SELECT CCOSTOESTANDAR FROM admProductos WHERE CCODIGOPRODUCTO = ?", "0", Trim(DgvMovimiento.Item("CodigoAuto", i).Value))
                     End If
                 Else
-                    Dim dtPrecio As DataTable = ConsultaParametros.Consulta("SELECT PriceList FROM orgProduct Where ProductKey = ?", Trim(DgvMovimiento.Item("codigo", i).Value))
-                    precio = If(dtPrecio.Rows.Count > 0 AndAlso Not IsDBNull(dtPrecio.Rows(0)(0)), CDbl(dtPrecio.Rows(0)(0)), 0)
-                    Dim dtCosto As DataTable = ConsultaParametros.Consulta("SELECT CostPrice FROM orgProduct Where ProductKey = ?", Trim(DgvMovimiento.Item("codigo", i).Value))
-                    costoCaptura = If(dtCosto.Rows.Count > 0 AndAlso Not IsDBNull(dtCosto.Rows(0)(0)), CDbl(dtCosto.Rows(0)(0)), 0)
+                    precio = ConsultaParametros.Valor("SELECT PriceList FROM orgProduct Where ProductKey = ?", "0", Trim(DgvMovimiento.Item("codigo", i).Value))
+                    costoCaptura = ConsultaParametros.Valor("SELECT CostPrice FROM orgProduct Where ProductKey = ?", "0", Trim(DgvMovimiento.Item("codigo", i).Value))
 
                 End If
                 If bBanAuto = 1 Then
@@ -128,22 +118,16 @@ Partial Public Class ClsFuncionesSDK
                     DocExt = Trim(DgvMovimiento.Item("DocExt", i).Value)
                 Else
                     If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                        Dim dtProd As DataTable = ConsultaParametros.Consulta("SELECT cidprodu01 FROM mgw10005 WHERE ccodigop01=?", CodigoAux)
-                        idProd1 = If(dtProd.Rows.Count > 0 AndAlso Convert.ToString(dtProd.Rows(0)(0)) <> "", Trim(dtProd.Rows(0)(0).ToString), "NULL")
-                        Dim dtAlm As DataTable = ConsultaParametros.Consulta("SELECT cidalmacen FROM mgw10003 WHERE ccodigoa01=?", almacen)
-                        idAlm1 = If(dtAlm.Rows.Count > 0 AndAlso Convert.ToString(dtAlm.Rows(0)(0)) <> "", Trim(dtAlm.Rows(0)(0).ToString), "NULL")
+                        idProd1 = ConsultaParametros.Valor("SELECT cidprodu01 FROM mgw10005 WHERE ccodigop01=?", "NULL", CodigoAux)
+                        idAlm1 = ConsultaParametros.Valor("SELECT cidalmacen FROM mgw10003 WHERE ccodigoa01=?", "NULL", almacen)
                         idUnidad = iclsDevuelveDts.DevuelveValor("cidunidad", "mgw10026", "WHERE cabrevia01='" & Trim(DgvMovimiento.Item("Column18", i).Value) & "'", "S")
                     ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
-                        Dim dtProd As DataTable = ConsultaParametros.Consulta("SELECT CIDPRODUCTO FROM admProductos WHERE CCODIGOPRODUCTO=?", CodigoAux)
-                        idProd1 = If(dtProd.Rows.Count > 0 AndAlso Convert.ToString(dtProd.Rows(0)(0)) <> "", Trim(dtProd.Rows(0)(0).ToString), "NULL")
-                        Dim dtAlm As DataTable = ConsultaParametros.Consulta("SELECT CIDALMACEN FROM admAlmacenes WHERE CCODIGOALMACEN=?", almacen)
-                        idAlm1 = If(dtAlm.Rows.Count > 0 AndAlso Convert.ToString(dtAlm.Rows(0)(0)) <> "", Trim(dtAlm.Rows(0)(0).ToString), "NULL")
+                        idProd1 = ConsultaParametros.Valor("SELECT CIDPRODUCTO FROM admProductos WHERE CCODIGOPRODUCTO=?", "NULL", CodigoAux)
+                        idAlm1 = ConsultaParametros.Valor("SELECT CIDALMACEN FROM admAlmacenes WHERE CCODIGOALMACEN=?", "NULL", almacen)
                         idUnidad = iclsDevuelveDts.DevuelveValor("CIDUNIDAD", "admUnidadesMedidaPeso", "WHERE CABREVIATURA='" & Trim(DgvMovimiento.Item("Column18", i).Value) & "'", "S")
                     Else
-                        Dim dtProd As DataTable = ConsultaParametros.Consulta("SELECT ProductID FROM orgProduct WHERE ProductKey=?", CodigoAux)
-                        idProd1 = If(dtProd.Rows.Count > 0 AndAlso Convert.ToString(dtProd.Rows(0)(0)) <> "", Trim(dtProd.Rows(0)(0).ToString), "NULL")
-                        Dim dtAlm As DataTable = ConsultaParametros.Consulta("SELECT DepotID FROM orgDepot WHERE DepotID=?", almacen)
-                        idAlm1 = If(dtAlm.Rows.Count > 0 AndAlso Convert.ToString(dtAlm.Rows(0)(0)) <> "", Trim(dtAlm.Rows(0)(0).ToString), "NULL")
+                        idProd1 = ConsultaParametros.Valor("SELECT ProductID FROM orgProduct WHERE ProductKey=?", "NULL", CodigoAux)
+                        idAlm1 = ConsultaParametros.Valor("SELECT DepotID FROM orgDepot WHERE DepotID=?", "NULL", almacen)
                         idUnidad = iclsDevuelveDts.DevuelveValor("ComboID", "engRefCombo", "WHERE ItemValue='" & Trim(DgvMovimiento.Item("Column18", i).Value) & "'", "S")
                     End If
                     lote = Trim(DgvMovimiento.Item("Column23", i).Value)
