@@ -36,10 +36,11 @@ Partial Public Class FrmEmb01
 
             ' The access password is kept in tblconceptostk (ident 1, ctipodoc 5004). A missing row
             ' is added with 'admin', the password the sheet has always taken.
-            If Me.IClsDevuelveDts.DevuelveValor("clave", "tblconceptostk", "WHERE ident = 1 AND ctipodoc = 5004", "S").Trim = "NULL" Then
-                IClsManttoTablas.operacion("INSERT INTO tblconceptostk VALUES( 1, 'admin', 'Contraseña de la hoja de embarque', 'Embarques', 5004, 0)")
-            End If
             claveAcceso = Me.IClsDevuelveDts.DevuelveValor("clave", "tblconceptostk", "WHERE ident = 1 AND ctipodoc = 5004", "S").Trim
+            If claveAcceso = "NULL" Then
+                IClsManttoTablas.operacion("INSERT INTO tblconceptostk VALUES( 1, 'admin', 'Contraseña de la hoja de embarque', 'Embarques', 5004, 0)")
+                claveAcceso = Me.IClsDevuelveDts.DevuelveValor("clave", "tblconceptostk", "WHERE ident = 1 AND ctipodoc = 5004", "S").Trim
+            End If
 
             ' Starts last, so iDecimal is already set on the UI thread by the time the load runs.
             BackgroundWorker1.RunWorkerAsync()
