@@ -123,6 +123,7 @@ Partial Public Class FrmAlm06
                     ElseIf cCodConsumo = 20 Or cCodConsumo = -6 Then
                         If MsgBox("Deseas realizar nuevamente la operación de guardar....", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                             tsbGuardar.Enabled = True
+                            Exit Sub
                         Else
                             nuevo()
                         End If
