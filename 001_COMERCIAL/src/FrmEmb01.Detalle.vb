@@ -34,12 +34,12 @@ Partial Public Class FrmEmb01
             ' An empty grid has no current row, so reading CurrentRow below would throw.
             If DgvDetalle.RowCount = 0 Then Exit Sub
             IClsLlenaControl.Mensaje(LblInfo, picMsg)
-            txtCantidad.Text = FormatNumber("0", iDecimal)
-            txtFormaEmp.Text = ""
-            txtPiezaEmp.Text = FormatNumber("0", iDecimal)
             ' While partida is nonzero, moving to another line is blocked and the selection goes
             ' back to row renAnt.
             If partida = 0 Then
+                txtCantidad.Text = FormatNumber("0", iDecimal)
+                txtFormaEmp.Text = ""
+                txtPiezaEmp.Text = FormatNumber("0", iDecimal)
                 If DgvDetalle(0, DgvDetalle.CurrentRow.Index).Value = "+" Then
                     Me.expander(Trim(dgvDocumento(0, dgvDocumento.CurrentRow.Index).Value), DgvDetalle.CurrentRow.Index, Trim(DgvDetalle(1, DgvDetalle.CurrentRow.Index).Value), Trim(DgvDetalle(2, DgvDetalle.CurrentRow.Index).Value), Trim(DgvDetalle(3, DgvDetalle.CurrentRow.Index).Value), Trim(DgvDetalle(6, DgvDetalle.CurrentRow.Index).Value))
                 ElseIf DgvDetalle(0, DgvDetalle.CurrentRow.Index).Value = "-" Then
