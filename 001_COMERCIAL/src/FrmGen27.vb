@@ -305,11 +305,11 @@ Public Class FrmGen27
                     If iResp = 6 Then
                         ' The database row is deleted only when the grid row has an idfactor.
                         ' Unsaved rows are just removed from the grid.
-                        If dgvFactor.Item(3, dgvFactor.CurrentRow.Index).Value.ToString <> "" Then
+                        If dgvFactor.Item(3, dgvFactor.CurrentRow.Index).Value & "" <> "" Then
                             iClsManttoTablas.operacion("delete from tblFactorServ where idfactor=" & dgvFactor.Item(3, dgvFactor.CurrentRow.Index).Value)
                         End If
                         ' A row without a code, such as the trailing blank row, is never removed.
-                        If dgvFactor.Item(0, dgvFactor.CurrentRow.Index).Value.ToString <> "" Then
+                        If dgvFactor.Item(0, dgvFactor.CurrentRow.Index).Value & "" <> "" Then
                             dgvFactor.Rows.Remove(dgvFactor.CurrentRow)
                             iCLSLlenaControl.Mensaje(LblInfo, PicMsg, "La transacción se realizó de forma exitosa....", 11)
                             PicMsg.Focus()

@@ -77,6 +77,29 @@ Public Class ConfigurationJobsTests
         Assert.Equal(2.25, CDbl(Valor("SELECT factor FROM tblfactorserv WHERE idservicio=5 AND idprodu01=1")))
     End Sub
 
+    ' FrmGen27: a product picked with the search on the blank row and not yet saved is taken out
+    ' of the grid on Delete.
+    <Fact>
+    Public Sub FactorDeGasto_SuprimeElRenglonSinGuardar()
+        Empresa("Cfg", "tblfactorserv")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CTIPOPRODUCTO) VALUES (1, 'P1', 'Playera', 1), (5, 'S1', 'Flete', 3)",
+                "INSERT INTO estruc_producto (padre, codigo, producto, idprodu01) VALUES ('0', 'P1', 'P1', 1)")
+        Dim mensajes As New List(Of String)
+        DesdeMenu("M21016", Sub(f)
+                                EligeConF3(f, "btnServicio", "S1")
+                                Dim rejilla As DataGridView = Control(Of DataGridView)(f, "dgvFactor")
+                                Using EligeEnBusqueda("P1")
+                                    rejilla.CurrentCell = rejilla(0, 0)
+                                    rejilla.BeginEdit(True)
+                                End Using
+                                Assert.Equal("P1", Celda(rejilla, 0, 0))
+                                rejilla.CurrentCell = rejilla(0, 0)
+                                GetType(Control).GetMethod("OnKeyDown", Privado).Invoke(rejilla, {New KeyEventArgs(Keys.Delete)})
+                                Assert.Equal(1, rejilla.RowCount)
+                            End Sub, mensajes, DialogResult.Yes)
+        Assert.Equal({"Deseas eliminar el registro seleccionado"}, mensajes.ToArray)
+    End Sub
+
     ' M60005 "Configuraciones especiales" (FrmCng01): its three tabs load, the users from the host's
     ' list (CompacWAdmin, the try data's user among them); the message option, unticked while Outlook
     ' is off (the box is enabled only then) and saved with Outlook on, shows unticked on reopening.
