@@ -234,8 +234,6 @@ Public Class FrmGen01
     End Sub
     Private Sub tstAgregar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tstAgregar.Click
         Try
-            Me.TxtAlm.Text = "(Ninguno)"
-            Me.txtNombreAlm.Text = "(Ninguno)"
             ' Or evaluates every test. The quantity text is compared as a number, so "0" is
             ' rejected and text that is not numeric throws into the catch below.
             If TxtAlm.Text = "" Or txtCodigoP.Text = "" Or txtLote.Text = "" Or txtcantidad.Text = 0 Then

@@ -102,6 +102,19 @@ Public Class GeneralUtilitiesTests
         Assert.Equal(0, CInt(Valor("SELECT COUNT(*) FROM acumuladolotestk")))
     End Sub
 
+    ' FrmGen01: a lot of a product with no warehouse chosen is not listed, so it is not stored under
+    ' warehouse 0.
+    <Fact>
+    Public Sub CargarInventarioPorLotes_SinAlmacen()
+        ProductoYAlmacen()
+        DesdeMenu("M41004", Sub(f)
+                                Elige(f, "cmdF3P", "P10")
+                                Lote(f, "L-01", "5")
+                                Assert.Equal(0, Control(Of DataGridView)(f, "dgvLotesD").RowCount)
+                                Assert.Equal("", Control(Of TextBox)(f, "TxtAlm").Text)
+                            End Sub)
+    End Sub
+
     ' ---------------------------------------------------------------- M30001 FrmTes01
 
     ' An order of concept 2 (Pedido) of client C001 waiting for credit (state 15) with two lines, and
