@@ -96,11 +96,11 @@ Public Class FrmGen13
             ICLSLlenaControl.TrimDataGridView(dgvOrdenesP)
 
             If dgvOrdenesP.RowCount > 0 Then
-                For i As Integer = 0 To dgvOrdenesP.RowCount - 2
-                    If dgvOrdenesP.Item(7, i).Value.ToString() = "30/12/1899 12:00:00 a.m." = True Then
+                For i As Integer = 0 To dgvOrdenesP.RowCount - 1
+                    If dgvOrdenesP.Item(4, i).Value.ToString() = #12/30/1899#.ToString() = True Then
                         dgvOrdenesP.Item(4, i).Value = DBNull.Value
                     End If
-                    If dgvOrdenesP.Item(3, i).Value.ToString() = "30/12/1899 12:00:00 a.m." = True Then
+                    If dgvOrdenesP.Item(2, i).Value.ToString() = #12/30/1899#.ToString() = True Then
                         dgvOrdenesP.Item(2, i).Value = DBNull.Value
                     End If
                 Next

@@ -348,6 +348,27 @@ Public Class GeneralReportsTests
                             End Sub)
     End Sub
 
+    ' FrmGen13: an OP whose start date is the empty date shows that date blank.
+    <Fact>
+    Public Sub CalendarioDeProduccion_FechaVaciaEnBlanco()
+        Compania("planea_produccion", "maquinas", "moldes")
+        Producto(7, "P7", "Vaso")
+        Producto(8, "P8", "Tapa")
+        Ejecuta("INSERT INTO planea_produccion (orden, folio, tipodoc, padre, seccion, idprodu01, cnombrep01, finicial, ffinal, tinicial, tfinal, sufijo, cfechaex01) VALUES " &
+                "(5, 'AB ', 'OP', '0', 1, 7, 'Vaso', '18991230', '20261212', 1, 2, 1, '20261221'), (5, 'CD ', 'OP', '0', 1, 8, 'Tapa', '20261213', '20261214', 1, 1, 1, '20261221')")
+        DesdeMenu("M50007", Sub(f)
+                                Espera(Function() Not Cargando(f))
+                                Escribe(f, "txtPedido", "5")
+                                Llama(f, "txtPedido_KeyDown", f, New KeyEventArgs(Keys.Enter))
+                                Espera(Function() Not Cargando(f))
+                                Control(Of ComboBox)(f, "cbOrdenProd").SelectedIndex = 1
+                                Espera(Function() Not Cargando(f))
+                                Dim ordenes As DataGridView = Control(Of DataGridView)(f, "dgvOrdenesP")
+                                Assert.Equal("", Celda(ordenes, 0, "FechaI"))
+                                Assert.Equal(New Date(2026, 12, 12), CDate(ordenes.Rows(0).Cells("FechaF").Value))
+                            End Sub)
+    End Sub
+
     ' M10004 "Migración de catálogos" (FrmUti02): on the SQL company each option whose target
     ' table the company holds is offered ticked, and the options panel opens. Choosing the source
     ' company (F3) and the import itself read an AdminPAQ company through VFP's OLE DB provider.
