@@ -73,7 +73,7 @@ Partial Public Class FrmGen09
     ''' Each row is compared only with the rows after it. For the result to be meaningful the table
     ''' should be ordered by machine and start, as the production query's ORDER BY does. Codes on
     ''' both rows of a pair mark how they overlap. A row marked "8" is skipped on both sides of the
-    ''' comparison.
+    ''' comparison. An end date left empty (DBNull) by the load matches no date range.
     ''' </summary>
     Private Sub VerificarIntercalados(ByRef dtDatos As DataTable)
         Dim i As Integer = 0
@@ -100,7 +100,7 @@ Partial Public Class FrmGen09
                     ' trimmed on both sides.
                     If ((row.Item("ident") <> dtDatos.Rows(i).Item("ident"))) And (Trim(row.Item("maquina")) = Trim(dtDatos.Rows(i).Item("maquina"))) And dtDatos.Rows(i).Item("intercalado") <> "8" Then
                         '---FECHA INICIO---
-                        If dtDatos.Rows(i).Item("fecha_ini") >= row.Item("fecha_ini") And dtDatos.Rows(i).Item("fecha_ini") <= row.Item("fecha_fin") Then
+                        If Not IsDBNull(row.Item("fecha_fin")) AndAlso dtDatos.Rows(i).Item("fecha_ini") >= row.Item("fecha_ini") And dtDatos.Rows(i).Item("fecha_ini") <= row.Item("fecha_fin") Then
                             ' The later order starts on the day this one ends, so the clock times
                             ' decide whether they overlap.
                             If dtDatos.Rows(i).Item("fecha_ini") = row.Item("fecha_fin") Then
@@ -125,7 +125,7 @@ Partial Public Class FrmGen09
                             End If
                         End If
                         '---FECHA FIN---
-                        If dtDatos.Rows(i).Item("fecha_fin") >= row.Item("fecha_ini") And dtDatos.Rows(i).Item("fecha_fin") <= row.Item("fecha_fin") Then
+                        If Not IsDBNull(row.Item("fecha_fin")) AndAlso Not IsDBNull(dtDatos.Rows(i).Item("fecha_fin")) AndAlso dtDatos.Rows(i).Item("fecha_fin") >= row.Item("fecha_ini") And dtDatos.Rows(i).Item("fecha_fin") <= row.Item("fecha_fin") Then
                             ' The later order ends on the day this one starts. It only counts if
                             ' its end time falls within this order's times.
                             If dtDatos.Rows(i).Item("fecha_fin") = row.Item("fecha_ini") Then
