@@ -263,6 +263,22 @@ Public Class PlanningHandlersTests
         Assert.Equal(0, explosion)
     End Sub
 
+    ' An order of the stock customer (configuration row 25) whose line was due before yesterday
+    ' is not listed.
+    <Fact>
+    Public Sub ListaDeMateriales_NoListaElPedidoVencidoDelClienteDeStock()
+        PartidaPorExplotar()
+        Ejecuta("UPDATE tblconfiguraciontk SET valor = 1 WHERE ident = 25 AND ctipodoc = 101", "UPDATE admMovimientos SET CFECHAEXTRA = '2020-01-10'")
+        Dim mensajes As New List(Of String)
+        Dim folios As String() = Nothing
+        DesdeMenu("M32001", Sub(f)
+                                Espera(Function() Not Cargando(f))
+                                folios = Control(Of DataGridView)(f, "grdFolios").Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("grdfolio").Value)).ToArray()
+                            End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Assert.Empty(folios)
+    End Sub
+
     ' Generar: the analysed material list becomes the line's planning under order 10 and folio K01,
     ' as its first series, neither cancelled nor closed (what the warehouse screens' order searches
     ' take), nothing entered yet (from which they count what is still required), and the line is
