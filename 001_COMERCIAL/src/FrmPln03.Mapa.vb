@@ -173,6 +173,7 @@ Namespace COMERCIAL
                                 iColumna = 3
                             Else
                                 CmbAux = 1
+                                iColumna = 3
                             End If
 
 

@@ -199,6 +199,25 @@ Public Class PlanningJobsTests
         Assert.EndsWith("<<TIEMPOS MUERTOS>>" & vbCr & Mid(Date.Today.ToString(), 1, 10) & "   2   Falta de material" & vbCr, detalle)
     End Sub
 
+    ' M50005, general view: an order begun before the board's first day shows its number and serie
+    ' in that day's cell, and its row keeps the order in its first column.
+    <Fact>
+    Public Sub PizarronGeneralMuestraLaOrdenEmpezadaAntesEnElPrimerDia()
+        DatosPizarron()
+        Ejecuta("UPDATE planea_produccion SET finicial = '" & Date.Today.AddDays(-2).ToString("yyyyMMdd") & "'")
+        Dim fila As String() = Nothing
+        DesdeMenu("M50005",
+            Sub(f)
+                Espera(Function() f.ControlBox AndAlso Not Cargando(f))
+                Control(Of RadioButton)(f, "rdbGeneral").Checked = True
+                Llama(f, "Timer1_Tick", Nothing, EventArgs.Empty)
+                Dim grid = Control(Of DataGridView)(f, "DgvMapa")
+                fila = {Celda(grid, 0, 0), Trim(Celda(grid, 0, 3))}
+            End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Assert.Equal({"10-1", "10-11"}, fila)
+    End Sub
+
     ' Three finished orders (idents 1 to 3) of the caps, with labels, the orders' documents dated 2, 5 and 9 March 2026.
     Private Shared Sub DatosMarbetes()
         Empresa("PlnMarbetes", "planea_produccion", "tblconceptostk", "seguimiento", "tblMarbetes", "transacciodocto")
