@@ -90,7 +90,7 @@ Partial Public Class FrmPln02
                 'Modificacion realizada por MRP
                 txtProducir.Text = FormatNumber(grdPartidas.CurrentRow.Cells("CANTIDAD").Value - (grdPartidas.CurrentRow.Cells("RESERVADO").Value + CDbl(cSerie_Docto)), OdbConnection.iDecimalesUnidades, TriState.True, TriState.False, TriState.True)
                 'Cambio hecho el dia 15 de Dic de 2010
-                txtReservados.Text = FormatNumber(grdPartidas.CurrentRow.Cells("RESERVADO").Value, OdbConnection.iDecimalesUnidades, TriState.True, TriState.True, TriState.False)
+                txtReservados.Text = FormatNumber(grdPartidas.CurrentRow.Cells("RESERVADO").Value, OdbConnection.iDecimalesUnidades, TriState.True, TriState.True, TriState.True)
                 txtRH.Text = grdPartidas.CurrentRow.Cells("RECHUMANO").Value
 
 
