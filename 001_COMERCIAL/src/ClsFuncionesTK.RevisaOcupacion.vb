@@ -96,7 +96,7 @@ Partial Public Class ClsFuncionesTK
                     End If
                 End If
                 If CDbl(sL_Ensamble_Father) = 0 And bAUTO = 0 Then
-                    MATCH_NUM = 0 : VIR_NUM = 0
+                    MATCH_NUM = 0 : VIR_NUM = 0 : SCAN_ON = 0
                     If iOrdTmp = sOrden_Padre Or bCancel_Vir Then
                         CAN_BOOL = 3
                     Else
@@ -162,9 +162,6 @@ Partial Public Class ClsFuncionesTK
                                     Return "11"
                                 End If
                             End If
-                        End If
-                        If CAN_BOOL = 0 Then
-                            Return "1"
                         End If
                         If SCAN_ON = 0 Then
                             If sMol_Ordenes = Molde_Con Then
@@ -236,6 +233,9 @@ Partial Public Class ClsFuncionesTK
                     End If
                 End If
             Next
+            If CAN_BOOL = 0 Then
+                Return "1"
+            End If
             Return CAN_BOOL
         End With
     End Function
