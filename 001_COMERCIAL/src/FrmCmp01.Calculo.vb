@@ -44,6 +44,7 @@ Partial Public Class FrmCmp01
                 obtenerPrd()
             ElseIf columna = Cprecio.Index Then
                 If listaPre = "False" Then
+                    precio = Val(Convert.ToString(DgvCompras(e.ColumnIndex, e.RowIndex).Value))
                     If precio = 0 Then
                         DgvCompras(e.ColumnIndex, e.RowIndex).Value = FormatNumber(precio, decPrecio, False, , True)
                     End If
