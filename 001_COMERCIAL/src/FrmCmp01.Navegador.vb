@@ -182,9 +182,10 @@ Partial Public Class FrmCmp01
                         DgvCompras.Item(Ccantidad.Index, cont).Value = FormatNumber(_lDatosComp(i).dCantidad_CompMRP, iDecimalesUnidades)
                         DgvCompras.Item(Cprecio.Index, cont).Value = FormatNumber(_lDatosComp(i).dPrecio_CompMRP, iDecimalesUnidades)
                         If sCodigoAlm = "(Ninguno)" Then
-                            sCodigoAlm = _lDatosComp(i).sCodAlm_CompMRP.ToString.Trim
+                            DgvCompras.Item(Calmacen.Index, cont).Value = _lDatosComp(i).sCodAlm_CompMRP.ToString.Trim
+                        Else
+                            DgvCompras.Item(Calmacen.Index, cont).Value = sCodigoAlm
                         End If
-                        DgvCompras.Item(Calmacen.Index, cont).Value = sCodigoAlm
                         If sTipoSistema = "AdminPAQ" Then
                             DgvCompras.Item(Cunidad.Index, cont).Value = ICLSdevuelveDts.DevuelveValor("cnombreu01", "mgw10005 INNER JOIN Mgw10026 ON mgw10005.cidunida01 = mgw10026.cidunidad", "WHERE ccodigop01= '" & comillas(_lDatosComp(i).sCodigo_CompMRP.ToString.Trim) & "'", "S").Trim
                         Else
@@ -208,9 +209,10 @@ Partial Public Class FrmCmp01
                             DgvCompras.Item(Ccantidad.Index, cont).Value = FormatNumber(_lDatosComp(i).dCantidad_CompMRP, iDecimalesUnidades)
                             DgvCompras.Item(Cprecio.Index, cont).Value = FormatNumber(_lDatosComp(i).dPrecio_CompMRP, iDecimalesUnidades)
                             If sCodigoAlm = "(Ninguno)" Then
-                                sCodigoAlm = _lDatosComp(i).sCodAlm_CompMRP.ToString.Trim
+                                DgvCompras.Item(Calmacen.Index, cont).Value = _lDatosComp(i).sCodAlm_CompMRP.ToString.Trim
+                            Else
+                                DgvCompras.Item(Calmacen.Index, cont).Value = sCodigoAlm
                             End If
-                            DgvCompras.Item(Calmacen.Index, cont).Value = sCodigoAlm
                             If sTipoSistema = "AdminPAQ" Then
                                 DgvCompras.Item(Cunidad.Index, cont).Value = ICLSdevuelveDts.DevuelveValor("cnombreu01", "mgw10005 INNER JOIN Mgw10026 ON mgw10005.cidunida01 = mgw10026.cidunidad", "WHERE ccodigop01= '" & comillas(_lDatosComp(i).sCodigo_CompMRP.ToString.Trim) & "'", "S").Trim
                             Else
