@@ -63,7 +63,7 @@ Public Class FrmCos11
             Dim TotCostoMC As Double
             Dim TotCmovimm As Double
             If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                dtsMovimi = iCLSdevuelveDts.DevuelveDTS("Ordenpro,CCODIGOPRODU01,CNOMBREP01,idservic,cantidad,costouni,costoord,factor,resultad,composic,distribu", "tblDistribucion TD inner join mgw10005 M05 on (TD.idprodu01=M05.CIDPRODU01)", "where folio=" & Val(txtFolio.Text), 0).Tables(0)
+                dtsMovimi = iCLSdevuelveDts.DevuelveDTS("Ordenpro,CCODIGOP01,CNOMBREP01,idservic,cantidad,costouni,costoord,factor,resultad,composic,distribu", "tblDistribucion TD inner join mgw10005 M05 on (TD.idprodu01=M05.CIDPRODU01)", "where folio=" & Val(txtFolio.Text), 0).Tables(0)
             Else
                 dtsMovimi = iCLSdevuelveDts.DevuelveDTS("Ordenpro,CCODIGOPRODUCTO,CNOMBREPRODUCTO,idservic,cantidad,costouni,costoord,factor,resultad,composic,distribu", "tblDistribucion TD inner join admProductos M05 on (TD.idprodu01=M05.CIDPRODUCTO)", "where folio=" & Val(txtFolio.Text), 0).Tables(0)
             End If
@@ -77,7 +77,7 @@ Public Class FrmCos11
             For i = 0 To dtsMovimi.Rows.Count - 1
                 If dtsMovimi(i).Item("idservic") <> codMovimi Then
                     If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                        dgvProrrateo.Rows.Add(iCLSdevuelveDts.DevuelveValor("CCODIGOP01", "mgw10005", "where CIDPRODU01=" & dtsMovimi(i).Item("idservic"), "S").Trim(), iCLSdevuelveDts.DevuelveValor("CNOMBREP", "mgw10005", "where CIDPRODU01=" & dtsMovimi(i).Item("idservic"), "S").Trim())
+                        dgvProrrateo.Rows.Add(iCLSdevuelveDts.DevuelveValor("CCODIGOP01", "mgw10005", "where CIDPRODU01=" & dtsMovimi(i).Item("idservic"), "S").Trim(), iCLSdevuelveDts.DevuelveValor("CNOMBREP01", "mgw10005", "where CIDPRODU01=" & dtsMovimi(i).Item("idservic"), "S").Trim())
                     Else
                         dgvProrrateo.Rows.Add(iCLSdevuelveDts.DevuelveValor("CCODIGOPRODUCTO", "admProductos", "where CIDPRODUCTO=" & dtsMovimi(i).Item("idservic"), "S").Trim(), iCLSdevuelveDts.DevuelveValor("CNOMBREPRODUCTO", "admProductos", "where CIDPRODUCTO=" & dtsMovimi(i).Item("idservic"), "S").Trim(), "")
                     End If
@@ -121,7 +121,7 @@ Public Class FrmCos11
                         folioMovim = Nothing
                         codigNombr = dgvProrrateo.Item("cIdMovi", i).Value
                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                            folioMovim = iCLSdevuelveDts.DevuelveValor("CIDMOVIM01", "mgw10010 M10 inner join mgw10005 M05 on M10.cidprodu01=M05.cidprodu01 ", "where M10.CTEXTOEX01='" & dgvProrrateo.Item("cFolio", i).Value & "' and CIDDOCUMENTODE=32 and CCODIGOP01='" & dgvProrrateo.Item("cMP02", i).Value & "'", "S").Trim()
+                            folioMovim = iCLSdevuelveDts.DevuelveValor("CIDMOVIM01", "mgw10010 M10 inner join mgw10005 M05 on M10.cidprodu01=M05.cidprodu01 ", "where M10.CTEXTOEX01='" & dgvProrrateo.Item("cFolio", i).Value & "' and CIDDOCUM02=32 and CCODIGOP01='" & dgvProrrateo.Item("cMP02", i).Value & "'", "S").Trim()
                         Else
                             folioMovim = iCLSdevuelveDts.DevuelveValor("CIDMOVIMIENTO", "admMovimientos M10 inner join admProductos M05 on M10.CIDPRODUCTO=M05.CIDPRODUCTO", "where M10.CTEXTOEXTRA1='" & dgvProrrateo.Item("cFolio", i).Value & "' and CIDDOCUMENTODE=32 and CCODIGOPRODUCTO='" & dgvProrrateo.Item("cMP02", i).Value & "'", "S").Trim()
                         End If
