@@ -23,13 +23,13 @@ Partial Public Class FrmCos10
                     End If
                     If dgvProrrateo.Item(2, X).Value Is Nothing Then
                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                            vl_ordpro = iCLSdevuelveDts.DevuelveValor("cidprodu01", "mgw10005", "where ccodigop01='" & dgvProrrateo.Item(1, X).Value & "'", "I").Trim
+                            vl_ordpro = iCLSdevuelveDts.DevuelveValor("cidprodu01", "mgw10005", "where ccodigop01='" & dgvProrrateo.Item(0, X).Value & "'", "I").Trim
                         Else
                             vl_ordpro = iCLSdevuelveDts.DevuelveValor("cidproducto", "admproductos", "where ccodigoproducto='" & dgvProrrateo.Item(0, X).Value & "'", "I").Trim
                         End If
                     Else
-                        If OdbConnection.sTipoSistema = "AdmiPAQ" Then
-                            vl_prodo1 = iCLSdevuelveDts.DevuelveValor("cidprodu01", "mgw10005", "where ccodigop01='" & dgvProrrateo.Item(5, X).Value & "'", "S").Trim
+                        If OdbConnection.sTipoSistema = "AdminPAQ" Then
+                            vl_prodo1 = iCLSdevuelveDts.DevuelveValor("cidprodu01", "mgw10005", "where ccodigop01='" & dgvProrrateo.Item(1, X).Value & "'", "S").Trim
                         Else
                             vl_prodo1 = iCLSdevuelveDts.DevuelveValor("cidproducto", "admproductos", "where ccodigoproducto='" & dgvProrrateo.Item(1, X).Value & "'", "S").Trim
                         End If
@@ -40,7 +40,7 @@ Partial Public Class FrmCos10
                                        & CDbl(dgvProrrateo.Item(4, X).Value) & "," & CDbl(dgvProrrateo.Item(3, X).Value) & "," & CDbl(dgvProrrateo.Item(5, X).Value) & "," & CDbl(dgvProrrateo.Item(6, X).Value) & "," & CDbl(dgvProrrateo.Item(7, X).Value) & "," & CDbl(dgvProrrateo.Item(8, X).Value) & "," & CDbl(dgvProrrateo.Item(9, X).Value) & "," & CDbl(FormatNumber(vl_nuecos, OdbConnection.iDecimalesUnidades, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)) & ")")
                             Dim ds As DataTable
                             If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                                ds = iCLSdevuelveDts.DevuelveDTS("CIDMOVIM01,ciddocum01", "mgw10010", "where CIDDOCUM02=32 and CTEXTOEX01='" & dgvProrrateo.Item(12, X).Value & "' and CIDPRODU01=" & vl_prodo1, 0).Tables(0)
+                                ds = iCLSdevuelveDts.DevuelveDTS("CIDMOVIM01,ciddocum01", "mgw10010", "where CIDDOCUM02=32 and CTEXTOEX01='" & dgvProrrateo.Item(0, X).Value & "' and CIDPRODU01=" & vl_prodo1, 0).Tables(0)
                             Else
                                 ds = iCLSdevuelveDts.DevuelveDTS("CIDMOVIMIENTO,ciddocumento", "admMovimientos", "where CIDDOCUMENTODE=32 and CTEXTOEXTRA1='" & dgvProrrateo.Item(0, X).Value & "' and CIDPRODUCTO=" & vl_prodo1, 0).Tables(0)
                             End If

@@ -131,7 +131,7 @@ Namespace COMERCIAL
 
                             If RowPedido <> CInt(dtPedido(x1).Item(6)) Then
                                 If sTipoSistema = "AdminPAQ" Then
-                                    dgvProrrateo.Rows.Add(iCLSdevuelveDts.DevuelveValor("CCODIGOP01", "mgw10005", "where CIDPRODU01=" & dtPedido(x1).Item(3), "S").Trim, iCLSdevuelveDts.DevuelveValor("CNOMBREP01", "mgw10005", "where CIDPRODU01=" & dtPedido(x1).Item(2), "S").Trim)
+                                    dgvProrrateo.Rows.Add(iCLSdevuelveDts.DevuelveValor("CCODIGOP01", "mgw10005", "where CIDPRODU01=" & dtPedido(x1).Item(6), "S").Trim, iCLSdevuelveDts.DevuelveValor("CNOMBREP01", "mgw10005", "where CIDPRODU01=" & dtPedido(x1).Item(6), "S").Trim)
                                 Else
                                     dgvProrrateo.Rows.Add(iCLSdevuelveDts.DevuelveValor("CCODIGOPRODUCTO", "admProductos", "where CIDPRODUCTO=" & dtPedido(x1).Item(6), "S").Trim, iCLSdevuelveDts.DevuelveValor("CNOMBREPRODUCTO", "admProductos", "where CIDPRODUCTO=" & dtPedido(x1).Item(6), "S").Trim)
                                 End If
