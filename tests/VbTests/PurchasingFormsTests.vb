@@ -89,6 +89,22 @@ Public Class PurchasingFormsTests
         f.Close()
     End Sub
 
+    ' FrmCmp01's line columns follow the purchases concept's settings: the first discount's
+    ' percentage shown does not show the tax percentage, which has its own setting.
+    <Fact>
+    Public Sub OrdenDeCompra_ElPorcentajeDeIvaSigueSuPropiaConfiguracion()
+        Empresa("CmpColumnas")
+        Ejecuta("UPDATE admConceptos SET CUSAPORCENTAJEDESCUENTO1 = 1 WHERE CIDCONCEPTODOCUMENTO = 19")
+        Dim f As New FrmCmp01()
+        f.Show()
+        Dim lineas = Busca(Of DataGridView)(f, "DgvCompras")
+        Dim descuento As Boolean = lineas.Columns("Cdescuento2").Visible
+        Dim iva As Boolean = lineas.Columns("CporcenIva").Visible
+        f.Close()
+        Assert.True(descuento)
+        Assert.False(iva)
+    End Sub
+
     ' FrmCmp01's "Nuevo": after an order was shown, the form is cleared for a new order with the
     ' concept's next folio.
     <Fact>
