@@ -43,6 +43,12 @@ Partial Public Class FrmRpCos01
             ' buttons fill by position.
             dtDestino = dtOrdProd.Clone
 
+            ' A concept picked after the load finds the lists bound to the previous orders; they
+            ' are unbound first, as the rows and items of a bound list cannot be cleared.
+            dgvDestino.DataSource = Nothing
+            dgvFuente.DataSource = Nothing
+            cmbFolioInicio.DataSource = Nothing
+            cmbFolioFin.DataSource = Nothing
             dgvDestino.Rows.Clear()
             dgvFuente.Rows.Clear()
             cmbFolioInicio.Items.Clear()
