@@ -91,13 +91,13 @@ Partial Public Class FrmRpCos01
                         If CDbl(dtsInsumos.Rows(e)("subgrupo").ToString.Trim) = 1 Then
                             dtsProds = iCLSdevuelveDts.DevuelveDTS( _
                                 "DISTINCT IIF(seriedoc='',RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)),RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc))) as folio," & _
-                                "ccodigop01,mgw10005.cnombrep01,mgw10005.cidprodu01,'' as CFECHA,IIF(mgw10026.cdesplie01 = '', mgw10026.cabrevia01, mgw10026.cdesplie01) as cdesplie01,ccodigop01," & cclavesat & ",mgw10026.cclaveint,mgw10005.ccontrol01,mgw10005.cidunixml,seriedoc,'' as cobservamov, serie", _
+                                "ccodigop01,mgw10005.cnombrep01 as cnombreproducto,mgw10005.cidprodu01,'' as CFECHA,IIF(mgw10026.cdesplie01 = '', mgw10026.cabrevia01, mgw10026.cdesplie01) as cabrevia01,ccodigop01 as ccodigoproducto," & cclavesat & ",mgw10026.cclaveint,mgw10005.ccontrol01,mgw10005.cidunixml,seriedoc,'' as cobservamov, serie, '' as serieproducto, '' as loteproducto", _
                                 "planea_produccion inner join mgw10005 on planea_produccion.idprodu01=mgw10005.cidprodu01 INNER JOIN mgw10026 ON mgw10005.cidunida01=mgw10026.cidunidad left join mgw10010 ON (IIF(seriedoc='',RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)),RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)))=mgw10010.ctextoex01)", _
                                 "WHERE padre='" & dtsInsumos.Rows(e)("ident") & "' and mgw10010.CIMPORTE03 = " & dtsInsumos.Rows(e)("serie") & " AND orden=" & dtsRegistros.Rows(i)("orden") & " AND tipodoc='" & dtsRegistros.Rows(i)("tipodoc") & "' AND folio='" & dtsRegistros.Rows(i)("folio").ToString.Trim & "' and seccion<7 and Ciddocum02=33 and planea_produccion.SERIEDOC='" & dtsRegistros.Rows(i)("seriedoc").ToString.Trim & "'").Tables("Tabla")
                         Else
                             dtsProds = iCLSdevuelveDts.DevuelveDTS( _
                                 "distinct IIF(seriedoc='',RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)),RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc))) as folio, " & _
-                                "CCODIGOP01, CNOMBREP01, CIDPRODU01, '' as CFECHA, IIF(mgw10026.cdesplie01 = '', mgw10026.cabrevia01, mgw10026.cdesplie01) as CDESPLIE01, CCODIGOP01, " & cclavesat & ", CCLAVEINT, CCONTROL01, CIDUNIXML, SERIEDOC, '' as cobservamov, serie", _
+                                "CCODIGOP01, CNOMBREP01 as cnombreproducto, CIDPRODU01, '' as CFECHA, IIF(mgw10026.cdesplie01 = '', mgw10026.cabrevia01, mgw10026.cdesplie01) as cabrevia01, CCODIGOP01 as ccodigoproducto, " & cclavesat & ", CCLAVEINT, CCONTROL01, CIDUNIXML, SERIEDOC, '' as cobservamov, serie, '' as serieproducto, '' as loteproducto", _
                                 "planea_produccion inner join planeaseries on planea_produccion.ident = planeaseries.identpp INNER JOIN mgw10005 ON planeaseries.idprodu01 = mgw10005.CIDPRODU01 inner join mgw10026 on mgw10005.CIDUNIDADBASE=mgw10026.CIDUNIDAD left JOIN mgw10010 ON " & _
                                 "(IIF(seriedoc='',RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)),RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)))=mgw10010.CTEXTOEX01)", _
                                 "where identpp = " & dtsInsumos.Rows(e)("ident") & " and mgw10010.CIMPORTE03 = " & dtsInsumos.Rows(e)("serie") & " and planeaseries.padre = '" & dtsInsumos.Rows(e)("ident").ToString.Trim & "'").Tables("Tabla")
@@ -156,9 +156,9 @@ Partial Public Class FrmRpCos01
 
 
                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                            dtsUnidades = iCLSdevuelveDts.DevuelveDTS("p.CCODIGOP01, p.CNOMBREP01, p.CIDPRODU01, m.CUNIDADE02, IIF(um.cdesplie01 = '', um.cabrevia01, um.cdesplie01) as CDESPLIEGUE", "sustitucionmulti sm inner join MGW10005 p on sm.idprodh = p.CIDPRODU01 inner join MGW10010 m on m.CIDPRODU01 = p.CIDPRODU01 inner join MGW10026 um on p.cidunida01=um.cidunidad", "where m.CTEXTOEX01 = '" & dtsProds.Rows(f)("folio").ToString.Trim & "' and sm.idprodp = " & dtsProds.Rows(f)("cidprodu01") & " and m.ciddocum02=33 and m.cimporte04=" & dtsInsumos.Rows(e)("serie")).Tables("Tabla")
+                            dtsUnidades = iCLSdevuelveDts.DevuelveDTS("p.CCODIGOP01, p.CCODIGOP01 as ccodigoproducto, p.CNOMBREP01, p.CIDPRODU01, m.CUNIDADE02, IIF(um.cdesplie01 = '', um.cabrevia01, um.cdesplie01) as cdesplie01", "sustitucionmulti sm inner join MGW10005 p on sm.idprodh = p.CIDPRODU01 inner join MGW10010 m on m.CIDPRODU01 = p.CIDPRODU01 inner join MGW10026 um on p.cidunida01=um.cidunidad", "where m.CTEXTOEX01 = '" & dtsProds.Rows(f)("folio").ToString.Trim & "' and sm.idprodp = " & dtsProds.Rows(f)("cidprodu01") & " and m.ciddocum02=33 and m.cimporte04=" & dtsInsumos.Rows(e)("serie")).Tables("Tabla")
                         Else
-                            dtsUnidades = iCLSdevuelveDts.DevuelveDTS("p.CCODIGOPRODUCTO, p.CNOMBREPRODUCTO, p.CIDPRODUCTO, m.CUNIDADESCAPTURADAS, case when um.CDESPLIEGUE = '' then um.CABREVIATURA else um.CDESPLIEGUE end as CDESPLIEGUE", "sustitucionmulti sm inner join admProductos p on sm.idprodh = p.CIDPRODUCTO inner join admMovimientos m on m.CIDPRODUCTO = p.CIDPRODUCTO inner join admUnidadesMedidaPeso um on p.CIDUNIDADBASE = um.CIDUNIDAD", "where m.CTEXTOEXTRA1 = '" & dtsProds.Rows(f)("folio").ToString.Trim & "' and sm.idprodp = " & dtsProds.Rows(f)("cidprodu01") & " and m.Ciddocumentode=33 and m.CIMPORTEEXTRA4=" & dtsInsumos.Rows(e)("serie")).Tables("Tabla")
+                            dtsUnidades = iCLSdevuelveDts.DevuelveDTS("p.CCODIGOPRODUCTO, p.CCODIGOPRODUCTO as ccodigop01, p.CNOMBREPRODUCTO as cnombrep01, p.CIDPRODUCTO as cidprodu01, m.CUNIDADESCAPTURADAS, case when um.CDESPLIEGUE = '' then um.CABREVIATURA else um.CDESPLIEGUE end as cdesplie01", "sustitucionmulti sm inner join admProductos p on sm.idprodh = p.CIDPRODUCTO inner join admMovimientos m on m.CIDPRODUCTO = p.CIDPRODUCTO inner join admUnidadesMedidaPeso um on p.CIDUNIDADBASE = um.CIDUNIDAD", "where m.CTEXTOEXTRA1 = '" & dtsProds.Rows(f)("folio").ToString.Trim & "' and sm.idprodp = " & dtsProds.Rows(f)("cidprodu01") & " and m.Ciddocumentode=33 and m.CIMPORTEEXTRA4=" & dtsInsumos.Rows(e)("serie")).Tables("Tabla")
                         End If
 
                         If dtsUnidades.Rows.Count > 0 Then
@@ -364,9 +364,9 @@ Partial Public Class FrmRpCos01
                             dSumaInsumo += CDbl(cCostoH)
                         Next
                         If bSustMulti = True Then
-                            Dim dCantPadre As Double = CDbl(dgvReporte.Rows(iRowPadre).Cells("cant12").Value)
-                            dgvReporte.Rows(iRowPadre).Cells("ccostoinsumo").Value = FormatNumber(dSumaInsumo / dCantPadre, iDecimalesUnidades, , , )
-                            dgvReporte.Rows(iRowPadre).Cells("ctotalinsumo").Value = FormatNumber(dSumaInsumo, iDecimalesUnidades, , , )
+                            Dim dCantPadre As Double = CDbl(dgvReporte.Rows(iRowPadre).Cells("C09").Value)
+                            dgvReporte.Rows(iRowPadre).Cells("C16").Value = FormatNumber(dSumaInsumo / dCantPadre, iDecimalesUnidades, , , )
+                            dgvReporte.Rows(iRowPadre).Cells("C18").Value = FormatNumber(dSumaInsumo, iDecimalesUnidades, , , )
                         End If
                     Next
                 Next

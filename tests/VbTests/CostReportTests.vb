@@ -192,6 +192,28 @@ Public Class CostReportTests
         Assert.Equal(60.0, CDbl(filas(0)(17)))
     End Sub
 
+    ' M50171 with a material whose substitute (sustitucionmulti) was consumed: the substitute's
+    ' line lists its code and the 5 consumed, and the report runs on to the end.
+    <Fact>
+    Public Sub ConsumosPorOrden_ListaElSustitutoConsumido()
+        PreparaEmpresa()
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE, CCOSTOESTANDAR) VALUES (2, '2002', 'Resina', 1, 3), (3, '3003', 'Resina B', 1, 4)",
+                "INSERT INTO sustitucionmulti (idprodp, idprodh, idmulti) VALUES (2, 3, 1)",
+                "INSERT INTO planea_produccion (codigo, orden, folio, tipodoc, padre, idprodu01, proceso, seriedoc, seccion, subgrupo, grupo, CANTIDAD, RESERVADO, producir, serie, bcierrecos) VALUES ('2', 12, 'A', 'OP', '1', 2, 'ENS', '', 3, '0', 1, 25, 0, 25, 1, 0)",
+                "INSERT INTO admDocumentos (CIDDOCUMENTO, CFOLIO, CIDDOCUMENTODE, CFECHA) VALUES (30, 9, 33, '2026-12-08')",
+                "INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTO, CIDDOCUMENTODE, CIDPRODUCTO, CUNIDADES, CCOSTOCAPTURADO, CTEXTOEXTRA1, CTEXTOEXTRA2, CIMPORTEEXTRA3, CIMPORTEEXTRA4) VALUES (300, 30, 33, 2, 20, 3, '12A->OP', 'S-2', 1, 1), (301, 30, 33, 3, 5, 4, '12A->OP', 'S-2', 1, 1)")
+        Dim mensajes As New List(Of String)
+        Dim filas = Reporte("Costo1ToolStripMenuItem_Click",
+            Sub(forma)
+                TodasLasOrdenes(forma)
+                CType(Busca(forma, "rdbCostoMovimiento"), RadioButton).Checked = True
+            End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Assert.Equal(2, filas.Count)
+        Assert.Equal("3003", filas(1)(2))
+        Assert.Equal(5.0, CDbl(filas(1)(8)))
+    End Sub
+
     ' M50172 "Consumos reales vs estimados": the material consumed against the order (its exit
     ' linked to the plan line) beside the quantity planned, at standard cost.
     <Fact>
