@@ -298,6 +298,23 @@ Public Class CostReportTests
         Assert.Equal(15.0, CDbl(filas(0)(13)))
     End Sub
 
+    ' M50174 with a material that has a substitute (sustitucionmulti): its 25 planned are listed.
+    <Fact>
+    Public Sub InsumosFaltantes_ListaElMaterialConSustituto()
+        PreparaEmpresa()
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE, CCOSTOESTANDAR) VALUES (2, '2002', 'Resina', 1, 3), (3, '3003', 'Resina B', 1, 4)",
+                "INSERT INTO sustitucionmulti (idprodp, idprodh, idmulti) VALUES (2, 3, 1)",
+                "INSERT INTO planea_produccion (codigo, orden, folio, tipodoc, padre, idprodu01, proceso, seriedoc, seccion, subgrupo, grupo, CANTIDAD, RESERVADO, producir, serie, bcierrecos) VALUES ('2', 12, 'A', 'OP', '1', 2, '1', '', 3, '0', 1, 25, 0, 25, 1, 0)")
+        Dim mensajes As New List(Of String)
+        Dim filas = Reporte("InsumosFToolStripMenuItem_Click",
+            Sub(forma)
+                TodasLasOrdenes(forma)
+                CType(Busca(forma, "rdbEstandar"), RadioButton).Checked = True
+            End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Assert.Equal("2002|25", String.Join(" ", filas.Select(Function(f) f(3) & "|" & CDbl(f(7)))))
+    End Sub
+
     ' The structure explosion (ClsFuncionesTK.EstructuraProductoRecursiva, which the order's
     ' material list runs) on the table the program's script makes, with a structure as the
     ' structure editor writes it: 100 caps take 2.5 of resin each.
