@@ -198,24 +198,24 @@ Partial Public Class FrmRpCos01
                             If OdbConnection.sTipoSistema = "AdminPAQ" Then 'BD DEL LORLEREL I ADMINPAQ
                                 cCostoH = iCLSdevuelveDts.DevuelveValor("CCOSTOES01", "Mgw10005", "WHERE Cidprodu01=" & dtsProds.Rows(f)("cidprodu01").ToString.Trim()).Trim()
                             Else
-                                cCostoH = iCLSdevuelveDts.DevuelveValor("CCOSTOESTANDAR", "admProductos", "WHERE CIDPRODUCTO=" & dtsProds.Rows(f)("ccodigoproducto").ToString.Trim()).Trim()
+                                cCostoH = iCLSdevuelveDts.DevuelveValor("CCOSTOESTANDAR", "admProductos", "WHERE CIDPRODUCTO=" & dtsProds.Rows(f)("cidprodu01").ToString.Trim()).Trim()
                             End If
                         ElseIf rdbPromedio.Checked = True Then 'consultamos el costo promedio.
                             If OdbConnection.sTipoSistema = "AdminPAQ" Then 'BD DEL LORLEREL I ADMINPAQ
                                 cCostoH = iCLSdevuelveDts.DevuelveValor("Ccostoh", "Mgw10017", "WHERE Cidprodu01=" & dtsProds.Rows(f)("cidprodu01").ToString.Trim() & " AND cidalmacen=0 AND Cfechaco01<=" & fechaLoc.ToString("{^yyyy/MM/dd}") & "order BY Cfechaco01 desc").Trim()
                             Else
-                                cCostoH = iCLSdevuelveDts.DevuelveValor("CCOSTOH", "admCostosHistoricos", "WHERE CIDPRODUCTO=" & dtsProds.Rows(f)("ccodigoproducto").ToString.Trim() & " AND CIDALMACEN=0 AND CFECHACOSTOH<='" & fechaLoc.ToString("yyyyMMdd") & "' order BY CFECHACOSTOH desc").Trim()
+                                cCostoH = iCLSdevuelveDts.DevuelveValor("CCOSTOH", "admCostosHistoricos", "WHERE CIDPRODUCTO=" & dtsProds.Rows(f)("cidprodu01").ToString.Trim() & " AND CIDALMACEN=0 AND CFECHACOSTOH<='" & fechaLoc.ToString("yyyyMMdd") & "' order BY CFECHACOSTOH desc").Trim()
                             End If
                         ElseIf rdbUltimoCosto.Checked = True Then 'consultamos ultimo costo
                             If OdbConnection.sTipoSistema = "AdminPAQ" Then 'BD DEL LORLEREL I ADMINPAQ
                                 cCostoH = iCLSdevuelveDts.DevuelveValor("Cultimoc01", "Mgw10017", "WHERE Cidprodu01=" & dtsProds.Rows(f)("cidprodu01").ToString.Trim() & " AND cidalmacen=0 AND Cfechaco01<=" & fechaLoc.ToString("{^yyyy/MM/dd}") & "order BY Cfechaco01 desc").Trim()
                             Else
-                                cCostoH = iCLSdevuelveDts.DevuelveValor("CULTIMOCOSTOH", "admCostosHistoricos", "WHERE CIDPRODUCTO=" & dtsProds.Rows(f)("ccodigoproducto").ToString.Trim() & " AND CIDALMACEN=0 AND CFECHACOSTOH<='" & fechaLoc.ToString("yyyyMMdd") & "' order BY CFECHACOSTOH desc").Trim()
+                                cCostoH = iCLSdevuelveDts.DevuelveValor("CULTIMOCOSTOH", "admCostosHistoricos", "WHERE CIDPRODUCTO=" & dtsProds.Rows(f)("cidprodu01").ToString.Trim() & " AND CIDALMACEN=0 AND CFECHACOSTOH<='" & fechaLoc.ToString("yyyyMMdd") & "' order BY CFECHACOSTOH desc").Trim()
                             End If
                         ElseIf rdbCostoSistema.Checked = True Then 'consultamos el sistema
 
                             Dim pRuta As String = dtsProds.Rows(f)("cclaveint").ToString.Trim()
-                            Dim nSubCadena As String = dtsProds.Rows(f)("ccodigoproducto").ToString.Trim()
+                            Dim nSubCadena As String = dtsProds.Rows(f)("cidprodu01").ToString.Trim()
                             Dim pSerie As String = dtsProds.Rows(f)("serie").ToString.Trim()
 
                             cCostoH = Str(dCostoDir(pRuta, nSubCadena, pSerie))
@@ -285,19 +285,19 @@ Partial Public Class FrmRpCos01
                                 If OdbConnection.sTipoSistema = "AdminPAQ" Then 'BD DEL LORLEREL I ADMINPAQ
                                     cCostoH = iCLSdevuelveDts.DevuelveValor("CCOSTOES01", "Mgw10005", "WHERE Cidprodu01=" & dtsUnidades.Rows(s)("cidprodu01").ToString.Trim()).Trim()
                                 Else
-                                    cCostoH = iCLSdevuelveDts.DevuelveValor("CCOSTOESTANDAR", "admProductos", "WHERE CIDPRODUCTO=" & dtsUnidades.Rows(s)("ccodigoproducto").ToString.Trim()).Trim()
+                                    cCostoH = iCLSdevuelveDts.DevuelveValor("CCOSTOESTANDAR", "admProductos", "WHERE CIDPRODUCTO=" & dtsUnidades.Rows(s)("cidprodu01").ToString.Trim()).Trim()
                                 End If
                             ElseIf rdbPromedio.Checked = True Then 'consultamos el costo promedio.
                                 If OdbConnection.sTipoSistema = "AdminPAQ" Then 'BD DEL LORLEREL I ADMINPAQ
                                     cCostoH = iCLSdevuelveDts.DevuelveValor("Ccostoh", "Mgw10017", "WHERE Cidprodu01=" & dtsUnidades.Rows(s)("cidprodu01").ToString.Trim() & " AND cidalmacen=0 AND Cfechaco01<=" & fechaLoc.ToString("{^yyyy/MM/dd}") & "order BY Cfechaco01 desc").Trim()
                                 Else
-                                    cCostoH = iCLSdevuelveDts.DevuelveValor("CCOSTOH", "admCostosHistoricos", "WHERE CIDPRODUCTO=" & dtsUnidades.Rows(s)("ccodigoproducto").ToString.Trim() & " AND CIDALMACEN=0 AND CFECHACOSTOH<='" & fechaLoc.ToString("yyyyMMdd") & "' order BY CFECHACOSTOH desc").Trim()
+                                    cCostoH = iCLSdevuelveDts.DevuelveValor("CCOSTOH", "admCostosHistoricos", "WHERE CIDPRODUCTO=" & dtsUnidades.Rows(s)("cidprodu01").ToString.Trim() & " AND CIDALMACEN=0 AND CFECHACOSTOH<='" & fechaLoc.ToString("yyyyMMdd") & "' order BY CFECHACOSTOH desc").Trim()
                                 End If
                             ElseIf rdbUltimoCosto.Checked = True Then 'consultamos ultimo costo
                                 If OdbConnection.sTipoSistema = "AdminPAQ" Then 'BD DEL LORLEREL I ADMINPAQ
                                     cCostoH = iCLSdevuelveDts.DevuelveValor("Cultimoc01", "Mgw10017", "WHERE Cidprodu01=" & dtsUnidades.Rows(s)("cidprodu01").ToString.Trim() & " AND cidalmacen=0 AND Cfechaco01<=" & fechaLoc.ToString("{^yyyy/MM/dd}") & "order BY Cfechaco01 desc").Trim()
                                 Else
-                                    cCostoH = iCLSdevuelveDts.DevuelveValor("CULTIMOCOSTOH", "admCostosHistoricos", "WHERE CIDPRODUCTO=" & dtsUnidades.Rows(s)("ccodigoproducto").ToString.Trim() & " AND CIDALMACEN=0 AND CFECHACOSTOH<='" & fechaLoc.ToString("yyyyMMdd") & "' order BY CFECHACOSTOH desc").Trim()
+                                    cCostoH = iCLSdevuelveDts.DevuelveValor("CULTIMOCOSTOH", "admCostosHistoricos", "WHERE CIDPRODUCTO=" & dtsUnidades.Rows(s)("cidprodu01").ToString.Trim() & " AND CIDALMACEN=0 AND CFECHACOSTOH<='" & fechaLoc.ToString("yyyyMMdd") & "' order BY CFECHACOSTOH desc").Trim()
                                 End If
                             ElseIf rdbCostoSistema.Checked = True Then 'consultamos el sistema
 

@@ -192,6 +192,25 @@ Public Class CostReportTests
         Assert.Equal(60.0, CDbl(filas(0)(17)))
     End Sub
 
+    ' M50171 valued at standard cost: the resin (2002, id 2) is valued at its standard cost (3),
+    ' read by its product id: 20 consumed cost 60.
+    <Fact>
+    Public Sub ConsumosPorOrden_CostoEstandarValuaElMaterial()
+        PreparaEmpresa()
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE, CCOSTOESTANDAR) VALUES (2, '2002', 'Resina', 1, 3)",
+                "INSERT INTO planea_produccion (codigo, orden, folio, tipodoc, padre, idprodu01, proceso, seriedoc, seccion, subgrupo, grupo, CANTIDAD, RESERVADO, producir, serie, bcierrecos) VALUES ('2', 12, 'A', 'OP', '1', 2, 'ENS', '', 3, '0', 1, 25, 0, 25, 1, 0)",
+                "INSERT INTO admDocumentos (CIDDOCUMENTO, CFOLIO, CIDDOCUMENTODE, CFECHA) VALUES (30, 9, 33, '2026-12-08')",
+                "INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTO, CIDDOCUMENTODE, CIDPRODUCTO, CUNIDADES, CCOSTOCAPTURADO, CTEXTOEXTRA1, CTEXTOEXTRA2, CIMPORTEEXTRA3, CIMPORTEEXTRA4) VALUES (300, 30, 33, 2, 20, 3, '12A->OP', 'S-2', 1, 1)")
+        Dim mensajes As New List(Of String)
+        Dim filas = Reporte("Costo1ToolStripMenuItem_Click",
+            Sub(forma)
+                TodasLasOrdenes(forma)
+                CType(Busca(forma, "rdbEstandar"), RadioButton).Checked = True
+            End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Assert.Equal("2002|3|60", String.Join(" ", filas.Select(Function(f) f(3) & "|" & CDbl(f(15)) & "|" & CDbl(f(17)))))
+    End Sub
+
     ' M50171 with a material whose substitute (sustitucionmulti) was consumed: the substitute's
     ' line lists its code and the 5 consumed, and the report runs on to the end.
     <Fact>
