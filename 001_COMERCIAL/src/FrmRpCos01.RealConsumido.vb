@@ -74,7 +74,7 @@ Partial Public Class FrmRpCos01
 
                             oEntrada = iCLSdevuelveDts.DevuelveDTS("p.CCODIGOP01, p.CNOMBREP01, p.CIDPRODU01, m.CUNIDADE02", "sustitucionmulti sm inner join MGW10005 p on sm.idprodh = p.CIDPRODU01 inner join MGW10010 m on m.CIDPRODU01 = p.CIDPRODU01", "where m.CTEXTOEX01 = '" & oDt.Rows(m).Item("ordprod").ToString.Trim & "' and sm.idprodp = " & oConsumos.Rows(j).Item("cidprodu01") & " and m.ciddocum02=33 and m.cimporte04=" & oProd.Rows(r).Item("ident")).Tables(0)
                         Else
-                            oEntrada = iCLSdevuelveDts.DevuelveDTS("p.CCODIGOPRODUCTO, p.CNOMBREPRODUCTO, p.CIDPRODUCTO, m.CUNIDADESCAPTURADAS", "sustitucionmulti sm inner join admProductos p on sm.idprodh = p.CIDPRODUCTO inner join admMovimientos m on m.CIDPRODUCTO = p.CIDPRODUCTO", "where m.CTEXTOEXTRA1 = '" & oDt.Rows(m).Item("ordprod").ToString.Trim & "' and sm.idprodp = " & oConsumos.Rows(j).Item("cidprodu01") & " and m.Ciddocumentode=33 and m.CIMPORTEEXTRA4=" & oProd.Rows(r).Item("ident")).Tables(0)
+                            oEntrada = iCLSdevuelveDts.DevuelveDTS("p.CCODIGOPRODUCTO as ccodigop01, p.CNOMBREPRODUCTO, p.CIDPRODUCTO as cidprodu01, m.CUNIDADESCAPTURADAS", "sustitucionmulti sm inner join admProductos p on sm.idprodh = p.CIDPRODUCTO inner join admMovimientos m on m.CIDPRODUCTO = p.CIDPRODUCTO", "where m.CTEXTOEXTRA1 = '" & oDt.Rows(m).Item("ordprod").ToString.Trim & "' and sm.idprodp = " & oConsumos.Rows(j).Item("cidprodu01") & " and m.Ciddocumentode=33 and m.CIMPORTEEXTRA4=" & oProd.Rows(r).Item("ident")).Tables(0)
                         End If
 
                         Dim sCantidad As String = ""
@@ -311,11 +311,11 @@ Partial Public Class FrmRpCos01
                         Next
 
                         If bEntro = True Then
-                            dgvReporte.Rows(rowRen).Cells("colimpprom").Value = FormatNumber(dCosto, iDecimalesUnidades)
+                            dgvReporte.Rows(rowRen).Cells("C13").Value = FormatNumber(dCosto, iDecimalesUnidades)
                             If rdbCostoMovimiento.Checked = True Then
                                 dpesosReal = CDbl(FormatNumber(dCosto / dCostoMovSc * dtotCon, iDecimalesUnidades))
                             End If
-                            dgvReporte.Rows(rowRen).Cells("colcostoprom").Value = FormatNumber(dpesosReal, iDecimalesUnidades)
+                            dgvReporte.Rows(rowRen).Cells("C14").Value = FormatNumber(dpesosReal, iDecimalesUnidades)
                         End If
 
                     Next
