@@ -242,7 +242,7 @@ Partial Public Class FrmRpCos01
                             ElseIf rdbCostoSistema.Checked Then   'COSTO DEL SISTEMA
                                 Dim sCodigoOri, sCodigoDest, sCodigoDest2 As String
                                 sCodigoOri = oEntrada.Rows(k).Item("cidprodu01").ToString.Trim
-                                sCodigoDest = oEntrada.Rows(k).Item("ccodigop01").ToString.Trim
+                                sCodigoDest = oEntrada.Rows(k).Item("cidprodu01").ToString.Trim
                                 sCodigoDest2 = ""
                                 costoori = Str(dCostoDir(sCodigoOri, sCodigoDest, sCodigoDest2))
                             ElseIf rdbCostoMovimiento.Checked Then   'COSTO DEL MOVIMIENTO
@@ -270,9 +270,9 @@ Partial Public Class FrmRpCos01
 
                             Dim dFactor As Double
                             If sTipoSistema = "AdminPAQ" Then
-                                dFactor = CDbl(iCLSdevuelveDts.DevuelveValor("UC.factconv", "sustitucionmulti SM inner join mgw10005 M05 on SM.idprodh=M05.CIDPRODU01 inner join unidad_conversion UC on SM.idprodp=UC.cidprodu01", "WHERE M05.CCODIGOP01='" & oEntrada.Rows(k).Item("cidprodu01") & "'", "I"))
+                                dFactor = CDbl(iCLSdevuelveDts.DevuelveValor("UC.factconv", "sustitucionmulti SM inner join mgw10005 M05 on SM.idprodh=M05.CIDPRODU01 inner join unidad_conversion UC on SM.idprodp=UC.cidprodu01", "WHERE M05.CCODIGOP01='" & oEntrada.Rows(k).Item("ccodigop01") & "'", "I"))
                             Else
-                                dFactor = CDbl(iCLSdevuelveDts.DevuelveValor("UC.factconv", "sustitucionmulti SM inner join admProductos M05 on SM.idprodh=M05.CIDPRODUCTO inner join unidad_conversion UC on SM.idprodp=UC.cidprodu01", "WHERE M05.CCODIGOPRODUCTO='" & oEntrada.Rows(k).Item("cidprodu01") & "'", "I"))
+                                dFactor = CDbl(iCLSdevuelveDts.DevuelveValor("UC.factconv", "sustitucionmulti SM inner join admProductos M05 on SM.idprodh=M05.CIDPRODUCTO inner join unidad_conversion UC on SM.idprodp=UC.cidprodu01", "WHERE M05.CCODIGOPRODUCTO='" & oEntrada.Rows(k).Item("ccodigop01") & "'", "I"))
                             End If
 
                             If dFactor > 0 Then

@@ -280,6 +280,28 @@ Public Class CostReportTests
         ListaLaResinaPlaneada("ENS", "rdbCostoSistema")
     End Sub
 
+    ' M50172 valued at the system's cost with a material whose substitute (3003, standard cost 4 by
+    ' its costing method) was consumed: the substitute is valued by its product id, 5 cost 20.
+    <Fact>
+    Public Sub RealVsEstimado_CostoDelSistemaValuaElSustituto()
+        PreparaEmpresa()
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE, CCOSTOESTANDAR, CMETODOCOSTEO) VALUES (2, '2002', 'Resina', 1, 3, 6), (3, '3003', 'Resina B', 1, 4, 6)",
+                "INSERT INTO sustitucionmulti (idprodp, idprodh, idmulti) VALUES (2, 3, 1)",
+                "INSERT INTO planea_produccion (codigo, orden, folio, tipodoc, padre, idprodu01, proceso, seriedoc, seccion, subgrupo, grupo, CANTIDAD, RESERVADO, producir, serie, bcierrecos) VALUES ('2', 12, 'A', 'OP', '1', 2, 'ENS', '', 3, '0', 1, 25, 0, 25, 1, 0)",
+                "INSERT INTO admDocumentos (CIDDOCUMENTO, CFOLIO, CIDDOCUMENTODE, CFECHA) VALUES (30, 9, 33, '2026-12-08')",
+                "INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTO, CIDDOCUMENTODE, CIDPRODUCTO, CUNIDADES, CCOSTOCAPTURADO, CTEXTOEXTRA1, CTEXTOEXTRA2, CIMPORTEEXTRA3, CIMPORTEEXTRA4) VALUES (300, 30, 33, 2, 20, 3, '12A->OP', 'S-2', 1, 1), (301, 30, 33, 3, 5, 4, '12A->OP', 'S-2', 1, 1)")
+        Dim mensajes As New List(Of String)
+        Dim filas = Reporte("M50172_Click",
+            Sub(forma)
+                TodasLasOrdenes(forma)
+                CType(Busca(forma, "rdbCostoSistema"), RadioButton).Checked = True
+            End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Assert.Equal(2, filas.Count)
+        Assert.Equal("3003", filas(1)(3))
+        Assert.Equal(20.0, CDbl(filas(1)(12)))
+    End Sub
+
     ' Plans 25 of the resin (2002) for order 12A under the process and runs the report on every
     ' order valued by the cost option: no message, and the resin's planned 25 is listed.
     Private Shared Sub ListaLaResinaPlaneada(ByVal proceso As String, ByVal costo As String)
