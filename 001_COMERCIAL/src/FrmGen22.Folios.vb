@@ -64,7 +64,7 @@ Partial Public Class FrmGen22
                 txtTotalJor.Text = FormatNumber(CDbl(txtMinJornadas.Text) - CDbl(txtMinComida.Text),)
                 dgvAsignacion.Rows.Clear()
                 For i2 As Integer = 0 To Dt2.Rows.Count - 1
-                    dgvAsignacion.Rows.Add(Dt2(i2).Item(0), Dt2(i2).Item(15), Dt2(i2).Item(2), Dt2(i2).Item(3), Dt2(i2).Item(12), Dt2(i2).Item(5), Dt2(i2).Item(7), Dt2(i2).Item(14), Dt2(i2).Item(13), "1", Dt2(i2).Item(6), Dt2(0).Item(1), FormatDateTime(CDate(Dt2(i2).Item(14)), DateFormat.ShortDate), FormatDateTime(CDate(Dt2(i2).Item(15)), DateFormat.ShortDate), Dt2(i2).Item(8), Dt2(i2).Item(19), Dt2(i2).Item(21), Dt2(i2).Item(22))
+                    dgvAsignacion.Rows.Add(Dt2(i2).Item(0), Dt2(i2).Item(15), Dt2(i2).Item(2), Dt2(i2).Item(3), Dt2(i2).Item(12), Dt2(i2).Item(5), Dt2(i2).Item(7), Dt2(i2).Item(14), Dt2(i2).Item(13), "1", Dt2(i2).Item(6), Dt2(i2).Item(1), FormatDateTime(CDate(Dt2(i2).Item(14)), DateFormat.ShortDate), FormatDateTime(CDate(Dt2(i2).Item(15)), DateFormat.ShortDate), Dt2(i2).Item(8), Dt2(i2).Item(19), Dt2(i2).Item(21), Dt2(i2).Item(22))
                     txtTotalMin.Text = FormatNumber((CDbl(txtTotalMin.Text) + Dt2(i2).Item(8)),)
                     If Dt2(i2).Item(11) Then
                         Dim row As DataGridViewRow = dgvAsignacion.Rows(i2)
