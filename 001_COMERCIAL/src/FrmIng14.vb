@@ -86,14 +86,14 @@ Public Class FrmIng14
                 strProductoR = "N/A"
             Else
                 If OdbConnection.sTipoSistema = "AdminPAQ" Then  'administrativo
-                    cCodigoP = iCLSdevuelveDts.DevuelveValor("ccodigop01", "mgw10005", "where cidprodu01=" & dtLocal(j)(1), "S").Trim
-                    dNombreP = iCLSdevuelveDts.DevuelveValor("cnombrep01", "mgw10005", "where cidprodu01=" & dtLocal(j)(2), "S").Trim
+                    cCodigoP = iCLSdevuelveDts.DevuelveValor("ccodigop01", "mgw10005", "where cidprodu01=" & dtLocal(j)(3), "S").Trim
+                    dNombreP = iCLSdevuelveDts.DevuelveValor("cnombrep01", "mgw10005", "where cidprodu01=" & dtLocal(j)(3), "S").Trim
                 Else
                     If OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
                         cCodigoP = iCLSdevuelveDts.DevuelveValor("CCODIGOPRODUCTO", "admProductos", "where CIDPRODUCTO=" & dtLocal(j)(3), "S").Trim
                         dNombreP = iCLSdevuelveDts.DevuelveValor("CNOMBREPRODUCTO", "admProductos", "where CIDPRODUCTO=" & dtLocal(j)(3), "S").Trim
                     Else
-                        cCodigoP = iCLSdevuelveDts.DevuelveValor("ProductKey", "orgProduct", "where ProductID=" & dtLocal(j)(1), "S").Trim
+                        cCodigoP = iCLSdevuelveDts.DevuelveValor("ProductKey", "orgProduct", "where ProductID=" & dtLocal(j)(3), "S").Trim
                         dNombreP = iCLSdevuelveDts.DevuelveValor("ProductName", "orgProduct", "where ProductID=" & dtLocal(j)(3), "S").Trim
                     End If
 
