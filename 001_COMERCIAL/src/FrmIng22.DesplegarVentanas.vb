@@ -242,7 +242,7 @@ Partial Public Class FrmIng22
                         ' row two above has the same barcode as this one.
                         If cont_re > 0 Then
                             'Si es un cupon con código de barras y es cupón final de quality check deja modificar el campo num piezas si es el cupón final del check quality
-                            Dim resultado As Boolean = (DgvCupones.Item("num_piezas", cont_re - 1).ReadOnly = True) AndAlso (DgvCupones.Item("cod_barra", cont_re - 2).Value = reg.Cells("cod_barra").Value)
+                            Dim resultado As Boolean = (DgvCupones.Item("num_piezas", cont_re - 1).ReadOnly = True) AndAlso cont_re > 1 AndAlso (DgvCupones.Item("cod_barra", cont_re - 2).Value = reg.Cells("cod_barra").Value)
                             If resultado Then
                                 'Si lee el cupón del quality check
                                 reg.Cells("num_piezas").ReadOnly = False
