@@ -10,8 +10,8 @@ Public Class FrmIng08
     Private WithEvents bsConversiones As New BindingSource
 
     ''' <summary>
-    ''' This is a state marker. Loading, saving, filtering and deleting each set their own value.
-    ''' SelectionChanged checks it before it acts.
+    ''' This is a state marker. Loading, saving, filtering and deleting each set their own value
+    ''' while they run, and 5 once they end. SelectionChanged checks it before it acts.
     ''' </summary>
     Dim datCargados As Byte = 0
     ''' <summary>
@@ -26,6 +26,9 @@ Public Class FrmIng08
 
     Private Sub FRMING08_HandleDestroyed(sender As Object, e As EventArgs) Handles Me.HandleDestroyed
 
+        ' The form is opened again as the same instance, and its grids rebind when their handles are
+        ' made again, so the state goes back to 0 until the next load ends.
+        Me.datCargados = 0
         Me.BackgroundWorker1.Dispose()
     End Sub
 
@@ -180,7 +183,7 @@ Public Class FrmIng08
                     'SE MUESTRA EL MENSAJE DE FIN DE PROCESO
                     Me.ICLSLlenaControl.Mensaje(Me.lblMensajes, Me.picMensajes, "Proceso terminado... Puede continuar", 0)
 
-                    Me.datCargados = 9
+                    Me.datCargados = 5
 
 
                 End If
@@ -259,7 +262,7 @@ Public Class FrmIng08
                     'SE MUESTRA EL MENSAJE DE FIN DE PROCESO
                     Me.ICLSLlenaControl.Mensaje(Me.lblMensajes, Me.picMensajes, "Proceso terminado... Puede continuar", 32)
 
-                    Me.datCargados = 34
+                    Me.datCargados = 5
 
                     'DESBLOQUEA LOS CONTROLES DEL FORMULARIO
                     Me.ICLSLlenaControl.BloqueaControl(Me, False)
@@ -316,7 +319,7 @@ Public Class FrmIng08
             MostrarDatos("", "")
         End If
 
-        Me.datCargados = 7
+        Me.datCargados = 5
     End Sub
 
     Private Sub FiltrarDGV(ByVal filtro As String, ByRef GridV As DataGridView, ByRef bs As BindingSource)
@@ -398,6 +401,8 @@ Public Class FrmIng08
         Me.ICLSLlenaControl.BloqueaControl(Me, False)
 
         txtConProducto.Focus()
+
+        Me.datCargados = 5
     End Sub
 End Class
 End Namespace

@@ -298,4 +298,26 @@ Public Class EngineeringJobsTests
         Assert.Equal("KILOGRAMO", CStr(fila(0)("UANOM")).Trim())
         Assert.Equal(20.0, CDbl(fila(0)("FACTCONV")))
     End Sub
+
+    ' FrmIng08: the product picked in the list shows its own structure and sales units, and its code in the search box.
+    <Fact>
+    Public Sub FactorDeConversionMuestraLasUnidadesDelProductoElegido()
+        Empresa("Ing", "estruc_producto", "unidad_conversion", "tblconfiguraciontk")
+        Ejecuta("INSERT INTO admUnidadesMedidaPeso (CIDUNIDAD, CNOMBREUNIDAD) VALUES (1, 'KILOGRAMO'), (2, 'BULTO'), (3, 'LITRO'), (4, 'TAMBO')")
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE) VALUES (2, 'RESINA', 'Resina PP', 1), (3, 'PIGMENTO', 'Pigmento azul', 3)")
+        Ejecuta("INSERT INTO estruc_producto (padre, codigo, producto, idprodu01, cantidad, n_optimo, Comp_mt, unidad) VALUES ('1', '2', '1', 2, 1, 1, '1', 2), ('1', '3', '1', 3, 1, 1, '1', 4)")
+        Dim forma = NuevaForma("FrmIng08")
+        Dim vistos As String() = Nothing
+        Muestra(forma,
+            Sub()
+                Dim productos = Busca(Of DataGridView)(forma, "dgvProductos")
+                Espera(Function() productos.RowCount > 1 AndAlso Busca(Of TextBox)(forma, "txtFacConv").Enabled)
+                Dim pigmento = productos.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("codigop").Value).Trim() = "PIGMENTO")
+                productos.Focus()
+                PlanningHandlersTests.ClicEnFila(productos, pigmento.Index)
+                vistos = {Busca(Of TextBox)(forma, "txtConProducto").Text, Busca(Of TextBox)(forma, "txtUEstruc").Text, Busca(Of TextBox)(forma, "txtUAdmin").Text}
+            End Sub, mensajes, DialogResult.Yes)
+        Assert.Empty(mensajes)
+        Assert.Equal({"PIGMENTO", "TAMBO", "LITRO"}, vistos)
+    End Sub
 End Class
