@@ -149,8 +149,7 @@ Partial Public Class ClsFuncionesSDK
                     End If
                     Dim control As String = ""
                     If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                        Dim dtControl As DataTable = ConsultaParametros.Consulta("SELECT CCONTROL01 FROM mgw10005 where CCODIGOP01=?", codigoProducto)
-                        control = If(dtControl.Rows.Count > 0, Convert.ToString(dtControl.Rows(0)(0)).Trim(), "NULL")
+                        control = ConsultaParametros.Valor("SELECT CCONTROL01 FROM mgw10005 where CCODIGOP01=?", "NULL", codigoProducto)
                     Else
                         control = ConsultaParametros.Valor("SELECT CCONTROLEXISTENCIA FROM admProductos where CCODIGOPRODUCTO=?", "NULL", codigoProducto)
                     End If
@@ -192,8 +191,7 @@ Partial Public Class ClsFuncionesSDK
                             End If
                         Else
                             If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                                Dim dtIdProd As DataTable = ConsultaParametros.Consulta("SELECT cidprodu01 FROM mgw10005 where CCODIGOP01=?", codigoProducto)
-                                movim.aCosto = iClsFuncionesTK.dCostoMP(If(dtIdProd.Rows.Count > 0, Convert.ToString(dtIdProd.Rows(0)(0)).Trim(), "NULL"), alm)
+                                movim.aCosto = iClsFuncionesTK.dCostoMP(ConsultaParametros.Valor("SELECT cidprodu01 FROM mgw10005 where CCODIGOP01=?", "NULL", codigoProducto), alm)
                             Else
                                 movim.aCosto = iClsFuncionesTK.dCostoMP(ConsultaParametros.Valor("SELECT cidproducto FROM admProductos where CCODIGOPRODUCTO=?", "NULL", codigoProducto), alm)
                             End If

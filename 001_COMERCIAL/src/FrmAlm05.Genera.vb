@@ -230,9 +230,9 @@ Partial Public Class FrmAlm05
                         Dim sCosto As Double = 0.0, dPorlimp As Double = 0.0
                         Dim iConsec As Integer
                         Comp_Proce = iclsDevuelveDts.DevuelveValor("clave", "procesos", "WHERE nombre='" & Comp_Proce & "'", "S").Trim
-                        Dim hayMultiProceso = CDbl(ConsultaParametros.Consulta("SELECT count(codigo) FROM planea_produccion " &
-                                                                             "WHERE LTRIM(RTRIM(STR(orden)+folio+'->'+tipodoc))=? AND idprodu01=? AND proceso=?",
-                                                                             vbSalidaAct, dtDestino.Rows(0).Item(2), Comp_Proce).Rows(0)(0)) > 1
+                        Dim hayMultiProceso = CDbl(ConsultaParametros.Valor("SELECT count(codigo) FROM planea_produccion " &
+                                                                             "WHERE LTRIM(RTRIM(STR(orden)+folio+'->'+tipodoc))=? AND idprodu01=? AND proceso=?", "NULL",
+                                                                             vbSalidaAct, dtDestino.Rows(0).Item(2), Comp_Proce)) > 1
                         If hayMultiProceso Then
                             iConsec = CInt(dgvComponente.Item(2, i).Value)
                         Else
@@ -241,13 +241,13 @@ Partial Public Class FrmAlm05
                         Dim dCantProd As Double
                         Dim bAdminCantidad As Boolean = OdbConnection.sTipoSistema = "AdminPAQ"
                         If bAdminCantidad Then
-                            dCantProd = CDbl(ConsultaParametros.Consulta("SELECT cantidad_u FROM planea_produccion PP " &
-                                                                       "where idprodu01=? and ALLTRIM(STR(orden))+LTRIM(RTRIM(folio))+'->'+LTRIM(RTRIM(tipodoc))+" & sProdMaster & "=?",
-                                                                       CInt(sCodigo), vbSalidaAct.Trim()).Rows(0)(0))
+                            dCantProd = CDbl(ConsultaParametros.Valor("SELECT cantidad_u FROM planea_produccion PP " &
+                                                                       "where idprodu01=? and ALLTRIM(STR(orden))+LTRIM(RTRIM(folio))+'->'+LTRIM(RTRIM(tipodoc))+" & sProdMaster & "=?", "NULL",
+                                                                       CInt(sCodigo), vbSalidaAct.Trim()))
                         Else
-                            dCantProd = CDbl(ConsultaParametros.Consulta("SELECT cantidad FROM planea_produccion PP " &
-                                                                       "where idprodu01=? and LTRIM(RTRIM(STR(orden)))+LTRIM(RTRIM(folio))+'->'+LTRIM(RTRIM(tipodoc))+" & sProdMaster & "=?",
-                                                                       CInt(sCodigo), vbSalidaAct).Rows(0)(0))
+                            dCantProd = CDbl(ConsultaParametros.Valor("SELECT cantidad FROM planea_produccion PP " &
+                                                                       "where idprodu01=? and LTRIM(RTRIM(STR(orden)))+LTRIM(RTRIM(folio))+'->'+LTRIM(RTRIM(tipodoc))+" & sProdMaster & "=?", "NULL",
+                                                                       CInt(sCodigo), vbSalidaAct))
                         End If
                         Dim dCosto As Double = CDbl(FormatNumber(iclsFuncionesTk.dCostoEst(CInt(sCodigo), vbSalidaAct, Comp_Proce, sCosto, dPorlimp, susecod, sused,
                                                                                 dCantProd, iConsec, 0), OdbConnection.iDecimalesUnidades))

@@ -103,9 +103,9 @@ Partial Public Class FrmAmp01
                     Dim clavecptoMolde As String = iclsDevuelveDts.DevuelveValor("clave", "tblconceptostk", "WHERE ident =3 AND ctipodoc = 1000", "S").Trim
                     Dim nonumerico As String = Mid(CmbOrdPro.Text, 1, CmbOrdPro.Text.IndexOf(clavecptoMolde))
                     If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                        Requerido = ConsultaParametros.Consulta("SELECT Cantidad-Salida_act FROM planea_produccion WHERE idprodu01=" & NumProdR(i1).Item("Cidprodu01") & " AND allTRIM(STR(orden) + (folio))=?", CmbOrdPro.Text).Rows(0)(0)
+                        Requerido = ConsultaParametros.Valor("SELECT Cantidad-Salida_act FROM planea_produccion WHERE idprodu01=" & NumProdR(i1).Item("Cidprodu01") & " AND allTRIM(STR(orden) + (folio))=?", "NULL", CmbOrdPro.Text)
                     Else
-                        Requerido = ConsultaParametros.Consulta("SELECT Cantidad-Salida_act FROM planea_produccion WHERE idprodu01=" & NumProdR(i1).Item("ccodigop01") & " AND LTRIM(RTRIM((STR(orden)+folio))=?", CmbOrdPro.Text).Rows(0)(0)
+                        Requerido = ConsultaParametros.Valor("SELECT Cantidad-Salida_act FROM planea_produccion WHERE idprodu01=" & NumProdR(i1).Item("ccodigop01") & " AND LTRIM(RTRIM((STR(orden)+folio))=?", "NULL", CmbOrdPro.Text)
                     End If
                 End If
                 Requerido = Requerido - buscaRequerido(NumProdR(i1)(0).ToString.Trim, TxtCodigo.Text, CmbOrdPro.Text, "N/A", NumProdR(i1)(1).ToString.Trim, 0)
@@ -140,11 +140,11 @@ Partial Public Class FrmAmp01
                     For i2 As Integer = 0 To dtablapsustitutos.Rows.Count - 1
                         If sMovimiento = "Entrada" Then
                             If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                                salpro = ConsultaParametros.Consulta("SELECT nvl(sum(CUNIDADES), 0) as SALIDAS FROM mgw10010 WHERE CTEXTOEX01 = ? and CIDPRODU01 = " & dtablapsustitutos(i2).Item("idprodh") & " and CIDDOCUM02=33", CmbOrdPro.Text).Rows(0)(0)
-                                devolusalpro = ConsultaParametros.Consulta("SELECT nvl(sum(CUNIDADES), 0) as DEVOLUCIONES FROM mgw10010 WHERE CTEXTOEX01 = ? and CIDPRODU01 = " & dtablapsustitutos(i2).Item("idprodh") & " and CIDDOCUM02=32 and CTEXTOEX02 = 'DEV'", CmbOrdPro.Text).Rows(0)(0)
+                                salpro = ConsultaParametros.Valor("SELECT nvl(sum(CUNIDADES), 0) as SALIDAS FROM mgw10010 WHERE CTEXTOEX01 = ? and CIDPRODU01 = " & dtablapsustitutos(i2).Item("idprodh") & " and CIDDOCUM02=33", "0", CmbOrdPro.Text)
+                                devolusalpro = ConsultaParametros.Valor("SELECT nvl(sum(CUNIDADES), 0) as DEVOLUCIONES FROM mgw10010 WHERE CTEXTOEX01 = ? and CIDPRODU01 = " & dtablapsustitutos(i2).Item("idprodh") & " and CIDDOCUM02=32 and CTEXTOEX02 = 'DEV'", "0", CmbOrdPro.Text)
                             Else
-                                salpro = ConsultaParametros.Consulta("SELECT isnull(sum(CUNIDADES), 0) as SALIDAS FROM admMovimientos WHERE CTEXTOEXTRA1 = ? and CIDPRODUCTO = " & dtablapsustitutos(i2).Item("idprodh") & " and CIDDOCUMENTODE=33", CmbOrdPro.Text).Rows(0)(0)
-                                devolusalpro = ConsultaParametros.Consulta("SELECT isnull(sum(CUNIDADES), 0) as DEVOLUCIONES FROM admMovimientos WHERE CTEXTOEXTRA1 = ? and CIDPRODUCTO = " & dtablapsustitutos(i2).Item("idprodh") & " and CIDDOCUMENTODE=32 and CTEXTOEXTRA2 = 'DEV'", CmbOrdPro.Text).Rows(0)(0)
+                                salpro = ConsultaParametros.Valor("SELECT isnull(sum(CUNIDADES), 0) as SALIDAS FROM admMovimientos WHERE CTEXTOEXTRA1 = ? and CIDPRODUCTO = " & dtablapsustitutos(i2).Item("idprodh") & " and CIDDOCUMENTODE=33", "0", CmbOrdPro.Text)
+                                devolusalpro = ConsultaParametros.Valor("SELECT isnull(sum(CUNIDADES), 0) as DEVOLUCIONES FROM admMovimientos WHERE CTEXTOEXTRA1 = ? and CIDPRODUCTO = " & dtablapsustitutos(i2).Item("idprodh") & " and CIDDOCUMENTODE=32 and CTEXTOEXTRA2 = 'DEV'", "0", CmbOrdPro.Text)
                             End If
                             Requerido = salpro - devolusalpro
                         End If

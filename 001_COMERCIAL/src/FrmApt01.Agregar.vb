@@ -231,7 +231,7 @@ Partial Public Class FrmApt01
                             cantentp = ConsultaParametros.Valor("SELECT cantidad FROM planea_produccion where idprodu01=" & idp & "and LTRIM(RTRIM(STR(orden)))+LTRIM(RTRIM(folio))+'->'+LTRIM(RTRIM(tipodoc))+LTRIM(RTRIM(" & cant & "))=?", "NULL", dorden)
                         End If
                         Dim incpr As Integer
-                        If CInt(ConsultaParametros.Consulta("SELECT count(codigo) FROM planea_produccion WHERE LTRIM(RTRIM(STR(orden)))+LTRIM(RTRIM(folio))+'->'+LTRIM(RTRIM(tipodoc))+LTRIM(RTRIM(" & cant & "))=? AND idprodu01=" & idprod & " AND proceso='" & sProces & "'", dorden).Rows(0)(0)) >= 1 Then
+                        If CInt(ConsultaParametros.Valor("SELECT count(codigo) FROM planea_produccion WHERE LTRIM(RTRIM(STR(orden)))+LTRIM(RTRIM(folio))+'->'+LTRIM(RTRIM(tipodoc))+LTRIM(RTRIM(" & cant & "))=? AND idprodu01=" & idprod & " AND proceso='" & sProces & "'", "NULL", dorden)) >= 1 Then
                             incpr = identif
                         Else
                             incpr = 0
