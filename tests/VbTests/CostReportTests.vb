@@ -173,11 +173,7 @@ Public Class CostReportTests
     ' valued at the cost of the movements.
     <Fact>
     Public Sub ConsumosPorOrden_ListaLoConsumidoDeCadaMaterial()
-        PreparaEmpresa()
-        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE, CCOSTOESTANDAR) VALUES (2, '2002', 'Resina', 1, 3)")
-        Ejecuta("INSERT INTO planea_produccion (codigo, orden, folio, tipodoc, padre, idprodu01, proceso, seriedoc, seccion, subgrupo, grupo, CANTIDAD, RESERVADO, producir, serie, bcierrecos) VALUES ('2', 12, 'A', 'OP', '1', 2, 'ENS', '', 3, '0', 1, 25, 0, 25, 1, 0)")
-        Ejecuta("INSERT INTO admDocumentos (CIDDOCUMENTO, CFOLIO, CIDDOCUMENTODE, CFECHA) VALUES (30, 9, 33, '2026-12-08')")
-        Ejecuta("INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTO, CIDDOCUMENTODE, CIDPRODUCTO, CUNIDADES, CCOSTOCAPTURADO, CTEXTOEXTRA1, CTEXTOEXTRA2, CIMPORTEEXTRA3, CIMPORTEEXTRA4) VALUES (300, 30, 33, 2, 20, 3, '12A->OP', 'S-2', 1, 1)")
+        ResinaConsumida()
         Dim mensajes As New List(Of String)
         Dim filas = Reporte("Costo1ToolStripMenuItem_Click",
             Sub(forma)
@@ -196,11 +192,7 @@ Public Class CostReportTests
     ' read by its product id: 20 consumed cost 60.
     <Fact>
     Public Sub ConsumosPorOrden_CostoEstandarValuaElMaterial()
-        PreparaEmpresa()
-        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE, CCOSTOESTANDAR) VALUES (2, '2002', 'Resina', 1, 3)",
-                "INSERT INTO planea_produccion (codigo, orden, folio, tipodoc, padre, idprodu01, proceso, seriedoc, seccion, subgrupo, grupo, CANTIDAD, RESERVADO, producir, serie, bcierrecos) VALUES ('2', 12, 'A', 'OP', '1', 2, 'ENS', '', 3, '0', 1, 25, 0, 25, 1, 0)",
-                "INSERT INTO admDocumentos (CIDDOCUMENTO, CFOLIO, CIDDOCUMENTODE, CFECHA) VALUES (30, 9, 33, '2026-12-08')",
-                "INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTO, CIDDOCUMENTODE, CIDPRODUCTO, CUNIDADES, CCOSTOCAPTURADO, CTEXTOEXTRA1, CTEXTOEXTRA2, CIMPORTEEXTRA3, CIMPORTEEXTRA4) VALUES (300, 30, 33, 2, 20, 3, '12A->OP', 'S-2', 1, 1)")
+        ResinaConsumida()
         Dim mensajes As New List(Of String)
         Dim filas = Reporte("Costo1ToolStripMenuItem_Click",
             Sub(forma)
@@ -290,6 +282,16 @@ Public Class CostReportTests
         Assert.Equal(2, filas.Count)
         Assert.Equal("3003", filas(1)(3))
         Assert.Equal(20.0, CDbl(filas(1)(12)))
+    End Sub
+
+    ' Order 12A plans 25 of the resin (2002, id 2, standard cost 3), and 20 of it went out against the
+    ' order at the movement's cost, 3.
+    Private Sub ResinaConsumida()
+        PreparaEmpresa()
+        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE, CCOSTOESTANDAR) VALUES (2, '2002', 'Resina', 1, 3)")
+        Ejecuta("INSERT INTO planea_produccion (codigo, orden, folio, tipodoc, padre, idprodu01, proceso, seriedoc, seccion, subgrupo, grupo, CANTIDAD, RESERVADO, producir, serie, bcierrecos) VALUES ('2', 12, 'A', 'OP', '1', 2, 'ENS', '', 3, '0', 1, 25, 0, 25, 1, 0)")
+        Ejecuta("INSERT INTO admDocumentos (CIDDOCUMENTO, CFOLIO, CIDDOCUMENTODE, CFECHA) VALUES (30, 9, 33, '2026-12-08')")
+        Ejecuta("INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTO, CIDDOCUMENTODE, CIDPRODUCTO, CUNIDADES, CCOSTOCAPTURADO, CTEXTOEXTRA1, CTEXTOEXTRA2, CIMPORTEEXTRA3, CIMPORTEEXTRA4) VALUES (300, 30, 33, 2, 20, 3, '12A->OP', 'S-2', 1, 1)")
     End Sub
 
     ' Order 12A plans 25 of the resin (2002, id 2, standard cost 3), whose substitute 3003
