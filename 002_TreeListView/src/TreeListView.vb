@@ -6,9 +6,9 @@ Partial Public Class TreeListView
     Inherits View
 
     ''' <summary>
-    ''' Pixels added per depth level in GetNodeBounds; stays -1 until the host sets it.
+    ''' Pixels added per depth level in GetNodeBounds; 16 until the host sets it.
     ''' </summary>
-    Private mIndent As Int32 = -1
+    Private mIndent As Int32 = 16
     Private mSortType As SortType
 
     Public Property Indent() As Integer

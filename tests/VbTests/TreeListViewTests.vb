@@ -61,6 +61,22 @@ Public Class TreeListViewTests
     End Sub
 
     <Fact>
+    Public Sub AHostThatSetsNoIndentStillIndentsTheChildren()
+        Dim tree As New ClickableTree With {.Dock = DockStyle.Fill}
+        tree.Columns.Add("Nombre", 150)
+        Dim padre As TreeListView.Node = tree.Nodes.Add("Producto")
+        Dim hijo As TreeListView.Node = padre.Nodes.Add("Componente")
+        padre.Expand()
+        Using f As New Form With {.Width = 400, .Height = 300}
+            f.Controls.Add(tree)
+            f.Show()
+            Paint(tree)
+            Assert.True(padre.BoxBounds.X >= 0)
+            Assert.True(hijo.Bounds.X > padre.Bounds.X)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AClickOnARowTogglesItsSelection()
         Dim tree As New ClickableTree
         Dim uno As TreeListView.Node = tree.Nodes.Add("Uno")
