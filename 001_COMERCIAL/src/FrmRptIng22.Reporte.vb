@@ -99,7 +99,7 @@ Namespace COMERCIAL
                             Dim dt_d As DataTable = New DataTable
                             Dim l_str As String = ""
                             If txtLoteComIni.Text <> "" And txtLoteComFin.Text <> "" Then
-                                dt_d = iCLSdevuelveDts.DevuelveDTS("lotecom as codigo, max(Id) as ident", "tblMovExt", "where lotecom is not null AND id between " & txtLoteProdIniId.Text.Trim() & " AND " & txtLoteProdFinId.Text.Trim() & " group by lotecom order by lotecom asc").Tables(0)
+                                dt_d = iCLSdevuelveDts.DevuelveDTS("lotecom as codigo, max(Id) as ident", "tblMovExt", "where lotecom is not null AND id between " & txtLoteComIniId.Text.Trim() & " AND " & txtLoteComFinId.Text.Trim() & " group by lotecom order by lotecom asc").Tables(0)
                                 For i = 0 To dt_d.Rows.Count - 1
                                     l_str &= "'" & dt_d(i)(0).ToString.Trim & "',"
                                 Next
