@@ -113,11 +113,11 @@ Partial Public Class FrmVts01
         Dim fecha As Date
         ' ############################### Condicional para la toma de fecha compromiso ################################
         For i As Integer = 0 To DgvPedidos.RowCount - 1
-            If IClsDevuelveDts.DevuelveValor("Cidmovim01", "fecha_cliente", "WHERE Cidmovim01=" & DgvPedidos.Item(0, i).Value, "S") = "NULL" Then
-                fecha = CDate(DgvPedidos.Item(24, i).Value)
+            If IClsDevuelveDts.DevuelveValor("Cidmovim01", "fecha_cliente", "WHERE Cidmovim01=" & DgvPedidos.Item(12, i).Value, "S") = "NULL" Then
+                fecha = CDate(DgvPedidos.Item(9, i).Value)
                 'Insertamos los datos en la tabla de respaldo 
                 IClsManttoTablas.operacion("INSERT INTO fecha_cliente(Cfolio,Cidmovim01,Cfechaex01,Nummovfc,Fechaplan,Movplan,Tipo)value(" &
-                Val(TxtNoPedido.Text) & "," & DgvPedidos.Item(2, i).Value & "," & fecha.ToString("{^yyyy/MM/dd}") & ",0," & fecha.ToString("{^yyyy/MM/dd}") & ",0,.T.)")
+                Val(TxtNoPedido.Text) & "," & DgvPedidos.Item(12, i).Value & "," & fecha.ToString("{^yyyy/MM/dd}") & ",0," & fecha.ToString("{^yyyy/MM/dd}") & ",0,.T.)")
             End If
         Next
 

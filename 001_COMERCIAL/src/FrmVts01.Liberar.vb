@@ -86,10 +86,10 @@ Partial Public Class FrmVts01
                     'Actualiza fechas de entrega
 
                     For x = 0 To DgvPedidos.RowCount - 1
-                        If IClsDevuelveDts.DevuelveValor("Cidmovim01", "fecha_cliente", "WHERE Cidmovim01=" & DgvPedidos.Item(13, x).Value, "S") = "NULL" Then
+                        If IClsDevuelveDts.DevuelveValor("Cidmovim01", "fecha_cliente", "WHERE Cidmovim01=" & DgvPedidos.Item(12, x).Value, "S") = "NULL" Then
                             Dim fechaeval As Date
                             fechaeval = DgvPedidos.Item(9, x).Value
-                            IClsManttoTablas.operacion("INSERT INTO fecha_cliente(Cfolio,Cidmovim01,Cfechaex01,Nummovfc,Fechaplan,Movplan,Tipo)value(" & folioPedido.ToString(CultureInfo.InvariantCulture) & "," & DgvPedidos.Item(13, x).Value & "," & fechaeval.ToString("{^yyyy/MM/dd}") & "," & 0 & "," & fechaeval.ToString("{^yyyy/MM/dd}") & "," & 0 & ",.F.)")
+                            IClsManttoTablas.operacion("INSERT INTO fecha_cliente(Cfolio,Cidmovim01,Cfechaex01,Nummovfc,Fechaplan,Movplan,Tipo)value(" & folioPedido.ToString(CultureInfo.InvariantCulture) & "," & DgvPedidos.Item(12, x).Value & "," & fechaeval.ToString("{^yyyy/MM/dd}") & "," & 0 & "," & fechaeval.ToString("{^yyyy/MM/dd}") & "," & 0 & ",.F.)")
 
                         End If
                     Next
