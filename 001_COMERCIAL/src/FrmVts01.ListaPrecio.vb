@@ -18,7 +18,7 @@ Partial Public Class FrmVts01
             For i As Integer = 0 To DgvPedidos.RowCount - 2
                 If CInt(DgvPedidos.Rows(i).Cells("idlista").Value) = 0 Then
                     If MsgBox("El precio del producto: " & DgvPedidos.Rows(i).Cells("ccodigop01").Value & " " & DgvPedidos.Rows(i).Cells("cnombrep01").Value & " tiene valor 0 ¿Deseas continuar?", vbYes & vbNo) = vbYes Then
-                        msj = (msj = 3)
+                        msj = 3
                         GoTo salir
                     Else
                         Dim Maximo As Double = CDbl(DgvPedidos.Rows(i).Cells("preciomax").Value) + 2
@@ -37,7 +37,7 @@ Partial Public Class FrmVts01
             Next
             If band = 1 Then
                 MsgBox("El precio del producto " & s, MsgBoxStyle.Exclamation)
-                msj = (msj = 1)
+                msj = 1
             End If
         End If
 salir:
