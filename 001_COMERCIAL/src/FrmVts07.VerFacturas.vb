@@ -120,17 +120,17 @@ Partial Public Class FrmVts07
                 For i As Integer = 0 To Tabla.Rows.Count - 1
                     dgvDocumento.Rows.Add()
                     ' Line numbers are 1-based: the first movement shows 1.
-                    dgvDocumento("Column1", i).Value = i + 1
-                    dgvDocumento("Codigo1", i).Value = Trim(Tabla(i)("Ccodigop01").ToString)
-                    dgvDocumento("Producto", i).Value = Trim(Tabla(i)("Cnombrep01").ToString)
+                    dgvDocumento(colCont.Index, i).Value = i + 1
+                    dgvDocumento(colCodigo.Index, i).Value = Trim(Tabla(i)("Ccodigop01").ToString)
+                    dgvDocumento(descrip.Index, i).Value = Trim(Tabla(i)("Cnombrep01").ToString)
 
-                    dgvDocumento("Cantidad1", i).Value = FormatNumber(Trim(Tabla(i)("Cunidades").ToString), decCantidad, TriState.UseDefault, TriState.UseDefault, TriState.True)
-                    dgvDocumento("Costo1", i).Value = FormatNumber(Trim(Tabla(i)("Cprecio").ToString), decPrecio, TriState.True, TriState.True, TriState.True)
-                    dgvDocumento("Cneto1", i).Value = FormatNumber(Trim(Tabla(i)("Cneto1").ToString), decPrecio, TriState.True, TriState.True, TriState.True)
+                    dgvDocumento(colKilos.Index, i).Value = FormatNumber(Trim(Tabla(i)("Cunidades").ToString), decCantidad, TriState.UseDefault, TriState.UseDefault, TriState.True)
+                    dgvDocumento(colPin.Index, i).Value = FormatNumber(Trim(Tabla(i)("Cprecio").ToString), decPrecio, TriState.True, TriState.True, TriState.True)
+                    dgvDocumento(colTotal.Index, i).Value = FormatNumber(Trim(Tabla(i)("Cneto1").ToString), decPrecio, TriState.True, TriState.True, TriState.True)
 
 
-                    dgvDocumento("Movimiento", i).Value = Trim(Tabla(i)("Cidmovim01").ToString)
-                    dgvDocumento("IdProducto", i).Value = Trim(Tabla(i)("Cidprodu01").ToString)
+                    dgvDocumento(colAgente.Index, i).Value = Trim(Tabla(i)("Cidmovim01").ToString)
+                    dgvDocumento(Column6.Index, i).Value = Trim(Tabla(i)("Cidprodu01").ToString)
                 Next
                 ' Setting SelectedValue from code does not raise SelectionChangeCommitted, so
                 ' loading a document shows its currency without starting the background

@@ -96,9 +96,9 @@ Public Class SalesDocumentsTests
                 "INSERT INTO mov_embarque (folio, pedido, idclien01, cidprodu01, cnombrep01, lote, cantidad, movorigen, Smaquila, movfinal, Cidalmacen) VALUES (41, 301, 3, 5, 'Tapa roscada', 'L-01', 12, 1, 0, 0, 1)")
     End Sub
 
-    ' M31005 as the user: the first shipment of the list ticked, Facturar, then Guardar; the customer,
-    ' address and total the invoice showed.
-    Private Shared Function FacturaElPrimero(ByVal mensajes As List(Of String)) As String
+    ' M31005 as the user: the first shipment of the list ticked, Facturar, then Guardar, then the user's
+    ' further steps (despues); the customer, address and total the invoice showed.
+    Private Shared Function FacturaElPrimero(ByVal mensajes As List(Of String), Optional ByVal despues As Action(Of Form) = Nothing) As String
         Dim factura As String = ""
         AbreComoUsuario("M31005", Sub(f)
                                       Dim lista As DataGridView = Control(Of DataGridView)(f, "dgvFacturasP")
@@ -108,6 +108,7 @@ Public Class SalesDocumentsTests
                                       Espera(Function() Not Cargando(f) AndAlso Boton(f, "TsbGuardar").Enabled)
                                       factura = String.Join("|", Control(Of TextBox)(f, "txtCli").Text, Control(Of TextBox)(f, "txtDir").Text, Control(Of TextBox)(f, "txtTotal").Text)
                                       Pulsa(f, "TsbGuardar")
+                                      despues?.Invoke(f)
                                   End Sub, mensajes)
         Return factura
     End Function
@@ -129,6 +130,21 @@ Public Class SalesDocumentsTests
         Assert.Equal(8.0, CDbl(Valor("SELECT CUNIDADESPENDIENTES FROM admMovimientos WHERE CIDMOVIMIENTO = 1")))
         Assert.Equal(8.0, CDbl(Valor("SELECT CUNIDADESPENDIENTES FROM admDocumentos WHERE CIDDOCUMENTO = 1")))
         Assert.Equal(CInt(movimiento(0)), CInt(Valor("SELECT movfinal FROM mov_embarque WHERE folio = 41")))
+    End Sub
+
+    ' M31005 "Ver Facturas": the invoice just saved, picked in the search, shows its line.
+    <Fact>
+    Public Sub Factura_VerFacturasMuestraSuRenglon()
+        EmbarqueLiberado(1, 1)
+        Dim mensajes As New List(Of String)
+        Dim renglon As String = ""
+        FacturaElPrimero(mensajes, Sub(f)
+                                       EligeConF3(f, "tsbVer", "1")
+                                       Dim fila As DataGridViewRow = Control(Of DataGridView)(f, "dgvDocumento").Rows(0)
+                                       renglon = String.Join("|", fila.Cells("codigo").Value, fila.Cells("descrip").Value, fila.Cells("cant").Value)
+                                   End Sub)
+        Assert.Equal({"El documento con folio 1 se guardó correctamente", "El registro se grabo correctamente"}, mensajes)
+        Assert.Equal("PT-5|Tapa roscada|12.00", renglon)
     End Sub
 
     ' M31005: a customer with no address of its own (the list shows the address its order, document 3,
