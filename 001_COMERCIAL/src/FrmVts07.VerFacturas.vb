@@ -307,8 +307,8 @@ Partial Public Class FrmVts07
         ' The first column is renamed by position, the others by name, so this relies on the folio
         ' column staying first.
         dgvFacturasP.Columns(0).HeaderText = "Folio"
-        dgvFacturasP.Columns.Item("Cliente").HeaderText = "Transporte"
-        dgvFacturasP.Columns.Item("Solicito").HeaderText = "Elaboró"
+        dgvFacturasP.Columns.Item("Column14").HeaderText = "Transporte"
+        dgvFacturasP.Columns.Item("Column16").HeaderText = "Elaboró"
         azx.Text = "Embarques para Facturar"
         llenarGridFactura()
     End Sub

@@ -34,6 +34,23 @@ Public Class SalesDocumentsTests
         Assert.Equal("Facturar", Boton(f, "tsbFactura").Text)
     End Sub
 
+    ' M31005: Hoja Embarque lists the shipments again under the headers Folio, Transporte and Elaboró.
+    <Fact>
+    Public Sub Factura_HojaEmbarqueVuelveALosEmbarques()
+        Empresa("VtsHoja", "doc_embarque", "mov_embarque", "cat_unidades", "seguimiento")
+        Ejecuta("INSERT INTO cat_unidades (Nombre, unidad, Estado) VALUES ('TORTON', 1, 1)")
+        Embarque(7, 1, 301)
+        Dim mensajes As New List(Of String)
+        Dim lista As String = ""
+        Abre("M31005", Sub(f)
+                           Pulsa(f, "tsbEmbarques")
+                           Dim embarques As DataGridView = Control(Of DataGridView)(f, "dgvFacturasP")
+                           lista = String.Join("|", embarques.Columns(1).HeaderText, embarques.Columns(2).HeaderText, embarques.RowCount)
+                       End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Assert.Equal("Transporte|Elaboró|1", lista)
+    End Sub
+
     ' M31002 "Envios Parciales de Productos": FrmVts03 lists the open orders (concept 2, state 10) with
     ' the lines that still have units to ship.
     <Fact>
