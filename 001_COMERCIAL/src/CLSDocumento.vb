@@ -343,9 +343,11 @@ Namespace COMERCIAL
 
         Public Function Delete()
             Dim result As Object = SDK_ADMW.NO_ERROR_CATALOGO
-            result = (Me.lError = SDK_ADMW.fBuscaDocumento(Me.LlaveDocto))
+            Me.lError = SDK_ADMW.fBuscaDocumento(Me.LlaveDocto)
+            result = Me.lError
             If result = SDK_ADMW.NO_HAY_ERROR Then
-                result = (Me.lError = SDK_ADMW.fBorraDocumento())
+                Me.lError = SDK_ADMW.fBorraDocumento()
+                result = Me.lError
             End If
             Return result
         End Function
