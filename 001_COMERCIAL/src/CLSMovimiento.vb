@@ -101,6 +101,8 @@ Public Class CLSMovimiento
 
             lCodAlmacen = Funciones_Globales.f_RellenaConBlancos(lCodAlmacen, 25)
             lCodProdSer = Funciones_Globales.f_RellenaConBlancos(lCodProdSer, 30)
+            Movimiento.aCodAlmacen = lCodAlmacen
+            Movimiento.aCodProdSer = lCodProdSer
             Movimiento.aConsecutivo = lConsecutivo
             Movimiento.aCosto = lCosto
             Movimiento.aPrecio = lPrecio
@@ -118,17 +120,18 @@ Public Class CLSMovimiento
     Public Function Grabar(ByVal idDocumento As Integer)
         initStructure()
         SetInformationtoStructure()
-        Grabar = (lError = fAltaMovimiento(idDocumento, idMovimiento, Movimiento))
+        lError = fAltaMovimiento(idDocumento, idMovimiento, Movimiento)
 
-        If Grabar = True Then
-            Grabar = (lError = fEditarMovimiento())
-            If Grabar = True Then
-                Grabar = (lError = fSetDatoMovimiento("Cfechaex01", CStr(FechaExtra01.ToString("MM/dd/yyyy"))))
-                If Grabar = True Then
-                    Grabar = (lError = fGuardaMovimiento())
+        If lError = 0 Then
+            lError = fEditarMovimiento()
+            If lError = 0 Then
+                lError = fSetDatoMovimiento("Cfechaex01", CStr(FechaExtra01.ToString("MM/dd/yyyy")))
+                If lError = 0 Then
+                    lError = fGuardaMovimiento()
                 End If
             End If
         End If
+        Grabar = lError
     End Function
 
     Public Function Delete(ByVal LlaveDocto) As Object
