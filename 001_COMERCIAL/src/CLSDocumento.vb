@@ -96,7 +96,7 @@ Namespace COMERCIAL
                 ' completely.
                 Me.lCodConcepto = Funciones_Globales.f_RellenaConBlancos(Me.lCodConcepto, SDK_ADMW.tamCONCEPTO)
                 Me.lSerie = Funciones_Globales.f_RellenaConBlancos(Me.lSerie, SDK_ADMW.tamSERIE)
-                Me.lFecha = Funciones_Globales.f_RellenaConBlancos(Me.lFecha, 8)
+                Me.lFecha = Funciones_Globales.f_RellenaConBlancos(Me.lFecha, 24)
                 'DEJAMOS CAMPOS VACIOS
                 lCodCteProv = Funciones_Globales.f_RellenaConBlancos(lCodCteProv, SDK_ADMW.tamCODIGO)
                 lCodAgente = Funciones_Globales.f_RellenaConBlancos(lCodAgente, SDK_ADMW.tamCODIGO)
@@ -112,6 +112,13 @@ Namespace COMERCIAL
                 Me.Documento.aGasto1 = 0
                 Me.Documento.aGasto2 = 0
                 Me.Documento.aGasto3 = 0
+                Me.Documento.aNumMoneda = lMoneda
+                Me.Documento.aCodConcepto = Me.lCodConcepto
+                Me.Documento.aSerie = Me.lSerie
+                Me.Documento.aFecha = Me.lFecha
+                Me.Documento.aCodigoCteProv = lCodCteProv
+                Me.Documento.aCodigoAgente = lCodAgente
+                Me.Documento.aReferencia = lReferencia
 
                 ' Concept and series are already padded to the array sizes here, so the whole key
                 ' is written.
