@@ -208,7 +208,7 @@ Partial Public Class ClsFuncionesSDK
                             Dim unidades As Double = 0
                             Dim carVAl As New SDK_ADMW.tCaracteristicas
                             If codigoProducto = arr1(0) Then
-                                For x = 0 To arr1.Length - 1
+                                For x = 1 To arr1.Length - 1
                                     Dim code1 As String = arr1(x)
                                     Dim arr2() As String = code1.Split(Chr(10))
                                     carVAl.aValorCaracteristica1 = arr2(0)

@@ -92,6 +92,33 @@ Public Class HostDocumentTests
         Assert.Equal({"TUBO-1/2'|2|3|2"}, Movimientos(60))
     End Sub
 
+    ' M34005 "Entradas Administrativas" of TAPA, sold by size, after its sizes window (Frmvts09) was
+    ' accepted with no size typed: the line is saved as any other.
+    <Fact>
+    Public Sub EntradaAdministrativaGuardaUnProductoDeTallasSinCantidades()
+        Empresa()
+        Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE) VALUES (60, '32', 'Entrada', 32)",
+                "UPDATE admProductos SET CBANCARACTERISTICAS = 1, CIDPADRECARACTERISTICA1 = 4 WHERE CIDPRODUCTO = 1",
+                "INSERT INTO admCaracteristicas (CIDPADRECARACTERISTICA, CNOMBRECARACTERISTICA) VALUES (4, 'Talla')",
+                "INSERT INTO admCaracteristicasValores (CIDVALORCARACTERISTICA, CIDPADRECARACTERISTICA, CNEMOCARACTERISTICA, CVALORCARACTERISTICA) VALUES (1, 4, 'CH', 'Chica')")
+        Dim tallas = CType(Odb.GetField("lstCaracteristicas").GetValue(Nothing), List(Of String))
+        Odb.GetField("GCampo1").SetValue(Nothing, "TAPA")
+        Dim ventana As Form = NuevaForma("Frmvts09")
+        Escribe(ventana, "Label1", "TAPA")
+        Muestra(ventana, Sub() Pulsa(ventana, "ToolStripButton5"), mensajes)
+        Dim aviso As String = Nothing
+        Abre("M34005", Sub(f)
+                           CapturaYGuarda(f, "32", {({"codigo", "TAPA"}), ({"cant", "5"}), ({"almacen", "2"})})
+                           aviso = Control(Of Label)(f, "lblInfo").Text
+                       End Sub, mensajes)
+        Dim guardadas As String = String.Join("|", tallas)
+        tallas.Clear()
+        Assert.Equal("TAPA", guardadas)
+        Assert.Equal("", String.Join(" | ", mensajes))
+        Assert.Equal("Movimiento guardado", aviso)
+        Assert.Equal({"TAPA|2|5|2"}, Movimientos(60))
+    End Sub
+
     ' M34004 "Salidas a Maquilas": two shipment lines marked for outsourcing, added to the batch
     ' with the exit concept chosen, are saved as one exit document of the host; each shipment line
     ' keeps its movement and leaves the list of lines to send.
