@@ -200,19 +200,22 @@ Partial Public Class ClsFuncionesSDK
         iTam = 20
         sCodigoProducto = f_RellenaConBlancos(sCodigoProducto, iTam)
 
-        iTam = 0
+        iTam = 10
         sCodigoAlmacen = f_RellenaConBlancos(sCodigoAlmacen, iTam)
 
         iTam = 30
         sObservaMovimiento = f_RellenaConBlancos(sObservaMovimiento, iTam)
 
-        iTam = 8
+        iTam = 20
         sReferenciaMovimiento = f_RellenaConBlancos(sReferenciaMovimiento, iTam)
         'Datos del movimiento
         movimiento.aConsecutivo = iConsecutivoMovimiento
         movimiento.aCosto = iCostoMovimiento
         movimiento.aPrecio = iPrecioMovimiento
         movimiento.aUnidades = iUnidadesMovimiento
+        movimiento.aCodProdSer = sCodigoProducto
+        movimiento.aCodAlmacen = sCodigoAlmacen
+        movimiento.aReferencia = sReferenciaMovimiento
 
         ilIDDocumento = 0
         Resultado = SDK_ADMW.fAltaMovimiento(CInt(iddocum), ilIDDocumento, movimiento)
