@@ -31,9 +31,9 @@ Partial Public Class ClsFuncionesTK
         Dim sHoras_Turno As String
         Dim sDia_Total As String = ""
 
-        ' The loop has no condition of its own; it ends only through one of the Exit Function
-        ' returns below.
-        Do While 1 = 1
+        ' The target-hours mode ends only through one of the Exit Function returns below; the
+        ' other mode also ends once the walk has passed dFechaActual, with the hours counted.
+        Do While dFechaActual = "" OrElse iturnoActual = 0 OrElse dtFecha_InicialB < CDate(dFechaActual)
 
             ' Weekday gives 1 to 7, so iDias_Sem is the last weekday that is worked.
             If Weekday(dtFecha_InicialB) = iDias_Sem Then
@@ -54,9 +54,9 @@ Partial Public Class ClsFuncionesTK
                             bNL_F = ICLSdevuelveDts.DevuelveBand("Turno", "DIAS_NO_LABORALES", " WHERE MAQUINA='" & Replace(sMaquina_Con, "'", "''") & "' AND FECHA='" & dtFecha_InicialB.ToString("yyyy/MM/dd HH:mm:ss") & "' AND TURNO=" & I & " AND IDTBLCONCE=2 AND IDTBLTURNO=" & iIDTURNO)
                         End If
 
-                        ' A shift counts only when the plant-level flag (IDTBLCONCE=1) returns 1
-                        ' and the machine-level flag (IDTBLCONCE=2) returns 2.
-                        If bNL_C = 1 And bNL_F = 2 Then
+                        ' A shift counts only when neither the plant (IDTBLCONCE=1) nor the
+                        ' machine (IDTBLCONCE=2) has it as non-working: DevuelveBand gives 0 for both.
+                        If bNL_C = 0 And bNL_F = 0 Then
 
                             sHoras_Turno = ICLSdevuelveDts.DevuelveValor("Horat" & I, "TBLTURNOS", " WHERE IDTURNO=" & iIDTURNO, "S")
                             If sHoras_Turno = "NULL" Then
@@ -126,7 +126,7 @@ Partial Public Class ClsFuncionesTK
                             bNL_F = ICLSdevuelveDts.DevuelveBand("Turno", "DIAS_NO_LABORALES", " WHERE MAQUINA='" & Replace(sMaquina_Con, "'", "''") & "' AND FECHA='" & dtFecha_InicialB.ToString("yyyy/MM/dd HH:mm:ss") & "' AND TURNO=" & I & " AND IDTBLCONCE=2 AND IDTBLTURNO=" & iIDTURNO)
                         End If
 
-                        If bNL_C = 1 And bNL_F = 2 Then
+                        If bNL_C = 0 And bNL_F = 0 Then
                             sHoras_Turno = ICLSdevuelveDts.DevuelveValor("Horat" & I, "TBLTURNOS", " WHERE IDTURNO=" & iIDTURNO, "S")
                             ' A missing Horat value comes back as the text "NULL" and counts as 0
                             ' hours.
@@ -188,7 +188,7 @@ Partial Public Class ClsFuncionesTK
                         bNL_F = ICLSdevuelveDts.DevuelveBand("Turno", "DIAS_NO_LABORALES", " WHERE MAQUINA='" & Replace(sMaquina_Con, "'", "''") & "' AND FECHA='" & dtFecha_InicialB.ToString("yyyy/MM/dd") & "' AND TURNO=" & I & " AND IDTBLCONCE=2 AND IDTBLTURNO=" & iIDTURNO)
                     End If
 
-                    If bNL_C = 1 And bNL_F = 2 Then
+                    If bNL_C = 0 And bNL_F = 0 Then
                         sHoras_Turno = ICLSdevuelveDts.DevuelveValor("Horat" & I, "TBLTURNOS", " WHERE IDTURNO=" & iIDTURNO, "S")
                         If sHoras_Turno = "NULL" Then
                             sHoras_Turno = 0
@@ -240,6 +240,7 @@ Partial Public Class ClsFuncionesTK
             End If
 
         Loop
+        Verifica_Tiempos = dHoras_Totales
 
     End Function
 
