@@ -1392,7 +1392,7 @@ Public Class ClsGeneraTablas
         End If
 
         If System.IO.File.Exists(appPath + "\rptRPFarmaEnvases.rdlc") = False Then
-            byteArrayInputStream = My.Resources.rptReporteEstructuras
+            byteArrayInputStream = My.Resources.rptRPFarmaEnvases
             Genera_Archivo(appPath, "\rptRPFarmaEnvases.rdlc", byteArrayInputStream, "reporte")
         End If
 
