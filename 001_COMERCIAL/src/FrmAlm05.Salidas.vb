@@ -76,7 +76,7 @@ Partial Public Class FrmAlm05
                                 ConsultaParametros.Ejecuta("update acumuladolotestk set  cunidades = cunidades-" & dtRservados(g).Item(1) & " where lote=? and Cidprodu01=" & sCampoProducto, dtRservados(g).Item(0) & "")
                                 dReservado += CDbl(dtRservados(g).Item(1))
                             Next
-                            iCalcula = CDbl(DgvSalidas.Item("cant", iProducto).Value) - (CDbl(sLotePP) + dReservado)
+                            iCalcula = (CDbl(sLotePP) + dReservado) - CDbl(DgvSalidas.Item("cant", iProducto).Value)
                             If sTipoSistema = "AdminPAQ" Then
                                 ConsultaParametros.Ejecuta("UPDATE acumuladolotestk SET Cunidades=" & iCalcula & ",Ufentrada=" & dtFecha.ToString("{^yyyy/MM/dd}") & "WHERE Cidprodu01=" & sCampoProducto & " and Lote=? and Cidalmacen=" & sCampoAlmacen, DgvSalidas.Item("Column23", iProducto).Value & "")
                             Else

@@ -101,7 +101,7 @@ Partial Public Class FrmAlm06
                                         iclsManttoTablas.operacion("Update tblreservado set acumulado=acumulado-" & nCantidadRestar & " WHERE idplanea=" & DgvEntradas.Item(m_siIDPlanea, i).Value)
                                         nCantidadAcumulado += dtAcumulado(j)(1)
                                     Next
-                                    nUnidades = DgvEntradas.Item(cant.Index, i).Value - (nCunidades + nCantidadAcumulado)
+                                    nUnidades = (nCunidades + nCantidadAcumulado) - DgvEntradas.Item(cant.Index, i).Value
                                     If sTipoSistema = "AdminPAQ" Then
                                         ConsultaParametros.Ejecuta("UPDATE acumuladolotestk SET Cunidades=" & nUnidades & ",Ufentrada=" & dFecha.ToString("{^yyyy/MM/dd}") & "WHERE Cidprodu01=" & cidProducto & " and Lote=?", DgvEntradas.Item(Column5.Index, i).Value & "")
                                     Else
