@@ -127,6 +127,7 @@ Partial Public Class FrmAlm05
             SetProcessWorkingSetSize(currentProcess.Handle, &HFFFFFFFF, &HFFFFFFFF)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            Salidas = -1
         End Try
     End Function
     Private Function dTotalDistri(ByRef sCodP As String) As Double

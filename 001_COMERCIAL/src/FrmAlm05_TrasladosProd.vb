@@ -104,6 +104,7 @@ Partial Public Class FrmAlm05
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            Entradas = -1
         End Try
     End Function
     Private Sub sacarMp()
