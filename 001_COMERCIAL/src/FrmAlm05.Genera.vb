@@ -119,13 +119,13 @@ Partial Public Class FrmAlm05
                                 End If
                                 DgvSalidas.Rows.Add(sCodigoProd,
                                                     sNameProd,
-                                                    CDbl(dtSalidas.Rows(j)(11)) * CDbl(dgvComponente.Item(3, i).Value),
+                                                    CDbl(dtSalidas.Rows(j)(11)) * CDbl(dgvComponente.Item(cSolic.Index, i).Value),
                                                     "",
                                                     CmbOrdPro.Text.Trim, dgvComponente.Item(4, i).Value, sCodprod, codigoalm, dtSalidas.Rows(j)("ident"), "N/A", "1", "")
                             Else
                                 DgvSalidas.Rows.Add(dtSalidas.Rows(j)(0).ToString().Trim(),
                                                     dtSalidas.Rows(j)(1).ToString().Trim(),
-                                                    CDbl(dtSalidas.Rows(j)(3)) * CDbl(dgvComponente.Item(2, i).Value),
+                                                    CDbl(dtSalidas.Rows(j)(11)) * CDbl(dgvComponente.Item(cSolic.Index, i).Value),
                                                     "",
                                                     CmbOrdPro.Text.Trim, dgvComponente.Item(4, i).Value, sCodprod, codigoalm, dtSalidas.Rows(j)("ident"), "N/A", "1", "")
                             End If

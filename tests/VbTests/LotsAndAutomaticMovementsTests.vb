@@ -150,6 +150,23 @@ Public Class LotsAndAutomaticMovementsTests
         Assert.Equal({"Salida|1", "Entrada|1"}, Consulta("SELECT tipomov, edotrans FROM transacciodocto ORDER BY iddocto").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString.Trim & "|" & r(1).ToString).ToArray)
     End Sub
 
+    ' M36000, Gen. Mov with 40 of the 100 caps typed in Cant. Solicitada: 40 caps enter and the
+    ' resin for them (2.5 kg a cap: 100 kg) leaves.
+    <Fact>
+    Public Sub MovimientosEnAutomatico_GeneraLaCantidadSolicitada()
+        OrdenPlaneada()
+        AbreComoUsuario("M36000", Sub(f)
+                                      Dim grid = LineasDeLaOrden(f)
+                                      grid.CurrentCell = grid.Rows(0).Cells("cSolic")
+                                      grid.BeginEdit(True)
+                                      grid.EditingControl.Text = "40"
+                                      grid.EndEdit()
+                                      grid.Rows(0).Cells("colIdComponent").Value = True
+                                      Pulsa(f, "tsbGenera")
+                                  End Sub, mensajes)
+        Assert.Equal({"33|RESINA|1|100", "32|TAPA|2|40"}, Movimientos())
+    End Sub
+
     ' M36000, Gen. Mov on order 12's line: no error on the way, and the planning takes both
     ' movements: the resin's row its exit (250), the caps' row their entry (100), and then the resin
     ' the 2.5 kg a cap of the 100 entered (sacarMp).
