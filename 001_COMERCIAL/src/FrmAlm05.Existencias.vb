@@ -36,10 +36,10 @@ Partial Public Class FrmAlm05
                         bSatisfactorio = 0
                         dgvComponente.Rows(i).Selected = True
 
-                        Dim codigocveprod As String = iclsDevuelveDts.DevuelveValor("codigo", "planea_produccion", "WHERE ident=" & dgvComponente.Item(0, i).Value, "S")
-                        ' Header line naming the component, written as its third cell, "-->", then
-                        ' its fourth cell.
-                        dgvExistencias.Rows.Add("", (dgvComponente.Item(2, i).Value & "-->") & dgvComponente.Item(3, i).Value)
+                        Dim codigocveprod As String = iclsDevuelveDts.DevuelveValor("codigo", "planea_produccion", "WHERE ident=" & dgvComponente.Item(DataGridViewTextBoxColumn36.Index, i).Value, "S")
+                        ' Header line naming the component, written as its name, "-->", then its
+                        ' process.
+                        dgvExistencias.Rows.Add("", (dgvComponente.Item(DataGridViewTextBoxColumn31.Index, i).Value & "-->") & dgvComponente.Item(cSelec.Index, i).Value)
 
 
                         ' This configuration flag picks which planned quantity column is read:
@@ -124,7 +124,7 @@ Partial Public Class FrmAlm05
                             End If
 
                             Dim strexistencia As String = Str(existencias)
-                            dgvExistencias.Rows.Add(oledbDr(j)(0), oledbDr(j)(3), FormatNumber(strexistencia, OdbConnection.iDecimalesUnidades), FormatNumber(CDbl(oledbDr(j)(3)) * CDbl(dgvComponente.Item(4, i).Value), OdbConnection.iDecimalesUnidades))
+                            dgvExistencias.Rows.Add(oledbDr(j)(0), oledbDr(j)(3), FormatNumber(strexistencia, OdbConnection.iDecimalesUnidades), FormatNumber(CDbl(oledbDr(j)(11)) * CDbl(dgvComponente.Item(cSolic.Index, i).Value), OdbConnection.iDecimalesUnidades))
 
                             Dim jx As Integer = dgvExistencias.RowCount - 1
 
@@ -151,19 +151,19 @@ Partial Public Class FrmAlm05
                                 ' The two extra cells hold the parent product from the query row
                                 ' and the component row index, linking each substitute to the line
                                 ' it can replace.
-                                Me.dgvExistencias.Rows.Add(dtSustitutos(k)(0), dtSustitutos(k)(1), FormatNumber(existencias, OdbConnection.iDecimalesUnidades), FormatNumber(CDbl(oledbDr(j)(3)) * CDbl(dgvComponente.Item(4, i).Value), OdbConnection.iDecimalesUnidades), oledbDr(j)(1), i)
+                                Me.dgvExistencias.Rows.Add(dtSustitutos(k)(0), dtSustitutos(k)(1), FormatNumber(existencias, OdbConnection.iDecimalesUnidades), FormatNumber(CDbl(oledbDr(j)(11)) * CDbl(dgvComponente.Item(cSolic.Index, i).Value), OdbConnection.iDecimalesUnidades), oledbDr(j)(1), i)
                                 'colorear
                                 Me.dgvExistencias.Rows(dgvExistencias.RowCount - 1).DefaultCellStyle.BackColor = Color.SkyBlue
                             Next
 
                         Next 'fin de que hay productos de la inversa
 
-                        ' Tick goes in column 7 when every line is covered; cross goes in column 6
+                        ' Tick goes in the Exist. column when every line is covered; cross
                         ' otherwise.
                         If bSatisfactorio = 0 Then
-                            dgvComponente.Item(7, i).Value = My.Resources.tick
+                            dgvComponente.Item(cExist.Index, i).Value = My.Resources.tick
                         Else
-                            dgvComponente.Item(6, i).Value = My.Resources.cross
+                            dgvComponente.Item(cExist.Index, i).Value = My.Resources.cross
                             bFaltante = 1
                         End If
 

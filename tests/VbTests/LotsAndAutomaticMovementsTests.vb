@@ -167,6 +167,22 @@ Public Class LotsAndAutomaticMovementsTests
         Assert.Equal({"33|RESINA|1|100", "32|TAPA|2|40"}, Movimientos())
     End Sub
 
+    ' M36000, Checar Exist. on order 12's line: the stock panel lists the line and the resin it
+    ' takes (250 kg for the 100 caps requested), with no error.
+    <Fact>
+    Public Sub MovimientosEnAutomatico_ChecarExistenciasListaLosMaterialesDeLaLinea()
+        OrdenPlaneada()
+        Dim lineas As String() = Nothing
+        AbreComoUsuario("M36000", Sub(f)
+                                      LineasDeLaOrden(f)
+                                      Pulsa(f, "tsbExisten")
+                                      Dim existencias = Control(Of DataGridView)(f, "dgvExistencias")
+                                      lineas = existencias.Rows.Cast(Of DataGridViewRow).Select(Function(r) Celda(existencias, r.Index, "DataGridViewTextBoxColumn4") & "|" & Celda(existencias, r.Index, "DataGridViewTextBoxColumn5") & "|" & Celda(existencias, r.Index, "DataGridViewTextBoxColumn7")).ToArray
+                                  End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Assert.Equal({"|Tapa 38 mm-->Inyeccion|", "RESINA|250|250.00"}, lineas)
+    End Sub
+
     ' M36000, Gen. Mov on order 12's line: no error on the way, and the planning takes both
     ' movements: the resin's row its exit (250), the caps' row their entry (100), and then the resin
     ' the 2.5 kg a cap of the 100 entered (sacarMp).
