@@ -168,7 +168,7 @@ Public Class FrmApt02
 
     Private Sub tstGuardar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tstGuardar.Click
         Dim objConfig As New CLSConfiguraControl
-        If DgvMaquila.RowCount > 1 Then
+        If DgvMaquila.RowCount > 0 Then
             ' cargar catches its own exceptions, so terminaSDK is still reached when the document
             ' creation fails.
             iclsFuncionesSDK.iniciaSDK()

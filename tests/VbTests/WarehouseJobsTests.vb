@@ -317,6 +317,21 @@ Public Class WarehouseJobsTests
         Assert.Equal("El registro seleccionado ya esta agregado", aviso)
     End Sub
 
+    ' A batch of one shipment line is saved as the host's exit document, and the line leaves the list.
+    <Fact>
+    Public Sub SalidasAMaquilaGuardaUnaSolaLinea()
+        EmpresaElegida()
+        EmbarqueAMaquila()
+        Ejecuta("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CCODIGOCONCEPTO, CNOMBRECONCEPTO, CIDDOCUMENTODE) VALUES (61, '33', 'Salida a maquila', 33)")
+        AbreComoUsuario("M34004", Sub(f)
+                                      AgregaPrimeraLinea(f)
+                                      Campo(f, "serie", "33")
+                                      Pulsa(f, "tstGuardar")
+                                  End Sub, mensajes)
+        Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM admMovimientos")))
+        Assert.Equal(0, CInt(Valor("SELECT COUNT(*) FROM mov_embarque WHERE smaquila = 1 AND movfinal = 0")))
+    End Sub
+
     ' Without a key nothing is saved, and the user is told so.
     <Fact>
     Public Sub AutorizacionDeExcedentesPideLaClave()
