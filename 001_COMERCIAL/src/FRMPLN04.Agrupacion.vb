@@ -114,16 +114,15 @@ Partial Public Class FRMPLN04
             Dim movsDestino As List(Of CLSMovimiento) = iCLSDocumento.getMovimientos()
             For Each row As DataRow In filtroMovimientos.Rows
                 idMovimientoOriginal = ""
-                Dim unidadesOriginal As Integer
+                Dim unidadesOriginal As Double
                 ' Only the first destination line with the same product code takes the units. Exit
                 ' For skips any later duplicates.
                 For Each movOriginal As CLSMovimiento In movsDestino
                     If row("ccodigop01").ToString.Trim = movOriginal.lCodProdSer.Trim Then
                         idMovimientoOriginal = movOriginal.idMovimiento
                         unidadesOriginal = movOriginal.lUnidades
-                        ' This is integer arithmetic, so CInt rounds fractional units to the
-                        ' nearest whole number, with ties to even.
-                        unidadesOriginal += CInt(row("CUNIDADES").ToString)
+                        ' Units are added as Double, so fractional units (weights) are kept.
+                        unidadesOriginal += CDbl(row("CUNIDADES").ToString)
                         movOriginal.Update(iCLSDocumento.getLlaveDocumento, "CUNIDADES", unidadesOriginal.ToString)
                         Me.ICLSManttoTablas.operacion("INSERT INTO TBL00005tk (ociddocum, ocidmovim,dciddocum, dcidmovim, fecha, usuario) " &
                                                       " VALUES(" & row("ciddocum01").ToString & "," & row("cidmovim01").ToString & "," &

@@ -96,8 +96,9 @@ Partial Public Class FRMPLN04
                    Renglon.Item("Cliente").ToString.Trim & "(" & Renglon.Item("U").ToString.Trim & ")"
                 dgvDetallesNP.Rows(dgvDetallesNP.Rows.Count - 1).Cells(5).ToolTipText = dgvDetallesNP.Rows(dgvDetallesNP.Rows.Count - 1).Cells(5).ToolTipText & _
                            Renglon.Item("Cliente").ToString.Trim & "(" & Renglon.Item("U").ToString.Trim & ")" & vbCrLf
-                ' The quantity text is converted to Integer, so a non-numeric U value throws here.
-                dgvDetallesNP.Rows(dgvDetallesNP.Rows.Count - 1).Cells(4).Value = CType(dgvDetallesNP.Rows(dgvDetallesNP.Rows.Count - 1).Cells(4).Value.ToString, Integer) + CType(Renglon.Item("U").ToString.Trim, Integer).ToString
+                ' The quantity text is converted to Double, so fractional units (weights) keep their
+                ' fractions; a non-numeric U value throws here.
+                dgvDetallesNP.Rows(dgvDetallesNP.Rows.Count - 1).Cells(4).Value = CType(dgvDetallesNP.Rows(dgvDetallesNP.Rows.Count - 1).Cells(4).Value.ToString, Double) + CType(Renglon.Item("U").ToString.Trim, Double).ToString
                 PedidoAgrupado.idDocumentoOrigen = Renglon.Item("IDDOC").ToString.Trim
                 PedidoAgrupado.idMovimientoOrigen = Renglon.Item("IDM").ToString.Trim
                 PedidoAgrupado.IdDocumentoDestino = NoDocumento.ToString
@@ -174,7 +175,7 @@ Partial Public Class FRMPLN04
                    Renglon.Item("Cliente").ToString.Trim & "(" & Renglon.Item("U").ToString.Trim & ")"
                 dgvDetallesNP.Rows(dgvDetallesNP.Rows.Count - 1).Cells(5).ToolTipText = dgvDetallesNP.Rows(dgvDetallesNP.Rows.Count - 1).Cells(5).ToolTipText & _
                            Renglon.Item("Cliente").ToString.Trim & "(" & Renglon.Item("U").ToString.Trim & ")" & vbCrLf
-                dgvDetallesNP.Rows(dgvDetallesNP.Rows.Count - 1).Cells(4).Value = CType(dgvDetallesNP.Rows(dgvDetallesNP.Rows.Count - 1).Cells(4).Value.ToString, Integer) + CType(Renglon.Item("U").ToString.Trim, Integer).ToString
+                dgvDetallesNP.Rows(dgvDetallesNP.Rows.Count - 1).Cells(4).Value = CType(dgvDetallesNP.Rows(dgvDetallesNP.Rows.Count - 1).Cells(4).Value.ToString, Double) + CType(Renglon.Item("U").ToString.Trim, Double).ToString
                 PedidoAgrupadoActualizado.idDocumentoOrigen = Renglon.Item("IDDOC").ToString.Trim
                 PedidoAgrupadoActualizado.idMovimientoOrigen = Renglon.Item("IDM").ToString.Trim
                 PedidoAgrupadoActualizado.IdDocumentoDestino = NoDocumento.ToString

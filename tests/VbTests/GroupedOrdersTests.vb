@@ -64,6 +64,22 @@ Public Class GroupedOrdersTests
         Assert.Equal({"12>0", "11>1", "21>1"}, lineas.Select(Function(l) l.idMovimientoOrigen & ">" & l.idMovimientoDestino).ToArray())
     End Sub
 
+    ' Units with fractions (weights): the lines of a product add up with their fractions.
+    <Fact>
+    Public Sub AgrupacionDePedidosSumaLasFraccionesDeLasUnidades()
+        DosPedidos()
+        Ejecuta("UPDATE MGW10010 SET CUNIDADES = 2.5 WHERE CIDMOVIM01 = 11", "UPDATE MGW10010 SET CUNIDADES = 1.25 WHERE CIDMOVIM01 = 21")
+        Dim forma = NuevaForma("FRMPLN04")
+        Dim tapa As Object = Nothing
+        Muestra(forma,
+            Sub()
+                AgrupaLosDosPedidos(forma)
+                tapa = Busca(Of DataGridView)(forma, "dgvDetallesNP").Rows(1).Cells(4).Value
+            End Sub, mensajes)
+        Assert.Empty(mensajes)
+        Assert.Equal(3.75, CDbl(tapa))
+    End Sub
+
     ' The line of a grouping: with the line range of the settings (characters 3 to 4 of the code),
     ' only the products of the line written are grouped.
     <Fact>
