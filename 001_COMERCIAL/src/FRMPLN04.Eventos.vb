@@ -239,7 +239,7 @@ Partial Public Class FRMPLN04
             If MsgBox("¿Borrar el pedido " & iCLSDocumento.lFolio & "?", Constantes.SinRetornoDeCarro) = Constantes.SiBoton Then
 
                 Call ICLSLlenaControl.Mensaje(lblMensajes, picMensajes, "Espere un momento... Proceso activo")
-                Call ICLSLlenaControl.BloqueaControl(Me, Constantes.Deshabilitar)
+                Call ICLSLlenaControl.BloqueaControl(Me, Constantes.Habilitar)
 
                 Operacion = Constantes.Elimina_Pedido
                 ExError = ""

@@ -134,6 +134,33 @@ Public Class GroupedOrdersTests
         Assert.Equal(0, Consulta("SELECT * FROM tbl00005tk").Rows.Count)
     End Sub
 
+    ' Borrar on an opened grouping (103, of order 101's TAPA line), answered Yes: the form is locked,
+    ' toolbar and all, while the worker deletes, and given back when it ends. (Its document is read
+    ' with the older host's == , which SQL Server refuses, so the order asked for is 0.)
+    <Fact>
+    Public Sub AgrupacionDePedidosBloqueaLaFormaMientrasBorra()
+        DosPedidos()
+        Ejecuta("INSERT INTO MGW10008 VALUES (3, 2, 103, '2026-12-03', 'STOCK')", "INSERT INTO MGW10010 VALUES (31, 3, 2, 1, 100, '2026-12-20')",
+                "INSERT INTO seguimiento (cfolio, ESTADO, tipodoc, serie, partida) VALUES (103, 20, 'P', '', 1)",
+                "INSERT INTO tbl00005tk (ociddocum, ocidmovim, dciddocum, dcidmovim) VALUES (1, 11, 3, 31)")
+        Dim forma = NuevaForma("FRMPLN04")
+        Dim barra = Busca(Of ToolStrip)(forma, "tstMenu")
+        Dim durante, despues As Boolean
+        Muestra(forma,
+            Sub()
+                Espera(Function() Cargado(forma))
+                Busca(Of TextBox)(forma, "txtFolio").Text = "103"
+                Espera(Function() Not Cargando(forma))
+                Clic(forma, "tsbCancelar")
+                durante = barra.Enabled
+                Espera(Function() Not Cargando(forma))
+                despues = barra.Enabled
+            End Sub, mensajes, DialogResult.Yes)
+        Assert.Equal({"¿Borrar el pedido 0?"}, mensajes.ToArray())
+        Assert.False(durante)
+        Assert.True(despues)
+    End Sub
+
     ' M80011 "Agrupación de Pedidos OP": the order lines with planning of no grouping are listed;
     ' the lines checked in two orders show as one grouped product with both orders and customers.
     <Fact>
