@@ -160,10 +160,10 @@ Partial Public Class FrmCmp02
     Private Sub rdbFolio_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdbFolio.CheckedChanged
         If rdbFolio.Checked = True Then
             rdbFecha.Checked = False
-            pnlFecha.Enabled = True
+            pnlFecha.Enabled = False
         Else
             rdbFecha.Checked = True
-            pnlFecha.Enabled = False
+            pnlFecha.Enabled = True
         End If
     End Sub
 

@@ -49,4 +49,24 @@ Public Class PurchasingChoiceTests
         Assert.Equal(11.0, CDbl(lineas.Rows(0).Cells("Cprecio").Value))
         f.Close()
     End Sub
+
+    ' MRP (FrmCmp02, as M80009 shows it): "Por Folio" and then "Por fecha" again leave the date range
+    ' open to entry.
+    <Fact>
+    Public Sub Mrp_PorFechaDejaCapturarLasFechas()
+        Empresa("CmpFecha", "seguimiento", "planea_produccion", "procesos")
+        Ejecuta("INSERT INTO admAlmacenes (CIDALMACEN, CCODIGOALMACEN, CNOMBREALMACEN) VALUES (1, 'MP', 'Materia prima')")
+        Dim mensajes As New List(Of String)
+        Dim fechas As Boolean
+        Dim f = NuevaForma("FrmCmp02")
+        Muestra(f,
+            Sub()
+                Control(Of RadioButton)(f, "rdbFolio").PerformClick()
+                Control(Of RadioButton)(f, "rdbFecha").PerformClick()
+                fechas = Control(Of DateTimePicker)(f, "dtp1").Enabled
+            End Sub, mensajes)
+        f.Dispose()
+        Assert.Empty(mensajes)
+        Assert.True(fechas)
+    End Sub
 End Class
