@@ -181,17 +181,18 @@ Public Class FrmGen03
             Dim sNumeroLote As String
             Dim iIdProducto As Integer
 
-            If Trim(txtIdProd.Text) = "" Then
+            ' Runs on the worker thread: the controls are read on the UI thread through Invoke.
+            If Trim(Invoke(New Func(Of String)(Function() txtIdProd.Text))) = "" Then
                 MessageBox.Show("Seleccione un producto valido", "Atención", MessageBoxButtons.OK,
                                 MessageBoxIcon.Error)
                 Exit Sub
             End If
-            sNumeroLote = Trim(txtLote.Text)
+            sNumeroLote = Trim(Invoke(New Func(Of String)(Function() txtLote.Text)))
             ' A non-numeric id throws here and lands in the Catch below.
-            iIdProducto = CInt(txtIdProd.Text)
+            iIdProducto = CInt(Invoke(New Func(Of String)(Function() txtIdProd.Text)))
             ' Checked passes 0 so lots with zero or negative stock are included; unchecked passes
             ' 1.
-            If chkLote0.Checked = True Then
+            If Invoke(New Func(Of Boolean)(Function() chkLote0.Checked)) = True Then
                 bExistencias = 0
             Else
                 bExistencias = 1
