@@ -49,6 +49,8 @@ Namespace COMERCIAL
                         ccodigoconcepto01 = f_RellenaConBlancos(ccodigoconcepto01, 3)
                         ccodigoproducto = f_RellenaConBlancos(ccodigoproducto, 20)
                         creserva01 = f_RellenaConBlancos(creserva01, 30)
+                        Movimiento.aCodAlmacen = cod_almac
+                        Movimiento.aCodProdSer = ccodigoproducto
                         Movimiento.aConsecutivo = cconsecutivo
                         Movimiento.aCosto = caprecio
                         Movimiento.aPrecio = DgvCompras(Cprecio.Index, Contador).Value
