@@ -56,12 +56,14 @@ Partial Public Class FrmCos01
                         dgvComodin.Rows.Add()
                         dgvComodin.Item(0, indiface).Value = dtsDet(j)(8).ToString.Trim
                         dgvComodin.Item(1, indiface).Value = dtsDet(j)(1).ToString.Trim & " <<" & dtsDet(j)(7).ToString.Trim & ">>"
-                        ' Column 3 is filled only when the stored percentage is zero. Otherwise
-                        ' the percentage goes to column 2.
-                        If dtsDet(j)(3).ToString.Trim = 0.0 Then
+                        ' A row with a factor of zero has its factor worked out in column 2 as
+                        ' M44005 does: the percentage's share of the amount, per element, per hour
+                        ' (25% of 1000 over 5 elements and 200 hours gives 0.25). Otherwise the
+                        ' percentage goes to column 2.
+                        If dtsDet(j)(6).ToString.Trim = 0.0 Then
                             Dim cantidadHr As Double = ICLSdevuelveDts.DevuelveValor("cantidadhr", "tblcostunidmtks INNER JOIN tblcostosgraltk ON tblcostunidmtks.idunidad = tblcostosgraltk.idunidad", "WHERE idcosto=" & dtsDet(j)(7).ToString.Trim, "S").Trim
-                            Dim porc As Double = dtsDet(j)(6)
-                            dgvComodin.Item(3, indiface).Value = FormatNumber(((dtsDet(j)(3).ToString.Trim / 100) * porc) / dtsDet(j)(5).ToString.Trim / cantidadHr, txtDecimal.Text, TriState.False, TriState.False, TriState.True)
+                            Dim porc As Double = dtsDet(j)(4)
+                            dgvComodin.Item(2, indiface).Value = FormatNumber(((dtsDet(j)(3).ToString.Trim / 100) * porc) / dtsDet(j)(5).ToString.Trim / cantidadHr, txtDecimal.Text, TriState.False, TriState.False, TriState.True)
                         Else
                             dgvComodin.Item(2, indiface).Value = dtsDet(j)(3).ToString.Trim
                         End If

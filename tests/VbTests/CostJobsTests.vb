@@ -569,6 +569,25 @@ Public Class CostJobsTests
         Assert.Contains(Renglones(antes), Function(r) r.StartsWith("Inyección|Renta <<1>>|50|"))
     End Sub
 
+    ' M44001's export with the indirect's split given no factor (M44005 without its own factor): its
+    ' factor is worked out, 50% of 19200 over 2 elements and 192 hours.
+    <Fact>
+    Public Sub SimuladorExportaElFactorCalculadoDelIndirecto()
+        DatosSimulador("Cj", 0)
+        Ejecuta("INSERT INTO tblcostunidmtks (codi, nombre, cantidadhr) VALUES ('U004', 'Mensual', 192)",
+                "INSERT INTO tblcostosgraltk (Codcosto, Nomcosto, Montocosto, Tipo, Estado, idunidad) VALUES ('REN', 'Renta', 19200, 'M', 0, 1)",
+                "INSERT INTO tblConcepGastosPrinovio (Codconcep, Nomconcep, tipogasto, estado) VALUES ('IND', 'Indirectos', 0, 0)",
+                "INSERT INTO tbldetallecostostk (idcosto, porcentaje, idproceso, idconcepto, Cantidad, Factor) VALUES (1, 50, 1, 1, 2, 0)")
+        Dim antes = DateTime.Now
+        Dim mensajes = Menu("M44001_Click_1", "FrmCos01", Simula(
+            Function(f)
+                Clic(f, "tsbExporta")
+                Return True
+            End Function))
+        Assert.Empty(mensajes)
+        Assert.Contains(Renglones(antes), Function(r) r.StartsWith("Inyección|Renta <<1>>|25.00||"))
+    End Sub
+
     <Fact>
     Public Sub MontoAIndirectoNoRepiteElCodigo()
         Empresa("Cj", "tblcostosgraltk", "tblcostunidmtks", "procesos")
