@@ -10,6 +10,8 @@ Partial Public Class FrmCmp01
     ''' anything saved before it stays saved.
     ''' </summary>
     Private Sub gravar()
+        ' The first tax of the parameters as it was before the save zeroed it; put back at the end.
+        Dim mImpuesto1 As DataTable = Nothing
         Try
             Dim mDocto As New SDK_ADMW.tDocumento
             Dim mKey As New SDK_ADMW.tLlaveDocto
@@ -99,10 +101,12 @@ Partial Public Class FrmCmp01
 
                     ' Zeroes the first tax in the parameters table before the document is created.
                     ' The tax amount is written later from txtIva.
+                    mImpuesto1 = ConsultaParametros.Consulta("SELECT Cimpuesto1 FROM Mgw10000")
                     IClsManttoTablas.operacion("UPDATE Mgw10000 SET Cimpuesto1=0")
                     mRespuesta = SDK_ADMW.fAltaDocumento(mIdDocumento, mDocto)
 
                 Else
+                    mImpuesto1 = ConsultaParametros.Consulta("SELECT CIMPUESTO1 FROM admParametros")
                     IClsManttoTablas.operacion("UPDATE admParametros SET CIMPUESTO1=0")
                     Dim Serie As String = Txtserie.Text
                     mDocto.aCodConcepto = mCodConcepto
@@ -299,6 +303,14 @@ Partial Public Class FrmCmp01
         Catch ex As Exception
             ' Shows the message only. Nothing saved earlier is undone.
             MessageBox.Show(ex.Message)
+        Finally
+            If mImpuesto1 IsNot Nothing AndAlso mImpuesto1.Rows.Count > 0 Then
+                If OdbConnection.sTipoSistema = "AdminPAQ" Then
+                    ConsultaParametros.Ejecuta("UPDATE Mgw10000 SET Cimpuesto1=?", mImpuesto1.Rows(0)(0))
+                Else
+                    ConsultaParametros.Ejecuta("UPDATE admParametros SET CIMPUESTO1=?", mImpuesto1.Rows(0)(0))
+                End If
+            End If
         End Try
     End Sub
 #End Region

@@ -247,6 +247,31 @@ Public Class PurchasingFormsTests
         Assert.Equal(movimiento & " 20261220 20261210 0", fila(0) & " " & CDate(fila(1)).ToString("yyyyMMdd") & " " & CDate(fila(2)).ToString("yyyyMMdd") & " " & fila(3))
     End Sub
 
+    ' FrmCmp01's save of a new order zeroes the company's first tax while the order is created: the
+    ' company keeps its 16 afterwards, for its next documents.
+    <Fact>
+    Public Sub OrdenDeCompra_GuardarDejaElImpuestoDeLaEmpresa()
+        Empresa("CmpImpuesto")
+        Dim f As New FrmCmp01()
+        f.Show()
+        Busca(f, "TxtCodigo").Text = "PRV01"
+        Dispara(Busca(f, "TxtCodigo"), "LostFocus")
+        Dim lineas = Busca(Of DataGridView)(f, "DgvCompras")
+        lineas.Rows(0).Cells("Ccodigo").Value = "MP-01"
+        lineas.Rows(0).Cells("Calmacen").Value = "MP"
+        lineas.Rows(0).Cells("Ccantidad").Value = "10"
+        lineas.Rows(0).Cells("Cprecio").Value = "20"
+        lineas.Rows(0).Cells("Cdescuento2").Value = "0"
+        Dim mensajes As New List(Of String)
+        Using vigia = Cierra(mensajes, DialogResult.OK)
+            CType(Busca(f, "ToolStrip1"), ToolStrip).Items("tsbGuardar").PerformClick()
+            Espera(Function() Not Cargando(f))
+        End Using
+        f.Close()
+        Assert.Equal({"El documento: 1 se cargo correctamente"}, mensajes.ToArray)
+        Assert.Equal(16.0, CDbl(Valor("SELECT CIMPUESTO1 FROM admParametros")))
+    End Sub
+
 
     ' M50021 "Órdenes de compra" (FrmRpCmp01): the orders of the folio range go to Excel, grouped by
     ' order, one line per product.
