@@ -225,16 +225,16 @@ Partial Public Class FrmCos01
                         ' Hours equal the quantity divided by output per hour, e.g. 500 units at
                         ' 250 per hour gives 2 hours.
                         dManoObra = FormatNumber(txtCantidad.Text * 1 / IClsFuncionesTK._listaProc(x).Dprod_hr, txtDecimal.Text)
-                        ' When column 7 is 0, the hourly rate is derived as percentage/100 ×
-                        ' amount / Factor / hours per unit. For example, 50% of 1200 with factor 2
-                        ' and 150 hours gives 2 per hour. Otherwise the amount itself is used as
-                        ' the rate.
-                        If dtIdProcesos(j)(7).ToString.Trim = 0 Then
+                        ' When the factor (column 6) is 0, the hourly rate is worked out as M44005
+                        ' does: percentage/100 × amount / elements / hours. For example, 50% of
+                        ' 1200 over 2 elements and 150 hours gives 2 per hour. Otherwise the amount
+                        ' itself is used as the rate.
+                        If dtIdProcesos(j)(6).ToString.Trim = 0 Then
                             dHrBom = ICLSdevuelveDts.DevuelveValor("cantidadhr", _
                             "tblcostunidmtks INNER JOIN tblcostosgraltk ON tblcostunidmtks.idunidad = tblcostosgraltk.idunidad", _
                             "WHERE idcosto=" & dtIdProcesos(j)(7).ToString.Trim, "S").Trim
                             dTotalProd = dtIdProcesos(j)(4)
-                            dCostoDirHr = FormatNumber((CDbl(dtIdProcesos(j)(3).ToString.Trim / 100) * dTotalProd / dtIdProcesos(j)(6).ToString.Trim / dHrBom), txtDecimal.Text)
+                            dCostoDirHr = FormatNumber((CDbl(dtIdProcesos(j)(3).ToString.Trim / 100) * dTotalProd / dtIdProcesos(j)(5).ToString.Trim / dHrBom), txtDecimal.Text)
                         Else
                             dCostoDirHr = FormatNumber(dtIdProcesos(j)(4).ToString.Trim, txtDecimal.Text)
                         End If

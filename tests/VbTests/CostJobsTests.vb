@@ -588,6 +588,27 @@ Public Class CostJobsTests
         Assert.Contains(Renglones(antes), Function(r) r.StartsWith("Inyección|Renta <<1>>|25.00||"))
     End Sub
 
+    ' M44001's Calcular with that split on a mould making 25 caps an hour: the split's worked-out factor,
+    ' 25 an hour, for the 4 hours of 100 caps adds 100 to the resin's 1000.
+    <Fact>
+    Public Sub SimuladorCosteaElFactorCalculadoDelIndirecto()
+        DatosSimulador("Cj", 1)
+        Ejecuta("INSERT INTO moldes (Codigo_M, nombre, proceso) VALUES ('M1', 'Molde', 'INY')",
+                "INSERT INTO moldes_maquina (idprodu01, cve_molde, nivel_maq, p_hora) VALUES (1, '1', 1, 25)",
+                "INSERT INTO tblcostunidmtks (codi, nombre, cantidadhr) VALUES ('U004', 'Mensual', 192)",
+                "INSERT INTO tblcostosgraltk (Codcosto, Nomcosto, Montocosto, Tipo, Estado, idunidad) VALUES ('REN', 'Renta', 19200, 'M', 0, 1)",
+                "INSERT INTO tblConcepGastosPrinovio (Codconcep, Nomconcep, tipogasto, estado) VALUES ('IND', 'Indirectos', 0, 0)",
+                "INSERT INTO tbldetallecostostk (idcosto, porcentaje, idproceso, idconcepto, Cantidad, Factor) VALUES (1, 50, 1, 1, 2, 0)")
+        Dim produccion = ""
+        Dim mensajes = Menu("M44001_Click_1", "FrmCos01", Simula(
+            Function(f)
+                produccion = Busca(f, "txtCostoProd").Text
+                Return True
+            End Function))
+        Assert.Empty(mensajes)
+        Assert.Equal("1,100.00", produccion)
+    End Sub
+
     <Fact>
     Public Sub MontoAIndirectoNoRepiteElCodigo()
         Empresa("Cj", "tblcostosgraltk", "tblcostunidmtks", "procesos")
