@@ -554,11 +554,17 @@ Public Class CostJobsTests
     ' concept's section, its cost of the cap's process.
     <Fact>
     Public Sub SimuladorExportaLosIndirectos()
+        Assert.Contains(IndirectoExportado(1, 1), Function(r) r.StartsWith("Inyección|Renta <<1>>|50|"))
+    End Sub
+
+    ' The workbook's rows after M44001's Exportar, with 50% of the 19200 rent split to the cap's
+    ' process over the given elements and with the given factor (M44005).
+    Private Shared Function IndirectoExportado(ByVal cantidad As Integer, ByVal factor As Integer) As IEnumerable(Of String)
         DatosSimulador("Cj", 0)
         Ejecuta("INSERT INTO tblcostunidmtks (codi, nombre, cantidadhr) VALUES ('U004', 'Mensual', 192)",
                 "INSERT INTO tblcostosgraltk (Codcosto, Nomcosto, Montocosto, Tipo, Estado, idunidad) VALUES ('REN', 'Renta', 19200, 'M', 0, 1)",
                 "INSERT INTO tblConcepGastosPrinovio (Codconcep, Nomconcep, tipogasto, estado) VALUES ('IND', 'Indirectos', 0, 0)",
-                "INSERT INTO tbldetallecostostk (idcosto, porcentaje, idproceso, idconcepto, Cantidad, Factor) VALUES (1, 50, 1, 1, 1, 1)")
+                "INSERT INTO tbldetallecostostk (idcosto, porcentaje, idproceso, idconcepto, Cantidad, Factor) VALUES (1, 50, 1, 1, " & cantidad & ", " & factor & ")")
         Dim antes = DateTime.Now
         Dim mensajes = Menu("M44001_Click_1", "FrmCos01", Simula(
             Function(f)
@@ -566,26 +572,14 @@ Public Class CostJobsTests
                 Return True
             End Function))
         Assert.Empty(mensajes)
-        Assert.Contains(Renglones(antes), Function(r) r.StartsWith("Inyección|Renta <<1>>|50|"))
-    End Sub
+        Return Renglones(antes)
+    End Function
 
     ' M44001's export with the indirect's split given no factor (M44005 without its own factor): its
     ' factor is worked out, 50% of 19200 over 2 elements and 192 hours.
     <Fact>
     Public Sub SimuladorExportaElFactorCalculadoDelIndirecto()
-        DatosSimulador("Cj", 0)
-        Ejecuta("INSERT INTO tblcostunidmtks (codi, nombre, cantidadhr) VALUES ('U004', 'Mensual', 192)",
-                "INSERT INTO tblcostosgraltk (Codcosto, Nomcosto, Montocosto, Tipo, Estado, idunidad) VALUES ('REN', 'Renta', 19200, 'M', 0, 1)",
-                "INSERT INTO tblConcepGastosPrinovio (Codconcep, Nomconcep, tipogasto, estado) VALUES ('IND', 'Indirectos', 0, 0)",
-                "INSERT INTO tbldetallecostostk (idcosto, porcentaje, idproceso, idconcepto, Cantidad, Factor) VALUES (1, 50, 1, 1, 2, 0)")
-        Dim antes = DateTime.Now
-        Dim mensajes = Menu("M44001_Click_1", "FrmCos01", Simula(
-            Function(f)
-                Clic(f, "tsbExporta")
-                Return True
-            End Function))
-        Assert.Empty(mensajes)
-        Assert.Contains(Renglones(antes), Function(r) r.StartsWith("Inyección|Renta <<1>>|25.00||"))
+        Assert.Contains(IndirectoExportado(2, 0), Function(r) r.StartsWith("Inyección|Renta <<1>>|25.00||"))
     End Sub
 
     ' M44001's Calcular with that split on a mould making 25 caps an hour: the split's worked-out factor,
