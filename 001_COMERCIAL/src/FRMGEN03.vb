@@ -182,14 +182,15 @@ Public Class FrmGen03
             Dim iIdProducto As Integer
 
             ' Runs on the worker thread: the controls are read on the UI thread through Invoke.
-            If Trim(Invoke(New Func(Of String)(Function() txtIdProd.Text))) = "" Then
+            Dim sIdProducto As String = Invoke(New Func(Of String)(Function() txtIdProd.Text))
+            If Trim(sIdProducto) = "" Then
                 MessageBox.Show("Seleccione un producto valido", "Atención", MessageBoxButtons.OK,
                                 MessageBoxIcon.Error)
                 Exit Sub
             End If
             sNumeroLote = Trim(Invoke(New Func(Of String)(Function() txtLote.Text)))
             ' A non-numeric id throws here and lands in the Catch below.
-            iIdProducto = CInt(Invoke(New Func(Of String)(Function() txtIdProd.Text)))
+            iIdProducto = CInt(sIdProducto)
             ' Checked passes 0 so lots with zero or negative stock are included; unchecked passes
             ' 1.
             If Invoke(New Func(Of Boolean)(Function() chkLote0.Checked)) = True Then
