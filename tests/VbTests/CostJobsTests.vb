@@ -557,14 +557,19 @@ Public Class CostJobsTests
         Assert.Contains(IndirectoExportado(1, 1), Function(r) r.StartsWith("Inyección|Renta <<1>>|50|"))
     End Sub
 
-    ' The workbook's rows after M44001's Exportar, with 50% of the 19200 rent split to the cap's
-    ' process over the given elements and with the given factor (M44005).
-    Private Shared Function IndirectoExportado(ByVal cantidad As Integer, ByVal factor As Integer) As IEnumerable(Of String)
-        DatosSimulador("Cj", 0)
+    ' 50% of the 19200 monthly rent split to the cap's process over the given elements and with the
+    ' given factor (M44005).
+    Private Shared Sub RentaDividida(ByVal cantidad As Integer, ByVal factor As Integer)
         Ejecuta("INSERT INTO tblcostunidmtks (codi, nombre, cantidadhr) VALUES ('U004', 'Mensual', 192)",
                 "INSERT INTO tblcostosgraltk (Codcosto, Nomcosto, Montocosto, Tipo, Estado, idunidad) VALUES ('REN', 'Renta', 19200, 'M', 0, 1)",
                 "INSERT INTO tblConcepGastosPrinovio (Codconcep, Nomconcep, tipogasto, estado) VALUES ('IND', 'Indirectos', 0, 0)",
                 "INSERT INTO tbldetallecostostk (idcosto, porcentaje, idproceso, idconcepto, Cantidad, Factor) VALUES (1, 50, 1, 1, " & cantidad & ", " & factor & ")")
+    End Sub
+
+    ' The workbook's rows after M44001's Exportar, with the rent split as RentaDividida gives it.
+    Private Shared Function IndirectoExportado(ByVal cantidad As Integer, ByVal factor As Integer) As IEnumerable(Of String)
+        DatosSimulador("Cj", 0)
+        RentaDividida(cantidad, factor)
         Dim antes = DateTime.Now
         Dim mensajes = Menu("M44001_Click_1", "FrmCos01", Simula(
             Function(f)
@@ -588,11 +593,8 @@ Public Class CostJobsTests
     Public Sub SimuladorCosteaElFactorCalculadoDelIndirecto()
         DatosSimulador("Cj", 1)
         Ejecuta("INSERT INTO moldes (Codigo_M, nombre, proceso) VALUES ('M1', 'Molde', 'INY')",
-                "INSERT INTO moldes_maquina (idprodu01, cve_molde, nivel_maq, p_hora) VALUES (1, '1', 1, 25)",
-                "INSERT INTO tblcostunidmtks (codi, nombre, cantidadhr) VALUES ('U004', 'Mensual', 192)",
-                "INSERT INTO tblcostosgraltk (Codcosto, Nomcosto, Montocosto, Tipo, Estado, idunidad) VALUES ('REN', 'Renta', 19200, 'M', 0, 1)",
-                "INSERT INTO tblConcepGastosPrinovio (Codconcep, Nomconcep, tipogasto, estado) VALUES ('IND', 'Indirectos', 0, 0)",
-                "INSERT INTO tbldetallecostostk (idcosto, porcentaje, idproceso, idconcepto, Cantidad, Factor) VALUES (1, 50, 1, 1, 2, 0)")
+                "INSERT INTO moldes_maquina (idprodu01, cve_molde, nivel_maq, p_hora) VALUES (1, '1', 1, 25)")
+        RentaDividida(2, 0)
         Dim produccion = ""
         Dim mensajes = Menu("M44001_Click_1", "FrmCos01", Simula(
             Function(f)
