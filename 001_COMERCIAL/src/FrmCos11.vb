@@ -85,6 +85,8 @@ Public Class FrmCos11
                     dgvProrrateo.Rows(dgvProrrateo.RowCount - 1).DefaultCellStyle.BackColor = Color.Yellow
                     codMovimi = dtsMovimi(i).Item("idservic")
                     If i > 0 Then
+                        dgvProrrateo.Rows.Insert(dgvProrrateo.RowCount - 1, 1)
+                        dgvProrrateo.Rows(dgvProrrateo.RowCount - 2).DefaultCellStyle.BackColor = Color.Yellow
                         dgvProrrateo.Item(6, dgvProrrateo.RowCount - 2).Value = FormatNumber(sumCostoMC, OdbConnection.iDecimalesUnidades, TriState.True, , TriState.True)
                         dgvProrrateo.Item(7, dgvProrrateo.RowCount - 2).Value = FormatNumber(sumCmovimm, OdbConnection.iDecimalesUnidades, TriState.True, TriState.True, TriState.True)
                         dgvProrrateo.Item(8, dgvProrrateo.RowCount - 2).Value = FormatNumber(TotCostoMC, OdbConnection.iDecimalesUnidades, TriState.True, TriState.True, TriState.False)
