@@ -188,7 +188,7 @@ Partial Public Class FrmEmb01
                     existencia = 0
                 End If
 
-                Dim cantidadE As Double = dgvEmbarques.Rows(k).Cells(5).Value
+                Dim cantidadE As Double = dgvEmbarques.Rows(k).Cells(9).Value
 
                 existencia += cantidadE
 
