@@ -194,7 +194,7 @@ Partial Public Class FrmEmb01
 
                 IClsManttoTablas.operacion("UPDATE acumuladolotestk SET Cunidades = " & existencia.ToString(CultureInfo.InvariantCulture) & " WHERE Cidprodu01=" & Trim(dgvEmbarques.Rows(k).Cells(13).Value) & "AND Lote='" & Trim(dgvEmbarques.Rows(k).Cells(2).Value).Replace("'", "''") & "' AND Cidalmacen=" & Trim(dgvEmbarques.Rows(k).Cells(23).Value))
 
-                If dgvEmbarques.Rows(k).Cells(8).Value <> 0 Then
+                If dgvEmbarques.Rows(k).Cells(22).Value <> 0 Then
                     Dim ingresos As Double = IClsDevuelveDts.DevuelveValor("Cantidadr", "log_entregas_parciales", "WHERE ident=" & dgvEmbarques.Rows(k).Cells(22).Value, "S")
                     Dim sumatoria As Double = ingresos + dgvEmbarques.Rows(k).Cells(9).Value
 
