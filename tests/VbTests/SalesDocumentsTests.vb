@@ -43,6 +43,7 @@ Public Class SalesDocumentsTests
         Dim mensajes As New List(Of String)
         Dim lista As String = ""
         Abre("M31005", Sub(f)
+                           Espera(Function() Not Cargando(f))
                            Pulsa(f, "tsbEmbarques")
                            Dim embarques As DataGridView = Control(Of DataGridView)(f, "dgvFacturasP")
                            lista = String.Join("|", embarques.Columns(1).HeaderText, embarques.Columns(2).HeaderText, embarques.RowCount)
