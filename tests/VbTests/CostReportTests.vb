@@ -298,12 +298,11 @@ Public Class CostReportTests
     ' (sustitucionmulti, standard cost 4) was consumed beside it: 20 of the resin and 5 of the
     ' substitute at the cost of their movements, 3 and 4.
     Private Sub ResinaYSustitutoConsumidos()
-        PreparaEmpresa()
-        Ejecuta("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE, CCOSTOESTANDAR, CMETODOCOSTEO) VALUES (2, '2002', 'Resina', 1, 3, 6), (3, '3003', 'Resina B', 1, 4, 6)",
+        ResinaConsumida()
+        Ejecuta("UPDATE admProductos SET CMETODOCOSTEO = 6 WHERE CIDPRODUCTO = 2",
+                "INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CIDUNIDADBASE, CCOSTOESTANDAR, CMETODOCOSTEO) VALUES (3, '3003', 'Resina B', 1, 4, 6)",
                 "INSERT INTO sustitucionmulti (idprodp, idprodh, idmulti) VALUES (2, 3, 1)",
-                "INSERT INTO planea_produccion (codigo, orden, folio, tipodoc, padre, idprodu01, proceso, seriedoc, seccion, subgrupo, grupo, CANTIDAD, RESERVADO, producir, serie, bcierrecos) VALUES ('2', 12, 'A', 'OP', '1', 2, 'ENS', '', 3, '0', 1, 25, 0, 25, 1, 0)",
-                "INSERT INTO admDocumentos (CIDDOCUMENTO, CFOLIO, CIDDOCUMENTODE, CFECHA) VALUES (30, 9, 33, '2026-12-08')",
-                "INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTO, CIDDOCUMENTODE, CIDPRODUCTO, CUNIDADES, CCOSTOCAPTURADO, CTEXTOEXTRA1, CTEXTOEXTRA2, CIMPORTEEXTRA3, CIMPORTEEXTRA4) VALUES (300, 30, 33, 2, 20, 3, '12A->OP', 'S-2', 1, 1), (301, 30, 33, 3, 5, 4, '12A->OP', 'S-2', 1, 1)")
+                "INSERT INTO admMovimientos (CIDMOVIMIENTO, CIDDOCUMENTO, CIDDOCUMENTODE, CIDPRODUCTO, CUNIDADES, CCOSTOCAPTURADO, CTEXTOEXTRA1, CTEXTOEXTRA2, CIMPORTEEXTRA3, CIMPORTEEXTRA4) VALUES (301, 30, 33, 3, 5, 4, '12A->OP', 'S-2', 1, 1)")
     End Sub
 
     ' Plans 25 of the resin (2002) for order 12A under the process and runs the report on every
